@@ -1,0 +1,114 @@
+Option Strict On
+Option Explicit On
+
+Public Class BRIVIVIAControlPanelUsuarios
+    Private _ColorEstadoConectado As Drawing.Color = Drawing.Color.Lime
+    Private _ColorEstadoDesonectado As Drawing.Color = Drawing.Color.LightGray
+    Public Event BRIVIVIAMouseHover(sender As BRIVIVIAControlPanelIndicador, e As EventArgs)
+    ''' <summary>
+    ''' Only 1 counts as connected; every other value, including the starting 0, shows the
+    ''' disconnected colour.
+    ''' </summary>
+    Private _EstadoConecion As Integer = 0
+    Private _ColorPuntaje As Drawing.Color = Drawing.Color.Lime
+    Public Property BRIVIVIAPuntaje As String
+        Get
+            Return lblPuntaje.Text
+        End Get
+        Set(value As String)
+            lblPuntaje.Text = value
+        End Set
+    End Property
+
+    Public Property BRIVIVIANombreUsuario As String
+        Get
+            Return lblNombreUsuario.Text
+        End Get
+        Set(value As String)
+            lblNombreUsuario.Text = value
+        End Set
+    End Property
+
+    Public Property BRIVIVIAColorEstadoConectado() As Drawing.Color
+        Get
+            Return _ColorEstadoConectado
+        End Get
+        Set(value As Drawing.Color)
+            ' Stored only. The strip is repainted when BRIVIVIAEstadoConexion is next set.
+            _ColorEstadoConectado = value
+
+        End Set
+    End Property
+
+    Public Property BRIVIVIAColorEstadoDesconectado() As Drawing.Color
+        Get
+            Return _ColorEstadoDesonectado
+        End Get
+        Set(value As Drawing.Color)
+            _ColorEstadoDesonectado = value
+        End Set
+    End Property
+    Public Property BRIVIVIANombreDetalle As String
+        Get
+            Return lblNombreDetalle.Text
+        End Get
+        Set(value As String)
+            lblNombreDetalle.Text = value
+        End Set
+    End Property
+
+    Public Property BRIVIVIADescripcionDetalle As String
+        Get
+            Return lblDescripcionDetalle.Text
+        End Get
+        Set(value As String)
+            lblDescripcionDetalle.Text = value
+        End Set
+    End Property
+
+    Public Property BRIVIVIAEstadoConexion As Integer
+        Get
+            Return _EstadoConecion
+        End Get
+        Set(value As Integer)
+            ' The strip keeps its designer colour until this setter first runs, even though the
+            ' stored state starts at 0.
+            _EstadoConecion = value
+            If _EstadoConecion = 1 Then
+                pnlEstadoConexion.BackColor = _ColorEstadoConectado
+            Else
+                pnlEstadoConexion.BackColor = _ColorEstadoDesonectado
+            End If
+
+        End Set
+    End Property
+
+    Public Property BRIVIVIAColorPuntaje As Drawing.Color
+        Get
+            Return _ColorPuntaje
+        End Get
+        Set(value As Drawing.Color)
+            ' Applied at once, unlike the connection colours. Until first set, the getter returns
+            ' Lime while the square shows its designer colour.
+            _ColorPuntaje = value
+            pnlColorTarea.BackColor = _ColorPuntaje
+        End Set
+    End Property
+
+
+    Private Sub lblNombreUsuario_Click(sender As Object, e As EventArgs) Handles lblNombreUsuario.Click
+
+    End Sub
+
+    ''' <summary>
+    ''' Child controls raise their own MouseHover, so each one is listed here to pass hovers over it
+    ''' on to the host.
+    ''' </summary>
+    Private Sub ControlPanelIndicadorBRIVIVIA_MouseHover(sender As Object, e As EventArgs) Handles Me.MouseHover, pnlEstadoConexion.MouseHover, lblPuntaje.MouseHover, lblNombreUsuario.MouseHover, lblNombreDetalle.MouseHover, lblDescripcionDetalle.MouseHover
+        Try
+            RaiseEvent BRIVIVIAMouseHover(DirectCast(sender, BRIVIVIAControlPanelIndicador), e)
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,8 @@
+Imports Oracle.DataAccess.Client
+Imports TorreVo.BRIVIVIAUtilidades
+
+''' <summary>
+''' Declares no members and does not inherit from the data access base class.
+''' </summary>
+Public Class BRIVIVIATaskDao
+End Class

@@ -1,0 +1,194 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class InterfaceStoresForm1
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    Me.PanelHeader = New System.Windows.Forms.Panel()
+    Me.Panel2 = New System.Windows.Forms.Panel()
+    Me.LblTitle = New System.Windows.Forms.Label()
+    Me.PnlBody = New System.Windows.Forms.Panel()
+    Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
+    Me.GrpTypeFile = New System.Windows.Forms.GroupBox()
+    Me.GrpSelectFile = New System.Windows.Forms.GroupBox()
+    Me.BtnReview = New System.Windows.Forms.Button()
+    Me.TxtBook = New System.Windows.Forms.TextBox()
+    Me.GrpSelectSheet = New System.Windows.Forms.GroupBox()
+    Me.CmbSheet = New System.Windows.Forms.ComboBox()
+    Me.PanelHeader.SuspendLayout()
+    Me.Panel2.SuspendLayout()
+    Me.PnlBody.SuspendLayout()
+    Me.TableLayoutPanel2.SuspendLayout()
+    Me.GrpSelectFile.SuspendLayout()
+    Me.GrpSelectSheet.SuspendLayout()
+    Me.SuspendLayout()
+    '
+    'PanelHeader
+    '
+    Me.PanelHeader.BackColor = System.Drawing.Color.Transparent
+    Me.PanelHeader.Controls.Add(Me.Panel2)
+    Me.PanelHeader.Dock = System.Windows.Forms.DockStyle.Top
+    Me.PanelHeader.Location = New System.Drawing.Point(0, 0)
+    Me.PanelHeader.Name = "PanelHeader"
+    Me.PanelHeader.Padding = New System.Windows.Forms.Padding(4, 4, 4, 0)
+    Me.PanelHeader.Size = New System.Drawing.Size(884, 45)
+    Me.PanelHeader.TabIndex = 16
+    '
+    'Panel2
+    '
+    Me.Panel2.Controls.Add(Me.LblTitle)
+    Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
+    Me.Panel2.Location = New System.Drawing.Point(4, 4)
+    Me.Panel2.Margin = New System.Windows.Forms.Padding(0)
+    Me.Panel2.Name = "Panel2"
+    Me.Panel2.Size = New System.Drawing.Size(876, 32)
+    Me.Panel2.TabIndex = 5
+    Me.Panel2.Visible = False
+    '
+    'LblTitle
+    '
+    Me.LblTitle.AutoSize = True
+    Me.LblTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.LblTitle.Location = New System.Drawing.Point(7, 10)
+    Me.LblTitle.Name = "LblTitle"
+    Me.LblTitle.Size = New System.Drawing.Size(43, 20)
+    Me.LblTitle.TabIndex = 1
+    Me.LblTitle.Text = "Title"
+    '
+    'PnlBody
+    '
+    Me.PnlBody.Controls.Add(Me.TableLayoutPanel2)
+    Me.PnlBody.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.PnlBody.Location = New System.Drawing.Point(0, 0)
+    Me.PnlBody.Name = "PnlBody"
+    Me.PnlBody.Size = New System.Drawing.Size(884, 462)
+    Me.PnlBody.TabIndex = 17
+    '
+    'TableLayoutPanel2
+    '
+    Me.TableLayoutPanel2.ColumnCount = 2
+    Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+    Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 165.0!))
+    Me.TableLayoutPanel2.Controls.Add(Me.GrpTypeFile, 0, 0)
+    Me.TableLayoutPanel2.Controls.Add(Me.GrpSelectFile, 0, 1)
+    Me.TableLayoutPanel2.Controls.Add(Me.GrpSelectSheet, 0, 2)
+    Me.TableLayoutPanel2.Location = New System.Drawing.Point(45, 51)
+    Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+    Me.TableLayoutPanel2.RowCount = 3
+    Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 38.0!))
+    Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 59.0!))
+    Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 83.0!))
+    Me.TableLayoutPanel2.Size = New System.Drawing.Size(586, 166)
+    Me.TableLayoutPanel2.TabIndex = 6
+    '
+    'GrpTypeFile
+    '
+    Me.GrpTypeFile.Location = New System.Drawing.Point(3, 3)
+    Me.GrpTypeFile.Name = "GrpTypeFile"
+    Me.GrpTypeFile.Size = New System.Drawing.Size(246, 32)
+    Me.GrpTypeFile.TabIndex = 5
+    Me.GrpTypeFile.TabStop = False
+    Me.GrpTypeFile.Text = "TypeFile"
+    Me.GrpTypeFile.Visible = False
+    '
+    'GrpSelectFile
+    '
+    Me.GrpSelectFile.Controls.Add(Me.BtnReview)
+    Me.GrpSelectFile.Controls.Add(Me.TxtBook)
+    Me.GrpSelectFile.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.GrpSelectFile.Location = New System.Drawing.Point(3, 41)
+    Me.GrpSelectFile.Name = "GrpSelectFile"
+    Me.GrpSelectFile.Size = New System.Drawing.Size(415, 53)
+    Me.GrpSelectFile.TabIndex = 6
+    Me.GrpSelectFile.TabStop = False
+    Me.GrpSelectFile.Text = "SelectFile"
+    '
+    'BtnReview
+    '
+    Me.BtnReview.Location = New System.Drawing.Point(333, 18)
+    Me.BtnReview.Name = "BtnReview"
+    Me.BtnReview.Size = New System.Drawing.Size(75, 23)
+    Me.BtnReview.TabIndex = 1
+    Me.BtnReview.Text = "REVIEW"
+    Me.BtnReview.UseVisualStyleBackColor = True
+    '
+    'TxtBook
+    '
+    Me.TxtBook.Location = New System.Drawing.Point(6, 20)
+    Me.TxtBook.Name = "TxtBook"
+    Me.TxtBook.Size = New System.Drawing.Size(320, 20)
+    Me.TxtBook.TabIndex = 0
+    '
+    'GrpSelectSheet
+    '
+    Me.GrpSelectSheet.Controls.Add(Me.CmbSheet)
+    Me.GrpSelectSheet.Location = New System.Drawing.Point(3, 100)
+    Me.GrpSelectSheet.Name = "GrpSelectSheet"
+    Me.GrpSelectSheet.Size = New System.Drawing.Size(415, 52)
+    Me.GrpSelectSheet.TabIndex = 7
+    Me.GrpSelectSheet.TabStop = False
+    Me.GrpSelectSheet.Text = "SelectSheet"
+    '
+    'CmbSheet
+    '
+    Me.CmbSheet.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+    Me.CmbSheet.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+    Me.CmbSheet.FormattingEnabled = True
+    Me.CmbSheet.Location = New System.Drawing.Point(7, 17)
+    Me.CmbSheet.Name = "CmbSheet"
+    Me.CmbSheet.Size = New System.Drawing.Size(220, 21)
+    Me.CmbSheet.TabIndex = 0
+    '
+    'InterfaceStoresForm1
+    '
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.BackColor = System.Drawing.Color.WhiteSmoke
+    Me.ClientSize = New System.Drawing.Size(884, 462)
+    Me.ControlBox = False
+    Me.Controls.Add(Me.PanelHeader)
+    Me.Controls.Add(Me.PnlBody)
+    Me.Name = "InterfaceStoresForm1"
+    Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+    Me.Text = "InterfaceStoresForm1"
+    Me.PanelHeader.ResumeLayout(False)
+    Me.Panel2.ResumeLayout(False)
+    Me.Panel2.PerformLayout()
+    Me.PnlBody.ResumeLayout(False)
+    Me.TableLayoutPanel2.ResumeLayout(False)
+    Me.GrpSelectFile.ResumeLayout(False)
+    Me.GrpSelectFile.PerformLayout()
+    Me.GrpSelectSheet.ResumeLayout(False)
+    Me.ResumeLayout(False)
+
+End Sub
+    Friend WithEvents PanelHeader As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents PnlBody As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents GrpTypeFile As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpSelectFile As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnReview As System.Windows.Forms.Button
+    Friend WithEvents TxtBook As System.Windows.Forms.TextBox
+    Friend WithEvents GrpSelectSheet As System.Windows.Forms.GroupBox
+    Friend WithEvents CmbSheet As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,279 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class QueryTlyPlatformsAreasForm_Mod
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(QueryTlyPlatformsAreasForm_Mod))
+        Me.LblPathMenu = New System.Windows.Forms.Label()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.LblTitle = New System.Windows.Forms.Label()
+        Me.PanelHeader = New System.Windows.Forms.Panel()
+        Me.GrpSearch = New System.Windows.Forms.GroupBox()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.LblName = New System.Windows.Forms.Label()
+        Me.TxtName = New System.Windows.Forms.TextBox()
+        Me.LblState = New System.Windows.Forms.Label()
+        Me.CmbState = New System.Windows.Forms.ComboBox()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.BtnSearch = New System.Windows.Forms.Button()
+        Me.CCLDatagridControl1 = New TorreVo.CCLDatagridControl()
+        Me.Panel3.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.PanelHeader.SuspendLayout()
+        Me.GrpSearch.SuspendLayout()
+        Me.TableLayoutPanel1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'LblPathMenu
+        '
+        Me.LblPathMenu.AutoSize = True
+        Me.LblPathMenu.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblPathMenu.Location = New System.Drawing.Point(13, 6)
+        Me.LblPathMenu.Name = "LblPathMenu"
+        Me.LblPathMenu.Size = New System.Drawing.Size(64, 13)
+        Me.LblPathMenu.TabIndex = 0
+        Me.LblPathMenu.Text = "PathMenu"
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.LblPathMenu)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel3.Location = New System.Drawing.Point(0, 438)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(884, 24)
+        Me.Panel3.TabIndex = 23
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.LblTitle)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(884, 32)
+        Me.Panel2.TabIndex = 26
+        '
+        'LblTitle
+        '
+        Me.LblTitle.AutoSize = True
+        Me.LblTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblTitle.Location = New System.Drawing.Point(7, 10)
+        Me.LblTitle.Name = "LblTitle"
+        Me.LblTitle.Size = New System.Drawing.Size(43, 20)
+        Me.LblTitle.TabIndex = 1
+        Me.LblTitle.Text = "Title"
+        '
+        'PanelHeader
+        '
+        Me.PanelHeader.BackColor = System.Drawing.Color.Transparent
+        Me.PanelHeader.Controls.Add(Me.GrpSearch)
+        Me.PanelHeader.Controls.Add(Me.Panel1)
+        Me.PanelHeader.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelHeader.Location = New System.Drawing.Point(0, 32)
+        Me.PanelHeader.Name = "PanelHeader"
+        Me.PanelHeader.Padding = New System.Windows.Forms.Padding(4, 4, 4, 0)
+        Me.PanelHeader.Size = New System.Drawing.Size(884, 99)
+        Me.PanelHeader.TabIndex = 27
+        '
+        'GrpSearch
+        '
+        Me.GrpSearch.Controls.Add(Me.TableLayoutPanel1)
+        Me.GrpSearch.Location = New System.Drawing.Point(11, 6)
+        Me.GrpSearch.Name = "GrpSearch"
+        Me.GrpSearch.Size = New System.Drawing.Size(863, 60)
+        Me.GrpSearch.TabIndex = 26
+        Me.GrpSearch.TabStop = False
+        Me.GrpSearch.Text = "GroupBox1"
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.ColumnCount = 6
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 150.0!))
+        Me.TableLayoutPanel1.Controls.Add(Me.LblName, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.TxtName, 1, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.LblState, 3, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.CmbState, 4, 0)
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(6, 18)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 1
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(850, 32)
+        Me.TableLayoutPanel1.TabIndex = 5
+        '
+        'LblName
+        '
+        Me.LblName.AutoSize = True
+        Me.LblName.Dock = System.Windows.Forms.DockStyle.Right
+        Me.LblName.Location = New System.Drawing.Point(57, 0)
+        Me.LblName.Name = "LblName"
+        Me.LblName.Size = New System.Drawing.Size(80, 32)
+        Me.LblName.TabIndex = 2
+        Me.LblName.Text = "DESCRIPTION"
+        Me.LblName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtName
+        '
+        Me.TxtName.Location = New System.Drawing.Point(143, 3)
+        Me.TxtName.Name = "TxtName"
+        Me.TxtName.Size = New System.Drawing.Size(124, 20)
+        Me.TxtName.TabIndex = 1
+        '
+        'LblState
+        '
+        Me.LblState.AutoSize = True
+        Me.LblState.Dock = System.Windows.Forms.DockStyle.Right
+        Me.LblState.Location = New System.Drawing.Point(515, 0)
+        Me.LblState.Name = "LblState"
+        Me.LblState.Size = New System.Drawing.Size(42, 32)
+        Me.LblState.TabIndex = 3
+        Me.LblState.Text = "STATE"
+        Me.LblState.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'CmbState
+        '
+        Me.CmbState.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbState.DropDownWidth = 140
+        Me.CmbState.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.CmbState.FormattingEnabled = True
+        Me.CmbState.Location = New System.Drawing.Point(563, 3)
+        Me.CmbState.Name = "CmbState"
+        Me.CmbState.Size = New System.Drawing.Size(129, 21)
+        Me.CmbState.TabIndex = 4
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.BtnSearch)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel1.Location = New System.Drawing.Point(4, 69)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Padding = New System.Windows.Forms.Padding(0, 0, 8, 0)
+        Me.Panel1.Size = New System.Drawing.Size(876, 30)
+        Me.Panel1.TabIndex = 3
+        '
+        'BtnSearch
+        '
+        Me.BtnSearch.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BtnSearch.Image = My.Resources.Resources.BtnSearch_Image
+        Me.BtnSearch.Location = New System.Drawing.Point(786, 0)
+        Me.BtnSearch.Name = "BtnSearch"
+        Me.BtnSearch.Size = New System.Drawing.Size(82, 30)
+        Me.BtnSearch.TabIndex = 4
+        Me.BtnSearch.Text = "SEARCH"
+        Me.BtnSearch.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.BtnSearch.UseVisualStyleBackColor = True
+        '
+        'CCLDatagridControl1
+        '
+        Me.CCLDatagridControl1.BackColor = System.Drawing.Color.Transparent
+        Me.CCLDatagridControl1.CantidadTotalFilasEstimadas = CType(0, Long)
+        Me.CCLDatagridControl1.CeldaConError = False
+        Me.CCLDatagridControl1.ConfimandoCambios = False
+        Me.CCLDatagridControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CCLDatagridControl1.Filtro = "True"
+        Me.CCLDatagridControl1.Location = New System.Drawing.Point(0, 131)
+        Me.CCLDatagridControl1.MensajeError = ""
+        Me.CCLDatagridControl1.Name = "CCLDatagridControl1"
+        Me.CCLDatagridControl1.CCLAvanzarConEnterEnGrilla = True
+        Me.CCLDatagridControl1.CCLColorFondoTotales = System.Drawing.Color.DarkBlue
+        Me.CCLDatagridControl1.CCLColorGrillaEdicion = System.Drawing.Color.Transparent
+        Me.CCLDatagridControl1.CCLColorGrillaSoloLectura = System.Drawing.Color.White
+        Me.CCLDatagridControl1.CCLColorLetraTotales = System.Drawing.Color.White
+        Me.CCLDatagridControl1.CCLContexto = Nothing
+        Me.CCLDatagridControl1.CCLEditarConDobleClic = True
+        Me.CCLDatagridControl1.CCLHabilitarAgrupacion = True
+        Me.CCLDatagridControl1.CCLModoDeAccesoADatos = TorreVo.CCLDatagridControl.TipoDeAccesoADatos.SobreListas
+        Me.CCLDatagridControl1.CCLOrdenamientoColumna = ""
+        Me.CCLDatagridControl1.CCLPanelEncabezadoVisible = True
+        Me.CCLDatagridControl1.CCLPermiteAgregar = True
+        Me.CCLDatagridControl1.CCLPermiteCambiarTamanoFila = False
+        Me.CCLDatagridControl1.CCLPermiteEditar = True
+        Me.CCLDatagridControl1.CCLPermiteEliminar = True
+        Me.CCLDatagridControl1.CCLPermiteExportar = True
+        Me.CCLDatagridControl1.CCLPermiteExportarExcel = True
+        Me.CCLDatagridControl1.CCLPermiteGrafico = True
+        Me.CCLDatagridControl1.CCLPermiteVisualizarColumnas = True
+        Me.CCLDatagridControl1.CCLPermiteVisualizarOrdenamiento = True
+        Me.CCLDatagridControl1.CCLPermiteVisualizarVer = True
+        Me.CCLDatagridControl1.CCLSeleccionMultiple = False
+        Me.CCLDatagridControl1.CCLTipoAdicionColumnas = TorreVo.CCLDatagridControl.TipoAdicionColumnas.Inicio
+        Me.CCLDatagridControl1.CCLTipoDeAdicion = TorreVo.CCLDatagridControl.TipoAdicion.nuevoFormulario
+        Me.CCLDatagridControl1.CCLTipoDeEdicion = TorreVo.CCLDatagridControl.TipoEdicion.nuevoFormulario
+        Me.CCLDatagridControl1.CCLTipoSeleccion = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.CCLDatagridControl1.CCLTituloAgregar = "Agregar"
+        Me.CCLDatagridControl1.CCLTituloEdicion = "Editar"
+        Me.CCLDatagridControl1.CCLTituloEliminar = "Eliminar"
+        Me.CCLDatagridControl1.CCLTituloVer = "Ver"
+        Me.CCLDatagridControl1.CCLVerColumnasCantidadMaxima = 10
+        Me.CCLDatagridControl1.CCLverColumnasVisualizarTodas = True
+        Me.CCLDatagridControl1.CCLVisualizarArchivoDeExcel = True
+        Me.CCLDatagridControl1.Size = New System.Drawing.Size(884, 307)
+        Me.CCLDatagridControl1.TabIndex = 28
+        Me.CCLDatagridControl1.TipoModificacionActual = TorreVo.CCLDatagridControl.TipoDeModificacionActual.todos
+        '
+        'QueryTlyPlatformsAreasForm_Mod
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.ClientSize = New System.Drawing.Size(884, 462)
+        Me.Controls.Add(Me.CCLDatagridControl1)
+        Me.Controls.Add(Me.PanelHeader)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.Panel3)
+        Me.Name = "QueryTlyPlatformsAreasForm_Mod"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "QueryTlyPlantformsAreasForm"
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.PanelHeader.ResumeLayout(False)
+        Me.GrpSearch.ResumeLayout(False)
+        Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.TableLayoutPanel1.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents LblPathMenu As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents PanelHeader As System.Windows.Forms.Panel
+    Friend WithEvents GrpSearch As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LblName As System.Windows.Forms.Label
+    Friend WithEvents TxtName As System.Windows.Forms.TextBox
+    Friend WithEvents LblState As System.Windows.Forms.Label
+    Friend WithEvents CmbState As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents BtnSearch As System.Windows.Forms.Button
+    Friend WithEvents CCLDatagridControl1 As TorreVo.CCLDatagridControl
+End Class

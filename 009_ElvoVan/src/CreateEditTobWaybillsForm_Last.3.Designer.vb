@@ -1,0 +1,4 @@
+Partial Class CreateEditTobWaybillsForm_Last
+    Inherits System.Windows.Forms.Form
+
+End Class

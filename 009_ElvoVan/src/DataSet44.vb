@@ -1,0 +1,2 @@
+Partial Class DataSet44
+End Class

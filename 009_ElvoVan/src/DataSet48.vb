@@ -1,0 +1,2 @@
+Partial Class DataSet48
+End Class

@@ -1,0 +1,2 @@
+Partial Class DataSet49
+End Class

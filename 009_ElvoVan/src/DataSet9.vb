@@ -1,0 +1,2 @@
+Partial Public Class DataSet9
+End Class

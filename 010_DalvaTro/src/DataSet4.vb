@@ -1,0 +1,3 @@
+Partial Public Class DataSet4
+
+End Class

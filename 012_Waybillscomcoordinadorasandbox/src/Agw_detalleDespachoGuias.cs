@@ -1,0 +1,46 @@
+// ------------------------------------------------------------------------------
+//  <автоматически созданный>
+//     Этот код создан программой.
+//     Исполняемая версия:4.0.30319.17929
+//
+//     Изменения в этом файле могут привести к неправильной работе и будут потеряны в случае
+//     повторной генерации кода.
+//  </автоматически созданный>
+// ------------------------------------------------------------------------------
+
+namespace Waybills.com.coordinadora.sandbox {
+    
+    
+    /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.17929")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.SoapTypeAttribute(Namespace="http://sandbox.coordinadora.com/agw/ws/guias/1.1/server.php")]
+    public partial class Agw_detalleDespachoGuias {
+        
+        private string codigo_remisionField;
+        
+        private int unidadesField;
+        
+        /// <remarks/>
+        public string codigo_remision {
+            get {
+                return this.codigo_remisionField;
+            }
+            set {
+                this.codigo_remisionField = value;
+            }
+        }
+        
+        /// <remarks/>
+        public int unidades {
+            get {
+                return this.unidadesField;
+            }
+            set {
+                this.unidadesField = value;
+            }
+        }
+    }
+}
