@@ -1,0 +1,16 @@
+-- TMT_DEPOTS: ContextSecure (011 FensaLia); Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TMT_DEPOTS (
+    DPT_ID bigint NOT NULL AUTO_INCREMENT,
+    DPT_CODE varchar(20),
+    DPT_NAME varchar(100),
+    DPT_PLANT_ID bigint NOT NULL,
+    DPT_STATE varchar(1),
+    DPT_CREATED_BY varchar(50),
+    DPT_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    DPT_MODIFIED_BY varchar(50),
+    DPT_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    DPT_VERSION bigint NOT NULL DEFAULT 1,
+    DPT_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (DPT_ID),
+    KEY IX_TMT_DEPOTS_DPT_PLANT_ID (DPT_PLANT_ID)
+);

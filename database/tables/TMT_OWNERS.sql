@@ -1,0 +1,25 @@
+-- TMT_OWNERS: ContextSecure (011 FensaLia); Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TMT_OWNERS (
+    OWN_ID bigint NOT NULL AUTO_INCREMENT,
+    OWN_UID varchar(30),
+    OWN_NAME varchar(100),
+    OWN_STATE varchar(1),
+    OWN_PCL varchar(1),
+    OWN_EMAIL varchar(100),
+    OWN_PHONE1 varchar(30),
+    OWN_PHONE2 varchar(30),
+    OWN_ADDRESS varchar(200),
+    OWN_CONTACT varchar(100),
+    OWN_CITY_ID bigint NOT NULL,
+    OWN_CREATED_BY varchar(50),
+    OWN_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    OWN_MODIFIED_BY varchar(50),
+    OWN_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    OWN_VERSION bigint NOT NULL DEFAULT 1,
+    OWN_DELETED varchar(1) DEFAULT 'N',
+    OWN_CODE varchar(20),
+    OWN_EAN13 varchar(13),
+    OWN_LOGO longblob,
+    PRIMARY KEY (OWN_ID),
+    KEY IX_TMT_OWNERS_OWN_CITY_ID (OWN_CITY_ID)
+);

@@ -1,0 +1,14 @@
+-- TSC_GROUPS: ContextSecure (011 FensaLia); Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TSC_GROUPS (
+    GRP_ID bigint NOT NULL AUTO_INCREMENT,
+    GRP_NAME varchar(50),
+    GRP_DESCRIPTION varchar(200),
+    GRP_ADMIN varchar(1),
+    GRP_CREATED_BY varchar(50),
+    GRP_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    GRP_MODIFIED_BY varchar(50),
+    GRP_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    GRP_VERSION bigint NOT NULL DEFAULT 1,
+    GRP_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (GRP_ID)
+);

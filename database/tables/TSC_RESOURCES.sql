@@ -1,0 +1,14 @@
+-- TSC_RESOURCES: ContextSecure (011 FensaLia); Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TSC_RESOURCES (
+    RSC_ID bigint NOT NULL AUTO_INCREMENT,
+    RSC_NAME varchar(100),
+    RSC_DESCRIPTION varchar(200),
+    RCS_TYPE_ID bigint,
+    RSC_CREATED_BY varchar(50),
+    RSC_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    RSC_MODIFIED_BY varchar(50),
+    RSC_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    RSC_VERSION bigint NOT NULL DEFAULT 1,
+    RSC_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (RSC_ID)
+);
