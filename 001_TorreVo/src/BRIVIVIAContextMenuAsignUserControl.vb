@@ -327,7 +327,7 @@ Public Class BRIVIVIAContextMenuAsignUserControl
     Private Sub ContextMenuAsignUserBRIVIVIAControl_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Opening
         Try
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex)
+            CCLUtilidades.ShowError(ex)
         End Try
     End Sub
     Sub New()
@@ -405,7 +405,7 @@ Public Class BRIVIVIAContextMenuAsignUserControl
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 End Class

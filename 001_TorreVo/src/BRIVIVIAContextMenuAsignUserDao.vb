@@ -118,18 +118,18 @@ Public Class BRIVIVIAContextMenuAsignUserDao
         Try
             Dim outputTable As New DataTable()
             Dim param As OracleParameter
-            Dim Pars As OracleParameterCollection = Nothing
+            Dim Pars As OracleParameterCollection = ParameterCollection
             param = New OracleParameter("p_Msg", "NULL")
             Pars.Add(param)
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_OwnerId", ParameterDirection.Input, OracleDbType.Int64, p_OwnerId, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_DepotId", ParameterDirection.Input, OracleDbType.Int64, p_DepotId, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_TaskId", ParameterDirection.Input, OracleDbType.Int64, p_TaskId, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_TaskType", ParameterDirection.Input, OracleDbType.NVarchar2, p_TaskType, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_EnabledTasks", ParameterDirection.Input, OracleDbType.NVarchar2, p_EnabledTasks, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_EnabledTasks", ParameterDirection.Input, OracleDbType.NVarchar2, p_EnabledTasks, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_UserId", ParameterDirection.Input, OracleDbType.Int64, p_UserId, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_UName", ParameterDirection.Input, OracleDbType.NVarchar2, p_UName, False))
-            Pars.Add(BRIVIVIAUtilidades.Parameter("p_Msg", ParameterDirection.Output, OracleDbType.NVarchar2, Nothing, False))
+            Pars.Add(CCLUtilidades.Parameter("p_OwnerId", ParameterDirection.Input, OracleDbType.Int64, p_OwnerId, False))
+            Pars.Add(CCLUtilidades.Parameter("p_DepotId", ParameterDirection.Input, OracleDbType.Int64, p_DepotId, False))
+            Pars.Add(CCLUtilidades.Parameter("p_TaskId", ParameterDirection.Input, OracleDbType.Int64, p_TaskId, False))
+            Pars.Add(CCLUtilidades.Parameter("p_TaskType", ParameterDirection.Input, OracleDbType.NVarchar2, p_TaskType, False))
+            Pars.Add(CCLUtilidades.Parameter("p_EnabledTasks", ParameterDirection.Input, OracleDbType.NVarchar2, p_EnabledTasks, False))
+            Pars.Add(CCLUtilidades.Parameter("p_EnabledTasks", ParameterDirection.Input, OracleDbType.NVarchar2, p_EnabledTasks, False))
+            Pars.Add(CCLUtilidades.Parameter("p_UserId", ParameterDirection.Input, OracleDbType.Int64, p_UserId, False))
+            Pars.Add(CCLUtilidades.Parameter("p_UName", ParameterDirection.Input, OracleDbType.NVarchar2, p_UName, False))
+            Pars.Add(CCLUtilidades.Parameter("p_Msg", ParameterDirection.Output, OracleDbType.NVarchar2, Nothing, False))
 
             Fill(NameProcedure, CommandType.StoredProcedure, outputTable, Pars)
 
@@ -171,9 +171,9 @@ Public Class BRIVIVIAContextMenuAsignUserDao
             _msg = New OracleParameter("p_Msg", "NULL")
             ' The command does not set BindByName, so ODP.NET binds these by position. The array
             ' order must follow the procedure's parameter order.
-            params(0) = BRIVIVIAUtilidades.Parameter("p_TASK_IDS", ParameterDirection.Input, OracleDbType.NVarchar2, TaskId, False)
-            params(1) = BRIVIVIAUtilidades.Parameter("p_USERTASK_IS", ParameterDirection.Input, OracleDbType.Int64, UserTaskId, False)
-            params(2) = BRIVIVIAUtilidades.Parameter("p_USERNAME", ParameterDirection.Input, OracleDbType.NVarchar2, UName, False)
+            params(0) = CCLUtilidades.Parameter("p_TASK_IDS", ParameterDirection.Input, OracleDbType.NVarchar2, TaskId, False)
+            params(1) = CCLUtilidades.Parameter("p_USERTASK_IS", ParameterDirection.Input, OracleDbType.Int64, UserTaskId, False)
+            params(2) = CCLUtilidades.Parameter("p_USERNAME", ParameterDirection.Input, OracleDbType.NVarchar2, UName, False)
             params(3) = _msg
             ' The same parameter objects are added to the command, so params(3) is read after the
             ' call.

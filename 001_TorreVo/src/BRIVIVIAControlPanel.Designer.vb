@@ -49,11 +49,11 @@ Partial Class BRIVIVIAControlPanel
         Me.btnTareas = New System.Windows.Forms.ToolStripButton()
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
         Me.btnIndicadores = New System.Windows.Forms.ToolStripButton()
-        Me.IndicadorControlBRIVIVIA4 = New TorreVo.BRIVIVIAControlPanelIndicador()
-        Me.IndicadorControlBRIVIVIA3 = New TorreVo.BRIVIVIAControlPanelIndicador()
-        Me.IndicadorControlBRIVIVIA2 = New TorreVo.BRIVIVIAControlPanelIndicador()
-        Me.IndicadorControlBRIVIVIA1 = New TorreVo.BRIVIVIAControlPanelIndicador()
-        Me.BRIVIVIAIndicadorControl1 = New TorreVo.BRIVIVIAControlPanelIndicador()
+        Me.IndicadorControlBRIVIVIA4 = New TorreVo.CCLControlPanelIndicador()
+        Me.IndicadorControlBRIVIVIA3 = New TorreVo.CCLControlPanelIndicador()
+        Me.IndicadorControlBRIVIVIA2 = New TorreVo.CCLControlPanelIndicador()
+        Me.IndicadorControlBRIVIVIA1 = New TorreVo.CCLControlPanelIndicador()
+        Me.BRIVIVIAIndicadorControl1 = New TorreVo.CCLControlPanelIndicador()
         Me.ToolStripContainer1.ContentPanel.SuspendLayout()
         Me.ToolStripContainer1.RightToolStripPanel.SuspendLayout()
         Me.ToolStripContainer1.TopToolStripPanel.SuspendLayout()
@@ -341,8 +341,8 @@ Partial Class BRIVIVIAControlPanel
         Me.IndicadorControlBRIVIVIA4.Dock = System.Windows.Forms.DockStyle.Left
         Me.IndicadorControlBRIVIVIA4.Location = New System.Drawing.Point(567, 25)
         Me.IndicadorControlBRIVIVIA4.Name = "IndicadorControlBRIVIVIA4"
-        Me.IndicadorControlBRIVIVIA4.BRIVIVIADescripcion = "Pedidos externos "
-        Me.IndicadorControlBRIVIVIA4.BRIVIVIAImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA4.BRIVIVIAImagen"), System.Drawing.Bitmap)
+        Me.IndicadorControlBRIVIVIA4.CCLDescripcion = "Pedidos externos "
+        Me.IndicadorControlBRIVIVIA4.CCLImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA4.CCLImagen"), System.Drawing.Bitmap)
         Me.IndicadorControlBRIVIVIA4.BRIVIVIATextoIndicador = "90"
         Me.IndicadorControlBRIVIVIA4.Size = New System.Drawing.Size(143, 63)
         Me.IndicadorControlBRIVIVIA4.TabIndex = 6
@@ -353,8 +353,8 @@ Partial Class BRIVIVIAControlPanel
         Me.IndicadorControlBRIVIVIA3.Dock = System.Windows.Forms.DockStyle.Left
         Me.IndicadorControlBRIVIVIA3.Location = New System.Drawing.Point(424, 25)
         Me.IndicadorControlBRIVIVIA3.Name = "IndicadorControlBRIVIVIA3"
-        Me.IndicadorControlBRIVIVIA3.BRIVIVIADescripcion = "Pedidos externos "
-        Me.IndicadorControlBRIVIVIA3.BRIVIVIAImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA3.BRIVIVIAImagen"), System.Drawing.Bitmap)
+        Me.IndicadorControlBRIVIVIA3.CCLDescripcion = "Pedidos externos "
+        Me.IndicadorControlBRIVIVIA3.CCLImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA3.CCLImagen"), System.Drawing.Bitmap)
         Me.IndicadorControlBRIVIVIA3.BRIVIVIATextoIndicador = "90"
         Me.IndicadorControlBRIVIVIA3.Size = New System.Drawing.Size(143, 63)
         Me.IndicadorControlBRIVIVIA3.TabIndex = 5
@@ -365,8 +365,8 @@ Partial Class BRIVIVIAControlPanel
         Me.IndicadorControlBRIVIVIA2.Dock = System.Windows.Forms.DockStyle.Left
         Me.IndicadorControlBRIVIVIA2.Location = New System.Drawing.Point(281, 25)
         Me.IndicadorControlBRIVIVIA2.Name = "IndicadorControlBRIVIVIA2"
-        Me.IndicadorControlBRIVIVIA2.BRIVIVIADescripcion = "Pedidos externos "
-        Me.IndicadorControlBRIVIVIA2.BRIVIVIAImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA2.BRIVIVIAImagen"), System.Drawing.Bitmap)
+        Me.IndicadorControlBRIVIVIA2.CCLDescripcion = "Pedidos externos "
+        Me.IndicadorControlBRIVIVIA2.CCLImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA2.CCLImagen"), System.Drawing.Bitmap)
         Me.IndicadorControlBRIVIVIA2.BRIVIVIATextoIndicador = "90"
         Me.IndicadorControlBRIVIVIA2.Size = New System.Drawing.Size(143, 63)
         Me.IndicadorControlBRIVIVIA2.TabIndex = 4
@@ -377,8 +377,8 @@ Partial Class BRIVIVIAControlPanel
         Me.IndicadorControlBRIVIVIA1.Dock = System.Windows.Forms.DockStyle.Left
         Me.IndicadorControlBRIVIVIA1.Location = New System.Drawing.Point(138, 25)
         Me.IndicadorControlBRIVIVIA1.Name = "IndicadorControlBRIVIVIA1"
-        Me.IndicadorControlBRIVIVIA1.BRIVIVIADescripcion = "Pedidos externos "
-        Me.IndicadorControlBRIVIVIA1.BRIVIVIAImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA1.BRIVIVIAImagen"), System.Drawing.Bitmap)
+        Me.IndicadorControlBRIVIVIA1.CCLDescripcion = "Pedidos externos "
+        Me.IndicadorControlBRIVIVIA1.CCLImagen = CType(resources.GetObject("IndicadorControlBRIVIVIA1.CCLImagen"), System.Drawing.Bitmap)
         Me.IndicadorControlBRIVIVIA1.BRIVIVIATextoIndicador = "90"
         Me.IndicadorControlBRIVIVIA1.Size = New System.Drawing.Size(143, 63)
         Me.IndicadorControlBRIVIVIA1.TabIndex = 3
@@ -390,8 +390,8 @@ Partial Class BRIVIVIAControlPanel
         Me.BRIVIVIAIndicadorControl1.Dock = System.Windows.Forms.DockStyle.Left
         Me.BRIVIVIAIndicadorControl1.Location = New System.Drawing.Point(0, 25)
         Me.BRIVIVIAIndicadorControl1.Name = "BRIVIVIAIndicadorControl1"
-        Me.BRIVIVIAIndicadorControl1.BRIVIVIADescripcion = "Pedidos externos "
-        Me.BRIVIVIAIndicadorControl1.BRIVIVIAImagen = CType(resources.GetObject("BRIVIVIAIndicadorControl1.BRIVIVIAImagen"), System.Drawing.Bitmap)
+        Me.BRIVIVIAIndicadorControl1.CCLDescripcion = "Pedidos externos "
+        Me.BRIVIVIAIndicadorControl1.CCLImagen = CType(resources.GetObject("BRIVIVIAIndicadorControl1.CCLImagen"), System.Drawing.Bitmap)
         Me.BRIVIVIAIndicadorControl1.BRIVIVIATextoIndicador = "90"
         Me.BRIVIVIAIndicadorControl1.Size = New System.Drawing.Size(138, 63)
         Me.BRIVIVIAIndicadorControl1.TabIndex = 2
@@ -437,11 +437,11 @@ Partial Class BRIVIVIAControlPanel
     Friend WithEvents pnlIndicadoresDetalle As System.Windows.Forms.Panel
     Friend WithEvents pnlContenido As System.Windows.Forms.Panel
     Friend WithEvents pnlIndicadores As System.Windows.Forms.Panel
-    Friend WithEvents IndicadorControlBRIVIVIA4 As TorreVo.BRIVIVIAControlPanelIndicador
-    Friend WithEvents IndicadorControlBRIVIVIA3 As TorreVo.BRIVIVIAControlPanelIndicador
-    Friend WithEvents IndicadorControlBRIVIVIA2 As TorreVo.BRIVIVIAControlPanelIndicador
-    Friend WithEvents IndicadorControlBRIVIVIA1 As TorreVo.BRIVIVIAControlPanelIndicador
-    Friend WithEvents BRIVIVIAIndicadorControl1 As TorreVo.BRIVIVIAControlPanelIndicador
+    Friend WithEvents IndicadorControlBRIVIVIA4 As TorreVo.CCLControlPanelIndicador
+    Friend WithEvents IndicadorControlBRIVIVIA3 As TorreVo.CCLControlPanelIndicador
+    Friend WithEvents IndicadorControlBRIVIVIA2 As TorreVo.CCLControlPanelIndicador
+    Friend WithEvents IndicadorControlBRIVIVIA1 As TorreVo.CCLControlPanelIndicador
+    Friend WithEvents BRIVIVIAIndicadorControl1 As TorreVo.CCLControlPanelIndicador
     Friend WithEvents tsIndicadores As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents btnCerrarIndicadores As System.Windows.Forms.ToolStripButton

@@ -8,7 +8,7 @@ Public Class BRIVIVIAControlPanel
     ''' <summary>
     ''' This is read only when a user row is added, so rows already shown keep the old text.
     ''' </summary>
-    Public Property BRIVIVIANombreDetalle As String = String.Empty
+    Public Property CCLNombreDetalle As String = String.Empty
 
     ''' <summary>
     ''' Setting this points CerrarFormularioContenido and CerrarFormularios at the given panel. The
@@ -63,7 +63,7 @@ Public Class BRIVIVIAControlPanel
         AbrirIndicadoresDetalle()
     End Sub
 
-    Public Event BRIVIVIAConsultarDatos()
+    Public Event CCLConsultarDatos()
     Private Sub btnUsuarios_Click(sender As Object, e As System.EventArgs) Handles btnUsuarios.Click
         btnUsuarios.Visible = False
         tsUsuarios.Visible = True
@@ -113,27 +113,27 @@ Public Class BRIVIVIAControlPanel
     Dim dtUsuarios As DataTable = Nothing
     Dim dtTareas As DataTable = Nothing
     Public Sub AgregarUsuarios(ColorPuntaje As Integer, Puntaje As Decimal, EstadoConexion As Integer, NombreUsuarioDescrion As String, NombreUsuario As String, CantidadTareas As Integer)
-        Dim nuevoUsuario As BRIVIVIAControlPanelUsuarios
+        Dim nuevoUsuario As CCLControlPanelUsuarios
         Try
             ' Initialize must be called first, because the table stays Nothing until then. The row
             ' stores the user name, while the tile shows the description.
             dtUsuarios.Rows.Add(ColorPuntaje, Puntaje, EstadoConexion, NombreUsuario)
 
-            nuevoUsuario = New BRIVIVIAControlPanelUsuarios
+            nuevoUsuario = New CCLControlPanelUsuarios
             nuevoUsuario.Dock = DockStyle.Top
 
             ' Zero means no colour. Any other value is read as packed ARGB, so the top byte is
             ' alpha: 65280 (&H00FF00) gives a fully transparent green.
             If ColorPuntaje = 0 Then
-                nuevoUsuario.BRIVIVIAColorPuntaje = Color.LightGray
+                nuevoUsuario.CCLColorPuntaje = Color.LightGray
             Else
-                nuevoUsuario.BRIVIVIAColorPuntaje = Color.FromArgb(ColorPuntaje)
+                nuevoUsuario.CCLColorPuntaje = Color.FromArgb(ColorPuntaje)
             End If
 
-            nuevoUsuario.BRIVIVIAEstadoConexion = EstadoConexion
-            nuevoUsuario.BRIVIVIANombreUsuario = NombreUsuarioDescrion
-            nuevoUsuario.BRIVIVIAPuntaje = CStr(Puntaje)
-            nuevoUsuario.lblNombreDetalle.Text = BRIVIVIANombreDetalle
+            nuevoUsuario.CCLEstadoConexion = EstadoConexion
+            nuevoUsuario.CCLNombreUsuario = NombreUsuarioDescrion
+            nuevoUsuario.CCLPuntaje = CStr(Puntaje)
+            nuevoUsuario.lblNombreDetalle.Text = CCLNombreDetalle
             nuevoUsuario.lblDescripcionDetalle.Text = CantidadTareas.ToString
 
 
@@ -150,46 +150,46 @@ Public Class BRIVIVIAControlPanel
         End Try
     End Sub
 
-    Private Sub PanelUsuariosMouseHover(sender As BRIVIVIAControlPanelUsuarios, e As System.EventArgs)
+    Private Sub PanelUsuariosMouseHover(sender As CCLControlPanelUsuarios, e As System.EventArgs)
         pnlDetalleUsuarios.Focus()
         sender.BackColor = Color.WhiteSmoke
 
         For i As Integer = 0 To pnlDetalleUsuarios.Controls.Count - 1
-            ' Every child of the panel must be a BRIVIVIAControlPanelUsuarios or this cast throws.
+            ' Every child of the panel must be a CCLControlPanelUsuarios or this cast throws.
             ' Rows are matched by display name, so rows sharing a name stay highlighted together.
-            If DirectCast(pnlDetalleUsuarios.Controls(i), BRIVIVIAControlPanelUsuarios).BRIVIVIANombreUsuario <> sender.BRIVIVIANombreUsuario Then pnlDetalleUsuarios.Controls(i).BackColor = Color.White
+            If DirectCast(pnlDetalleUsuarios.Controls(i), CCLControlPanelUsuarios).CCLNombreUsuario <> sender.CCLNombreUsuario Then pnlDetalleUsuarios.Controls(i).BackColor = Color.White
         Next
         sender.BackColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub PanelTareasMouseHover(sender As BRIVIVIAControlPanelUsuarios, e As System.EventArgs)
+    Private Sub PanelTareasMouseHover(sender As CCLControlPanelUsuarios, e As System.EventArgs)
         pnlDetalleTareas.Focus()
         sender.BackColor = Color.WhiteSmoke
 
         For i As Integer = 0 To pnlDetalleTareas.Controls.Count - 1
-            If DirectCast(pnlDetalleTareas.Controls(i), BRIVIVIAControlPanelUsuarios).BRIVIVIANombreUsuario <> sender.BRIVIVIANombreUsuario Then pnlDetalleTareas.Controls(i).BackColor = Color.White
+            If DirectCast(pnlDetalleTareas.Controls(i), CCLControlPanelUsuarios).CCLNombreUsuario <> sender.CCLNombreUsuario Then pnlDetalleTareas.Controls(i).BackColor = Color.White
         Next
         sender.BackColor = Color.WhiteSmoke
     End Sub
 
 
     Public Sub AgregarTareas(ColorTarea As Integer, Cantidad As Integer, Tarea As String)
-        Dim nuevaTarea As BRIVIVIAControlPanelUsuarios
+        Dim nuevaTarea As CCLControlPanelUsuarios
         Try
             dtTareas.Rows.Add(ColorTarea, Cantidad, Tarea)
-            nuevaTarea = New BRIVIVIAControlPanelUsuarios
+            nuevaTarea = New CCLControlPanelUsuarios
             nuevaTarea.Dock = DockStyle.Top
 
             If ColorTarea = 0 Then
-                nuevaTarea.BRIVIVIAColorPuntaje = Color.LightGray
+                nuevaTarea.CCLColorPuntaje = Color.LightGray
             Else
-                nuevaTarea.BRIVIVIAColorPuntaje = Color.FromArgb(ColorTarea)
+                nuevaTarea.CCLColorPuntaje = Color.FromArgb(ColorTarea)
             End If
 
-            nuevaTarea.BRIVIVIANombreUsuario = Tarea
-            nuevaTarea.BRIVIVIAPuntaje = CStr(Cantidad)
+            nuevaTarea.CCLNombreUsuario = Tarea
+            nuevaTarea.CCLPuntaje = CStr(Cantidad)
             ' Task rows have no connection status.
-            nuevaTarea.BRIVIVIAEstadoConexion = 0
+            nuevaTarea.CCLEstadoConexion = 0
 
             AddHandler nuevaTarea.MouseEnter, AddressOf PanelTareasMouseHover
 
@@ -234,7 +234,7 @@ Public Class BRIVIVIAControlPanel
 
     Private Sub tsIndicadores_Click(sender As Object, e As System.EventArgs) Handles tsIndicadores.Click
         ' Clicking the indicators bar asks the host to reload the data.
-        RaiseEvent BRIVIVIAConsultarDatos()
+        RaiseEvent CCLConsultarDatos()
     End Sub
 
     Public Sub CerrarFormularioContenido()
@@ -245,7 +245,7 @@ Public Class BRIVIVIAControlPanel
             BRIVIVIAPanelContenido.Controls.RemoveAt(0)
             If BRIVIVIAPanelContenido.Controls.Count > 0 Then BRIVIVIAPanelContenido.Controls(0).BringToFront()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
@@ -256,7 +256,7 @@ Public Class BRIVIVIAControlPanel
             BRIVIVIAPanelContenido.Controls.Clear()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 End Class

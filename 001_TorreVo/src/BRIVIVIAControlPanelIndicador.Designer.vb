@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class BRIVIVIAControlPanelIndicador
+Partial Class CCLControlPanelIndicador
     Inherits System.Windows.Forms.UserControl
 
     'UserControl reemplaza a Dispose para limpiar la lista de componentes.
@@ -22,7 +22,7 @@ Partial Class BRIVIVIAControlPanelIndicador
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BRIVIVIAControlPanelIndicador))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CCLControlPanelIndicador))
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.pnlFondo = New System.Windows.Forms.Panel()
         Me.pbImagen = New System.Windows.Forms.PictureBox()

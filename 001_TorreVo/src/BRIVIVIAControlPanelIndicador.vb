@@ -1,14 +1,14 @@
 Imports System.Drawing
 Imports System.Windows.Forms
-Public Class BRIVIVIAControlPanelIndicador
+Public Class CCLControlPanelIndicador
 
 #Region "EVENTOS"
 
     ''' <summary>
     ''' The sender is typed as the tile, so handlers need no cast.
     ''' </summary>
-    Public Event BRIVIVIASeleccionarindicador(ByVal sender As BRIVIVIAControlPanelIndicador, ByVal e As System.EventArgs)
-    Public Event BRIVIVIAMouseHover(ByVal sender As BRIVIVIAControlPanelIndicador, ByVal e As System.EventArgs)
+    Public Event CCLSeleccionarindicador(ByVal sender As CCLControlPanelIndicador, ByVal e As System.EventArgs)
+    Public Event BRIVIVIAMouseHover(ByVal sender As CCLControlPanelIndicador, ByVal e As System.EventArgs)
 
 #End Region
 
@@ -23,7 +23,7 @@ Public Class BRIVIVIAControlPanelIndicador
         End Set
     End Property
 
-    Public Property BRIVIVIADescripcion() As String
+    Public Property CCLDescripcion() As String
         Get
             Return lblDescripcion.Text
         End Get
@@ -32,7 +32,7 @@ Public Class BRIVIVIAControlPanelIndicador
         End Set
     End Property
 
-    Public Property BRIVIVIAImagen() As Bitmap
+    Public Property CCLImagen() As Bitmap
         Get
             Return pbImagen.Image
         End Get
@@ -41,7 +41,7 @@ Public Class BRIVIVIAControlPanelIndicador
         End Set
     End Property
 
-    Public Property BRIVIVIAColorFondo() As Color
+    Public Property CCLColorFondo() As Color
         Get
             Return pnlFondo.BackColor
         End Get
@@ -55,7 +55,7 @@ Public Class BRIVIVIAControlPanelIndicador
     ''' <summary>
     ''' Reads and writes the same label as BRIVIVIATextoIndicador.
     ''' </summary>
-    Public Property BRIVIVIAPuntaje() As String
+    Public Property CCLPuntaje() As String
         Get
             Return lblPuntaje.Text
         End Get
@@ -75,7 +75,7 @@ Public Class BRIVIVIAControlPanelIndicador
         End Set
     End Property
 
-    Public Property BRIVIVIALabelIndicador() As Label
+    Public Property CCLLabelIndicador() As Label
         Get
             Return lblPuntaje
         End Get
@@ -98,7 +98,7 @@ Public Class BRIVIVIAControlPanelIndicador
     ''' </summary>
     Private _Consulta As String = String.Empty
 
-    Public Property BRIVIVIAConsulta() As String
+    Public Property CCLConsulta() As String
         Get
             Return _Consulta
         End Get
@@ -116,7 +116,7 @@ Public Class BRIVIVIAControlPanelIndicador
     ''' and a click anywhere on the tile raises the same selection event.
     ''' </summary>
     Private Sub ControlPanelIndicadorBRIVIVIA_Click(sender As Object, e As EventArgs) Handles MyBase.Click, pnlFondo.Click, pbImagen.Click, lblDescripcion.Click, lblPuntaje.Click
-        RaiseEvent BRIVIVIASeleccionarindicador(Me, e)
+        RaiseEvent CCLSeleccionarindicador(Me, e)
     End Sub
 
     Private Sub ControlPanelIndicadorBRIVIVIA_MouseHover(sender As Object, e As EventArgs) Handles MyBase.MouseHover, pnlFondo.MouseHover, pbImagen.MouseHover, lblDescripcion.MouseHover, lblPuntaje.MouseHover

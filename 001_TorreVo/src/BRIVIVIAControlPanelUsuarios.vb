@@ -1,17 +1,17 @@
 Option Strict On
 Option Explicit On
 
-Public Class BRIVIVIAControlPanelUsuarios
+Public Class CCLControlPanelUsuarios
     Private _ColorEstadoConectado As Drawing.Color = Drawing.Color.Lime
     Private _ColorEstadoDesonectado As Drawing.Color = Drawing.Color.LightGray
-    Public Event BRIVIVIAMouseHover(sender As BRIVIVIAControlPanelIndicador, e As EventArgs)
+    Public Event BRIVIVIAMouseHover(sender As CCLControlPanelIndicador, e As EventArgs)
     ''' <summary>
     ''' Only 1 counts as connected; every other value, including the starting 0, shows the
     ''' disconnected colour.
     ''' </summary>
     Private _EstadoConecion As Integer = 0
     Private _ColorPuntaje As Drawing.Color = Drawing.Color.Lime
-    Public Property BRIVIVIAPuntaje As String
+    Public Property CCLPuntaje As String
         Get
             Return lblPuntaje.Text
         End Get
@@ -20,7 +20,7 @@ Public Class BRIVIVIAControlPanelUsuarios
         End Set
     End Property
 
-    Public Property BRIVIVIANombreUsuario As String
+    Public Property CCLNombreUsuario As String
         Get
             Return lblNombreUsuario.Text
         End Get
@@ -34,7 +34,7 @@ Public Class BRIVIVIAControlPanelUsuarios
             Return _ColorEstadoConectado
         End Get
         Set(value As Drawing.Color)
-            ' Stored only. The strip is repainted when BRIVIVIAEstadoConexion is next set.
+            ' Stored only. The strip is repainted when CCLEstadoConexion is next set.
             _ColorEstadoConectado = value
 
         End Set
@@ -48,7 +48,7 @@ Public Class BRIVIVIAControlPanelUsuarios
             _ColorEstadoDesonectado = value
         End Set
     End Property
-    Public Property BRIVIVIANombreDetalle As String
+    Public Property CCLNombreDetalle As String
         Get
             Return lblNombreDetalle.Text
         End Get
@@ -57,7 +57,7 @@ Public Class BRIVIVIAControlPanelUsuarios
         End Set
     End Property
 
-    Public Property BRIVIVIADescripcionDetalle As String
+    Public Property CCLDescripcionDetalle As String
         Get
             Return lblDescripcionDetalle.Text
         End Get
@@ -66,7 +66,7 @@ Public Class BRIVIVIAControlPanelUsuarios
         End Set
     End Property
 
-    Public Property BRIVIVIAEstadoConexion As Integer
+    Public Property CCLEstadoConexion As Integer
         Get
             Return _EstadoConecion
         End Get
@@ -83,7 +83,7 @@ Public Class BRIVIVIAControlPanelUsuarios
         End Set
     End Property
 
-    Public Property BRIVIVIAColorPuntaje As Drawing.Color
+    Public Property CCLColorPuntaje As Drawing.Color
         Get
             Return _ColorPuntaje
         End Get
@@ -106,7 +106,7 @@ Public Class BRIVIVIAControlPanelUsuarios
     ''' </summary>
     Private Sub ControlPanelIndicadorBRIVIVIA_MouseHover(sender As Object, e As EventArgs) Handles Me.MouseHover, pnlEstadoConexion.MouseHover, lblPuntaje.MouseHover, lblNombreUsuario.MouseHover, lblNombreDetalle.MouseHover, lblDescripcionDetalle.MouseHover
         Try
-            RaiseEvent BRIVIVIAMouseHover(DirectCast(sender, BRIVIVIAControlPanelIndicador), e)
+            RaiseEvent BRIVIVIAMouseHover(DirectCast(sender, CCLControlPanelIndicador), e)
         Catch ex As Exception
             Throw ex
         End Try

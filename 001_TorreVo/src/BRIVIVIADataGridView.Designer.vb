@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class BRIVIVIADataGridView
+Partial Class CCLDataGridView
     Inherits System.Windows.Forms.DataGridView
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 
 
-Public Class BRIVIVIADataGridView : Inherits DataGridView
+Public Class CCLDataGridView : Inherits DataGridView
 
     ''' <summary>
     ''' When True, GuardarFilaNueva returns False without moving the cell, and the row's error texts
@@ -107,7 +107,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
     <Description("Contexto"),
     DefaultValue(GetType(String), ""),
     Category("Behaivor")>
-    Public Property BRIVIVIAContexto As Object
+    Public Property CCLContexto As Object
         Get
             Return Me._Contexto
         End Get
@@ -116,16 +116,16 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
         End Set
     End Property
 
-    Private _ModoDeAccesoADatos As BRIVIVIADatagridControl.TipoDeAccesoADatos = BRIVIVIADatagridControl.TipoDeAccesoADatos.EntityFramework
+    Private _ModoDeAccesoADatos As CCLDatagridControl.TipoDeAccesoADatos = CCLDatagridControl.TipoDeAccesoADatos.EntityFramework
 
     <Category("Behaivor"),
     DefaultValue(GetType(String), ""),
     Description("Tipo de acceso a datos, por contexto o por procedimiento")>
-    Public Property BRIVIVIAModoDeAccesoADatos As BRIVIVIADatagridControl.TipoDeAccesoADatos
+    Public Property CCLModoDeAccesoADatos As CCLDatagridControl.TipoDeAccesoADatos
         Get
             Return Me._ModoDeAccesoADatos
         End Get
-        Set(ByVal value As BRIVIVIADatagridControl.TipoDeAccesoADatos)
+        Set(ByVal value As CCLDatagridControl.TipoDeAccesoADatos)
             Me._ModoDeAccesoADatos = value
         End Set
     End Property
@@ -134,7 +134,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
     ''' Raised after both EndEdit calls and before AcceptChanges. Row is the DataRow behind the
     ''' BindingSource's current item.
     ''' </summary>
-    Public Event BRIVIVIAGuardarFila(ByVal Row As Object, ByVal Celda As DataGridViewCell, ByVal TipoAcceso As BRIVIVIADatagridControl.TipoDeAccesoADatos)
+    Public Event BRIVIVIAGuardarFila(ByVal Row As Object, ByVal Celda As DataGridViewCell, ByVal TipoAcceso As CCLDatagridControl.TipoDeAccesoADatos)
 
     Public Property BindingSource() As BindingSource
         Get
@@ -194,7 +194,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
         InitializeComponent()
     End Sub
 
-    Public Overloads ReadOnly Property ColumnsBRIVIVIA As BRIVIVIADataGridViewColumnas
+    Public Overloads ReadOnly Property ColumnasBRIVIVIA As BRIVIVIADataGridViewColumnas
         Get
             Return Me._Columnas
         End Get
@@ -275,7 +275,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
     ''' The order matters. The grid and the BindingSource both end their edits first, so the DataRow
     ''' holds the typed values when BRIVIVIAGuardarFila handlers read it.
     ''' </summary>
-    Private Sub _GuardarFila(ByVal Row As System.Data.DataRow, ByVal Celda As DataGridViewCell, ByVal TipoAccesoDatos As BRIVIVIADatagridControl.TipoDeAccesoADatos)
+    Private Sub _GuardarFila(ByVal Row As System.Data.DataRow, ByVal Celda As DataGridViewCell, ByVal TipoAccesoDatos As CCLDatagridControl.TipoDeAccesoADatos)
 
         EndEdit()
         _bsDatagridControl.EndEdit()
@@ -555,7 +555,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
                             'Por defecto guarda la información con acceptchanges
                             _GuardarFila(CType(Me.BindingSource.Current(), DataRowView).Row, Me.CurrentCell, _ModoDeAccesoADatos)
                         Else
-                            BRIVIVIAUtilidades.ShowAlert("Es necesario ingresar la información requerida")
+                            CCLUtilidades.ShowAlert("Es necesario ingresar la información requerida")
                             CancelarCambios = True
                             e.Cancel = True
                         End If
@@ -669,7 +669,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
         Try
             If CType(Me.BindingSource.Current(), DataRowView).Row.RowState = DataRowState.Added Then
                 Me.EndEdit()
-                For columna As Integer = 0 To ColumnsBRIVIVIA.Count - 1
+                For columna As Integer = 0 To ColumnasBRIVIVIA.Count - 1
                     If Me(columna).ColumnaVisible Then
                         If Not Me(columna).ColumnaPermiteNulos Then
                             If String.IsNullOrEmpty(Me(columna, rowIndex).Value.ToString) Then
@@ -724,7 +724,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
         Try
             _boolCambiandoPosicionCelda = True
             ' Establece la celda después de que se teclee "Enter". 
-            If columnIndex = ColumnsBRIVIVIA.LastIndexVisible Then
+            If columnIndex = ColumnasBRIVIVIA.LastIndexVisible Then
                 If rowIndex = Me.Rows.Count - 1 Then
                     cell = Me.Rows(0).Cells(0)
                 Else
@@ -763,7 +763,7 @@ Public Class BRIVIVIADataGridView : Inherits DataGridView
                 ' the scan starts at column 0 of the target row.
                 While (True)
 
-                    If columnIndex = ColumnsBRIVIVIA.LastIndexVisible Then
+                    If columnIndex = ColumnasBRIVIVIA.LastIndexVisible Then
                         If rowIndex = Me.Rows.Count - 1 Then
                             If boolColumnaInicial Then
                                 intproximaColumna = 0

@@ -1,10 +1,10 @@
 Imports System.Data.OleDb
-Imports TorreVo.BRIVIVIAUtilidades
+Imports TorreVo.CCLUtilidades
 Imports TorreVo.Crypto
 Imports System.Drawing.Printing
 Imports SigwareControlsC
 Imports System.ComponentModel
-Imports TorreVo.BRIVIVIADataGridView
+Imports TorreVo.CCLDataGridView
 Imports TorreVo.BRIVIVIADataGridViewEditComboBoxColumn
 Imports TorreVo.BRIVIVIADataGridViewEditCalendarColumn
 Imports TorreVo.BRIVIVIADataGridViewEditAutoCompleteColumn
@@ -15,7 +15,7 @@ Imports TorreVo.BRIVIVIADataGridViewEditCalendarColumn.BRIVIVIADataGridViewEditC
 Imports TorreVo.BRIVIVIADataGridViewCheckBoxCellTri
 Imports System.Runtime.CompilerServices
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits System.Windows.Forms.UserControl
 
 #Region " Propiedades de NO GUARDABLES"
@@ -202,7 +202,7 @@ Partial Public Class BRIVIVIADatagridControl
                             lvsi.Name = filw(tocont).nombre
                             lvsi.Text = ""
                             lvsi.BackColor = Color.LightGray
-                            lvsi.Tag = TorreVo.Controls.BRIVIVIABoolean.Null
+                            lvsi.Tag = TorreVo.Controls.CCLBoolean.Null
                             lvit.SubItems.Add(lvsi)
                         Next
                         'Se agrega el Listviewitems de totales al Listview.  
@@ -224,7 +224,7 @@ Partial Public Class BRIVIVIADatagridControl
                             lvsi.Text = totalgrupo
                             lvsi.BackColor = ColorFondoTotal
                             lvsi.ForeColor = Color.White
-                            lvsi.Tag = TorreVo.Controls.BRIVIVIABoolean.Null
+                            lvsi.Tag = TorreVo.Controls.CCLBoolean.Null
                             lvij.SubItems.Add(lvsi)
                         Next
 
@@ -287,6 +287,7 @@ Partial Public Class BRIVIVIADatagridControl
                     ' "total" tooltip is the only thing that marks the copies.
                     lvitcop = lvcop.Clone
                     lvitcop.ToolTipText = "total"
+                    lvitcop.Group = lvcop.Group
                     ListView2.Items.Add(lvitcop)
                 Next
 
@@ -336,7 +337,7 @@ Partial Public Class BRIVIVIADatagridControl
         Try
             'Si se selecciona la opcion de Totalizar
             If strTool = strTotalizarGrupo Then
-                Dim dlgTotales As New BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog(BRIVIVIADatos, dtgControl)
+                Dim dlgTotales As New BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog(CCLDatos, dtgControl)
                 If dlgTotales.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     Me.Cursor = Cursors.WaitCursor
                     Application.DoEvents()
@@ -393,7 +394,7 @@ Partial Public Class BRIVIVIADatagridControl
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -408,7 +409,7 @@ Partial Public Class BRIVIVIADatagridControl
         Try
             ' Using the column name as the filter expression selects the rows whose Boolean
             ' Totalizar column is true.
-            If BRIVIVIADatos.Columnas.Select(strTotalizarGrupo).Length > 0 Then
+            If CCLDatos.Columnas.Select(strTotalizarGrupo).Length > 0 Then
                 Return True
             End If
         Catch ex As Exception
@@ -433,28 +434,28 @@ Partial Public Class BRIVIVIADatagridControl
             ' totals row from an earlier call is still at the end of Datos.
             boolTotalizado = ColumnasTotalizadas()
             'Comienza la agrupacion 
-            If BRIVIVIADatos.Datos.Rows.Count > 0 Then
-                If BRIVIVIADatos.columnastotales.Count > 0 Then
-                    For i As Integer = 0 To BRIVIVIADatos.Columnas.Rows.Count - 1
-                        BRIVIVIADatos.Columnas.Rows(i)(strTotalizarGrupo) = False
+            If CCLDatos.Datos.Rows.Count > 0 Then
+                If CCLDatos.columnastotales.Count > 0 Then
+                    For i As Integer = 0 To CCLDatos.Columnas.Rows.Count - 1
+                        CCLDatos.Columnas.Rows(i)(strTotalizarGrupo) = False
                     Next
-                    For i As Integer = 0 To Me.BRIVIVIADataGridView.ColumnsBRIVIVIA.Count - 1
-                        Me.BRIVIVIADataGridView(Me.BRIVIVIADataGridView(i).Name).ColumnaTotalizar = False
+                    For i As Integer = 0 To Me.CCLDataGridView.ColumnasBRIVIVIA.Count - 1
+                        Me.CCLDataGridView(Me.CCLDataGridView(i).Name).ColumnaTotalizar = False
                     Next
 
                     ' A new totals row is added unless one already exists and the call comes
                     ' from the totals dialog. In that case the existing last row is reused.
                     If boolTotalizado = False Or FrmFindTotales = False Then
                         ' Se agrega una fila para ingresar los totales
-                        BRIVIVIADatos.Datos.Rows.Add()
+                        CCLDatos.Datos.Rows.Add()
                     End If
 
                     ' se establece las celdas como read only
-                    For Each col As DataColumn In BRIVIVIADatos.Datos.Columns
+                    For Each col As DataColumn In CCLDatos.Datos.Columns
                         Try
                             ' Clears the totals row cell by cell. A column that refuses DBNull
                             ' keeps its old value, and the loop goes on to the next column.
-                            BRIVIVIADatos.Datos.Rows(BRIVIVIADatos.Datos.Rows.Count - 1).Item(col) = DBNull.Value
+                            CCLDatos.Datos.Rows(CCLDatos.Datos.Rows.Count - 1).Item(col) = DBNull.Value
                         Catch ex As Exception
                         End Try
                     Next
@@ -462,16 +463,16 @@ Partial Public Class BRIVIVIADatagridControl
                     'Esta parte de la funcion calcula los totales de las columnas
                     'permitiendo los grupos por letra, texto y fecha
                     Dim fila As DataRow
-                    For j As Integer = 0 To BRIVIVIADatos.columnastotales.Count - 1
+                    For j As Integer = 0 To CCLDatos.columnastotales.Count - 1
                         ' Only Decimal, Integer and Long columns are summed. Other types
                         ' except DateTime are counted, and DateTime columns are left as DBNull
                         ' in the totals row.
-                        If BRIVIVIADatos.Datos.Columns.Item(BRIVIVIADatos.columnastotales(j).nombre).DataType = GetType(Decimal) Or _
-                           BRIVIVIADatos.Datos.Columns.Item(BRIVIVIADatos.columnastotales(j).nombre).DataType = GetType(Integer) Or _
-                           BRIVIVIADatos.Datos.Columns.Item(BRIVIVIADatos.columnastotales(j).nombre).DataType = GetType(Long) Then
+                        If CCLDatos.Datos.Columns.Item(CCLDatos.columnastotales(j).nombre).DataType = GetType(Decimal) Or _
+                           CCLDatos.Datos.Columns.Item(CCLDatos.columnastotales(j).nombre).DataType = GetType(Integer) Or _
+                           CCLDatos.Datos.Columns.Item(CCLDatos.columnastotales(j).nombre).DataType = GetType(Long) Then
 
                             'Se calculan las sumas para los varchar y numericos
-                            drs = BRIVIVIADatos.Columnas.Select("nombre = '" & BRIVIVIADatos.columnastotales(j).nombre & "'")
+                            drs = CCLDatos.Columnas.Select("nombre = '" & CCLDatos.columnastotales(j).nombre & "'")
                             If drs.Length > 0 Then
                                 drs(0)(strTotalizarGrupo) = True
                             End If
@@ -480,22 +481,22 @@ Partial Public Class BRIVIVIADatagridControl
                                 ' The total cell starts at 0 because it was just set to
                                 ' DBNull. The loop stops at Count - 2 so the totals row is not
                                 ' added into itself. For example, 10, 20 and 30 give 60.
-                                BRIVIVIADatos.Datos.Rows(BRIVIVIADatos.Datos.Rows.Count - 1).Item(BRIVIVIADatos.columnastotales(j).nombre) = 0
-                                For i As Integer = 0 To BRIVIVIADatos.Datos.Rows.Count - 2
-                                    fila = BRIVIVIADatos.Datos.Rows(BRIVIVIADatos.Datos.Rows.Count - 1)
-                                    fila(BRIVIVIADatos.columnastotales(j).nombre) += BRIVIVIADatos.Datos.Rows(i).Item(BRIVIVIADatos.columnastotales(j).nombre)
+                                CCLDatos.Datos.Rows(CCLDatos.Datos.Rows.Count - 1).Item(CCLDatos.columnastotales(j).nombre) = 0
+                                For i As Integer = 0 To CCLDatos.Datos.Rows.Count - 2
+                                    fila = CCLDatos.Datos.Rows(CCLDatos.Datos.Rows.Count - 1)
+                                    fila(CCLDatos.columnastotales(j).nombre) += CCLDatos.Datos.Rows(i).Item(CCLDatos.columnastotales(j).nombre)
                                 Next
                             Else
                                 ' Compute's sum skips the DBNull already in the new totals
                                 ' row, so the row does not count itself.
-                                BRIVIVIADatos.Datos.Rows(BRIVIVIADatos.Datos.Count - 1).Item(BRIVIVIADatos.columnastotales(j).nombre) = BRIVIVIADatos.Datos.Compute("sum(" & BRIVIVIADatos.columnastotales(j).nombre & ")", "") 'sumatorio
+                                CCLDatos.Datos.Rows(CCLDatos.Datos.Count - 1).Item(CCLDatos.columnastotales(j).nombre) = CCLDatos.Datos.Compute("sum(" & CCLDatos.columnastotales(j).nombre & ")", "") 'sumatorio
                             End If
 
-                        ElseIf BRIVIVIADatos.Datos.Columns(BRIVIVIADatos.columnastotales(j).nombre).DataType <> GetType(DateTime) Then
+                        ElseIf CCLDatos.Datos.Columns(CCLDatos.columnastotales(j).nombre).DataType <> GetType(DateTime) Then
 
                             Dim variacionitem As Integer = 1
                             'Se calculan las cuentas para los datos que no son numericos ni de fecha
-                            drs = BRIVIVIADatos.Columnas.Select("nombre = '" & BRIVIVIADatos.columnastotales(j).nombre & "'")
+                            drs = CCLDatos.Columnas.Select("nombre = '" & CCLDatos.columnastotales(j).nombre & "'")
                             If drs.Length > 0 Then
                                 drs(0)(strTotalizarGrupo) = True
                                 ' Once the column is flagged, the last row is the totals row
@@ -505,18 +506,18 @@ Partial Public Class BRIVIVIADatagridControl
                                 variacionitem = 2
                             End If
                             Dim total As Integer = 0
-                            For i As Integer = 0 To BRIVIVIADatos.Datos.Rows.Count - variacionitem
-                                If BRIVIVIADatos.Datos.Rows(i).IsNull(BRIVIVIADatos.columnastotales(j).nombre) = False Then
+                            For i As Integer = 0 To CCLDatos.Datos.Rows.Count - variacionitem
+                                If CCLDatos.Datos.Rows(i).IsNull(CCLDatos.columnastotales(j).nombre) = False Then
                                     ' Null values, empty strings and whitespace-only strings
                                     ' are not counted. For example, "a", "" and "  " count as
                                     ' 1.
-                                    If Not String.IsNullOrEmpty(BRIVIVIADatos.Datos.Rows(i).Item(BRIVIVIADatos.columnastotales(j).nombre).ToString.Trim) Then
+                                    If Not String.IsNullOrEmpty(CCLDatos.Datos.Rows(i).Item(CCLDatos.columnastotales(j).nombre).ToString.Trim) Then
                                         total += 1
                                     End If
                                 End If
                             Next
-                            If BRIVIVIADatos.Datos.Rows.Count > 0 Then
-                                BRIVIVIADatos.Datos.Rows(BRIVIVIADatos.Datos.Rows.Count - 1).Item(BRIVIVIADatos.columnastotales(j).nombre) = total 'cuenta
+                            If CCLDatos.Datos.Rows.Count > 0 Then
+                                CCLDatos.Datos.Rows(CCLDatos.Datos.Rows.Count - 1).Item(CCLDatos.columnastotales(j).nombre) = total 'cuenta
                             End If
                         End If
                     Next
@@ -525,11 +526,11 @@ Partial Public Class BRIVIVIADatagridControl
                     ' flag, the totals row exists and is removed once, which is why the loop
                     ' exits after the first match.
                     Dim flag As Boolean = False
-                    For i As Integer = 0 To BRIVIVIADatos.Datos.Columns.Count - 1
-                        drs = BRIVIVIADatos.Columnas.Select("nombre = '" & BRIVIVIADatos.Datos.Columns(i).ColumnName & "'")
+                    For i As Integer = 0 To CCLDatos.Datos.Columns.Count - 1
+                        drs = CCLDatos.Columnas.Select("nombre = '" & CCLDatos.Datos.Columns(i).ColumnName & "'")
                         If drs.Length > 0 Then
                             If CBool(drs(0)(strTotalizarGrupo)) = True Then
-                                BRIVIVIADatos.Datos.Rows.RemoveAt(BRIVIVIADatos.Datos.Rows.Count - 1)
+                                CCLDatos.Datos.Rows.RemoveAt(CCLDatos.Datos.Rows.Count - 1)
                                 flag = True
                                 Exit For
                             End If
@@ -537,38 +538,38 @@ Partial Public Class BRIVIVIADatagridControl
                     Next
 
                     If flag Then
-                        drs = BRIVIVIADatos.Columnas.Select(strTotalizarGrupo)
+                        drs = CCLDatos.Columnas.Select(strTotalizarGrupo)
                         For Each fila As DataRow In drs
                             ' strCmbDisplayMember holds the column's name, which is used as
                             ' the grid column key.
-                            Me.BRIVIVIADataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Format = ""
-                            Me.BRIVIVIADataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Alignment = DataGridViewContentAlignment.NotSet
+                            Me.CCLDataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Format = ""
+                            Me.CCLDataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Alignment = DataGridViewContentAlignment.NotSet
                         Next
-                        For i As Integer = 0 To BRIVIVIADatos.Columnas.Rows.Count - 1
-                            BRIVIVIADatos.Columnas.Rows(i)(strTotalizarGrupo) = False
+                        For i As Integer = 0 To CCLDatos.Columnas.Rows.Count - 1
+                            CCLDatos.Columnas.Rows(i)(strTotalizarGrupo) = False
                         Next
-                        For i As Integer = 0 To Me.BRIVIVIADataGridView.ColumnsBRIVIVIA.Count - 1
-                            Me.BRIVIVIADataGridView(Me.BRIVIVIADataGridView(i).Name).ColumnaTotalizar = False
+                        For i As Integer = 0 To Me.CCLDataGridView.ColumnasBRIVIVIA.Count - 1
+                            Me.CCLDataGridView(Me.CCLDataGridView(i).Name).ColumnaTotalizar = False
                         Next
                     End If
 
 
                 End If
             End If
-            drs = BRIVIVIADatos.Columnas.Select(strTotalizarGrupo)
+            drs = CCLDatos.Columnas.Select(strTotalizarGrupo)
             If drs.Length > 0 Then
                 ' Assumes the last grid row is the totals row. It is made bold and read-only
                 ' whenever any column is flagged for totals.
-                Me.BRIVIVIADataGridView.Rows(Me.BRIVIVIADataGridView.RowCount - 1).DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Bold)
-                Me.BRIVIVIADataGridView.Rows(Me.BRIVIVIADataGridView.RowCount - 1).ReadOnly = True
-                For Each fila As DataRow In BRIVIVIADatos.columnastotales
+                Me.CCLDataGridView.Rows(Me.CCLDataGridView.RowCount - 1).DefaultCellStyle.Font = New Font("Arial", 9, FontStyle.Bold)
+                Me.CCLDataGridView.Rows(Me.CCLDataGridView.RowCount - 1).ReadOnly = True
+                For Each fila As DataRow In CCLDatos.columnastotales
                     ' N2 applies to every total column, so counts are also shown with two
                     ' decimals.
-                    Me.BRIVIVIADataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Format = "N2"
-                    Me.BRIVIVIADataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    Me.CCLDataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Format = "N2"
+                    Me.CCLDataGridView.Columns(fila(strCmbDisplayMember).ToString.Trim).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 Next
-                For Each dgvco As DataGridViewColumn In Me.BRIVIVIADataGridView.Columns
-                    Me.BRIVIVIADataGridView.Rows(Me.BRIVIVIADataGridView.RowCount - 1).Cells(dgvco.Name).ReadOnly = True
+                For Each dgvco As DataGridViewColumn In Me.CCLDataGridView.Columns
+                    Me.CCLDataGridView.Rows(Me.CCLDataGridView.RowCount - 1).Cells(dgvco.Name).ReadOnly = True
                 Next
             End If
 
@@ -589,7 +590,7 @@ Partial Public Class BRIVIVIADatagridControl
         Try
             'Si se selecciona la opcion de Totalizar
             If strTool = strTotalizarGrupo Then
-                Dim dlgTotales As New BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog(BRIVIVIADatos, dtgControl)
+                Dim dlgTotales As New BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog(CCLDatos, dtgControl)
                 If dlgTotales.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     Me.Cursor = Cursors.WaitCursor
                     Application.DoEvents()
@@ -640,7 +641,7 @@ Partial Public Class BRIVIVIADatagridControl
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try

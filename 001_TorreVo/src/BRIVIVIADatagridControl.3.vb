@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Imports System.ComponentModel.Design
 Imports TorreVo.Controls
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
@@ -149,7 +149,7 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Public Sub AgregarColumnas(ByVal nombre As String, ByVal titulo As String, ByVal EditarConDobleClic As Boolean, ByVal tipodato As Type, ByVal tipocontrol As TipoCampoDataGridView, ByVal sololectura As Boolean, ByVal visible As Boolean, ByVal permitenulos As Boolean, ByVal TipoOrden As TipoOrden, ByVal PermiteModificarEnEdicion As Boolean, ByVal AnchoColumnaAutomatico As Boolean, Optional ByVal AnchoColumnaManual As Integer = 100, Optional ByVal TipoLetrta As TipoDeLetra = TipoDeLetra.Normal, Optional ByVal MaxLength As Integer = 0, Optional ByVal ValorDeSecuencia As Boolean = False, Optional ByVal CheckBoxConValoresHomologados As Boolean = False, Optional ByVal CheckBoxValorHomologadoVerdadero As String = "A", Optional ByVal CheckBoxValorHomologadoFalso As String = "I", Optional ByVal Formato As String = "", Optional ByVal FechaDelSistema As Boolean = False, Optional ByVal VisibleVerColumnas As BRIVIVIABoolean = BRIVIVIABoolean.Null, Optional ByVal ReemplazarValores As String = "", Optional ByVal AutoIncrementValue As Boolean = False, Optional ByVal Totalizar As Boolean = False, Optional ByVal Tag As Object = Nothing)
+    Public Sub AgregarColumnas(ByVal nombre As String, ByVal titulo As String, ByVal EditarConDobleClic As Boolean, ByVal tipodato As Type, ByVal tipocontrol As TipoCampoDataGridView, ByVal sololectura As Boolean, ByVal visible As Boolean, ByVal permitenulos As Boolean, ByVal TipoOrden As TipoOrden, ByVal PermiteModificarEnEdicion As Boolean, ByVal AnchoColumnaAutomatico As Boolean, Optional ByVal AnchoColumnaManual As Integer = 100, Optional ByVal TipoLetrta As TipoDeLetra = TipoDeLetra.Normal, Optional ByVal MaxLength As Integer = 0, Optional ByVal ValorDeSecuencia As Boolean = False, Optional ByVal CheckBoxConValoresHomologados As Boolean = False, Optional ByVal CheckBoxValorHomologadoVerdadero As String = "A", Optional ByVal CheckBoxValorHomologadoFalso As String = "I", Optional ByVal Formato As String = "", Optional ByVal FechaDelSistema As Boolean = False, Optional ByVal VisibleVerColumnas As CCLBoolean = CCLBoolean.Null, Optional ByVal ReemplazarValores As String = "", Optional ByVal AutoIncrementValue As Boolean = False, Optional ByVal Totalizar As Boolean = False, Optional ByVal Tag As Object = Nothing)
         Try
             ' A name that is already registered is ignored, and none of its settings are updated.
             If dsDatagridControl.Columnas.Select("nombre = '" + nombre + "'").Length = 0 Then
@@ -157,11 +157,11 @@ Partial Public Class BRIVIVIADatagridControl
 
                 ' When no explicit choice is given, the column's entry in the column chooser
                 ' follows the visible flag.
-                If VisibleVerColumnas = BRIVIVIABoolean.Null Then
+                If VisibleVerColumnas = CCLBoolean.Null Then
                     If visible Then
-                        VisibleVerColumnas = BRIVIVIABoolean.Verdadero
+                        VisibleVerColumnas = CCLBoolean.Verdadero
                     Else
-                        VisibleVerColumnas = BRIVIVIABoolean.Falso
+                        VisibleVerColumnas = CCLBoolean.Falso
                     End If
                 End If
 
@@ -171,7 +171,7 @@ Partial Public Class BRIVIVIADatagridControl
                 dsDatagridControl.Datos.Columns(nombre).AllowDBNull = permitenulos
                 dsDatagridControl.Datos.Columns(nombre).Caption = titulo
                 dsDatagridControl.Datos.Columns(nombre).Prefix = visible.ToString
-                If BRIVIVIAUtilidades.TipoDeDato(tipodato) = BRIVIVIAUtilidades.TipoDato.Texto Then
+                If CCLUtilidades.TipoDeDato(tipodato) = CCLUtilidades.TipoDato.Texto Then
                     ' A MaxLength of 0 means no limit, and -1 is the DataColumn value for no
                     ' limit. This applies only to text columns.
                     If MaxLength = 0 Then
@@ -324,7 +324,7 @@ Partial Public Class BRIVIVIADatagridControl
                             ' A DataColumn cannot hold Nullable(Of T), so the underlying type is
                             ' used instead. Any failure falls back to String.
                             If CType(Miembro, PropertyInfo).PropertyType.Name.Contains("Nullable") Then
-                                ColumnaDeData = New DataColumn(Miembro.Name, BRIVIVIAUtilidades.GetTypeFiled(CType(Miembro, PropertyInfo).PropertyType))
+                                ColumnaDeData = New DataColumn(Miembro.Name, CCLUtilidades.GetTypeFiled(CType(Miembro, PropertyInfo).PropertyType))
                             Else
                                 ColumnaDeData = New DataColumn(Miembro.Name, CType(Miembro, PropertyInfo).PropertyType)
                             End If
@@ -338,7 +338,7 @@ Partial Public Class BRIVIVIADatagridControl
             Next
         End If
 
-        Dim TipoDeDato As BRIVIVIAUtilidades.TipoDato = 0
+        Dim TipoDeDato As CCLUtilidades.TipoDato = 0
 
         For Each Fila As T In List
             Dim FilaNueva As DataRow = TablaResultado.NewRow
@@ -368,7 +368,7 @@ Partial Public Class BRIVIVIADatagridControl
                         End If
                     End If
 
-                    TipoDeDato = BRIVIVIAUtilidades.TipoDeDato(Type.GetType(Columna.tipodato))
+                    TipoDeDato = CCLUtilidades.TipoDeDato(Type.GetType(Columna.tipodato))
                     ' Only the trimmed true value becomes True. Any other value, including the
                     ' false value, becomes False.
                     If Columna.checkboxvalorhomologado Then
@@ -381,10 +381,10 @@ Partial Public Class BRIVIVIADatagridControl
                         ' Null cells get defaults: 0 for numbers, "" for text and True for
                         ' booleans. Dates stay null.
                         If FilaNueva.IsNull(Columna.nombre) Then
-                            Select Case BRIVIVIAUtilidades.TipoDeDato(Type.GetType(Columna.tipodato))
-                                Case BRIVIVIAUtilidades.TipoDato.Numerico : FilaNueva(Columna.nombre) = 0
-                                Case BRIVIVIAUtilidades.TipoDato.Texto : FilaNueva(Columna.nombre) = ""
-                                Case BRIVIVIAUtilidades.TipoDato.FalsoVerdadero : FilaNueva(Columna.nombre) = True
+                            Select Case CCLUtilidades.TipoDeDato(Type.GetType(Columna.tipodato))
+                                Case CCLUtilidades.TipoDato.Numerico : FilaNueva(Columna.nombre) = 0
+                                Case CCLUtilidades.TipoDato.Texto : FilaNueva(Columna.nombre) = ""
+                                Case CCLUtilidades.TipoDato.FalsoVerdadero : FilaNueva(Columna.nombre) = True
                             End Select
                         End If
                     End If
@@ -417,9 +417,9 @@ Partial Public Class BRIVIVIADatagridControl
                 ' Only boolean, date, numeric and text properties become columns. Each one is
                 ' added visible, nullable, with automatic width, and with its name as the title.
                 For Each prp In prps
-                    If BRIVIVIAUtilidades.TipoDeDato(prp.PropertyType) = BRIVIVIAUtilidades.TipoDato.FalsoVerdadero Or BRIVIVIAUtilidades.TipoDeDato(prp.PropertyType) = BRIVIVIAUtilidades.TipoDato.Fecha _
-                    Or BRIVIVIAUtilidades.TipoDeDato(prp.PropertyType) = BRIVIVIAUtilidades.TipoDato.Numerico Or BRIVIVIAUtilidades.TipoDeDato(prp.PropertyType) = BRIVIVIAUtilidades.TipoDato.Texto Then _
-                    AgregarColumnas(prp.Name, prp.Name, _EditarConDobleClic, BRIVIVIAUtilidades.GetTypeFiled(prp.PropertyType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True)
+                    If CCLUtilidades.TipoDeDato(prp.PropertyType) = CCLUtilidades.TipoDato.FalsoVerdadero Or CCLUtilidades.TipoDeDato(prp.PropertyType) = CCLUtilidades.TipoDato.Fecha _
+                    Or CCLUtilidades.TipoDeDato(prp.PropertyType) = CCLUtilidades.TipoDato.Numerico Or CCLUtilidades.TipoDeDato(prp.PropertyType) = CCLUtilidades.TipoDato.Texto Then _
+                    AgregarColumnas(prp.Name, prp.Name, _EditarConDobleClic, CCLUtilidades.GetTypeFiled(prp.PropertyType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True)
                 Next
             End If
 
@@ -443,14 +443,14 @@ Partial Public Class BRIVIVIADatagridControl
     ''' </summary>
     Public Sub LoadDatos(ByVal DataTable As DataTable)
         Try
-            Dim TipoDeDato As BRIVIVIAUtilidades.TipoDato
+            Dim TipoDeDato As CCLUtilidades.TipoDato
 
             If _TipoAdicionColumnas = TipoAdicionColumnas.Automatico Then
                 'Adicionamos las columnas
                 For Each Col As DataColumn In DataTable.Columns
                     ' Names that already exist are ignored by AgregarColumnas, so calling this
                     ' again adds only new columns.
-                    AgregarColumnas(Col.ColumnName, Col.ColumnName, _EditarConDobleClic, BRIVIVIAUtilidades.GetTypeFiled(Col.DataType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True)
+                    AgregarColumnas(Col.ColumnName, Col.ColumnName, _EditarConDobleClic, CCLUtilidades.GetTypeFiled(Col.DataType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True)
                 Next
             End If
 
@@ -477,7 +477,7 @@ Partial Public Class BRIVIVIADatagridControl
             For Each Fila As DataRow In _DataTable.Rows
                 For Each columna As DatagridControlDataSet.ColumnasRow In dsDatagridControl.Columnas
                     If _DataTable.Columns.Contains(columna.nombre) Then
-                        TipoDeDato = BRIVIVIAUtilidades.TipoDeDato(Type.GetType(columna.tipodato))
+                        TipoDeDato = CCLUtilidades.TipoDeDato(Type.GetType(columna.tipodato))
                         If Not String.IsNullOrEmpty(columna.ReemplazarValores) Then
                             Dim Valores() As String = columna.ReemplazarValores.Split(";")
                             For i As Integer = 0 To Valores.Length - 1
@@ -501,9 +501,9 @@ Partial Public Class BRIVIVIADatagridControl
                         Else
                             If Fila.IsNull(columna.nombre) Then
                                 Select Case TipoDeDato
-                                    Case BRIVIVIAUtilidades.TipoDato.Numerico : Fila(columna.nombre) = 0
-                                    Case BRIVIVIAUtilidades.TipoDato.Texto : Fila(columna.nombre) = ""
-                                    Case BRIVIVIAUtilidades.TipoDato.FalsoVerdadero : Fila(columna.nombre) = True
+                                    Case CCLUtilidades.TipoDato.Numerico : Fila(columna.nombre) = 0
+                                    Case CCLUtilidades.TipoDato.Texto : Fila(columna.nombre) = ""
+                                    Case CCLUtilidades.TipoDato.FalsoVerdadero : Fila(columna.nombre) = True
                                 End Select
                             End If
                         End If

@@ -3,7 +3,7 @@ Imports System
 Imports System.ComponentModel
 Imports System.ComponentModel.Design
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits UserControl
 
 #Region "Inicializacion de variables"
@@ -162,9 +162,9 @@ Partial Public Class BRIVIVIADatagridControl
                 strNombreColumnaDB = String.Empty
 
                 Me.dtgControl.SelectionMode = _TipoSeleccion
-                Me.dtgControl.ColorGrillaEdicion = BRIVIVIAColorGrillaEdicion
-                Me.dtgControl.ColorGrillaSoloLectura = BRIVIVIAColorGrillaSoloLectura
-                Me.dtgControl.BRIVIVIAModoDeAccesoADatos = BRIVIVIAModoDeAccesoADatos
+                Me.dtgControl.ColorGrillaEdicion = CCLColorGrillaEdicion
+                Me.dtgControl.ColorGrillaSoloLectura = CCLColorGrillaSoloLectura
+                Me.dtgControl.CCLModoDeAccesoADatos = CCLModoDeAccesoADatos
 
                 Dim bolEsVisible As Boolean
                 bolEsVisible = True
@@ -384,7 +384,7 @@ Partial Public Class BRIVIVIADatagridControl
 
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
@@ -598,13 +598,13 @@ Partial Public Class BRIVIVIADatagridControl
     End Sub
 
 
-    Private Sub btnOrdenamiento_Click(sender As Object, e As EventArgs)
+    Private Sub btnOrdenamiento_Click(sender As Object, e As EventArgs) Handles btnOrdenamiento.Click
         Try
             ' Errors are shown to the user here instead of being rethrown, since this is an event
             ' handler.
             Ordenamiento()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 

@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits System.Windows.Forms.UserControl
 
 #Region "Metodos Publicos y Privados"
@@ -28,26 +28,26 @@ Partial Public Class BRIVIVIADatagridControl
 
     End Sub
 
-    Private Sub _ConsultarDatos(dtgControl As BRIVIVIADatagridControl)
+    Private Sub _ConsultarDatos(dtgControl As CCLDatagridControl)
         ' Loading data is left to the host, which handles this event.
-        RaiseEvent BRIVIVIAConsultarDatos(dtgControl)
+        RaiseEvent CCLConsultarDatos(dtgControl)
     End Sub
 
     Private Sub _EliminarFila(Row As System.Data.DataRow, CurrentCell As System.Windows.Forms.DataGridViewCell)
-        RaiseEvent BRIVIVIAEliminarFila(Row, CurrentCell)
+        RaiseEvent CCLEliminarFila(Row, CurrentCell)
     End Sub
 
-    Private Sub btnVer_Click(sender As Object, e As EventArgs)
+    Private Sub btnVer_Click(sender As Object, e As EventArgs) Handles btnVer.Click
         Try
             If _HabilitarAgrupacion Then
                 LoadVerColumnasAgrupamiento()
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub btnEliminar_Click(sender As Object, e As EventArgs)
+    Private Sub btnEliminar_Click(sender As Object, e As EventArgs) Handles btnEliminar.Click
         Try
             If dtgControl.CurrentCell IsNot Nothing Then
                 ' In grouped mode the ListView is the active view, so no grid cell is passed
@@ -64,7 +64,7 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub btnAgergar_Click(sender As Object, e As EventArgs)
+    Private Sub btnAgergar_Click(sender As Object, e As EventArgs) Handles btnAgregar.Click
         Try
 
             Button1.Focus()
@@ -72,15 +72,15 @@ Partial Public Class BRIVIVIADatagridControl
             ' If the grid reports CancelarCambios, nothing is added and no add events are
             ' raised.
             If Not dtgControl.CancelarCambios Then
-                RaiseEvent BRIVIVIAAgregarClick(sender, e)
+                RaiseEvent CCLAgregarClick(sender, e)
                 AgregarRegistro()
                 ' This is raised after AgregarRegistro, so FilaActual refers to the row just
                 ' added or saved.
-                RaiseEvent BRIVIVIAFilaAdicionada(FilaActual, e)
+                RaiseEvent CCLFilaAdicionada(FilaActual, e)
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
             Exit Sub
         Finally
             ' This runs even after an error or the Exit Sub in Catch. AgregandoFilaNueva, set
@@ -91,18 +91,18 @@ Partial Public Class BRIVIVIADatagridControl
     End Sub
 
     Private Sub _AbrirFormularioDeEdicion(Row As System.Data.DataRow, CurrentCell As System.Windows.Forms.DataGridViewCell)
-        RaiseEvent BRIVIVIAAbrirFormularioDeEdicion(Row, CurrentCell)
+        RaiseEvent CCLAbrirFormularioDeEdicion(Row, CurrentCell)
     End Sub
 
     Private Sub _AbrirFormularioDeAdicion()
-        RaiseEvent BRIVIVIAAbrirFormularioDeAdicion()
+        RaiseEvent CCLAbrirFormularioDeAdicion()
     End Sub
 
     Private Sub _CeldaModificada(ByVal Row As System.Data.DataRow, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal RowState As System.Data.DataRowState, ByVal NombreColumna As String, ByVal TipoAccesoDatos As TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String)
         ' While changes are being confirmed, cell, row and validation events are not passed to
         ' the host. The same guard applies in the three handlers below.
         If Not _boolConfimandoCambios Then
-            RaiseEvent BRIVIVIACeldaModificada(Row, sender, e, RowState, NombreColumna, TipoAccesoDatos, CeldaConError, MensajeError)
+            RaiseEvent CCLCeldaModificada(Row, sender, e, RowState, NombreColumna, TipoAccesoDatos, CeldaConError, MensajeError)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class BRIVIVIADatagridControl
 
         Dim boolInitialize_ As Boolean
 
-        RaiseEvent BRIVIVIABackgroundWorkerRunWorkerCompleted(sender, e)
+        RaiseEvent CCLBackgroundWorkerRunWorkerCompleted(sender, e)
 
         Try
             ' The caller's boolInitialize is saved, forced false while columns are resized,
@@ -158,12 +158,12 @@ Partial Public Class BRIVIVIADatagridControl
             End Try
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
     Private Sub _BRIVIVIABackgroundWorkerListViewRunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
-        RaiseEvent BRIVIVIABackgroundWorkerRunWorkerCompletedListView(sender, e)
+        RaiseEvent CCLBackgroundWorkerRunWorkerCompletedListView(sender, e)
     End Sub
 
     Private Sub _ClickBotones(sender As Object, e As EventArgs)
@@ -175,24 +175,24 @@ Partial Public Class BRIVIVIADatagridControl
                         ' Grouped view with nothing selected: the host receives no row and no
                         ' cell.
                         If ListView1.SelectedItems.Count <= 0 Then
-                            RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, Nothing, Nothing, BRIVIVIADatosSeleccionados)
+                            RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, Nothing, Nothing, CCLDatosSeleccionados)
                         Else
-                            RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, BRIVIVIACurrentRow, Nothing, BRIVIVIADatosSeleccionados)
+                            RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, BRIVIVIACurrentRow, Nothing, CCLDatosSeleccionados)
                         End If
                     Else
                         ' Grid view: the current cell is passed even when there is no current
                         ' row.
                         If bsDatagridControl.Current Is Nothing Then
-                            RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, Nothing, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                            RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, Nothing, dtgControl.CurrentCell, CCLDatosSeleccionados)
                         Else
-                            RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, CType(bsDatagridControl.Current, System.Data.DataRowView).Row, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                            RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, CType(bsDatagridControl.Current, System.Data.DataRowView).Row, dtgControl.CurrentCell, CCLDatosSeleccionados)
                         End If
                     End If
 
                 Else
                     ' Buttons created with RegistroSeleccionado = False never pass a row or
                     ' cell.
-                    RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, Nothing, Nothing, BRIVIVIADatosSeleccionados)
+                    RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripButton).Name, Nothing, Nothing, CCLDatosSeleccionados)
                 End If
             End If
         Catch ex As Exception
@@ -204,9 +204,9 @@ Partial Public Class BRIVIVIADatagridControl
         Try
             If CType(sender, System.Windows.Forms.ToolStripDropDownButton).Tag = TipoBoton.BotonDesplegablePersonalizadoPrincipal Then
                 If DatosAgrupados() Then
-                    RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripDropDownButton).Name, BRIVIVIACurrentRow, Nothing, BRIVIVIADatosSeleccionados)
+                    RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripDropDownButton).Name, BRIVIVIACurrentRow, Nothing, CCLDatosSeleccionados)
                 Else
-                    RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripDropDownButton).Name, BRIVIVIACurrentRow, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                    RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripDropDownButton).Name, BRIVIVIACurrentRow, dtgControl.CurrentCell, CCLDatosSeleccionados)
                 End If
             End If
         Catch ex As Exception
@@ -220,9 +220,9 @@ Partial Public Class BRIVIVIADatagridControl
                 ' Both a current item and a current cell are needed to pass the row. Otherwise
                 ' only the cell is sent.
                 If (bsDatagridControl.Current IsNot Nothing) And (dtgControl.CurrentCell IsNot Nothing) Then
-                    RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripMenuItem).Name, CType(bsDatagridControl.Current, System.Data.DataRowView).Row, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                    RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripMenuItem).Name, CType(bsDatagridControl.Current, System.Data.DataRowView).Row, dtgControl.CurrentCell, CCLDatosSeleccionados)
                 Else
-                    RaiseEvent BRIVIVIAClickBotones(CType(sender, System.Windows.Forms.ToolStripMenuItem).Name, Nothing, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                    RaiseEvent CCLClickBotones(CType(sender, System.Windows.Forms.ToolStripMenuItem).Name, Nothing, dtgControl.CurrentCell, CCLDatosSeleccionados)
                 End If
             End If
         Catch ex As Exception
@@ -231,12 +231,12 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub btnEditar_Click(sender As Object, e As EventArgs)
+    Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
         Try
-            RaiseEvent BRIVIVIAEditarClick(sender, e)
+            RaiseEvent CCLEditarClick(sender, e)
             EditarRegistro()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
             Exit Sub
         End Try
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class BRIVIVIADatagridControl
 
                 Case TipoAdicion.NoPermitido
 
-                    BRIVIVIAUtilidades.ShowAlert("El control no permite adición")
+                    CCLUtilidades.ShowAlert("El control no permite adición")
 
             End Select
 
@@ -416,12 +416,12 @@ Partial Public Class BRIVIVIADatagridControl
                 DataGridSoloLectura(True)
                 dtgControl.CurrentRow.ReadOnly = False
                 For Each C As DataGridViewColumn In dtgControl.Columns
-                    If dtgControl.Columns(C).ColumnaPermiteModificarEnEdicion And dtgControl.Columns(C).ColumnaSoloLectura = False Then
+                    If dtgControl(C).ColumnaPermiteModificarEnEdicion And dtgControl(C).ColumnaSoloLectura = False Then
                         dtgControl.CurrentRow.Cells(C.Name).ReadOnly = False
                         dtgControl.CurrentRow.Cells(C.Name).Style.BackColor = _ColorGrillaEdicion
                         ' Combo cells switch to the ComboBox display style so the drop-down
                         ' shows while editing.
-                        If dtgControl.Columns(C).ColumnaTipoControl = TorreVo.Controls.TipoCampoDataGridView.ComboBox Then
+                        If dtgControl(C).ColumnaTipoControl = TorreVo.Controls.TipoCampoDataGridView.ComboBox Then
                             CType(dtgControl.CurrentRow.Cells(C.Name), System.Windows.Forms.DataGridViewComboBoxCell).DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox
                         End If
                     Else
@@ -440,13 +440,13 @@ Partial Public Class BRIVIVIADatagridControl
             ' Single-cell editing is offered only when columns are not added automatically and
             ' the control is editable.
             If (_TipoAdicionColumnas <> TipoAdicionColumnas.Automatico) And (_TipoEdicion <> TipoEdicion.NoEditable) Then
-                If dtgControl.Columns(dtgControl.CurrentCell.ColumnIndex).ColumnaPermiteModificarEnEdicion And dtgControl.Columns(dtgControl.CurrentCell.ColumnIndex).ColumnaSoloLectura() = False Then
+                If dtgControl(dtgControl.CurrentCell.ColumnIndex).ColumnaPermiteModificarEnEdicion And dtgControl(dtgControl.CurrentCell.ColumnIndex).ColumnaSoloLectura() = False Then
                     ' As with row editing, the grid is locked before only the current cell is
                     ' opened.
                     DataGridSoloLectura(True)
                     dtgControl.CurrentCell.ReadOnly = False
                     dtgControl.CurrentCell.Style.BackColor = _ColorGrillaEdicion
-                    If dtgControl.Columns(dtgControl.CurrentCell.ColumnIndex).ColumnaTipoControl = TorreVo.Controls.TipoCampoDataGridView.ComboBox Then
+                    If dtgControl(dtgControl.CurrentCell.ColumnIndex).ColumnaTipoControl = TorreVo.Controls.TipoCampoDataGridView.ComboBox Then
                         CType(dtgControl.CurrentCell, System.Windows.Forms.DataGridViewComboBoxCell).DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox
                         CType(dtgControl.CurrentCell, System.Windows.Forms.DataGridViewComboBoxCell).Style.BackColor = _ColorGrillaEdicion
                     End If
@@ -475,19 +475,19 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub btnEditarRegistro_Click(sender As Object, e As EventArgs)
+    Private Sub btnEditarRegistro_Click(sender As Object, e As EventArgs) Handles btnEditarRegistro.Click
         Try
             EditarRegistro()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
             Exit Sub
         End Try
     End Sub
-    Private Sub btnEditarCelda_Click(sender As Object, e As EventArgs)
+    Private Sub btnEditarCelda_Click(sender As Object, e As EventArgs) Handles btnEditarCelda.Click
         Try
             EditarCeldaEstilo()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
             Exit Sub
         End Try
     End Sub
@@ -501,14 +501,14 @@ Partial Public Class BRIVIVIADatagridControl
             item.Name = Nombre
             item.Size = New System.Drawing.Size(69, 22)
             item.Text = Titulo
-            item.Tag = BRIVIVIADatagridControl.TipoBoton.Personalizado
+            item.Tag = CCLDatagridControl.TipoBoton.Personalizado
             ' The Boolean is stored as the text "True" or "False". _ClickBotones compares it
             ' against the string "True" to decide whether to pass the selected row and cell.
             item.AccessibleDescription = RegistroSeleccionado
-            BRIVIVIAToolBarr.Items.Add(item)
+            CCLToolBarr.Items.Add(item)
             ' The handler is attached by looking the item up by Name. Names must be unique in
             ' the toolbar, because the lookup returns the first match.
-            AddHandler BRIVIVIAToolBarr.Items(item.Name).Click, AddressOf _ClickBotones
+            AddHandler CCLToolBarr.Items(item.Name).Click, AddressOf _ClickBotones
         Catch ex As Exception
             Throw ex
         End Try
@@ -522,9 +522,9 @@ Partial Public Class BRIVIVIADatagridControl
             item.Name = Nombre
             item.Size = New System.Drawing.Size(69, 22)
             item.Text = Titulo
-            item.Tag = BRIVIVIADatagridControl.TipoBoton.BotonDesplegablePersonalizadoPrincipal
-            BRIVIVIAToolBarr.Items.Add(item)
-            AddHandler BRIVIVIAToolBarr.Items(item.Name).Click, AddressOf _ClickBotonesDesplegables
+            item.Tag = CCLDatagridControl.TipoBoton.BotonDesplegablePersonalizadoPrincipal
+            CCLToolBarr.Items.Add(item)
+            AddHandler CCLToolBarr.Items(item.Name).Click, AddressOf _ClickBotonesDesplegables
         Catch ex As Exception
             Throw ex
         End Try
@@ -534,15 +534,15 @@ Partial Public Class BRIVIVIADatagridControl
             Dim item As System.Windows.Forms.ToolStripItem
             ' NombreBotonPrincipal must name a drop-down button already added with the other
             ' overload. A missing name or an item of another type makes the cast or Add fail.
-            item = CType(BRIVIVIAToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems.Add(NombreBotonDetalle, Imagen)
+            item = CType(CCLToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems.Add(NombreBotonDetalle, Imagen)
             item.DisplayStyle = Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
             item.Name = NombreBotonDetalle
             If Imagen IsNot Nothing Then item.Image = Imagen
             item.ImageTransparentColor = System.Drawing.Color.Magenta
             item.Size = New System.Drawing.Size(69, 22)
             item.Text = Titulo
-            item.Tag = BRIVIVIADatagridControl.TipoBoton.BotonDesplegablePersonalizadoDetalle
-            AddHandler CType(BRIVIVIAToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems(item.Name).Click, AddressOf _ClickBotonesDesplegablesDetalle
+            item.Tag = CCLDatagridControl.TipoBoton.BotonDesplegablePersonalizadoDetalle
+            AddHandler CType(CCLToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems(item.Name).Click, AddressOf _ClickBotonesDesplegablesDetalle
         Catch ex As Exception
             Throw ex
         End Try
@@ -552,15 +552,15 @@ Partial Public Class BRIVIVIADatagridControl
             Dim item As System.Windows.Forms.ToolStripItem
             ' Both the main button and the first-level item must already exist, the latter as
             ' a ToolStripMenuItem.
-            item = CType(CType(BRIVIVIAToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems(NombreBotonNivelPrincipal), System.Windows.Forms.ToolStripMenuItem).DropDownItems.Add(NombreBotonDetalle, Imagen)
+            item = CType(CType(CCLToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems(NombreBotonNivelPrincipal), System.Windows.Forms.ToolStripMenuItem).DropDownItems.Add(NombreBotonDetalle, Imagen)
             item.DisplayStyle = Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
             item.Name = NombreBotonDetalle
             If Imagen IsNot Nothing Then item.Image = Imagen
             item.ImageTransparentColor = System.Drawing.Color.Magenta
             item.Size = New System.Drawing.Size(69, 22)
             item.Text = Titulo
-            item.Tag = BRIVIVIADatagridControl.TipoBoton.BotonDesplegablePersonalizadoDetalle
-            AddHandler CType(CType(BRIVIVIAToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems(NombreBotonNivelPrincipal), System.Windows.Forms.ToolStripMenuItem).DropDownItems(item.Name).Click, AddressOf _ClickBotonesDesplegablesDetalle
+            item.Tag = CCLDatagridControl.TipoBoton.BotonDesplegablePersonalizadoDetalle
+            AddHandler CType(CType(CCLToolBarr.Items(NombreBotonPrincipal), System.Windows.Forms.ToolStripDropDownButton).DropDownItems(NombreBotonNivelPrincipal), System.Windows.Forms.ToolStripMenuItem).DropDownItems(item.Name).Click, AddressOf _ClickBotonesDesplegablesDetalle
         Catch ex As Exception
             Throw ex
         End Try

@@ -13,7 +13,7 @@ Imports System.Xml.XPath
 
 Imports System.Windows.Forms.MessageBox
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits System.Windows.Forms.UserControl
 
     Private Sub _ClickBotonesMenuItem(sender As Object, e As EventArgs)
@@ -25,27 +25,27 @@ Partial Public Class BRIVIVIADatagridControl
                 ' is passed.
                 If DatosAgrupados() = True Then
                     If ListView1.SelectedItems.Count <= 0 Then
-                        RaiseEvent BRIVIVIAClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, Nothing, Nothing, BRIVIVIADatosSeleccionados)
+                        RaiseEvent CCLClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, Nothing, Nothing, CCLDatosSeleccionados)
                     Else
-                        RaiseEvent BRIVIVIAClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, BRIVIVIACurrentRow, Nothing, BRIVIVIADatosSeleccionados)
+                        RaiseEvent CCLClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, BRIVIVIACurrentRow, Nothing, CCLDatosSeleccionados)
                     End If
                 Else
                     If bsDatagridControl.Current Is Nothing Then
-                        RaiseEvent BRIVIVIAClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, Nothing, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                        RaiseEvent CCLClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, Nothing, dtgControl.CurrentCell, CCLDatosSeleccionados)
                     Else
-                        RaiseEvent BRIVIVIAClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, CType(bsDatagridControl.Current, DataRowView).Row, dtgControl.CurrentCell, BRIVIVIADatosSeleccionados)
+                        RaiseEvent CCLClickBotonesMenuItems(sender, CType(sender, ToolStripMenuItem).Name, CType(bsDatagridControl.Current, DataRowView).Row, dtgControl.CurrentCell, CCLDatosSeleccionados)
                     End If
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub btnDeshacer_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnDeshacer_Click(sender As System.Object, e As System.EventArgs) Handles btnDeshacer.Click
         Try
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -54,7 +54,7 @@ Partial Public Class BRIVIVIADatagridControl
 
     End Sub
 
-    Private Sub dtgControl_CurrentCellChanged(sender As Object, e As System.EventArgs)
+    Private Sub dtgControl_CurrentCellChanged(sender As Object, e As System.EventArgs) Handles dtgControl.CurrentCellChanged
         ' Repainting is skipped while loading. The event is raised either way.
         If dtgControl.Cargando = False Then
             dtgControl.Refresh()
@@ -63,7 +63,7 @@ Partial Public Class BRIVIVIADatagridControl
         RaiseEvent CurrentCellChanged(sender, e)
     End Sub
 
-    Private Sub dtgControl_DataError(sender As Object, e As DataGridViewDataErrorEventArgs)
+    Private Sub dtgControl_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles dtgControl.DataError
         ' Errors on the row header (ColumnIndex -1) and errors with the current cell in a combo
         ' box column are left without a message.
         If Not e.ColumnIndex = -1 Then
@@ -74,25 +74,25 @@ Partial Public Class BRIVIVIADatagridControl
         End If
     End Sub
 
-    Private Sub dtgControl_DoubleClick(sender As Object, e As System.EventArgs)
+    Private Sub dtgControl_DoubleClick(sender As Object, e As System.EventArgs) Handles dtgControl.DoubleClick
         Try
             EditarCeldaEstilo()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(sender.GetType.ToString)
+            CCLUtilidades.ShowError(sender.GetType.ToString)
         End Try
     End Sub
 
-    Private Sub dtgControl_GuardarFila(Row As DataRow, Celda As DataGridViewCell, TipoAcceso As TipoDeAccesoADatos)
+    Private Sub dtgControl_GuardarFila(Row As DataRow, Celda As DataGridViewCell, TipoAcceso As TipoDeAccesoADatos) Handles dtgControl.BRIVIVIAGuardarFila
         ' Rows are not reported while loading, while a new row is being added, or while changes
         ' are being accepted.
         If Cargando = False And Not AgregandoFilaNueva And Not ConfimandoCambios Then
-            RaiseEvent BRIVIVIAGuardarFilaNueva(Row, Celda, TipoAcceso)
+            RaiseEvent CCLGuardarFilaNueva(Row, Celda, TipoAcceso)
         End If
     End Sub
 
 #Region "Botones"
 
-    Private Sub btnExportarExcel_Click(sender As Object, e As EventArgs)
+    Private Sub btnExportarExcel_Click(sender As Object, e As EventArgs) Handles btnExportar.Click
         Try
             ' With no filter, the whole Datos table is copied, including rows the binding source
             ' does not show.
@@ -100,7 +100,7 @@ Partial Public Class BRIVIVIADatagridControl
                 Dim dtExcel As New DatagridControlDataSet.DatosDataTable
                 dtExcel.Merge(dsDatagridControl.Datos, True, MissingSchemaAction.Add)
                 SetDatosExportar(dtExcel)
-                BRIVIVIAUtilidades.ExportarExcel(dtExcel, _VisualizarArchivoExcel, ListView1, DatosAgrupados())
+                CCLUtilidades.ExportarExcel(dtExcel, _VisualizarArchivoExcel, ListView1, DatosAgrupados())
             Else
                 ' With a filter active, only the rows the binding source exposes are exported, in
                 ' its current order.
@@ -115,11 +115,11 @@ Partial Public Class BRIVIVIADatagridControl
                 Next
 
                 SetDatosExportar(dtExcel)
-                BRIVIVIAUtilidades.ExportarExcel(dtExcel, _VisualizarArchivoExcel, ListView1, DatosAgrupados())
+                CCLUtilidades.ExportarExcel(dtExcel, _VisualizarArchivoExcel, ListView1, DatosAgrupados())
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -147,20 +147,20 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub OrdenamientoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OrdenamientoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MitOrdenamiento.Click
         Try
             Ordenamiento()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
 
-    Private Sub MitSeleccionarColumnas_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MitSeleccionarColumnas_Click(sender As System.Object, e As System.EventArgs) Handles MitSeleccionarColumnas.Click
         Try
             SeleccionarColumnasPersonalizadas()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class BRIVIVIADatagridControl
 
     ''' <summary>
     ''' The flag is held only while AcceptChanges runs. dtgControl_GuardarFila checks
-    ''' ConfimandoCambios so that it does not raise BRIVIVIAGuardarFilaNueva in that window. Finally
+    ''' ConfimandoCambios so that it does not raise CCLGuardarFilaNueva in that window. Finally
     ''' clears the flag even when AcceptChanges throws.
     ''' </summary>
     Public Sub ConfirmarCambios()
@@ -259,12 +259,12 @@ Partial Public Class BRIVIVIADatagridControl
 
 #Region "Menu BY Columna Filtrar Ordenar"
 
-    Private Sub dtgControl_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub dtgControl_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dtgControl.ColumnHeaderMouseClick
         Try
 
             Dim ColumnaOrdenamiento As String = dtgControl.Columns(e.ColumnIndex).Name.ToString.Trim
             Dim FormFiltro As New BRIVIVIADatagridControlFiltrosEnColumnasDialog(dtgControl(e.ColumnIndex), ColumnaOrdenamiento, dsDatagridControl, bsDatagridControl, dtgControl, Me, ListView1)
-            AddHandler FormFiltro.SigwareOrdenarColumnaClick, AddressOf OrdenarColumna
+            AddHandler FormFiltro.DalvodexOrdenarColumnaClick, AddressOf OrdenarColumna
             If FormFiltro.ShowDialog = DialogResult.OK Then
                 ' Removes the total rows from the last index down, so each removal leaves the
                 ' lower indexes valid. The totals are then rebuilt by InitTotales.
@@ -281,7 +281,7 @@ Partial Public Class BRIVIVIADatagridControl
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -290,7 +290,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' Sorting is by one column only. Any earlier sort columns go back to the available list before
     ''' columnasordenamiento is cleared.
     ''' </summary>
-    Private Sub OrdenarColumna(sender As Object, e As EventArgs, NombreColumna As String, TipoOrdenamiento As BRIVIVIAUtilidades.TipoOrdenamiento, FormFiltro As BRIVIVIADatagridControlFiltrosEnColumnasDialog)
+    Private Sub OrdenarColumna(sender As Object, e As EventArgs, NombreColumna As String, TipoOrdenamiento As CCLUtilidades.TipoOrdenamiento, FormFiltro As BRIVIVIADatagridControlFiltrosEnColumnasDialog)
         Try
             Dim TipoOrden As String = ""
             Dim DisplayMember As String = ""
@@ -309,19 +309,19 @@ Partial Public Class BRIVIVIADatagridControl
 
             dsDatagridControl.columnasordenamiento.Clear()
 
-            If TipoOrdenamiento = BRIVIVIAUtilidades.TipoOrdenamiento.Ascendente Then TipoOrden = " Asc"
-            If TipoOrdenamiento = BRIVIVIAUtilidades.TipoOrdenamiento.Descendente Then TipoOrden = " Desc"
+            If TipoOrdenamiento = CCLUtilidades.TipoOrdenamiento.Ascendente Then TipoOrden = " Asc"
+            If TipoOrdenamiento = CCLUtilidades.TipoOrdenamiento.Descendente Then TipoOrden = " Desc"
             ' For example, column "Precio" sorted Ascendente gives "Precio Asc". The row keeps
             ' "Asc" without the leading space. Any other TipoOrdenamiento leaves just the column
             ' name.
-            BRIVIVIAOrdenamientoColumna = NombreColumna & TipoOrden
+            CCLOrdenamientoColumna = NombreColumna & TipoOrden
 
             drs = dsDatagridControl.Columnas.Select("nombre = '" + NombreColumna + "'")
             ' When NombreColumna has no row in Columnas, no sort row is added, but
-            ' BRIVIVIAOrdenamientoColumna is still set and the data is queried again.
+            ' CCLOrdenamientoColumna is still set and the data is queried again.
             If drs.Length > 0 Then
                 DisplayMember = drs(0)("titulo").ToString.Trim
-                dsDatagridControl.columnasordenamiento.AddcolumnasordenamientoRow(drs(0)(strCmbDisplayMember).ToString.Trim, DisplayMember, TipoOrden.Trim, BRIVIVIAOrdenamientoColumna, 0, Me.BRIVIVIADataGridView.Columns(NombreColumna).Index)
+                dsDatagridControl.columnasordenamiento.AddcolumnasordenamientoRow(drs(0)(strCmbDisplayMember).ToString.Trim, DisplayMember, TipoOrden.Trim, CCLOrdenamientoColumna, 0, Me.CCLDataGridView.Columns(NombreColumna).Index)
                 drs = dsDatagridControl.columnasdisponibles.Select("nombre = '" + NombreColumna + "'", "")
                 If drs.Length > 0 Then dsDatagridControl.columnasdisponibles.RemovecolumnasdisponiblesRow(CType(drs(0), DatagridControlDataSet.columnasdisponiblesRow))
             End If
@@ -334,12 +334,12 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub btnFiltro_Click(sender As Object, e As EventArgs)
+    Private Sub btnFiltro_Click(sender As Object, e As EventArgs) Handles VerFiltroToolStripMenuItem.Click
         Try
             Dim FormFiltro As New BRIVIVIADatagridControlVisualizarFiltroDialog(Filtro, Me)
             FormFiltro.ShowDialog()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -355,9 +355,9 @@ Partial Public Class BRIVIVIADatagridControl
         Dim ordenamiento As String = String.Empty
         Try
             Select Case TipoOrden
-                Case Controls.TipoOrden.ORDEN_ASCENDENTE
+                Case Global.TorreVo.Controls.TipoOrden.ORDEN_ASCENDENTE
                     ordenamiento = " Asc"
-                Case Controls.TipoOrden.ORDEN_DESCENDENTE
+                Case Global.TorreVo.Controls.TipoOrden.ORDEN_DESCENDENTE
                     ordenamiento = " Desc"
             End Select
         Catch ex As Exception
@@ -391,9 +391,9 @@ Partial Public Class BRIVIVIADatagridControl
 
                     drs(0)("visible") = Visible
                     If Visible Then
-                        drs(0)("VisibleVerColumnasChecked") = TorreVo.Controls.BRIVIVIABoolean.Verdadero
+                        drs(0)("VisibleVerColumnasChecked") = TorreVo.Controls.CCLBoolean.Verdadero
                     Else
-                        drs(0)("VisibleVerColumnasChecked") = TorreVo.Controls.BRIVIVIABoolean.Falso
+                        drs(0)("VisibleVerColumnasChecked") = TorreVo.Controls.CCLBoolean.Falso
                     End If
                     dtgControl.Columns(Columna).Visible = Visible
 
@@ -500,7 +500,7 @@ Partial Public Class BRIVIVIADatagridControl
 
 #Region "Salvar Cambios"
 
-    Private Sub dtgControl_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub dtgControl_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dtgControl.CellValidating
         Dim OldCellConError As Boolean
         Try
             OldCellConError = CeldaConError
@@ -517,7 +517,7 @@ Partial Public Class BRIVIVIADatagridControl
                     dtgControl(e.ColumnIndex, e.RowIndex).ErrorText = ""
                     Dim drActual As DataRow
                     drActual = BRIVIVIACurrentRow()
-                    If dtgControl(e.ColumnIndex).ColumnaTipoControl = Controls.TipoCampoDataGridView.CheckBox Then
+                    If dtgControl(e.ColumnIndex).ColumnaTipoControl = Global.TorreVo.Controls.TipoCampoDataGridView.CheckBox Then
                         ' A null check box is stored as False in both the cell and the DataRow.
                         If dtgControl(e.ColumnIndex, e.RowIndex).Value Is DBNull.Value Then
                             dtgControl(e.ColumnIndex, e.RowIndex).Value = False
@@ -531,14 +531,14 @@ Partial Public Class BRIVIVIADatagridControl
                     If Not dtgControl.Cargando Then
                         If dtgControl.Rows.Count > 0 Then
                             dtgControl(e.ColumnIndex, e.RowIndex).ErrorText = MensajeError
-                            BRIVIVIAUtilidades.ShowAlert(MensajeError)
+                            CCLUtilidades.ShowAlert(MensajeError)
                             e.Cancel = True
                         End If
                     End If
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         Finally
             boolCellValidating = False
         End Try
@@ -569,7 +569,7 @@ Partial Public Class BRIVIVIADatagridControl
             If CType(_bsDatagridControl.Current, System.Data.DataRowView).Row.RowState = DataRowState.Added Then
                 dtgControl.EndEdit()
                 Dim i As Integer
-                For i = 0 To dtgControl.ColumnsBRIVIVIA.Count - 1
+                For i = 0 To dtgControl.ColumnasBRIVIVIA.Count - 1
                     If dtgControl(i).ColumnaVisible Then
                         If dtgControl(i).ColumnaPermiteNulos = False Then
                             ' DBNull converts to an empty string, so a null required cell is
@@ -589,7 +589,7 @@ Partial Public Class BRIVIVIADatagridControl
 
     End Function
 
-    Private Sub dtgControl_CellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dtgControl_CellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgControl.CellValueChanged
         Try
 
             ' Ignored during loads, while a new row is being added, and for the header row
@@ -609,7 +609,7 @@ Partial Public Class BRIVIVIADatagridControl
                                 ' The error state is cleared before each modification is reported.
                                 CeldaConError = False
                                 MensajeError = String.Empty
-                                If dtgControl(e.ColumnIndex).ColumnaTipoControl = Controls.TipoCampoDataGridView.CheckBox Then
+                                If dtgControl(e.ColumnIndex).ColumnaTipoControl = Global.TorreVo.Controls.TipoCampoDataGridView.CheckBox Then
                                     If dtgControl(e.ColumnIndex, e.RowIndex).Value Is DBNull.Value Then
                                         dtgControl(e.ColumnIndex, e.RowIndex).Value = False
                                     End If
@@ -621,11 +621,11 @@ Partial Public Class BRIVIVIADatagridControl
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub dtgControl_RowValidated(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dtgControl_RowValidated(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgControl.RowValidated
         Try
             ' Only rows already in the Modified state are reported. New rows are handled through
             ' GuardarFila.
@@ -639,7 +639,7 @@ Partial Public Class BRIVIVIADatagridControl
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub

@@ -4,7 +4,7 @@ Imports SigLib.StringTools
 Imports TorreVo.Controls
 Imports System.Linq
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits UserControl
 
 
@@ -14,7 +14,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' Validation is skipped while Cargando is true, so loads, filter clears and moves made by code
     ''' do not validate rows. It also needs a current item.
     ''' </summary>
-    Private Sub dtgControl_RowValidating(sender As Object, e As DataGridViewCellCancelEventArgs)
+    Private Sub dtgControl_RowValidating(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dtgControl.RowValidating
         Try
             If Cargando = False Then
                 If bsDatagridControl.Current IsNot Nothing Then
@@ -23,7 +23,7 @@ Partial Public Class BRIVIVIADatagridControl
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         Finally
 
         End Try
@@ -70,25 +70,25 @@ Partial Public Class BRIVIVIADatagridControl
 
 
 
-    Private Sub btnActualizar_Click(sender As Object, e As EventArgs)
+    Private Sub btnActualizar_Click(sender As Object, e As EventArgs) Handles btnActualizar.Click
         Try
             If EstimatedRowCount <> 0 Then
 
                 ' Events are raised in order: the specific one, then BRIVIVIAPaginacion, then
-                ' BRIVIVIAConsultarDatos so the host reloads.
+                ' CCLConsultarDatos so the host reloads.
                 RaiseEvent BRIVIVIAActualizar(sender, e)
                 RaiseEvent BRIVIVIAPaginacion(sender, e)   'ponemos el procedimiento que haya adicionado en el evento
-                RaiseEvent BRIVIVIAConsultarDatos(Me)
+                RaiseEvent CCLConsultarDatos(Me)
             End If
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
 
 
-    Private Sub btnMoverSiguienteItem_Click(sender As Object, e As EventArgs)
+    Private Sub btnMoverSiguienteItem_Click(sender As Object, e As EventArgs) Handles btnMoverSiguienteItem.Click
         Try
             ' Example: with start 100, page size 50 and 160 rows, the start moves to 150. With
             ' exactly 150 rows the start stays put and the button is disabled, but the events
@@ -106,16 +106,16 @@ Partial Public Class BRIVIVIADatagridControl
             ' raised.
             RaiseEvent BRIVIVIAMoverItemSiguiente(sender, e)
             RaiseEvent BRIVIVIAPaginacion(sender, e)    'ponemos el procedimiento que haya adicionado en el evento
-            RaiseEvent BRIVIVIAConsultarDatos(Me)
+            RaiseEvent CCLConsultarDatos(Me)
 
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
 
-    Private Sub btnMoverItemPrevio_Click(sender As Object, e As EventArgs)
+    Private Sub btnMoverItemPrevio_Click(sender As Object, e As EventArgs) Handles btnMoverItemPrevio.Click
         Try
             ' Example: with start 30 and page size 50, the start would go below 0. It is set to 0
             ' instead and the button is disabled.
@@ -131,28 +131,28 @@ Partial Public Class BRIVIVIADatagridControl
             numPaginacionRegistroInicial = numPaginacionRegistroInicial
             RaiseEvent BRIVIVIAMoverItemPrevio(sender, e)
             RaiseEvent BRIVIVIAPaginacion(sender, e)    'ponemos el procedimiento que haya adicionado en el evento
-            RaiseEvent BRIVIVIAConsultarDatos(Me)
+            RaiseEvent CCLConsultarDatos(Me)
 
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
 
-    Private Sub btnMoverPrimerItem_Click(sender As Object, e As EventArgs)
+    Private Sub btnMoverPrimerItem_Click(sender As Object, e As EventArgs) Handles btnMoverPrimerItem.Click
         Try
             numPaginacionRegistroInicial = 0
             RaiseEvent BRIVIVIAMoverPrimerPrimerItem(sender, e)
             RaiseEvent BRIVIVIAPaginacion(sender, e)    'ponemos el procedimiento que haya adicionado en el evento
-            RaiseEvent BRIVIVIAConsultarDatos(Me)
+            RaiseEvent CCLConsultarDatos(Me)
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub btnMoverUltimoItem_Click(sender As Object, e As EventArgs)
+    Private Sub btnMoverUltimoItem_Click(sender As Object, e As EventArgs) Handles btnMoverUltimoItem.Click
         Try
             ' Example: with 120 rows and a page size of 50, the start becomes 70 and the last page
             ' shows "71 al 120". With fewer rows than the page size, the start is clamped to 0.
@@ -162,20 +162,20 @@ Partial Public Class BRIVIVIADatagridControl
             End If
             RaiseEvent BRIVIVIAMoverUltimoItem(sender, e)
             RaiseEvent BRIVIVIAPaginacion(sender, e)    'ponemos el procedimiento que haya adicionado en el evento
-            RaiseEvent BRIVIVIAConsultarDatos(Me)
+            RaiseEvent CCLConsultarDatos(Me)
 
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
     End Sub
 
-    Private Sub btnBorrarFiltros_Click(sender As Object, e As EventArgs)
+    Private Sub btnBorrarFiltros_Click(sender As Object, e As EventArgs) Handles btnBorrarFiltros.Click
         Try
             BorrarFiltros()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -188,10 +188,10 @@ Partial Public Class BRIVIVIADatagridControl
             Me._Filtro = ""
             lblFiltro.Text = ""
 
-            For i = 0 To Me.BRIVIVIADataGridView.Columns.Count - 1
+            For i = 0 To Me.CCLDataGridView.Columns.Count - 1
                 ' Each column's Tag is reset to Null so that no column still reports a filter
                 ' event.
-                Me.BRIVIVIADataGridView.Columns(i).Tag = TorreVo.Controls.BRIVIVIATipoEventoEnColumna.Null
+                Me.CCLDataGridView.Columns(i).Tag = TorreVo.Controls.BRIVIVIATipoEventoEnColumna.Null
             Next
             ' DatosFiltro rows are kept with an empty filter, while the filtro table is emptied
             ' entirely.
@@ -208,10 +208,10 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub dtgControl_GuardarFila(Row As Object, Celda As DataGridViewCell, TipoAcceso As TipoDeAccesoADatos)
+    Private Sub dtgControl_GuardarFila(Row As Object, Celda As DataGridViewCell, TipoAcceso As TipoDeAccesoADatos) Handles dtgControl.BRIVIVIAGuardarFila
         Try
 
-            If Me.BRIVIVIATipoDeEdicion = TipoEdicion.NoEditable Then
+            If Me.CCLTipoDeEdicion = TipoEdicion.NoEditable Then
                 DataGridSoloLectura(True, False)
             End If
         Catch ex As Exception
@@ -241,7 +241,7 @@ Partial Public Class BRIVIVIADatagridControl
 
 
 
-    Private Sub btnGrafico_Click(sender As Object, e As EventArgs)
+    Private Sub btnGrafico_Click(sender As Object, e As EventArgs) Handles btnGrafico.Click
         Try
 
             ' With no filter, the whole Datos table is charted. With a filter, only the rows the
@@ -251,7 +251,7 @@ Partial Public Class BRIVIVIADatagridControl
                     Dim MiGrafico As New BRIVIVIADatagridControlGraficarDialog("Resumen", dsDatagridControl, dsDatagridControl.Datos)
                     MiGrafico.ShowDialog()
                 Else
-                    BRIVIVIAUtilidades.ShowAlert("No hay datos cargados para crear un gráfico")
+                    CCLUtilidades.ShowAlert("No hay datos cargados para crear un gráfico")
                 End If
             Else
                 ' Merge followed by Clear copies the schema, including columns added by
@@ -271,22 +271,22 @@ Partial Public Class BRIVIVIADatagridControl
                     Dim MiGrafico As New BRIVIVIADatagridControlGraficarDialog("Resumen", dsDatagridControl, dtDatos)
                     MiGrafico.ShowDialog()
                 Else
-                    BRIVIVIAUtilidades.ShowAlert("No hay datos cargados para crear un gráfico")
+                    CCLUtilidades.ShowAlert("No hay datos cargados para crear un gráfico")
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub ContextMenuStrip1_Opening(sender As Object, e As CancelEventArgs)
-        If Me.BRIVIVIATipoDeEdicion = TipoEdicion.NoEditable Then
+    Private Sub ContextMenuStrip1_Opening(sender As Object, e As CancelEventArgs) Handles ContextMenuStrip1.Opening
+        If Me.CCLTipoDeEdicion = TipoEdicion.NoEditable Then
             ' Edit items are hidden for read-only grids before the host's handler runs, so the
             ' host can still adjust the menu.
             CType(sender, ContextMenuStrip).Items("btnEditarCelda").Visible = False
             CType(sender, ContextMenuStrip).Items("btnEditarRegistro").Visible = False
         End If
-        RaiseEvent BRIVIVIAAbriendoMenu(sender, e, Me.BRIVIVIACurrentRow)
+        RaiseEvent CCLAbriendoMenu(sender, e, Me.BRIVIVIACurrentRow)
     End Sub
 
     Private Sub ToolStripDropDownButton2_Click(sender As Object, e As EventArgs)
@@ -315,28 +315,28 @@ Partial Public Class BRIVIVIADatagridControl
     End Sub
 
     Public Event ComboBox_SelectedIndexChanged As ComboBox_SelectedIndexChangedEventHandler
-    Private Sub dtgControl_ComboBox_SelectedI(sender As Object, e As EventArgs)
+    Private Sub dtgControl_ComboBox_SelectedI(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedIndexChanged
         RaiseEvent ComboBox_SelectedIndexChanged(sender, e)
     End Sub
     Public Event ComboBox_SelectedItemValue As ComboBox_SelectedItemValueEventHandler
-    Private Sub dtgControl_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub dtgControl_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedItemValueChange
         RaiseEvent ComboBox_SelectedItemValue(sender, e)
     End Sub
 
     Public Event ComboBox_DropDown As ComboBox_DropDownEventHandler
-    Private Sub dtgControl_DropDown(sender As Object, e As EventArgs)
+    Private Sub dtgControl_DropDown(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_DropDown
         ' CurrentCell must not be Nothing when the drop-down opens.
         RaiseEvent ComboBox_DropDown(sender, e, dtgControl.Columns(dtgControl.CurrentCell.ColumnIndex), dtgControl.CurrentCell)
 
 
     End Sub
 
-    Public Sub PaginacionPorDefecto(TipoPaginacion As BRIVIVIADatagridControl.TipoPaginacion)
+    Public Sub PaginacionPorDefecto(TipoPaginacion As CCLDatagridControl.TipoPaginacion)
         ' SelectedIndex takes the enum value directly, so the combo items must follow the
         ' TipoPaginacion order. The change handler runs only if the index actually changes, which
         ' is why the buttons are also set here.
         cmbPaginacionNumeroRegistros.SelectedIndex = TipoPaginacion
-        If TipoPaginacion = BRIVIVIADatagridControl.TipoPaginacion.Todos Then
+        If TipoPaginacion = CCLDatagridControl.TipoPaginacion.Todos Then
             btnMoverItemPrevio.Enabled = False
             btnMoverSiguienteItem.Enabled = False
             btnMoverPrimerItem.Enabled = False
@@ -344,7 +344,7 @@ Partial Public Class BRIVIVIADatagridControl
         End If
     End Sub
 
-    Private Sub cmbPaginacionNumeroRegistros_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbPaginacionNumeroRegistros_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPaginacionNumeroRegistros.SelectedIndexChanged
         Try
             ' Any index other than these leaves the navigation buttons as they are.
             Select Case cmbPaginacionNumeroRegistros.SelectedIndex
@@ -363,7 +363,7 @@ Partial Public Class BRIVIVIADatagridControl
 
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         Finally
 
         End Try
@@ -406,7 +406,7 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub SetNavegation(ByVal control As BRIVIVIADatagridControl)
+    Private Sub SetNavegation(ByVal control As CCLDatagridControl)
         Try
             ' InvokeRequired required compares the thread ID of the
             ' calling thread to the thread ID of the creating thread.
@@ -426,7 +426,7 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub SetDatagridSoloLectura(ByVal control As BRIVIVIADatagridControl)
+    Private Sub SetDatagridSoloLectura(ByVal control As CCLDatagridControl)
         Try
             ' InvokeRequired required compares the thread ID of the
             ' calling thread to the thread ID of the creating thread.
@@ -434,7 +434,7 @@ Partial Public Class BRIVIVIADatagridControl
             If control.InvokeRequired Then
 
                 ' SetNavegationCallback is reused because it has the same signature, a single
-                ' BRIVIVIADatagridControl.
+                ' CCLDatagridControl.
                 Dim d As New SetNavegationCallback(AddressOf SetDatagridSoloLectura)
                 Me.Invoke(d, New Object() {control})
             Else
@@ -458,7 +458,7 @@ Partial Public Class BRIVIVIADatagridControl
             Application.DoEvents()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
     Public Sub BRIVIVIADefaultCursor()
@@ -474,7 +474,7 @@ Partial Public Class BRIVIVIADatagridControl
             Application.DoEvents()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -494,7 +494,7 @@ Partial Public Class BRIVIVIADatagridControl
             Application.DoEvents()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -523,26 +523,26 @@ Partial Public Class BRIVIVIADatagridControl
         End If
     End Sub
 
-    Private Sub BackgroundWorkerList_DoWork(sender As Object, e As DoWorkEventArgs)
+    Private Sub BackgroundWorkerList_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerList.DoWork
         Try
             ' This runs on the worker thread. RunWorkerCompleted merges dtList into the grid
             ' afterwards.
             LoadDatosList(_List)
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
 
-    Private Sub BackgroundWorkerList_ProgressChanged(sender As Object, e As ProgressChangedEventArgs)
+    Private Sub BackgroundWorkerList_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles BackgroundWorkerList.ProgressChanged
         Try
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub BackgroundWorkerList_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
+    Private Sub BackgroundWorkerList_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorkerList.RunWorkerCompleted
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -574,7 +574,7 @@ Partial Public Class BRIVIVIADatagridControl
             ' Navigation is disabled only when everything fits on one page. For example, 30
             ' estimated rows with a page size of 50 means there is nothing to move to.
             If Me.dtgControl.RowCount = Me.EstimatedRowCount Then
-                If Me.dtgControl.RowCount < Me.BRIVIVIAPaginacionCantidadRegistros Then
+                If Me.dtgControl.RowCount < Me.CCLPaginacionCantidadRegistros Then
                     Me.btnMoverItemPrevio.Enabled = False
                     Me.btnMoverPrimerItem.Enabled = False
                     Me.btnMoverSiguienteItem.Enabled = False
@@ -613,7 +613,7 @@ Partial Public Class BRIVIVIADatagridControl
 
             InitTotales(False)
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         Finally
             ' Setting this flag in Finally means Initiallizelayout adds its grouping rows only
@@ -630,19 +630,19 @@ Partial Public Class BRIVIVIADatagridControl
             ' The body runs only before the first worker completion. Later reloads would otherwise
             ' add duplicate rows to columnasagrupamiento.
             If Not WorkerCompleted Then
-                If Not BRIVIVIALayoutType Is Nothing Then
+                If Not CCLLayoutType Is Nothing Then
                     Dim titulo As String
                     Dim i As Integer
-                    If BRIVIVIALayoutType.BRIVIVIALayoutTypeDefault = TorreVo.Controls.BRIVIVIALayoutType.ListView Then
-                        drs = dsDatagridControl.Columnas.Select("nombre = '" & BRIVIVIALayoutType.BRIVIVIALayoutColumnNameGroup & "'", "")
+                    If CCLLayoutType.BRIVIVIALayoutTypeDefault = TorreVo.Controls.CCLLayoutType.ListView Then
+                        drs = dsDatagridControl.Columnas.Select("nombre = '" & CCLLayoutType.BRIVIVIALayoutColumnNameGroup & "'", "")
                         If drs.Length > 0 Then
                             drs(0)("Agrupacion") = True
                             titulo = drs(0)("titulo")
                             ' This adds one grouping-total row per name in
                             ' BRIVIVIALayoutColumnNameTotalGroup. Each row carries the grouped
                             ' column's title and 0.
-                            For i = 0 To BRIVIVIALayoutType.BRIVIVIALayoutColumnNameTotalGroup.Length - 1 Step 1
-                                BRIVIVIADatos.columnasagrupamiento.AddcolumnasagrupamientoRow(BRIVIVIALayoutType.BRIVIVIALayoutColumnNameTotalGroup(i).ToString, titulo, 0)
+                            For i = 0 To CCLLayoutType.BRIVIVIALayoutColumnNameTotalGroup.Length - 1 Step 1
+                                CCLDatos.columnasagrupamiento.AddcolumnasagrupamientoRow(CCLLayoutType.BRIVIVIALayoutColumnNameTotalGroup(i).ToString, titulo, 0)
 
                             Next
                         End If

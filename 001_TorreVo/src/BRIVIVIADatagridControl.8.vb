@@ -7,7 +7,7 @@ Imports Font = System.Drawing.Font
 Imports System.ComponentModel
 Imports System.Text.RegularExpressions
 
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
 
     Inherits UserControl
 
@@ -128,7 +128,7 @@ Partial Public Class BRIVIVIADatagridControl
             InitTotales(False)
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         Finally
             dtgControl.Cargando = False
         End Try
@@ -174,7 +174,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' <summary>
     ''' Toggles the header panel. The arrow image always matches the new state.
     ''' </summary>
-    Private Sub btnMinimizar_Click(sender As Object, e As EventArgs)
+    Private Sub btnMinimizar_Click(sender As Object, e As EventArgs) Handles btnMinimizar.Click
         Try
             If pnlEncabezado.Visible Then
                 btnMinimizar.ImageKey = "bullet_arrow_down.png"
@@ -184,7 +184,7 @@ Partial Public Class BRIVIVIADatagridControl
                 pnlEncabezado.Visible = True
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -310,7 +310,7 @@ Partial Public Class BRIVIVIADatagridControl
         Try
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub ListView1_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs)
+    Private Sub ListView1_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs) Handles ListView1.DrawColumnHeader
 
         e.DrawDefault = True
 
@@ -398,23 +398,23 @@ Partial Public Class BRIVIVIADatagridControl
     End Sub
 
     ''' <summary>
-    ''' An untagged item with any subitem tagged BRIVIVIABoolean.Null is deselected at once, so such
+    ''' An untagged item with any subitem tagged CCLBoolean.Null is deselected at once, so such
     ''' rows cannot stay selected.
     ''' </summary>
-    Private Sub ListView1_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs)
+    Private Sub ListView1_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles ListView1.ItemSelectionChanged
         Try
             boolFilaTotal = False
             If e.Item.Tag Is Nothing Then
                 Dim item As ListViewItem.ListViewSubItem
                 For Each item In e.Item.SubItems
-                    If item.Tag = TorreVo.Controls.BRIVIVIABoolean.Null Then
+                    If item.Tag = TorreVo.Controls.CCLBoolean.Null Then
                         e.Item.Selected = False
                         Exit For
                     End If
                 Next
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -422,7 +422,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' Opens the filter dialog for the clicked column. On OK the list is rebuilt and grouping is
     ''' applied again.
     ''' </summary>
-    Private Sub ListView1_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListView1_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListView1.ColumnClick
         Dim frm As BRIVIVIADatagridControlFiltrosEnColumnasDialog
         Dim columnname As String
         Try
@@ -455,7 +455,7 @@ Partial Public Class BRIVIVIADatagridControl
 
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -465,7 +465,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' negative currency value in the current culture. For example, "-12.50" under en-US gives
     ''' -12.5.
     ''' </summary>
-    Private Sub ListView1_DrawSubItem(sender As Object, e As DrawListViewSubItemEventArgs)
+    Private Sub ListView1_DrawSubItem(sender As Object, e As DrawListViewSubItemEventArgs) Handles ListView1.DrawSubItem
 
         Dim Valor As Double
         Dim flags As TextFormatFlags = TextFormatFlags.Default
@@ -502,7 +502,7 @@ Partial Public Class BRIVIVIADatagridControl
         End Try
     End Sub
 
-    Private Sub ListView1_DrawItem(sender As Object, e As DrawListViewItemEventArgs)
+    Private Sub ListView1_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles ListView1.DrawItem
 
     End Sub
 
@@ -511,7 +511,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' Applies only to header cells (RowIndex &lt; 0) after the first column. For filter columns
     ''' the icon is drawn in a 14x15 box. Handled then stops the default header paint.
     ''' </summary>
-    Private Sub dtgControl_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
+    Private Sub dtgControl_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles dtgControl.CellPainting
         If e.RowIndex < 0 And e.ColumnIndex > 0 Then
 
             If dtgControl.Columns(e.ColumnIndex).Tag = TorreVo.Controls.BRIVIVIATipoEventoEnColumna.Filtro Then
@@ -539,7 +539,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' Copies the current row into a new Datos row. Columns marked AutoIncrementValue get max + 1,
     ''' so a column whose largest value is 41 gets 42. The other columns copy the current value.
     ''' </summary>
-    Private Sub MitCopiarFila_Click(sender As Object, e As EventArgs)
+    Private Sub MitCopiarFila_Click(sender As Object, e As EventArgs) Handles MitCopiarFila.Click
         Dim row As DataRow
         Dim filanueva As DatagridControlDataSet.DatosRow
 
@@ -576,7 +576,7 @@ Partial Public Class BRIVIVIADatagridControl
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex)
+            CCLUtilidades.ShowError(ex)
         End Try
     End Sub
     Private Sub dtgControl_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs)
@@ -590,7 +590,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' <summary>
     ''' Passes the loading flag with the event.
     ''' </summary>
-    Private Sub bsDatagridControl_CurrentItemChanged(sender As Object, e As EventArgs)
+    Private Sub bsDatagridControl_CurrentItemChanged(sender As Object, e As EventArgs) Handles bsDatagridControl.CurrentItemChanged
         Try
             RaiseEvent BRIVIVIACurrentItemChange(sender, e, dtgControl.Cargando)
         Catch ex As Exception
@@ -603,7 +603,7 @@ Partial Public Class BRIVIVIADatagridControl
     ''' <summary>
     ''' Passes the loading flag and FilaActual with the event.
     ''' </summary>
-    Private Sub dtgControl_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dtgControl_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dtgControl.CellEnter
         Try
             RaiseEvent BRIVIVIACellEnter(sender, e, dtgControl.Cargando, Me.FilaActual)
         Catch ex As Exception

@@ -1,7 +1,7 @@
-Imports TorreVo.BRIVIVIADatagridControl.TipoDeCelda
+Imports TorreVo.CCLDatagridControl.TipoDeCelda
 Imports System.Runtime.InteropServices
-Imports TorreVo.BRIVIVIADatagridControl
-Partial Class BRIVIVIADatagridControl
+Imports TorreVo.CCLDatagridControl
+Partial Class CCLDatagridControl
     Inherits System.Windows.Forms.UserControl
 
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
@@ -10,7 +10,7 @@ Partial Class BRIVIVIADatagridControl
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BRIVIVIADatagridControl))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CCLDatagridControl))
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
@@ -59,7 +59,7 @@ Partial Class BRIVIVIADatagridControl
         Me.btnExportar = New System.Windows.Forms.ToolStripDropDownButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnGrafico = New System.Windows.Forms.ToolStripButton()
-        Me.dtgControl = New TorreVo.BRIVIVIADataGridView()
+        Me.dtgControl = New TorreVo.CCLDataGridView()
         Me.pnlWaitCursor = New System.Windows.Forms.Panel()
         Me.pbBarraEspera = New System.Windows.Forms.PictureBox()
         Me.pnlAgrupamiento = New System.Windows.Forms.Panel()
@@ -493,8 +493,8 @@ Partial Class BRIVIVIADatagridControl
         Me.dtgControl.CancelarCambiosConfrimadosFilaNueva = False
         Me.dtgControl.Cargando = True
         Me.dtgControl.BRIVIVIACeldaConErrorEnAdicionar = False
-        Me.dtgControl.BRIVIVIAContexto = Nothing
-        Me.dtgControl.BRIVIVIAModoDeAccesoADatos = TorreVo.BRIVIVIADatagridControl.TipoDeAccesoADatos.EntityFramework
+        Me.dtgControl.CCLContexto = Nothing
+        Me.dtgControl.CCLModoDeAccesoADatos = TorreVo.CCLDatagridControl.TipoDeAccesoADatos.EntityFramework
         Me.dtgControl.CeldaActual = Nothing
         Me.dtgControl.CeldaAnterior = Nothing
         Me.dtgControl.CeldaConError = False
@@ -643,7 +643,7 @@ Partial Class BRIVIVIADatagridControl
         Me.BackgroundWorkerList.WorkerReportsProgress = True
         Me.BackgroundWorkerList.WorkerSupportsCancellation = True
         '
-        'BRIVIVIADatagridControl
+        'CCLDatagridControl
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -651,7 +651,7 @@ Partial Class BRIVIVIADatagridControl
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.Button1)
-        Me.Name = "BRIVIVIADatagridControl"
+        Me.Name = "CCLDatagridControl"
         Me.Size = New System.Drawing.Size(1052, 441)
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()

@@ -2,7 +2,7 @@ Imports System.Threading
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 <System.ComponentModel.Browsable(True)> _
-Partial Public Class BRIVIVIADatagridControl
+Partial Public Class CCLDatagridControl
     Inherits System.Windows.Forms.UserControl
 
     'Required by the Windows Form Designer
@@ -30,7 +30,7 @@ Partial Public Class BRIVIVIADatagridControl
     Friend WithEvents VerFiltroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblOrdenamiento As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents dtgControl As BRIVIVIADataGridView
+    Friend WithEvents dtgControl As CCLDataGridView
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents btnVer As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
@@ -109,7 +109,7 @@ Partial Public Class BRIVIVIADatagridControl
 
 #Region "Propiedades"
     Private _BRIVIVIAReInicializarColumnasAlRefrescar As Boolean = False
-    Private _BRIVIVIALayoutType As DatagridControlBRIVIVIALayoutType
+    Private _BRIVIVIALayoutType As DatagridControlCCLLayoutType
     ''' <summary>
     ''' Field initializers run before the constructor body, so this panel already exists when
     ''' InitializeComponent runs. It is not declared WithEvents, so Handles clauses cannot be
@@ -130,8 +130,8 @@ Partial Public Class BRIVIVIADatagridControl
 #Region "Events"
     Event BRIVIVIACellValidating As BRIVIVIACellValidatingEventHandler
     Event BRIVIVIAOrdenamientoColumnaClick As BRIVIVIAOrdenamientoColumnaClickEventHandler
-    Event BRIVIVIABackgroundWorkerRunWorkerCompleted As BRIVIVIABackgroundWorkerRunWorkerCompletedEventHandler
-    Event BRIVIVIABackgroundWorkerRunWorkerCompletedListView As BRIVIVIABackgroundWorkerRunWorkerCompletedListViewEventHandler
+    Event CCLBackgroundWorkerRunWorkerCompleted As BRIVIVIABackgroundWorkerRunWorkerCompletedEventHandler
+    Event CCLBackgroundWorkerRunWorkerCompletedListView As BRIVIVIABackgroundWorkerRunWorkerCompletedListViewEventHandler
 #End Region
 
     ''' <summary>
@@ -154,13 +154,13 @@ Partial Public Class BRIVIVIADatagridControl
     ''' </summary>
     Private _Filtro As String = CStr(True)
     Private _PermiteEditar As Boolean = True
-    Event BRIVIVIAAbriendoMenu As BRIVIVIAAbriendoMenuEventHandler
+    Event CCLAbriendoMenu As BRIVIVIAAbriendoMenuEventHandler
     Private _ColorGrillaEdicion As System.Drawing.Color = System.Drawing.SystemColors.Control
     Event BRIVIVIABuscarClick As BRIVIVIABuscarClickEventHandler
-    Event BRIVIVIAAgregarClick As BRIVIVIAAgregarClickEventHandler
-    Event BRIVIVIAAbrirFormularioDeAdicion As BRIVIVIAAbrirFormularioDeAdicionEventHandler
+    Event CCLAgregarClick As BRIVIVIAAgregarClickEventHandler
+    Event CCLAbrirFormularioDeAdicion As BRIVIVIAAbrirFormularioDeAdicionEventHandler
     Private _ColorGrillaSoloLectura As System.Drawing.Color = System.Drawing.Color.White
-    Event BRIVIVIAFilaAdicionada As BRIVIVIAFilaAdicionadaEventHandler
+    Event CCLFilaAdicionada As BRIVIVIAFilaAdicionadaEventHandler
     ''' <summary>
     ''' Column choosing shows up to 10 columns by default, while _VerColumnasVisualizarTodas starts
     ''' True.
@@ -183,9 +183,9 @@ Partial Public Class BRIVIVIADatagridControl
     Private _VisualizarArchivoExcel As Boolean = True
     Private dtDatosSeleccionados As DatagridControlDataSet.DatosDataTable
     Private _PermiteVisualizarOrdenamiento As Boolean = True
-    Event BRIVIVIACeldaModificada As BRIVIVIACeldaModificadaEventHandler
-    Event BRIVIVIAEliminarFila As BRIVIVIAEliminarFilaEventHandler
-    Event BRIVIVIAGuardarFilaNueva As BRIVIVIAGuardarFilaNuevaEventHandler
+    Event CCLCeldaModificada As BRIVIVIACeldaModificadaEventHandler
+    Event CCLEliminarFila As BRIVIVIAEliminarFilaEventHandler
+    Event CCLGuardarFilaNueva As BRIVIVIAGuardarFilaNuevaEventHandler
     Private _strOrdenamientoById As String = String.Empty
     Private _strOrdenamiento As String = String.Empty
     Private _strOrdenamientoMostrar As String = String.Empty
@@ -199,12 +199,12 @@ Partial Public Class BRIVIVIADatagridControl
     Event BRIVIVIAPaginacion As BRIVIVIAPaginacionEventHandler
     Private _boolConfimandoCambios As Boolean = False
     Private _PermiteVisualizarColumnas As Boolean = True
-    Event BRIVIVIAEditarClick As BRIVIVIAEditarClickEventHandler
-    Event BRIVIVIAAbrirFormularioDeEdicion As BRIVIVIAAbrirFormularioDeEdicionEventHandler
-    Event BRIVIVIAClickBotones As BRIVIVIAClickBotonesEventHandler
-    Event BRIVIVIAClickBotonesMenuItems As BRIVIVIAClickBotonesMenuItemsEventHandler
+    Event CCLEditarClick As BRIVIVIAEditarClickEventHandler
+    Event CCLAbrirFormularioDeEdicion As BRIVIVIAAbrirFormularioDeEdicionEventHandler
+    Event CCLClickBotones As BRIVIVIAClickBotonesEventHandler
+    Event CCLClickBotonesMenuItems As BRIVIVIAClickBotonesMenuItemsEventHandler
     Private _PermiteVisualizarVer As Boolean = True
-    Event BRIVIVIAConsultarDatos As BRIVIVIAConsultarDatosEventHandler
+    Event CCLConsultarDatos As BRIVIVIAConsultarDatosEventHandler
 
     ''' <summary>
     ''' These constants are the fixed texts and keys the control uses for grouping, totals and

@@ -199,7 +199,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
 
             Dim guidExcel As New Guid("00024500-0000-0000-C000-000000000046") '"Excel.Application"
 
-            aplicacion = Activator.CreateInstance(System.Runtime.InteropServices.Marshal.GetTypeFromCLSID(guidExcel))
+            aplicacion = CreateObject("Excel.Application")
             libros = aplicacion.Workbooks
             libro = aplicacion.Workbooks.Add(Type.Missing)
 
@@ -345,7 +345,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                     hoja.Cells(1, idColumnaExcel).Font.Bold = True
                     ' Only columns whose Tag maps to Numerico are left to Excel's general parsing.
                     ' Every other column is imported and formatted as text.
-                    If BRIVIVIAUtilidades.TipoDeDato(_ListViewOriginal.Columns(idColumnaDatatable).Tag) <> BRIVIVIAUtilidades.TipoDato.Numerico Then
+                    If CCLUtilidades.TipoDeDato(_ListViewOriginal.Columns(idColumnaDatatable).Tag) <> CCLUtilidades.TipoDato.Numerico Then
                         dict.Add(idColumnaExcel, "@")
                     End If
                     idColumnaExcel = idColumnaExcel + 1
@@ -528,7 +528,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                     ' ReleaseComObject returns the remaining reference count. Looping until it
                     ' reaches 0 drops every reference this wrapper holds, so the Excel process can
                     ' end after Quit.
-                    While (System.Runtime.InteropServices.Marshal.ReleaseComObject(aplicacion) > 0)
+                    While (System.Runtime.InteropServices.Marshal.IsComObject(aplicacion) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(aplicacion) > 0)
                     End While
                 End If
                 aplicacion = Nothing
@@ -572,7 +572,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
 
             Dim guidExcel As New Guid("00024500-0000-0000-C000-000000000046") '"Excel.Application"
 
-            aplicacion = Activator.CreateInstance(System.Runtime.InteropServices.Marshal.GetTypeFromCLSID(guidExcel))
+            aplicacion = CreateObject("Excel.Application")
             libros = aplicacion.Workbooks
             libro = aplicacion.Workbooks.Add(Type.Missing)
 
@@ -649,7 +649,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                 For idColumnaDatatable = 0 To _ListViewOriginal.Columns.Count - 1
                     hoja.Cells(1, idColumnaExcel) = _ListViewOriginal.Columns(idColumnaDatatable).Text
                     hoja.Cells(1, idColumnaExcel).Font.Bold = True
-                    If BRIVIVIAUtilidades.TipoDeDato(_ListViewOriginal.Columns(idColumnaDatatable).Tag) <> BRIVIVIAUtilidades.TipoDato.Numerico Then
+                    If CCLUtilidades.TipoDeDato(_ListViewOriginal.Columns(idColumnaDatatable).Tag) <> CCLUtilidades.TipoDato.Numerico Then
                         dict.Add(idColumnaExcel, "@")
                     End If
                     idColumnaExcel = idColumnaExcel + 1
@@ -776,7 +776,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                 libro = Nothing
                 If Not (aplicacion Is Nothing) Then
                     aplicacion.Quit()
-                    While (System.Runtime.InteropServices.Marshal.ReleaseComObject(aplicacion) > 0)
+                    While (System.Runtime.InteropServices.Marshal.IsComObject(aplicacion) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(aplicacion) > 0)
                     End While
                 End If
             End If
@@ -852,7 +852,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
             loSwr.Close()
             loFs.Close()
 
-            BRIVIVIAUtilidades.ShowAlert("Archivo generado con exito")
+            CCLUtilidades.ShowAlert("Archivo generado con exito")
 
         Catch ex As Exception
             Throw ex
@@ -892,7 +892,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
 
             Dim guidExcel As New Guid("00024500-0000-0000-C000-000000000046") '"Excel.Application"
 
-            aplicacion = Activator.CreateInstance(System.Runtime.InteropServices.Marshal.GetTypeFromCLSID(guidExcel))
+            aplicacion = CreateObject("Excel.Application")
             libros = aplicacion.Workbooks
             libro = aplicacion.Workbooks.Add(Type.Missing)
 
@@ -974,10 +974,10 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                     ' Columns are classified by DataType. Dates get a day/month/year number
                     ' format, other non-numeric columns get text, and numeric columns get no
                     ' format.
-                    If BRIVIVIAUtilidades.TipoDeDato(_dtDatos.Columns(idColumnaDatatable).DataType) = BRIVIVIAUtilidades.TipoDato.Fecha Then
+                    If CCLUtilidades.TipoDeDato(_dtDatos.Columns(idColumnaDatatable).DataType) = CCLUtilidades.TipoDato.Fecha Then
                         dict.Add(idColumnaExcel, "d/m/yyyy;@")
                     Else
-                        If BRIVIVIAUtilidades.TipoDeDato(_dtDatos.Columns(idColumnaDatatable).DataType) <> BRIVIVIAUtilidades.TipoDato.Numerico Then
+                        If CCLUtilidades.TipoDeDato(_dtDatos.Columns(idColumnaDatatable).DataType) <> CCLUtilidades.TipoDato.Numerico Then
                             dict.Add(idColumnaExcel, "@")
                         End If
                     End If
@@ -1115,7 +1115,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                 libro = Nothing
                 If Not (aplicacion Is Nothing) Then
                     aplicacion.Quit()
-                    While (System.Runtime.InteropServices.Marshal.ReleaseComObject(aplicacion) > 0)
+                    While (System.Runtime.InteropServices.Marshal.IsComObject(aplicacion) AndAlso System.Runtime.InteropServices.Marshal.ReleaseComObject(aplicacion) > 0)
                     End While
                 End If
                 aplicacion = Nothing
@@ -1165,7 +1165,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                 Me.Close()
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 

@@ -41,7 +41,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
         Try
             LoadControls()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -54,7 +54,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                 cmbLeyenda.Items.Add(rowColumnas.Item("titulo"))
 
                 ' Only columns that TipoDeDato classes as Numerico are offered as values.
-                If BRIVIVIAUtilidades.TipoDeDato(Type.GetType(rowColumnas.tipodato)) = BRIVIVIAUtilidades.TipoDato.Numerico Then
+                If CCLUtilidades.TipoDeDato(Type.GetType(rowColumnas.tipodato)) = CCLUtilidades.TipoDato.Numerico Then
                     cmbValores.Items.Add(rowColumnas.Item("titulo"))
                 End If
             Next
@@ -170,10 +170,10 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                         GraficoBarras.Visible = True
                 End Select
             Else
-                BRIVIVIAUtilidades.ShowAlert("Es neecsario seleccionar los parametros requeridos para dibujar el grafico")
+                CCLUtilidades.ShowAlert("Es neecsario seleccionar los parametros requeridos para dibujar el grafico")
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -193,7 +193,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                         GraficoTorta.Titles(0).Text = path.Split("\")(path.Split("\").Length - 1).Split(".")(0).ToUpper
                         ' Always written as PNG, whatever extension was picked.
                         GraficoTorta.SaveImage(path, ImageFormat.Png)
-                        BRIVIVIAUtilidades.ShowAlert("Grafica exportada con exito en la siguiente ubicación: " & vbCrLf & path)
+                        CCLUtilidades.ShowAlert("Grafica exportada con exito en la siguiente ubicación: " & vbCrLf & path)
                     End If
                 Case "BARRAS"
                     Dim path As String = String.Empty
@@ -204,11 +204,11 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                         path = f.FileName
                         GraficoBarras.Titles(0).Text = path.Split("\")(path.Split("\").Length - 1).Split(".")(0).ToUpper
                         GraficoBarras.SaveImage(path, ImageFormat.Png)
-                        BRIVIVIAUtilidades.ShowAlert("Grafica exportada con exito en la siguiente ubicación: " & vbCrLf & path)
+                        CCLUtilidades.ShowAlert("Grafica exportada con exito en la siguiente ubicación: " & vbCrLf & path)
                     End If
             End Select
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -217,7 +217,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
             ' Setting DialogResult closes the dialog when it is shown modally.
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -282,7 +282,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                 GraficoBarras.Update()
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -342,7 +342,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                 GraficoTorta.Update()
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 

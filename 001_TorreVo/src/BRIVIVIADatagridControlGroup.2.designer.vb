@@ -18,7 +18,7 @@ Partial Class BRIVIVIADatagridControlGroup
     Friend WithEvents btnExportarExcel As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnEditar As System.Windows.Forms.ToolStripButton
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents dtgControl As TorreVo.BRIVIVIADataGridView
+    Friend WithEvents dtgControl As TorreVo.CCLDataGridView
     Friend WithEvents btnMoverSiguienteItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents lblContadorPaginacion As System.Windows.Forms.ToolStripLabel

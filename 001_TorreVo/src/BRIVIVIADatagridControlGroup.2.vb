@@ -16,7 +16,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
     <System.ComponentModel.Category("Behaivor"), _
     System.ComponentModel.Description("Activa o inactiva el boton de visualizar las columnas"), _
     System.ComponentModel.DefaultValue(GetType(String), "")> _
-    Public Property BRIVIVIAPermiteVisualizarColumnas() As Boolean
+    Public Property CCLPermiteVisualizarColumnas() As Boolean
         Get
             Return _PermiteVisualizarColumnas
         End Get
@@ -32,7 +32,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
     <System.ComponentModel.Category("Behaivor"), _
     System.ComponentModel.Description("Activa o inactiva el boton ver"), _
      System.ComponentModel.DefaultValue(GetType(String), "")> _
-    Public Property BRIVIVIAPermiteVisualizarVer() As Boolean
+    Public Property CCLPermiteVisualizarVer() As Boolean
         Get
             Return _PermiteVisualizarVer
         End Get
@@ -45,7 +45,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
     <System.ComponentModel.Category("Behaivor"), _
       System.ComponentModel.DefaultValue(GetType(String), ""), _
   System.ComponentModel.Description("Titulo del boton ver")> _
-    Public Property BRIVIVIATituloVer() As String
+    Public Property CCLTituloVer() As String
         Get
             Return btnVer.Text
         End Get
@@ -57,7 +57,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
     <System.ComponentModel.Category("Behaivor"), _
       System.ComponentModel.DefaultValue(GetType(String), ""), _
   System.ComponentModel.Description("Titulo del boton agregar")> _
-    Public Property BRIVIVIATituloAgregar() As String
+    Public Property CCLTituloAgregar() As String
         Get
             Return btnAgregar.Text
         End Get
@@ -69,7 +69,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
     <System.ComponentModel.Category("Behaivor"), _
       System.ComponentModel.DefaultValue(GetType(String), ""), _
       System.ComponentModel.Description("Tutulo del boton editar")> _
-    Public Property BRIVIVIATituloEdicion() As String
+    Public Property CCLTituloEdicion() As String
         Get
             Return btnEditar.Text
         End Get
@@ -81,7 +81,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
       <System.ComponentModel.Category("Behaivor"), _
       System.ComponentModel.DefaultValue(GetType(String), ""), _
       System.ComponentModel.Description("Titulo del boton eliminar")> _
-    Public Property BRIVIVIATituloEliminar() As String
+    Public Property CCLTituloEliminar() As String
         Get
             Return btnEliminar.Text
         End Get
@@ -395,7 +395,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 Optional ByVal ValorDeSecuencia As Boolean = False, Optional ByVal CheckBoxConValoresHomologados As Boolean = False, _
 Optional ByVal CheckBoxValorHomologadoVerdadero As String = "A", Optional ByVal CheckBoxValorHomologadoFalso As String = "I", _
 Optional ByVal Formato As String = "", _
-Optional ByVal FechaDelSistema As Boolean = False, Optional ByVal VisibleVerColumnas As BRIVIVIABoolean = BRIVIVIABoolean.Null, _
+Optional ByVal FechaDelSistema As Boolean = False, Optional ByVal VisibleVerColumnas As CCLBoolean = CCLBoolean.Null, _
 Optional ByVal ReemplazarValores As String = "", Optional ByVal AutoIncrementValue As Boolean = Nothing, _
 Optional ByVal Totalizar As Boolean = False, _
 Optional ByVal Tag As Object = Nothing)
@@ -511,7 +511,7 @@ Optional ByVal Tag As Object = Nothing)
                     ' In automatic mode, every property of a supported type becomes a visible,
                     ' nullable, editable column titled with its own name.
                     If TipoDeDato(prop.PropertyType) = TipoDato.FalsoVerdadero Or TipoDeDato(prop.PropertyType) = TipoDato.Fecha Or TipoDeDato(prop.PropertyType) = TipoDato.Numerico Or TipoDeDato(prop.PropertyType) = TipoDato.Texto Then
-                        AgregarColumnas(prop.Name, prop.Name, _EditarConDobleClic, GetTypeFiled(prop.PropertyType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True, 100, TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, BRIVIVIABoolean.Null, "", Nothing, False, Nothing)
+                        AgregarColumnas(prop.Name, prop.Name, _EditarConDobleClic, GetTypeFiled(prop.PropertyType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True, 100, TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, CCLBoolean.Null, "", Nothing, False, Nothing)
                     End If
                 Next
             End If

@@ -28,7 +28,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 				For Each colValue As DataColumn In DataTable.Columns()
 					' In automatic mode every table column becomes a text column with default
 					' settings, named and titled after the table column.
-					AgregarColumnas(colValue.ColumnName, colValue.ColumnName, _EditarConDobleClic, GetTypeFiled(colValue.DataType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True, 100, TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, BRIVIVIABoolean.Null, "", False, False, Nothing)
+					AgregarColumnas(colValue.ColumnName, colValue.ColumnName, _EditarConDobleClic, GetTypeFiled(colValue.DataType), TipoCampoDataGridView.TextBox, False, True, True, TipoOrden.PorDefecto, True, True, 100, TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, CCLBoolean.Null, "", False, False, Nothing)
 				Next
 			End If
 
@@ -97,9 +97,9 @@ Partial Public Class BRIVIVIADatagridControlGroup
 			Dim StrFieldName As String = String.Empty
 
 			dtgControl.SelectionMode = _TipoSeleccion
-			dtgControl.ColorGrillaEdicion = BRIVIVIAColorGrillaEdicion
-			dtgControl.ColorGrillaSoloLectura = BRIVIVIAColorGrillaSoloLectura
-			dtgControl.BRIVIVIAModoDeAccesoADatos = BRIVIVIAModoDeAccesoADatos
+			dtgControl.ColorGrillaEdicion = CCLColorGrillaEdicion
+			dtgControl.ColorGrillaSoloLectura = CCLColorGrillaSoloLectura
+			dtgControl.CCLModoDeAccesoADatos = CCLModoDeAccesoADatos
 
 			For IndexColum As Integer = 0 To dsDatagridControl.Columnas.Count - 1
 				StrFieldName = dsDatagridControl.Columnas(IndexColum).nombre
@@ -447,7 +447,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 		Try
 			Ordenamiento()
 		Catch ex As Exception
-			TorreVo.BRIVIVIAUtilidades.ShowError(ex.Message)
+			TorreVo.CCLUtilidades.ShowError(ex.Message)
 		End Try
 
 	End Sub
@@ -460,14 +460,14 @@ Partial Public Class BRIVIVIADatagridControlGroup
 
 #Region "Consutar datos"
 	Private Sub _ConsultarDatos(ByVal dtgControl As BRIVIVIADatagridControlGroup)
-		RaiseEvent BRIVIVIAConsultarDatos(dtgControl)
+		RaiseEvent CCLConsultarDatos(dtgControl)
 	End Sub
 #End Region
 
 #Region "Eliminar filas"
 
 	Private Sub _EliminarFila(ByVal Row As DataRow, ByVal CurrentCell As DataGridViewCell)
-		RaiseEvent BRIVIVIAEliminarFila(Row, CurrentCell)
+		RaiseEvent CCLEliminarFila(Row, CurrentCell)
 	End Sub
 
 
@@ -510,7 +510,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 
             'Se pregunta si esta activo el chk para cancelar cambios del detalle
             If Not dtgControl.CancelarCambios Then
-                RaiseEvent BRIVIVIAAgregarClick(sender, e)
+                RaiseEvent CCLAgregarClick(sender, e)
                 AgregarRegistro()
             End If
 
@@ -528,11 +528,11 @@ Partial Public Class BRIVIVIADatagridControlGroup
 #Region "Procesos Externos"
 
 	Private Sub _AbrirFormularioDeEdicion(ByVal Row As DataRow, ByVal CurrentCell As DataGridViewCell)
-		RaiseEvent BRIVIVIAAbrirFormularioDeEdicion(Row, CurrentCell)
+		RaiseEvent CCLAbrirFormularioDeEdicion(Row, CurrentCell)
 	End Sub
 
 	Private Sub _AbrirFormularioDeAdicion()
-		RaiseEvent BRIVIVIAAbrirFormularioDeAdicion()
+		RaiseEvent CCLAbrirFormularioDeAdicion()
 
 	End Sub
 
@@ -544,7 +544,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 		' All cell and row events are silenced while changes are being confirmed. CeldaConError
 		' and MensajeError are ByRef so a handler can flag the cell and return a message.
 		If Not _boolConfimandoCambios Then
-			RaiseEvent BRIVIVIACeldaModificada(Row, sender, e, RowState, NombreColumna, TipoAccesoDatos, CeldaConError, MensajeError)
+			RaiseEvent CCLCeldaModificada(Row, sender, e, RowState, NombreColumna, TipoAccesoDatos, CeldaConError, MensajeError)
 		End If
 	End Sub
 	Private Sub _FilaModificada(ByVal Row As Object, ByVal sender As Object, ByVal e As Windows.Forms.DataGridViewCellEventArgs)

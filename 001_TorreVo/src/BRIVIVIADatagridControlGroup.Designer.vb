@@ -61,7 +61,7 @@ Partial Class BRIVIVIADatagridControlGroup
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.TreeView1 = New System.Windows.Forms.TreeView()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
-        Me.dtgControl = New TorreVo.BRIVIVIADataGridView()
+        Me.dtgControl = New TorreVo.CCLDataGridView()
         Me.ToolStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         Me.Panel1.SuspendLayout()
@@ -556,7 +556,7 @@ Partial Class BRIVIVIADatagridControlGroup
         Me.dtgControl.Name = "dtgControl"
         Me.dtgControl.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         Me.dtgControl.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dtgControl.BRIVIVIAModoDeAccesoADatos = BRIVIVIADatagridControl.TipoDeAccesoADatos.EntityFramework
+        Me.dtgControl.CCLModoDeAccesoADatos = CCLDatagridControl.TipoDeAccesoADatos.EntityFramework
         Me.dtgControl.Size = New System.Drawing.Size(1052, 303)
         Me.dtgControl.TabIndex = 1
         Me.dtgControl.ValidaDatosPorCelda = True

@@ -35,15 +35,15 @@ Partial Public Class BRIVIVIADatagridControlGroup
     ''' The host form handles these events to supply, validate and save the data, so raising them in
     ''' a different order changes what the host sees.
     ''' </summary>
-    Public Event BRIVIVIAAbriendoMenu As BRIVIVIAAbriendoMenuEventHandler
-    Public Event BRIVIVIAAgregarClick As BRIVIVIAAgregarClickEventHandler
-    Public Event BRIVIVIAAbrirFormularioDeAdicion As BRIVIVIAAbrirFormularioDeAdicionEventHandler
+    Public Event CCLAbriendoMenu As BRIVIVIAAbriendoMenuEventHandler
+    Public Event CCLAgregarClick As BRIVIVIAAgregarClickEventHandler
+    Public Event CCLAbrirFormularioDeAdicion As BRIVIVIAAbrirFormularioDeAdicionEventHandler
     Public Event BRIVIVIAValidarFila As BRIVIVIAValidarFilaEventHandler
     Public Event BRIVIVIAValidarCelda As BRIVIVIAValidarCeldaEventHandler
     Public Event CurrentCellChanged As CurrentCellChangedEventHandler
-    Public Event BRIVIVIACeldaModificada As BRIVIVIACeldaModificadaEventHandler
-    Public Event BRIVIVIAEliminarFila As BRIVIVIAEliminarFilaEventHandler
-    Public Event BRIVIVIAGuardarFilaNueva As BRIVIVIAGuardarFilaNuevaEventHandler
+    Public Event CCLCeldaModificada As BRIVIVIACeldaModificadaEventHandler
+    Public Event CCLEliminarFila As BRIVIVIAEliminarFilaEventHandler
+    Public Event CCLGuardarFilaNueva As BRIVIVIAGuardarFilaNuevaEventHandler
     Public Event BRIVIVIAFilaModificada As BRIVIVIAFilaModificadaEventHandler
     Public Event BRIVIVIAMoverPrimerPrimerItem As BRIVIVIAMoverPrimerPrimerItemEventHandler
     Public Event BRIVIVIAMoverItemPrevio As BRIVIVIAMoverItemPrevioEventHandler
@@ -51,11 +51,11 @@ Partial Public Class BRIVIVIADatagridControlGroup
     Public Event BRIVIVIAMoverUltimoItem As BRIVIVIAMoverUltimoItemEventHandler
     Public Event BRIVIVIAActualizar As BRIVIVIAActualizarEventHandler
     Public Event BRIVIVIAPaginacion As BRIVIVIAPaginacionEventHandler
-    Public Event BRIVIVIAEditarClick As BRIVIVIAEditarClickEventHandler
-    Public Event BRIVIVIAAbrirFormularioDeEdicion As BRIVIVIAAbrirFormularioDeEdicionEventHandler
-    Public Event BRIVIVIAClickBotones As BRIVIVIAClickBotonesEventHandler
-    Public Event BRIVIVIAClickBotonesMenuItems As BRIVIVIAClickBotonesMenuItemsEventHandler
-    Public Event BRIVIVIAConsultarDatos As BRIVIVIAConsultarDatosEventHandler
+    Public Event CCLEditarClick As BRIVIVIAEditarClickEventHandler
+    Public Event CCLAbrirFormularioDeEdicion As BRIVIVIAAbrirFormularioDeEdicionEventHandler
+    Public Event CCLClickBotones As BRIVIVIAClickBotonesEventHandler
+    Public Event CCLClickBotonesMenuItems As BRIVIVIAClickBotonesMenuItemsEventHandler
+    Public Event CCLConsultarDatos As BRIVIVIAConsultarDatosEventHandler
     Private Const strCmbValueMember = "valor"
     Private Const strCampoSoloLectura = "Campo de solo lectura"
     Private clDatagridControlModels As New BRIVIVIADatagridControlModels

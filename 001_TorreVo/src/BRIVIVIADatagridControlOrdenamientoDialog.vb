@@ -20,8 +20,8 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
     ''' at 0.
     ''' </summary>
     Private numConsecutivo As Integer = -1
-    Private _DatagridControl As BRIVIVIADatagridControl = Nothing
-    Public Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal DatagridControl As BRIVIVIADatagridControl)
+    Private _DatagridControl As CCLDatagridControl = Nothing
+    Public Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal DatagridControl As CCLDatagridControl)
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
         ' This replaces the dataset that InitializeComponent bound the binding sources to. Load
@@ -74,7 +74,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
             dtOriginalSeleccionadas = DirectCast(dsDatagridControl.columnasordenamiento.Copy(), DatagridControlDataSet.columnasordenamientoDataTable)
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -92,7 +92,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
             dsDatagridControl.columnasdisponibles.Merge(dtOriginalDisponibles, True, MissingSchemaAction.Ignore)
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
 
@@ -142,9 +142,9 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
 
                     ' In Entity Framework mode only one sort column is allowed, so a second add is
                     ' refused.
-                    If _DatagridControl.BRIVIVIAModoDeAccesoADatos = BRIVIVIADatagridControl.TipoDeAccesoADatos.EntityFramework Then
+                    If _DatagridControl.CCLModoDeAccesoADatos = CCLDatagridControl.TipoDeAccesoADatos.EntityFramework Then
                         If (dsDatagridControl.columnasordenamiento.Count > 0) Then
-                            BRIVIVIAUtilidades.ShowAlert("Para este modulo solo se permite el ordenamiento por una columna")
+                            CCLUtilidades.ShowAlert("Para este modulo solo se permite el ordenamiento por una columna")
                             Return
                         End If
                     End If
@@ -164,14 +164,14 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
                         ' ASC". The last value is the index of the grid column with that name. The
                         ' add reads the available row's fields, so it must run before that row is
                         ' removed.
-                        dsDatagridControl.columnasordenamiento.AddcolumnasordenamientoRow(RowColumnasDisponibles.nombre, RowColumnasDisponibles.titulo, CStr(btnAscendente.Tag), CStr(RowColumnasDisponibles.nombre & " " & btnAscendente.Tag), numConsecutivo, _DatagridControl.BRIVIVIADataGridView.Columns(RowColumnasDisponibles.nombre).Index)
+                        dsDatagridControl.columnasordenamiento.AddcolumnasordenamientoRow(RowColumnasDisponibles.nombre, RowColumnasDisponibles.titulo, CStr(btnAscendente.Tag), CStr(RowColumnasDisponibles.nombre & " " & btnAscendente.Tag), numConsecutivo, _DatagridControl.CCLDataGridView.Columns(RowColumnasDisponibles.nombre).Index)
                         dsDatagridControl.columnasdisponibles.RemovecolumnasdisponiblesRow(RowColumnasDisponibles)
                     End If
                 End If
             End If
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -196,9 +196,9 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
 
                     If RowColumnasDisponibles IsNot Nothing Then
 
-                        If _DatagridControl.BRIVIVIAModoDeAccesoADatos = BRIVIVIADatagridControl.TipoDeAccesoADatos.EntityFramework Then
+                        If _DatagridControl.CCLModoDeAccesoADatos = CCLDatagridControl.TipoDeAccesoADatos.EntityFramework Then
                             If (dsDatagridControl.columnasordenamiento.Count > 0) Then
-                                BRIVIVIAUtilidades.ShowAlert("Para este modulo solo se permite el ordenamiento por una columna")
+                                CCLUtilidades.ShowAlert("Para este modulo solo se permite el ordenamiento por una columna")
                                 Return
                             End If
                         End If
@@ -210,7 +210,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
                             End If
                             numConsecutivo = numConsecutivo + 1
                             ' This is the same as the ascending case, with the Tag "DESC".
-                            dsDatagridControl.columnasordenamiento.AddcolumnasordenamientoRow(RowColumnasDisponibles.nombre, RowColumnasDisponibles.titulo, CStr(btnDescendente.Tag), CStr(RowColumnasDisponibles.nombre & " " & btnDescendente.Tag), numConsecutivo, _DatagridControl.BRIVIVIADataGridView.Columns(RowColumnasDisponibles.nombre).Index)
+                            dsDatagridControl.columnasordenamiento.AddcolumnasordenamientoRow(RowColumnasDisponibles.nombre, RowColumnasDisponibles.titulo, CStr(btnDescendente.Tag), CStr(RowColumnasDisponibles.nombre & " " & btnDescendente.Tag), numConsecutivo, _DatagridControl.CCLDataGridView.Columns(RowColumnasDisponibles.nombre).Index)
                             dsDatagridControl.columnasdisponibles.RemovecolumnasdisponiblesRow(RowColumnasDisponibles)
                         End If
                     End If
@@ -218,7 +218,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
             End If
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
@@ -242,7 +242,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
             End If
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -265,7 +265,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
             dsDatagridControl.columnasordenamiento.Clear()
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -289,7 +289,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -312,7 +312,7 @@ Public Class BRIVIVIADatagridControlOrdenamientoDialog
                 End If
             End If
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 End Class

@@ -15,9 +15,9 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
     Private dtOriginalDisponibles As DatagridControlDataSet.columnas_visibles_disponiblesDataTable = Nothing
     Private dtOriginalSeleccionadas As DatagridControlDataSet.columnas_visibles_seleccionadasDataTable = Nothing
-    Private _dtgControl As BRIVIVIADataGridView = Nothing
+    Private _dtgControl As CCLDataGridView = Nothing
 
-    Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal dtgControl As BRIVIVIADataGridView)
+    Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal dtgControl As CCLDataGridView)
 
         ' Llamada necesaria para el Diseñador.
         InitializeComponent()
@@ -54,7 +54,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 
@@ -144,7 +144,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 
@@ -183,7 +183,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 
@@ -247,7 +247,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 
@@ -287,7 +287,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 
@@ -313,7 +313,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 
@@ -328,7 +328,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
 
         Catch ex As Exception
 
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
 
         End Try
 

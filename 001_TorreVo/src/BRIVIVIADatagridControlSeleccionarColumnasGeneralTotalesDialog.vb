@@ -7,9 +7,9 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
     Private _Columns As DataGridViewColumnCollection
     Private dtOriginalDisponibles As DatagridControlDataSet.columnastotalesdisponiblesDataTable = Nothing
     Private dtOriginalSeleccionadas As DatagridControlDataSet.columnastotalesDataTable = Nothing
-    Private _dtgControl As BRIVIVIADataGridView = Nothing
+    Private _dtgControl As CCLDataGridView = Nothing
 
-    Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal dtgControl As BRIVIVIADataGridView)
+    Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal dtgControl As CCLDataGridView)
         InitializeComponent()
         dsDatagridControl = dsDatos
         _dtgControl = dtgControl
@@ -52,7 +52,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             InitTotales()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
@@ -123,7 +123,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             InitTotales()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -150,7 +150,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             InitTotales()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -193,7 +193,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             InitTotales()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -222,7 +222,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             InitTotales()
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -242,7 +242,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -250,7 +250,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
         Try
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 

@@ -12,9 +12,9 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
 
     Private dtOriginalDisponibles As DatagridControlDataSet.columnasdisponiblesagrupamientoDataTable = Nothing
     Private dtOriginalSeleccionadas As DatagridControlDataSet.columnasagrupamientoDataTable = Nothing
-    Private _dtgControl As BRIVIVIADataGridView = Nothing
+    Private _dtgControl As CCLDataGridView = Nothing
 
-    Public Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal dtgControl As BRIVIVIADataGridView)
+    Public Sub New(ByVal dsDatos As DatagridControlDataSet, ByVal dtgControl As CCLDataGridView)
         MyBase.New()
         InitializeComponent()
         ' Continuar con los procesos que se necesiten para inicializar los datos.
@@ -52,7 +52,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
             dtOriginalSeleccionadas = dsDatagridControl.columnasagrupamiento.Copy
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub
@@ -112,7 +112,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
             dsDatagridControl.columnasagrupamiento.Clear()
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -138,7 +138,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
 
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -182,7 +182,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
             End If
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -210,7 +210,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
 
             InitTotales()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -228,7 +228,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
             ' when the caller resumes.
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
@@ -237,7 +237,7 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
 

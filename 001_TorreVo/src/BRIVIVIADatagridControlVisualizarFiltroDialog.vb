@@ -1,8 +1,8 @@
 Public Class BRIVIVIADatagridControlVisualizarFiltroDialog
 
-    Private _DatagridControl As BRIVIVIADatagridControl
+    Private _DatagridControl As CCLDatagridControl
 
-    Public Sub New(ByVal Filtro As String, ByVal DatagridControl As BRIVIVIADatagridControl)
+    Public Sub New(ByVal Filtro As String, ByVal DatagridControl As CCLDatagridControl)
 
         ' This call is required by the designer.
         InitializeComponent()
@@ -18,7 +18,7 @@ Public Class BRIVIVIADatagridControlVisualizarFiltroDialog
             ' even when clearing fails.
             Me._DatagridControl.BorrarFiltros()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 End Class

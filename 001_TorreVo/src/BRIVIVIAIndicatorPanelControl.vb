@@ -79,7 +79,7 @@ Public Class BRIVIVIAIndicatorPanelControl
             Call ResizeControl()
         Catch ex As Exception
             ' Resize errors are shown to the user and not passed on.
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 

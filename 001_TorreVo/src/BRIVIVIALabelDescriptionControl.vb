@@ -49,7 +49,7 @@ Public Class BRIVIVIALabelDescriptionControl
         End Set
     End Property
    
-    Public Property BRIVIVIADescripcion() As String
+    Public Property CCLDescripcion() As String
         Get
             Return Me.lblDescripcion.Text
         End Get

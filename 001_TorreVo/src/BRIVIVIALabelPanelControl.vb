@@ -51,7 +51,7 @@ Public Class BRIVIVIALabelPanelControl
             Me.Controls.Add(lblEstrategia)
 
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub

@@ -1,5 +1,5 @@
 Imports Oracle.DataAccess.Client
-Imports TorreVo.BRIVIVIAUtilidades
+Imports TorreVo.CCLUtilidades
 
 ''' <summary>
 ''' Declares no members and does not inherit from the data access base class.

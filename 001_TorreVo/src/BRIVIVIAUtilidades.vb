@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Imports System.IO
 Imports System.Drawing.Imaging
 Imports Oracle.DataAccess.Client
-Public Module BRIVIVIAUtilidades
+Public Module CCLUtilidades
     Public Const EXIT_SUCCESS As String = "EXIT_SUCCESS"
 
     Public Enum TaskTypes

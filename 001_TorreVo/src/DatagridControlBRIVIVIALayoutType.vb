@@ -1,15 +1,15 @@
 Imports TorreVo.Controls
-Public Class DatagridControlBRIVIVIALayoutType
+Public Class DatagridControlCCLLayoutType
 
 	''' <summary>
 	''' The only constructor overwrites every field, so these initial values never survive
 	''' construction.
 	''' </summary>
-	Private _BRIVIVIALayoutTypeDefault As BRIVIVIALayoutType = BRIVIVIALayoutType.Grid
+	Private _BRIVIVIALayoutTypeDefault As CCLLayoutType = CCLLayoutType.Grid
 	Private _BRIVIVIALayoutColumnNameGroup As String = String.Empty
        Private _BRIVIVIALayoutColumnNameTotalGroup() As String
 
-       Public Sub New(ByVal LayoutTypeDefault As BRIVIVIALayoutType, ByVal LayoutColumnNameGroup As String, ByVal LayoutColumnNameTotalGroup() As String)
+       Public Sub New(ByVal LayoutTypeDefault As CCLLayoutType, ByVal LayoutColumnNameGroup As String, ByVal LayoutColumnNameTotalGroup() As String)
            _BRIVIVIALayoutTypeDefault = LayoutTypeDefault
 		_BRIVIVIALayoutColumnNameGroup = LayoutColumnNameGroup
 		' The caller's array is kept, not copied, so later edits to its elements show here.
@@ -19,8 +19,8 @@ Public Class DatagridControlBRIVIVIALayoutType
 
 
 
-       Public Property BRIVIVIALayoutTypeDefault() As BRIVIVIALayoutType
-           Set(ByVal value As BRIVIVIALayoutType)
+       Public Property BRIVIVIALayoutTypeDefault() As CCLLayoutType
+           Set(ByVal value As CCLLayoutType)
                _BRIVIVIALayoutTypeDefault = value
            End Set
            Get

@@ -52,7 +52,7 @@ Partial Public Class EditTinInventories
 
     End Sub
 
-    Private Sub TxtPlatformSrc_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TxtPlatformSrc_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtPlatformSrc.KeyUp, TxtColumnSrc.KeyUp, TxtHeightSrc.KeyUp, TxtDepthSrc.KeyUp
         If e.KeyCode = Keys.Enter Then
             Search(True)
         End If
@@ -227,13 +227,13 @@ Partial Public Class EditTinInventories
 
     End Sub
 
-    Private Sub BtnRefresh_Click(sender As Object, e As EventArgs)
+    Private Sub BtnRefresh_Click(sender As Object, e As EventArgs) Handles BtnRefresh.Click
         If EstimatedRowCount <> 0 Then
             Search(False)
         End If
     End Sub
 
-    Private Sub BtnPreviousRange_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPreviousRange_Click(sender As Object, e As EventArgs) Handles BtnPreviousRange.Click
         ' Stepping back never goes below 0: index 3 with range 5 lands on 0.
         If CurrentIndex - Range >= 0 Then
             CurrentIndex = CurrentIndex - Range
@@ -244,7 +244,7 @@ Partial Public Class EditTinInventories
         Search(False)
     End Sub
 
-    Private Sub BtnNextRange_Click(sender As Object, e As EventArgs)
+    Private Sub BtnNextRange_Click(sender As Object, e As EventArgs) Handles BtnNextRange.Click
         ' On the last page the index stays put, so the search reloads the same page.
         If CurrentIndex + Range < EstimatedRowCount Then
             CurrentIndex = CurrentIndex + Range

@@ -168,8 +168,8 @@ Public Class GeneralInventoryDao
                                                     ByVal Lpn_Location As String) As Hashtable
         Dim oResult As Hashtable
         ' The procedure returns two SQL texts through these output parameters, not rows.
-        Dim oQueryResult As New System.Data.Objects.ObjectParameter("p_query_result", GetType(String))
-        Dim oCountQuery As New System.Data.Objects.ObjectParameter("p_count_query", GetType(String))
+        Dim oQueryResult As New ObjectParameter("p_query_result", GetType(String))
+        Dim oCountQuery As New ObjectParameter("p_count_query", GetType(String))
         Try
             ' Never assigned, so the type filter is always Nothing.
             Dim Lpn_Type_Id As Nullable(Of Decimal)

@@ -11,7 +11,7 @@ Public Class RelocatesLpnDao
 
             ' The procedure reports through P_MSG; any value other than EXIT_SUCCESS becomes the
             ' exception message.
-            Dim P_MSG As New System.Data.Objects.ObjectParameter("P_MSG", "RT")
+            Dim P_MSG As New ObjectParameter("P_MSG", "RT")
 
             Me.Context.PK_INVENTORY_SP_RELOCATE(pLpnId, pOwnerId, pDepotId, pLocationType, pLocationId, pReason, pUser, P_MSG)
 
@@ -32,7 +32,7 @@ Public Class RelocatesLpnDao
     Public Function Validate(ByVal p_LpnType As String, p_LpnId As Long, ByVal p_LocationType As String, _
                           ByVal p_LocationId As Long) As Object
 
-        Dim oParam As New System.Data.Objects.ObjectParameter("p_Msg", "RLC")
+        Dim oParam As New ObjectParameter("p_Msg", "RLC")
         Me.Context.PK_INVENTORY_SP_VALIDATE_RELOCATION(p_LpnType, p_LpnId, p_LocationType, p_LocationId, oParam)
 
         Validate = oParam.Value

@@ -638,7 +638,7 @@ Friend Class ServiceInventory
         Try
             Using oContext As New ContextInventory
                 Dim oDao As New TmtItemsDao(oContext)
-                Return oDao.GetByFilter(OwnerId, Skip, Take, SortExpression, Sku, Description, ItemTypeId, Price, Deleted, Sku2)
+                Return oDao.GetByFilter(OwnerId, Skip, Take, SortExpression, Sku, Description, ItemTypeId, Price:=Price, Deleted:=Deleted, Sku2:=Sku2)
             End Using
         Catch
             Throw
@@ -651,7 +651,7 @@ Friend Class ServiceInventory
         Try
             Using oContext As New ContextInventory
                 Dim oDao As New TmtItemsDao(oContext)
-                Return oDao.GetCountByFilter(OwnerId, Sku, Description, ItemTypeId, Price, Deleted, Sku2)
+                Return oDao.GetCountByFilter(OwnerId, Sku, Description, ItemTypeId, Price:=Price, Deleted:=Deleted, Sku2:=Sku2)
             End Using
         Catch
             Throw

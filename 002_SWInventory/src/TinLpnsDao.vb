@@ -53,8 +53,8 @@ Public Class TinLpnsDao
                              ByVal Qty As Long,
                              ByVal UName As String) As String
         Try
-            Dim p_keys As New Data.Objects.ObjectParameter("p_keys", "")
-            Dim p_msg As New Data.Objects.ObjectParameter("p_msg", "")
+            Dim p_keys As New ObjectParameter("p_keys", "")
+            Dim p_msg As New ObjectParameter("p_msg", "")
             Dim rc = Context.PK_INVT_MAIN_SP_TIN_LPNS_GENERATE(OwnerId, DepotId, Type, Qty, UName, p_keys, p_msg)
             ' Any message other than EXIT_SUCCESS is raised as an exception carrying the
             ' procedure's own text, and no keys are returned.
@@ -99,7 +99,7 @@ Public Class TinLpnsDao
     Public Sub SpOpenLpnInterface(ByVal LpnId As Long, ByVal User As String)
         Try
             ' The output message is sent as a text value and must come back as EXIT_SUCCESS.
-            Dim p_Msg As New Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Dim rc = Context.PK_INVENTORY_SP_LPN_OPENINTERFACE(LpnId, User, p_Msg)
             If p_Msg.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(p_Msg.Value)
@@ -114,7 +114,7 @@ Public Class TinLpnsDao
     End Sub
     Public Sub SpUpdLpnLocation(ByVal LpnId As Long, ByVal LocationType As String, ByVal LocationId As Long, ByVal User As String)
         Try
-            Dim p_Msg As New Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Dim rc = Context.PK_INVENTORY_SP_LPN_UPDLOCATION(LpnId, LocationType, LocationId, User, p_Msg)
             If p_Msg.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(p_Msg.Value)
@@ -127,7 +127,7 @@ Public Class TinLpnsDao
     End Sub
     Public Sub SpCloseLpnInterface(ByVal LpnId As Long, ByVal User As String)
         Try
-            Dim p_Msg As New Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Dim rc = Context.PK_INVENTORY_SP_LPN_CLOSEINTERFACE(LpnId, User, p_Msg)
             If p_Msg.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(p_Msg.Value)
@@ -140,7 +140,7 @@ Public Class TinLpnsDao
     End Sub
     Public Function SpUnsuscribeAllLpns(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal User As String)
         Try
-            Dim p_Msg As New Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Dim rc = Context.PK_INVENTORY_SP_UNSUSCRIBE_ALL_LPNS(OwnerId, DepotId, User, p_Msg)
             If p_Msg.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(p_Msg.Value)
@@ -153,7 +153,7 @@ Public Class TinLpnsDao
     End Function
     Public Sub SpUnsuscribeLpn(ByVal LpnId As Long, ByVal User As String)
         Try
-            Dim p_Msg As New Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Dim rc = Context.PK_INVENTORY_SP_UNSUSCRIBE_LPN(LpnId, User, p_Msg)
             If p_Msg.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(p_Msg.Value)

@@ -18,6 +18,12 @@ Public Class VMT_ITEMS_VO1
     Public Property MAI_UOM_PACKING_ID As Long?
     Public Property UOM_NAME_PACKING As String
     Public Property MAI_PACKAGING As Decimal?
+    Public Property MAI_QTY_AVAILABLE As Decimal?
+    Public Property UOM_PR_DESCRIPTION As String
+    Public Property UOM_SC_DESCRIPTION As String
+    Public Property MAI_UOM_TRACKING As String
+    Public Property MAI_UOM_INPUTS As String
+    Public Property MAI_UOM_OUTPUTS As String
     Public Property MAI_UOM_INBOUND_ID As Long
     Public Property MAI_UOM_OUTBOUND_ID As Long
     Public Property MAI_WEIGHING As String

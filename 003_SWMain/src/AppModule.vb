@@ -52,6 +52,26 @@ Module AppModule
 
     Private dtNodes As DataTable = Nothing
 
+    ''' <summary>
+    ''' Start: node and metadata settings, connection strings, the login lists, the session, then the
+    ''' main window (which opens the login dialog while nobody is authenticated).
+    ''' </summary>
+    <STAThread>
+    Public Sub Main()
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+        LoadConnection(False)
+        ' Mono reads the .config once per process and its RefreshSection does not read it again: a
+        ' fresh configuration system sees the connection strings just written.
+        Dim cs = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
+        If cs IsNot Nothing Then cs.SetValue(Nothing, Activator.CreateInstance(cs.GetValue(Nothing).GetType(), True))
+        _HashTables = New ServiceMain().QueryHashTables()
+        Dim ctx As New FensaLia.SecurityContext()
+        _MenuFrm = New MenuFrm(ctx)
+        _LoginForm = New LoginFrm(ctx)
+        Application.Run(_MenuFrm)
+    End Sub
+
 #Region "Modifying AppConfig"
     Public Sub AddUpdateAppSettings(ByVal key As String, ByVal value As String)
         Try
@@ -198,14 +218,14 @@ Module AppModule
                 If encrypt And Not (connstrings.SectionInformation.IsProtected) Then connstrings.SectionInformation.ProtectSection("DataProtectionConfigurationProvider")
                 If Not encrypt And connstrings.SectionInformation.IsProtected Then connstrings.SectionInformation.UnprotectSection()
                 connstrings.SectionInformation.ForceSave = True
-                configFile.Save()
+                configFile.Save(ConfigurationSaveMode.Full)
             End If
             appSettingSection = CType(configFile.GetSection("appSettings"), AppSettingsSection)
             If Not (appSettingSection.ElementInformation.IsLocked) And Not (appSettingSection.SectionInformation.IsLocked) Then
                 If encrypt And Not (appSettingSection.SectionInformation.IsProtected) Then appSettingSection.SectionInformation.ProtectSection("DataProtectionConfigurationProvider")
                 If Not encrypt And appSettingSection.SectionInformation.IsProtected Then appSettingSection.SectionInformation.UnprotectSection()
                 appSettingSection.SectionInformation.ForceSave = True
-                configFile.Save()
+                configFile.Save(ConfigurationSaveMode.Full)
             End If
         Catch ex As Exception
             Throw ex

@@ -112,7 +112,7 @@ Public Class LoginFrm
     Public Sub ActionForm()
         Dim valid As Boolean = False
 
-        Dim owner As New TMT_OWNERS
+        Dim owner As New FensaLia.TMT_OWNERS
 
         Dim password As String = ""
         Dim inUserName As String, outUserName As String
@@ -128,16 +128,16 @@ Public Class LoginFrm
                 inUserName = UsernameTextBox.Text.Trim
                 outUserName = UsernameTextBox.Text.Trim()
 
-                Dim city As New TMT_CITIES
-                city = DirectCast(ServiceMain.CopyObject(CmbCities.SelectedValue, city), TMT_CITIES)
+                Dim city As New FensaLia.TMT_CITIES
+                city = DirectCast(ServiceMain.CopyObject(CmbCities.SelectedValue, city), FensaLia.TMT_CITIES)
                 Dim plant As New FensaLia.TMT_PLANTS
-                plant = DirectCast(ServiceMain.CopyObject(CmbPlants.SelectedValue, plant), TMT_PLANTS)
+                plant = DirectCast(ServiceMain.CopyObject(CmbPlants.SelectedValue, plant), FensaLia.TMT_PLANTS)
 
                 Dim depot As New FensaLia.TMT_DEPOTS
-                depot = DirectCast(ServiceMain.CopyObject(CmbDepots.SelectedValue, depot), TMT_DEPOTS)
+                depot = DirectCast(ServiceMain.CopyObject(CmbDepots.SelectedValue, depot), FensaLia.TMT_DEPOTS)
 
                 Dim log As New TRP_CONNECTION_LOGS
-                owner = DirectCast(ServiceMain.CopyObject(CmbOwners.SelectedValue, owner), TMT_OWNERS)
+                owner = DirectCast(ServiceMain.CopyObject(CmbOwners.SelectedValue, owner), FensaLia.TMT_OWNERS)
                 log.LOG_USER_NAME = UsernameTextBox.Text
                 log.LOG_TERMINAL_UID = Id
                 log.LOG_OWNER_ID = owner.OWN_ID

@@ -24,7 +24,7 @@ Public Class ServiceMain
     ''' depots by plant id, "hp" owners by depot id. A parent with no active children gets no key,
     ''' so callers must check ContainsKey first.
     ''' </summary>
-    Public Function QueryHashTables() As Hashtable
+    Public Function QueryHashTables() As Hashtable Implements IServiceMain.QueryHashTables
         Try
             Using _ctx As New ContextMain
                 Dim _dao1 = New TmtCitiesDao(_ctx)
@@ -104,7 +104,7 @@ Public Class ServiceMain
         Return dst
     End Function
 
-    Function TrpConnectionLogsCreate(ByRef o_object As TRP_CONNECTION_LOGS, ByVal UName As String) As TRP_CONNECTION_LOGS
+    Function TrpConnectionLogsCreate(ByRef o_object As TRP_CONNECTION_LOGS, ByVal UName As String) As TRP_CONNECTION_LOGS Implements IServiceMain.TrpConnectionLogsCreate
         Try
             Using _ctx As New ContextMain
                 Dim _dao = New TrpConnectionLogsDao(_ctx)
@@ -154,7 +154,7 @@ Public Class ServiceMain
 
 #Region "Consultas"
 
-    Function GetListUsersRating(ByVal OwnerId As Long, ByVal DepotId As Long) As List(Of VSC_USERS_RATING_VO1)
+    Function GetListUsersRating(ByVal OwnerId As Long, ByVal DepotId As Long) As List(Of VSC_USERS_RATING_VO1) Implements IServiceMain.GetListUsersRating
         Try
             Using _ctx As New ContextMain
                 Dim dao = New TmtMenuItemsDao(_ctx)
@@ -165,7 +165,7 @@ Public Class ServiceMain
         End Try
     End Function
 
-    Function GetListTasksRating(ByVal OwnerId As Long, ByVal DepotId As Long) As List(Of VMT_TASKS_RATING_VO1)
+    Function GetListTasksRating(ByVal OwnerId As Long, ByVal DepotId As Long) As List(Of VMT_TASKS_RATING_VO1) Implements IServiceMain.GetListTasksRating
         Try
             Using _ctx As New ContextMain
                 Dim dao = New TmtMenuItemsDao(_ctx)
@@ -176,14 +176,14 @@ Public Class ServiceMain
         End Try
     End Function
 
-    Function GetListKpiDepots(ByVal OwnerId As Long, ByVal DepotId As Long) As List(Of VMT_KPI_DEPOTS_VO1)
+    Function GetListKpiDepots(ByVal OwnerId As Long, ByVal DepotId As Long) As List(Of VMT_KPI_DEPOTS_VO1) Implements IServiceMain.GetListKpiDepots
         Using _ctx As New ContextMain
             Dim dao = New TmtMenuItemsDao(_ctx)
             Return dao.GetListKpiDepots(OwnerId, DepotId)
         End Using
     End Function
 
-    Public Function GetQueryResultSet(ByVal Query As String, ByVal owner_id As Long, ByVal depot_id As Long, SortExpression As String) As DataTable
+    Public Function GetQueryResultSet(ByVal Query As String, ByVal owner_id As Long, ByVal depot_id As Long, SortExpression As String) As DataTable Implements IServiceMain.GetQueryResultSet
         Using _ctx As New ContextMain
             Dim dao = New TmtMenuItemsDao(_ctx)
             Return dao.GetQueryResultSet(Query, owner_id, depot_id, SortExpression)
@@ -194,21 +194,21 @@ Public Class ServiceMain
 
 #Region "Usuarios"
 
-    Function Login(ByVal p_USERNAME As String, ByVal p_PASSWORD As String, ByVal p_OWNER_ID As Decimal?, ByVal p_DEPOT_ID As Decimal?, ByVal p_TERMINAL As String, ByVal p_APPTYPE As String, ByVal p_APPVERSION As String) As Boolean
+    Function Login(ByVal p_USERNAME As String, ByVal p_PASSWORD As String, ByVal p_OWNER_ID As Decimal?, ByVal p_DEPOT_ID As Decimal?, ByVal p_TERMINAL As String, ByVal p_APPTYPE As String, ByVal p_APPVERSION As String) As Boolean Implements IServiceMain.Login
         Using _ctx As New ContextMain
             Dim dao = New TmtUsersDao(_ctx)
             Return dao.Login(p_USERNAME, p_PASSWORD, p_OWNER_ID, p_DEPOT_ID, p_TERMINAL, p_APPTYPE, p_APPVERSION)
         End Using
     End Function
 
-    Function GetUser(ByVal User As String) As TSC_USERS
+    Function GetUser(ByVal User As String) As TSC_USERS Implements IServiceMain.GetUser
         Using _ctx As New ContextMain
             Dim dao = New TmtUsersDao(_ctx)
             Return dao.GetUser(User)
         End Using
     End Function
 
-    Function SP_SET_USER_PASSWORD(ByVal p_USR_ID As Integer, ByVal p_OLD_PASS As String, ByVal p_NEW_PASS As String, ByVal p_USERNAME As String) As Boolean
+    Function SP_SET_USER_PASSWORD(ByVal p_USR_ID As Integer, ByVal p_OLD_PASS As String, ByVal p_NEW_PASS As String, ByVal p_USERNAME As String) As Boolean Implements IServiceMain.SP_SET_USER_PASSWORD
         Using _ctx As New ContextMain
             Dim dao = New TmtUsersDao(_ctx)
             Return dao.SP_SET_USER_PASSWORD(p_USR_ID, p_OLD_PASS, p_NEW_PASS, p_USERNAME)

@@ -30,7 +30,7 @@ Public Class TrpVersionControlDao
 
             ' p_MSG is an output parameter, so the procedure replaces this initial value with its
             ' result message.
-            Dim rs = New Data.Objects.ObjectParameter("p_MSG", "RT")
+            Dim rs = New ObjectParameter("p_MSG", "RT")
 
             Context.PK_MAINTENANCE_SP_LOGIN_VERSION_VLD(AppVersion, Type, rs)
 

@@ -631,10 +631,10 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                     If itmInboundTypes.IBT_SERIAL = "Y" Then
                         If strArr(3).ToString() = "Y" Then
                             SerialEsObligatorio = True
-                            If Row.IsNull("IOL_SERIAL_NUMBER") Then
+                            If Row.IsNull("IOL_SERIAL") Then
                                 MessageBox.Show("Es necesario ingresar el serial para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
-                            ElseIf String.IsNullOrEmpty(Row("IOL_SERIAL_NUMBER").ToString()) Then
+                            ElseIf String.IsNullOrEmpty(Row("IOL_SERIAL").ToString()) Then
                                 MessageBox.Show("Es necesario ingresar el serial para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             End If

@@ -635,8 +635,8 @@ Public Class QueryTibInboundOrdersForm_Mod
         Using langFile As System.Resources.ResXResourceSet = New System.Resources.ResXResourceSet(My.Resources.langFile)
             ' The first argument is the key matched in CCLClickBotonesMenuItems and
             ' CCLAbriendoMenu. The second is only the text shown.
-            CCLDatagridControl1.AgregarItemMenu("Enabled", langFile.GetString("TibInboundOrdersUnfilledLbl"), My.Resources.Resources.exporttodatabase, False)
-            CCLDatagridControl1.AgregarItemMenu("Unfilled", langFile.GetString("TibInboundOrdersEnabledLbl"), My.Resources.Resources.exporttofile, False)
+            CCLDatagridControl1.AgregarItemMenu("Enabled", langFile.GetString("TibInboundOrdersEnabledLbl"), My.Resources.Resources.exporttodatabase, False)
+            CCLDatagridControl1.AgregarItemMenu("Unfilled", langFile.GetString("TibInboundOrdersUnfilledLbl"), My.Resources.Resources.exporttofile, False)
             CCLDatagridControl1.AgregarItemMenu("Copiar", langFile.GetString("AppCopyTls"), Nothing, False)
             CCLDatagridControl1.AgregarItemMenu("EnviarInterfaz", langFile.GetString("TobInboundOrdersSendLbl"), Nothing, False)
             CCLDatagridControl1.AgregarItemMenu("PrintLabelsCtl", langFile.GetString("TobInboundOrdersPrintLabelsCtlLbl"), Nothing, False)

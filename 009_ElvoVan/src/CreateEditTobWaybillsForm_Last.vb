@@ -52,9 +52,9 @@ Partial Public Class CreateEditTobWaybillsForm_Last
         ' Only AddForm and EditForm assign Me.o; any other action leaves it as it was. With
         ' EditForm and _o omitted, Me.o becomes Nothing.
         Select Case Action
-            Case Util.ActionForm.AddForm
+            Case Util.ActionForm.CREAR
                 Me.o = New VOB_WAYBILLS_VO1
-            Case Util.ActionForm.EditForm
+            Case Util.ActionForm.EDITAR
                 Me.o = _o
         End Select
         Flat = False

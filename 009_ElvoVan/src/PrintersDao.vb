@@ -22,7 +22,7 @@ Public Class PrintersDao
 
             ' The output parameter starts as the text "NULL" and is read back after the procedure
             ' call.
-            Dim r_label_packinglistSql = New System.Data.Objects.ObjectParameter("p_LABELS", "NULL")
+            Dim r_label_packinglistSql = New ObjectParameter("p_LABELS", "NULL")
 
             Context.PK_TSPL_SP_LABEL_PACKINGLIST(p_process_id, p_tpk_id, p_tpl_id, r_label_packinglistSql)
             r_label_packinglist = r_label_packinglistSql.Value.ToString

@@ -77,7 +77,7 @@ Public Class TinItemBookingsDao
                              ByVal UName As String)
 
         Try
-            Dim Msg As New System.Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim Msg As New ObjectParameter("p_Msg", "NULL")
 
             Context.PK_BOOKING_SP_PROCESS_BOOKING(OutboundOrderId, OwnerId, DepotId, StrategyId, UName, Msg)
 
@@ -107,7 +107,7 @@ Public Class TinItemBookingsDao
 
         Try
 
-            Dim Msg As New System.Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim Msg As New ObjectParameter("p_Msg", "NULL")
 
             Context.PK_BOOKING_SP_DELETE_BOOKING_ORDER(OutboundOrderId, OwnerId, DepotId, UName, Msg)
 

@@ -58,8 +58,8 @@ Public Class TobOrdersPlanningDao
 
   Public Function Create(o As TOB_ORDERS_PLANNING, UName As String)
     Try
-      Dim msg As New Data.Objects.ObjectParameter("p_msg", "")
-      Dim p_OPN_ID As New Data.Objects.ObjectParameter("p_OPN_ID", "")
+      Dim msg As New ObjectParameter("p_msg", "")
+      Dim p_OPN_ID As New ObjectParameter("p_OPN_ID", "")
       With o
         Context.PK_OUTB_MAIN_SP_ORDERS_PLANNING_CREATE(.OPN_OWNER_ID, .OPN_DEPOT_ID, .OPN_NAME, .OPN_ORDERPLANNING_TYPE_ID, .OPN_DESCRIPTION, UName, msg, p_OPN_ID)
       End With
@@ -77,10 +77,10 @@ Public Class TobOrdersPlanningDao
   End Function
 
   Public Sub Update(o As TOB_ORDERS_PLANNING, UName As String)
-    Dim msg As Data.Objects.ObjectParameter
+    Dim msg As ObjectParameter
     Try
 
-      msg = New Data.Objects.ObjectParameter("p_msg", "")
+      msg = New ObjectParameter("p_msg", "")
       With o
         Context.PK_OUTB_MAIN_SP_ORDERS_PLANNING_UPDATE(.OPN_ID, .OPN_NAME, .OPN_ORDERPLANNING_TYPE_ID, .OPN_DESCRIPTION, UName, msg)
       End With
@@ -95,7 +95,7 @@ Public Class TobOrdersPlanningDao
 
   Public Sub Delete(Id As Integer, UName As String)
     Try
-      Dim msg As New Data.Objects.ObjectParameter("p_msg", "")
+      Dim msg As New ObjectParameter("p_msg", "")
       Context.PK_OUTB_MAIN_SP_ORDERS_PLANNING_DELETE(Id, UName, msg)
       If msg.Value <> "EXIT_SUCCESS" Then
         Throw New Exception(msg.Value)

@@ -2,7 +2,6 @@ Imports System.Data.Entity
 
 Partial Public Class TobOutboundOrdersDao
 
-    Private Property o As Object
 
 
 #Region "GET"
@@ -200,7 +199,7 @@ Partial Public Class TobOutboundOrdersDao
         Try
             ' The procedure writes the new order's id into p_Msg, which is converted with CLng.
             ' "-1" is only the value passed in.
-            Dim Msg As New Data.Objects.ObjectParameter("p_Msg", "-1")
+            Dim Msg As New ObjectParameter("p_Msg", "-1")
 
             Context.PK_OUTBOUND_COPY_OUTORDER(OutboundOrderId, User, Msg)
 
@@ -237,9 +236,9 @@ Partial Public Class TobOutboundOrdersDao
 #Region "Change priority"
 
     Public Function SpOboPriorityChange(ByVal p_Orders As String, ByVal Value As Long, ByVal User As String) As String()
-        Dim PROCESSED As New Data.Objects.ObjectParameter("p_PROCESSED", "NULL")
-        Dim SKIPPED As New Data.Objects.ObjectParameter("p_SKIPPED", "NULL")
-        Dim Msg As New Data.Objects.ObjectParameter("p_MSG", "NULL")
+        Dim PROCESSED As New ObjectParameter("p_PROCESSED", "NULL")
+        Dim SKIPPED As New ObjectParameter("p_SKIPPED", "NULL")
+        Dim Msg As New ObjectParameter("p_MSG", "NULL")
 
         Try
 
@@ -272,9 +271,9 @@ Partial Public Class TobOutboundOrdersDao
     Public Function SpUnfilledOrders(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal OrderId As String, ByVal User As String)
 
 
-        Dim PROCESSED As New Data.Objects.ObjectParameter("p_PROCESSED", "NULL")
-        Dim SKIPPED As New Data.Objects.ObjectParameter("p_SKIPPED", "NULL")
-        Dim Msg As New Data.Objects.ObjectParameter("p_MSG", "NULL")
+        Dim PROCESSED As New ObjectParameter("p_PROCESSED", "NULL")
+        Dim SKIPPED As New ObjectParameter("p_SKIPPED", "NULL")
+        Dim Msg As New ObjectParameter("p_MSG", "NULL")
 
         Try
 

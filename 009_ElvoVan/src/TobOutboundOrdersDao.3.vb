@@ -2,7 +2,6 @@ Imports Oracle.DataAccess.Client
 Imports Oracle.DataAccess.Types
 Partial Public Class TobOutboundOrdersDao
 
-    Private Property o As Object
 
     ''' <summary>
     ''' Runs the release-order procedure for one order. Returns "EXIT_SUCCESS", or throws with the
@@ -10,7 +9,7 @@ Partial Public Class TobOutboundOrdersDao
     ''' </summary>
     Function SpCancelOrders(ByVal OwnerId As Long, DepotId As Long, OrderId As String, User As String)
         Try
-            Dim p_MSG As New System.Data.Objects.ObjectParameter("p_MSG", "NULL")
+            Dim p_MSG As New ObjectParameter("p_MSG", "NULL")
 
 
             Context.PK_OUTBOUND_SP_RELEASE_ORDER(OwnerId, DepotId, OrderId, User, p_MSG)
@@ -30,7 +29,7 @@ Partial Public Class TobOutboundOrdersDao
     End Function
     Function SpReleaseOrderBookinngLbl(ByVal OwnerId As Long, DepotId As Long, OrderId As String, User As String)
         Try
-            Dim p_MSG As New System.Data.Objects.ObjectParameter("p_MSG", "NULL")
+            Dim p_MSG As New ObjectParameter("p_MSG", "NULL")
 
 
             Context.PK_OUTBOUND_SP_RELEASE_ORDER_BOOKING(OwnerId, DepotId, OrderId, User, p_MSG)
@@ -53,9 +52,9 @@ Partial Public Class TobOutboundOrdersDao
     ''' </summary>
     Function SpEnabledOrders(ByVal OwnerId As Long, DepotId As Long, OrderId As String, User As String)
         Try
-            Dim p_PROCESSED As New System.Data.Objects.ObjectParameter("p_PROCESSED", "NULL")
-            Dim p_SKIPPED As New System.Data.Objects.ObjectParameter("p_SKIPPED", "NULL")
-            Dim p_MSG As New System.Data.Objects.ObjectParameter("p_MSG", "NULL")
+            Dim p_PROCESSED As New ObjectParameter("p_PROCESSED", "NULL")
+            Dim p_SKIPPED As New ObjectParameter("p_SKIPPED", "NULL")
+            Dim p_MSG As New ObjectParameter("p_MSG", "NULL")
             Context.PK_OUTBOUND_SP_ENABLED_ORDERS(OwnerId, DepotId, OrderId, User, p_PROCESSED, p_SKIPPED, p_MSG)
 
 
@@ -76,7 +75,7 @@ Partial Public Class TobOutboundOrdersDao
     ''' </summary>
     Function Validate(ByVal OutboundOrderId As Long, ByVal UserName As String)
         Try
-            Dim p_Msg As New System.Data.Objects.ObjectParameter("p_Msg", "NULL")
+            Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Context.PK_OUTBOUND_SP_OUTBOUNDORDER_VLD(OutboundOrderId, UserName, p_Msg)
 
             If p_Msg.Value <> "EXIT_SUCCESS" Then
@@ -112,9 +111,9 @@ Partial Public Class TobOutboundOrdersDao
 
     Public Sub ExecuteImportOrders(ByVal Uid As Decimal, ByVal UName As String, ByRef InsertedRows As Integer, ByRef ReadRows As Integer)
         Try
-            Dim p_msg As New System.Data.Objects.ObjectParameter("p_msg", "")
-            Dim p_inserted_rows As New System.Data.Objects.ObjectParameter("p_inserted_rows", "")
-            Dim p_rows_read As New System.Data.Objects.ObjectParameter("p_rows_read", "")
+            Dim p_msg As New ObjectParameter("p_msg", "")
+            Dim p_inserted_rows As New ObjectParameter("p_inserted_rows", "")
+            Dim p_rows_read As New ObjectParameter("p_rows_read", "")
 
             ' Either row count may come back empty, so each one is checked separately below.
             Context.PK_OUTB_MAIN_SP_OUTBOUNDORDERS_IMPORT_WZRD(Uid, UName, p_msg, p_inserted_rows, p_rows_read)
@@ -173,7 +172,7 @@ Partial Public Class TobOutboundOrdersDao
             _ServiceName = _Dao.IDS_SERVICE_NAME
             _UserName = _Dao.IDS_USERNAME
             ' The stored password is decrypted here before it goes into the connection string.
-            _PassWord = Crypto.Decrypt(_Dao.IDS_PASSWORD, "<crypto-key>")
+            _PassWord = TorreVo.Crypto.Decrypt(_Dao.IDS_PASSWORD, "<crypto-key>")
 
 
             ' The full connect descriptor is built inline, so no tnsnames entry is needed for this
@@ -276,7 +275,7 @@ Partial Public Class TobOutboundOrdersDao
 
     Function sp_label_ouboundorder(ByVal OwnerId As Long, DepotId As Long, ByVal p_obo_id As Long, ByVal p_ool_id As Long, ByVal p_qty As Long, ByVal p_username As String) As String
         Try
-            Dim p_LABELS As New System.Data.Objects.ObjectParameter("p_LABELS", "NULL")
+            Dim p_LABELS As New ObjectParameter("p_LABELS", "NULL")
 
             ' Both must be zero to label the whole order. A line id with quantity 0 still goes to
             ' the line procedure.
@@ -302,7 +301,7 @@ Partial Public Class TobOutboundOrdersDao
                                      p_ordertype_id As Long?, p_process_stage_type As String, p_process_stage_id As Long,
                                      User As String)
         Try
-            Dim p_MSG As New System.Data.Objects.ObjectParameter("p_MSG", "NULL")
+            Dim p_MSG As New ObjectParameter("p_MSG", "NULL")
 
             Context.PK_PICKING_SP_GROUP_PROCESS_ORDERS(OwnerId, DepotId, p_process_order_type_id,
                                                        p_ordertype_id, p_process_stage_type, p_process_stage_id,

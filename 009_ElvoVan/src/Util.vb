@@ -297,7 +297,7 @@ Public Class Util
             ' The empty string given as the initial value makes the output parameter a String; the
             ' implicit conversion on return turns it into Decimal and throws if the procedure
             ' hands back text that is not numeric.
-            Dim ParameterNextval As Data.Objects.ObjectParameter = New Data.Objects.ObjectParameter("p_NEXTVAL", "")
+            Dim ParameterNextval As ObjectParameter = New ObjectParameter("p_NEXTVAL", "")
             Call Context.PK_UTIL_SP_SEQUENCE_NEXTVAL(p_SEQUENCE_NAME, P_INCREMENT, ParameterNextval)
             Return ParameterNextval.Value
         Catch ex As Exception

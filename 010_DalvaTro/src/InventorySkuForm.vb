@@ -161,7 +161,7 @@ Public Class InventorySkuForm
             End If
 
             DataGridView1.DataSource = ServiceReports.VinInventoryItemsGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, SKU, Sku2, Description, Classification, CurrentIndex, Range, OrderBy)
-            EstimatedRowCount = ServiceReports.VinInventoryItemsGetCountList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, SKU, Sku2, Description, Classification, CStr(CurrentIndex), Range, 0)
+            EstimatedRowCount = ServiceReports.VinInventoryItemsGetCountList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, SKU, Sku2, Description, EAN13, Classification, CurrentIndex, Range)
             ApplyCustomStyleDG1()
             InitializeNavigator()
             DataGridView1.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortGlyphDirection

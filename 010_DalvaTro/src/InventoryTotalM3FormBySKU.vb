@@ -163,7 +163,7 @@ Public Class InventoryTotalM3FormBySKU
 
             ' Average m3 per grouped row. With no rows, the divisor falls back to 1, so the result
             ' is 0.
-            Dim PromedioM3 As Decimal = CCur(cantidad_m3) / IIf(mylistCopy.Count = 0, 1, mylistCopy.Count)
+            Dim PromedioM3 As Decimal = CDec(cantidad_m3) / IIf(mylistCopy.Count = 0, 1, mylistCopy.Count)
             parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("ParamPromedioM3", CStr(PromedioM3)))
             parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("ParamCantidadDias", CStr(cantidadDias)))
             parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("ParamCantidadRegistros", CStr(mylistCopy.Count)))

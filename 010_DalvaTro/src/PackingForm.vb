@@ -34,7 +34,45 @@ Public Class PackingForm
             LblPathMenu.Text = resourcelang.GetString("InventoryPackingFormPathMenuLbl")
         End Using
     End Sub
+    ''' <summary>
+    ''' Counts the closed cases (LPNs) that match the filters and shows the total, with the filters
+    ''' used, in the report.
+    ''' </summary>
     Private Sub RefreshReport()
+        Try
+            BtnSearch.Enabled = False
+            Cursor = Cursors.WaitCursor
+            ReportViewer1.Visible = True
+            ReportViewer1.LocalReport.ReportEmbeddedResource = If(ChkReportSimple.Checked, "DalvaTro.PackingSimple.rdlc", "DalvaTro.Packing.rdlc")
+            Dim OrderId As Long = If(TxtOrderId.Text.Trim = "", 0, CLng(TxtOrderId.Text))
+            Dim PackingSlip As Long = If(TxtPackingSlip.Text.Trim = "", 0, CLng(TxtPackingSlip.Text))
+            Dim Total As Long = ServiceReports.TobPackingGetTotalCasesVo1(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, ChkDatesInterface.Checked,
+                                                                          DtpDateBegin.Value.Date, DtpDateEnd.Value.Date, OrderId, TxtOrder.Text.Trim,
+                                                                          TxtPurchaseOrder.Text.Trim, TxtLpnCode.Text.Trim, TxtSku.Text.Trim,
+                                                                          ChkDates.Checked, PackingSlip, DtpDateCloseBegin.Value.Date, DtpDateCloseEnd.Value.Date)
+            Using resx As New System.Resources.ResXResourceSet(My.Resources.langFile)
+                Dim parameters As New List(Of Microsoft.Reporting.WinForms.ReportParameter) From {
+                    New Microsoft.Reporting.WinForms.ReportParameter("TitleLbl", resx.GetString("InventoryPackingFormLbl")),
+                    New Microsoft.Reporting.WinForms.ReportParameter("DepotNameLbl", resx.GetString("DefaultRdclDepotNameLbl")),
+                    New Microsoft.Reporting.WinForms.ReportParameter("DepotNameValue", ctx.Depot.DPT_NAME),
+                    New Microsoft.Reporting.WinForms.ReportParameter("OwnerNameLbl", resx.GetString("DefaultRdclOwnerNameLbl")),
+                    New Microsoft.Reporting.WinForms.ReportParameter("OwnerNameValue", ctx.Owner.OWN_NAME),
+                    New Microsoft.Reporting.WinForms.ReportParameter("CopyrightLbl", String.Format(resx.GetString("DefaultRdclCopyrightLbl"), Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(ctx.Owner.OWN_NAME.ToLowerInvariant)))}
+                ReportViewer1.LocalReport.SetParameters(parameters.ToArray)
+            End Using
+            ReportViewer1.LocalReport.DataSources.Clear()
+            Dim Cases = New List(Of VOB_PACKING_TOTALS) From {New VOB_PACKING_TOTALS With {.OBO_ID = OrderId, .OBO_ORDER = TxtOrder.Text.Trim,
+                .OBO_PURCHASE_ORDER = TxtPurchaseOrder.Text.Trim, .LPN_CODE = TxtLpnCode.Text.Trim, .MAI_SKU = TxtSku.Text.Trim, .TPS_ID = PackingSlip, .TOTAL_CASES = Total}}
+            ReportViewer1.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", Cases))
+            ReportViewer1.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("DataSet2", New List(Of FensaLia.TMT_OWNERS) From {ctx.Owner}))
+            ReportViewer1.LocalReport.Refresh()
+            ReportViewer1.RefreshReport()
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            BtnSearch.Enabled = True
+            Cursor = Cursors.Default
+        End Try
     End Sub
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         RefreshReport()

@@ -14,7 +14,7 @@ Public Class ServiceReports
     ''' filter will land on another's. All flags default to False. The dates arrive as strings and
     ''' are passed through unparsed.
     ''' </summary>
-    Public Function VinLpnMaterialTransactionVo1GetList(OwnerId As Long, DepotId As Long, LpnCode As String, Sku As String, Reason As String, StartDate As String, EndDate As String, Document As String, Optional ByVal Inbound As Boolean = False, Optional ByVal InitialBalance As Boolean = False, Optional ByVal InputSettings As Boolean = False, Optional ByVal MoveOrder As Boolean = False, Optional ByVal Outbound As Boolean = False, Optional ByVal OutputSettings As Boolean = False, Optional ByVal PricingInbound As Boolean = False, Optional ByVal PricingOutbound As Boolean = False, Optional ByVal Putway As Boolean = False, Optional ByVal Relocate As Boolean = False, Optional ByVal Replenish As Boolean = False, Optional ByVal TransferInput As Boolean = False, Optional ByVal TransferOutput As Boolean = False, Optional ByVal Transit As Boolean = False, Optional ByVal Unsuscribe As Boolean = False) As List(Of VIN_LPN_MATERIAL_TRANSACT_VO2)
+    Public Function VinLpnMaterialTransactionVo1GetList(OwnerId As Long, DepotId As Long, LpnCode As String, Sku As String, Reason As String, StartDate As String, EndDate As String, Document As String, Optional ByVal Inbound As Boolean = False, Optional ByVal InitialBalance As Boolean = False, Optional ByVal InputSettings As Boolean = False, Optional ByVal MoveOrder As Boolean = False, Optional ByVal Outbound As Boolean = False, Optional ByVal OutputSettings As Boolean = False, Optional ByVal PricingInbound As Boolean = False, Optional ByVal PricingOutbound As Boolean = False, Optional ByVal Putway As Boolean = False, Optional ByVal Relocate As Boolean = False, Optional ByVal Replenish As Boolean = False, Optional ByVal TransferInput As Boolean = False, Optional ByVal TransferOutput As Boolean = False, Optional ByVal Transit As Boolean = False, Optional ByVal Unsuscribe As Boolean = False) As List(Of VIN_LPN_MATERIAL_TRANSACT_VO2) Implements IServiceReports.VinLpnMaterialTransactionVo1GetList
         Try
             ' The DAO returns a List, so rows are read before End Using disposes the context.
             ' Returning a deferred query from inside this block would fail once the caller
@@ -27,7 +27,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TinReasonsGetList() As List(Of TIN_REASONS)
+    Public Function TinReasonsGetList() As List(Of TIN_REASONS) Implements IServiceReports.TinReasonsGetList
         Try
             Using ctx As New ContextReports
                 Dim dao As New TinReasonsDao(ctx)
@@ -41,7 +41,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' ProcessDate is a required Date, so it always carries a value to the DAO.
     ''' </summary>
-    Public Function VinLpnContentInventoryGetListVO1(OwnerId As Long, DepotId As Long, ProcessDate As Date) As List(Of VIN_LPN_INVENTORY_CONTENT_VO1)
+    Public Function VinLpnContentInventoryGetListVO1(OwnerId As Long, DepotId As Long, ProcessDate As Date) As List(Of VIN_LPN_INVENTORY_CONTENT_VO1) Implements IServiceReports.VinLpnContentInventoryGetListVO1
         Try
             Using context As New ContextReports
                 Dim dao As New VinLpnInventoryDao(context)
@@ -56,7 +56,7 @@ Public Class ServiceReports
     ''' Optional Long parameters declared as Nothing receive 0, not a null. An omitted Skip or Take
     ''' reaches the DAO as 0, and an omitted SortExpression as Nothing.
     ''' </summary>
-    Public Function VinInventoryItemsGetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing, Optional SortExpression As String = Nothing) As List(Of VIN_INVENTORY_ITEMS_VO1)
+    Public Function VinInventoryItemsGetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing, Optional SortExpression As String = Nothing) As List(Of VIN_INVENTORY_ITEMS_VO1) Implements IServiceReports.VinInventoryItemsGetList
         Try
             Using context As New ContextReports
                 Dim dao As New VinInventoryItemsDao(context)
@@ -70,14 +70,11 @@ Public Class ServiceReports
     ''' This count takes Ean13, which the list method beside it does not take. Check both signatures
     ''' before assuming a count matches a page of VinInventoryItemsGetList.
     ''' </summary>
-    Public Function VinInventoryItemsGetCountList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, Ean13 As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing) As Long
+    Public Function VinInventoryItemsGetCountList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, Ean13 As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing) As Long Implements IServiceReports.VinInventoryItemsGetCountList
         Try
             Using context As New ContextReports
                 Dim dao As New VinInventoryItemsDao(context)
-                ' SlotClassification must hold text that CLng can read as a number. An empty or
-                ' non-numeric value throws InvalidCastException before the DAO is called. Take
-                ' travels as text, so an omitted Take arrives as "0".
-                Return dao.CountGetList(OwnerId, DepotId, Sku, Sku2, Description, Ean13, CLng(SlotClassification), Skip, CStr(Take))
+                Return dao.CountGetList(OwnerId, DepotId, Sku, Sku2, Description, SlotClassification, Skip, Take)
             End Using
         Catch ex As Exception
             Throw ex
@@ -87,7 +84,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' Every filter is required and is passed to the DAO in the order declared here.
     ''' </summary>
-    Public Function VinInventoryLocationsGetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Lpn As String, Location As String, SectionId As Long, LaneId As Long, RackPositionCode As String, Column As Long, Height As Long, PairOdd As String, Depth As Long, State As String, RackPositionOwnerId As Long, RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
+    Public Function VinInventoryLocationsGetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Lpn As String, Location As String, SectionId As Long, LaneId As Long, RackPositionCode As String, Column As Long, Height As Long, PairOdd As String, Depth As Long, State As String, RackPositionOwnerId As Long, RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1) Implements IServiceReports.VinInventoryLocationsGetList
         Try
             Using context As New ContextReports
                 Dim dao As New VinInventoryLocationsDao(context)
@@ -100,7 +97,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' Looks up locations for one item by MaiId within the given owner and depot.
     ''' </summary>
-    Public Function VinInventoryLocationsGetListBySkuId(OwnerId As Long, DepotId As Long, MaiId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
+    Public Function VinInventoryLocationsGetListBySkuId(OwnerId As Long, DepotId As Long, MaiId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1) Implements IServiceReports.VinInventoryLocationsGetListBySkuId
         Try
             Using context As New ContextReports
                 Dim dao As New VinInventoryLocationsDao(context)
@@ -116,7 +113,7 @@ Public Class ServiceReports
     ''' whichever state flags apply, and AllState is passed alongside the individual flags rather
     ''' than replacing them.
     ''' </summary>
-    Public Function TmtTaskUsersVo2GetList(OwnerId As Long, DepotId As Long, Optional TaskTypeId As Long = Nothing, Optional AllState As Boolean = Nothing, Optional PendingState As Boolean = Nothing, Optional ActiveState As Boolean = Nothing, Optional PausedState As Boolean = Nothing, Optional WPState As Boolean = Nothing, Optional CompleteState As Boolean = Nothing, Optional CanceledState As Boolean = Nothing, Optional UserName As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateStart As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VMT_TASKS_USERS_VO2)
+    Public Function TmtTaskUsersVo2GetList(OwnerId As Long, DepotId As Long, Optional TaskTypeId As Long = Nothing, Optional AllState As Boolean = Nothing, Optional PendingState As Boolean = Nothing, Optional ActiveState As Boolean = Nothing, Optional PausedState As Boolean = Nothing, Optional WPState As Boolean = Nothing, Optional CompleteState As Boolean = Nothing, Optional CanceledState As Boolean = Nothing, Optional UserName As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateStart As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VMT_TASKS_USERS_VO2) Implements IServiceReports.TmtTaskUsersVo2GetList
         Try
             Using context As New ContextReports
                 Dim dao As New TmtTaskUsersDao(context)
@@ -130,7 +127,7 @@ Public Class ServiceReports
     ''' Same filters as the Vo2 list, under different names: UName for UserName and DateBegin for
     ''' DateStart. The call goes to GetListVo3, which returns the VO3 shape.
     ''' </summary>
-    Public Function TmtTaskUsersV03GetList(OwnerId As Long, DepotId As Long, Optional TaskTypeId As Long = Nothing, Optional AllState As Boolean = Nothing, Optional PendingState As Boolean = Nothing, Optional ActiveState As Boolean = Nothing, Optional PausedState As Boolean = Nothing, Optional WPState As Boolean = Nothing, Optional CompleteState As Boolean = Nothing, Optional CanceledState As Boolean = Nothing, Optional UName As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VMT_TASKS_USERS_VO3)
+    Public Function TmtTaskUsersV03GetList(OwnerId As Long, DepotId As Long, Optional TaskTypeId As Long = Nothing, Optional AllState As Boolean = Nothing, Optional PendingState As Boolean = Nothing, Optional ActiveState As Boolean = Nothing, Optional PausedState As Boolean = Nothing, Optional WPState As Boolean = Nothing, Optional CompleteState As Boolean = Nothing, Optional CanceledState As Boolean = Nothing, Optional UName As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VMT_TASKS_USERS_VO3) Implements IServiceReports.TmtTaskUsersV03GetList
         Try
             Using context As New ContextReports
                 Dim dao As New TmtTaskUsersDao(context)
@@ -140,7 +137,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TobPackingOrdersGetListVo2(OwnerId As Long, DepotId As Long, ProcessId As Long, OutboundOrderId As Long, OutboundOrder As String, PurchaseOrder As String, TaskId As Long, LpnSrcCode As String, LpnDstCode As String, MaiSku As String) As List(Of VOB_PACKING_ORDERS_VO2)
+    Public Function TobPackingOrdersGetListVo2(OwnerId As Long, DepotId As Long, ProcessId As Long, OutboundOrderId As Long, OutboundOrder As String, PurchaseOrder As String, TaskId As Long, LpnSrcCode As String, LpnDstCode As String, MaiSku As String) As List(Of VOB_PACKING_ORDERS_VO2) Implements IServiceReports.TobPackingOrdersGetListVo2
         Try
             Using context As New ContextReports()
                 Dim dao As New VobPackingOrdersDao(context)
@@ -155,7 +152,7 @@ Public Class ServiceReports
     ''' with the interface dates and FilterDate pairs with the close dates. Omitted switches are
     ''' False and omitted dates are Date.MinValue.
     ''' </summary>
-    Public Function TobPackingGetTotalCasesVo1(OwnerId As Long, DepotId As Long, Optional FilterDateInterace As Boolean = Nothing, Optional BeginInterfaceDate As Date = Nothing, Optional EndInterfaceDate As Date = Nothing, Optional OutboundOrderId As Long = Nothing, Optional OutboundOrder As String = Nothing, Optional PurchaseOrder As String = Nothing, Optional LpnCode As String = Nothing, Optional Sku As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional PackingSlip As Long = Nothing, Optional DateCloseBegin As Date = Nothing, Optional DateCloseEnd As Date = Nothing) As Long
+    Public Function TobPackingGetTotalCasesVo1(OwnerId As Long, DepotId As Long, Optional FilterDateInterace As Boolean = Nothing, Optional BeginInterfaceDate As Date = Nothing, Optional EndInterfaceDate As Date = Nothing, Optional OutboundOrderId As Long = Nothing, Optional OutboundOrder As String = Nothing, Optional PurchaseOrder As String = Nothing, Optional LpnCode As String = Nothing, Optional Sku As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional PackingSlip As Long = Nothing, Optional DateCloseBegin As Date = Nothing, Optional DateCloseEnd As Date = Nothing) As Long Implements IServiceReports.TobPackingGetTotalCasesVo1
         Try
             Using content As New ContextReports
                 Dim dao As New VobPackingOrdersDao(content)
@@ -183,7 +180,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TmtItemsSpecList() As List(Of TMT_SPECS_VL)
+    Public Function TmtItemsSpecList() As List(Of TMT_SPECS_VL) Implements IServiceReports.TmtItemsSpecList
         Try
             Using context As New ContextReports
                 Dim dao As New TmtItemsDao(context)
@@ -197,7 +194,7 @@ Public Class ServiceReports
     ''' Skip, Take and SortExpression are required here, unlike in the inventory list. ItemTypeId
     ''' and Price default to 0 when omitted.
     ''' </summary>
-    Public Function TmtItemsGetByFilter(OwnerId As Long, Skip As Long, Take As Long, SortExpression As String, Optional Sku As String = Nothing, Optional Description As String = Nothing, Optional ItemTypeId As Long = Nothing, Optional Ean13 As String = Nothing, Optional Price As Decimal = Nothing, Optional Deleted As String = Nothing, Optional Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1)
+    Public Function TmtItemsGetByFilter(OwnerId As Long, Skip As Long, Take As Long, SortExpression As String, Optional Sku As String = Nothing, Optional Description As String = Nothing, Optional ItemTypeId As Long = Nothing, Optional Ean13 As String = Nothing, Optional Price As Decimal = Nothing, Optional Deleted As String = Nothing, Optional Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1) Implements IServiceReports.TmtItemsGetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New TmtItemsDao(context)
@@ -234,7 +231,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function VmtItemsGetById(OwnerId As Long, MaiId As Long) As VMT_ITEMS_VO1
+    Public Function VmtItemsGetById(OwnerId As Long, MaiId As Long) As VMT_ITEMS_VO1 Implements IServiceReports.VmtItemsGetById
         Try
             Using context As New ContextReports
                 Dim dao As New TmtItemsDao(context)
@@ -258,7 +255,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TinUomsGetCList(OwnerId As Long, Optional State As String = Nothing) As List(Of TIN_UOMS_VL)
+    Public Function TinUomsGetCList(OwnerId As Long, Optional State As String = Nothing) As List(Of TIN_UOMS_VL) Implements IServiceReports.TinUomsGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TinUomsDao(context)
@@ -271,7 +268,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' StartDate and EndDate are both required and are passed unchanged to the DAO.
     ''' </summary>
-    Public Function TinSummaryInsurancesGetList(OwnerId As Long, DepotId As Long, StartDate As Date, EndDate As Date) As List(Of TIN_SUMMARY_INSURANCES)
+    Public Function TinSummaryInsurancesGetList(OwnerId As Long, DepotId As Long, StartDate As Date, EndDate As Date) As List(Of TIN_SUMMARY_INSURANCES) Implements IServiceReports.TinSummaryInsurancesGetList
         Try
             Using context As New ContextReports
                 Dim dao As New TinSummaryInsurancesDao(context)
@@ -281,7 +278,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TinSummaryM3GetList(OwnerId As Long, DepotId As Long, StartDate As Date, EndDate As Date) As List(Of VIN_INTENTORY_HISTORY_VOLUME_V1)
+    Public Function TinSummaryM3GetList(OwnerId As Long, DepotId As Long, StartDate As Date, EndDate As Date) As List(Of VIN_INTENTORY_HISTORY_VOLUME_V1) Implements IServiceReports.TinSummaryM3GetList
         Try
             Using context As New ContextReports
                 Dim dao As New TinSummaryM3Dao(context)
@@ -296,7 +293,7 @@ Public Class ServiceReports
     ''' Uses its own DAO, separate from TinSummaryM3Dao. The volume history comes in a V1 shape from
     ''' TinSummaryM3GetList and a V2 shape from here, over the same owner, depot and date range.
     ''' </summary>
-    Public Function VIN_INTENTORY_HISTORY_VOLUME_V2GetList(OwnerId As Long, DepotId As Long, StartDate As Date, EndDate As Date) As List(Of VIN_INTENTORY_HISTORY_VOLUME_V2)
+    Public Function VIN_INTENTORY_HISTORY_VOLUME_V2GetList(OwnerId As Long, DepotId As Long, StartDate As Date, EndDate As Date) As List(Of VIN_INTENTORY_HISTORY_VOLUME_V2) Implements IServiceReports.VIN_INTENTORY_HISTORY_VOLUME_V2GetList
         Try
             Using context As New ContextReports
                 Dim dao As New VinIntentoryHistoryVolumeV2Dao(context)
@@ -309,7 +306,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' Omitted OrderId and UomId are 0, FilterDate is False, and the dates are Date.MinValue.
     ''' </summary>
-    Public Function VinOutboundOrderBkVo1GetByFilter(OwnerId As Long, DepotId As Long, Optional OrderId As Long = Nothing, Optional UomId As Long = Nothing, Optional Sku As String = Nothing, Optional Description As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VIN_OUTBOUND_ORDERS_BK_VO1)
+    Public Function VinOutboundOrderBkVo1GetByFilter(OwnerId As Long, DepotId As Long, Optional OrderId As Long = Nothing, Optional UomId As Long = Nothing, Optional Sku As String = Nothing, Optional Description As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VIN_OUTBOUND_ORDERS_BK_VO1) Implements IServiceReports.VinOutboundOrderBkVo1GetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VinOutboundOrdersVo1Dao(context)
@@ -318,7 +315,7 @@ Public Class ServiceReports
         Catch ex As Exception
         End Try
     End Function
-    Public Function TlySectionsGetCList(DepotId As Long, Optional State As String = Nothing) As List(Of TLY_SECTIONS_VL)
+    Public Function TlySectionsGetCList(DepotId As Long, Optional State As String = Nothing) As List(Of TLY_SECTIONS_VL) Implements IServiceReports.TlySectionsGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TlySectionsDao(context)
@@ -331,7 +328,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' An omitted SectionId is passed as 0, not as a null.
     ''' </summary>
-    Public Function TlyLanesGetCList(Optional SectionId As Long = Nothing, Optional State As String = Nothing) As List(Of TLY_LANES_VL)
+    Public Function TlyLanesGetCList(Optional SectionId As Long = Nothing, Optional State As String = Nothing) As List(Of TLY_LANES_VL) Implements IServiceReports.TlyLanesGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TlyLanesDao(context)
@@ -341,7 +338,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TlyRackPositionsGetPairOddColumns() As List(Of TLY_RACK_POSITIONS_COL_VL)
+    Public Function TlyRackPositionsGetPairOddColumns() As List(Of TLY_RACK_POSITIONS_COL_VL) Implements IServiceReports.TlyRackPositionsGetPairOddColumns
         Try
             Using context As New ContextReports
                 Dim dao As New TlyRackPositionsDao(context)
@@ -355,7 +352,7 @@ Public Class ServiceReports
     ''' Only DepotId is required. Omitted numeric filters reach the DAO as 0, omitted strings as
     ''' Nothing, and omitted state flags as False.
     ''' </summary>
-    Public Function VlyRackPositionsVo2GetByFilter(DepotId As Long, Optional OwnerId As Long = Nothing, Optional ItemId As Long = Nothing, Optional SectionId As Long = Nothing, Optional LaneId As Long = Nothing, Optional Column As Long = Nothing, Optional Height As Long = Nothing, Optional PairOdd As String = Nothing, Optional Depth As Long = Nothing, Optional LpnCode As String = Nothing, Optional Sku As String = Nothing, Optional Code As String = Nothing, Optional AllState As Boolean = Nothing, Optional DLState As Boolean = Nothing, Optional DOState As Boolean = Nothing, Optional RIState As Boolean = Nothing, Optional REState As Boolean = Nothing, Optional BLState As Boolean = Nothing) As List(Of VLY_RACK_POSITIONS_VO2)
+    Public Function VlyRackPositionsVo2GetByFilter(DepotId As Long, Optional OwnerId As Long = Nothing, Optional ItemId As Long = Nothing, Optional SectionId As Long = Nothing, Optional LaneId As Long = Nothing, Optional Column As Long = Nothing, Optional Height As Long = Nothing, Optional PairOdd As String = Nothing, Optional Depth As Long = Nothing, Optional LpnCode As String = Nothing, Optional Sku As String = Nothing, Optional Code As String = Nothing, Optional AllState As Boolean = Nothing, Optional DLState As Boolean = Nothing, Optional DOState As Boolean = Nothing, Optional RIState As Boolean = Nothing, Optional REState As Boolean = Nothing, Optional BLState As Boolean = Nothing) As List(Of VLY_RACK_POSITIONS_VO2) Implements IServiceReports.VlyRackPositionsVo2GetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New TlyRackPositionsDao(context)
@@ -365,7 +362,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function VlyRackPositionsVo2GetTotalByState(DepotId As Long, Optional OwnerId As Long = Nothing, Optional ItemId As Long = Nothing, Optional SectionId As Long = Nothing) As List(Of VLY_RACK_POSITIONS_VO3)
+    Public Function VlyRackPositionsVo2GetTotalByState(DepotId As Long, Optional OwnerId As Long = Nothing, Optional ItemId As Long = Nothing, Optional SectionId As Long = Nothing) As List(Of VLY_RACK_POSITIONS_VO3) Implements IServiceReports.VlyRackPositionsVo2GetTotalByState
         ' There is no Try block here. Any exception from the DAO propagates as is, and Using still
         ' disposes the context on the way out.
         Using context As New ContextReports
@@ -373,7 +370,7 @@ Public Class ServiceReports
             Return dao.GetTotalByState(DepotId, OwnerId, ItemId, SectionId)
         End Using
     End Function
-    Public Function TlyLocationStatesGetCList() As List(Of TLY_LOCATION_STATES_VL)
+    Public Function TlyLocationStatesGetCList() As List(Of TLY_LOCATION_STATES_VL) Implements IServiceReports.TlyLocationStatesGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TlyLocationStatesDao(context)
@@ -387,7 +384,7 @@ Public Class ServiceReports
     ''' State defaults to "I" here rather than Nothing. A caller that omits it still passes "I" to
     ''' GetCList. Pass Nothing explicitly to send no state.
     ''' </summary>
-    Public Function TmtCitiesGetCList(Optional DepartmentId As Long = Nothing, Optional State As String = "I") As List(Of TMT_CITIES_VL)
+    Public Function TmtCitiesGetCList(Optional DepartmentId As Long = Nothing, Optional State As String = "I") As List(Of TMT_CITIES_VL) Implements IServiceReports.TmtCitiesGetCList
         Try
             Using context As New ContextReports
                 Dim Dao As New TmtCitiesDao(context)
@@ -401,7 +398,7 @@ Public Class ServiceReports
     ''' CurrentIndex and Range are passed to Find to select the page. TmtCitiesGetCountByFind takes
     ''' the same five filters. Keep the two in step so the total matches the rows that are paged.
     ''' </summary>
-    Public Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
+    Public Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceReports.TmtCitiesFind
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCitiesDao(context)
@@ -411,7 +408,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TmtCitiesGetCountByFind(Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As Long
+    Public Function TmtCitiesGetCountByFind(Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As Long Implements IServiceReports.TmtCitiesGetCountByFind
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCitiesDao(context)
@@ -421,7 +418,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TmtCitiesGetCitDeoCou(CityId As Long) As TMT_CIT_DEP_COU
+    Public Function TmtCitiesGetCitDeoCou(CityId As Long) As TMT_CIT_DEP_COU Implements IServiceReports.TmtCitiesGetCitDeoCou
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCitiesDao(context)
@@ -431,7 +428,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TmtDepartmentsGetByCountry(CountryId As Long, Optional State As String = Nothing) As List(Of TMT_DEPARTMENTS_VL)
+    Public Function TmtDepartmentsGetByCountry(CountryId As Long, Optional State As String = Nothing) As List(Of TMT_DEPARTMENTS_VL) Implements IServiceReports.TmtDepartmentsGetByCountry
         Try
             Using context As New ContextReports
                 Dim dao As New TmtDepartmentsDao(context)
@@ -440,7 +437,7 @@ Public Class ServiceReports
         Catch ex As Exception
         End Try
     End Function
-    Public Function TmtCountriesGetCList(Optional State As String = Nothing) As List(Of TMT_COUNTRIES_VL)
+    Public Function TmtCountriesGetCList(Optional State As String = Nothing) As List(Of TMT_COUNTRIES_VL) Implements IServiceReports.TmtCountriesGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCountriesDao(context)
@@ -454,7 +451,7 @@ Public Class ServiceReports
     ''' Paged by Skip and Take and ordered by SortExpression. TmtCustomersGetCountByFilter takes the
     ''' same Name, Contact, Uid and State filters, so a change to one filter list belongs in both.
     ''' </summary>
-    Public Function TmtCustomersGetByFilter(Skip As Long, Take As Long, SortExpression As String, Optional Name As String = Nothing, Optional Contact As String = Nothing, Optional Uid As String = Nothing, Optional State As String = Nothing) As List(Of VMT_CUSTOMERS_VO1)
+    Public Function TmtCustomersGetByFilter(Skip As Long, Take As Long, SortExpression As String, Optional Name As String = Nothing, Optional Contact As String = Nothing, Optional Uid As String = Nothing, Optional State As String = Nothing) As List(Of VMT_CUSTOMERS_VO1) Implements IServiceReports.TmtCustomersGetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCustomersDao(context)
@@ -464,7 +461,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TmtCustomersGetCountByFilter(Optional Name As String = Nothing, Optional Contact As String = Nothing, Optional Uid As String = Nothing, Optional State As String = Nothing) As Long
+    Public Function TmtCustomersGetCountByFilter(Optional Name As String = Nothing, Optional Contact As String = Nothing, Optional Uid As String = Nothing, Optional State As String = Nothing) As Long Implements IServiceReports.TmtCustomersGetCountByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCustomersDao(context)
@@ -477,7 +474,7 @@ Public Class ServiceReports
     ''' <summary>
     ''' Omitted ids reach the DAO as 0 and Purchase as Nothing.
     ''' </summary>
-    Public Function VobOutboundTasksVo2ByFilter(OwnerId As Long, DepotId As Long, Optional TaskId As Long = Nothing, Optional OutboundOrderId As Long = Nothing, Optional Purchase As String = Nothing, Optional PackinSlipId As Long = Nothing, Optional CustomerId As Long = Nothing, Optional CityId As Long = Nothing) As List(Of VOB_OUTBOUND_TASKS_VO2)
+    Public Function VobOutboundTasksVo2ByFilter(OwnerId As Long, DepotId As Long, Optional TaskId As Long = Nothing, Optional OutboundOrderId As Long = Nothing, Optional Purchase As String = Nothing, Optional PackinSlipId As Long = Nothing, Optional CustomerId As Long = Nothing, Optional CityId As Long = Nothing) As List(Of VOB_OUTBOUND_TASKS_VO2) Implements IServiceReports.VobOutboundTasksVo2ByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VobOutboundTasksVo2Dao(context)
@@ -488,7 +485,7 @@ Public Class ServiceReports
         End Try
     End Function
 
-    Public Function VobOutboundTasksVo3ByFilter(OwnerId As Long, DepotId As Long, Optional TaskId As Long = Nothing, Optional OutboundOrderId As Long = Nothing, Optional Purchase As String = Nothing, Optional PackinSlipId As Long = Nothing, Optional CustomerId As Long = Nothing, Optional CityId As Long = Nothing, Optional ProcessId As Long = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VOB_OUTBOUND_TASKS_VO3)
+    Public Function VobOutboundTasksVo3ByFilter(OwnerId As Long, DepotId As Long, Optional TaskId As Long = Nothing, Optional OutboundOrderId As Long = Nothing, Optional Purchase As String = Nothing, Optional PackinSlipId As Long = Nothing, Optional CustomerId As Long = Nothing, Optional CityId As Long = Nothing, Optional ProcessId As Long = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VOB_OUTBOUND_TASKS_VO3) Implements IServiceReports.VobOutboundTasksVo3ByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VobOutboundTasksVo2Dao(context)
@@ -505,7 +502,7 @@ Public Class ServiceReports
     ''' No date switch is taken here. DateBegin and DateEnd reach the DAO as Date.MinValue whenever
     ''' they are omitted.
     ''' </summary>
-    Public Function VobIncompleteShipmentsVo1GetByFilter(OwnerId As Long, DepotId As Long, Optional OutboundOrderId As Long = Nothing, Optional Order As String = Nothing, Optional Purchase As String = Nothing, Optional Sku As String = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VOB_INCOMPLETE_SHIPMENTS_VO1)
+    Public Function VobIncompleteShipmentsVo1GetByFilter(OwnerId As Long, DepotId As Long, Optional OutboundOrderId As Long = Nothing, Optional Order As String = Nothing, Optional Purchase As String = Nothing, Optional Sku As String = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of VOB_INCOMPLETE_SHIPMENTS_VO1) Implements IServiceReports.VobIncompleteShipmentsVo1GetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VobIncompleteShipmentsVo1Dao(context)
@@ -519,7 +516,7 @@ Public Class ServiceReports
     ''' Every filter is optional. A call with no arguments passes DepotId 0 and Nothing for the
     ''' string filters.
     ''' </summary>
-    Public Function TmtOwnersFind(Optional DepotId As Long = Nothing, Optional Uid As String = Nothing, Optional Name As String = Nothing, Optional State As String = Nothing) As List(Of TMT_OWNERS)
+    Public Function TmtOwnersFind(Optional DepotId As Long = Nothing, Optional Uid As String = Nothing, Optional Name As String = Nothing, Optional State As String = Nothing) As List(Of TMT_OWNERS) Implements IServiceReports.TmtOwnersFind
         Try
             Using context As New ContextReports
                 Dim dao As New TmtOwnersDao(context)
@@ -533,7 +530,7 @@ Public Class ServiceReports
     ''' Scoped by owner only; no DepotId is taken. Omitted OrderId and PackingSlip are 0, and
     ''' omitted dates are Date.MinValue.
     ''' </summary>
-    Public Function VinKardexVo1GetByFilter(OwnerId As Long, Optional Sku As String = Nothing, Optional Sku2 As String = Nothing, Optional Description As String = Nothing, Optional lote As String = Nothing, Optional OrderId As Long = Nothing, Optional Reason As String = Nothing, Optional PackingSlip As Long = Nothing, Optional Classification As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing, Optional Order As String = Nothing) As List(Of VIN_KARDEX_VO1)
+    Public Function VinKardexVo1GetByFilter(OwnerId As Long, Optional Sku As String = Nothing, Optional Sku2 As String = Nothing, Optional Description As String = Nothing, Optional lote As String = Nothing, Optional OrderId As Long = Nothing, Optional Reason As String = Nothing, Optional PackingSlip As Long = Nothing, Optional Classification As String = Nothing, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing, Optional Order As String = Nothing) As List(Of VIN_KARDEX_VO1) Implements IServiceReports.VinKardexVo1GetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VinKardexVo1Dao(context)
@@ -543,7 +540,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function ReasonGetCList() As List(Of TMT_REASON_VL)
+    Public Function ReasonGetCList() As List(Of TMT_REASON_VL) Implements IServiceReports.ReasonGetCList
         Try
             Using Context As New ContextReports
                 Dim Dao As New TmtReasonDao(Context)
@@ -553,7 +550,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TlyStateTypes() As List(Of TLY_STATE_TYPES_VL)
+    Public Function TlyStateTypes() As List(Of TLY_STATE_TYPES_VL) Implements IServiceReports.TlyStateTypes
         Try
             Using context As New ContextReports
                 Dim dao As New TmtStatesDao(context)
@@ -563,7 +560,7 @@ Public Class ServiceReports
             Throw
         End Try
     End Function
-    Public Function TmtTypeReferenceGetCList() As List(Of TMT_TYPE_REF_VL)
+    Public Function TmtTypeReferenceGetCList() As List(Of TMT_TYPE_REF_VL) Implements IServiceReports.TmtTypeReferenceGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TmtTypeReferenceDao(context)
@@ -573,7 +570,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TmtGetResults() As List(Of TMT_GET_RESULTS_VL)
+    Public Function TmtGetResults() As List(Of TMT_GET_RESULTS_VL) Implements IServiceReports.TmtGetResults
         Try
             Using context As New ContextReports
                 Dim dao As New ReportsDao(context)
@@ -588,7 +585,7 @@ Public Class ServiceReports
     ''' value reaches the DAO as null, not as Date.MinValue or 0. FilterDate still defaults to
     ''' False.
     ''' </summary>
-    Public Function VinLpnBookingGetByFilter(OwnerId As Long, DepotId As Long, LpnCode As String, Sku As String, TypeReference As String, Reference As String, DateBegin As Nullable(Of Date), DateEnd As Nullable(Of Date), TxtOderId As Nullable(Of Long), TxtTrackingNum As String, Optional FilterDate As Boolean = False) As List(Of VIN_LPN_BOOKINGS_VO3)
+    Public Function VinLpnBookingGetByFilter(OwnerId As Long, DepotId As Long, LpnCode As String, Sku As String, TypeReference As String, Reference As String, DateBegin As Nullable(Of Date), DateEnd As Nullable(Of Date), TxtOderId As Nullable(Of Long), TxtTrackingNum As String, Optional FilterDate As Boolean = False) As List(Of VIN_LPN_BOOKINGS_VO3) Implements IServiceReports.VinLpnBookingGetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VinLpnBookingDao(context)
@@ -598,7 +595,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TmtTaskTypesGetCList() As List(Of TMT_TASK_TYPES_VL)
+    Public Function TmtTaskTypesGetCList() As List(Of TMT_TASK_TYPES_VL) Implements IServiceReports.TmtTaskTypesGetCList
         Try
             Using context As New ContextReports
                 Dim dao As New TmtTaskTypeDao(context)
@@ -608,7 +605,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function TmtCarriersGetCList(OwnerId As Long) As List(Of TMT_CARRIERS_VL)
+    Public Function TmtCarriersGetCList(OwnerId As Long) As List(Of TMT_CARRIERS_VL) Implements IServiceReports.TmtCarriersGetCList
         Try
             Using Context As New ContextReports
                 Dim Dao As New TmtCarriersDao(Context)
@@ -622,7 +619,7 @@ Public Class ServiceReports
     ''' Omitted OrderId, PackingSlipId and CarrierId are 0, FilterDate is False, and StartDate and
     ''' EndDate are Date.MinValue.
     ''' </summary>
-    Public Function VobDeliveryOrdersVo1GetCList(OwnerId As Long, DepotId As Long, Optional OrderId As Long = Nothing, Optional Order As String = Nothing, Optional PurchaseOrder As String = Nothing, Optional PackingSlipId As Long = Nothing, Optional CarrierId As Long = Nothing, Optional FilterDate As Boolean = Nothing, Optional StartDate As Date = Nothing, Optional EndDate As Date = Nothing) As List(Of VOB_DELIVERY_ORDERS_VO1)
+    Public Function VobDeliveryOrdersVo1GetCList(OwnerId As Long, DepotId As Long, Optional OrderId As Long = Nothing, Optional Order As String = Nothing, Optional PurchaseOrder As String = Nothing, Optional PackingSlipId As Long = Nothing, Optional CarrierId As Long = Nothing, Optional FilterDate As Boolean = Nothing, Optional StartDate As Date = Nothing, Optional EndDate As Date = Nothing) As List(Of VOB_DELIVERY_ORDERS_VO1) Implements IServiceReports.VobDeliveryOrdersVo1GetCList
         Try
             Using context As New ContextReports
                 Dim dao As New VobDeliveryOrdersVo1Dao(context)
@@ -636,7 +633,7 @@ Public Class ServiceReports
     ''' Uses the same DAO as TinSummaryInsurancesGetList but calls GetListByQuery, which comes back
     ''' typed as Object. Callers must cast to whatever that query builds.
     ''' </summary>
-    Public Function TinInsurancesGetList(OwnerId As Long, DepotId As Long, StartDate As DateTime, EndDate As DateTime) As Object
+    Public Function TinInsurancesGetList(OwnerId As Long, DepotId As Long, StartDate As DateTime, EndDate As DateTime) As Object Implements IServiceReports.TinInsurancesGetList
         Try
             Using context As New ContextReports
                 Dim dao As New TinSummaryInsurancesDao(context)
@@ -646,7 +643,7 @@ Public Class ServiceReports
             Throw ex
         End Try
     End Function
-    Public Function RPT_OUTBOUNDLINES_PROCESS_VO1GetByFilter(OwnerId As Long, DepotId As Long, Sku As String, ProcessId As Long, ProcessDescription As String, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of RPT_OUTBOUNDLINES_PROCESS_VO1)
+    Public Function RPT_OUTBOUNDLINES_PROCESS_VO1GetByFilter(OwnerId As Long, DepotId As Long, Sku As String, ProcessId As Long, ProcessDescription As String, Optional FilterDate As Boolean = Nothing, Optional DateBegin As Date = Nothing, Optional DateEnd As Date = Nothing) As List(Of RPT_OUTBOUNDLINES_PROCESS_VO1) Implements IServiceReports.RPT_OUTBOUNDLINES_PROCESS_VO1GetByFilter
         Try
             Using context As New ContextReports
                 Dim dao As New VinOutboundOrdersVo1Dao(context)

@@ -35,9 +35,22 @@ Public Class TinSummaryInsurancesDao
 
     End Function
 
+    ''' <summary>
+    ''' The same rows read with SQL text; EndDate is exclusive here (InsurancesForm passes the day
+    ''' after the last one it shows).
+    ''' </summary>
     Public Function GetListByQuery(OwnerId As Long, DepotId As Long, StartDate As DateTime, EndDate As DateTime) As List(Of TIN_SUMMARY_INSURANCES)
 
         Try
+
+            Dim sql As String = "SELECT SMI_ID, SMI_OWNER_ID, SMI_DEPOT_ID, SMI_DATE, SMI_QTY_REFERENCES, SMI_QTY, SMI_VALUE, SMI_INSURANCE_RATE, SMI_INSURANCE_VALUE " &
+                                "FROM TIN_SUMMARY_INSURANCES WHERE SMI_OWNER_ID = :OWNER_ID AND SMI_DEPOT_ID = :DEPOT_ID " &
+                                "AND SMI_DATE >= :START_DATE AND SMI_DATE < :END_DATE ORDER BY SMI_DATE"
+            Return Context.Database.SqlQuery(Of TIN_SUMMARY_INSURANCES)(sql,
+                New Oracle.DataAccess.Client.OracleParameter("OWNER_ID", OwnerId),
+                New Oracle.DataAccess.Client.OracleParameter("DEPOT_ID", DepotId),
+                New Oracle.DataAccess.Client.OracleParameter("START_DATE", StartDate),
+                New Oracle.DataAccess.Client.OracleParameter("END_DATE", EndDate)).ToList()
 
         Catch ex As Exception
 

@@ -31,7 +31,7 @@ Public Class VinKardexVo1Dao
                 AndAlso ((o.KAR_ORDER.ToUpper = Order.ToUpper) Or Order Is Nothing) _
                 AndAlso ((o.KAR_REASON = Reason) Or Reason = Nothing) _
                 AndAlso ((o.KAR_PACKING_SLIP_ID = PackingSlip) Or PackingSlip = Nothing) _
-                AndAlso (If(FilterDate = True, o.KAR_DATE >= DateBegin AndAlso o.KAR_DATE <= DateEnd, True))
+                AndAlso (Not FilterDate OrElse (o.KAR_DATE >= DateBegin AndAlso o.KAR_DATE <= DateEnd))
                         Order By o.KAR_ID
                         Select o).ToList()
 

@@ -19,7 +19,7 @@ Public Class VobDeliveryOrdersVo1Dao
             Dim List = (From o As VOB_DELIVERY_ORDERS_VO1 In Context.VOB_DELIVERY_ORDERS_VO1
                             Where o.OBO_OWNER_ID = OwnerId AndAlso o.OBO_DEPOT_ID = DepotId AndAlso (o.OBO_ID = OrderId Or OrderId = 0) AndAlso (o.OBO_ORDER = Order Or Order = Nothing) _
                             AndAlso (o.OBO_PURCHASE_ORDER = PurchaseOrder Or PurchaseOrder = Nothing) AndAlso (o.TPS_ID = PackingSlipId Or PackingSlipId = 0) _
-                            AndAlso (o.CRR_ID = CarrierId Or CarrierId = 0) AndAlso If(FilterDate = True, (o.TPS_DATE >= StartDate) AndAlso (o.TPS_DATE <= EndDate), True)
+                            AndAlso (o.CRR_ID = CarrierId Or CarrierId = 0) AndAlso (Not FilterDate OrElse ((o.TPS_DATE >= StartDate) AndAlso (o.TPS_DATE <= EndDate)))
                             Order By o.TPS_DATE Descending
                              Select o).ToList()
             Return List

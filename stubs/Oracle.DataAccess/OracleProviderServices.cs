@@ -8,6 +8,7 @@ using System.Data.Entity.Core.Common;
 using System.Data.Entity.Core.Common.CommandTrees;
 using System.Data.Entity.Core.Metadata.Edm;
 using System.Reflection;
+using System.Text.RegularExpressions;
 using MySql.Data.MySqlClient;
 
 namespace Oracle.DataAccess.Client
@@ -47,7 +48,10 @@ namespace Oracle.DataAccess.Client
         protected override DbCommandDefinition CreateDbCommandDefinition(DbProviderManifest providerManifest, DbCommandTree commandTree)
         {
             var generated = Generator.CreateCommandDefinition(providerManifest, commandTree).CreateCommand();
-            var prototype = new OracleCommand { CommandText = generated.CommandText, CommandType = generated.CommandType, Generated = true };
+            // MySql.Data.Entity writes a LIKE on a parameter (Contains, StartsWith, EndsWith) as the literal
+            // '%p__linq__0%', which matches the parameter's name: the pattern is built from its value instead.
+            var text = Regex.Replace(generated.CommandText, @"'(%?)(p__linq__\d+)(%?)'", "CONCAT('$1', @$2, '$3')");
+            var prototype = new OracleCommand { CommandText = text, CommandType = generated.CommandType, Generated = true };
             foreach (DbParameter p in generated.Parameters)
             {
                 prototype.Parameters.Add(new OracleParameter

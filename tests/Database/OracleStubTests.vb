@@ -113,4 +113,14 @@ Public Class OracleStubTests
         Assert.Equal(ConnectionState.Closed, cn.State)
     End Sub
 
+    <Fact>
+    Public Sub EntityLikeFiltersMatchTheParameterValue()
+        ' Contains and StartsWith on a variable, as the DAOs' search filters write them.
+        Dim part = "dmi", head = "adm"
+        Using db As New FensaLia.ContextSecure()
+            Assert.Equal({"admin"}, db.TSC_USERS.Where(Function(u) u.USR_NAME.Contains(part)).Select(Function(u) u.USR_NAME).ToArray())
+            Assert.Equal({"admin"}, db.TSC_USERS.Where(Function(u) u.USR_NAME.StartsWith(head)).Select(Function(u) u.USR_NAME).ToArray())
+            Assert.Empty(db.TSC_USERS.Where(Function(u) u.USR_NAME.StartsWith(part)).ToList())
+        End Using
+    End Sub
 End Class

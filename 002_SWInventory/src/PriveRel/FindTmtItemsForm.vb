@@ -11,6 +11,8 @@ Public Class FindTmtItemsForm
     Private ctx As SecurityContext
     Private o As VMT_ITEMS_VO1
     Private Owner As TMT_OWNERS
+    Private MultiSelect As Boolean
+    Private Selected As List(Of VMT_ITEMS_VO1)
     Private ServiceInventory As IServiceInventory = New ServiceInventory
     Private WithEvents BackgroundWorker1 As New System.ComponentModel.BackgroundWorker
     Private ItemTypes As List(Of TMT_ITEM_TYPES_VL)
@@ -29,6 +31,16 @@ Public Class FindTmtItemsForm
         ctx = _ctx
         Owner = _Owner
         SetResources()
+    End Sub
+
+    ''' <summary>
+    ''' Opened with the owner's id, the search lets several rows be picked, and ShowDialog returns
+    ''' them as a List(Of VMT_ITEMS_VO1).
+    ''' </summary>
+    Public Sub New(ByRef _ctx As SecurityContext, ByVal OwnerId As Long)
+        Me.New(_ctx, If(_ctx.Owner IsNot Nothing AndAlso _ctx.Owner.OWN_ID = OwnerId, _ctx.Owner, New TMT_OWNERS With {.OWN_ID = OwnerId}))
+        MultiSelect = True
+        DataGridView1.MultiSelect = True
     End Sub
 
     Private Sub SetResources()
@@ -80,7 +92,7 @@ Public Class FindTmtItemsForm
                                                                TxtDescription.Text, typeItem, 0D, "N", Nothing)
             ' The total count drives the navigator, so it must be fetched before
             ' InitializeNavigator runs.
-            EstimatedRowCount = ServiceInventory.TmtItemsGetCountByFilter(ctx.Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, typeItem, 0D, "N", Nothing)
+            EstimatedRowCount = ServiceInventory.TmtItemsGetCountByFilter(Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, typeItem, 0D, "N", Nothing)
 
             Using rs As New Resources.ResXResourceSet(My.Resources.langFile)
 
@@ -193,10 +205,11 @@ Public Class FindTmtItemsForm
 
     ''' <summary>
     ''' Shadows the base ShowDialog; returns Nothing unless a row was picked with the select button,
-    ''' because o is only set there.
+    ''' because o is only set there. Opened with an owner id it returns the picked rows as a list.
     ''' </summary>
-    Public Function ShowDialog() As VMT_ITEMS_VO1
+    Public Function ShowDialog() As Object
         MyBase.ShowDialog()
+        If MultiSelect Then Return Selected
         Return o
     End Function
 
@@ -204,6 +217,7 @@ Public Class FindTmtItemsForm
         Me.DialogResult = DialogResult.OK
         If (DataGridView1.SelectedRows.Count > 0) Then
             o = DataGridView1.SelectedRows(0).DataBoundItem
+            Selected = DataGridView1.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VMT_ITEMS_VO1)).ToList
             Me.Close()
         End If
     End Sub

@@ -41,5 +41,55 @@ Namespace My.Resources
                 resourceCulture = value
             End Set
         End Property
+        '<summary>
+        '  Path of the language file (a .resx beside the program) that forms read their texts from.
+        '</summary>
+        Friend ReadOnly Property langFile() As String
+            Get
+                Return ResourceManager.GetString("langFile", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BtnSearch_Image() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BtnSearch_Image", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property TlsPrint_Image() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("TlsPrint_Image", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property exporttodatabase() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("exporttodatabase", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property exporttofile() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("exporttofile", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property importfromfile() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("importfromfile", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property TlsNew_Image1() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("TlsNew_Image1", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

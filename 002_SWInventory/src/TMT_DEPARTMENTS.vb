@@ -1,0 +1,11 @@
+''' <summary>
+''' A department (region) of a country.
+''' </summary>
+Public Class TMT_DEPARTMENTS
+    Public Property DEP_ID As Long
+    Public Property DEP_CODE As String
+    Public Property DEP_NAME As String
+    Public Property DEP_COU_ID As Long
+    Public Property DEP_STATE As String
+    Public Property DEP_DELETED As String
+End Class

@@ -1,0 +1,3 @@
+''' <summary>Table TIN_PACKING_SLIP of ContextOutbound, with the columns the outbound code reads and writes.</summary>
+Partial Public Class TIN_PACKING_SLIP
+End Class

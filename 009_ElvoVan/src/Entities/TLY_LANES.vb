@@ -1,0 +1,14 @@
+''' <summary>Table TLY_LANES of ContextOutbound; columns as in database/tables/TLY_LANES.sql.</summary>
+Partial Public Class TLY_LANES
+    Public Property LAN_ID As Long
+    Public Property LAN_CODE As String
+    Public Property LAN_DESCRIPTION As String
+    Public Property LAN_SECTION_ID As Long
+    Public Property LAN_STATE As String
+    Public Property LAN_CREATED_BY As String
+    Public Property LAN_CREATED_ON As Date
+    Public Property LAN_MODIFIED_BY As String
+    Public Property LAN_MODIFIED_ON As Date
+    Public Property LAN_VERSION As Long
+    Public Property LAN_DELETED As String
+End Class

@@ -1,0 +1,11 @@
+''' <summary>Table TMT_LPNS_STATES of ContextOutbound; columns as in database/tables/TMT_LPNS_STATES.sql.</summary>
+Partial Public Class TMT_LPNS_STATES
+    Public Property LPS_CODE As String
+    Public Property LPS_DESCRIPTION As String
+    Public Property LPS_CREATED_BY As String
+    Public Property LPS_CREATED_ON As Date
+    Public Property LPS_MODIFIED_BY As String
+    Public Property LPS_MODIFIED_ON As Date
+    Public Property LPS_VERSION As Long
+    Public Property LPS_DELETED As String
+End Class

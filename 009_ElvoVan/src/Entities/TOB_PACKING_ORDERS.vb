@@ -1,0 +1,3 @@
+''' <summary>Table TOB_PACKING_ORDERS of ContextOutbound, with the columns the outbound code reads and writes.</summary>
+Partial Public Class TOB_PACKING_ORDERS
+End Class

@@ -1,0 +1,7 @@
+''' <summary>Table TOB_PROCESS_ORDERS of ContextOutbound, with the columns the outbound code reads and writes.</summary>
+Partial Public Class TOB_PROCESS_ORDERS
+    Public Property PRO_ID As Long
+    Public Property PRO_ENABLED As String
+    Public Property PRO_STATE As String
+    Public Property PRO_TYPE As String
+End Class

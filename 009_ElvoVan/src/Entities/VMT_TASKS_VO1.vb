@@ -1,0 +1,3 @@
+''' <summary>View VMT_TASKS_VO1 of ContextOutbound, with the columns the outbound code reads and writes.</summary>
+Partial Public Class VMT_TASKS_VO1
+End Class

@@ -1,0 +1,10 @@
+''' <summary>View VRP_TMCONNECTED_USERS_VO2 of ContextOutbound; columns as in 001_TorreVo/src/BRIVIVIAContextMenuAsignUserControl.vb.</summary>
+Partial Public Class VRP_TMCONNECTED_USERS_VO2
+    Public Property USR_ID As Long
+    Public Property USR_NAME As String
+    Public Property TTT_NAME As String
+    Public Property QTY_TASKS As Long
+    Public Property LOG_LOG_TYPE As String
+    Public Property LOG_LOG_TYPE_IMG As String
+    Public Property USR_DESCRIPTION As String
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' A list value (drop-down entry) of the reports.
+''' </summary>
+Public Class TLY_LOCATION_STATES_VL
+    Public Property RLS_CODE As String
+    Public Property RLS_NAME As String
+End Class

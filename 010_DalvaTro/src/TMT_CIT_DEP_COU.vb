@@ -1,0 +1,11 @@
+''' <summary>
+''' A list value (drop-down entry) of the reports.
+''' </summary>
+Public Class TMT_CIT_DEP_COU
+    Public Property CIT_ID As Long
+    Public Property CIT_NAME As String
+    Public Property DEP_ID As Long
+    Public Property DEP_NAME As String
+    Public Property COU_ID As Long
+    Public Property COU_NAME As String
+End Class

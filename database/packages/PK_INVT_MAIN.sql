@@ -1,0 +1,94 @@
+SET sql_mode=ORACLE;
+-- PK_INVT_MAIN: inventory procedures called through ContextInventory (002).
+-- SP_TIN_LPNS_GENERATE creates p_count pregenerated (PG) LPNs of a type for an owner in a depot and
+-- returns their ids, comma separated, in p_keys (the keys their labels are printed by).
+-- SP_RPT_LPNITEMS returns in p_query_result the query of the LPN item lines that match the filters
+-- (one page, sorted), and in p_count_query how many lines match in all.
+-- Every procedure answers 'EXIT_SUCCESS' in p_msg, or the reason it did nothing.
+DELIMITER //
+CREATE OR REPLACE PACKAGE PK_INVT_MAIN AS
+  PROCEDURE SP_TIN_LPNS_GENERATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_lpn_type IN VARCHAR2,
+                                 p_count IN NUMBER, p_username IN VARCHAR2, p_keys OUT VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_RPT_LPNITEMS(p_lpn_owner_id IN NUMBER, p_lpn_depot_id IN NUMBER, p_query_result OUT VARCHAR2,
+                            p_count_query OUT VARCHAR2, p_sort_expression IN VARCHAR2, p_skip IN NUMBER, p_take IN NUMBER,
+                            p_lpn_code IN VARCHAR2, p_mai_sku IN VARCHAR2, p_mai_sku2 IN VARCHAR2, p_mai_description IN VARCHAR2,
+                            p_lpi_qa_state_id IN NUMBER, p_lpi_lot IN VARCHAR2, p_lpi_serial IN VARCHAR2, p_mai_id IN NUMBER,
+                            p_location IN VARCHAR2);
+END;
+//
+CREATE OR REPLACE PACKAGE BODY PK_INVT_MAIN AS
+  PROCEDURE SP_TIN_LPNS_GENERATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_lpn_type IN VARCHAR2,
+                                 p_count IN NUMBER, p_username IN VARCHAR2, p_keys OUT VARCHAR2, p_msg OUT VARCHAR2) AS
+    v_found NUMBER;
+    v_keys VARCHAR2(32000);
+  BEGIN
+    p_keys := NULL;
+    IF p_count IS NULL OR p_count < 1 OR p_count <> FLOOR(p_count) THEN
+      p_msg := 'La cantidad de pallets debe ser un entero mayor que cero';
+      RETURN;
+    END IF;
+    SELECT COUNT(*) INTO v_found FROM TIN_LPN_TYPES
+     WHERE LPT_CODE = p_lpn_type AND LPT_STATE = 'A' AND LPT_DELETED = 'N';
+    IF v_found = 0 THEN
+      p_msg := 'El tipo de pallet no existe o no está activo';
+      RETURN;
+    END IF;
+    SELECT COUNT(*) INTO v_found FROM TMT_OWNER_DEPOTS
+     WHERE ODP_OWNER_ID = p_owner_id AND ODP_DEPOT_ID = p_depot_id AND ODP_DELETED = 'N';
+    IF v_found = 0 THEN
+      p_msg := 'El propietario no opera en el almacén';
+      RETURN;
+    END IF;
+    FOR i IN 1 .. p_count LOOP
+      INSERT INTO TIN_LPNS (LPN_CODE, LPN_TYPE, LPN_STATE, LPN_OWNER_ID, LPN_DEPOT_ID, LPN_CREATED_BY, LPN_MODIFIED_BY)
+      VALUES (p_lpn_type || LPAD(TIN_LPNS_CODE_SEQ.NEXTVAL, 8, '0'), p_lpn_type, 'PG', p_owner_id, p_depot_id, p_username, p_username);
+      v_keys := CASE WHEN v_keys IS NULL THEN '' ELSE v_keys || ',' END || LAST_INSERT_ID();
+    END LOOP;
+    p_keys := v_keys;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_RPT_LPNITEMS(p_lpn_owner_id IN NUMBER, p_lpn_depot_id IN NUMBER, p_query_result OUT VARCHAR2,
+                            p_count_query OUT VARCHAR2, p_sort_expression IN VARCHAR2, p_skip IN NUMBER, p_take IN NUMBER,
+                            p_lpn_code IN VARCHAR2, p_mai_sku IN VARCHAR2, p_mai_sku2 IN VARCHAR2, p_mai_description IN VARCHAR2,
+                            p_lpi_qa_state_id IN NUMBER, p_lpi_lot IN VARCHAR2, p_lpi_serial IN VARCHAR2, p_mai_id IN NUMBER,
+                            p_location IN VARCHAR2) AS
+    v_where VARCHAR2(4000);
+    v_order VARCHAR2(200) := 'LPN_CODE, MAI_SKU, LPI_ID';
+    v_count NUMBER;
+  BEGIN
+    -- The values go into the text quoted (QUOTE) or as numbers; the sort only when it is a column
+    -- name with an optional direction.
+    v_where := ' WHERE LPN_OWNER_ID = ' || CAST(p_lpn_owner_id AS SIGNED) || ' AND LPN_DEPOT_ID = ' || CAST(p_lpn_depot_id AS SIGNED);
+    IF p_lpn_code IS NOT NULL THEN v_where := v_where || ' AND LPN_CODE = ' || QUOTE(p_lpn_code); END IF;
+    IF p_mai_sku IS NOT NULL THEN v_where := v_where || ' AND MAI_SKU LIKE ' || QUOTE('%' || p_mai_sku || '%'); END IF;
+    IF p_mai_sku2 IS NOT NULL THEN v_where := v_where || ' AND MAI_SKU2 LIKE ' || QUOTE('%' || p_mai_sku2 || '%'); END IF;
+    IF p_mai_description IS NOT NULL THEN v_where := v_where || ' AND MAI_DESCRIPTION LIKE ' || QUOTE('%' || p_mai_description || '%'); END IF;
+    IF p_lpi_qa_state_id IS NOT NULL THEN v_where := v_where || ' AND LPI_QA_STATE_ID = ' || CAST(p_lpi_qa_state_id AS SIGNED); END IF;
+    IF p_lpi_lot IS NOT NULL THEN v_where := v_where || ' AND LPI_LOT = ' || QUOTE(p_lpi_lot); END IF;
+    IF p_lpi_serial IS NOT NULL THEN v_where := v_where || ' AND LPI_SERIAL = ' || QUOTE(p_lpi_serial); END IF;
+    IF p_mai_id IS NOT NULL THEN v_where := v_where || ' AND LPI_ITEM_ID = ' || CAST(p_mai_id AS SIGNED); END IF;
+    IF p_location IS NOT NULL THEN v_where := v_where || ' AND LPN_LOCATION = ' || QUOTE(p_location); END IF;
+    IF p_sort_expression REGEXP '(?i)^[A-Za-z0-9_]+( +(ASC|DESC|ASCENDING|DESCENDING))?$' THEN
+      v_order := REGEXP_REPLACE(REGEXP_REPLACE(p_sort_expression, '(?i)ascending$', 'ASC'), '(?i)descending$', 'DESC');
+    END IF;
+    SELECT COUNT(*) INTO v_count FROM VIN_LPNITEMS_VO1
+     WHERE LPN_OWNER_ID = p_lpn_owner_id AND LPN_DEPOT_ID = p_lpn_depot_id
+       AND (p_lpn_code IS NULL OR LPN_CODE = p_lpn_code)
+       AND (p_mai_sku IS NULL OR MAI_SKU LIKE '%' || p_mai_sku || '%')
+       AND (p_mai_sku2 IS NULL OR MAI_SKU2 LIKE '%' || p_mai_sku2 || '%')
+       AND (p_mai_description IS NULL OR MAI_DESCRIPTION LIKE '%' || p_mai_description || '%')
+       AND (p_lpi_qa_state_id IS NULL OR LPI_QA_STATE_ID = p_lpi_qa_state_id)
+       AND (p_lpi_lot IS NULL OR LPI_LOT = p_lpi_lot)
+       AND (p_lpi_serial IS NULL OR LPI_SERIAL = p_lpi_serial)
+       AND (p_mai_id IS NULL OR LPI_ITEM_ID = p_mai_id)
+       AND (p_location IS NULL OR LPN_LOCATION = p_location);
+    p_query_result := 'SELECT LPI_ID, LPI_LPN_ID AS LPN_ID, LPN_CODE, LPN_LOCATION, MAI_SKU, MAI_SKU2, MAI_DESCRIPTION, '
+                   || 'LPI_EACH_QTY, LPI_PACKING_QTY, LPI_QTY_BOOKING, LPI_QTY_AVAILABLE, UOM_CODE, MAI_PACKAGING, QST_NAME '
+                   || 'FROM VIN_LPNITEMS_VO1' || v_where || ' ORDER BY ' || v_order
+                   || ' LIMIT ' || CAST(NVL(p_take, 2147483647) AS SIGNED) || ' OFFSET ' || CAST(NVL(p_skip, 0) AS SIGNED);
+    p_count_query := v_count;
+  END;
+END;
+//
+DELIMITER ;

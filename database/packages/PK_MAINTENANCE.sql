@@ -1,0 +1,147 @@
+SET sql_mode=ORACLE;
+-- PK_MAINTENANCE: maintenance procedures called through ContextMaintenance (004).
+-- SP_TMT_ITEMS_SEQ / SP_TMT_CUSTOMERS_SEQ / SP_TMT_STORES_SEQ reserve p_inc ids of the table's
+-- sequence and return the first in p_seq (the import wizards number their rows from it).
+-- PK_CREATE_TLY_RACKPOSITIONS creates the positions of a lane for every column (all, even "P" or odd
+-- "I", every p_range-th), height and depth of the ranges that do not exist yet; p_msg 'OK'.
+-- PK_EDIT_TLY_RACKPOSITIONS changes the positions whose ids p_list holds (separated by p_char): the
+-- fields given, or flagged 'Y' in the *_CHG arguments. It refuses with p_msg '1' (multi-reference
+-- off while a position holds more than one LPN), '2' (state change of a position holding LPNs),
+-- '3' (owner change) or '4' (item change of a position holding LPNs); else 'OK'.
+DELIMITER //
+CREATE OR REPLACE PACKAGE PK_MAINTENANCE AS
+  PROCEDURE SP_TMT_ITEMS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER);
+  PROCEDURE SP_TMT_CUSTOMERS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER);
+  PROCEDURE SP_TMT_STORES_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER);
+  PROCEDURE PK_CREATE_TLY_RACKPOSITIONS(p_column_begin IN NUMBER, p_column_end IN NUMBER, p_height_begin IN NUMBER,
+    p_height_end IN NUMBER, p_depth_begin IN NUMBER, p_depth_end IN NUMBER, p_range IN NUMBER, p_pair_odd IN VARCHAR2,
+    p_depot_id IN NUMBER, p_lane_id IN NUMBER, p_multireference IN VARCHAR2, p_state IN VARCHAR2, p_type IN VARCHAR2,
+    p_rack_type_id IN NUMBER, p_input_area_id IN NUMBER, p_supply_area_id IN NUMBER, p_picking_area_id IN NUMBER,
+    p_owner_id IN NUMBER, p_item_id IN NUMBER, p_qty_lpns IN NUMBER, p_uom_id IN NUMBER, p_height_size IN NUMBER,
+    p_width_size IN NUMBER, p_depth_size IN NUMBER, p_pia IN VARCHAR2, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE PK_EDIT_TLY_RACKPOSITIONS(p_list IN VARCHAR2, p_char IN VARCHAR2, p_multireference IN VARCHAR2,
+    p_state IN VARCHAR2, p_type IN VARCHAR2, p_rack_type_id IN NUMBER, p_input_area_id IN NUMBER,
+    p_supply_area_id IN NUMBER, p_picking_area_id IN NUMBER, p_owner_chg IN VARCHAR2, p_owner_id IN NUMBER,
+    p_item_chg IN VARCHAR2, p_item_id IN NUMBER, p_qtylpns_chg IN VARCHAR2, p_qtylpns IN VARCHAR2, p_uom_id IN NUMBER,
+    p_height_size IN NUMBER, p_width_size IN NUMBER, p_depth_size IN NUMBER, p_pia_chg IN VARCHAR2, p_pia IN VARCHAR2,
+    p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
+END;
+//
+CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
+  PROCEDURE SP_TMT_ITEMS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
+    v_last NUMBER;
+  BEGIN
+    p_seq := TMT_ITEMS_SEQ.NEXTVAL;
+    v_last := SETVAL(TMT_ITEMS_SEQ, p_seq + GREATEST(p_inc, 1) - 1);
+  END;
+
+  PROCEDURE SP_TMT_CUSTOMERS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
+    v_last NUMBER;
+  BEGIN
+    p_seq := TMT_CUSTOMERS_SEQ.NEXTVAL;
+    v_last := SETVAL(TMT_CUSTOMERS_SEQ, p_seq + GREATEST(p_inc, 1) - 1);
+  END;
+
+  PROCEDURE SP_TMT_STORES_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
+    v_last NUMBER;
+  BEGIN
+    p_seq := TMT_STORES_SEQ.NEXTVAL;
+    v_last := SETVAL(TMT_STORES_SEQ, p_seq + GREATEST(p_inc, 1) - 1);
+  END;
+
+  PROCEDURE PK_CREATE_TLY_RACKPOSITIONS(p_column_begin IN NUMBER, p_column_end IN NUMBER, p_height_begin IN NUMBER,
+    p_height_end IN NUMBER, p_depth_begin IN NUMBER, p_depth_end IN NUMBER, p_range IN NUMBER, p_pair_odd IN VARCHAR2,
+    p_depot_id IN NUMBER, p_lane_id IN NUMBER, p_multireference IN VARCHAR2, p_state IN VARCHAR2, p_type IN VARCHAR2,
+    p_rack_type_id IN NUMBER, p_input_area_id IN NUMBER, p_supply_area_id IN NUMBER, p_picking_area_id IN NUMBER,
+    p_owner_id IN NUMBER, p_item_id IN NUMBER, p_qty_lpns IN NUMBER, p_uom_id IN NUMBER, p_height_size IN NUMBER,
+    p_width_size IN NUMBER, p_depth_size IN NUMBER, p_pia IN VARCHAR2, p_uname IN VARCHAR2, p_msg OUT VARCHAR2) AS
+    v_lane VARCHAR2(20);
+    v_found NUMBER;
+    v_col NUMBER;
+    v_step NUMBER := GREATEST(NVL(p_range, 1), 1);
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TLY_LANES WHERE LAN_ID = p_lane_id;
+    IF v_found = 0 THEN
+      p_msg := 'El pasillo no existe';
+      RETURN;
+    END IF;
+    SELECT LAN_CODE INTO v_lane FROM TLY_LANES WHERE LAN_ID = p_lane_id;
+    v_col := p_column_begin;
+    WHILE v_col <= p_column_end LOOP
+      IF NVL(p_pair_odd, 'T') = 'T' OR (p_pair_odd = 'P' AND MOD(v_col, 2) = 0) OR (p_pair_odd = 'I' AND MOD(v_col, 2) = 1) THEN
+        FOR h IN p_height_begin .. p_height_end LOOP
+          FOR d IN p_depth_begin .. p_depth_end LOOP
+            SELECT COUNT(*) INTO v_found FROM TLY_RACK_POSITIONS
+             WHERE RCP_LANE_ID = p_lane_id AND RCP_COLUMN = v_col AND RCP_HEIGHT = h AND RCP_DEPTH = d AND RCP_DELETED = 'N';
+            IF v_found = 0 THEN
+              INSERT INTO TLY_RACK_POSITIONS (RCP_LANE_ID, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_TYPE, RCP_RACK_TYPE_ID,
+                RCP_MULTIREFERENCE, RCP_OWNER_ID, RCP_ITEM_ID, RCP_WIDTH_SIZE, RCP_HEIGHT_SIZE, RCP_DEPTH_SIZE, RCP_STATE,
+                RCP_INPUT_AREA_ID, RCP_SUPPLY_AREA_ID, RCP_PICKING_AREA_ID, RCP_UOM_ID, RCP_ALLOWED_LPNS, RCP_PIA, RCP_CODE,
+                RCP_DEPOT_ID, RCP_CREATED_BY, RCP_MODIFIED_BY)
+              VALUES (p_lane_id, v_col, h, d, p_type, NULLIF(p_rack_type_id, 0), p_multireference, NULLIF(p_owner_id, 0),
+                NULLIF(p_item_id, 0), p_width_size, p_height_size, p_depth_size, p_state, NULLIF(p_input_area_id, 0),
+                NULLIF(p_supply_area_id, 0), NULLIF(p_picking_area_id, 0), NULLIF(p_uom_id, 0), p_qty_lpns, p_pia,
+                v_lane || '-' || LPAD(v_col, 2, '0') || '-' || LPAD(h, 2, '0') || '-' || d, p_depot_id, p_uname, p_uname);
+            END IF;
+          END LOOP;
+        END LOOP;
+      END IF;
+      v_col := v_col + v_step;
+    END LOOP;
+    p_msg := 'OK';
+  END;
+
+  PROCEDURE PK_EDIT_TLY_RACKPOSITIONS(p_list IN VARCHAR2, p_char IN VARCHAR2, p_multireference IN VARCHAR2,
+    p_state IN VARCHAR2, p_type IN VARCHAR2, p_rack_type_id IN NUMBER, p_input_area_id IN NUMBER,
+    p_supply_area_id IN NUMBER, p_picking_area_id IN NUMBER, p_owner_chg IN VARCHAR2, p_owner_id IN NUMBER,
+    p_item_chg IN VARCHAR2, p_item_id IN NUMBER, p_qtylpns_chg IN VARCHAR2, p_qtylpns IN VARCHAR2, p_uom_id IN NUMBER,
+    p_height_size IN NUMBER, p_width_size IN NUMBER, p_depth_size IN NUMBER, p_pia_chg IN VARCHAR2, p_pia IN VARCHAR2,
+    p_uname IN VARCHAR2, p_msg OUT VARCHAR2) AS
+    v_ids VARCHAR2(32000) := p_char || p_list || p_char;
+    v_found NUMBER;
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TLY_RACK_POSITIONS
+     WHERE INSTR(v_ids, p_char || RCP_ID || p_char) > 0 AND NVL(RCP_LPNS, 0) > 1;
+    IF p_multireference = 'N' AND v_found > 0 THEN
+      p_msg := '1';
+      RETURN;
+    END IF;
+    SELECT COUNT(*) INTO v_found FROM TLY_RACK_POSITIONS
+     WHERE INSTR(v_ids, p_char || RCP_ID || p_char) > 0 AND NVL(RCP_LPNS, 0) > 0;
+    IF v_found > 0 AND p_state IS NOT NULL THEN
+      p_msg := '2';
+      RETURN;
+    END IF;
+    IF v_found > 0 AND p_owner_chg = 'Y' THEN
+      p_msg := '3';
+      RETURN;
+    END IF;
+    IF v_found > 0 AND p_item_chg = 'Y' THEN
+      p_msg := '4';
+      RETURN;
+    END IF;
+    UPDATE TLY_RACK_POSITIONS SET
+      RCP_MULTIREFERENCE = NVL(p_multireference, RCP_MULTIREFERENCE),
+      RCP_STATE = NVL(p_state, RCP_STATE),
+      RCP_TYPE = NVL(p_type, RCP_TYPE),
+      RCP_RACK_TYPE_ID = CASE WHEN NVL(p_rack_type_id, 0) = 0 THEN RCP_RACK_TYPE_ID ELSE p_rack_type_id END,
+      RCP_INPUT_AREA_ID = CASE WHEN NVL(p_input_area_id, 0) = 0 THEN RCP_INPUT_AREA_ID ELSE p_input_area_id END,
+      RCP_SUPPLY_AREA_ID = CASE WHEN NVL(p_supply_area_id, 0) = 0 THEN RCP_SUPPLY_AREA_ID ELSE p_supply_area_id END,
+      RCP_PICKING_AREA_ID = CASE WHEN NVL(p_picking_area_id, 0) = 0 THEN RCP_PICKING_AREA_ID ELSE p_picking_area_id END,
+      RCP_OWNER_ID = CASE WHEN p_owner_chg = 'Y' THEN NULLIF(p_owner_id, 0) ELSE RCP_OWNER_ID END,
+      RCP_ITEM_ID = CASE WHEN p_item_chg = 'Y' THEN NULLIF(p_item_id, 0) ELSE RCP_ITEM_ID END,
+      RCP_ALLOWED_LPNS = CASE WHEN p_qtylpns_chg = 'Y' THEN p_qtylpns ELSE RCP_ALLOWED_LPNS END,
+      RCP_UOM_ID = CASE WHEN NVL(p_uom_id, 0) = 0 THEN RCP_UOM_ID ELSE p_uom_id END,
+      RCP_HEIGHT_SIZE = CASE WHEN NVL(p_height_size, 0) = 0 THEN RCP_HEIGHT_SIZE ELSE p_height_size END,
+      RCP_WIDTH_SIZE = CASE WHEN NVL(p_width_size, 0) = 0 THEN RCP_WIDTH_SIZE ELSE p_width_size END,
+      RCP_DEPTH_SIZE = CASE WHEN NVL(p_depth_size, 0) = 0 THEN RCP_DEPTH_SIZE ELSE p_depth_size END,
+      RCP_PIA = CASE WHEN p_pia_chg = 'Y' THEN p_pia ELSE RCP_PIA END,
+      RCP_MODIFIED_BY = p_uname,
+      RCP_MODIFIED_ON = SYSDATE,
+      RCP_VERSION = RCP_VERSION + 1
+    WHERE INSTR(v_ids, p_char || RCP_ID || p_char) > 0;
+    p_msg := 'OK';
+  END;
+END;
+//
+DELIMITER ;

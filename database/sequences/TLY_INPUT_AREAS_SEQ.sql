@@ -1,0 +1,2 @@
+-- Ids of TLY_INPUT_AREAS (004 ContextMaintenance reads TLY_INPUT_AREAS_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TLY_INPUT_AREAS_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

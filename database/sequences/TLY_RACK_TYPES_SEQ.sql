@@ -1,0 +1,2 @@
+-- Ids of TLY_RACK_TYPES (004 ContextMaintenance reads TLY_RACK_TYPES_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TLY_RACK_TYPES_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

@@ -1,0 +1,2 @@
+-- Ids of TMT_CUSTOMERS (004 ContextMaintenance reads TMT_CUSTOMERS_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_CUSTOMERS_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

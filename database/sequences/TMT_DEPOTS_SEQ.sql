@@ -1,0 +1,2 @@
+-- Ids of TMT_DEPOTS (004 ContextMaintenance reads TMT_DEPOTS_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_DEPOTS_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

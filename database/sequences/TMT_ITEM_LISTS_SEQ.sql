@@ -1,0 +1,2 @@
+-- Ids of TMT_ITEM_LISTS (004 ContextMaintenance reads TMT_ITEM_LISTS_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_ITEM_LISTS_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

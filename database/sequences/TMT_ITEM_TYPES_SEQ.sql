@@ -1,0 +1,2 @@
+-- Ids of TMT_ITEM_TYPES (004 ContextMaintenance reads TMT_ITEM_TYPES_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_ITEM_TYPES_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

@@ -1,0 +1,2 @@
+-- Ids of TMT_STORES (004 ContextMaintenance reads TMT_STORES_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_STORES_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

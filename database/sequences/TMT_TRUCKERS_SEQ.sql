@@ -1,0 +1,2 @@
+-- Ids of TMT_TRUCKERS (004 ContextMaintenance reads TMT_TRUCKERS_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_TRUCKERS_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

@@ -1,0 +1,2 @@
+-- Ids of TSC_RESOURCES (004 ContextMaintenance reads TSC_RESOURCES_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TSC_RESOURCES_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

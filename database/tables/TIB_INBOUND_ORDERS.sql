@@ -1,0 +1,26 @@
+-- TIB_INBOUND_ORDERS: ContextInbound (008 SWInbound); Oracle NUMBER as bigint/decimal, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TIB_INBOUND_ORDERS (
+    IBO_ID bigint NOT NULL,
+    IBO_OWNER_ID bigint NOT NULL,
+    IBO_DEPOT_ID bigint NOT NULL,
+    IBO_ORDER varchar(50),
+    IBO_ORDER2 varchar(50),
+    IBO_PURCHASE_ORDER varchar(50),
+    IBO_INVOICE varchar(50),
+    IBO_ORDER_DATE datetime NOT NULL,
+    IBO_PROVIDER_ID bigint NOT NULL,
+    IBO_INBOUNDTYPE_ID bigint NOT NULL,
+    IBO_SERVICE_DATE datetime,
+    IBO_NOTE varchar(500),
+    IBO_STATE varchar(2),
+    IBO_ROOT_ID bigint,
+    IBO_INTERFACE varchar(1),
+    IBO_INTERFACE_DATE datetime,
+    IBO_CREATED_BY varchar(50),
+    IBO_CREATED_ON datetime NOT NULL,
+    IBO_MODIFIED_BY varchar(50),
+    IBO_MODIFIED_ON datetime NOT NULL,
+    IBO_VERSION bigint NOT NULL,
+    IBO_DELETED varchar(1),
+    PRIMARY KEY (IBO_ID)
+);

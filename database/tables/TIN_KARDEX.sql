@@ -1,0 +1,30 @@
+-- TIN_KARDEX: the stock ledger, one row per movement of an item with the running balance (010
+-- KardexForm through VIN_KARDEX_VO1). -- Oracle NUMBER as bigint/decimal, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TIN_KARDEX (
+    KAR_ID bigint NOT NULL AUTO_INCREMENT,
+    KAR_OWNER_ID bigint NOT NULL,
+    KAR_DEPOT_ID bigint NOT NULL,
+    KAR_DATE datetime NOT NULL,
+    KAR_REASON varchar(20),
+    KAR_ORDER_TYPE varchar(20),
+    KAR_PACKING_SLIP_ID bigint,
+    KAR_ORDER_ID bigint,
+    KAR_ORDER varchar(50),
+    KAR_ITEM_ID bigint NOT NULL,
+    KAR_UOM_ID bigint,
+    KAR_LOT varchar(50),
+    KAR_EXPIRY_DATE datetime,
+    KAR_WEIGHT decimal(18,6),
+    KAR_QTY decimal(18,6) NOT NULL,
+    KAR_BALANCE decimal(18,6) NOT NULL,
+    KAR_PRICETAX decimal(18,6),
+    KAR_PRICETAX_BALANCE decimal(18,6),
+    KAR_PROVIDER_UID varchar(30),
+    KAR_PROVIDER_NAME varchar(100),
+    KAR_CUSTOMER_CODE varchar(20),
+    KAR_CUSTOMER_NAME varchar(100),
+    KAR_STORE_CODE varchar(20),
+    KAR_STORE_NAME varchar(100),
+    PRIMARY KEY (KAR_ID),
+    KEY IX_TIN_KARDEX_OWNER (KAR_OWNER_ID, KAR_DATE)
+);

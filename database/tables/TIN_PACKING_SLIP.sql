@@ -1,0 +1,26 @@
+-- TIN_PACKING_SLIP: the packing slips (remisiones) of ContextOutbound: the order shipped, its platform,
+-- traffic control (truck) and state. Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TIN_PACKING_SLIP (
+    TPS_ID bigint NOT NULL AUTO_INCREMENT,
+    TPS_OWNER_ID bigint NOT NULL,
+    TPS_DEPOT_ID bigint NOT NULL,
+    TPS_ORDER_ID bigint NOT NULL,
+    TPS_ORDER_TYPE varchar(5),
+    TPS_DATE datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    TPS_TIME varchar(10),
+    TPS_PLATFORM_ID bigint,
+    TPS_TRAFICCONTROL_ID bigint,
+    TPS_NOTES varchar(500),
+    TPS_STATE varchar(5) NOT NULL DEFAULT 'PE',
+    TPS_ISSUER varchar(100),
+    TPS_RECEIVER varchar(100),
+    TPS_INTERFACE varchar(1) DEFAULT 'N',
+    TPS_CREATED_BY varchar(50),
+    TPS_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    TPS_MODIFIED_BY varchar(50),
+    TPS_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    TPS_VERSION bigint NOT NULL DEFAULT 1,
+    TPS_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (TPS_ID),
+    KEY IX_TIN_PACKING_SLIP_ORDER (TPS_ORDER_ID)
+);

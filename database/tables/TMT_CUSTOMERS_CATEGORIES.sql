@@ -1,0 +1,14 @@
+-- TMT_CUSTOMERS_CATEGORIES: maintenance table of ContextMaintenance (004 PrivaTo). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TMT_CUSTOMERS_CATEGORIES (
+    CSTC_ID bigint NOT NULL,
+    CSTC_CODE varchar(200),
+    CSTC_NAME varchar(200),
+    CSTC_DESCRIPTION varchar(200),
+    CSTC_CREATED_BY varchar(50),
+    CSTC_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    CSTC_MODIFIED_BY varchar(50),
+    CSTC_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    CSTC_VERSION bigint NOT NULL DEFAULT 1,
+    CSTC_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (CSTC_ID)
+);

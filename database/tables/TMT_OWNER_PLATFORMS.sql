@@ -1,0 +1,13 @@
+-- TMT_OWNER_PLATFORMS: maintenance table of ContextMaintenance (004 PrivaTo). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TMT_OWNER_PLATFORMS (
+    OPL_ID bigint NOT NULL,
+    OPL_OWNER_ID bigint NOT NULL,
+    OPL_PLATFORM_ID bigint NOT NULL,
+    OPL_CREATED_BY varchar(50),
+    OPL_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    OPL_MODIFIED_BY varchar(50),
+    OPL_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    OPL_VERSION bigint NOT NULL DEFAULT 1,
+    OPL_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (OPL_ID)
+);

@@ -1,0 +1,15 @@
+-- TMT_RESTRICTION_SORTCRITERIA: maintenance table of ContextMaintenance (004 PrivaTo). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TMT_RESTRICTION_SORTCRITERIA (
+    RSC_ID bigint NOT NULL,
+    RSC_RULE_ID bigint NOT NULL,
+    RSC_ATTRIBUTE_ID bigint NOT NULL,
+    RSC_ORDEN bigint NOT NULL,
+    RSC_CREATED_BY varchar(50),
+    RSC_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    RSC_MODIFIED_BY varchar(50),
+    RSC_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    RSC_VERSION bigint NOT NULL DEFAULT 1,
+    RSC_DELETED varchar(1) DEFAULT 'N',
+    RSC_SORT_TYPE varchar(200),
+    PRIMARY KEY (RSC_ID)
+);

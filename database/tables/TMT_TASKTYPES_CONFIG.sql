@@ -1,0 +1,15 @@
+-- TMT_TASKTYPES_CONFIG: maintenance table of ContextMaintenance (004 PrivaTo). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+CREATE TABLE TMT_TASKTYPES_CONFIG (
+    TTC_ID bigint NOT NULL,
+    TTC_TASKTYPE_ID bigint NOT NULL,
+    TTC_OWNER_ID bigint NOT NULL,
+    TTC_DEPOT_ID bigint NOT NULL,
+    TTC_TASKS_QTY bigint NOT NULL,
+    TTC_CREATED_BY varchar(50),
+    TTC_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    TTC_MODIFIED_BY varchar(50),
+    TTC_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    TTC_VERSION bigint NOT NULL DEFAULT 1,
+    TTC_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (TTC_ID)
+);

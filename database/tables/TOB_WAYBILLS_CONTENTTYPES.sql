@@ -1,0 +1,8 @@
+-- TOB_WAYBILLS_CONTENTTYPES: what a waybill carries; WCT_CODE is the courier's code.
+CREATE TABLE TOB_WAYBILLS_CONTENTTYPES (
+    WCT_ID bigint NOT NULL AUTO_INCREMENT,
+    WCT_CODE varchar(20) NOT NULL,
+    WCT_NAME varchar(100) NOT NULL,
+    WCT_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (WCT_ID)
+);

@@ -1,0 +1,22 @@
+-- TOB_WAYBILLS_LINES: the packages of a waybill: case, size, volume, weight and units. The waybill
+-- editor keeps the waybill's id in WAL_WAYPACKINGSLIP_ID. Oracle NUMBER as bigint/decimal.
+CREATE TABLE TOB_WAYBILLS_LINES (
+    WAL_ID bigint NOT NULL,
+    WAL_WAYPACKINGSLIP_ID bigint NOT NULL,
+    WAL_CASE_ID bigint,
+    WAL_LPN_ID bigint,
+    WAL_WIDTH decimal(18,4) NOT NULL DEFAULT 0,
+    WAL_HEIGHT decimal(18,4) NOT NULL DEFAULT 0,
+    WAL_DEPTH decimal(18,4) NOT NULL DEFAULT 0,
+    WAL_VOLUME decimal(18,4) NOT NULL DEFAULT 0,
+    WAL_WEIGHT decimal(18,4) NOT NULL DEFAULT 0,
+    WAL_QTY decimal(18,4) NOT NULL DEFAULT 0,
+    WAL_CREATED_BY varchar(50),
+    WAL_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    WAL_MODIFIED_BY varchar(50),
+    WAL_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    WAL_VERSION bigint NOT NULL DEFAULT 1,
+    WAL_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (WAL_ID),
+    KEY IX_TOB_WAYBILLS_LINES_WAYBILL (WAL_WAYPACKINGSLIP_ID)
+);

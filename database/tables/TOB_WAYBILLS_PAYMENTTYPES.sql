@@ -1,0 +1,8 @@
+-- TOB_WAYBILLS_PAYMENTTYPES: how a waybill is paid; PAY_CODE is the courier's code.
+CREATE TABLE TOB_WAYBILLS_PAYMENTTYPES (
+    PAY_ID bigint NOT NULL AUTO_INCREMENT,
+    PAY_CODE varchar(20) NOT NULL,
+    PAY_NAME varchar(100) NOT NULL,
+    PAY_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (PAY_ID)
+);

@@ -1,0 +1,17 @@
+-- TRP_CONNECTION_LOGS: log-ins ('I'), log-outs ('O') and refused log-ins ('U') of the desktop program (003 SWMain).
+CREATE TABLE TRP_CONNECTION_LOGS (
+    LOG_ID bigint NOT NULL AUTO_INCREMENT,
+    LOG_USER_NAME varchar(50),
+    LOG_TERMINAL_UID varchar(200),
+    LOG_DATE datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    LOG_OWNER_ID bigint NOT NULL,
+    LOG_DEPOT_ID bigint NOT NULL,
+    LOG_LOG_TYPE varchar(1),
+    LOG_CREATED_BY varchar(50),
+    LOG_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    LOG_VERSION smallint NOT NULL DEFAULT 1,
+    LOG_DELETED varchar(1) DEFAULT 'N',
+    LOG_APP_VERSION varchar(50),
+    PRIMARY KEY (LOG_ID),
+    KEY IX_TRP_CONNECTION_LOGS_USER (LOG_USER_NAME, LOG_OWNER_ID, LOG_DEPOT_ID)
+);

@@ -1,0 +1,3 @@
+-- TMT_STORES_VL: the stores not deleted, for combo boxes.
+CREATE VIEW TMT_STORES_VL AS
+SELECT STR_ID, STR_NAME FROM TMT_STORES WHERE STR_DELETED = 'N';

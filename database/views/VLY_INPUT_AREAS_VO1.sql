@@ -1,0 +1,19 @@
+-- VLY_INPUT_AREAS_VO1: view of ContextMaintenance (004 PrivaTo): TLY_INPUT_AREAS with the names of what it refers to.
+CREATE OR REPLACE VIEW VLY_INPUT_AREAS_VO1 AS
+SELECT a0.INA_ID,
+       a0.INA_NAME,
+       a0.INA_SECTION_ID,
+       a0.INA_STATE,
+       a0.INA_DELETED,
+       a1.SEC_CODE,
+       a1.SEC_DESCRIPTION,
+       a1.SEC_STATE,
+       a1.SEC_DELETED,
+       a2.DPT_ID,
+       a2.DPT_NAME,
+       a2.DPT_STATE,
+       a2.DPT_DELETED
+FROM TLY_INPUT_AREAS a0
+LEFT JOIN TLY_SECTIONS a1 ON a1.SEC_ID = a0.INA_SECTION_ID
+LEFT JOIN TMT_DEPOTS a2 ON a2.DPT_ID = a1.SEC_DEPOT_ID
+ WHERE a0.INA_DELETED = 'N';

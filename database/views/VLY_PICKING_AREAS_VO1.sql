@@ -1,0 +1,11 @@
+-- VLY_PICKING_AREAS_VO1: view of ContextMaintenance (004 PrivaTo): TLY_PICKING_AREAS with the names of what it refers to.
+CREATE OR REPLACE VIEW VLY_PICKING_AREAS_VO1 AS
+SELECT a0.PKA_ID,
+       a0.PKA_CODE,
+       a0.PKA_NAME,
+       a0.PKA_SECTION_ID,
+       a0.PKA_SECOND_ROUND,
+       a0.PKA_STATE,
+       NULL AS PKA_DEPOT_ID
+FROM TLY_PICKING_AREAS a0
+ WHERE a0.PKA_DELETED = 'N';

@@ -1,0 +1,15 @@
+-- VLY_PLATFORMS_AREAS_VO1: view of ContextMaintenance (004 PrivaTo): TLY_PLATFORMS_AREAS with the names of what it refers to.
+CREATE OR REPLACE VIEW VLY_PLATFORMS_AREAS_VO1 AS
+SELECT a0.PTA_ID,
+       a0.PTA_CODE,
+       a0.PTA_DESCRIPTION,
+       a0.PTA_DEPOT_ID,
+       a0.PTA_STATE,
+       a0.PTA_DELETED,
+       a1.DPT_CODE,
+       a1.DPT_NAME,
+       a1.DPT_STATE,
+       a1.DPT_DELETED
+FROM TLY_PLATFORMS_AREAS a0
+LEFT JOIN TMT_DEPOTS a1 ON a1.DPT_ID = a0.PTA_DEPOT_ID
+ WHERE a0.PTA_DELETED = 'N';

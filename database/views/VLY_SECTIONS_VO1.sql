@@ -1,0 +1,13 @@
+-- VLY_SECTIONS_VO1: view of ContextMaintenance (004 PrivaTo): TLY_SECTIONS with the names of what it refers to.
+CREATE OR REPLACE VIEW VLY_SECTIONS_VO1 AS
+SELECT a0.SEC_ID,
+       a0.SEC_CODE,
+       a0.SEC_DESCRIPTION,
+       a0.SEC_DEPOT_ID,
+       a0.SEC_TYPE,
+       a0.SEC_ORDER,
+       a0.SEC_STATE,
+       a1.DPT_NAME
+FROM TLY_SECTIONS a0
+LEFT JOIN TMT_DEPOTS a1 ON a1.DPT_ID = a0.SEC_DEPOT_ID
+ WHERE a0.SEC_DELETED = 'N';

@@ -1,0 +1,17 @@
+-- VMT_CITIES_VO1: view of ContextMaintenance (004 PrivaTo): TMT_CITIES with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_CITIES_VO1 AS
+SELECT a0.CIT_ID,
+       a0.CIT_CODE,
+       a0.CIT_NAME,
+       a0.CIT_ZIP_CODE,
+       a0.CIT_STATE,
+       a0.CIT_DEP_ID,
+       a1.DEP_NAME,
+       a1.DEP_STATE,
+       a2.COU_ID,
+       a2.COU_NAME,
+       a2.COU_STATE
+FROM TMT_CITIES a0
+LEFT JOIN TMT_DEPARTMENTS a1 ON a1.DEP_ID = a0.CIT_DEP_ID
+LEFT JOIN TMT_COUNTRIES a2 ON a2.COU_ID = a1.DEP_COUNTRY_ID
+ WHERE a0.CIT_DELETED = 'N';

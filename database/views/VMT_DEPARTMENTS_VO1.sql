@@ -1,0 +1,12 @@
+-- VMT_DEPARTMENTS_VO1: view of ContextMaintenance (004 PrivaTo): TMT_DEPARTMENTS with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_DEPARTMENTS_VO1 AS
+SELECT a0.DEP_ID,
+       a0.DEP_CODE,
+       a0.DEP_NAME,
+       a0.DEP_STATE,
+       a0.DEP_COUNTRY_ID,
+       a1.COU_NAME,
+       a1.COU_STATE
+FROM TMT_DEPARTMENTS a0
+LEFT JOIN TMT_COUNTRIES a1 ON a1.COU_ID = a0.DEP_COUNTRY_ID
+ WHERE a0.DEP_DELETED = 'N';

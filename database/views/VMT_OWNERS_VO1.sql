@@ -1,0 +1,30 @@
+-- VMT_OWNERS_VO1: view of ContextMaintenance (004 PrivaTo): TMT_OWNERS with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_OWNERS_VO1 AS
+SELECT a1.CIT_CODE,
+       a1.CIT_NAME,
+       a1.CIT_STATE,
+       (SELECT COUNT(*) FROM TMT_OWNER_DEPOTS d WHERE d.ODP_OWNER_ID = a0.OWN_ID AND d.ODP_DELETED = 'N') AS COUNT_DEPOTS,
+       a3.COU_CODE,
+       a3.COU_ID,
+       a3.COU_NAME,
+       a3.COU_STATE,
+       a2.DEP_CODE,
+       a2.DEP_ID,
+       a2.DEP_NAME,
+       a2.DEP_STATE,
+       a0.OWN_ADDRESS,
+       a0.OWN_CITY_ID,
+       a0.OWN_CONTACT,
+       a0.OWN_EMAIL,
+       a0.OWN_ID,
+       a0.OWN_NAME,
+       a0.OWN_PCL,
+       a0.OWN_PHONE1,
+       a0.OWN_PHONE2,
+       a0.OWN_STATE,
+       a0.OWN_UID
+FROM TMT_OWNERS a0
+LEFT JOIN TMT_CITIES a1 ON a1.CIT_ID = a0.OWN_CITY_ID
+LEFT JOIN TMT_DEPARTMENTS a2 ON a2.DEP_ID = a1.CIT_DEP_ID
+LEFT JOIN TMT_COUNTRIES a3 ON a3.COU_ID = a2.DEP_COUNTRY_ID
+ WHERE a0.OWN_DELETED = 'N';

@@ -1,0 +1,14 @@
+-- VMT_PRINTERS_VO1: view of ContextMaintenance (004 PrivaTo): TMT_PRINTERS with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_PRINTERS_VO1 AS
+SELECT a0.PRT_ID,
+       a0.PRT_NAME,
+       a0.PRT_DESCRIPTION,
+       a0.PRT_PORT,
+       a0.PRT_PLANT_ID,
+       a0.PRT_DELETED,
+       a1.PLT_STATE,
+       a1.PLT_NAME,
+       a1.PLT_DELETED
+FROM TMT_PRINTERS a0
+LEFT JOIN TMT_PLANTS a1 ON a1.PLT_ID = a0.PRT_PLANT_ID
+ WHERE a0.PRT_DELETED = 'N';

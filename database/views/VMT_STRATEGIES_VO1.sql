@@ -1,0 +1,27 @@
+-- VMT_STRATEGIES_VO1: view of ContextMaintenance (004 PrivaTo): TMT_STRATEGIES with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_STRATEGIES_VO1 AS
+SELECT a0.STR_ID,
+       a0.STR_NAME,
+       a0.STR_DESCRIPTION,
+       a0.STR_OWNER_ID,
+       a0.STR_DEPOT_ID,
+       a0.STR_TASK_TYPE_ID,
+       a0.STR_STATE,
+       a0.STR_DELETED,
+       a3.TTT_CODE,
+       a3.TTT_NAME,
+       a3.TTT_STATE,
+       a3.TTT_DELETED,
+       a1.OWN_ID,
+       a1.OWN_NAME,
+       a1.OWN_STATE,
+       a1.OWN_DELETED,
+       a2.DPT_CODE,
+       a2.DPT_NAME,
+       a2.DPT_STATE,
+       a2.DPT_DELETED
+FROM TMT_STRATEGIES a0
+LEFT JOIN TMT_OWNERS a1 ON a1.OWN_ID = a0.STR_OWNER_ID
+LEFT JOIN TMT_DEPOTS a2 ON a2.DPT_ID = a0.STR_DEPOT_ID
+LEFT JOIN TMT_TASK_TYPES a3 ON a3.TTT_ID = a0.STR_TASK_TYPE_ID
+ WHERE a0.STR_DELETED = 'N';

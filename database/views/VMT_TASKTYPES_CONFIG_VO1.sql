@@ -1,0 +1,31 @@
+-- VMT_TASKTYPES_CONFIG_VO1: view of ContextMaintenance (004 PrivaTo): TMT_TASKTYPES_CONFIG with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_TASKTYPES_CONFIG_VO1 AS
+SELECT a0.TTC_ID,
+       a0.TTC_TASKTYPE_ID,
+       a0.TTC_OWNER_ID,
+       a0.TTC_DEPOT_ID,
+       a0.TTC_TASKS_QTY,
+       a0.TTC_CREATED_BY,
+       a0.TTC_CREATED_ON,
+       a0.TTC_MODIFIED_BY,
+       a0.TTC_VERSION,
+       a0.TTC_DELETED,
+       a2.OWN_UID,
+       a2.OWN_NAME,
+       a2.OWN_STATE,
+       a2.OWN_DELETED,
+       a2.OWN_PCL,
+       a3.DPT_ID,
+       a3.DPT_CODE,
+       a3.DPT_NAME,
+       a3.DPT_STATE,
+       a3.DPT_DELETED,
+       a1.TTT_CODE,
+       a1.TTT_NAME,
+       a1.TTT_STATE,
+       a1.TTT_DELETED
+FROM TMT_TASKTYPES_CONFIG a0
+LEFT JOIN TMT_TASK_TYPES a1 ON a1.TTT_ID = a0.TTC_TASKTYPE_ID
+LEFT JOIN TMT_OWNERS a2 ON a2.OWN_ID = a0.TTC_OWNER_ID
+LEFT JOIN TMT_DEPOTS a3 ON a3.DPT_ID = a0.TTC_DEPOT_ID
+ WHERE a0.TTC_DELETED = 'N';

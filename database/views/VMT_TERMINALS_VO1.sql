@@ -1,0 +1,21 @@
+-- VMT_TERMINALS_VO1: view of ContextMaintenance (004 PrivaTo): TMT_TERMINALS with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_TERMINALS_VO1 AS
+SELECT a0.TER_ID,
+       a0.TER_NAME,
+       a0.TER_UID,
+       a0.TER_IPADDRESS,
+       a0.TER_TYPE_ID,
+       a0.TER_PLANT_ID,
+       a0.TER_DELETED,
+       a1.TTT_CODE,
+       a1.TTT_NAME,
+       a1.TTT_STATE,
+       a1.TTT_DELETED,
+       a2.PLT_CODE,
+       a2.PLT_NAME,
+       a2.PLT_STATE,
+       a2.PLT_DELETED
+FROM TMT_TERMINALS a0
+LEFT JOIN TMT_TASK_TYPES a1 ON a1.TTT_ID = a0.TER_TYPE_ID
+LEFT JOIN TMT_PLANTS a2 ON a2.PLT_ID = a0.TER_PLANT_ID
+ WHERE a0.TER_DELETED = 'N';

@@ -1,0 +1,43 @@
+-- VMT_TRAFFIC_CONTROL_VO1: view of ContextMaintenance (004 PrivaTo): TMT_TRAFFIC_CONTROL with the names of what it refers to.
+CREATE OR REPLACE VIEW VMT_TRAFFIC_CONTROL_VO1 AS
+SELECT a0.TTC_ID,
+       a0.TTC_CARRIER_ID,
+       a0.TTC_TRUCKER_ID,
+       a0.TTC_PLANT_ID,
+       a0.TTC_PLATE,
+       a0.TTC_DATE,
+       a0.TTC_CHECK_IN,
+       a0.TTC_CHECK_OUT,
+       a0.TTC_VERSION,
+       a0.TTC_STATE,
+       a0.TTC_DELETED,
+       a0.TTC_TRAILER_PLATE,
+       a0.TTC_CONTAINER,
+       a1.CRR_UID,
+       a1.CRR_NAME,
+       a1.CRR_STATE,
+       a1.CRR_DELETED,
+       a2.TRK_UID,
+       a2.TRK_NAME,
+       a2.TRK_STATE,
+       a2.TRK_DELETED,
+       a3.PLT_ID,
+       a3.PLT_CODE,
+       a3.PLT_NAME,
+       a3.PLT_STATE,
+       a3.PLT_DELETED,
+       a1.CRR_OWNER_ID,
+       a5.OWN_NAME,
+       a5.OWN_DELETED,
+       a5.OWN_UID,
+       a5.OWN_PCL,
+       a5.OWN_ADDRESS,
+       a4.VHT_ID,
+       a4.VHT_NAME
+FROM TMT_TRAFFIC_CONTROL a0
+LEFT JOIN TMT_CARRIERS a1 ON a1.CRR_ID = a0.TTC_CARRIER_ID
+LEFT JOIN TMT_TRUCKERS a2 ON a2.TRK_ID = a0.TTC_TRUCKER_ID
+LEFT JOIN TMT_PLANTS a3 ON a3.PLT_ID = a0.TTC_PLANT_ID
+LEFT JOIN TMT_VEHICLE_TYPES a4 ON a4.VHT_ID = a0.TTC_VEHICLE_TYPE_ID
+LEFT JOIN TMT_OWNERS a5 ON a5.OWN_ID = a1.CRR_OWNER_ID
+ WHERE a0.TTC_DELETED = 'N';

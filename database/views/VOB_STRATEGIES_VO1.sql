@@ -1,0 +1,6 @@
+-- VOB_STRATEGIES_VO1: view of ContextMaintenance (004 PrivaTo): TMT_STRATEGIES with the names of what it refers to.
+CREATE OR REPLACE VIEW VOB_STRATEGIES_VO1 AS
+SELECT a0.STR_ID,
+       a0.STR_NAME
+FROM TMT_STRATEGIES a0
+ WHERE a0.STR_DELETED = 'N';

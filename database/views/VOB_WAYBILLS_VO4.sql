@@ -1,0 +1,13 @@
+-- VOB_WAYBILLS_VO4: the CabasNet file, one line per item a waybill's packages hold: waybill uid
+-- (owner uid and waybill id), SKU and units, separated by commas.
+CREATE VIEW VOB_WAYBILLS_VO4 AS
+SELECT CONCAT(o.OWN_UID, w.WAY_ID) AS WAY_UID, w.WAY_ID, i.MAI_SKU,
+       CONCAT_WS(',', CONCAT(o.OWN_UID, w.WAY_ID), COALESCE(w.WAY_SERIAL, ''), i.MAI_SKU,
+                 CAST(SUM(li.LPI_QTY) AS DECIMAL(18,2))) AS LINE
+FROM TOB_WAYBILLS w
+JOIN TMT_OWNERS o ON o.OWN_ID = w.WAY_OWNER_ID
+JOIN TOB_WAYBILLS_LINES l ON l.WAL_WAYPACKINGSLIP_ID = w.WAY_ID AND l.WAL_DELETED = 'N'
+JOIN TIN_LPNITEMS li ON li.LPI_LPN_ID = l.WAL_LPN_ID AND li.LPI_DELETED = 'N'
+JOIN TMT_ITEMS i ON i.MAI_ID = li.LPI_ITEM_ID
+WHERE w.WAY_DELETED = 'N'
+GROUP BY o.OWN_UID, w.WAY_ID, w.WAY_SERIAL, i.MAI_SKU;

@@ -1,0 +1,305 @@
+Imports System.Threading
+Imports System.Windows.Forms
+Imports TorreVo
+
+''' <summary>
+''' A form that uses the grid as the program's query forms do: it implements CCLIDatagridControl,
+''' defines the columns, and answers CCLConsultarDatos by loading the page, size and order the grid
+''' asks for from its 120 rows.
+''' </summary>
+Public Class GrillaPruebaForm
+    Inherits Form
+    Implements CCLIDatagridControl
+
+    Public Class Articulo
+        Public Property Id As Long
+        Public Property Nombre As String
+        Public Property Grupo As String
+        Public Property Cantidad As Decimal
+    End Class
+
+    Public WithEvents Grilla As New CCLDatagridControl With {.Dock = DockStyle.Fill}
+    Public ReadOnly Tabla As New DataTable
+    Public UsarLista As Boolean
+    Public Cargas As Integer
+    Public ReadOnly Eventos As New List(Of String)
+
+    Public Sub New()
+        Me.Size = New Drawing.Size(900, 500)
+        Me.Controls.Add(Grilla)
+        Tabla.Columns.Add("Id", GetType(Long))
+        Tabla.Columns.Add("Nombre", GetType(String))
+        Tabla.Columns.Add("Grupo", GetType(String))
+        Tabla.Columns.Add("Cantidad", GetType(Decimal))
+        For i As Integer = 1 To 120
+            Tabla.Rows.Add(i, "Nombre " & i, "G" & (i Mod 3), i * 1.5D)
+        Next
+    End Sub
+
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        MyBase.OnLoad(e)
+        LoadColumnas()
+        LoadDetalleColumnasTipoComboBox()
+        LoadBotonesPersonalizados()
+        LoadDatos(True)
+    End Sub
+
+    Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
+        Grilla.AgregarColumnas("Id", "Código", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.Entero, True, True, False, TorreVo.Controls.TipoOrden.Ascendente, False, True)
+        Grilla.AgregarColumnas("Nombre", "Nombre", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, False, True, False, TorreVo.Controls.TipoOrden.Ascendente, True, True)
+        Grilla.AgregarColumnas("Grupo", "Grupo", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.Texto, False, True, True, TorreVo.Controls.TipoOrden.NONE, True, True)
+        Grilla.AgregarColumnas("Cantidad", "Cantidad", True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, False, True, True, TorreVo.Controls.TipoOrden.Descendente, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.NoDefinido, "", False, False)
+    End Sub
+
+    Public Sub LoadBotonesPersonalizados() Implements CCLIDatagridControl.LoadBotonesPersonalizados
+    End Sub
+
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
+    End Sub
+
+    Public Sub LoadDatos(Initialize As Boolean) Implements CCLIDatagridControl.LoadDatos
+        Dim Inicio As Long = Grilla.CCLPaginacionRegistroInicial(Initialize)
+        Dim Cantidad As Long = Grilla.CCLPaginacionCantidadRegistros
+        Dim Ordenadas As DataTable = New DataView(Tabla, "", Grilla.CCLOrdenamiento("Id Asc"), DataViewRowState.CurrentRows).ToTable()
+        Dim Pagina As DataTable = Ordenadas.Clone()
+        For i As Long = Inicio To Math.Min(Inicio + Cantidad, Ordenadas.Rows.Count) - 1
+            Pagina.ImportRow(Ordenadas.Rows(CInt(i)))
+        Next
+        If UsarLista Then
+            Dim Lista As New List(Of Articulo)
+            For Each Fila As DataRow In Pagina.Rows
+                Lista.Add(New Articulo With {.Id = Fila("Id"), .Nombre = Fila("Nombre"), .Grupo = Fila("Grupo"), .Cantidad = Fila("Cantidad")})
+            Next
+            Grilla.DataSource(Of Articulo)(Lista, Tabla.Rows.Count)
+        Else
+            Grilla.DataSource(Pagina, Tabla.Rows.Count)
+        End If
+    End Sub
+
+    Private Sub Grilla_CCLConsultarDatos(dtgControl As CCLDatagridControl) Handles Grilla.CCLConsultarDatos
+        LoadDatos(False)
+    End Sub
+
+    Private Sub Grilla_CCLBackgroundWorkerRunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Grilla.CCLBackgroundWorkerRunWorkerCompleted
+        Cargas += 1
+    End Sub
+
+    Private Sub Grilla_CCLAbrirFormularioDeAdicion() Handles Grilla.CCLAbrirFormularioDeAdicion
+        Eventos.Add("Adicion")
+    End Sub
+
+    Private Sub Grilla_CCLAbrirFormularioDeEdicion(Row As DataRow, CurrentCell As DataGridViewCell) Handles Grilla.CCLAbrirFormularioDeEdicion
+        Eventos.Add("Edicion " & Row("Id").ToString)
+    End Sub
+
+    Private Sub Grilla_CCLEliminarFila(Row As DataRow, CurrentCell As DataGridViewCell) Handles Grilla.CCLEliminarFila
+        Eventos.Add("Eliminar " & Row("Id").ToString)
+    End Sub
+End Class
+
+Public Class CCLDatagridControlTests
+
+    ''' <summary>Pumps the form's messages until Condicion holds (the grid loads in a background worker).</summary>
+    Private Shared Sub Esperar(Condicion As Func(Of Boolean), Optional Milisegundos As Integer = 15000)
+        Dim Limite As DateTime = DateTime.Now.AddMilliseconds(Milisegundos)
+        While Not Condicion()
+            If DateTime.Now > Limite Then Throw New TimeoutException("La grilla no terminó a tiempo")
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    Private Shared Function Abrir(Optional Preparar As Action(Of GrillaPruebaForm) = Nothing) As GrillaPruebaForm
+        Dim f As New GrillaPruebaForm
+        If Preparar IsNot Nothing Then Preparar(f)
+        f.Show()
+        Esperar(Function() f.Cargas >= 1)
+        Return f
+    End Function
+
+    ''' <summary>Clicks a toolbar button and waits for the page the host loads in answer.</summary>
+    Private Shared Sub Pulsar(f As GrillaPruebaForm, Boton As String)
+        Dim Cargas As Integer = f.Cargas
+        f.Grilla.CCLToolBarr.Items(Boton).PerformClick()
+        Esperar(Function() f.Cargas > Cargas)
+    End Sub
+
+    Private Shared Function Celda(f As GrillaPruebaForm, Fila As Integer, Columna As String) As Object
+        Return f.Grilla.CCLDataGridView.Rows(Fila).Cells(Columna).Value
+    End Function
+
+    ''' <summary>Runs Accion with a modal dialog up: every tick hands the open forms to Atender until it answers True.</summary>
+    Private Shared Sub ConDialogo(Atender As Func(Of Form, Boolean), Accion As Action)
+        Dim Temporizador As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Temporizador.Tick, Sub()
+                                          For Each Abierto As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                              If Atender(Abierto) Then Return
+                                          Next
+                                      End Sub
+        Temporizador.Start()
+        Try
+            Accion()
+        Finally
+            Temporizador.Stop()
+        End Try
+    End Sub
+
+    Private Shared Function Buscar(Of T As Control)(Padre As Control, Optional Texto As String = Nothing) As T
+        For Each Hijo As Control In Padre.Controls
+            If TypeOf Hijo Is T AndAlso (Texto Is Nothing OrElse Hijo.Text = Texto) Then Return CType(Hijo, T)
+            Dim Encontrado As T = Buscar(Of T)(Hijo, Texto)
+            If Encontrado IsNot Nothing Then Return Encontrado
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Clicks a column header of the grid, which opens its sort and filter dialog.</summary>
+    Private Shared Sub ClicEnEncabezado(f As GrillaPruebaForm, Columna As String)
+        Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+        Dim Args As New DataGridViewCellMouseEventArgs(Grilla.Columns(Columna).Index, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grilla, New Object() {Args})
+    End Sub
+
+    <Fact>
+    Public Sub CargaDesdeDataTableYPaginaConLosBotones()
+        Using f As GrillaPruebaForm = Abrir()
+            Assert.Equal(50, f.Grilla.CCLDataGridView.Rows.Count)
+            Assert.Equal(1L, Celda(f, 0, "Id"))
+            Assert.Equal("Código", f.Grilla.CCLDataGridView.Columns("Id").HeaderText)
+
+            Pulsar(f, "btnMoverSiguienteItem")
+            Assert.Equal(50L, f.Grilla.CCLPaginacionRegistroInicial)
+            Assert.Equal(51L, Celda(f, 0, "Id"))
+            Assert.Equal("51 al 100", f.Grilla.CCLToolBarr.Items("txtPaginacion").Text)
+
+            Pulsar(f, "btnMoverUltimoItem")
+            Assert.Equal(71L, Celda(f, 0, "Id"))
+            Assert.Equal(120L, Celda(f, f.Grilla.CCLDataGridView.Rows.Count - 1, "Id"))
+
+            Pulsar(f, "btnMoverItemPrevio")
+            Assert.Equal(21L, Celda(f, 0, "Id"))
+            Pulsar(f, "btnMoverPrimerItem")
+            Assert.Equal(1L, Celda(f, 0, "Id"))
+
+            f.Grilla.PaginacionPorDefecto(CCLDatagridControl.TipoPaginacion.Todos)
+            Pulsar(f, "btnActualizar")
+            Assert.Equal(120, f.Grilla.CCLDataGridView.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CargaDesdeUnaListaDeObjetos()
+        Using f As GrillaPruebaForm = Abrir(Sub(x) x.UsarLista = True)
+            Assert.Equal(50, f.Grilla.CCLDataGridView.Rows.Count)
+            Assert.Equal("Nombre 2", Celda(f, 1, "Nombre"))
+            Assert.Equal(4.5D, Celda(f, 2, "Cantidad"))
+            Assert.Equal(50, f.Grilla.CCLDatos.Datos.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrdenaDesdeElEncabezadoDeLaColumna()
+        Using f As GrillaPruebaForm = Abrir()
+            Dim Cargas As Integer = f.Cargas
+            ConDialogo(Function(d)
+                           Dim Boton As Button = If(TypeOf d Is BRIVIVIADatagridControlFiltrosEnColumnasDialog, Buscar(Of Button)(d, "Ordenar de Z a A"), Nothing)
+                           If Boton Is Nothing Then Return False
+                           Boton.PerformClick()
+                           Return True
+                       End Function, Sub() ClicEnEncabezado(f, "Cantidad"))
+            Esperar(Function() f.Cargas > Cargas)
+
+            Assert.Equal("Cantidad Desc", f.Grilla.CCLOrdenamiento("Id Asc"))
+            Assert.Equal(120L, Celda(f, 0, "Id"))
+            Assert.Equal(71L, Celda(f, 49, "Id"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FiltraPorLosValoresMarcadosYBorraElFiltro()
+        Using f As GrillaPruebaForm = Abrir()
+            ConDialogo(Function(d)
+                           Dim Valores As CheckedListBox = If(TypeOf d Is BRIVIVIADatagridControlFiltrosEnColumnasDialog, Buscar(Of CheckedListBox)(d), Nothing)
+                           If Valores Is Nothing Then Return False
+                           For i As Integer = 0 To Valores.Items.Count - 1
+                               Valores.SetItemChecked(i, Valores.Items(i).ToString = "G1")
+                           Next
+                           Buscar(Of Button)(d, "Aceptar").PerformClick()
+                           Return True
+                       End Function, Sub() ClicEnEncabezado(f, "Grupo"))
+
+            Assert.Equal(17, f.Grilla.BindingSource.Count)
+            Assert.All(f.Grilla.BindingSource.List.Cast(Of DataRowView), Sub(v) Assert.Equal("G1", v("Grupo")))
+            Assert.Equal("([Grupo] = 'G1')", f.Grilla.Filtro)
+            Assert.Equal(TorreVo.Controls.BRIVIVIATipoEventoEnColumna.Filtro, f.Grilla.CCLDataGridView.Columns("Grupo").Tag)
+
+            f.Grilla.BorrarFiltros()
+            Assert.Equal(50, f.Grilla.BindingSource.Count)
+            Assert.Equal(0, f.Grilla.CCLDatos.filtro.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AgrupaPorColumnaConTotalesPorGrupo()
+        Using f As GrillaPruebaForm = Abrir(Sub(x) x.Grilla.CCLLayoutType = New DatagridControlCCLLayoutType(TorreVo.Controls.CCLLayoutType.ListView, "Grupo", {"Cantidad"}))
+            Assert.True(f.Grilla.DatosAgrupados())
+            Dim Lista As ListView = Buscar(Of ListView)(f.Grilla)
+            Assert.Equal({"Grupo: G0", "Grupo: G1", "Grupo: G2"}, Lista.Groups.Cast(Of ListViewGroup).Select(Function(g) g.Header).OrderBy(Function(h) h).ToArray())
+
+            ' The first page holds ids 1 to 50: group G1 has 1, 4, ..., 49.
+            Dim Grupo As ListViewGroup = Lista.Groups.Cast(Of ListViewGroup).Single(Function(g) g.Header = "Grupo: G1")
+            Dim Total As ListViewItem = Grupo.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Total: Grupo: G1")
+            Dim Esperado As Decimal = Enumerable.Range(0, 17).Sum(Function(k) (1 + 3 * k) * 1.5D)
+            Assert.Equal(Esperado, CDec(Total.SubItems(Lista.Columns("Cantidad").Index).Text))
+            Assert.Contains(Grupo.Items.Cast(Of ListViewItem), Function(i) i.Text = "Total: 17")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExportaLasFilasACsv()
+        Dim Archivo As String = Path.Combine(Path.GetTempPath(), "grilla_" & Guid.NewGuid().ToString("N") & ".csv")
+        Using f As GrillaPruebaForm = Abrir()
+            ConDialogo(Function(d)
+                           If d.Text = "Save As" OrElse d.Text = "Guardar como" Then
+                               Dim Combos As List(Of ComboBox) = d.Controls.OfType(Of ComboBox).ToList()
+                               Dim Tipo As ComboBox = Combos.Single(Function(c) c.Items.Count = 3)
+                               Tipo.SelectedIndex = 2
+                               Combos.Single(Function(c) c IsNot Tipo).Text = Archivo
+                               d.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save" OrElse b.Text = "Guardar").PerformClick()
+                               Return True
+                           End If
+                           If d.GetType().Name = "MessageBoxForm" Then d.Close() : Return True
+                           Return False
+                       End Function, Sub()
+                                         f.Grilla.CCLToolBarr.Items("btnExportar").PerformClick()
+                                         Esperar(Function() File.Exists(Archivo) AndAlso Not Application.OpenForms.OfType(Of BRIVIVIADatagridControlExportarDatosDialog).Any())
+                                     End Sub)
+        End Using
+        Dim Lineas As String() = File.ReadAllLines(Archivo)
+        File.Delete(Archivo)
+        Assert.Equal(51, Lineas.Length)
+        Assert.Equal("Id|Nombre|Grupo|Cantidad", Lineas(0))
+        Assert.Equal("1|Nombre 1|G1|1.5", Lineas(1))
+    End Sub
+
+    <Fact>
+    Public Sub AgregarEditarYEliminarAvisanAlFormulario()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.Grilla.CCLTipoDeAdicion = CCLDatagridControl.TipoAdicion.FormularioExterno
+                                                x.Grilla.CCLTipoDeEdicion = CCLDatagridControl.TipoEdicion.Formulario
+                                            End Sub)
+            f.Grilla.BindingSource.Position = 2
+            f.Grilla.CCLDataGridView.CurrentCell = f.Grilla.CCLDataGridView.Rows(2).Cells("Nombre")
+            f.Grilla.CCLBotonAgregar.PerformClick()
+            f.Grilla.CCLBotonEditar.PerformClick()
+            f.Grilla.CCLBotonEliminar.PerformClick()
+            Assert.Equal({"Adicion", "Edicion 3", "Eliminar 3"}, f.Eventos.ToArray())
+
+            f.Eventos.Clear()
+            f.Grilla.CCLTipoDeEdicion = CCLDatagridControl.TipoEdicion.NoEditable
+            f.Grilla.CCLBotonEditar.PerformClick()
+            Assert.Empty(f.Eventos)
+        End Using
+    End Sub
+
+End Class

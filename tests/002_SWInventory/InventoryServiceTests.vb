@@ -1,0 +1,167 @@
+Imports FensaLia
+Imports SWInventory
+
+''' <summary>002's services on ContextInventory, on the MariaDB database of database/create.sh (seed
+''' 040_inventory.sql: owner 1, depot 1, LPN0001 with SKU-1001 (line 1) and SKU-1002 (line 2), LPN0002).</summary>
+Public Class InventoryServiceTests
+
+    Private ReadOnly Service As IServiceInventory = New ServiceInventory
+
+    Private Function NewLpn(Type As String) As VIN_LPNS_VO6
+        Return Service.VinLpnsVo6GetByKey(CLng(Service.TinLpnsGenerate(1, 1, Type, 1, "admin")))
+    End Function
+
+    Private Function Line(LpnCode As String, Sku As String) As VIN_LPNITEMS_VO4
+        Return Service.VinLpnItemsVo4ListByLpnCode(LpnCode).SingleOrDefault(Function(o) o.MAI_SKU = Sku)
+    End Function
+
+    <Fact>
+    Public Sub InventoryQueryPagesAndFiltersByNameAndState()
+        Dim Rows = Service.GeneralInventoryGetList(1, 1, 0, 50, "INVT_NAME Ascending", "ciclico", "PR")
+        Assert.Equal({"CICLICO PASILLO A"}, Rows.Select(Function(o) o.INVT_NAME).ToArray)
+        Assert.Equal(1L, Service.GeneralInventoryCountGetList(1, 1, "ciclico", "PR"))
+        ' All states of depot 1 (depot 2's inventory stays out), second page of one row.
+        Assert.Equal("CICLICO PASILLO B", Service.GeneralInventoryGetList(1, 1, 1, 1, "INVT_NAME Ascending", "", Nothing).Single.INVT_NAME)
+        Assert.Equal(3L, Service.GeneralInventoryCountGetList(1, 1, "", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub GenerateCreatesPregeneratedLpnsOfTheType()
+        Dim Keys = Service.TinLpnsGenerate(1, 1, "CJ", 3, "admin").Split(","c)
+        Assert.Equal(3, Keys.Length)
+        Dim Lpns = Keys.Select(Function(k) Service.VinLpnsVo6GetByKey(CLng(k))).ToList
+        Assert.All(Lpns, Sub(o)
+                             Assert.Equal("CAJA", o.LPT_DESCRIPTION)
+                             Assert.Equal(TinLpnsStates.Pregenerado, o.LPN_STATE)
+                             Assert.StartsWith("CJ", o.LPN_CODE)
+                         End Sub)
+        Assert.Equal(3, Lpns.Select(Function(o) o.LPN_CODE).Distinct.Count)
+    End Sub
+
+    <Theory>
+    <InlineData("CT", 2)>
+    <InlineData("PL", 0)>
+    <InlineData("XX", 1)>
+    Public Sub GenerateRefusesInactiveOrUnknownTypeAndCountBelowOne(Type As String, Qty As Long)
+        Dim Before = Service.VinLpnsVo6GetListEstimatedRowCount(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, False)
+        Dim ex = Assert.ThrowsAny(Of Exception)(Function() Service.TinLpnsGenerate(1, 1, Type, Qty, "admin"))
+        Assert.NotEqual("EXIT_SUCCESS", ex.Message)
+        Assert.Equal(Before, Service.VinLpnsVo6GetListEstimatedRowCount(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, False))
+    End Sub
+
+    <Fact>
+    Public Sub TransferMovesLinesIntoTheDestinationAndBackIntoTheSameLine()
+        Dim Dst = NewLpn("PL")
+        Dim Qty = Line("LPN0001", "SKU-1001").LPI_QTY
+        ' The source grid's rows come from the query text that the procedure returns.
+        Dim Query = Service.TmtInventoryGetLpnitemsQueryString(1, 1, 1, "MAI_SKU Descending", 0, 50, "LPN0001", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+        Dim Rows = Service.TmtInventoryGetQueryResultSet(Query("1")).Rows.Cast(Of DataRow).ToList
+        Assert.Equal(CLng(Query("2")), Rows.Count)
+        Assert.Equal("SKU-1002", Rows.First()("MAI_SKU"))
+
+        Service.TransfersLpnsCreate(1, 1, Rows.Single(Function(r) r("MAI_SKU") = "SKU-1001")("LPI_ID") & ";5.5", Dst.LPN_ID, "admin")
+        Dim Moved = Line(Dst.LPN_CODE, "SKU-1001")
+        Assert.Equal(5.5D, Moved.LPI_QTY)
+        Assert.Equal(Qty - 5.5D, Line("LPN0001", "SKU-1001").LPI_QTY)
+
+        Dim Src = Service.VinLpnsVo6GetByCode(1, 1, "LPN0001")
+        Service.TransfersLpnsCreate(1, 1, Moved.LPI_ID & ";5.5", Src.LPN_ID, "admin")
+        Assert.Equal(Qty, Line("LPN0001", "SKU-1001").LPI_QTY)
+        Assert.Empty(Service.VinLpnItemsVo4ListByLpnCode(Dst.LPN_CODE))
+    End Sub
+
+    <Theory>
+    <InlineData("2;1,1;100000", "disponible")>
+    <InlineData("2;0", "mayor que cero")>
+    <InlineData("2;x", "no válida")>
+    <InlineData("999999;1", "no existe")>
+    Public Sub TransferChecksEveryLineBeforeMovingAny(Data As String, Reason As String)
+        Dim Dst = NewLpn("PL")
+        Dim Qty = Line("LPN0001", "SKU-1002").LPI_QTY
+        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() Service.TransfersLpnsCreate(1, 1, Data, Dst.LPN_ID, "admin"))
+        Assert.Contains(Reason, ex.Message)
+        Assert.Equal(Qty, Line("LPN0001", "SKU-1002").LPI_QTY)
+        Assert.Empty(Service.VinLpnItemsVo4ListByLpnCode(Dst.LPN_CODE))
+    End Sub
+
+    <Fact>
+    Public Sub ItemSearchFiltersBySkuAndTypeAsTheSearchFormAsks()
+        ' The form passes Deleted "N" after the price; it must not land in the DAO's price.
+        Dim Found = Service.TmtItemsGetByFilter(1, 0, 50, "MAI_SKU Ascending", "sku-1", "", 0, 0D, "N", Nothing)
+        Assert.Equal({"SKU-1001", "SKU-1002"}, Found.Select(Function(o) o.MAI_SKU).ToArray)
+        Assert.Equal(2L, Service.TmtItemsGetCountByFilter(1, "sku-1", "", 0, 0D, "N", Nothing))
+        Assert.Equal("SKU-2001", Service.TmtItemsGetByFilter(1, 0, 50, "MAI_SKU Ascending", "", "leche", 2, 0D, "N", Nothing).Single.MAI_SKU)
+        Assert.Empty(Service.TmtItemsGetByFilter(1, 0, 50, "MAI_SKU Ascending", "sku-1", "", 2, 0D, "N", Nothing))
+    End Sub
+
+End Class
+
+''' <summary>002's windows and the label printer, as their callers use them.</summary>
+Public Class InventoryFormsTests
+
+    Private ReadOnly Service As IServiceInventory = New ServiceInventory
+
+    Private Shared Function LoggedIn() As SecurityContext
+        Dim ctx As New SecurityContext
+        ctx.Login("admin", "admin", New TMT_CITIES With {.CIT_ID = 1}, New TMT_PLANTS With {.PLT_ID = 1},
+                  New TMT_DEPOTS With {.DPT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "LOCAL")
+        Return ctx
+    End Function
+
+    <Fact>
+    Public Sub ItemSearchOpenedWithTheOwnerIdReturnsEveryPickedItem()
+        ' As 008's inbound order lines open it: FindTmtItemsForm(ctx, ctx.Owner.OWN_ID).
+        Dim Form As New PriveRel.FindTmtItemsForm(LoggedIn(), 1L)
+        AddHandler Form.Shown, Sub()
+                                   Dim Wait = Stopwatch.StartNew
+                                   While Not Form.BtnSearch.Enabled AndAlso Wait.ElapsedMilliseconds < 20000
+                                       Application.DoEvents()
+                                   End While
+                                   Form.TxtSku.Text = "sku-1"
+                                   Form.BtnSearch.PerformClick()
+                                   Form.DataGridView1.SelectAll()
+                                   Form.BtnSelect.PerformClick()
+                               End Sub
+        Dim Picked As List(Of VMT_ITEMS_VO1) = Form.ShowDialog()
+        Assert.Equal(DialogResult.OK, Form.DialogResult)
+        Assert.Equal({"SKU-1001", "SKU-1002"}, Picked.Select(Function(o) o.MAI_SKU).OrderBy(Function(s) s).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub PositionPickerFiltersByLaneStateAndPairColumns()
+        Dim Codes = Function(Lane As Long, PairOdd As String, State As String) Service.TlyRackPositionsByFilter(1, 0, 50, "RCP_CODE Ascending", 0, Lane, 0, 0, PairOdd, 0, Nothing, State).Select(Function(o) o.RCP_CODE).ToArray
+        Assert.Equal({"PA-01-10-1", "PA-02-10-1"}, Codes(1, Nothing, Nothing))
+        Assert.Equal({"PA-02-10-1"}, Codes(0, "P", Nothing))
+        Assert.Equal({"PB-01-10-1"}, Codes(0, Nothing, "BL"))
+        Assert.Equal(3L, Service.TlyRackPositionsCountByFilter(1))
+        Assert.Equal({"Sel", "PASILLO A", "PASILLO B"}, Service.TlyLanesGetCList(1).Select(Function(o) o.LAN_DESCRIPTION).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub LabelsGoRawToTheUsersDefaultPrinter()
+        If Not QueueReady() Then
+            Process.Start("bash", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "tests", "002_SWInventory", "cups-queue.sh")).WaitForExit(60000)
+        End If
+        Dim Printer = Service.TmtPrintersGetByUser(1, "admin")
+        Assert.Null(Service.TmtPrintersGetByUser(1, "operador"))
+        Dim Label = Path.GetTempFileName()
+        Dim Dpl = ChrW(2) & "L" & vbCr & "D11" & vbCr & "1e6305000800030LPN" & Guid.NewGuid().ToString("N") & vbCr & "E" & vbCr
+        File.WriteAllText(Label, Dpl)
+        Assert.True(SWInventory.RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, Label))
+        Dim Printed = "/var/tmp/" & Printer.PRT_NAME & ".prn"
+        Dim Wait = Stopwatch.StartNew
+        While Not (File.Exists(Printed) AndAlso File.ReadAllText(Printed) = Dpl) AndAlso Wait.ElapsedMilliseconds < 15000
+            Threading.Thread.Sleep(200)
+        End While
+        Assert.Equal(Dpl, File.ReadAllText(Printed))
+        Assert.Throws(Of InvalidOperationException)(Function() SWInventory.RawPrinterHelper.SendFileToPrinter("NO_EXISTE", Label))
+    End Sub
+
+    Private Shared Function QueueReady() As Boolean
+        Using P = Process.Start(New ProcessStartInfo("lpstat", "-p ETIQUETAS") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            P.WaitForExit()
+            Return P.ExitCode = 0
+        End Using
+    End Function
+
+End Class

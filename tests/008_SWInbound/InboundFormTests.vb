@@ -1,0 +1,86 @@
+Imports System.Reflection
+Imports FensaLia
+Imports SWInbound
+
+''' <summary>008's create/edit form as the user drives it, under Xvfb; message boxes are answered Yes
+''' and their texts kept in Messages.</summary>
+Public Class InboundFormTests
+
+    Private ReadOnly Messages As New List(Of String)
+    Private WithEvents Answer As New Timer With {.Interval = 200}
+    Private ReadOnly ctx As New SecurityContext
+
+    Public Sub New()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
+        Answer.Start()
+    End Sub
+
+    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+            Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+            File.AppendAllText("/tmp/gen8/dbg.txt", Now.ToString("ss.fff") & " " & f.GetHashCode & " " & Messages.Last & vbLf)
+            f.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    Private Shared Sub Pump(ms As Integer)
+        Dim t = Now.AddMilliseconds(ms)
+        While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(f As Form, Name As String) As T
+        Return CType(f.Controls.Find(Name, True)(0), T)
+    End Function
+
+    <Fact>
+    Public Sub CreateFormSavesTheOrderTheUserTyped()
+        Dim Order = "F" & Now.Ticks
+        Using f As New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.CREAR, False)
+            f.Show() : Pump(2500)
+            Ctl(Of TextBox)(f, "TxtOrder").Text = Order
+            Ctl(Of MaskedTextBox)(f, "TxtServiceDate").Text = "20/03/2026"
+            Ctl(Of ComboBox)(f, "CmbInboundType").SelectedValue = 2L
+            Ctl(Of Label)(f, "LblProvaiderValue").Text = "LACTEOS DEL CAMPO"
+            Ctl(Of Label)(f, "LblNitValue").Tag = 2L
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+        Assert.Equal({"¿Desea crear la orden de recibo?", "La orden de recibo fue creada"}, Messages)
+        Dim o = New ServiceInbound().TibInboundOrdersGetList(1, 1, Order, 0, "", Nothing, 0, Nothing, Nothing, 0, 0, Nothing).Single
+        Assert.Equal({2L, 2L}, {o.IBO_PROVIDER_ID, o.IBO_INBOUNDTYPE_ID})
+        Assert.Equal({"PE", "admin"}, {o.IBO_STATE, o.IBO_CREATED_BY})
+        Assert.Equal(#2026-03-20#, o.IBO_SERVICE_DATE.Value)
+    End Sub
+
+    Private Shared Function Valid(f As Form, Lines As DataTable, ParamArray v As Object()) As Boolean
+        Return f.GetType.GetMethod("ValidarItem", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Lines.Rows.Add(v)})
+    End Function
+
+    <Fact>
+    Public Sub LinesNeedTheLotExpiryAndSerialThatTypeAndItemBothAskFor()
+        Dim t As New DataTable
+        t.Columns.Add("IBO_OWNER_ID", GetType(Long)) : t.Columns.Add("IBO_DEPOT_ID", GetType(Long)) : t.Columns.Add("IBO_ID", GetType(Long))
+        Using f As New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1, 1, 2))
+            f.Show() : Pump(2500)
+            Dim Materials = CType(f.GetType.GetField("htMaterial", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Hashtable)
+            Materials.Add(1L, "Y;Y;N;N") : Materials.Add(2L, "N;N;N;Y")
+            Dim Lines As New DataTable
+            For Each c In {"MAI_SKU", "IOL_ITEM_ID", "IOL_LOT", "IOL_EXPIRY_DATE", "IOL_CREATED_DATE", "IOL_SERIAL"} : Lines.Columns.Add(c) : Next
+            ' Type 1 (COMPRA NACIONAL) asks for lot and expiry; item 1 is tracked by both, item 2 by serial only.
+            Assert.Equal(1L, Ctl(Of ComboBox)(f, "CmbInboundType").SelectedValue)
+            Assert.False(Valid(f, Lines, "SKU-1001", 1, DBNull.Value, "01/01/2027", Nothing, Nothing))
+            Assert.False(Valid(f, Lines, "SKU-1001", 1, "L1", "", Nothing, Nothing))
+            Assert.True(Valid(f, Lines, "SKU-1001", 1, "L1", "01/01/2027", Nothing, Nothing))
+            Assert.True(Valid(f, Lines, "SKU-1002", 2, Nothing, Nothing, Nothing, Nothing))
+            ' Type 2 (DEVOLUCION) asks for serials only; an item the Add button never saw is not checked.
+            Ctl(Of ComboBox)(f, "CmbInboundType").SelectedValue = 2L
+            Assert.False(Valid(f, Lines, "SKU-1002", 2, Nothing, Nothing, Nothing, ""))
+            Assert.True(Valid(f, Lines, "SKU-1002", 2, Nothing, Nothing, Nothing, "S-1"))
+            Assert.True(Valid(f, Lines, "SKU-1001", 1, Nothing, Nothing, Nothing, Nothing))
+            Assert.True(Valid(f, Lines, "SKU-2001", 3, Nothing, Nothing, Nothing, Nothing))
+        End Using
+        Assert.Equal({"Es necesario ingresar el lote para el material SKU-1001 ", "Es necesario ingresar la fecha de vencimiento para el material SKU-1001 ",
+                      "Es necesario ingresar el serial para el material SKU-1002 "}, Messages)
+    End Sub
+End Class
