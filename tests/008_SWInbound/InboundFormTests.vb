@@ -5,6 +5,7 @@ Imports SWInbound
 ''' <summary>008's create/edit form as the user drives it, under Xvfb; message boxes are answered Yes
 ''' and their texts kept in Messages.</summary>
 Public Class InboundFormTests
+    Implements IDisposable
 
     Private ReadOnly Messages As New List(Of String)
     Private WithEvents Answer As New Timer With {.Interval = 200}
@@ -16,10 +17,13 @@ Public Class InboundFormTests
         Answer.Start()
     End Sub
 
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answer.Dispose()
+    End Sub
+
     Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
             Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-            File.AppendAllText("/tmp/gen8/dbg.txt", Now.ToString("ss.fff") & " " & f.GetHashCode & " " & Messages.Last & vbLf)
             f.DialogResult = DialogResult.Yes
         Next
     End Sub
@@ -39,7 +43,7 @@ Public Class InboundFormTests
         Using f As New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.CREAR, False)
             f.Show() : Pump(2500)
             Ctl(Of TextBox)(f, "TxtOrder").Text = Order
-            Ctl(Of MaskedTextBox)(f, "TxtServiceDate").Text = "20/03/2026"
+            Ctl(Of MaskedTextBox)(f, "TxtServiceDate").Text = Today.AddDays(3).ToString("dd/MM/yyyy")
             Ctl(Of ComboBox)(f, "CmbInboundType").SelectedValue = 2L
             Ctl(Of Label)(f, "LblProvaiderValue").Text = "LACTEOS DEL CAMPO"
             Ctl(Of Label)(f, "LblNitValue").Tag = 2L
@@ -50,7 +54,7 @@ Public Class InboundFormTests
         Dim o = New ServiceInbound().TibInboundOrdersGetList(1, 1, Order, 0, "", Nothing, 0, Nothing, Nothing, 0, 0, Nothing).Single
         Assert.Equal({2L, 2L}, {o.IBO_PROVIDER_ID, o.IBO_INBOUNDTYPE_ID})
         Assert.Equal({"PE", "admin"}, {o.IBO_STATE, o.IBO_CREATED_BY})
-        Assert.Equal(#2026-03-20#, o.IBO_SERVICE_DATE.Value)
+        Assert.Equal(Today.AddDays(3), o.IBO_SERVICE_DATE.Value)
     End Sub
 
     Private Shared Function Valid(f As Form, Lines As DataTable, ParamArray v As Object()) As Boolean

@@ -138,11 +138,13 @@ Public Class InboundServiceTests
     End Sub
 
     <Fact>
-    Public Sub StatesProvidersAndLabelRightForTheForms()
+    Public Sub StatesProvidersLabelRightAndPrinterForTheForms()
         Assert.Equal({"", "CO", "PE", "PR", "UF"}, Service.TibInboundOrdersGetStates().Select(Function(s) s.TIB_CODE).ToArray)
         Assert.Equal({"LACTEOS DEL CAMPO"}, Service.TmtProvidersGetList(1, "", "lacteos").Select(Function(p) p.PRV_NAME).ToArray)
         Assert.Equal({1L}, Service.TmtProvidersGetList(1, "900100", "").Select(Function(p) p.PRV_ID).ToArray)
         Assert.Contains("InboundOrdersPrintLabels", Service.TscResourcesByUserList("admin"))
         Assert.DoesNotContain("InboundOrdersPrintLabels", Service.TscResourcesByUserList("operador"))
+        Assert.Equal("ETIQUETAS", Service.TmtPrintersGetByUser(1, "admin").PRT_NAME)
+        Assert.Null(Service.TmtPrintersGetByUser(1, "operador"))
     End Sub
 End Class
