@@ -21,7 +21,8 @@ Public Class ContentsFrm
     Private Sub AddItems(Items As ToolStripItemCollection, Nodes As TreeNodeCollection)
         For Each it As ToolStripItem In Items
             Dim mi = TryCast(it, ToolStripMenuItem)
-            If mi Is Nothing OrElse Not mi.Available Then Continue For
+            ' The maximized child's icon and buttons join the menu without a text: not an option.
+            If mi Is Nothing OrElse Not mi.Available OrElse String.IsNullOrEmpty(mi.Text) Then Continue For
             Dim n = Nodes.Add(mi.Text.Replace("&", ""))
             n.Tag = mi
             AddItems(mi.DropDownItems, n.Nodes)

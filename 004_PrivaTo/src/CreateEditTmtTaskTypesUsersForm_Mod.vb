@@ -325,7 +325,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
 
             Call TaskTypesBtns()
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex)
+            CCLUtilidades.ShowError(ex)
         End Try
     End Sub
 
@@ -471,7 +471,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
         End If
     End Sub
 
-    Private Sub DataGridView1_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs)
+    Private Sub DataGridView1_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged
         If DataGridView1.IsCurrentCellDirty Then
             DataGridView1.CommitEdit(DataGridViewDataErrorContexts.Commit)
         End If

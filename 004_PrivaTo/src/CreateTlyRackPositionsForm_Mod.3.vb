@@ -23,7 +23,7 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
                 ' The search form's ShowDialog returns the chosen item, and oItem takes that value
                 ' even when the dialog is cancelled, so the check below needs both a non-null item
                 ' and an OK result.
-                oItem = frm.ShowDialog()
+                oItem = CType(frm.ShowDialog(), SWInventory.VMT_ITEMS_VO1)
                 If oItem IsNot Nothing AndAlso frm.DialogResult = Windows.Forms.DialogResult.OK Then
                     LblItemValue.Text = oItem.MAI_SKU & "-" & oItem.MAI_DESCRIPTION
                     ShowCharBtns(3)

@@ -394,7 +394,7 @@ Partial Public Class EditTlyRackPositionsForm
 
                 ' The current owner, which may be Nothing, is handed to the item search.
                 Dim frm As FindTmtItemsForm = New FindTmtItemsForm(ctx, oOwner)
-                oItem = frm.ShowDialog()
+                oItem = CType(frm.ShowDialog(), SWInventory.VMT_ITEMS_VO1)
                 If Not oItem Is Nothing AndAlso frm.DialogResult = Windows.Forms.DialogResult.OK Then
                     LblItemValue.Text = oItem.MAI_SKU & "-" & oItem.MAI_DESCRIPTION
                     ShowCharBtns(Util.TlyRackPositionActions.Item)

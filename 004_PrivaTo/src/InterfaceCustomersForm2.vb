@@ -15,6 +15,7 @@ Public Class InterfaceCustomersForm2
     Private htCustomers As New Hashtable
     Private htsCities As New Hashtable
     Private htsCustomers As New Hashtable
+    Private ht_DgError As New Hashtable
     Private Context As ContextMaintenance
     Private TmtCitiesDao As TmtCitiesDao
     Private TmtCustomersDao As TmtCustomersDao

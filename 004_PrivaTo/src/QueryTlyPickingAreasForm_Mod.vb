@@ -236,7 +236,7 @@ Public Class QueryTlyPickingAreasForm_Mod
         End Try
     End Sub
 
-    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, CmbSection.KeyUp, CmbState.KeyUp
         If e.KeyCode.Equals(Keys.Enter) Then
             LoadDatos(True)
         End If

@@ -114,7 +114,7 @@ Public Class QueryTlyPlatformsAreasForm_Mod
 
     End Sub
 
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements CCLIDatagridControl.LoadBotonesPersonalizados
         Try
 
         Catch ex As Exception
@@ -122,7 +122,7 @@ Public Class QueryTlyPlatformsAreasForm_Mod
         End Try
     End Sub
 
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
         Try
 
             With CCLDatagridControl1
@@ -188,7 +188,7 @@ Public Class QueryTlyPlatformsAreasForm_Mod
 
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
 
         Catch ex As Exception
@@ -265,7 +265,7 @@ Public Class QueryTlyPlatformsAreasForm_Mod
         End Try
     End Sub
 
-    Private Sub Search_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Search_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtName.KeyUp, CmbState.KeyUp
         If (e.KeyCode.Equals(Keys.Enter)) Then
             LoadDatos(True)
         End If

@@ -209,7 +209,7 @@ Public Class QueryTlyRackTypesForm_Mod
         End Try
     End Sub
 
-    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtDescription.KeyUp, CmbState.KeyUp
         If e.KeyCode = Keys.Enter Then
             LoadDatos(True)
         End If

@@ -275,7 +275,7 @@ Handles BackgroundWorker1.RunWorkerCompleted
         End Try
     End Sub
 
-    Private Sub Search_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Search_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtName.KeyUp, CmbSection.KeyUp, CmbState.KeyUp
         If (e.KeyCode.Equals(Keys.Enter)) Then
             LoadDatos(True)
         End If

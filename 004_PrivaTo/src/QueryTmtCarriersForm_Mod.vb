@@ -134,7 +134,7 @@ Public Class QueryTmtCarriersForm_Mod
     ''' Rutina que carga botones personalizados dentro del datagrid
     ''' </summary>
     ''' <remarks></remarks>
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements CCLIDatagridControl.LoadBotonesPersonalizados
         Try
 
         Catch ex As Exception
@@ -144,7 +144,7 @@ Public Class QueryTmtCarriersForm_Mod
     ''' Row("CRR_ID") in the delete handler reads the hidden CRR_ID column, and the edit form
     ''' receives the whole row, so a hidden column must not be removed while anything reads it.
     ''' </summary>
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
         Try
             ' CRR_UID is the only column declared with TipoOrden.ASC; every other column uses
             ' NONE.
@@ -190,7 +190,7 @@ Public Class QueryTmtCarriersForm_Mod
     ''' is passed to CCLPaginacionRegistroInicial: True for a new search or after add or edit, False
     ''' where the grid's current starting record should be kept.
     ''' </summary>
-    Public Sub LoadDatos(Initialize As Boolean)
+    Public Sub LoadDatos(Initialize As Boolean) Implements CCLIDatagridControl.LoadDatos
         Try
             Dim carrierName As String = ""
             Dim carrierUid As String = ""
@@ -226,7 +226,7 @@ Public Class QueryTmtCarriersForm_Mod
             BtnSearch.Enabled = True
         End Try
     End Sub
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
 
 

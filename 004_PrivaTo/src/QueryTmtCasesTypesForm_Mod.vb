@@ -115,18 +115,17 @@ Public Class QueryTmtCasesTypesForm_Mod
         LblDepotValue.Text = Me.ctx.Depot.DPT_NAME
     End Sub
 
-    Private Sub TxtDescription_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TxtDescription_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtDescription.KeyUp
         If e.KeyCode = Keys.Enter Then
             ' Carga la información en la grilla
             LoadDatos(True)
         End If
     End Sub
 
-    Public Sub LoadBotonesPersonalizados()
-
+    Public Sub LoadBotonesPersonalizados() Implements CCLIDatagridControl.LoadBotonesPersonalizados
     End Sub
 
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
         Try
             CCLDatagridControl1.AgregarColumnas("CSE_CODE", Util.GetResxMessage("TmtCasesCodeLbl"), True, GetType(String), TipoCampoDataGridView.TextBox, True, True, True, TipoOrden.Ascendente, True, True, 80, TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, CCLBoolean.[False], "", False, False, Nothing)
             CCLDatagridControl1.AgregarColumnas("CSE_DESCRIPTION", Util.GetResxMessage("TmtCasesDescriptionLbl"), True, GetType(String), TipoCampoDataGridView.TextBox, True, True, True, TipoOrden.Descendente, True, True, 80, TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, CCLBoolean.[False], "", False, False, Nothing)
@@ -257,7 +256,7 @@ Public Class QueryTmtCasesTypesForm_Mod
     End Sub
 
 
-    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtCode.KeyUp, CmbState.KeyUp
         If e.KeyCode = Keys.Enter Then
             ' Carga la información en la grilla
             LoadDatos(True)

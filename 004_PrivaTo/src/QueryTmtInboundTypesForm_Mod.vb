@@ -218,7 +218,7 @@ Public Class QueryTmtInboundTypesForm_Mod
             CCLUtilidades.ShowError(ex)
         End Try
     End Sub
-    Private Sub TxtName_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtName_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TxtDescription.KeyUp, CmbState.KeyUp
         If e.KeyCode = Keys.Enter Then
             LoadDatos(True)
         End If

@@ -214,7 +214,7 @@ Public Class QueryTmtIncidentTypesForm_Mod
         Handles CCLDatagridControl1.CCLAbrirFormularioDeAdicion
         Try
 
-            Dim frm As New CreateEditTmtIncidetTypesForm(ctx, Util.ActionForm.CREAR, Nothing)
+            Dim frm As New CreateEditTmtIncidetTypesForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 LoadDatos(True)
             End If
@@ -289,7 +289,7 @@ Public Class QueryTmtIncidentTypesForm_Mod
         End Try
     End Sub
 
-    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, CmbState.KeyUp
         If e.KeyCode = Keys.Enter Then
             LoadDatos(True)
         End If

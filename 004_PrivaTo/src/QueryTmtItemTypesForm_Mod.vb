@@ -291,7 +291,7 @@ Public Class QueryTmtItemTypesForm_Mod
         End Try
     End Sub
 
-    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtDescription.KeyUp, CmbState.KeyUp
         '## Search on ENTER press
         If e.KeyCode = Keys.Enter Then
             LoadDatos(True)

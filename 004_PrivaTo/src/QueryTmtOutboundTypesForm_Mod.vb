@@ -253,7 +253,7 @@ Public Class QueryTmtOutboundTypesForm_Mod
 
 #Region "Keydown"
 
-    Private Sub TxtName_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtName_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtDescription.KeyUp, CmbState.KeyUp
         If e.KeyCode = Keys.Enter Then
             LoadDatos(True)
         End If

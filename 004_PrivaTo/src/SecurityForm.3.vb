@@ -471,7 +471,7 @@ Partial Public Class SecurityForm
         End Try
     End Sub
 
-    Private Sub TxtGroupsName_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtGroupsName_TextChanged(sender As System.Object, e As System.EventArgs) Handles TxtGroupsName.TextChanged
         TxtGroupsName.Tag = True
     End Sub
 
@@ -500,7 +500,7 @@ Partial Public Class SecurityForm
         End Try
     End Sub
 
-    Private Sub TxtGroupsDescription_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtGroupsDescription_TextChanged(sender As System.Object, e As System.EventArgs) Handles TxtGroupsDescription.TextChanged
         TxtGroupsDescription.Tag = True
     End Sub
 

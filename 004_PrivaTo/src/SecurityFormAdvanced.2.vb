@@ -9,17 +9,6 @@ Imports System.Windows.Forms
 Partial Public Class SecurityFormAdvanced
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Values run 0 to 4 in declaration order: TbUsers = 0 through TbOwners = 4.
-    ''' </summary>
-    Enum Tab
-        TbUsers
-        TbGroups
-        TbResources
-        TbDepots
-        TbOwners
-    End Enum
-
     Public ServiceMaintenance As New ServiceMaintenance
 
     Private boolLoading As Boolean = False

@@ -71,7 +71,7 @@ Partial Public Class SecurityForm_
         Me.UListViewGroups.View = View.Details
     End Sub
 
-    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         Me.Close()
     End Sub
 

@@ -11,7 +11,7 @@ Public Class TLY_SECTIONS
     ''' <summary>
     ''' Short limits the order value to -32768 through 32767.
     ''' </summary>
-    Public Property SEC_ORDER() As Short
+    Public Property SEC_ORDER() As Nullable(Of Short)
     Public Property SEC_STATE() As String
     Public Property SEC_CREATED_BY() As String
     Public Property SEC_CREATED_ON() As Date

@@ -12,7 +12,7 @@ Public Class VLY_INPUT_AREAS_VO1
     Public Property SEC_DESCRIPTION As String
     Public Property SEC_STATE As String
     Public Property SEC_DELETED As String
-    Public Property DPT_ID As Int64
+    Public Property DPT_ID As Nullable(Of Int64)
     Public Property DPT_NAME As String
     Public Property DPT_STATE As String
     Public Property DPT_DELETED As String

@@ -17,10 +17,10 @@ Public Class VLY_LANES_VO1
     Public Property SEC_CODE As String
     Public Property SEC_DESCRIPTION As String
     Public Property SEC_TYPE As String
-    Public Property SEC_ORDER As Int16
+    Public Property SEC_ORDER As Nullable(Of Int16)
     Public Property SEC_STATE As String
     Public Property SEC_DELETED As String
-    Public Property DPT_ID As Int64
+    Public Property DPT_ID As Nullable(Of Int64)
     Public Property DPT_CODE As String
     Public Property DPT_NAME As String
     Public Property DPT_STATE As String

@@ -15,7 +15,7 @@ Public Class VLY_PLATFORMS_VO1
     Public Property PTA_DESCRIPTION As String
     Public Property PTA_STATE As String
     Public Property PTA_DELETED As String
-    Public Property DPT_ID As Int64
+    Public Property DPT_ID As Nullable(Of Int64)
     Public Property DPT_CODE As String
     Public Property DPT_NAME As String
     Public Property DPT_STATE As String

@@ -20,12 +20,12 @@ Public Class VMT_PLANTS_VO1
     Public Property CIT_NAME As String
     Public Property CIT_STATE As String
     Public Property CIT_DELETED As String
-    Public Property DEP_ID As Long
+    Public Property DEP_ID As Nullable(Of Long)
     Public Property DEP_CODE As String
     Public Property DEP_NAME As String
     Public Property DEP_STATE As String
     Public Property DEP_DELETED As String
-    Public Property COU_ID As Long
+    Public Property COU_ID As Nullable(Of Long)
     Public Property COU_CODE As String
     Public Property COU_NAME As String
     Public Property COU_STATE As String

@@ -10,7 +10,7 @@ Public Class VMT_PRINTER_USERS_VO1
     Public Property PRT_NAME As String
     Public Property PRT_DESCRIPTION As String
     Public Property PRT_PORT As String
-    Public Property PRT_PLANT_ID As Long
+    Public Property PRT_PLANT_ID As Nullable(Of Long)
     Public Property PRT_DELETED As String
     Public Property USR_NAME As String
     Public Property USR_DELETED As String

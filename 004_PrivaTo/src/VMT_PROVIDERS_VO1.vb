@@ -8,7 +8,7 @@ Public Class VMT_PROVIDERS_VO1
     Public Property PRV_UID() As String
     Public Property PRV_NAME() As String
     Public Property PRV_CONTACT() As String
-    Public Property PRV_CITY_ID() As Long
+    Public Property PRV_CITY_ID() As Nullable(Of Long)
     Public Property PRV_ADDRESS() As String
     Public Property PRV_PHONE1() As String
     Public Property PRV_PHONE2() As String

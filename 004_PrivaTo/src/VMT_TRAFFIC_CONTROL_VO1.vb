@@ -25,7 +25,7 @@ Public Class VMT_TRAFFIC_CONTROL_VO1
     Public Property TRK_NAME As String
     Public Property TRK_STATE As String
     Public Property TRK_DELETED As String
-    Public Property PLT_ID As Long
+    Public Property PLT_ID As Nullable(Of Long)
     Public Property PLT_CODE As String
     Public Property PLT_NAME As String
     Public Property PLT_STATE As String

@@ -8,8 +8,8 @@ Imports PrivaTo
 Module AppModule
 
 #Region "POST - VARIABLES "
-    Public _LoginForm As LoginFrm
-    Public _MenuFrm As MainForm
+    Public _LoginForm As Form
+    Public _MenuFrm As Object
     Public _HashTables As Hashtable
 
     Public UseProxy As Boolean

@@ -10,12 +10,12 @@ Imports SW_MAINTENANCE.SW_MTCE_OBJECTS.Tables.License
 ''' call.
 ''' </summary>
 Public Class InterfaceItemsDao
-    Private Context As SW_MTCE_OBJECTS.MaintenanceContext
+    Private Context As MaintenanceContext
 
     ''' <summary>
     ''' The context is supplied by the caller and is never disposed here.
     ''' </summary>
-    Public Sub New(Context As SW_MAINTENANCE.SW_MTCE_OBJECTS.MaintenanceContext)
+    Public Sub New(Context As MaintenanceContext)
         Me.Context = Context
     End Sub
 

@@ -37,20 +37,20 @@ Public Class InventarioFiscalBE
     Sub New(Optional ByRef IdInventario As Object = Nothing, _
             Optional Denominacion As Object = Nothing, _
             Optional ByRef NoConteos As Object = Nothing, _
-            Optional ByVal IdAlmacen = Nothing, _
-            Optional ByVal IdPropietario = Nothing, _
-            Optional ByVal HoraInicio = Nothing, _
-            Optional ByVal TUbicaciones = Nothing, _
-            Optional ByVal TEtiquetas = Nothing, _
-            Optional ByVal EtiquetasWC = Nothing, _
-            Optional ByVal Conteo1 = Nothing, _
-            Optional ByVal Conteo2 = Nothing, _
-            Optional ByVal Conteo3 = Nothing, _
-            Optional ByVal Conteo4 = Nothing, _
-            Optional ByVal Conteo5 = Nothing, _
-            Optional ByVal Estado = Nothing, _
-            Optional ByVal FechaCreacion = Nothing, _
-            Optional ByVal CreadoPor = Nothing
+            Optional ByVal IdAlmacen As Object = Nothing, _
+            Optional ByVal IdPropietario As Object = Nothing, _
+            Optional ByVal HoraInicio As Object = Nothing, _
+            Optional ByVal TUbicaciones As Object = Nothing, _
+            Optional ByVal TEtiquetas As Object = Nothing, _
+            Optional ByVal EtiquetasWC As Object = Nothing, _
+            Optional ByVal Conteo1 As Object = Nothing, _
+            Optional ByVal Conteo2 As Object = Nothing, _
+            Optional ByVal Conteo3 As Object = Nothing, _
+            Optional ByVal Conteo4 As Object = Nothing, _
+            Optional ByVal Conteo5 As Object = Nothing, _
+            Optional ByVal Estado As Object = Nothing, _
+            Optional ByVal FechaCreacion As Object = Nothing, _
+            Optional ByVal CreadoPor As Object = Nothing
         )
         If IdInventario IsNot Nothing Then
             If Not IdInventario Is DBNull.Value Then

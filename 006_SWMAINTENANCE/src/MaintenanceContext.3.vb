@@ -266,6 +266,5 @@ Partial Public Class MaintenanceContext
     ''' This is the owner-depot view. Nothing in this class writes to it, and it is read through
     ''' LINQ queries on this set.
     ''' </summary>
-    Public Property VMT_OWNER_DEPOTS_VO1 As DbSet(Of VMT_OWNER_DEPOTS_VO1)
 
 End Class

@@ -11,7 +11,7 @@ Partial Public Class MaintenanceContext
     ''' message in p_MSG. Both are caller-owned ObjectParameters whose Value is read after the call,
     ''' so their names must match the procedure's output parameters.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGIES_CREATE(p_NAME As String, p_DESCRIPTION As String, p_OWNER_ID As Global.System.Nullable(Of Decimal), p_DEPOT_ID As Global.System.Nullable(Of Decimal), p_STATE As String, p_DEFAULT As String, p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter, p_STR_ID As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGIES_CREATE(p_NAME As String, p_DESCRIPTION As String, p_OWNER_ID As Global.System.Nullable(Of Decimal), p_DEPOT_ID As Global.System.Nullable(Of Decimal), p_STATE As String, p_DEFAULT As String, p_USERNAME As String, p_MSG As ObjectParameter, p_STR_ID As ObjectParameter) As Integer
         ' The ObjectParameter value constructor does not accept Nothing. Each argument therefore
         ' gets the name-and-type constructor when absent, which sends a typed null instead of
         ' failing. Only Nothing takes that branch, so an empty string is sent as a value.
@@ -41,7 +41,7 @@ Partial Public Class MaintenanceContext
     ''' Deletes one strategy by id. A Nothing id is still sent, as a null Decimal, so the procedure
     ''' decides what a missing id means.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGIES_DELETED(p_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGIES_DELETED(p_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
         Dim p_IDParameter As ObjectParameter = If(p_ID.HasValue, New ObjectParameter("P_ID", p_ID), New ObjectParameter("P_ID", GetType(Decimal)))
 
         Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
@@ -53,7 +53,7 @@ Partial Public Class MaintenanceContext
     ''' Updates a strategy. Unlike the create call, there is no owner, depot or id output, so those
     ''' values cannot be changed through this wrapper.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGIES_UPDATE(p_ID As Global.System.Nullable(Of Decimal), p_NAME As String, p_DESCRIPTION As String, p_STATE As String, p_DEFAULT As String, p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGIES_UPDATE(p_ID As Global.System.Nullable(Of Decimal), p_NAME As String, p_DESCRIPTION As String, p_STATE As String, p_DEFAULT As String, p_USERNAME As String, p_MSG As ObjectParameter) As Integer
         Dim p_IDParameter As ObjectParameter = If(p_ID.HasValue, New ObjectParameter("P_ID", p_ID), New ObjectParameter("P_ID", GetType(Decimal)))
 
         Dim p_NAMEParameter As ObjectParameter = If(p_NAME IsNot Nothing, New ObjectParameter("P_NAME", p_NAME), New ObjectParameter("P_NAME", GetType(String)))
@@ -73,7 +73,7 @@ Partial Public Class MaintenanceContext
     ''' Deletes a single strategy line. p_MSG is the only result besides the Integer from
     ''' ExecuteFunction.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGY_LINES_DELETED(p_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGY_LINES_DELETED(p_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
         Dim p_IDParameter As ObjectParameter = If(p_ID.HasValue, New ObjectParameter("P_ID", p_ID), New ObjectParameter("P_ID", GetType(Decimal)))
 
         Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
@@ -85,7 +85,7 @@ Partial Public Class MaintenanceContext
     ''' Updates a strategy line and its date range. This wrapper does not compare p_DATE_FROM with
     ''' p_DATE_TO, and either may be sent as null.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGY_LINES_UPDATE(p_ID As Global.System.Nullable(Of Decimal), p_STRATEGY As Global.System.Nullable(Of Decimal), p_LINES As Global.System.Nullable(Of Decimal), p_DATE_FROM As Global.System.Nullable(Of Date), p_DATE_TO As Global.System.Nullable(Of Date), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_MNTCE_MAIN_SP_TOB_STRATEGY_LINES_UPDATE(p_ID As Global.System.Nullable(Of Decimal), p_STRATEGY As Global.System.Nullable(Of Decimal), p_LINES As Global.System.Nullable(Of Decimal), p_DATE_FROM As Global.System.Nullable(Of Date), p_DATE_TO As Global.System.Nullable(Of Date), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
         Dim p_IDParameter As ObjectParameter = If(p_ID.HasValue, New ObjectParameter("P_ID", p_ID), New ObjectParameter("P_ID", GetType(Decimal)))
 
         Dim p_STRATEGYParameter As ObjectParameter = If(p_STRATEGY.HasValue, New ObjectParameter("P_STRATEGY", p_STRATEGY), New ObjectParameter("P_STRATEGY", GetType(Decimal)))
@@ -108,7 +108,7 @@ Partial Public Class MaintenanceContext
     ''' middle of the argument list, before the dimension values. Callers passing arguments by
     ''' position must keep that order.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_ITEMS_SP_TMT_ITEM_UOMS_CREATE(p_ITU_ITEM_ID As Global.System.Nullable(Of Decimal), p_ITU_UOM_ID As Global.System.Nullable(Of Decimal), p_ITU_EACH_VALUE As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter, p_ITU_ID As System.Data.Objects.ObjectParameter, p_ITU_LENGTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WIDTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_HEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_VOLUME_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_UNITS_PALLET_VALUE As Global.System.Nullable(Of Decimal), p_ITU_DENOMINATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_NUMERATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_EAN_CODE As String) As Integer
+    Public Overridable Function PK_MNTCE_ITEMS_SP_TMT_ITEM_UOMS_CREATE(p_ITU_ITEM_ID As Global.System.Nullable(Of Decimal), p_ITU_UOM_ID As Global.System.Nullable(Of Decimal), p_ITU_EACH_VALUE As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_ITU_ID As ObjectParameter, p_ITU_LENGTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WIDTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_HEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_VOLUME_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_UNITS_PALLET_VALUE As Global.System.Nullable(Of Decimal), p_ITU_DENOMINATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_NUMERATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_EAN_CODE As String) As Integer
         Dim p_ITU_ITEM_IDParameter As ObjectParameter = If(p_ITU_ITEM_ID.HasValue, New ObjectParameter("P_ITU_ITEM_ID", p_ITU_ITEM_ID), New ObjectParameter("P_ITU_ITEM_ID", GetType(Decimal)))
 
         Dim p_ITU_UOM_IDParameter As ObjectParameter = If(p_ITU_UOM_ID.HasValue, New ObjectParameter("P_ITU_UOM_ID", p_ITU_UOM_ID), New ObjectParameter("P_ITU_UOM_ID", GetType(Decimal)))
@@ -146,7 +146,7 @@ Partial Public Class MaintenanceContext
     ''' a unit belongs to cannot be changed through this call. Every dimension is sent on each call,
     ''' and a Nothing argument is sent as a null rather than left out.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_ITEMS_SP_TMT_ITEM_UOMS_UPDATE(p_ITU_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter, p_ITU_UOM_ID As Global.System.Nullable(Of Decimal), p_ITU_EACH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_LENGTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WIDTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_HEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_VOLUME_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_UNITS_PALLET_VALUE As Global.System.Nullable(Of Decimal), p_ITU_DENOMINATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_NUMERATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_EAN_CODE As String) As Integer
+    Public Overridable Function PK_MNTCE_ITEMS_SP_TMT_ITEM_UOMS_UPDATE(p_ITU_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_ITU_UOM_ID As Global.System.Nullable(Of Decimal), p_ITU_EACH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_LENGTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WIDTH_VALUE As Global.System.Nullable(Of Decimal), p_ITU_HEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_VOLUME_VALUE As Global.System.Nullable(Of Decimal), p_ITU_WEIGHT_VALUE As Global.System.Nullable(Of Decimal), p_ITU_UNITS_PALLET_VALUE As Global.System.Nullable(Of Decimal), p_ITU_DENOMINATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_NUMERATOR_VALUE As Global.System.Nullable(Of Decimal), p_ITU_EAN_CODE As String) As Integer
         Dim p_ITU_IDParameter As ObjectParameter = If(p_ITU_ID.HasValue, New ObjectParameter("P_ITU_ID", p_ITU_ID), New ObjectParameter("P_ITU_ID", GetType(Decimal)))
 
         Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
@@ -183,7 +183,7 @@ Partial Public Class MaintenanceContext
     ''' from p_UPDATED_ROWS and p_ROWS_READ after the call. This wrapper does not compute or check
     ''' them.
     ''' </summary>
-    Public Overridable Function PK_OUTB_MAIN_SP_TOB_INVOICES_UPDATE(p_PROCESS_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter, p_UPDATED_ROWS As System.Data.Objects.ObjectParameter, p_ROWS_READ As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_OUTB_MAIN_SP_TOB_INVOICES_UPDATE(p_PROCESS_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_UPDATED_ROWS As ObjectParameter, p_ROWS_READ As ObjectParameter) As Integer
         Dim p_PROCESS_IDParameter As ObjectParameter = If(p_PROCESS_ID.HasValue, New ObjectParameter("P_PROCESS_ID", p_PROCESS_ID), New ObjectParameter("P_PROCESS_ID", GetType(Decimal)))
 
         Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
@@ -196,7 +196,7 @@ Partial Public Class MaintenanceContext
     ''' <summary>
     ''' Creates a replenishment location for an owner and depot. The new id is returned in p_RPL_ID.
     ''' </summary>
-    Public Overridable Function PK_REPLENISH_SP_TIN_REPLENISH_LOC_CREATE(p_RPL_OWNER_ID As Global.System.Nullable(Of Decimal), p_RPL_DEPOT_ID As Global.System.Nullable(Of Decimal), p_LOCATION As String, p_MAI_ID As Global.System.Nullable(Of Decimal), p_STOCK_MIN As Global.System.Nullable(Of Decimal), p_STOCK_MAX As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter, p_RPL_ID As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_REPLENISH_SP_TIN_REPLENISH_LOC_CREATE(p_RPL_OWNER_ID As Global.System.Nullable(Of Decimal), p_RPL_DEPOT_ID As Global.System.Nullable(Of Decimal), p_LOCATION As String, p_MAI_ID As Global.System.Nullable(Of Decimal), p_STOCK_MIN As Global.System.Nullable(Of Decimal), p_STOCK_MAX As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_RPL_ID As ObjectParameter) As Integer
         Dim p_RPL_OWNER_IDParameter As ObjectParameter = If(p_RPL_OWNER_ID.HasValue, New ObjectParameter("P_RPL_OWNER_ID", p_RPL_OWNER_ID), New ObjectParameter("P_RPL_OWNER_ID", GetType(Decimal)))
 
         Dim p_RPL_DEPOT_IDParameter As ObjectParameter = If(p_RPL_DEPOT_ID.HasValue, New ObjectParameter("P_RPL_DEPOT_ID", p_RPL_DEPOT_ID), New ObjectParameter("P_RPL_DEPOT_ID", GetType(Decimal)))
@@ -221,7 +221,7 @@ Partial Public Class MaintenanceContext
     ''' <summary>
     ''' Deletes a replenishment location by p_RPL_ID, the same id returned by the create call.
     ''' </summary>
-    Public Overridable Function PK_REPLENISH_SP_TIN_REPLENISH_LOC_DELETE(p_RPL_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_REPLENISH_SP_TIN_REPLENISH_LOC_DELETE(p_RPL_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
         Dim p_RPL_IDParameter As ObjectParameter = If(p_RPL_ID.HasValue, New ObjectParameter("P_RPL_ID", p_RPL_ID), New ObjectParameter("P_RPL_ID", GetType(Decimal)))
 
         Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
@@ -233,7 +233,7 @@ Partial Public Class MaintenanceContext
     ''' Updates only the location text and stock limits. Owner, depot and p_MAI_ID stay as they were
     ''' set at creation.
     ''' </summary>
-    Public Overridable Function PK_REPLENISH_SP_TIN_REPLENISH_LOC_UPDATE(p_RPL_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter, p_LOCATION As String, p_RPL_STOCK_MIN As Global.System.Nullable(Of Decimal), p_RPL_STOCK_MAX As Global.System.Nullable(Of Decimal)) As Integer
+    Public Overridable Function PK_REPLENISH_SP_TIN_REPLENISH_LOC_UPDATE(p_RPL_ID As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_LOCATION As String, p_RPL_STOCK_MIN As Global.System.Nullable(Of Decimal), p_RPL_STOCK_MAX As Global.System.Nullable(Of Decimal)) As Integer
         Dim p_RPL_IDParameter As ObjectParameter = If(p_RPL_ID.HasValue, New ObjectParameter("P_RPL_ID", p_RPL_ID), New ObjectParameter("P_RPL_ID", GetType(Decimal)))
 
         Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
@@ -251,7 +251,7 @@ Partial Public Class MaintenanceContext
     ''' Creates an expense margin for an owner, depot and item type. No id output exists here, so a
     ''' caller learns the outcome only from p_MSG and the returned Integer.
     ''' </summary>
-    Public Overridable Function PK_MNTCE_MAIN_SP_EXPN_MARGIN_ITEM_TYP_CREATE(p_OWNERID As Global.System.Nullable(Of Decimal), p_DEPOTID As Global.System.Nullable(Of Decimal), p_ITEMTYPE As Global.System.Nullable(Of Decimal), p_MARGINVALUE As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As System.Data.Objects.ObjectParameter) As Integer
+    Public Overridable Function PK_MNTCE_MAIN_SP_EXPN_MARGIN_ITEM_TYP_CREATE(p_OWNERID As Global.System.Nullable(Of Decimal), p_DEPOTID As Global.System.Nullable(Of Decimal), p_ITEMTYPE As Global.System.Nullable(Of Decimal), p_MARGINVALUE As Global.System.Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
         Dim p_OWNERIDParameter As ObjectParameter = If(p_OWNERID.HasValue, New ObjectParameter("P_OWNERID", p_OWNERID), New ObjectParameter("P_OWNERID", GetType(Decimal)))
 
         Dim p_DEPOTIDParameter As ObjectParameter = If(p_DEPOTID.HasValue, New ObjectParameter("P_DEPOTID", p_DEPOTID), New ObjectParameter("P_DEPOTID", GetType(Decimal)))

@@ -76,7 +76,7 @@ Public Class TmtRatingTypesDao
         Try
 
             ' Any p_msg text other than EXIT_SUCCESS becomes the exception message.
-            Dim ExecResult As New System.Data.Objects.ObjectParameter("p_msg", "")
+            Dim ExecResult As New ObjectParameter("p_msg", "")
 
             Context.PK_MNTCE_MAIN_SP_TMT_RATING_TYPE_CREATE(o.RTYP_OWNER_ID, o.RTYP_DEPOT_ID,
                                                         o.RTYP_NAME, o.RTYP_DESCRIPTION,
@@ -97,7 +97,7 @@ Public Class TmtRatingTypesDao
     Sub Delete(ByVal RtypId As Integer, ByVal UName As String)
         Try
 
-            Dim ExecResult As New System.Data.Objects.ObjectParameter("p_msg", "")
+            Dim ExecResult As New ObjectParameter("p_msg", "")
             Context.PK_MNTCE_MAIN_SP_TMT_RATING_TYPE_DELETE(RtypId, UName, ExecResult)
             If ExecResult.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(ExecResult.Value)
@@ -109,7 +109,7 @@ Public Class TmtRatingTypesDao
     Public Sub Update(ByVal o As VMT_RATING_TYPES_VO1, ByVal UName As String)
         Try
 
-            Dim ExecResult As New System.Data.Objects.ObjectParameter("p_msg", "")
+            Dim ExecResult As New ObjectParameter("p_msg", "")
             ' Owner and depot are not sent; the row is identified by RTYP_ID alone.
             Context.PK_MNTCE_MAIN_SP_TMT_RATING_TYPE_UPDATE(o.RTYP_ID,
                                                         o.RTYP_NAME, o.RTYP_DESCRIPTION,

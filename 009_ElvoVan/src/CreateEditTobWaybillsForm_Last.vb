@@ -17,7 +17,6 @@ Partial Public Class CreateEditTobWaybillsForm_Last
     Inherits System.Windows.Forms.Form
 
     Public TobOutboundDetOrdersDao As TobOutboundDetOrdersDao
-    Public BackgroundWorker1 As BackgroundWorker = New BackgroundWorker()
     Private hCaseTypes As New Hashtable
     Private dr As DialogResult
     ''' <summary>

@@ -46,7 +46,7 @@ Public Class QueryTobWaybillsForm
 
     Private Sub TlsNew_Click(sender As Object, e As EventArgs) Handles TlsNew.Click
         Try
-            Dim frmCreateEdit As New CreateEditTobWaybillsForm(ctx, Util.ActionForm.CREAR, Nothing)
+            Dim frmCreateEdit As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
             ' The list is refreshed only when the create dialog returns OK.
             If frmCreateEdit.ShowDialog() = DialogResult.OK Then
                 '** CREACION COMPLETADA
@@ -322,7 +322,7 @@ Public Class QueryTobWaybillsForm
             ' Only the first selected row is opened for editing.
             oGridRowSelected = DataGridView1.SelectedRows.Item(0).DataBoundItem
 
-            Dim frmCreateEdit As New CreateEditTobWaybillsForm(ctx, Util.ActionForm.EDITAR, oGridRowSelected)
+            Dim frmCreateEdit As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.EDITAR, oGridRowSelected)
             If frmCreateEdit.ShowDialog() = DialogResult.OK Then
                 '** EDIT COMPLETADO
                 Search()

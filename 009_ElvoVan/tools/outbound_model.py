@@ -9,10 +9,8 @@ SRC = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 ROOT = os.path.join(SRC, '..', '..')
 # Views whose rows repeat the first id: their keys (EF keeps one object per key).
 KEYS = {'VOB_WAYBILLS_VO4': ['WAY_ID', 'MAI_SKU'], 'VOB_WAYBILLS_VO3': ['WAY_ID', 'LINE']}
-# Output parameters whose callers pass a value other than text.
-OUT_TYPES = {'P_NEXTVAL': 'Decimal', 'P_PROCESSED': 'Decimal', 'P_SKIPPED': 'Decimal', 'P_QTY_DIST': 'Decimal',
-             'P_QTY_DIST_TASK': 'Decimal', 'P_ROWS_READ': 'Decimal', 'P_INSERTED_ROWS': 'Decimal', 'P_GROUP_PROCESS_ID': 'Decimal',
-             'P_ENABLED': 'Decimal', 'P_DISABLED': 'Decimal', 'P_VALID': 'Decimal', 'P_NOTVALID': 'Decimal'}
+# Output parameters are text: the callers pass ObjectParameter(name, "") and read Value as a string.
+OUT_TYPES = {}
 proj = open(os.path.join(SRC, 'ElvoVan.vbproj')).read()
 removed = set(re.findall(r'<Compile Remove="([^"]+)"', proj))
 def vbfiles():
@@ -43,6 +41,16 @@ for f in glob.glob(os.path.join(ROOT, '011_FensaLia', 'src', '*.cs')):
 ctx = ''.join(open(os.path.join(SRC, 'ContextOutbound.%d.vb' % i), encoding='utf-8-sig').read() for i in (2, 3))
 sets = re.findall(r'Public Property (\w+)(?:\(\))? As DbSet\(Of (\w+)\)', ctx)
 sets = [(n, t) for n, t in sets if classes.get(t)]
+# Where database/ holds the table or view (another part's or ours), only the columns it has are mapped;
+# a property the object lacks stays an unmapped CLR property.
+DB = os.path.join(ROOT, 'database')
+for n, t in sets:
+    for d in ('tables', 'views'):
+        f = os.path.join(DB, d, t + '.sql')
+        if os.path.exists(f):
+            sql = open(f).read().upper()
+            classes[t] = [p for p in classes[t] if re.search(r'\b' + p[0] + r'\b', sql)]
+sets = [(n, t) for n, t in sets if classes[t]]
 def key(t, props):
     if t in KEYS: return KEYS[t]
     names = [p[0] for p in props]
@@ -70,7 +78,7 @@ for i in range(3, 10):
                 pn = re.search(r'New ObjectParameter\("(\w+)"', body[body.find(o + ' As ObjectParameter'):]).group(1)
                 params.append((pn, 'In', VB[ps[o[:-9]]]))
             elif o in ps:
-                params.append((o, 'InOut' if o.upper() in ('P_MSG',) and False else 'Out', OUT_TYPES.get(o.upper(), 'String')))
+                params.append((o, 'Out', OUT_TYPES.get(o.upper(), 'String')))
         pkg, proc = (name.split('_SP_', 1)[0], 'SP_' + name.split('_SP_', 1)[1]) if '_SP_' in name else ('PK_OUTBOUND', name[len('PK_OUTBOUND_'):])
         funcs.append((name, pkg + '.' + proc, params))
 def prop_csdl(n, t, nul):

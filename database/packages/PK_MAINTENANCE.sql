@@ -32,21 +32,27 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
     v_last NUMBER;
   BEGIN
     p_seq := TMT_ITEMS_SEQ.NEXTVAL;
-    v_last := SETVAL(TMT_ITEMS_SEQ, p_seq + GREATEST(p_inc, 1) - 1);
+    FOR i IN 2 .. NVL(p_inc, 1) LOOP
+      v_last := TMT_ITEMS_SEQ.NEXTVAL;
+    END LOOP;
   END;
 
   PROCEDURE SP_TMT_CUSTOMERS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
     v_last NUMBER;
   BEGIN
     p_seq := TMT_CUSTOMERS_SEQ.NEXTVAL;
-    v_last := SETVAL(TMT_CUSTOMERS_SEQ, p_seq + GREATEST(p_inc, 1) - 1);
+    FOR i IN 2 .. NVL(p_inc, 1) LOOP
+      v_last := TMT_CUSTOMERS_SEQ.NEXTVAL;
+    END LOOP;
   END;
 
   PROCEDURE SP_TMT_STORES_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
     v_last NUMBER;
   BEGIN
     p_seq := TMT_STORES_SEQ.NEXTVAL;
-    v_last := SETVAL(TMT_STORES_SEQ, p_seq + GREATEST(p_inc, 1) - 1);
+    FOR i IN 2 .. NVL(p_inc, 1) LOOP
+      v_last := TMT_STORES_SEQ.NEXTVAL;
+    END LOOP;
   END;
 
   PROCEDURE PK_CREATE_TLY_RACKPOSITIONS(p_column_begin IN NUMBER, p_column_end IN NUMBER, p_height_begin IN NUMBER,

@@ -1,13 +1,16 @@
--- VIN_LPNS_VO6: each LPN with its type and state descriptions, the code of the rack position it
--- stands on (location type RP) and the number of LPNs it holds (002 transfers and LPN detail).
+-- VIN_LPNS_VO6: each LPN with its type and state descriptions, the code of the location it stands
+-- on (location type U rack position, M platform, Z traffic area) and the number of LPNs it holds
+-- (002 transfers and LPN detail).
 CREATE OR REPLACE VIEW VIN_LPNS_VO6 AS
 SELECT l.LPN_ID, l.LPN_CODE, l.LPN_TYPE, t.LPT_DESCRIPTION, l.LPN_STATE, s.LPS_DESCRIPTION,
        l.LPN_OWNER_ID, l.LPN_DEPOT_ID, l.LPN_LOCATION_TYPE, l.LPN_LOCATION_ID,
-       CASE WHEN l.LPN_LOCATION_TYPE = 'RP' THEN r.RCP_CODE END AS LPN_LOCATION,
+       CASE l.LPN_LOCATION_TYPE WHEN 'U' THEN r.RCP_CODE WHEN 'M' THEN p.PTF_CODE WHEN 'Z' THEN z.TRA_CODE END AS LPN_LOCATION,
        l.LPN_INTERFACE,
        (SELECT COUNT(*) FROM TIN_LPNS c WHERE c.LPN_PARENT_ID = l.LPN_ID AND c.LPN_DELETED = 'N') AS LPN_CHILDS,
        l.LPN_DELETED
   FROM TIN_LPNS l
   LEFT JOIN TIN_LPN_TYPES t ON t.LPT_CODE = l.LPN_TYPE
   LEFT JOIN TMT_LPNS_STATES s ON s.LPS_CODE = l.LPN_STATE
-  LEFT JOIN TLY_RACK_POSITIONS r ON l.LPN_LOCATION_TYPE = 'RP' AND r.RCP_ID = l.LPN_LOCATION_ID;
+  LEFT JOIN TLY_RACK_POSITIONS r ON l.LPN_LOCATION_TYPE = 'U' AND r.RCP_ID = l.LPN_LOCATION_ID
+  LEFT JOIN TLY_PLATFORMS p ON l.LPN_LOCATION_TYPE = 'M' AND p.PTF_ID = l.LPN_LOCATION_ID
+  LEFT JOIN TLY_TRAFFIC_AREAS z ON l.LPN_LOCATION_TYPE = 'Z' AND z.TRA_ID = l.LPN_LOCATION_ID;

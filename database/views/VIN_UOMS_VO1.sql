@@ -4,8 +4,6 @@ SELECT a0.UOM_ID,
        a0.UOM_CODE,
        a0.UOM_DESCRIPTION,
        a0.UOM_OWNER_ID,
-       a0.UOM_STATE,
-       NULL AS UOM_TYPE_ID,
-       NULL AS UOT_NAME
+       a0.UOM_STATE
 FROM TIN_UOMS a0
  WHERE a0.UOM_DELETED = 'N';

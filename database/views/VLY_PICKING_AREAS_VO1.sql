@@ -1,4 +1,5 @@
--- VLY_PICKING_AREAS_VO1: view of ContextMaintenance (004 PrivaTo): TLY_PICKING_AREAS with the names of what it refers to.
+-- VLY_PICKING_AREAS_VO1: the live picking areas with their section and the section's depot
+-- (PKA_DEPOT_ID), for the picking area searches of 004.
 CREATE OR REPLACE VIEW VLY_PICKING_AREAS_VO1 AS
 SELECT a0.PKA_ID,
        a0.PKA_CODE,
@@ -6,6 +7,7 @@ SELECT a0.PKA_ID,
        a0.PKA_SECTION_ID,
        a0.PKA_SECOND_ROUND,
        a0.PKA_STATE,
-       NULL AS PKA_DEPOT_ID
+       a1.SEC_DEPOT_ID AS PKA_DEPOT_ID
 FROM TLY_PICKING_AREAS a0
- WHERE a0.PKA_DELETED = 'N';
+LEFT JOIN TLY_SECTIONS a1 ON a1.SEC_ID = a0.PKA_SECTION_ID
+WHERE a0.PKA_DELETED = 'N';

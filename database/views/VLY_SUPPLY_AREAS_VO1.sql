@@ -1,11 +1,11 @@
 -- VLY_SUPPLY_AREAS_VO1: view of ContextMaintenance (004 PrivaTo): TLY_SUPPLY_AREAS with the names of what it refers to.
 CREATE OR REPLACE VIEW VLY_SUPPLY_AREAS_VO1 AS
-SELECT a0.RPA_NAME,
+SELECT a3.DPT_ID,
+       a0.RPA_NAME,
        a1.SEC_DESCRIPTION,
        a0.RPA_STATE,
        a2.STR_NAME,
        a0.RPA_PARTIAL_ALLOCATED,
-       a3.DPT_ID,
        a3.DPT_NAME,
        a3.DPT_STATE,
        a0.RPA_ID,

@@ -1,14 +1,13 @@
 -- VMT_INBOUND_TYPES_VO1: view of ContextMaintenance (004 PrivaTo): TMT_INBOUND_TYPES with the names of what it refers to.
 CREATE OR REPLACE VIEW VMT_INBOUND_TYPES_VO1 AS
-SELECT a0.IBT_CODE,
+SELECT a0.IBT_ID,
+       a0.IBT_CODE,
        a0.IBT_DESCRIPTION,
-       NULL AS QST_NAME,
        a0.IBT_STATE,
        a0.IBT_CREATED_DATE,
        a0.IBT_EXPIRY_DATE,
        a0.IBT_LOT,
        a0.IBT_SERIAL,
-       a0.IBT_ID,
        a0.IBT_DEFAULT_QA_STATE_ID,
        a0.IBT_DEPOT_ID,
        a0.IBT_OWNER_ID

@@ -1,12 +1,12 @@
 -- VMT_INCIDENT_TYPES_VO1: view of ContextMaintenance (004 PrivaTo): TMT_INCIDENT_TYPES with the names of what it refers to.
 CREATE OR REPLACE VIEW VMT_INCIDENT_TYPES_VO1 AS
-SELECT a0.TIT_NAME,
+SELECT a0.TIT_ID,
+       a0.TIT_NAME,
        a0.TIT_PRIORITY,
        a3.TTT_NAME,
        a2.OWN_NAME,
        a1.DPT_NAME,
        a0.TIT_STATE,
-       a0.TIT_ID,
        a0.TIT_TASKTYPE_ID,
        a3.TTT_CODE,
        a3.TTT_STATE,

@@ -5,7 +5,6 @@ SELECT a0.ILS_ID,
        a0.ILS_DEPOT_ID,
        a0.ILS_CODE,
        a0.ILS_NAME,
-       a0.ILS_STATE,
-       NULL AS QYT_VALUES
+       a0.ILS_STATE
 FROM TMT_ITEM_LISTS a0
  WHERE a0.ILS_DELETED = 'N';

@@ -1,6 +1,6 @@
--- VMT_QA_STATE_TYPES_VO1: view of ContextMaintenance (004 PrivaTo): TMT_QA_STATES with the names of what it refers to.
+-- VMT_QA_STATE_TYPES_VO1: the live quality states as code (their id) and name (004 ContextMaintenance).
 CREATE OR REPLACE VIEW VMT_QA_STATE_TYPES_VO1 AS
-SELECT NULL AS QST_CODE,
-       a0.QST_NAME
-FROM TMT_QA_STATES a0
- WHERE a0.QST_DELETED = 'N';
+SELECT CAST(QST_ID AS CHAR) AS QST_CODE,
+       QST_NAME
+FROM TMT_QA_STATES
+WHERE QST_DELETED = 'N';

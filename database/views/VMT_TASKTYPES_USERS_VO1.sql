@@ -1,10 +1,10 @@
 -- VMT_TASKTYPES_USERS_VO1: view of ContextMaintenance (004 PrivaTo): TMT_TASKTYPES_USERS with the names of what it refers to.
 CREATE OR REPLACE VIEW VMT_TASKTYPES_USERS_VO1 AS
-SELECT a3.TTT_NAME,
+SELECT a0.TTU_ID,
+       a3.TTT_NAME,
        a3.TTT_STATE,
        a0.TTU_DELETED,
        a0.TTU_DEPOT_ID,
-       a0.TTU_ID,
        a0.TTU_OWNER_ID,
        a0.TTU_TASKTYPE_ID,
        a0.TTU_USER_ID,

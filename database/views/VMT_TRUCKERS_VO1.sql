@@ -1,10 +1,10 @@
 -- VMT_TRUCKERS_VO1: view of ContextMaintenance (004 PrivaTo): TMT_TRUCKERS with the names of what it refers to.
 CREATE OR REPLACE VIEW VMT_TRUCKERS_VO1 AS
-SELECT a1.CIT_CODE,
+SELECT a3.COU_ID,
+       a1.CIT_CODE,
        a1.CIT_NAME,
        a1.CIT_STATE,
        a3.COU_CODE,
-       a3.COU_ID,
        a3.COU_NAME,
        a3.COU_STATE,
        a2.DEP_CODE,

@@ -1,7 +1,7 @@
 -- VSC_DEPOT_MEMBERS_V01: view of ContextMaintenance (004 PrivaTo): TSC_DEPOT_MEMBERS with the names of what it refers to.
 CREATE OR REPLACE VIEW VSC_DEPOT_MEMBERS_V01 AS
-SELECT a0.DPM_DEPOT_ID,
-       a0.DPM_ID,
+SELECT a0.DPM_ID,
+       a0.DPM_DEPOT_ID,
        a0.DPM_MEMBER_ID,
        a1.DPT_NAME,
        a2.USR_DESCRIPTION,

@@ -1,7 +1,7 @@
 -- VSC_GROUP_MEMBERS_V01: view of ContextMaintenance (004 PrivaTo): TSC_GROUP_MEMBERS with the names of what it refers to.
 CREATE OR REPLACE VIEW VSC_GROUP_MEMBERS_V01 AS
-SELECT a0.GRM_GROUP_ID,
-       a0.GRM_ID,
+SELECT a0.GRM_ID,
+       a0.GRM_GROUP_ID,
        a0.GRM_MEMBER_ID,
        a1.GRP_DESCRIPTION,
        a1.GRP_NAME,

@@ -1,9 +1,9 @@
 -- VSC_GROUP_RESOURCES_V01: view of ContextMaintenance (004 PrivaTo): TSC_GROUP_RESOURCES with the names of what it refers to.
 CREATE OR REPLACE VIEW VSC_GROUP_RESOURCES_V01 AS
-SELECT a1.GRP_DESCRIPTION,
+SELECT a0.GRR_ID,
+       a1.GRP_DESCRIPTION,
        a1.GRP_NAME,
        a0.GRR_GROUP_ID,
-       a0.GRR_ID,
        a0.GRR_RESOURCE_ID,
        a2.RSC_DESCRIPTION,
        a2.RSC_NAME

@@ -9,12 +9,18 @@
 //   variables and get their values back after the call. MariaDB has no ref cursors: a procedure opens
 //   one by ending with a plain SELECT, and the n-th RefCursor output parameter receives the n-th result
 //   set the call returns (so the procedure declares no argument for it).
+// - Oracle stores and compares an empty string as NULL: the program's own parameters send "" as NULL.
+// - TABLE(fn(...)): MariaDB has no table functions, so such a function returns a JSON array (of values,
+//   read as COLUMN_VALUE, or of objects whose keys are the columns) and the stand-in reads it through
+//   JSON_TABLE; the columns are taken from the array's first element, so an empty array gives only
+//   COLUMN_VALUE.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Data;
 using System.Data.Common;
 using System.Text;
+using System.Text.RegularExpressions;
 using MySql.Data.MySqlClient;
 using Oracle.DataAccess.Types;
 
@@ -231,13 +237,50 @@ namespace Oracle.DataAccess.Client
                     else p = position < _parameters.Count ? _parameters[position] : null;
                     if (p == null) throw new InvalidOperationException("ORA-01008: not all variables bound (:" + name + ")");
                     string bound = "@__p" + position++;
-                    cmd.Parameters.Add(p.ToMySql(bound));
+                    cmd.Parameters.Add(p.ToMySql(bound, true));
                     text.Append(bound);
                     i = end - 1;
                 }
                 else text.Append(c);
             }
-            cmd.CommandText = text.ToString();
+            cmd.CommandText = Tables(cmd, text.ToString());
+        }
+
+        private static readonly Regex TableCall = new Regex(@"\bTABLE\s*\(", RegexOptions.IgnoreCase);
+
+        /// <summary>MariaDB has no table functions: a function that TABLE(...) reads returns a JSON array
+        /// (of values, or of objects whose keys are the columns), which JSON_TABLE turns into rows; the
+        /// columns are those of the array's first element, read by calling the function once.</summary>
+        private string Tables(MySqlCommand cmd, string sql)
+        {
+            if (cmd.Connection == null) return sql;
+            for (var m = TableCall.Match(sql); m.Success; m = TableCall.Match(sql, m.Index + 1))
+            {
+                int depth = 1, end = m.Index + m.Length;
+                for (; end < sql.Length && depth > 0; end++)
+                    depth += sql[end] == '(' ? 1 : sql[end] == ')' ? -1 : 0;
+                string call = sql.Substring(m.Index + m.Length, end - 1 - m.Index - m.Length);
+                string columns = "COLUMN_VALUE LONGTEXT PATH '$'";
+                using (var probe = new MySqlCommand("SELECT JSON_EXTRACT(" + call + ", '$[0]')", cmd.Connection, cmd.Transaction))
+                {
+                    foreach (MySqlParameter p in cmd.Parameters) probe.Parameters.Add(p.Clone());
+                    var first = probe.ExecuteScalar() as string;
+                    var keys = first != null && first.TrimStart().StartsWith("{") ? Regex.Matches(first, "\"([^\"]+)\"\\s*:") : null;
+                    if (keys != null && keys.Count > 0)
+                    {
+                        var list = new List<string>();
+                        foreach (Match k in keys) list.Add(k.Groups[1].Value + " LONGTEXT PATH '$." + k.Groups[1].Value + "'");
+                        columns = string.Join(", ", list);
+                    }
+                }
+                string replacement = "JSON_TABLE(" + call + ", '$[*]' COLUMNS (" + columns + "))";
+                // MariaDB wants an alias for a table function, where Oracle needs none.
+                var next = Regex.Match(sql.Substring(end), @"^\s*(\w*)");
+                if (next.Groups[1].Length == 0 || Regex.IsMatch(next.Groups[1].Value, "^(WHERE|GROUP|ORDER|UNION|MINUS|JOIN|INNER|LEFT|RIGHT|CROSS|ON|CONNECT|START|HAVING|FETCH)$", RegexOptions.IgnoreCase))
+                    replacement += " T_" + m.Index;
+                sql = sql.Substring(0, m.Index) + replacement + sql.Substring(end);
+            }
+            return sql;
         }
 
         private static bool IsNameChar(char c) => char.IsLetterOrDigit(c) || c == '_' || c == '$' || c == '#';
@@ -267,14 +310,14 @@ namespace Oracle.DataAccess.Client
                     string arg = "@__p" + n;
                     if (p.Direction == ParameterDirection.Input)
                     {
-                        call.Parameters.Add(p.ToMySql(arg));
+                        call.Parameters.Add(p.ToMySql(arg, true));
                     }
                     else
                     {
                         string variable = "@__o" + n;
                         if (p.Direction == ParameterDirection.InputOutput)
                         {
-                            call.Parameters.Add(p.ToMySql(arg));
+                            call.Parameters.Add(p.ToMySql(arg, true));
                             setup.Append("SET ").Append(variable).Append(" = ").Append(arg).Append("; ");
                         }
                         else setup.Append("SET ").Append(variable).Append(" = NULL; ");

@@ -91,10 +91,12 @@ namespace Oracle.DataAccess.Client
             };
         }
 
-        internal MySqlParameter ToMySql(string name)
+        /// <summary>With oracleNulls, an empty string goes as NULL, as Oracle stores and compares it.</summary>
+        internal MySqlParameter ToMySql(string name, bool oracleNulls = false)
         {
             var p = new MySqlParameter { ParameterName = name, Direction = ParameterDirection.Input };
             object value = _value ?? DBNull.Value;
+            if (oracleNulls && value is string text && text.Length == 0) value = DBNull.Value;
             if (value is DBNull) p.DbType = DbType;
             else if (_dbType.HasValue && _dbType.Value != DbType.Object) p.DbType = _dbType.Value;
             p.Value = value;

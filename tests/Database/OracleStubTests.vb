@@ -123,4 +123,27 @@ Public Class OracleStubTests
             Assert.Empty(db.TSC_USERS.Where(Function(u) u.USR_NAME.StartsWith(part)).ToList())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TableFunctionRowsAndEmptyStringAsNull()
+        Using cn = Open()
+            Dim ddl As New Oracle.DataAccess.Client.OracleCommand("CREATE OR REPLACE FUNCTION F_STUB_ROWS(p_n IN NUMBER) RETURN LONGTEXT AS BEGIN " &
+                "RETURN JSON_ARRAY(JSON_OBJECT('ID', p_n, 'NAME', 'uno'), JSON_OBJECT('ID', p_n + 1, 'NAME', 'dos')); END;", cn)
+            ddl.ExecuteNonQuery()
+            Try
+                Dim cmd As New Oracle.DataAccess.Client.OracleCommand("SELECT NAME, NVL(:p_text, 'vacio') AS TEXT FROM TABLE(F_STUB_ROWS(:p_n)) WHERE ID = 8", cn)
+                cmd.BindByName = True
+                cmd.Parameters.Add("p_n", 7)
+                cmd.Parameters.Add("p_text", "")
+                Dim rows As New DataTable()
+                Call New Oracle.DataAccess.Client.OracleDataAdapter(cmd).Fill(rows)
+                Assert.Equal(1, rows.Rows.Count)
+                Assert.Equal("dos", rows.Rows(0)("NAME"))
+                Assert.Equal("vacio", rows.Rows(0)("TEXT"))
+            Finally
+                ddl.CommandText = "DROP FUNCTION F_STUB_ROWS"
+                ddl.ExecuteNonQuery()
+            End Try
+        End Using
+    End Sub
 End Class

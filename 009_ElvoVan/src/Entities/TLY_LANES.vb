@@ -11,4 +11,5 @@ Partial Public Class TLY_LANES
     Public Property LAN_MODIFIED_ON As Date
     Public Property LAN_VERSION As Long
     Public Property LAN_DELETED As String
+    Public Property LAN_DEPOT_ID As Nullable(Of Long)
 End Class

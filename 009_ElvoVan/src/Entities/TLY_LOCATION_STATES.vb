@@ -8,4 +8,6 @@ Partial Public Class TLY_LOCATION_STATES
     Public Property RLS_MODIFIED_ON As Date
     Public Property RLS_VERSION As Long
     Public Property RLS_DELETED As String
+    Public Property LST_DESCRIPTION As String
+    Public Property LST_CODE As String
 End Class

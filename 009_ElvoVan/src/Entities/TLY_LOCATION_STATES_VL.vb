@@ -2,4 +2,6 @@
 Partial Public Class TLY_LOCATION_STATES_VL
     Public Property RLS_CODE As String
     Public Property RLS_NAME As String
+    Public Property LST_CODE As String
+    Public Property LST_DESCRIPTION As String
 End Class

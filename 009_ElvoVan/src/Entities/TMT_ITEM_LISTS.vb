@@ -12,4 +12,8 @@ Partial Public Class TMT_ITEM_LISTS
     Public Property ILS_VERSION As Long
     Public Property ILS_DELETED As String
     Public Property ILS_CODE As String
+    Public Property ITL_OWNER_ID As Nullable(Of Long)
+    Public Property ITL_DELETED As String
+    Public Property ITL_NAME As String
+    Public Property ITL_ID As Nullable(Of Long)
 End Class

@@ -2,4 +2,6 @@
 Partial Public Class TMT_ITEM_LISTS_VL
     Public Property ILS_ID As Long
     Public Property ILS_NAME As String
+    Public Property ITL_ID As Nullable(Of Long)
+    Public Property ITL_NAME As String
 End Class

@@ -7,4 +7,6 @@ Partial Public Class TOB_OUTBOUNDTASK_PSLIPS
     Public Property OTP_MODIFIED_BY As String
     Public Property OTP_MODIFIED_ON As Nullable(Of Date)
     Public Property OTP_VERSION As Nullable(Of Long)
+    Public Property OTP_CONFIRMED As String
+    Public Property OTP_PACKINGSLIP_ID As Nullable(Of Long)
 End Class

@@ -1,3 +1,5 @@
-''' <summary>View TOB_PROCESSORDER_STATES_VL of ContextOutbound, with the columns the outbound code reads and writes.</summary>
+''' <summary>The states of a process order, for combo boxes.</summary>
 Partial Public Class TOB_PROCESSORDER_STATES_VL
+    Public Property POS_CODE As String
+    Public Property POS_DESCRIPTION As String
 End Class

@@ -4,4 +4,8 @@ Partial Public Class TOB_PROCESS_ORDERS
     Public Property PRO_ENABLED As String
     Public Property PRO_STATE As String
     Public Property PRO_TYPE As String
+    Public Property PRO_CARTONIZE As String
+    Public Property PRO_MODIFIED_BY As String
+    Public Property PRO_MODIFIED_ON As Nullable(Of Date)
+    Public Property PRO_VERSION As Nullable(Of Long)
 End Class

@@ -17,4 +17,5 @@ Partial Public Class VLY_RACK_POSITIONS_VO1
     Public Property RLS_NAME As String
     Public Property QUANTITY_LPNS As Long
     Public Property RCP_DELETED As String
+    Public Property RCP_DEPOT_ID As Nullable(Of Long)
 End Class

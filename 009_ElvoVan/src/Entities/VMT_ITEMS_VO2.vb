@@ -12,4 +12,9 @@ Partial Public Class VMT_ITEMS_VO2
     Public Property MAI_SKU2 As String
     Public Property MAI_STATE As String
     Public Property UOM_DESCRIPTION As String
+    Public Property MAI_OWNER_ID As Nullable(Of Long)
+    Public Property MAI_EAN13 As String
+    Public Property MAI_ITEMTYPE_ID As Nullable(Of Long)
+    Public Property MAI_PRICE As Nullable(Of Decimal)
+    Public Property MAI_DELETED As String
 End Class

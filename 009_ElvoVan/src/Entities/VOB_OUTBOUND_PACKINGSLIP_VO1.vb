@@ -13,4 +13,7 @@ Partial Public Class VOB_OUTBOUND_PACKINGSLIP_VO1
     Public Property TPS_CREATED_ON As Nullable(Of Date)
     Public Property TPS_MODIFIED_BY As String
     Public Property TPS_MODIFIED_ON As Nullable(Of Date)
+    Public Property OBO_PURCHASE_ORDER As String
+    Public Property OBO_ORDER As String
+    Public Property PRO_ID As Nullable(Of Long)
 End Class

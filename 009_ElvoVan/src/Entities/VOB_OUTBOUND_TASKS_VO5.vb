@@ -27,4 +27,5 @@ Partial Public Class VOB_OUTBOUND_TASKS_VO5
     Public Property PUBLICIDAD As Nullable(Of Decimal)
     Public Property MENORES As Nullable(Of Decimal)
     Public Property TOTAL_UNIDADES As Nullable(Of Decimal)
+    Public Property TOB_ID As Nullable(Of Long)
 End Class

@@ -8,4 +8,5 @@ Partial Public Class VOB_PICKING_TASKLINES_VO4
     Public Property TPL_QTY_SELECTED As Nullable(Of Decimal)
     Public Property TPL_QTY_VALIDATED As Nullable(Of Decimal)
     Public Property ORDEN_LECTURA As String
+    Public Property ORDEN As String
 End Class

@@ -7,4 +7,7 @@ Partial Public Class VRP_TMCONNECTED_USERS_VO2
     Public Property LOG_LOG_TYPE As String
     Public Property LOG_LOG_TYPE_IMG As String
     Public Property USR_DESCRIPTION As String
+    Public Property TTU_DEPOT_ID As Nullable(Of Long)
+    Public Property TTU_OWNER_ID As Nullable(Of Long)
+    Public Property TTT_CODE As String
 End Class

@@ -1,0 +1,13 @@
+''' <summary>
+''' Row of TLY_LOCATION_STATES of the maintenance model.
+''' </summary>
+Public Class TLY_LOCATION_STATES
+    Public Property RLS_CODE As String
+    Public Property RLS_NAME As String
+    Public Property RLS_DELETED As String
+    Public Property RLS_CREATED_BY As String
+    Public Property RLS_CREATED_ON As Date
+    Public Property RLS_MODIFIED_BY As String
+    Public Property RLS_MODIFIED_ON As Date
+    Public Property RLS_VERSION As Long
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' list item TMT_STATE_TYPES_VL of the maintenance model.
+''' </summary>
+Public Class TMT_STATE_TYPES_VL
+    Public Property CODE As String
+    Public Property DESCRIPTION As String
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' list item TMT_TASK_TYPES_VL of the maintenance model.
+''' </summary>
+Public Class TMT_TASK_TYPES_VL
+    Public Property TTT_ID As Long
+    Public Property TTT_NAME As String
+End Class

@@ -1,0 +1,13 @@
+''' <summary>
+''' view VMT_CUSTOMERS_CATEGORIES_VO1 of the maintenance model.
+''' </summary>
+Public Class VMT_CUSTOMERS_CATEGORIES_VO1
+    Public Property CSTC_ID As Long
+    Public Property CSTC_CODE As String
+    Public Property CSTC_NAME As String
+    Public Property CSTC_DESCRIPTION As String
+    Public Property CSTC_CREATED_BY As String
+    Public Property CSTC_CREATED_ON As Date
+    Public Property CSTC_MODIFIED_BY As String
+    Public Property CSTC_MODIFIED_ON As Date
+End Class

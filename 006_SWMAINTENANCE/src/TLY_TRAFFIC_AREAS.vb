@@ -1,0 +1,7 @@
+''' <summary>
+''' Traffic area of a depot.
+''' </summary>
+Public Class TLY_TRAFFIC_AREAS
+    Public Property TRA_ID As Long
+    Public Property TRA_DESCRIPTION As String
+End Class

@@ -1,0 +1,43 @@
+''' <summary>
+''' Parameters of an owner in a depot (strategies, cartonization, putaway, labels, cross-dock and process stage).
+''' </summary>
+Public Class TMT_OWNER_DEPOTS
+    Public Property ODP_ID As Long
+    Public Property ODP_OWNER_ID As Long
+    Public Property ODP_DEPOT_ID As Long
+    Public Property ODP_PUTAWAY_PREGENERATE As String
+    Public Property ODP_PUTAWAY_REG_INTERVAL As Nullable(Of Decimal)
+    Public Property ODP_PUTAWAY_STRATEGY_ID As Nullable(Of Long)
+    Public Property ODP_PICKING_STRATEGY_ID As Nullable(Of Long)
+    Public Property ODP_ENABLE_CARTONIZACION As String
+    Public Property ODP_CARTONIZE_SALES_ORDERS As String
+    Public Property ODP_CARTONIZE_MANUFACTURING As String
+    Public Property ODP_SKIPTASK_WAIT_MINUTES As Nullable(Of Decimal)
+    Public Property ODP_EXPN_MARGIN As Nullable(Of Decimal)
+    Public Property ODP_INBOUND_PRINT_LPN As String
+    Public Property ODP_UNDLV_LOCATION_TYPE As String
+    Public Property ODP_UNDLV_LOCATION_ID As Nullable(Of Long)
+    Public Property ODP_UNDLV_LOCATION As String
+    Public Property ODP_REPLENISH_TASKS As String
+    Public Property ODP_PALLET_STRATEGY_ID As Nullable(Of Long)
+    Public Property ODP_DELIVERY_STRATEGY_ID As Nullable(Of Long)
+    Public Property ODP_CRSDOCK_LOCATION_TYPE As String
+    Public Property ODP_CRSDOCK_LOCATION_ID As Nullable(Of Long)
+    Public Property ODP_CRSDOCK_LOCATION As String
+    Public Property ODP_PCL As String
+    Public Property ODP_CXS As String
+    Public Property ODP_OTT_ID As Nullable(Of Long)
+    Public Property ODP_ENABLE_PICK_CFT As String
+    Public Property ODP_ENABLE_PALLET_CFT As String
+    Public Property ODP_PROCESSORDER_TYPE_ID As Nullable(Of Long)
+    Public Property ODP_PROCESSTAGE_TYPE As String
+    Public Property ODP_PROCESSSTAGE_TYPE_ID As Nullable(Of Long)
+    Public Property ODP_PROCESSTAGE As String
+    Public Property ODP_CREATED_BY As String
+    Public Property ODP_CREATED_ON As Nullable(Of Date)
+    Public Property ODP_MODIFIED_BY As String
+    Public Property ODP_MODIFIED_ON As Nullable(Of Date)
+    Public Property ODP_VERSION As Long
+    Public Property ODP_DELETED As String
+    Public Overridable Property TMT_OWNERS As TMT_OWNERS
+End Class

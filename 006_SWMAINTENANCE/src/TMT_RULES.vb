@@ -1,0 +1,18 @@
+''' <summary>
+''' A rule of a task type: the restrictions and sort criteria that pick stock or locations.
+''' </summary>
+Public Class TMT_RULES
+    Public Property RUL_ID As Long
+    Public Property RUL_NAME As String
+    Public Property RUL_DESCRIPTION As String
+    Public Property RUL_TASK_TYPE_ID As Nullable(Of Long)
+    Public Property RUL_OWNER_ID As Nullable(Of Long)
+    Public Property RUL_DEPOT_ID As Nullable(Of Long)
+    Public Property RUL_STATE As String
+    Public Property RUL_CREATED_BY As String
+    Public Property RUL_CREATED_ON As Nullable(Of Date)
+    Public Property RUL_MODIFIED_BY As String
+    Public Property RUL_MODIFIED_ON As Nullable(Of Date)
+    Public Property RUL_VERSION As Long
+    Public Property RUL_DELETED As String
+End Class

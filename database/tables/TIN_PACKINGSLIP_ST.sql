@@ -1,0 +1,6 @@
+-- TIN_PACKINGSLIP_ST: the states a packing slip (TIN_PACKING_SLIP.TPS_STATE) goes through.
+CREATE TABLE TIN_PACKINGSLIP_ST (
+    PSS_CODE varchar(5) NOT NULL,
+    PSS_DESCRIPTION varchar(100) NOT NULL,
+    PRIMARY KEY (PSS_CODE)
+);
