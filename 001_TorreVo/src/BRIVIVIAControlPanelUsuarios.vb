@@ -4,7 +4,7 @@ Option Explicit On
 Public Class CCLControlPanelUsuarios
     Private _ColorEstadoConectado As Drawing.Color = Drawing.Color.Lime
     Private _ColorEstadoDesonectado As Drawing.Color = Drawing.Color.LightGray
-    Public Event BRIVIVIAMouseHover(sender As CCLControlPanelIndicador, e As EventArgs)
+    Public Event BRIVIVIAMouseHover(sender As CCLControlPanelUsuarios, e As EventArgs)
     ''' <summary>
     ''' Only 1 counts as connected; every other value, including the starting 0, shows the
     ''' disconnected colour.
@@ -106,7 +106,7 @@ Public Class CCLControlPanelUsuarios
     ''' </summary>
     Private Sub ControlPanelIndicadorBRIVIVIA_MouseHover(sender As Object, e As EventArgs) Handles Me.MouseHover, pnlEstadoConexion.MouseHover, lblPuntaje.MouseHover, lblNombreUsuario.MouseHover, lblNombreDetalle.MouseHover, lblDescripcionDetalle.MouseHover
         Try
-            RaiseEvent BRIVIVIAMouseHover(DirectCast(sender, CCLControlPanelIndicador), e)
+            RaiseEvent BRIVIVIAMouseHover(Me, e)
         Catch ex As Exception
             Throw ex
         End Try

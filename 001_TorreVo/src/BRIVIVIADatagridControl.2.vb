@@ -287,8 +287,8 @@ Partial Public Class CCLDatagridControl
                     ' "total" tooltip is the only thing that marks the copies.
                     lvitcop = lvcop.Clone
                     lvitcop.ToolTipText = "total"
-                    lvitcop.Group = lvcop.Group
                     ListView2.Items.Add(lvitcop)
+                    lvitcop.Group = lvcop.Group
                 Next
 
                 Application.DoEvents()

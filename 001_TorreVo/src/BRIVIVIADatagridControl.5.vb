@@ -108,7 +108,7 @@ Partial Public Class CCLDatagridControl
 
     Private Sub _FilaModificada(ByVal Row As Object, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If Not _boolConfimandoCambios Then
-            RaiseEvent BRIVIVIAFilaModificada(Row, sender, e)
+            RaiseEvent CCLFilaModificada(Row, sender, e)
             ' AcceptChanges runs after the host's handlers, so they still see the row as
             ' modified. Afterwards its RowState is Unchanged, so a later RowState check will
             ' not find it Added or Modified.
@@ -118,7 +118,7 @@ Partial Public Class CCLDatagridControl
 
     Private Sub _ValidarCelda(ByVal Row As Object, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
         If Not _boolConfimandoCambios Then
-            RaiseEvent BRIVIVIAValidarCelda(Row, sender, e)
+            RaiseEvent CCLValidarCelda(Row, sender, e)
         End If
     End Sub
 

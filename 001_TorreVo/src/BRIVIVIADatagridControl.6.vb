@@ -557,7 +557,7 @@ Partial Public Class CCLDatagridControl
             End Try
         End If
         ' Raised even when validation cancelled the cell.
-        RaiseEvent BRIVIVIACellValidating(sender, e)
+        RaiseEvent CCLCellValidating(sender, e)
     End Sub
 
     ''' <summary>

@@ -128,7 +128,7 @@ Partial Public Class CCLDatagridControl
 #End Region
 
 #Region "Events"
-    Event BRIVIVIACellValidating As BRIVIVIACellValidatingEventHandler
+    Event CCLCellValidating As BRIVIVIACellValidatingEventHandler
     Event BRIVIVIAOrdenamientoColumnaClick As BRIVIVIAOrdenamientoColumnaClickEventHandler
     Event CCLBackgroundWorkerRunWorkerCompleted As BRIVIVIABackgroundWorkerRunWorkerCompletedEventHandler
     Event CCLBackgroundWorkerRunWorkerCompletedListView As BRIVIVIABackgroundWorkerRunWorkerCompletedListViewEventHandler
@@ -171,7 +171,7 @@ Partial Public Class CCLDatagridControl
     Event BRIVIVIAValidarFila As BRIVIVIAValidarFilaEventHandler
     Private _PermiteExportar As Boolean = True
     Private _PermiteExportarExcel As Boolean = True
-    Event BRIVIVIAValidarCelda As BRIVIVIAValidarCeldaEventHandler
+    Event CCLValidarCelda As BRIVIVIAValidarCeldaEventHandler
     Private _SeleccionMultiple As Boolean = False
     Event CurrentCellChanged As CurrentCellChangedEventHandler
     ''' <summary>
@@ -189,7 +189,7 @@ Partial Public Class CCLDatagridControl
     Private _strOrdenamientoById As String = String.Empty
     Private _strOrdenamiento As String = String.Empty
     Private _strOrdenamientoMostrar As String = String.Empty
-    Event BRIVIVIAFilaModificada As BRIVIVIAFilaModificadaEventHandler
+    Event CCLFilaModificada As BRIVIVIAFilaModificadaEventHandler
     Private _TipoModificacionActual As TipoDeModificacionActual = TipoDeModificacionActual.SinModificacion
     Event BRIVIVIAMoverPrimerPrimerItem As BRIVIVIAMoverPrimerPrimerItemEventHandler
     Event BRIVIVIAMoverItemPrevio As BRIVIVIAMoverItemPrevioEventHandler

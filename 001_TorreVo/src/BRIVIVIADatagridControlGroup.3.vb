@@ -549,7 +549,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 	End Sub
 	Private Sub _FilaModificada(ByVal Row As Object, ByVal sender As Object, ByVal e As Windows.Forms.DataGridViewCellEventArgs)
 		If Not _boolConfimandoCambios Then
-			RaiseEvent BRIVIVIAFilaModificada(Row, sender, e)
+			RaiseEvent CCLFilaModificada(Row, sender, e)
 			' The row is accepted right after the host handler runs, so handlers must read
 			' original values and RowState during the event.
 			CType(Row, DataRowView).Row.AcceptChanges()
@@ -559,7 +559,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 	Private Sub _ValidarCelda(ByVal Row As Object, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
 
 		If Not _boolConfimandoCambios Then
-			RaiseEvent BRIVIVIAValidarCelda(Row, sender, e)
+			RaiseEvent CCLValidarCelda(Row, sender, e)
 		End If
 	End Sub
 

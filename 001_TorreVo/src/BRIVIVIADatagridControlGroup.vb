@@ -39,12 +39,12 @@ Partial Public Class BRIVIVIADatagridControlGroup
     Public Event CCLAgregarClick As BRIVIVIAAgregarClickEventHandler
     Public Event CCLAbrirFormularioDeAdicion As BRIVIVIAAbrirFormularioDeAdicionEventHandler
     Public Event BRIVIVIAValidarFila As BRIVIVIAValidarFilaEventHandler
-    Public Event BRIVIVIAValidarCelda As BRIVIVIAValidarCeldaEventHandler
+    Public Event CCLValidarCelda As BRIVIVIAValidarCeldaEventHandler
     Public Event CurrentCellChanged As CurrentCellChangedEventHandler
     Public Event CCLCeldaModificada As BRIVIVIACeldaModificadaEventHandler
     Public Event CCLEliminarFila As BRIVIVIAEliminarFilaEventHandler
     Public Event CCLGuardarFilaNueva As BRIVIVIAGuardarFilaNuevaEventHandler
-    Public Event BRIVIVIAFilaModificada As BRIVIVIAFilaModificadaEventHandler
+    Public Event CCLFilaModificada As BRIVIVIAFilaModificadaEventHandler
     Public Event BRIVIVIAMoverPrimerPrimerItem As BRIVIVIAMoverPrimerPrimerItemEventHandler
     Public Event BRIVIVIAMoverItemPrevio As BRIVIVIAMoverItemPrevioEventHandler
     Public Event BRIVIVIAMoverItemSiguiente As BRIVIVIAMoverItemSiguienteEventHandler

@@ -824,7 +824,7 @@ Public Class MenuFrm
 
                 oChildElement = xmlDoc.CreateElement("FileInfo")
                 oChildElement.SetAttribute("name", fiChild.Name)
-                oChildElement.SetAttribute("version", oFileVersion.FileVersion)
+                oChildElement.SetAttribute("version", If(String.IsNullOrEmpty(oFileVersion.FileVersion), "", oFileVersion.FileMajorPart & "." & oFileVersion.FileMinorPart & "." & oFileVersion.FileBuildPart & "." & oFileVersion.FilePrivatePart))
                 ' The time is written in UTC, day first, with a 24-hour clock, using a fixed
                 ' culture so the text does not depend on the machine's settings.
                 oChildElement.SetAttribute("lastmodified", fiChild.LastWriteTimeUtc.ToString(oFormat, oCultureInfo))

@@ -1415,7 +1415,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_REST_ATTRIBUTES"
-    Public Function TmtRestrictionAttributesGetCList(Optional ObjectId As Long = 0) As List(Of TMT_RESTRICTION_ATTRIBUTES)
+    Public Function TmtRestrictionAttributesGetCList(Optional ObjectId As Long = 0) As List(Of TMT_RESTRICTION_ATTRIBUTES) Implements IService.TmtRestrictionAttributesGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionAttributesDao = New TmtRestrictionAttributesDao(dbContext)
@@ -1428,7 +1428,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RESTRICTION_OBJECTS"
-    Public Function TmtRestrictionObjectsGetCList(Optional TaskTypeId As Long = 0) As List(Of TMT_RESTRICTION_OBJECTS)
+    Public Function TmtRestrictionObjectsGetCList(Optional TaskTypeId As Long = 0) As List(Of TMT_RESTRICTION_OBJECTS) Implements IService.TmtRestrictionObjectsGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionObjectsDao = New TmtRestrictionObjectsDao(dbContext)
@@ -1441,7 +1441,7 @@ Public Class Service
 
     Public Function TmtRestrictionObjectsGetByTaskType(Optional TaskTypeId As Long = 0,
                                                        Optional ObjectId As Long = Nothing,
-                                                       Optional AttributeId As Long = Nothing) As List(Of VMT_RESTRICTION_OBJECTS_VO1)
+                                                       Optional AttributeId As Long = Nothing) As List(Of VMT_RESTRICTION_OBJECTS_VO1) Implements IService.TmtRestrictionObjectsGetByTaskType
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionObjectsDao = New TmtRestrictionObjectsDao(dbContext)
@@ -1549,7 +1549,7 @@ Public Class Service
 
 #Region "TMT_DataTypes"
 
-    Public Function TmtRestDataTypesGetCList() As List(Of TMT_RESTRICTION_DATATYPES)
+    Public Function TmtRestDataTypesGetCList() As List(Of TMT_RESTRICTION_DATATYPES) Implements IService.TmtRestDataTypesGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionDataTypesDao = New TmtRestrictionDataTypesDao(dbContext)
@@ -1639,7 +1639,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RESTRICTION_ATTRIBUTES"
-    Public Function TmtRestAttributesGetCList(Optional ObjectId As Long = 0) As List(Of TMT_RESTRICTION_ATTRIBUTES)
+    Public Function TmtRestAttributesGetCList(Optional ObjectId As Long = 0) As List(Of TMT_RESTRICTION_ATTRIBUTES) Implements IService.TmtRestAttributesGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionAttributesDao = New TmtRestrictionAttributesDao(dbContext)
@@ -1733,7 +1733,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RESTRICTION_CONJUCTION"
-    Public Function TmtRestConjuctionsGetCList() As List(Of TMT_RESTRICTION_CONJUCTIONS)
+    Public Function TmtRestConjuctionsGetCList() As List(Of TMT_RESTRICTION_CONJUCTIONS) Implements IService.TmtRestConjuctionsGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionConjuctionsDao = New TmtRestrictionConjuctionsDao(dbContext)
@@ -1827,7 +1827,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RESTRICTION_OPERANDTYPES"
-    Public Function TmtRestOperandTypesGetCList() As List(Of TMT_RESTRICTION_OPERANDTYPES)
+    Public Function TmtRestOperandTypesGetCList() As List(Of TMT_RESTRICTION_OPERANDTYPES) Implements IService.TmtRestOperandTypesGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionOperandTypesDao = New TmtRestrictionOperandTypesDao(dbContext)
@@ -1921,7 +1921,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RESTRICTION_OPERATORS"
-    Public Function TmtRestOperatorsGetCList() As List(Of TMT_RESTRICTION_OPERATORS)
+    Public Function TmtRestOperatorsGetCList() As List(Of TMT_RESTRICTION_OPERATORS) Implements IService.TmtRestOperatorsGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionOperatorsDao = New TmtRestrictionOperatorsDao(dbContext)
@@ -2015,7 +2015,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RESTRICTION_OPERANDS"
-    Public Function TmtRestOperandsGetCList(Optional OperandType As Long = 0) As List(Of TMT_RESTRICTION_OPERANDS)
+    Public Function TmtRestOperandsGetCList(Optional OperandType As Long = 0) As List(Of TMT_RESTRICTION_OPERANDS) Implements IService.TmtRestOperandsGetCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRestrictionOperandsDao = New TmtRestrictionOperandsDao(dbContext)
@@ -2214,7 +2214,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_STRATEGY_RULES"
-    Public Function TmtStrategyRulesGetUID() As Long
+    Public Function TmtStrategyRulesGetUID() As Long Implements IService.TmtStrategyRulesGetUID
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtStrategyRulesDao = New TmtStrategyRulesDao(dbContext)
@@ -2229,7 +2229,7 @@ Public Class Service
 
 #Region "TMT_TASK_TYPES"
 
-    Public Function TmtTaskTypesGetByCList() As List(Of TMT_TASK_TYPES)
+    Public Function TmtTaskTypesGetByCList() As List(Of TMT_TASK_TYPES) Implements IService.TmtTaskTypesGetByCList
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtTaskTypesDao = New TmtTaskTypesDao(dbContext)
@@ -2242,7 +2242,7 @@ Public Class Service
 #End Region
 
 #Region "TMT_RULE_QUANTITY_FUNCTION"
-    Public Function GetRuleQuantityFunctions(TaskTypeId As Long) As List(Of TMT_RULE_QUANTITY_FUNCTIONS)
+    Public Function GetRuleQuantityFunctions(TaskTypeId As Long) As List(Of TMT_RULE_QUANTITY_FUNCTIONS) Implements IService.GetRuleQuantityFunctions
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtRuleQuantityFunctionsDao = New TmtRuleQuantityFunctionsDao(dbContext)
@@ -2256,7 +2256,7 @@ Public Class Service
 
 #Region "TlyStateTypes"
 
-    Public Function TlyStateTypes() As List(Of ComboItemDto)
+    Public Function TlyStateTypes() As List(Of ComboItemDto) Implements IService.TlyStateTypes
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtStatesDao = New TmtStatesDao(dbContext)
@@ -2281,7 +2281,7 @@ Public Class Service
 
 #Region "ETIQUETAS"
 
-    Function ConsultarEtiquetas(IdPropietario As Integer) As List(Of EtiquetaBE)
+    Function ConsultarEtiquetas(IdPropietario As Integer) As List(Of EtiquetaBE) Implements IService.ConsultarEtiquetas
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtLabelSettingsDao = New TmtLabelSettingsDao(dbContext)
@@ -2678,7 +2678,7 @@ Public Class Service
 
 #Region "TLY_PLATFORMS"
 
-    Public Function TlyPlatformsGetByCode(DepotId As Long, Code As String) As TLY_PLATFORMS
+    Public Function TlyPlatformsGetByCode(DepotId As Long, Code As String) As TLY_PLATFORMS Implements IService.TlyPlatformsGetByCode
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As SearchViewsDao = New SearchViewsDao(dbContext)
@@ -3092,7 +3092,7 @@ Public Class Service
         End Try
     End Function
 
-    Private Function IService_GetInterfaceProcessVo1(p_owner_id As Long, p_depot_id As Long, ByRef p_count_query As Long, p_int_id As Long, p_inp_input_file As String, p_inp_date_start As Date, p_inps_id As Long, p_inpr_id As Long, p_inpf_key As String, p_inpf_value As String, p_sort_expression As String, p_skip As Long, p_take As Long) As DataTable Implements IService.GetInterfaceProcessVo1
+    Private Function IService_GetInterfaceProcessVo1(p_owner_id As Long, p_depot_id As Long, ByRef p_count_query As Long, Optional p_int_id As Long = 0, Optional p_inp_input_file As String = Nothing, Optional p_inp_date_start As Date = Nothing, Optional p_inps_id As Long = 0, Optional p_inpr_id As Long = 0, Optional p_inpf_key As String = Nothing, Optional p_inpf_value As String = Nothing, Optional p_sort_expression As String = Nothing, Optional p_skip As Long = 0, Optional p_take As Long = 0) As DataTable Implements IService.GetInterfaceProcessVo1
         Return GetInterfaceProcessVo11(p_owner_id, p_depot_id, p_count_query, p_int_id, p_inp_input_file,
                                                 p_inp_date_start, p_inps_id, p_inpr_id, p_inpf_key, p_inpf_value, p_sort_expression,
                                                 p_skip, p_take)
@@ -3116,7 +3116,7 @@ Public Class Service
 
 #Region "TMT_INTERFACE_PROCESS_VO1"
 
-    Public Function GetInterfaceProcessFields(p_inp_id As Long, ByRef p_count_query As Decimal, p_sort_expression As String, p_skip As Long, p_take As Long) As DataTable
+    Public Function GetInterfaceProcessFields(p_inp_id As Long, ByRef p_count_query As Decimal, p_sort_expression As String, p_skip As Long, p_take As Long) As DataTable Implements IService.GetInterfaceProcessFields
         Try
             Using dbContext As New MaintenanceContext
                 Dim t As TmtInterfacesProcessDao = New TmtInterfacesProcessDao(dbContext)
@@ -3492,7 +3492,7 @@ Public Class Service
         End Try
     End Function
 
-    Sub sp_itemlocations_import_wizard(Uid As Decimal, UName As String, ByRef InsertedRows As Integer, ByRef ReadRows As Integer) Implements IService.sp_itemlocations_import_wizzard
+    Sub sp_itemlocations_import_wizard(Uid As Decimal, UName As String, ByRef InsertedRows As Integer, ByRef ReadRows As Integer) Implements IService.sp_itemlocations_import_wizard
         Try
             Using dbContext As New MaintenanceContext
                 Dim it As InterfaceItemsDao = New InterfaceItemsDao(dbContext)

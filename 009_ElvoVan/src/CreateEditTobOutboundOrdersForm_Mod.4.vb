@@ -297,12 +297,12 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
         LblNitValue.Text = ""
 
         ' Empty arrays clear the combos while keeping them bound to store rows.
-        CmbStores.DataSource = New List(Of TMT_STORES_VL).ToArray
+        CmbStores.DataSource = (New List(Of TMT_STORES_VL)).ToArray
         LblStoreCityValue.Text = ""
         TxtStorePhone.Text = ""
         TxtStoreAddress.Text = ""
 
-        CmbStores2.DataSource = New List(Of TMT_STORES_VL).ToArray
+        CmbStores2.DataSource = (New List(Of TMT_STORES_VL)).ToArray
         LblStore2CityValue.Text = ""
         TxtStore2Phone.Text = ""
         TxtStore2Address.Text = ""

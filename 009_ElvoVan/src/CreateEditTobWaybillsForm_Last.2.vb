@@ -125,7 +125,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
     ''' <summary> 
     ''' BackgroundWorker 1
     ''' </summary>
-    Dim WithEvents BackgroundWorker1 As BackgroundWorker
+    Dim WithEvents BackgroundWorker1 As New BackgroundWorker
 
     ''' <summary>
     ''' Run Background Worker 1

@@ -313,7 +313,7 @@ Public Class FindOutBoundOrdersForm_Mod
         LblCustomerValue.Text = ""
         ' Binding an empty array clears the previous customer's stores, so none of them can still
         ' be passed to the search.
-        CmbStores.DataSource = New List(Of TMT_STORES_VL).ToArray()
+        CmbStores.DataSource = (New List(Of TMT_STORES_VL)).ToArray()
         ShowCharBtns(1)
 
     End Sub

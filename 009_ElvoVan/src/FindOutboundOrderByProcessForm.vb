@@ -406,7 +406,7 @@ Public Class FindOutboundOrderByProcessForm
         oCustomer = Nothing
         LblCustomerValue.Text = ""
         ' Emptying the stores stops a store of the cleared customer from staying in the filter.
-        CmbStores.DataSource = New List(Of TMT_STORES_VL).ToArray
+        CmbStores.DataSource = (New List(Of TMT_STORES_VL)).ToArray
         ShowCharBtns(FormActionsTypes.Search)
     End Sub
 

@@ -1,6 +1,5 @@
 Imports System.Data.Entity.Core
 Imports System.Data.Entity.Core.EntityClient
-Imports System.Data.SqlClient
 Imports System.Text
 Imports System.Resources
 

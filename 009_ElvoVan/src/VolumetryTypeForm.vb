@@ -130,7 +130,7 @@ Public Class VolumetryTypeForm
             ' The subcontracted layout reads packing slip lines. The data source names here must
             ' match the dataset names declared in each rdlc.
             If _type = "6" Then
-                Dim ListTPSLines As New List(Of Packing_sliplines_Outbound_orderLines)
+                Dim ListTPSLines As New List(Of TIN_PACKING_SLIPLINES_VO2)
                 TPSLinesDao = New TinPackingSlipLinesDao(Context)
                 ListTPSLines = TPSLinesDao.GetListByOrderId(_Row("OBO_ID"))
 

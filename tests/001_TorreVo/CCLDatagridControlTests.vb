@@ -133,7 +133,12 @@ Public Class CCLDatagridControlTests
         Dim Temporizador As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler Temporizador.Tick, Sub()
                                           For Each Abierto As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                              If Atender(Abierto) Then Return
+                                              Try
+                                                  If Atender(Abierto) Then Return
+                                              Catch ex As Exception
+                                                  Temporizador.Stop()
+                                                  Throw New InvalidOperationException("El diálogo no se pudo atender", ex)
+                                              End Try
                                           Next
                                       End Sub
         Temporizador.Start()
@@ -248,38 +253,96 @@ Public Class CCLDatagridControlTests
 
             ' The first page holds ids 1 to 50: group G1 has 1, 4, ..., 49.
             Dim Grupo As ListViewGroup = Lista.Groups.Cast(Of ListViewGroup).Single(Function(g) g.Header = "Grupo: G1")
-            Dim Total As ListViewItem = Grupo.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Total: Grupo: G1")
+            Dim Filas As List(Of ListViewItem) = Grupo.Items.Cast(Of ListViewItem).Where(Function(i) i.ListView Is Lista).ToList()
+            Dim Total As ListViewItem = Filas.Single(Function(i) i.Text = "Total: Grupo: G1")
             Dim Esperado As Decimal = Enumerable.Range(0, 17).Sum(Function(k) (1 + 3 * k) * 1.5D)
             Assert.Equal(Esperado, CDec(Total.SubItems(Lista.Columns("Cantidad").Index).Text))
-            Assert.Contains(Grupo.Items.Cast(Of ListViewItem), Function(i) i.Text = "Total: 17")
+            Assert.Contains(Filas, Function(i) i.Text = "Total: 17")
+            Assert.Equal(19, Filas.Count)
         End Using
+    End Sub
+
+    ''' <summary>Clicks Exportar and answers its save dialog with the file and the type (0 xlsx, 2 csv).</summary>
+    Private Shared Sub Exportar(f As GrillaPruebaForm, Archivo As String, Tipo As Integer)
+        ConDialogo(Function(d)
+                       If d.Text = "Save As" OrElse d.Text = "Guardar como" Then
+                           Dim Combos As List(Of ComboBox) = d.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
+                           Dim Tipos As ComboBox = Combos.Single(Function(c) c.Items.Count = 3)
+                           Tipos.SelectedIndex = Tipo
+                           Combos.Single(Function(c) c IsNot Tipos).Text = Archivo
+                           d.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save" OrElse b.Text = "Guardar").PerformClick()
+                           Return True
+                       End If
+                       ' The export's notice comes from its worker thread: it is closed on that thread.
+                       If d.GetType().Name = "MessageBoxForm" Then d.BeginInvoke(New MethodInvoker(AddressOf d.Close)) : Return True
+                       Return False
+                   End Function, Sub()
+                                     f.Grilla.CCLToolBarr.Items("btnExportar").PerformClick()
+                                     Esperar(Function() File.Exists(Archivo) AndAlso Not Application.OpenForms.OfType(Of BRIVIVIADatagridControlExportarDatosDialog).Any())
+                                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ExportaLasFilasACsv()
         Dim Archivo As String = Path.Combine(Path.GetTempPath(), "grilla_" & Guid.NewGuid().ToString("N") & ".csv")
         Using f As GrillaPruebaForm = Abrir()
-            ConDialogo(Function(d)
-                           If d.Text = "Save As" OrElse d.Text = "Guardar como" Then
-                               Dim Combos As List(Of ComboBox) = d.Controls.OfType(Of ComboBox).ToList()
-                               Dim Tipo As ComboBox = Combos.Single(Function(c) c.Items.Count = 3)
-                               Tipo.SelectedIndex = 2
-                               Combos.Single(Function(c) c IsNot Tipo).Text = Archivo
-                               d.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save" OrElse b.Text = "Guardar").PerformClick()
-                               Return True
-                           End If
-                           If d.GetType().Name = "MessageBoxForm" Then d.Close() : Return True
-                           Return False
-                       End Function, Sub()
-                                         f.Grilla.CCLToolBarr.Items("btnExportar").PerformClick()
-                                         Esperar(Function() File.Exists(Archivo) AndAlso Not Application.OpenForms.OfType(Of BRIVIVIADatagridControlExportarDatosDialog).Any())
-                                     End Sub)
+            Exportar(f, Archivo, 2)
         End Using
         Dim Lineas As String() = File.ReadAllLines(Archivo)
         File.Delete(Archivo)
         Assert.Equal(51, Lineas.Length)
         Assert.Equal("Id|Nombre|Grupo|Cantidad", Lineas(0))
         Assert.Equal("1|Nombre 1|G1|1.5", Lineas(1))
+    End Sub
+
+    <Fact>
+    Public Sub ExportaLasFilasAExcel()
+        Dim Archivo As String = Path.Combine(Path.GetTempPath(), "grilla_" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Using f As GrillaPruebaForm = Abrir(Sub(x) x.Grilla.CCLVisualizarArchivoDeExcel = False)
+            Exportar(f, Archivo, 0)
+        End Using
+        Dim Excel As Object = CreateObject("Excel.Application")
+        Dim Hoja As Object = Excel.Workbooks.Open(Archivo).Worksheets(1)
+        Assert.Equal("Código", Hoja.Cells(1, 1).Value)
+        Assert.Equal("Nombre 50", Hoja.Cells(51, 2).Value)
+        Assert.Equal(75.0, CDbl(Hoja.Cells(51, 4).Value))
+        Excel.Quit()
+        File.Delete(Archivo)
+    End Sub
+
+    <Fact>
+    Public Sub EligeLasColumnasVisiblesDesdeElMenuVer()
+        Using f As GrillaPruebaForm = Abrir()
+            Dim Columnas As ToolStripMenuItem = CType(CType(f.Grilla.CCLToolBarr.Items("btnVer"), ToolStripDropDownButton).DropDownItems("btnColumnas"), ToolStripMenuItem)
+            Columnas.DropDownItems("Nombre").PerformClick()
+            Assert.False(f.Grilla.CCLDataGridView.Columns("Nombre").Visible)
+            Assert.False(CType(Columnas.DropDownItems("Seleccionar_Todas"), ToolStripMenuItem).Checked)
+            Columnas.DropDownItems("Seleccionar_Todas").PerformClick()
+            Assert.True(f.Grilla.CCLDataGridView.Columns.Cast(Of DataGridViewColumn).All(Function(c) c.Visible))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GraficaLaSumaDeLosValoresPorLeyenda()
+        Dim Puntos As New Dictionary(Of String, Double)
+        Using f As GrillaPruebaForm = Abrir()
+            ConDialogo(Function(d)
+                           If d.GetType().Name <> "BRIVIVIADatagridControlGraficarDialog" Then Return False
+                           Dim Barra As ToolStrip = d.Controls.OfType(Of ToolStrip).First()
+                           CType(Barra.Items("cmbTipoGrafico"), ToolStripComboBox).SelectedItem = "BARRAS"
+                           CType(Barra.Items("cmbLeyenda"), ToolStripComboBox).SelectedItem = "Grupo"
+                           CType(Barra.Items("cmbValores"), ToolStripComboBox).SelectedItem = "Cantidad"
+                           Barra.Items("btnGraficar").PerformClick()
+                           Dim Grafico As Object = d.Controls.Find("GraficoBarras", True)(0)
+                           For Each Punto As Object In Grafico.Series("serie").Points
+                               Puntos(Punto.AxisLabel) = Punto.YValues(0)
+                           Next
+                           d.Close()
+                           Return True
+                       End Function, Sub() f.Grilla.CCLToolBarr.Items("btnGrafico").PerformClick())
+        End Using
+        Assert.Equal(3, Puntos.Count)
+        Assert.Equal(Enumerable.Range(0, 17).Sum(Function(k) (1 + 3 * k) * 1.5), Puntos("G1"))
     End Sub
 
     <Fact>

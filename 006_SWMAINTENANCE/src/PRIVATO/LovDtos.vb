@@ -1,5 +1,4 @@
 Imports SW_MAINTENANCE
-Namespace Global.PRIVATO
 ''' <summary>
 ''' Value/display pair for drop-down lists. The Value can hold any type.
 ''' </summary>
@@ -30,4 +29,3 @@ Public Class ComboItemTextDto
     End Sub
 
 End Class
-End Namespace

@@ -1,7 +1,6 @@
 Imports SW_MAINTENANCE
 Imports System.Data.Entity
 Imports System.Linq
-Namespace Global.PRIVATO
 Public Class TmtRuleSortCriteriaDao
 
     Private Context As MaintenanceContext
@@ -147,4 +146,3 @@ Public Class TmtRuleSortCriteriaDao
 
 
 End Class
-End Namespace

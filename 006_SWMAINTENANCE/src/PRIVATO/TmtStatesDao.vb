@@ -1,5 +1,4 @@
 Imports SW_MAINTENANCE
-Namespace Global.PRIVATO
 Public Class TmtStatesDao
     Private Context As MaintenanceContext
     Public Sub New(Context As MaintenanceContext)
@@ -37,4 +36,3 @@ Public Class TmtStatesDao
     End Function
 
 End Class
-End Namespace

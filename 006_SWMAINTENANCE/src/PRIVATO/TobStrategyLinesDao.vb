@@ -1,7 +1,6 @@
 Imports SW_MAINTENANCE
 Imports System.Data.Objects
 
-Namespace Global.PRIVATO
 Public Class TobStrategyLinesDao
 
     Dim Context As MaintenanceContext
@@ -153,4 +152,3 @@ Public Class TobStrategyLinesDao
 
     End Function
 End Class
-End Namespace

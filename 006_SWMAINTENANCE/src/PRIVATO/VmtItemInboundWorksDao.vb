@@ -1,5 +1,4 @@
 Imports SW_MAINTENANCE
-Namespace Global.PRIVATO
 Public Class VmtItemInboundWorksDao
 
     Dim Context As MaintenanceContext
@@ -50,4 +49,3 @@ Public Class VmtItemInboundWorksDao
     End Function
 
 End Class
-End Namespace

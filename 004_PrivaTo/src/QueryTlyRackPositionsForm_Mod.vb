@@ -1,0 +1,55 @@
+Imports FensaLia
+
+''' <summary>
+''' Query of the depot's rack positions: create opens the bulk creation, edit the mass edit of the
+''' chosen position, delete soft-deletes a position holding no stock.
+''' </summary>
+Public Class QueryTlyRackPositionsForm_Mod
+    Inherits QueryMaintenanceForm(Of VLY_RACK_POSITIONS_VO1)
+
+    Private TxtCode As TextBox
+    Private CmbSection As ComboBox
+    Private CmbState As ComboBox
+
+    Public Sub New(ByRef _ctx As SecurityContext)
+        MyBase.New(_ctx, "TlyRackPositions", "RCP_ID")
+        TxtCode = AddText("TlyRackPositionsCodeLbl")
+        CmbSection = AddCombo("TlySectionsNameLbl", Service.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing), "SEC_DESCRIPTION", "SEC_ID")
+        CmbState = AddCombo("TlyRackPositionsStateLbl", Service.TlyLocationStatesGetCList(), "RLS_NAME", "RLS_CODE")
+    End Sub
+
+    Public Overrides Sub LoadColumnas()
+        AddColumn("RCP_ID", Nothing, GetType(Long), False)
+        AddColumn("RCP_CODE", "TlyRackPositionsCodeLbl", GetType(String))
+        AddColumn("SEC_DESCRIPTION", "TlySectionsNameLbl", GetType(String))
+        AddColumn("LAN_DESCRIPTION", "TlyLanesNameLbl", GetType(String))
+        AddColumn("RCP_COLUMN", "TlyRackPositionsColumnLbl", GetType(Long))
+        AddColumn("RCP_HEIGHT", "TlyRackPositionsHeightLbl", GetType(Long))
+        AddColumn("RCP_DEPTH", "TlyRackPositionsDepthLbl", GetType(Long))
+        AddColumn("RCP_TYPE", "TlyRackPositionsTypeRackPositionsLbl", GetType(String))
+        AddColumn("RLS_NAME", "TlyRackPositionsStateLbl", GetType(String))
+        AddColumn("OWN_NAME", "TmtOwnersNameLbl", GetType(String))
+        AddColumn("QUANTITY_LPNS", "TlyRackPositionsAllowedLpnsLbl", GetType(Long))
+    End Sub
+
+    Protected Overrides Function Query(Skip As Long, Take As Long, Sort As String) As List(Of VLY_RACK_POSITIONS_VO1)
+        Return Service.TlyRackPositionsByFilter(ctx.Depot.DPT_ID, Skip, Take, Sort, TxtCode.Text, CLng(CmbSection.SelectedValue), State:=CStr(CmbState.SelectedValue))
+    End Function
+
+    Protected Overrides Function Count() As Long
+        Return Service.TlyRackPositionsCountByFilter(ctx.Depot.DPT_ID, TxtCode.Text, CLng(CmbSection.SelectedValue), State:=CStr(CmbState.SelectedValue))
+    End Function
+
+    Protected Overrides Function Remove(Id As Long) As Boolean
+        If Not Service.TlyRackPositionsEnabledToDeleted(Id) Then Return False
+        Service.TlyRackPositionsDelete(Id, ctx.UserName)
+        Return True
+    End Function
+
+    Protected Overrides Function EditForm(Action As Util.ActionForm, Row As DataRow) As Form
+        If Action = Util.ActionForm.CREAR Then Return New CreateTlyRackPositionsForm_Mod(ctx)
+        Dim Selected = Row.Table.Clone()
+        Selected.ImportRow(Row)
+        Return New EditTlyRackPositionsForm(ctx, Selected)
+    End Function
+End Class
