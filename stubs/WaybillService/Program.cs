@@ -75,7 +75,7 @@ namespace WaybillService
             {
                 case "Guias_generarGuia":
                     var w = new Waybill { Id = ++lastId, Request = p };
-                    w.Code = w.Id.ToString("D11");
+                    w.Code = w.Id.ToString();
                     w.Lines = string.Join(" / ", Items(Deref(p.Element("detalle"))).Select(d =>
                         Text(d, "unidades") + " u. " + Text(d, "alto") + "x" + Text(d, "ancho") + "x" + Text(d, "largo") + " cm " + Text(d, "peso") + " kg"));
                     waybills.Add(w.Code, w);
