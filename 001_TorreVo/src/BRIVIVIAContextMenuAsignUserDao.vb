@@ -119,17 +119,15 @@ Public Class BRIVIVIAContextMenuAsignUserDao
             Dim outputTable As New DataTable()
             Dim param As OracleParameter
             Dim Pars As OracleParameterCollection = ParameterCollection
-            param = New OracleParameter("p_Msg", "NULL")
-            Pars.Add(param)
+            param = CCLUtilidades.Parameter("p_Msg", ParameterDirection.Output, OracleDbType.NVarchar2, Nothing, False)
             Pars.Add(CCLUtilidades.Parameter("p_OwnerId", ParameterDirection.Input, OracleDbType.Int64, p_OwnerId, False))
             Pars.Add(CCLUtilidades.Parameter("p_DepotId", ParameterDirection.Input, OracleDbType.Int64, p_DepotId, False))
             Pars.Add(CCLUtilidades.Parameter("p_TaskId", ParameterDirection.Input, OracleDbType.Int64, p_TaskId, False))
             Pars.Add(CCLUtilidades.Parameter("p_TaskType", ParameterDirection.Input, OracleDbType.NVarchar2, p_TaskType, False))
             Pars.Add(CCLUtilidades.Parameter("p_EnabledTasks", ParameterDirection.Input, OracleDbType.NVarchar2, p_EnabledTasks, False))
-            Pars.Add(CCLUtilidades.Parameter("p_EnabledTasks", ParameterDirection.Input, OracleDbType.NVarchar2, p_EnabledTasks, False))
             Pars.Add(CCLUtilidades.Parameter("p_UserId", ParameterDirection.Input, OracleDbType.Int64, p_UserId, False))
             Pars.Add(CCLUtilidades.Parameter("p_UName", ParameterDirection.Input, OracleDbType.NVarchar2, p_UName, False))
-            Pars.Add(CCLUtilidades.Parameter("p_Msg", ParameterDirection.Output, OracleDbType.NVarchar2, Nothing, False))
+            Pars.Add(param)
 
             Fill(NameProcedure, CommandType.StoredProcedure, outputTable, Pars)
 

@@ -479,12 +479,12 @@ Partial Public Class CCLDatagridControl
 
                 If drs.Length > 0 Then
                     ' With automatic width, combo columns get 75 px extra for the drop-down
-                    ' button. Otherwise AnchoColumnaManual replaces the computed width altogether.
+                    ' button. Otherwise AnchoColumnaManual replaces the computed width, unless it is 0.
                     If drs(0)("AnchoColumnaAutomatico") Then
                         If CType(drs(0), DatagridControlDataSet.ColumnasRow).tipocontrol = BRIVIVIATipoControlEnDatagrid.ComboBox Then
                             dtgControl.Columns(strNombreColumna).Width += 75
                         End If
-                    Else
+                    ElseIf drs(0)("AnchoColumnaManual") > 0 Then
                         dtgControl.Columns(strNombreColumna).Width = drs(0)("AnchoColumnaManual")
                     End If
                 End If

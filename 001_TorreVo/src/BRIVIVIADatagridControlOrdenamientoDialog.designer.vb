@@ -221,7 +221,6 @@ Partial Class BRIVIVIADatagridControlOrdenamientoDialog
         '
         Me.bsColumnasOrdenadas.DataMember = "columnasordenamiento"
         Me.bsColumnasOrdenadas.DataSource = Me.dsDatagridControl
-        Me.bsColumnasOrdenadas.Sort = "consecutivo"
         '
         'btnDevolverUnaColumna
         '
@@ -393,6 +392,7 @@ Partial Class BRIVIVIADatagridControlOrdenamientoDialog
         Me.Panel4.ResumeLayout(False)
         CType(Me.dtgColumnasOrdenadas, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bsColumnasOrdenadas, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.bsColumnasOrdenadas.Sort = "consecutivo"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -89,10 +89,11 @@ Namespace Controls
         Negrita = Normal
     End Enum
 
+    ' Three-way flag; in the grid's column chooser Verdadero shows the column and Falso follows its visible flag.
     Public Enum CCLBoolean As Short
-        Falso = 0
+        Null = 0
         Verdadero = 1
-        Null = 2
+        Falso = 2
         CCLFalse = Falso
         No = Falso
         CCLTrue = Verdadero

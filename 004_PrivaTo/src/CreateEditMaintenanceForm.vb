@@ -13,7 +13,7 @@ Public MustInherit Class CreateEditMaintenanceForm(Of T As New)
     Protected Service As IServiceMaintenance = New ServiceMaintenance
     Protected Action As Util.ActionForm
     Protected Entity As T
-    Protected WithEvents BtnSave As New Button With {.Width = 90, .Height = 28}
+    Protected WithEvents BtnSave As New Button With {.Width = 90, .Height = 28, .Name = "BtnSave"}
     Protected WithEvents BtnClose As New Button With {.Width = 90, .Height = 28}
     Private ReadOnly Fields As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 2, .AutoScroll = True, .Padding = New Padding(8)}
     Private ReadOnly Inputs As New List(Of KeyValuePair(Of String, Control))
@@ -46,6 +46,7 @@ Public MustInherit Class CreateEditMaintenanceForm(Of T As New)
         Dim caption = Util.GetResxMessage(LabelKey)
         Fields.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)})
         Input.Width = 260
+        Input.Name = Prop
         Fields.Controls.Add(Input)
         Inputs.Add(New KeyValuePair(Of String, Control)(Prop, Input))
         If IsRequired Then Required(Prop) = caption
@@ -64,7 +65,8 @@ Public MustInherit Class CreateEditMaintenanceForm(Of T As New)
     End Function
 
     Protected Function AddCombo(Prop As String, LabelKey As String, Items As IEnumerable, Display As String, Value As String, Optional IsRequired As Boolean = False) As ComboBox
-        Dim c As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .DataSource = Items.Cast(Of Object).ToArray, .DisplayMember = Display, .ValueMember = Value}
+        Dim c As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .DisplayMember = Display, .ValueMember = Value}
+        c.DataSource = Items
         Return CType(AddField(Prop, LabelKey, c, IsRequired), ComboBox)
     End Function
 

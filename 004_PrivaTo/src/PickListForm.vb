@@ -55,7 +55,7 @@ Public Class PickListForm
     Private Sub Find()
         Try
             DataGridView1.Columns.Clear()
-            DataGridView1.DataSource = Search(TxtName.Text.Trim).Cast(Of Object).ToList
+            DataGridView1.DataSource = Search(TxtName.Text.Trim)
             For Each c As DataGridViewColumn In DataGridView1.Columns
                 c.Visible = False
                 c.ReadOnly = True

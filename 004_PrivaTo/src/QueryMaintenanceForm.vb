@@ -53,9 +53,9 @@ Public MustInherit Class QueryMaintenanceForm(Of T)
     Protected Function AddCombo(LabelKey As String, Items As IEnumerable, Display As String, Value As String) As ComboBox
         Filters.Controls.Add(New Label With {.Text = Util.GetResxMessage(LabelKey), .AutoSize = True, .Margin = New Padding(6, 8, 3, 0)})
         Dim c As New ComboBox With {.Width = 150, .DropDownStyle = ComboBoxStyle.DropDownList}
-        c.DataSource = Items.Cast(Of Object).ToArray
         c.DisplayMember = Display
         c.ValueMember = Value
+        c.DataSource = Items
         AddHandler c.KeyUp, AddressOf Filter_KeyUp
         Filters.Controls.Add(c)
         Return c

@@ -512,15 +512,15 @@ Partial Public Class ServiceMaintenance
     ''' the total in p_count_rows.
     ''' </summary>
     Public Function TmtCustomersGetQueryString(p_owner_id As Long, p_skip As Long, p_take As Long, p_sort_expression As String, Optional ByRef p_count_rows As Long = 0, Optional p_name As String = Nothing, Optional p_contact As String = Nothing, Optional p_uid As String = Nothing, Optional p_state As String = Nothing, Optional p_code As String = Nothing) As DataTable Implements IServiceMaintenance.TmtCustomersGetQueryString
-        Dim where = "c.CST_OWNER_ID = @p_owner_id" &
-            " AND (@p_name = '' OR LOWER(c.CST_NAME) LIKE CONCAT('%', LOWER(@p_name), '%'))" &
-            " AND (@p_contact = '' OR LOWER(c.CST_CONTACT) LIKE CONCAT('%', LOWER(@p_contact), '%'))" &
-            " AND (@p_uid = '' OR LOWER(c.CST_UID) LIKE CONCAT('%', LOWER(@p_uid), '%'))" &
-            " AND (@p_state = '' OR c.CST_STATE = @p_state)" &
-            " AND (@p_code = '' OR LOWER(c.CST_CODE) LIKE CONCAT('%', LOWER(@p_code), '%'))"
+        Dim where = "c.CST_OWNER_ID = :p_owner_id" &
+            " AND (:p_name IS NULL OR LOWER(c.CST_NAME) LIKE CONCAT('%', LOWER(:p_name), '%'))" &
+            " AND (:p_contact IS NULL OR LOWER(c.CST_CONTACT) LIKE CONCAT('%', LOWER(:p_contact), '%'))" &
+            " AND (:p_uid IS NULL OR LOWER(c.CST_UID) LIKE CONCAT('%', LOWER(:p_uid), '%'))" &
+            " AND (:p_state IS NULL OR c.CST_STATE = :p_state)" &
+            " AND (:p_code IS NULL OR LOWER(c.CST_CODE) LIKE CONCAT('%', LOWER(:p_code), '%'))"
         Dim sql = "SELECT c.*, ci.CIT_NAME, ci.CIT_STATE, w.OWN_NAME, (SELECT COUNT(*) FROM TMT_STORES s WHERE s.STR_CUSTOMER_ID = c.CST_ID AND s.STR_DELETED = 'N') AS COUNT_STORES" &
             " FROM VMT_CUSTOMERS_VO1 c LEFT JOIN TMT_CITIES ci ON ci.CIT_ID = c.CST_CITY_ID LEFT JOIN TMT_OWNERS w ON w.OWN_ID = c.CST_OWNER_ID WHERE " & where
-        Dim prms As New Dictionary(Of String, Object) From {{"@p_owner_id", p_owner_id}, {"@p_name", If(p_name, "")}, {"@p_contact", If(p_contact, "")}, {"@p_uid", If(p_uid, "")}, {"@p_state", If(p_state, "")}, {"@p_code", If(p_code, "")}}
+        Dim prms As New Dictionary(Of String, Object) From {{":p_owner_id", p_owner_id}, {":p_name", Blank(p_name)}, {":p_contact", Blank(p_contact)}, {":p_uid", Blank(p_uid)}, {":p_state", Blank(p_state)}, {":p_code", Blank(p_code)}}
         p_count_rows = CLng(QueryTable("SELECT COUNT(*) FROM VMT_CUSTOMERS_VO1 c WHERE " & where, prms).Rows(0)(0))
         Return QueryTable(sql & SortAndPage(p_sort_expression, "CST_NAME", p_skip, p_take), prms)
     End Function
@@ -529,13 +529,13 @@ Partial Public Class ServiceMaintenance
     ''' One page of the owner's stores (VMT_STORES_VO1) as a table, and the total in p_count_rows.
     ''' </summary>
     Public Function TmtStoresGetQueryString(p_owner_id As Long, p_skip As Long, p_take As Long, p_sort_expression As String, Optional ByRef p_count_rows As Long = 0, Optional p_name As String = Nothing, Optional p_ena13 As String = Nothing, Optional p_customerId As Long = Nothing, Optional p_code As String = Nothing, Optional p_code2 As String = Nothing) As DataTable Implements IServiceMaintenance.TmtStoresGetQueryString
-        Dim where = "CST_OWNER_ID = @p_owner_id" &
-            " AND (@p_name = '' OR LOWER(STR_NAME) LIKE CONCAT('%', LOWER(@p_name), '%'))" &
-            " AND (@p_ean13 = '' OR STR_EAN13 = @p_ean13)" &
-            " AND (@p_customer_id = 0 OR STR_CUSTOMER_ID = @p_customer_id)" &
-            " AND (@p_code = '' OR LOWER(STR_CODE) LIKE CONCAT('%', LOWER(@p_code), '%'))" &
-            " AND (@p_code2 = '' OR LOWER(STR_CODE2) LIKE CONCAT('%', LOWER(@p_code2), '%'))"
-        Dim prms As New Dictionary(Of String, Object) From {{"@p_owner_id", p_owner_id}, {"@p_name", If(p_name, "")}, {"@p_ean13", If(p_ena13, "")}, {"@p_customer_id", p_customerId}, {"@p_code", If(p_code, "")}, {"@p_code2", If(p_code2, "")}}
+        Dim where = "CST_OWNER_ID = :p_owner_id" &
+            " AND (:p_name IS NULL OR LOWER(STR_NAME) LIKE CONCAT('%', LOWER(:p_name), '%'))" &
+            " AND (:p_ean13 IS NULL OR STR_EAN13 = :p_ean13)" &
+            " AND (:p_customer_id = 0 OR STR_CUSTOMER_ID = :p_customer_id)" &
+            " AND (:p_code IS NULL OR LOWER(STR_CODE) LIKE CONCAT('%', LOWER(:p_code), '%'))" &
+            " AND (:p_code2 IS NULL OR LOWER(STR_CODE2) LIKE CONCAT('%', LOWER(:p_code2), '%'))"
+        Dim prms As New Dictionary(Of String, Object) From {{":p_owner_id", p_owner_id}, {":p_name", Blank(p_name)}, {":p_ean13", Blank(p_ena13)}, {":p_customer_id", p_customerId}, {":p_code", Blank(p_code)}, {":p_code2", Blank(p_code2)}}
         p_count_rows = CLng(QueryTable("SELECT COUNT(*) FROM VMT_STORES_VO1 WHERE " & where, prms).Rows(0)(0))
         Return QueryTable("SELECT * FROM VMT_STORES_VO1 WHERE " & where & SortAndPage(p_sort_expression, "STR_NAME", p_skip, p_take), prms)
     End Function
@@ -754,7 +754,7 @@ Partial Public Class ServiceMaintenance
 
     Public Function TmtTableNamesGetCListColumns(ObjectName As String) As List(Of TMT_COLUMNSNAME_VL) Implements IServiceMaintenance.TmtTableNamesGetCListColumns
         Using Context = NewContext()
-            Return Context.Database.SqlQuery(Of TMT_COLUMNSNAME_VL)("SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @p0 ORDER BY ORDINAL_POSITION", ObjectName).ToList
+            Return Context.Database.SqlQuery(Of TMT_COLUMNSNAME_VL)("SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = :p0 ORDER BY ORDINAL_POSITION", ObjectName).ToList
         End Using
     End Function
 
@@ -861,6 +861,13 @@ Partial Public Class ServiceMaintenance
         Return lst
     End Function
 
+    ''' <summary>
+    ''' An empty filter text as NULL, which the queries read as "no filter".
+    ''' </summary>
+    Private Function Blank(Value As String) As Object
+        Return If(String.IsNullOrEmpty(Value), CObj(DBNull.Value), Value)
+    End Function
+
     Private Function IdList(Keys As String) As List(Of Long)
         Return If(Keys, "").Split(New Char() {","c, ";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(k) CLng(k.Trim)).ToList
     End Function
@@ -893,10 +900,11 @@ Partial Public Class ServiceMaintenance
             Dim cn = Context.Database.Connection
             cn.Open()
             Using cmd = cn.CreateCommand()
+                CType(cmd, Oracle.DataAccess.Client.OracleCommand).BindByName = True
                 cmd.CommandText = Sql
                 For Each kv In Prms
                     Dim p = cmd.CreateParameter()
-                    p.ParameterName = kv.Key
+                    p.ParameterName = kv.Key.TrimStart(":"c)
                     p.Value = kv.Value
                     cmd.Parameters.Add(p)
                 Next

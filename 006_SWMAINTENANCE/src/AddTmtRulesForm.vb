@@ -1,6 +1,5 @@
 Imports SW_MTCE_OBJECTS
 Imports PrivaTo
-Imports PrivaTo.Util
 Imports FensaLia
 Imports SW_SERVICEFACADE.Service
 Imports SW_MTCE_FAULTFINDER
@@ -28,9 +27,9 @@ Public Class AddTmtRulesForm
         SetResources()
         ' Any other action leaves o as Nothing.
         Select Case Action
-            Case Util.ActionForm.ActionNew
+            Case Util.ActionForm.CREATE
                 Me.o = New VMT_STRATEGY_RULES_VO1
-            Case Util.ActionForm.ActionEdit
+            Case Util.ActionForm.EDIT
                 Me.o = _o
         End Select
     End Sub
@@ -85,7 +84,7 @@ Public Class AddTmtRulesForm
         ' Invoke.
         Try
             ' Invoke load components method
-            If (Action = Util.ActionForm.ActionEdit) Then
+            If (Action = Util.ActionForm.EDIT) Then
                 LoadData()
             Else
                 ' A new entry starts with both dates in use.
@@ -187,10 +186,10 @@ Public Class AddTmtRulesForm
     Private Sub LoadValuesForms()
         Try
             Select Case Action
-                Case Util.ActionForm.ActionNew
+                Case Util.ActionForm.CREATE
                     Me.Text = Util.GetResxMessage("TmtStrategyRulesTitleCreateLbl")
                     Me.LblTitle.Text = Util.GetResxMessage("TmtStrategyRulesTitleCreateLbl")
-                Case Util.ActionForm.ActionEdit
+                Case Util.ActionForm.EDIT
                     Me.Text = Util.GetResxMessage("TmtStrategyRulesTitleEditLbl")
                     Me.LblTitle.Text = Util.GetResxMessage("TmtStrategyRulesTitleEditLbl")
             End Select

@@ -188,13 +188,13 @@ Public Class CreateEditExpnMarginCstItemsForm
 
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         Try
-            Dim ow As New PrivaTo.TMT_OWNERS()
+            Dim ow As New TMT_OWNERS()
 
             ' The item search takes a TMT_OWNERS, so the owner from the context is copied into one
             ' first.
             service.CopyObject(ctx.Owner, ow)
-            Dim Form As New PrivaTo.FindTmtItemsForm(ctx, ow)
-            Dim output As PrivaTo.VMT_ITEMS_VO1 = Form.ShowDialog()
+            Dim Form As New FindTmtItemsForm(ctx, ow)
+            Dim output As SWInventory.VMT_ITEMS_VO1 = Form.ShowDialog()
             If Not output Is Nothing Then
                 o.EMCI_ITEM_ID = output.MAI_ID
                 o.MAI_SKU = output.MAI_SKU

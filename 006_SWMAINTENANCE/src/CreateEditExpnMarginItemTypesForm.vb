@@ -22,7 +22,7 @@ Public Class CreateEditExpnMarginItemTypesForm
         'Maximizamos el formulario
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
 
-        service = New SW_MTCE_OBJECTS.Service()
+        service = New Service()
         Me.ctx = ctx
         Me.action = action
         Me._Row = Row

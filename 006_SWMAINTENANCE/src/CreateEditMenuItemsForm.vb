@@ -1,7 +1,6 @@
 Imports SW_MTCE_OBJECTS
 Imports FensaLia
 Imports SW_MAINTENANCE.Util
-Imports TorreVo.CCLUtilidades
 
 Public Class CreateEditMenuItemsForm
 
@@ -325,7 +324,7 @@ Public Class CreateEditMenuItemsForm
             CmbRoot.BringToFront()
 
         Catch ex As Exception
-            ShowError(ex.Message)
+            CCLUtilidades.ShowError(ex.Message)
         End Try
 
     End Sub

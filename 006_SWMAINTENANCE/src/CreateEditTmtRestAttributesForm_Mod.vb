@@ -1,5 +1,4 @@
 Imports System.Data.Entity.Core
-Imports PrivaTo.Util
 Imports System.ComponentModel
 Imports System.Resources
 
@@ -182,7 +181,7 @@ Public Class CreateEditTmtRestAttributesForm_Mod
 
             Using resourceSet As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
 
-                If o.RSO_STATE = StateMaintenance.Inactive.ToString Then
+                If o.RSO_STATE = PrivaTo.Util.StateMaintenance.I.ToString Then
                     msg += "" + resourceSet.GetString("TmtRestAttributesStateObjectInactiveAlert") + " [" & o.RSO_ALIAS & "]." & vbLf
                     bool = False
                 End If

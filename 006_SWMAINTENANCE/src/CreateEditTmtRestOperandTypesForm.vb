@@ -129,7 +129,7 @@ Public Class CreateEditTmtRestOperandTypesForm
             Using res = New ResXResourceSet(My.Resources.Resources.langFile)
                 ' Compares the data type alias with the name of the enum member, not its number,
                 ' and only warns; editing is not blocked.
-                If o.RDT_ALIAS = Util.StateMaintenance.Inactive.ToString Then
+                If o.RDT_ALIAS = PrivaTo.Util.StateMaintenance.I.ToString Then
                     msg += res.GetString("TmtRestOperandTypesStateDataTypeInactiveAlert") &
                     " [" & o.RDT_ALIAS & "]." & vbLf
                     state = False
@@ -254,7 +254,7 @@ Public Class CreateEditTmtRestOperandTypesForm
         If IsValid Then
             Using res = New ResXResourceSet(My.Resources.Resources.langFile)
                 ' IIf evaluates both arguments, so both strings are read before one is chosen.
-                Dim msg As String = IIf(Action = PrivaTo.Util.ActionForm.Create,
+                Dim msg As String = IIf(Action = Util.ActionForm.Create,
                     res.GetString("TmtRestOperandTypesMsgBoxConfirm1Alert"),
                     res.GetString("TmtRestOperandTypesMsgBoxConfirm2Alert"))
                 If MessageBox.Show(msg, res.GetString("TmtRestOperandTypesMsgBoxConfirmAlert"),
@@ -264,11 +264,11 @@ Public Class CreateEditTmtRestOperandTypesForm
                     ' message, DialogResult or Close.
                     Save()
                     Select Case Action
-                        Case PrivaTo.Util.ActionForm.Create
+                        Case Util.ActionForm.Create
                             MessageBox.Show(res.GetString("TmtRestOperandTypesCreatedAlert"),
                          res.GetString("TmtRestOperandTypesMsgBoxConfirmAlert"),
                          MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Case PrivaTo.Util.ActionForm.Edit
+                        Case Util.ActionForm.Edit
                             MessageBox.Show(res.GetString("TmtRestOperandTypesEditedAlert"),
                      res.GetString("TmtRestOperandTypesMsgBoxConfirmAlert"),
                          MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -29,9 +29,9 @@ Public Class CreateEditTmtRestOperandsForm
         ' Edit requires a non-null _o, because LoadData and ValidateForm read its fields; any
         ' other action leaves o as Nothing.
         Select Case Action
-            Case PrivaTo.Util.ActionForm.Create
+            Case Util.ActionForm.Create
                 o = New VMT_REST_OPERANDS_VO1
-            Case PrivaTo.Util.ActionForm.Edit
+            Case Util.ActionForm.Edit
                 o = _o
         End Select
 
@@ -89,7 +89,7 @@ Public Class CreateEditTmtRestOperandsForm
 
             ' Editing values are applied only after both combos are bound, so SelectedValue can
             ' match an item.
-            If Action = PrivaTo.Util.ActionForm.Edit Then
+            If Action = Util.ActionForm.Edit Then
                 LoadData()
             End If
 
@@ -120,7 +120,7 @@ Public Class CreateEditTmtRestOperandsForm
 
         ' An operand whose type is inactive keeps the first operand type selected, since its own
         ' type may not be in the loaded list; StateInactive then tells the user.
-        If o.RAT_STATE <> PrivaTo.Util.StateMaintenance.Inactive.ToString Then
+        If o.RAT_STATE <> PrivaTo.Util.StateMaintenance.I.ToString Then
             CmbOperandType.SelectedValue = o.ROP_OPERANDTYPE_ID
         End If
 
@@ -135,7 +135,7 @@ Public Class CreateEditTmtRestOperandsForm
             Dim ErrMesg As String = ""
             Using langFile As New Resources.ResXResourceSet(My.Resources.langFile)
                 'Si el estado es inactivo
-                If o.RAT_STATE = PrivaTo.Util.StateMaintenance.Inactive.ToString Then
+                If o.RAT_STATE = PrivaTo.Util.StateMaintenance.I.ToString Then
                     ' The message names the operand by its alias.
                     ErrMesg = ErrMesg + langFile.GetString("TmtRestOperandsStateOperanTypeInactiveAlert") + " [" + o.ROP_ALIAS + "]." + vbLf
 
@@ -168,11 +168,11 @@ Public Class CreateEditTmtRestOperandsForm
         Try
             Using langFile As New Resources.ResXResourceSet(My.Resources.langFile)
                 Select Case Action
-                    Case PrivaTo.Util.ActionForm.Create
+                    Case Util.ActionForm.Create
 
                         Me.Text = langFile.GetString("TmtRestOperandsTitleCreateLbl")
                         LblTitle.Text = langFile.GetString("TmtRestOperandsTitleCreateLbl")
-                    Case PrivaTo.Util.ActionForm.Edit
+                    Case Util.ActionForm.Edit
                         Me.Text = langFile.GetString("TmtRestOperandsTitleEditLbl")
                         LblTitle.Text = langFile.GetString("TmtRestOperandsTitleEditLbl")
                 End Select
@@ -207,9 +207,9 @@ Public Class CreateEditTmtRestOperandsForm
             oOperands.ROP_STATE = CmbState.SelectedValue
 
             Select Case Action
-                Case PrivaTo.Util.ActionForm.Create
+                Case Util.ActionForm.Create
                     Service.TmtRestOperandsCreate(oOperands, ctx.UserName)
-                Case PrivaTo.Util.ActionForm.Edit
+                Case Util.ActionForm.Edit
                     Service.TmtRestOperandsUpdate(oOperands, ctx.UserName)
             End Select
         Catch ex As Exception
@@ -228,10 +228,10 @@ Public Class CreateEditTmtRestOperandsForm
                 ' Uniqueness is checked against the service on every save.
                 Dim oOperand As VMT_REST_OPERANDS_VO1 = Service.TmtRestOperandsGetByName(TxtName.Text)
                 If Not (oOperand Is Nothing) Then
-                    If Action = PrivaTo.Util.ActionForm.Create Then
+                    If Action = Util.ActionForm.Create Then
                         errMesg = errMesg + langFile.GetString("TmtRestOperandsNameDuplicatedAlert") + vbLf
                         isValid = False
-                    ElseIf (Action = PrivaTo.Util.ActionForm.Edit) AndAlso (oOperand.ROP_ID <> o.ROP_ID) Then
+                    ElseIf (Action = Util.ActionForm.Edit) AndAlso (oOperand.ROP_ID <> o.ROP_ID) Then
                         errMesg = errMesg + langFile.GetString("TmtRestOperandsNameDuplicatedAlert") + vbLf
                         isValid = False
                     End If
@@ -276,15 +276,15 @@ Public Class CreateEditTmtRestOperandsForm
             Using langFile As New Resources.ResXResourceSet(My.Resources.langFile)
 
                 ' IIf evaluates both arguments, so both resource strings are always read.
-                Dim val As String = CStr(IIf(Action = PrivaTo.Util.ActionForm.Create, langFile.GetString("TmtRestOperandsMsgBoxConfirm1Alert"), langFile.GetString("TmtRestOperandsMsgBoxConfirm2Alert")))
+                Dim val As String = CStr(IIf(Action = Util.ActionForm.Create, langFile.GetString("TmtRestOperandsMsgBoxConfirm1Alert"), langFile.GetString("TmtRestOperandsMsgBoxConfirm2Alert")))
 
                 If MessageBox.Show(val, langFile.GetString("TmtRestOperandsMsgBoxConfirmAlert"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
 
                     Save()
                     Select Case Action
-                        Case PrivaTo.Util.ActionForm.Create
+                        Case Util.ActionForm.Create
                             MessageBox.Show(langFile.GetString("TmtRestOperandssCreatedAlert"), langFile.GetString("TmtRestOperandsMsgBoxConfirmAlert"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-                        Case PrivaTo.Util.ActionForm.Edit
+                        Case Util.ActionForm.Edit
                             MessageBox.Show(langFile.GetString("TmtRestOperandsEditedAlert"), langFile.GetString("TmtRestOperandsMsgBoxConfirmAlert"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                     End Select
                     ' Setting OK tells the caller the record was saved; Close or Cancel leaves it

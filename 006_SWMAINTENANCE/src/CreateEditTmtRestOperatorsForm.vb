@@ -3,7 +3,6 @@ Imports System.Resources
 Imports SW_MTCE_OBJECTS
 Imports SW_MTCE_OBJECTS.Service
 Imports TorreVo.PublicValues
-Imports PrivaTo.Util
 
 ''' <summary>
 ''' Dialog that creates a restriction operator or edits an existing one, filling the state list in

@@ -1,4 +1,3 @@
-Imports PrivaTo.Util
 Imports SW_MTCE_OBJECTS
 Imports FensaLia
 Imports PrivaTo
@@ -120,7 +119,7 @@ Public Class CreateEditTmtRestrictionObjectsForm
             Dim stateValid As Boolean = True
             Dim msg = ""
             Using res = New Resources.ResXResourceSet(My.Resources.langFile)
-                If o.TTT_STATE = StateMaintenance.Inactive.ToString Then
+                If o.TTT_STATE = PrivaTo.Util.StateMaintenance.I.ToString Then
                     msg += res.GetString("TmtRestrictionObjectsStateInactiveAlert") + " [" + o.TTT_NAME + "]." + vbLf
                     stateValid = False
                 End If

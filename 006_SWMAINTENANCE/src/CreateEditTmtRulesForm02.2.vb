@@ -38,13 +38,13 @@ Partial Public Class CreateEditTmtRulesForm02
         TmtRuleSortCriteriaDao = New TmtRuleSortCriteriaDao(Context)
 
         Select Case Action
-            Case PrivaTo.Util.ActionForm.Create
+            Case Util.ActionForm.Create
                 ' Detaching the tab page hides it. RunWorkerCompleted tests tpDetalle.Parent to
                 ' decide whether the detail combos are bound.
                 tpDetalle.Parent = Nothing
                 o = New VMT_RULES_VO1
 
-            Case PrivaTo.Util.ActionForm.Edit
+            Case Util.ActionForm.Edit
                 o = _o
         End Select
     End Sub
@@ -122,12 +122,12 @@ Partial Public Class CreateEditTmtRulesForm02
             LblDepotValue.Text = ctx.Depot.DPT_NAME
 
             Select Case Action
-                Case PrivaTo.Util.ActionForm.Create
+                Case Util.ActionForm.Create
 
                     Text = Util.GetResxMessage("TmtRulesTitleCreateLbl")
                     LblTitle.Text = Util.GetResxMessage("TmtRulesTitleCreateLbl")
 
-                Case PrivaTo.Util.ActionForm.Edit
+                Case Util.ActionForm.Edit
 
                     Text = Util.GetResxMessage("TmtRulesTitleEditLbl")
                     LblTitle.Text = Util.GetResxMessage("TmtRulesTitleEditLbl")
@@ -156,7 +156,7 @@ Partial Public Class CreateEditTmtRulesForm02
         Dim Enable As Boolean
         Enable = True
 
-        If Action = PrivaTo.Util.ActionForm.Edit Then
+        If Action = Util.ActionForm.Edit Then
             Enable = False
         End If
 
@@ -185,7 +185,7 @@ Partial Public Class CreateEditTmtRulesForm02
 
         Enable = True
 
-        If Action = PrivaTo.Util.ActionForm.Edit Then
+        If Action = Util.ActionForm.Edit Then
             Enable = False
         End If
 
@@ -214,7 +214,7 @@ Partial Public Class CreateEditTmtRulesForm02
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            If Action = PrivaTo.Util.ActionForm.Create Then
+            If Action = Util.ActionForm.Create Then
                 ' Only the first load of a new rule reserves an id. BtnCreate switches Action to
                 ' Edit before reloading, so the reload keeps the same RUL_ID.
                 o.RUL_ID = TmtRulesDao.GetUID()
@@ -285,7 +285,7 @@ Partial Public Class CreateEditTmtRulesForm02
             CmbOperators.ValueMember = "ROP_ID"
             CmbOperators.SelectedIndex = 0
 
-            If Action = PrivaTo.Util.ActionForm.Edit Then
+            If Action = Util.ActionForm.Edit Then
                 LoadData()
             Else
                 LblNumberValue.Text = CStr(o.RUL_ID)
@@ -493,7 +493,7 @@ Partial Public Class CreateEditTmtRulesForm02
                     CreateRule()
                     MessageBox.Show(Util.GetResxMessage("TmtRulesCreatedAlert"), Util.GetResxMessage("TmtInboundTypesMsgBoxConfirmAlert"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
-                    Action = PrivaTo.Util.ActionForm.Edit
+                    Action = Util.ActionForm.Edit
                     FlatLoad = False
 
                     o.RUL_TASK_TYPE_ID = CLng(CmbTaskTypes.SelectedValue)

@@ -1,6 +1,5 @@
 Imports TorreVo
 Imports MRG.Controls.UI
-Imports PrivaTo.Util
 Imports SW_MAINTENANCE_OBJECTS
 Imports FensaLia
 
@@ -122,7 +121,7 @@ Partial Public Class CreateEditTmtRulesForm02
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
 
         If ValidateForm() Then
-            Dim mesagues As String = IIf(Action = ActionForm.TMT_rulesCreate, GetResxMessage("TmtRulessMsgBoxConfirm1Alert"), GetResxMessage("TmtRulesMsgBoxConfirm2Alert"))
+            Dim mesagues As String = IIf(Action = ActionForm.CREATE, GetResxMessage("TmtRulessMsgBoxConfirm1Alert"), GetResxMessage("TmtRulesMsgBoxConfirm2Alert"))
 
             If MessageBox.Show(mesagues, GetResxMessage("TmtRulesMsgBoxConfirmAlert"), MessageBoxButtons.YesNo,
                         MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
@@ -130,11 +129,11 @@ Partial Public Class CreateEditTmtRulesForm02
                 Save()
 
                 Select Case Action
-                    Case ActionForm.TMT_rulesCreate
+                    Case ActionForm.CREATE
                         MessageBox.Show(GetResxMessage("TmtRulesCreatedAlert"),
                                     GetResxMessage("TmtInboundTypesMsgBoxConfirmAlert"),
                                     MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-                    Case ActionForm.TMT_rulesEdit
+                    Case ActionForm.EDIT
                         MessageBox.Show(GetResxMessage("TmtRulesEditedAlert"),
                                     GetResxMessage("TmtInboundTypesMsgBoxConfirmAlert"),
                                     MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -191,9 +190,9 @@ Partial Public Class CreateEditTmtRulesForm02
             End If
 
             Select Case Action
-                Case ActionForm.TMT_rulesCreate
+                Case ActionForm.CREATE
                     TmtRulesDao.Create(oRule, ctx.UserName)
-                Case ActionForm.TMT_rulesEdit
+                Case ActionForm.EDIT
                     TmtRulesDao.Update(oRule, ctx.UserName)
             End Select
 
@@ -257,9 +256,9 @@ Partial Public Class CreateEditTmtRulesForm02
         BtnSave.Visible = False
 
         Select Case Action
-            Case ActionForm.TMT_rulesCreate
+            Case ActionForm.CREATE
                 BtnCreate.Visible = True
-            Case ActionForm.TMT_rulesEdit
+            Case ActionForm.EDIT
                 BtnSave.Visible = True
         End Select
     End Sub

@@ -55,9 +55,9 @@ Public Class CreateEditTmtStrategiesForm_01
         ' so Update works on a fresh object carrying that id.
         oStrategy = New TMT_STRATEGIES
         Select Case Action
-            Case PrivaTo.Util.ActionForm.create
+            Case Util.ActionForm.create
                 o = New VMT_STRATEGIES_VO1
-            Case PrivaTo.Util.ActionForm.edit
+            Case Util.ActionForm.edit
                 o = _o
         End Select
     End Sub
@@ -84,7 +84,7 @@ Public Class CreateEditTmtStrategiesForm_01
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            If Action = PrivaTo.Util.ActionForm.create Then
+            If Action = Util.ActionForm.create Then
                 ' In create mode the id is reserved here, before the strategy row is saved, so
                 ' rules linked before Save already carry this strategy id.
                 o.STR_ID = Me.TmtStrategiesDao.GetUID
@@ -122,7 +122,7 @@ Public Class CreateEditTmtStrategiesForm_01
             ApplyCustomStyleDG1()
             FlatLoad = True
 
-            If Action = PrivaTo.Util.ActionForm.edit Then
+            If Action = Util.ActionForm.edit Then
                 LoadData()
             Else
                 LblIdValue.Text = o.STR_ID
@@ -214,10 +214,10 @@ Public Class CreateEditTmtStrategiesForm_01
             AddHandler Dtp.ValueChanged, AddressOf DptFrom_ValueChanged
 
             Select Case Action
-                Case PrivaTo.Util.ActionForm.create
+                Case Util.ActionForm.create
                     Text = GetResxMessage("TmtStrategiesTitleCreateLbl")
                     LblTitle.Text = GetResxMessage("TmtStrategiesTitleCreateLbl")
-                Case PrivaTo.Util.ActionForm.edit
+                Case Util.ActionForm.edit
                     Text = GetResxMessage("TmtStrategiesTitleEditLbl")
                     LblTitle.Text = GetResxMessage("TmtStrategiesTitleEditLbl")
             End Select
@@ -281,7 +281,7 @@ Public Class CreateEditTmtStrategiesForm_01
     End Sub
 
     Private Sub BtnLink_Click(sender As Object, e As EventArgs) Handles BtnLink.Click
-        Dim WProc As New AddTmtRulesForm(ctx, PrivaTo.Util.ActionForm.create, CmbTaskType.SelectedValue, Nothing)
+        Dim WProc As New AddTmtRulesForm(ctx, Util.ActionForm.create, CmbTaskType.SelectedValue, Nothing)
         Dim vO As VMT_STRATEGY_RULES_VO1 = WProc.ShowDialog
         If WProc.DialogResult = DialogResult.OK Then
 
@@ -396,9 +396,9 @@ Public Class CreateEditTmtStrategiesForm_01
             oStrategy.STR_STATE = CmbState.SelectedValue
 
             Select Case Action
-                Case PrivaTo.Util.ActionForm.create
+                Case Util.ActionForm.create
                     Me.TmtStrategiesDao.Create(oStrategy, ctx.UserName)
-                Case PrivaTo.Util.ActionForm.edit
+                Case Util.ActionForm.edit
                     Me.TmtStrategiesDao.Update(oStrategy, ctx.UserName)
             End Select
             Context.SaveChanges()
@@ -411,7 +411,7 @@ Public Class CreateEditTmtStrategiesForm_01
 
         Try
             If ValidateForm() Then
-                Dim Msg As String = IIf(Action = PrivaTo.Util.ActionForm.create, GetResxMessage("TmtStrategiesMsgBoxConfirm1Alert"), GetResxMessage("TmtStrategiesMsgBoxConfirm2Alert"))
+                Dim Msg As String = IIf(Action = Util.ActionForm.create, GetResxMessage("TmtStrategiesMsgBoxConfirm1Alert"), GetResxMessage("TmtStrategiesMsgBoxConfirm2Alert"))
 
                 If MessageBox.Show(Msg, GetResxMessage("TmtDepotsMsgBoxConfirmAlert"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                     For Each row As DataGridViewRow In DataGridView1.Rows
@@ -420,15 +420,15 @@ Public Class CreateEditTmtStrategiesForm_01
                         ' following SaveChanges never inserts or updates the grid rows; rule links
                         ' are written by the DAO calls made when each button is clicked, not by
                         ' Save.
-                        Context.Entry(Of VMT_STRATEGY_RULES_VO1)(vO).State = EntityState.Unchanged
+                        Context.Entry(Of VMT_STRATEGY_RULES_VO1)(vO).State = Data.Entity.EntityState.Unchanged
                     Next
 
                     Save()
 
                     Select Case Action
-                        Case PrivaTo.Util.ActionForm.create
+                        Case Util.ActionForm.create
                             MessageBox.Show(GetResxMessage("TmtStrategiesCreatedAlert"), GetResxMessage("TmtDepotsMsgBoxConfirmAlert"), MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
-                        Case PrivaTo.Util.ActionForm.edit
+                        Case Util.ActionForm.edit
                             MessageBox.Show(GetResxMessage("TmtStrategiesEditedAlert"), GetResxMessage("TmtDepotsMsgBoxConfirmAlert"), MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
                     End Select
 
@@ -518,7 +518,7 @@ Public Class CreateEditTmtStrategiesForm_01
 
             Dim vO As VMT_STRATEGY_RULES_VO1 = DataGridView1.SelectedRows(0).DataBoundItem
 
-            Dim WProc As New AddTmtRulesForm(ctx, PrivaTo.Util.ActionForm.edit, CmbTaskType.SelectedValue, vO)
+            Dim WProc As New AddTmtRulesForm(ctx, Util.ActionForm.edit, CmbTaskType.SelectedValue, vO)
             Dim n As VMT_STRATEGY_RULES_VO1 = WProc.ShowDialog
             ' Nothing from the dialog leaves the row unchanged.
             If n IsNot Nothing Then

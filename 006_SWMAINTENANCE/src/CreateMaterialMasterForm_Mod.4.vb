@@ -22,7 +22,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
     ''' key, which the combo setup and data loading rely on. The second is the header text; most
     ''' headers come from resource texts, while id columns keep the raw field name.
     ''' </summary>
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
         Try
 
 
@@ -130,7 +130,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
     ''' <summary>
     ''' The Initialize argument is passed in by callers but is not read inside this method.
     ''' </summary>
-    Public Sub LoadDatos(Initialize As Boolean)
+    Public Sub LoadDatos(Initialize As Boolean) Implements CCLIDatagridControl.LoadDatos
         Try
 
         Catch ex As Exception
@@ -138,7 +138,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
             ' Both combo lists are bound by column name ("ITU_UOM_ID", "ICC_FRECUENCY"), and those
             ' columns are added in LoadColumnas. A rename in one method must be made in the other

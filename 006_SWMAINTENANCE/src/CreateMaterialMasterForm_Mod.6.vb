@@ -139,7 +139,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements CCLIDatagridControl.LoadBotonesPersonalizados
     End Sub
 
     Private Sub CCLDatagridControlMaximosMinimos_CCLFilaAdicionada(ByVal Row As System.Data.DataRow, ByVal e As System.EventArgs)

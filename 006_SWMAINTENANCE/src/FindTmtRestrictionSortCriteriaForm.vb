@@ -6,7 +6,7 @@ Public Class FindTmtRestrictionSortCriteriaForm
     Private ctx As FensaLia.SecurityContext
     Private o As VMT_RESTRICTION_OBJECTS_VO1
     Private TaskTypeId As Long
-    Private Service As SW_MTCE_OBJECTS.IService = New SW_MTCE_OBJECTS.Service
+    Private Service As IService = New Service
 
     Private FlatLoad As Boolean
 

@@ -65,13 +65,13 @@ Public Class InterfaceInvoiceForm3
             ' This is a base path with no extension. The .csv, .log and .bad files all share it.
             files = Directory.GetCurrentDirectory() & "\Temp\tob_invoices_" & Uid
             Dim QuantityLines As Long = 0
-            FensaLia.AppModule.InitializeAppConfiguration()
+            AppModule.InitializeAppConfiguration()
 
-            command = "SQLLDR " & FensaLia.AppConfiguration.Settings("NodeUserName").Trim() & "/" &
-                                  FensaLia.AppConfiguration.Settings("NodePassword").Trim() & "@//" &
-                                  FensaLia.AppConfiguration.Settings("NodeHost").Trim() & ":" &
-                                  FensaLia.AppConfiguration.Settings("NodePort").Trim() & "/" &
-                                  FensaLia.AppConfiguration.Settings("NodeServiceName").Trim() &
+            command = "SQLLDR " & AppConfiguration.Settings("NodeUserName").Trim() & "/" &
+                                  AppConfiguration.Settings("NodePassword").Trim() & "@//" &
+                                  AppConfiguration.Settings("NodeHost").Trim() & ":" &
+                                  AppConfiguration.Settings("NodePort").Trim() & "/" &
+                                  AppConfiguration.Settings("NodeServiceName").Trim() &
                                   " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'"
 
             ' {0} becomes the control file and {1} becomes the base path. For example, Uid "42"

@@ -66,7 +66,7 @@ Public Class InterfaceMarginExpirationForm4
                 TextoLog = TextoLog & "Linea <" & Line.ILDRG_LINE.ToString & ">" & ": " & Line.ILDRG_ERROR_MESSAGE & vbCrLf
             Next
         Catch ex As Exception
-            TorreVo.BRIVIVIAUtilidades.ShowError(ex)
+            TorreVo.CCLUtilidades.ShowError(ex)
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted

@@ -125,7 +125,7 @@ Public Class InterfaceRegulatoryForm4
                 TextoLog = TextoLog + "Linea <" + LOG.ILDRG_LINE.ToString() + ">: " + LOG.ILDRG_ERROR_MESSAGE + vbCrLf
             Next
         Catch ex As Exception
-            BRIVIVIAUtilidades.ShowError(ex)
+            CCLUtilidades.ShowError(ex)
         End Try
     End Sub
 

@@ -119,7 +119,7 @@ Public Class QueryBrandsForm
             If MessageBox.Show(Util.GetResxMessage("TmtBrandDeleteConfirm"), Util.GetResxMessage("AppMessageConfirm"), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                 ' Row("BRD_ID") only exists because LoadColumnas adds the BRD_ID column. Removing
                 ' that column breaks deletion.
-                Dim result As Long = service.TmtBrandDelete(CLng(Row("BRD_ID")), ctx.UserName)
+                service.TmtBrandDelete(CLng(Row("BRD_ID")), ctx.UserName)
                 ' Reloads before the confirmation message, so the deleted row is gone when the
                 ' user reads it.
                 LoadDatos(False)

@@ -11,7 +11,7 @@ Public Class QueryExpnMarginCstItemsForm
     ''' null object.
     ''' </summary>
     Private customer As New SW_MTCE_OBJECTS.VMT_CUSTOMERS_VO1
-    Private Item As New PrivaTo.VMT_ITEMS_VO1
+    Private Item As New SWInventory.VMT_ITEMS_VO1
     Private o As VMT_EXPN_MARGIN_CST_ITM_VO1
 
 
@@ -80,12 +80,12 @@ Public Class QueryExpnMarginCstItemsForm
     End Sub
 
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim cnl As New PrivaTo.TMT_OWNERS
+        Dim cnl As New TMT_OWNERS
         ' The item finder takes a TMT_OWNERS, so the session owner is copied into a new one rather
         ' than passed directly.
         service.CopyObject(ctx.Owner, cnl)
 
-        Dim s As New PrivaTo.FindTmtItemsForm(ctx, cnl)
+        Dim s As New FindTmtItemsForm(ctx, cnl)
         ' The item finder returns the chosen item or Nothing. The SKU and product boxes only
         ' change when an item comes back.
         Item = s.ShowDialog()
@@ -143,7 +143,7 @@ Public Class QueryExpnMarginCstItemsForm
     ''' The search button passes True. Refreshes after closing a child form or deleting a row pass
     ''' False.
     ''' </summary>
-    Public Sub LoadDatos(Optional Initialize As Boolean = False) Implements TorreVo.CCLIDatagridControl.LoadDatos
+    Public Sub LoadDatos(Initialize As Boolean) Implements TorreVo.CCLIDatagridControl.LoadDatos
         Try
             ' The button is disabled while loading so a second click cannot start a load on top of
             ' this one. The Finally block re-enables it even when the query fails.

@@ -13,7 +13,7 @@ Public Class QueryExpnMarginItemForm
     Private chkChange As Boolean
     Private cmbChange As Boolean
     Private o As VMT_EXPN_MARGIN_ITEMS_VO1
-    Private Item As PrivaTo.VMT_ITEMS_VO1
+    Private Item As SWInventory.VMT_ITEMS_VO1
 
     Public Sub New(ByRef ctx As SecurityContext)
         InitializeComponent()

@@ -85,9 +85,9 @@ Public Class QueryInterfaceFieldsForm
 
     Public Sub LoadColumnas() Implements TorreVo.CCLIDatagridControl.LoadColumnas
         Try
-            Me.CCLDatagridControl1.AgregarColumnas("rn", "Linea", True, GetType(System.Int64), TorreVo.Controls.TipoCampoDataGridView.Texto, True, True, True, TorreVo.Controls.TipoOrden.Desactivado, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.nulo, "", False, False, Nothing)
-            Me.CCLDatagridControl1.AgregarColumnas("INPF_INTPROCESS_ID", "INL_INTPROCESS_ID", True, GetType(System.Int64), TorreVo.Controls.TipoCampoDataGridView.Texto, True, False, True, TorreVo.Controls.TipoOrden.Desactivado, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.nulo, "", False, False, Nothing)
-            Me.CCLDatagridControl1.AgregarColumnas("INPF_PROCESSLINES_ID", "INPF_INTPROCESSLINES_ID", True, GetType(System.String), TorreVo.Controls.TipoCampoDataGridView.Texto, True, False, True, TorreVo.Controls.TipoOrden.Desactivado, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.nulo, "", False, False, Nothing)
+            Me.CCLDatagridControl1.AgregarColumnas("rn", "Linea", True, GetType(System.Int64), TorreVo.Controls.TipoCampoDataGridView.Texto, True, True, True, TorreVo.Controls.TipoOrden.Desactivado, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Null, "", False, False, Nothing)
+            Me.CCLDatagridControl1.AgregarColumnas("INPF_INTPROCESS_ID", "INL_INTPROCESS_ID", True, GetType(System.Int64), TorreVo.Controls.TipoCampoDataGridView.Texto, True, False, True, TorreVo.Controls.TipoOrden.Desactivado, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Null, "", False, False, Nothing)
+            Me.CCLDatagridControl1.AgregarColumnas("INPF_PROCESSLINES_ID", "INPF_INTPROCESSLINES_ID", True, GetType(System.String), TorreVo.Controls.TipoCampoDataGridView.Texto, True, False, True, TorreVo.Controls.TipoOrden.Desactivado, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Null, "", False, False, Nothing)
         Catch ex As Exception
             Throw ex
         End Try

@@ -14,7 +14,7 @@ Public Class QueryInterfaceLogsForm
     Private context As MaintenanceContext = New MaintenanceContext()
     Private lines As List(Of VMT_INTERFACE_LOGS_VO1) = New List(Of VMT_INTERFACE_LOGS_VO1)()
     Private InterfaceLogs As VMT_INTERFACE_LOGS_VO1
-    Private o As SW_MTCE_OBJECTS.VMT_INTERFACE_PROCESS_VO1
+    Private o As VMT_INTERFACE_PROCESS_VO1
     Private _Row As DataRow = Nothing
 
     Public Sub New(ByRef ctx As FensaLia.SecurityContext, Optional Row As DataRow = Nothing)
@@ -51,7 +51,7 @@ Public Class QueryInterfaceLogsForm
             Call LoadDetalleColumnasTipoComboBox()
             Call LoadBotonesPersonalizados()
 
-            o = New SW_MTCE_OBJECTS.VMT_INTERFACE_PROCESS_VO1
+            o = New VMT_INTERFACE_PROCESS_VO1
             ' The row passed to the constructor must hold INP_ID. Without a row this line throws,
             ' and the error is shown here instead of the form failing.
             o.INP_ID = _Row("INP_ID")

@@ -79,7 +79,7 @@ Friend Class QueryMarginCustomerForm
     End Sub
 
 
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements TorreVo.CCLIDatagridControl.LoadBotonesPersonalizados
         ' aqui va codigo para para manejo de botones extra en la CCLDatagridControl
     End Sub
 

@@ -1,5 +1,4 @@
 Imports FensaLia
-Imports PrivaTo.Util
 Imports SW_MAINTENANCE.MaintenanceContext
 Imports System.ComponentModel
 
@@ -22,7 +21,7 @@ Partial Public Class QueryOwnerDepotsForm
       InitializeComponent()
       ' Cargue los recursos del formulario en función del idioma actual
       ctx = _ctx
-      Action = PrivaTo.Util.ActionForm.Detail
+      Action = Util.ActionForm.EDIT
       SetResources()
       Me.Context = New SW_MAINTENANCE.MaintenanceContext
       ' The DAO works on the same context instance as the form, so both see the same tracked
@@ -40,7 +39,7 @@ Partial Public Class QueryOwnerDepotsForm
       STRGY1.STR_ID = 0
       lStrategies.Add(STRGY1)
       ' Only picking strategies for the current owner and depot are listed after the placeholder.
-      lStrategies.AddRange(ServiceMaintenance.TmtStrategiesGetListStrategies(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, PrivaTo.Util.TaskTypes.Pck.ToString))
+      lStrategies.AddRange(ServiceMaintenance.TmtStrategiesGetListStrategies(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CCLUtilidades.TaskTypes.PK.ToString))
       CmbPckStrategy.DataSource = lStrategies
       CmbPckStrategy.DisplayMember = "STR_NAME"
       CmbPckStrategy.ValueMember = "STR_ID"
@@ -50,7 +49,7 @@ Partial Public Class QueryOwnerDepotsForm
       STRGY.STR_NAME = "-"
       STRGY.STR_ID = 0
       lTmtStrategies.Add(STRGY)
-      lTmtStrategies.AddRange(ServiceMaintenance.TmtStrategiesGetListTmtStrategies(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, PrivaTo.Util.TaskTypes.Putaway.ToString))
+      lTmtStrategies.AddRange(ServiceMaintenance.TmtStrategiesGetListTmtStrategies(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CCLUtilidades.TaskTypes.PW.ToString))
       CmbPtwStrategy.DataSource = lTmtStrategies
       CmbPtwStrategy.DisplayMember = "STR_NAME"
       CmbPtwStrategy.ValueMember = "STR_ID"
@@ -62,7 +61,7 @@ Partial Public Class QueryOwnerDepotsForm
       lVobStrategies.Add(STRGY2)
 
       '6900 - TOMA DE VOLUMETRIA EN CheckOut - Correccion en la Configuracion
-        lVobStrategies.AddRange(ServiceMaintenance.TmtStrategiesGetListStrategies(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, PrivaTo.Util.TaskTypes.Job.ToString))
+        lVobStrategies.AddRange(ServiceMaintenance.TmtStrategiesGetListStrategies(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CCLUtilidades.TaskTypes.PC.ToString))
 
       CmbLocationType.DataSource = Me.ServiceMaintenance.TlyLocationTypeCmbList
       CmbLocationType.DisplayMember = "LCT_DESCRIPTION"

@@ -64,7 +64,7 @@ Partial Public Class QueryOwnerDepotsForm
                 If (o.ODP_PUTAWAY_STRATEGY_ID IsNot Nothing) Then
                     Dim strategy As VMT_STRATEGIES_VO1 = ServiceMaintenance.TmtStrategiesGetById(o.ODP_PUTAWAY_STRATEGY_ID)
                     If (strategy IsNot Nothing) Then
-                        If (strategy.STR_STATE <> Util.StateMaintenance.Activo.ToString) Then
+                        If (strategy.STR_STATE <> PrivaTo.Util.StateMaintenance.A.ToString) Then
                             CmbPtwStrategy.SelectedValue = o.ODP_PUTAWAY_STRATEGY_ID
                             TxtPtwStrategyDsc.Text = strategy.STR_NAME
                         Else
@@ -77,7 +77,7 @@ Partial Public Class QueryOwnerDepotsForm
                 If (o.ODP_DELIVERY_STRATEGY_ID IsNot Nothing) Then
                     Dim strategy As VOB_STRATEGIES_VO1 = ServiceMaintenance.VobStrategiesGetById(o.ODP_DELIVERY_STRATEGY_ID)
                     If (strategy IsNot Nothing) Then
-                        If (strategy.STR_STATE <> Util.StateMaintenance.Activo.ToString) Then
+                        If (strategy.STR_STATE <> PrivaTo.Util.StateMaintenance.A.ToString) Then
                             CmbPckStrategy.SelectedValue = strategy.STR_ID
                             TxtPckStrategyDsc.Text = strategy.STR_NAME
                         Else
@@ -420,7 +420,7 @@ Partial Public Class QueryOwnerDepotsForm
 
             ' Only the Edit action writes anything. With any other action the fields are filled
             ' but nothing is sent.
-            If Action = PrivaTo.Util.ActionForm.Edit Then
+            If Action = Util.ActionForm.Edit Then
                 ServiceMaintenance.TmtOwnerDepotsUpdateParameters(oOwnerDepot, ctx.UserName)
 
             End If
@@ -498,7 +498,7 @@ Partial Public Class QueryOwnerDepotsForm
                 Using langR As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
                     ' IIf evaluates both arguments, so both resource strings are always read,
                     ' whichever one is used.
-                    Dim confirmMessage As String = IIf(Action = Util.ActionForm.Add, langR.GetString("TmtOwnerDepotsMsgBoxConfirm1Alert"), langR.GetString("TmtOwnerDepotsMsgBoxConfirm2Alert"))
+                    Dim confirmMessage As String = IIf(Action = Util.ActionForm.CREATE, langR.GetString("TmtOwnerDepotsMsgBoxConfirm1Alert"), langR.GetString("TmtOwnerDepotsMsgBoxConfirm2Alert"))
 
                     ' Save runs only on Yes. If Save throws, the error is shown below and
                     ' DialogResult is not set, so the form stays open with the entries intact.

@@ -11,7 +11,7 @@ Partial Public Class QueryOwnerDepotsForm
                 With Rm
                     ' Only EDIT sets a title. Any other action keeps the title set at design time.
                     Select Case Action
-                        Case PrivaTo.Util.ActionForm.EDIT
+                        Case Util.ActionForm.EDIT
 
                             Me.Text = .GetString("TmtOwnerDepotsTitleEditLbl")
                             Me.LblTitle.Text = .GetString("TmtOwnerDepotsTitleEditLbl")
@@ -160,7 +160,7 @@ Partial Public Class QueryOwnerDepotsForm
             oTmtTaskTypes.OWN_NAME = o.OWN_NAME
             oTmtTaskTypes.DPT_NAME = o.DPT_NAME
 
-            oOwnerDepot = New CreateEditTmtTaskTypesConfigForm(ctx, PrivaTo.Util.ActionForm.EDIT, o.ODP_OWNER_ID, o.ODP_DEPOT_ID, oTmtTaskTypes)
+            oOwnerDepot = New CreateEditTmtTaskTypesConfigForm(ctx, Util.ActionForm.EDIT, o.ODP_OWNER_ID, o.ODP_DEPOT_ID, oTmtTaskTypes)
 
             If oOwnerDepot.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' hTaskTypes is emptied only when the dialog returns OK. A cancel keeps the

@@ -185,7 +185,7 @@ Public Class QueryRatingDepotsForm
         End Try
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements TorreVo.CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
 
         Try
         Catch ex As Exception

@@ -190,7 +190,7 @@ Public Class QueryTmtItemCategoriesForm
     Private Sub CCLDatagridControl1_CCLAbrirFormularioDeAdicion() Handles CCLDatagridControl1.CCLAbrirFormularioDeAdicion
 
         Try
-            Dim form As New CreateEditTmtItemCategoriesForm(ctx, PrivaTo.Util.ActionForm.Add, Nothing)
+            Dim form As New CreateEditTmtItemCategoriesForm(ctx, Util.ActionForm.CREATE, Nothing)
             ' The child opens modeless in the same MDI container as this form.
             form.MdiParent = Me.MdiParent
             ' Closing the child form refreshes this list with LoadDatos(False), whether or not
@@ -206,7 +206,7 @@ Public Class QueryTmtItemCategoriesForm
         Try
             ' The whole selected row is passed, so the edit form depends on the columns loaded in
             ' LoadColumnas.
-            Dim form As New CreateEditTmtItemCategoriesForm(ctx, PrivaTo.Util.ActionForm.Edit, Row)
+            Dim form As New CreateEditTmtItemCategoriesForm(ctx, Util.ActionForm.Edit, Row)
             form.MdiParent = Me.MdiParent
             AddHandler form.FormClosing, AddressOf Form2_FormClosing
             form.Show()

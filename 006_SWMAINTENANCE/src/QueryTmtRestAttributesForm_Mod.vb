@@ -231,7 +231,7 @@ Public Class QueryTmtRestAttributesForm_Mod
     Private Sub CCLDatagridControl1_CCLAbrirFormularioDeAdicion() Handles CCLDatagridControl1.CCLAbrirFormularioDeAdicion
         Try
 
-            Dim FRM As New CreateEditTmtRestAttributesForm_Mod(ctx, PrivaTo.Util.ActionForm.Add, Nothing)
+            Dim FRM As New CreateEditTmtRestAttributesForm_Mod(ctx, Util.ActionForm.CREATE, Nothing)
 
             ' The list is reloaded from the first page only when the dialog returns OK.
             If FRM.ShowDialog = DialogResult.OK Then LoadDatos(True)
@@ -245,7 +245,7 @@ Public Class QueryTmtRestAttributesForm_Mod
         Try
 
             ' The selected grid row is passed so the dialog starts from its values.
-            Dim FRM As New CreateEditTmtRestAttributesForm_Mod(ctx, PrivaTo.Util.ActionForm.Edit, Row)
+            Dim FRM As New CreateEditTmtRestAttributesForm_Mod(ctx, Util.ActionForm.Edit, Row)
 
             If FRM.ShowDialog = DialogResult.OK Then LoadDatos(True)
 

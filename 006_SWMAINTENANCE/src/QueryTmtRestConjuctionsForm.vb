@@ -176,7 +176,7 @@ Public Class QueryTmtRestConjuctionsForm
     Private Sub TlsNew_Click(sender As Object, e As EventArgs) Handles TlsNew.Click
         Try
             ' A new item starts with no record.
-            Dim frm As New CreateEditTmtRestConjuctionsForm(ctx, PrivaTo.Util.ActionForm.NEW_ITEM, Nothing)
+            Dim frm As New CreateEditTmtRestConjuctionsForm(ctx, Util.ActionForm.CREATE, Nothing)
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.Search(True)
             End If
@@ -193,7 +193,7 @@ Public Class QueryTmtRestConjuctionsForm
             If (Me.DataGridView1.SelectedRows.Count > 0) Then
                 ' The bound record itself is passed to the edit form.
                 data = DataGridView1.SelectedRows.Item(0).DataBoundItem
-                frm = New CreateEditTmtRestConjuctionsForm(ctx, PrivaTo.Util.ActionForm.EDIT_ITEM, data)
+                frm = New CreateEditTmtRestConjuctionsForm(ctx, Util.ActionForm.EDIT, data)
                 If (frm.ShowDialog = Windows.Forms.DialogResult.OK) Then
                     Me.Search(True)
                 End If

@@ -256,7 +256,7 @@ Public Class QueryTmtRestDataTypesForm
 
     Private Sub TlsNew_Click(sender As Object, e As EventArgs) Handles TlsNew.Click
         Try
-            Dim Frm As New CreateEditTmtRestDataTypesForm(ctx, PrivaTo.Util.ActionForm.CreateNew, Nothing)
+            Dim Frm As New CreateEditTmtRestDataTypesForm(ctx, Util.ActionForm.CREATE, Nothing)
 
             If Frm.ShowDialog = DialogResult.OK Then
                 Search(True)
@@ -274,7 +274,7 @@ Public Class QueryTmtRestDataTypesForm
             If DataGridView1.SelectedRows.Count > 0 Then
                 Dim Item As TMT_RESTRICTION_DATATYPES = DataGridView1.SelectedRows(0).DataBoundItem
 
-                Dim Frm As New CreateEditTmtRestDataTypesForm(ctx, PrivaTo.Util.ActionForm.Edit, Item)
+                Dim Frm As New CreateEditTmtRestDataTypesForm(ctx, Util.ActionForm.Edit, Item)
 
                 If Frm.ShowDialog = DialogResult.OK Then
                     Search(True)

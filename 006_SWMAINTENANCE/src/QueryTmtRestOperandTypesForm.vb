@@ -262,7 +262,7 @@ Public Class QueryTmtRestOperandTypesForm
 
         Try
             'la vista mantenimiento del grupo
-            Dim headerMto As CreateEditTmtRestOperandTypesForm = New CreateEditTmtRestOperandTypesForm(ctx, PrivaTo.Util.ActionForm.Create, Nothing)
+            Dim headerMto As CreateEditTmtRestOperandTypesForm = New CreateEditTmtRestOperandTypesForm(ctx, Util.ActionForm.Create, Nothing)
 
             If (headerMto.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                 ' A new record may land on any page, so the search restarts from the first page.
@@ -278,7 +278,7 @@ Public Class QueryTmtRestOperandTypesForm
         Try
             If DataGridView1.SelectedRows.Count > 0 Then
                 Dim entity As VMT_REST_OPERANDTYPES_VO1 = DataGridView1.SelectedRows(0).DataBoundItem
-                Dim headerMto As CreateEditTmtRestOperandTypesForm = New CreateEditTmtRestOperandTypesForm(ctx, PrivaTo.Util.ActionForm.Edit, entity)
+                Dim headerMto As CreateEditTmtRestOperandTypesForm = New CreateEditTmtRestOperandTypesForm(ctx, Util.ActionForm.Edit, entity)
 
                 If (headerMto.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                     ' After a successful edit, the search restarts from the first page.

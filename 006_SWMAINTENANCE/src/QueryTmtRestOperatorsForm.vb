@@ -225,7 +225,7 @@ Public Class QueryTmtRestOperatorsForm
         Try
 
 
-            Dim RSearchForm = New CreateEditTmtRestOperatorsForm(ctx, Util.ActionForm.CreateForm, Nothing)
+            Dim RSearchForm = New CreateEditTmtRestOperatorsForm(ctx, TorreVo.PublicValues.ActionForm.AddAction, Nothing)
 
             If RSearchForm.ShowDialog() = DialogResult.OK Then
                 ' get the records agains...
@@ -245,7 +245,7 @@ Public Class QueryTmtRestOperatorsForm
 
                 Dim element As TMT_RESTRICTION_OPERATORS = DataGridView1.SelectedRows(0).DataBoundItem
 
-                Dim RSearchForm = New CreateEditTmtRestOperatorsForm(ctx, Util.ActionForm.EditForm, element)
+                Dim RSearchForm = New CreateEditTmtRestOperatorsForm(ctx, TorreVo.PublicValues.ActionForm.EditAction, element)
 
                 ' The list is reloaded only when the edit form returns OK.
                 If RSearchForm.ShowDialog() = DialogResult.OK Then

@@ -2,7 +2,6 @@ Imports System.ComponentModel
 Imports System.Data.Entity.Core.Common.CommandTrees
 Imports SW_MAINTENANCE.SW_MTCE_OBJECTS.ENTITY
 Imports SW_MTCE_OBJECTS.ENTITY
-Imports PrivaTo.Util
 
 Public Class QueryTmtRestrictionObjectsForm
 
@@ -307,7 +306,7 @@ Public Class QueryTmtRestrictionObjectsForm
 
         Try
 
-            Dim F As New CreateEditTmtRestrictionObjectsForm(ctx, PrivaTo.Util.ActionForm.FrmActionNew, Nothing)
+            Dim F As New CreateEditTmtRestrictionObjectsForm(ctx, Util.ActionForm.CREATE, Nothing)
 
             If F.ShowDialog() = DialogResult.OK Then
                 Search(True)
@@ -331,7 +330,7 @@ Public Class QueryTmtRestrictionObjectsForm
                 ' Search and the initial empty list.
                 Dim Item As VMT_RESTRICTION_OBJECTS_VO2 = DataGridView1.SelectedRows(0).DataBoundItem
 
-                Dim F As New CreateEditTmtRestrictionObjectsForm(ctx, PrivaTo.Util.ActionForm.FrmActionOpen, Item)
+                Dim F As New CreateEditTmtRestrictionObjectsForm(ctx, Util.ActionForm.EDIT, Item)
 
                 If F.ShowDialog = DialogResult.OK Then
                     Search(True)

@@ -196,7 +196,7 @@ Public Class QueryTmtRulesForm
 
     Private Sub TlsNew_Click(sender As Object, e As EventArgs) Handles TlsNew.Click
         Try
-            Dim fTmtRules As New CreateEditTmtRulesForm02(ctx, PrivaTo.Util.ActionForm.NEW_, Nothing)
+            Dim fTmtRules As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.CREATE, Nothing)
             Dim resultForm As DialogResult = fTmtRules.ShowDialog()
             ' Only an OK result reloads the list from the first page.
             If (resultForm = Windows.Forms.DialogResult.OK) Then
@@ -211,7 +211,7 @@ Public Class QueryTmtRulesForm
         If (DataGridView1.SelectedRows.Count > 0) Then
             ' MultiSelect is off, so SelectedRows(0) is the only selected row.
             Dim TmtRules As VMT_RULES_VO1 = DataGridView1.SelectedRows(0).DataBoundItem
-            Dim fTmtRules As New CreateEditTmtRulesForm02(ctx, PrivaTo.Util.ActionForm.EDIT_, TmtRules)
+            Dim fTmtRules As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.EDIT, TmtRules)
             Dim resultForm As DialogResult = fTmtRules.ShowDialog()
             If (resultForm = Windows.Forms.DialogResult.OK) Then
                 Search(True)

@@ -174,7 +174,7 @@ Public Class QueryTmtStrategiesForm
 
     Private Sub TlsNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TlsNew.Click
         Try
-            Dim form = New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.NEW_TMT_STRATEGIES, Nothing)
+            Dim form = New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.CREATE, Nothing)
             If form.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Search()
             End If
@@ -189,7 +189,7 @@ Public Class QueryTmtStrategiesForm
         If DataGridView1.SelectedRows.Count > 0 Then
             ' The grid is bound to VMT_STRATEGIES_VO1 items, so the bound item converts directly.
             Dim theTmtStrategies = CType(DataGridView1.SelectedRows(0).DataBoundItem, VMT_STRATEGIES_VO1)
-            Dim form = New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.EDIT_TMT_STRATEGIES, theTmtStrategies)
+            Dim form = New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.EDIT, theTmtStrategies)
             If form.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Search()
             End If

@@ -3,5 +3,8 @@
 ''' </summary>
 Public Class TLY_PLATFORMS
     Public Property PTF_ID As Long
+    Public Property PTF_DEPOT_ID As Long
+    Public Property PTF_CODE As String
     Public Property PTF_DESCRIPTION As String
+    Public Property PTF_DELETED As String
 End Class

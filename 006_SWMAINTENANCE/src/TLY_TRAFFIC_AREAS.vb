@@ -3,5 +3,8 @@
 ''' </summary>
 Public Class TLY_TRAFFIC_AREAS
     Public Property TRA_ID As Long
+    Public Property TRA_DEPOT_ID As Long
+    Public Property TRA_CODE As String
     Public Property TRA_DESCRIPTION As String
+    Public Property TRA_DELETED As String
 End Class

@@ -32,10 +32,12 @@ Public Class TmtRatingTypesDao
                     RtypName = Nothing)
                 Select o)
 
-            If SortExpression IsNot Nothing Then
+            If Not String.IsNullOrEmpty(SortExpression) Then
                 ' Sorting comes before paging so each page follows this order; Entity Framework
                 ' rejects Skip on an unsorted query.
                 MainObject = MainObject.OrderBy(SortExpression)
+            Else
+                MainObject = MainObject.OrderBy(Function(o) o.RTYP_ID)
             End If
 
             ' Zero for both returns every row; Take 0 with a nonzero Skip returns an empty list.

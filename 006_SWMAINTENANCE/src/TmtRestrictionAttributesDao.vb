@@ -53,6 +53,10 @@ Public Class TmtRestrictionAttributesDao
         Return (From o In Context.VMT_REST_ATTRIBUTES_VO1 Where o.RSA_DELETED = "N" AndAlso o.RSA_OBJECT_ID = ObjectId AndAlso o.RSA_NAME.ToLower = Name.ToLower Select o).FirstOrDefault
     End Function
 
+    Public Function GetById(Id As Long) As TMT_RESTRICTION_ATTRIBUTES
+        Return Context.TMT_RESTRICTION_ATTRIBUTES.Find(Id)
+    End Function
+
     Public Function Create(ByRef o As TMT_RESTRICTION_ATTRIBUTES, ByVal UName As String) As TMT_RESTRICTION_ATTRIBUTES
         If o.RSA_ID = 0 Then o.RSA_ID = GetUID()
         o.RSA_CREATED_BY = UName

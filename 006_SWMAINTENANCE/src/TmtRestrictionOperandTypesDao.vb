@@ -50,6 +50,10 @@ Public Class TmtRestrictionOperandTypesDao
         Return (From o In Context.VMT_REST_OPERANDTYPES_VO1 Where o.RAT_DELETED = "N" AndAlso o.RAT_DATA_TYPE_ID = DataTypeId AndAlso o.RAT_ALIAS.ToLower = OpdAlias.ToLower Select o).FirstOrDefault
     End Function
 
+    Public Function GetById(Id As Long) As TMT_RESTRICTION_OPERANDTYPES
+        Return Context.TMT_RESTRICTION_OPERANDTYPES.Find(Id)
+    End Function
+
     Public Function Create(ByRef o As TMT_RESTRICTION_OPERANDTYPES, ByVal UName As String) As TMT_RESTRICTION_OPERANDTYPES
         If o.RAT_ID = 0 Then o.RAT_ID = GetUID()
         o.RAT_CREATED_BY = UName

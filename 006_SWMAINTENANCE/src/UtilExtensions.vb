@@ -9,4 +9,11 @@ Public Module UtilExtensions
     Public Function OrderBy(Of T)(ByVal source As IQueryable(Of T), ByVal sortExpression As String) As IQueryable(Of T)
         Return Util.OrderBy(source, sortExpression)
     End Function
+
+    ''' <summary>Lets the forms style a grid column as Grid.ApplyCustomStyleDColumn(...), through
+    ''' Util.ApplyCustomStyleDColumn.</summary>
+    <Extension>
+    Public Sub ApplyCustomStyleDColumn(ByVal Dgv As DataGridView, ByVal ColumnName As String, ByVal Header As String, ByVal Width As Integer, ByVal Index As Integer, Optional ByVal IsReadOnly As Boolean = True, Optional ByVal Color As Color = Nothing, Optional ByVal IsNumber As Boolean = False, Optional ByVal IsMoney As Boolean = False)
+        Util.ApplyCustomStyleDColumn(Dgv, ColumnName, Header, Width, Index, IsReadOnly, Color, IsNumber, IsMoney)
+    End Sub
 End Module

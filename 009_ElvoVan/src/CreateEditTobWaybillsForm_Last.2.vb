@@ -218,8 +218,8 @@ Partial Public Class CreateEditTobWaybillsForm_Last
 #End Region
 
     ''' <summary>
-    ''' Edit mode only. Needs oPackingSlip to be set beforehand, and any exception is rethrown to
-    ''' the Catch in RunWorkerCompleted.
+    ''' Edit mode only. The order panel is filled once a packing slip is chosen (oPackingSlip), and
+    ''' any exception is rethrown to the Catch in RunWorkerCompleted.
     ''' </summary>
     Private Sub LoadData()
 
@@ -230,12 +230,14 @@ Partial Public Class CreateEditTobWaybillsForm_Last
 
             'Load data Packingslip
             Dim oOWOrder As VOB_OUTBOUND_ORDERS_VO1 = Nothing
+            If oPackingSlip IsNot Nothing Then
             oOWOrder = TobOutboundOrdersDao.GetVo1ByKey(
                 oPackingSlip.TPS_OWNER_ID,
                 oPackingSlip.TPS_DEPOT_ID,
                 oPackingSlip.TPS_ORDER_ID)
             LoadOrderData(oOWOrder)
             ShowPackingSlipBtns(2)
+            End If
 
             CmbPayType.SelectedValue = oOWay.WAY_PAYTYPE_ID
             CmbContetType.SelectedValue = oOWay.WAY_CONTENT_TYPE_ID

@@ -85,6 +85,7 @@ Public Class QueryTobWaybillsForm
 
             ' Results are always limited to the owner and depot of the security context.
             DataGridView1.DataSource = ServiceOutbound.TobWayBillsGetByFilter(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, OwnId, WltId, CstId)
+            Call ApplyCustomStyleDG1()
 
             Using langfile As New System.Resources.ResXResourceSet(My.Resources.langFile)
                 TlsDgvCount.Text = langfile.GetString("AppRowCountLbl") & DataGridView1.RowCount
@@ -285,6 +286,8 @@ Public Class QueryTobWaybillsForm
         TlsDelete.Enabled = False
         TlsExport.Enabled = False
         TlsPrintLabels.Enabled = False
+        TlsExport.Visible = True
+        TlsPrint.Visible = True
     End Sub
     Private Sub QueryTobWaybillsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

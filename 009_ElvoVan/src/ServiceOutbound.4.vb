@@ -572,7 +572,7 @@ Partial Public Class ServiceOutbound
 #Region "Order import interface"
     Public Function TobInterfaceOutboundOrdersGetSecuence() As Long Implements IServiceOutbound.TobInterfaceOutboundOrdersGetSecuence
         Using c As New ContextOutbound
-            Return Util.GetSequence("TMT_LOADER_SEQ", c)
+            Return Util.GetSequence("TMT_LOADER_PROCESS_SEQ", c)
         End Using
     End Function
 

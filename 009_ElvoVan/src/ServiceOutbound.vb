@@ -278,7 +278,7 @@ Partial Public Class ServiceOutbound
 #Region "Outbound order lines"
     Public Function TobOutboundOrderLinesGetListVo2(Id As Long) As List(Of VOB_OUTBOUND_ORDERLINES_VO2) Implements IServiceOutbound.TobOutboundOrderLinesGetListVo2
         Using c As New ContextOutbound
-            Return c.VOB_OUTBOUND_ORDERLINES_VO2.Where(Function(l) l.OOL_OUTBOUNDORDER_ID = Id).OrderBy(Function(l) l.OOL_ID).ToList()
+            Return c.VOB_OUTBOUND_ORDERLINES_VO2.Where(Function(l) l.OOL_OUTORDER_ID = Id).OrderBy(Function(l) l.OOL_ID).ToList()
         End Using
     End Function
 
@@ -300,7 +300,7 @@ Partial Public Class ServiceOutbound
     Public Sub TobOutboundOrderLinesDeleteByOrder(OutboundOrderId As Long, UName As String) Implements IServiceOutbound.TobOutboundOrderLinesDeleteByOrder
         Using c As New ContextOutbound
             Dim Dao As New TobOutboundOrderLinesDao(c)
-            For Each l In c.TOB_OUTBOUND_ORDERLINES.Where(Function(x) x.OOL_OUTBOUNDORDER_ID = OutboundOrderId).ToList()
+            For Each l In c.TOB_OUTBOUND_ORDERLINES.Where(Function(x) x.OOL_OUTORDER_ID = OutboundOrderId).ToList()
                 Dao.Delete(l.OOL_ID, UName)
             Next
             c.SaveChanges()

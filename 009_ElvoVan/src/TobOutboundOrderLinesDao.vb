@@ -9,7 +9,7 @@ Public Class TobOutboundOrderLinesDao
 
     ''' <summary>The lines of the order (view VOB_OUTBOUND_ORDERLINES_VO1), in the order they were added.</summary>
     Function GetListVO1(OrderId As Long) As List(Of VOB_OUTBOUND_ORDERLINES_VO1)
-        Return Context.VOB_OUTBOUND_ORDERLINES_VO1.Where(Function(l) l.OOL_OUTBOUNDORDER_ID = OrderId).OrderBy(Function(l) l.OOL_ID).ToList()
+        Return Context.VOB_OUTBOUND_ORDERLINES_VO1.Where(Function(l) l.OOL_OUTORDER_ID = OrderId).OrderBy(Function(l) l.OOL_ID).ToList()
     End Function
 
     Function GetUID() As Long

@@ -14,6 +14,10 @@ CREATE OR REPLACE PACKAGE PK_INVT_MAIN AS
                             p_lpn_code IN VARCHAR2, p_mai_sku IN VARCHAR2, p_mai_sku2 IN VARCHAR2, p_mai_description IN VARCHAR2,
                             p_lpi_qa_state_id IN NUMBER, p_lpi_lot IN VARCHAR2, p_lpi_serial IN VARCHAR2, p_mai_id IN NUMBER,
                             p_location IN VARCHAR2);
+  -- 006 SWMAINTENANCE (MaintenanceContext): carrier types; each answers p_msg EXIT_SUCCESS or why it did nothing.
+  PROCEDURE SP_TMT_CARRIER_TYPES_CREATE(p_owner_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_CARRIER_TYPES_UPDATE(p_id IN NUMBER, p_owner_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_CARRIER_TYPES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_INVT_MAIN AS
@@ -88,6 +92,27 @@ CREATE OR REPLACE PACKAGE BODY PK_INVT_MAIN AS
                    || 'FROM VIN_LPNITEMS_VO1' || v_where || ' ORDER BY ' || v_order
                    || ' LIMIT ' || CAST(NVL(p_take, 2147483647) AS SIGNED) || ' OFFSET ' || CAST(NVL(p_skip, 0) AS SIGNED);
     p_count_query := v_count;
+  END;
+  -- 006 SWMAINTENANCE (MaintenanceContext): carrier types; each answers p_msg EXIT_SUCCESS or why it did nothing.
+  PROCEDURE SP_TMT_CARRIER_TYPES_CREATE(p_owner_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_CARRIER_TYPES (CRT_OWNER_ID, CRT_CODE, CRT_NAME, CRT_DESCRIPTION, CRT_CREATED_BY, CRT_MODIFIED_BY)
+    VALUES (p_owner_id, p_code, p_name, p_description, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_CARRIER_TYPES_UPDATE(p_id IN NUMBER, p_owner_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_CARRIER_TYPES SET CRT_OWNER_ID = p_owner_id, CRT_CODE = p_code, CRT_NAME = p_name, CRT_DESCRIPTION = p_description, CRT_MODIFIED_BY = p_username, CRT_MODIFIED_ON = SYSDATE, CRT_VERSION = CRT_VERSION + 1
+     WHERE CRT_ID = p_id AND CRT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de contenedor no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_CARRIER_TYPES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_CARRIER_TYPES SET CRT_DELETED = 'Y', CRT_MODIFIED_BY = p_username, CRT_MODIFIED_ON = SYSDATE, CRT_VERSION = CRT_VERSION + 1
+     WHERE CRT_ID = p_id AND CRT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de contenedor no existe' ELSE 'EXIT_SUCCESS' END;
   END;
 END;
 //

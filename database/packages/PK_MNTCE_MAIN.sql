@@ -14,6 +14,33 @@ CREATE OR REPLACE PACKAGE PK_MNTCE_MAIN AS
   PROCEDURE SP_TMT_RATING_TYPE_UPDATE(p_rtyp_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2,
                                       p_color_argb IN VARCHAR2, p_color_name IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_TMT_RATING_TYPE_DELETE(p_rtyp_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_RATING_TASK_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_task_type_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_each_qty IN NUMBER, p_min_value IN NUMBER, p_min_value_score IN NUMBER, p_max_value IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_RATING_TASK_UPDATE(p_rtsk_id IN NUMBER, p_task_type_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_each_qty IN NUMBER, p_min_value IN NUMBER, p_min_value_score IN NUMBER, p_max_value IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_RATING_TASK_DELETE(p_rtsk_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_RATING_DEPOTS_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_min_value_score IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_RATING_DEPOTS_UPDATE(p_rdpt_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_min_value_score IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_RATING_DEPOTS_DELETE(p_rdpt_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_INBOUND_WORKS_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_code IN VARCHAR2, p_enable IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_INBOUND_WORKS_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_code IN VARCHAR2, p_enable IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_INBOUND_WORKS_DELETE(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_BRANDS_CREATE(p_brd_owner_id IN NUMBER, p_brd_code IN VARCHAR2, p_brd_name IN VARCHAR2, p_brd_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_BRANDS_UPDATE(p_brd_id IN NUMBER, p_brd_code IN VARCHAR2, p_brd_name IN VARCHAR2, p_brd_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_BRANDS_DELETE(p_brd_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_EXPN_MARGIN_ITEM_TYP_CREATE(p_ownerid IN NUMBER, p_depotid IN NUMBER, p_itemtype IN NUMBER, p_marginvalue IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_EXPN_MARGIN_ITEM_TYP_UPDATE(p_id IN NUMBER, p_itemtype IN NUMBER, p_marginvalue IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_EXPN_MARGIN_ITEM_TYP_DELETE(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_EXPN_MARGIN_ITEM_CREATE(p_emit_owner_id IN NUMBER, p_emit_depot_id IN NUMBER, p_emit_item_id IN NUMBER, p_emit_margin_value IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_EXPN_MARGIN_ITEM_UPDATE(p_emit_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_emit_owner_id IN NUMBER, p_emit_depot_id IN NUMBER, p_emit_item_id IN NUMBER, p_emit_margin_value IN NUMBER);
+  PROCEDURE SP_TMT_EXPN_MARGIN_ITEM_DELETE(p_emit_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_EXPN_MARGIN_CST_CREATE(p_emcs_owner_id IN NUMBER, p_emcs_depot_id IN NUMBER, p_emcs_customer_id IN NUMBER, p_emcs_margin_value IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_EXPN_MARGIN_CST_UPDATE(p_emcs_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_emcs_owner_id IN NUMBER, p_emcs_depot_id IN NUMBER, p_emcs_customer_id IN NUMBER, p_emcs_margin_value IN NUMBER);
+  PROCEDURE SP_TMT_EXPN_MARGIN_CST_DELETE(p_emcs_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_EXP_MRG_CST_ITM_CREATE(p_emci_owner_id IN NUMBER, p_emci_depot_id IN NUMBER, p_emci_customer_id IN NUMBER, p_emci_item_id IN NUMBER, p_emci_margin_value IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_EXP_MRG_CST_ITM_UPDATE(p_emit_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_emci_owner_id IN NUMBER, p_emci_depot_id IN NUMBER, p_emci_customer_id IN NUMBER, p_emci_item_id IN NUMBER, p_emci_margin_value IN NUMBER);
+  PROCEDURE SP_TMT_EXP_MRG_CST_ITM_DELETE(p_emci_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_MENU_ITEMS_CREATE(p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_MENU_ITEMS_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_MENU_ITEMS_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
@@ -79,6 +106,194 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
            RTYP_VERSION = RTYP_VERSION + 1
      WHERE RTYP_ID = p_rtyp_id AND RTYP_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de calificación no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+  PROCEDURE SP_TMT_RATING_TASK_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_task_type_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_each_qty IN NUMBER, p_min_value IN NUMBER, p_min_value_score IN NUMBER, p_max_value IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_RATING_TASKS (RTSK_OWNER_ID, RTSK_DEPOT_ID, RTSK_TASK_TYPE_ID, RTSK_RATING_TYPE_ID, RTSK_DATE_FROM, RTSK_DATE_TO, RTSK_EACH_QTY, RTSK_MIN_VALUE, RTSK_MIN_VALUE_SCORE, RTSK_MAX_VALUE, RTSK_MAX_VALUE_SCORE, RTSK_CREATED_BY, RTSK_MODIFIED_BY)
+    VALUES (p_owner_id, p_depot_id, p_task_type_id, p_rating_type_id, p_date_from, p_date_to, p_each_qty, p_min_value, p_min_value_score, p_max_value, p_max_value_score, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_RATING_TASK_UPDATE(p_rtsk_id IN NUMBER, p_task_type_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_each_qty IN NUMBER, p_min_value IN NUMBER, p_min_value_score IN NUMBER, p_max_value IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_RATING_TASKS SET RTSK_TASK_TYPE_ID = p_task_type_id, RTSK_RATING_TYPE_ID = p_rating_type_id, RTSK_DATE_FROM = p_date_from, RTSK_DATE_TO = p_date_to, RTSK_EACH_QTY = p_each_qty, RTSK_MIN_VALUE = p_min_value, RTSK_MIN_VALUE_SCORE = p_min_value_score, RTSK_MAX_VALUE = p_max_value, RTSK_MAX_VALUE_SCORE = p_max_value_score, RTSK_MODIFIED_BY = p_username, RTSK_MODIFIED_ON = SYSDATE, RTSK_VERSION = RTSK_VERSION + 1
+     WHERE RTSK_ID = p_rtsk_id AND RTSK_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La calificación no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_RATING_TASK_DELETE(p_rtsk_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_RATING_TASKS SET RTSK_DELETED = 'Y', RTSK_MODIFIED_BY = p_username, RTSK_MODIFIED_ON = SYSDATE, RTSK_VERSION = RTSK_VERSION + 1
+     WHERE RTSK_ID = p_rtsk_id AND RTSK_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La calificación no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_RATING_DEPOTS_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_min_value_score IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_RATING_DEPOTS (RDPT_OWNER_ID, RDPT_DEPOT_ID, RDPT_RATING_TYPE_ID, RDPT_DATE_FROM, RDPT_DATE_TO, RDPT_MIN_VALUE_SCORE, RDPT_MAX_VALUE_SCORE, RDPT_CREATED_BY, RDPT_MODIFIED_BY)
+    VALUES (p_owner_id, p_depot_id, p_rating_type_id, p_date_from, p_date_to, p_min_value_score, p_max_value_score, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_RATING_DEPOTS_UPDATE(p_rdpt_id IN NUMBER, p_rating_type_id IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_min_value_score IN NUMBER, p_max_value_score IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_RATING_DEPOTS SET RDPT_RATING_TYPE_ID = p_rating_type_id, RDPT_DATE_FROM = p_date_from, RDPT_DATE_TO = p_date_to, RDPT_MIN_VALUE_SCORE = p_min_value_score, RDPT_MAX_VALUE_SCORE = p_max_value_score, RDPT_MODIFIED_BY = p_username, RDPT_MODIFIED_ON = SYSDATE, RDPT_VERSION = RDPT_VERSION + 1
+     WHERE RDPT_ID = p_rdpt_id AND RDPT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La calificación no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_RATING_DEPOTS_DELETE(p_rdpt_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_RATING_DEPOTS SET RDPT_DELETED = 'Y', RDPT_MODIFIED_BY = p_username, RDPT_MODIFIED_ON = SYSDATE, RDPT_VERSION = RDPT_VERSION + 1
+     WHERE RDPT_ID = p_rdpt_id AND RDPT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La calificación no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_INBOUND_WORKS_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_code IN VARCHAR2, p_enable IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_INBOUND_WORKS (IWK_OWNER_ID, IWK_DEPOT_ID, IWK_NAME, IWK_DESCRIPTION, IWK_CODE, IWK_ENABLED, IWK_CREATED_BY, IWK_MODIFIED_BY)
+    VALUES (p_owner_id, p_depot_id, p_name, p_description, p_code, p_enable, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_INBOUND_WORKS_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_code IN VARCHAR2, p_enable IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_INBOUND_WORKS SET IWK_NAME = p_name, IWK_DESCRIPTION = p_description, IWK_CODE = p_code, IWK_ENABLED = p_enable, IWK_MODIFIED_BY = p_username, IWK_MODIFIED_ON = SYSDATE, IWK_VERSION = IWK_VERSION + 1
+     WHERE IWK_ID = p_id AND IWK_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La labor no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_INBOUND_WORKS_DELETE(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_INBOUND_WORKS SET IWK_DELETED = 'Y', IWK_MODIFIED_BY = p_username, IWK_MODIFIED_ON = SYSDATE, IWK_VERSION = IWK_VERSION + 1
+     WHERE IWK_ID = p_id AND IWK_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La labor no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_BRANDS_CREATE(p_brd_owner_id IN NUMBER, p_brd_code IN VARCHAR2, p_brd_name IN VARCHAR2, p_brd_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_BRANDS (BRD_OWNER_ID, BRD_CODE, BRD_NAME, BRD_DESCRIPTION, BRD_CREATED_BY, BRD_MODIFIED_BY)
+    VALUES (p_brd_owner_id, p_brd_code, p_brd_name, p_brd_description, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_BRANDS_UPDATE(p_brd_id IN NUMBER, p_brd_code IN VARCHAR2, p_brd_name IN VARCHAR2, p_brd_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_BRANDS SET BRD_CODE = p_brd_code, BRD_NAME = p_brd_name, BRD_DESCRIPTION = p_brd_description, BRD_MODIFIED_BY = p_username, BRD_MODIFIED_ON = SYSDATE, BRD_VERSION = BRD_VERSION + 1
+     WHERE BRD_ID = p_brd_id AND BRD_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La marca no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_BRANDS_DELETE(p_brd_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_BRANDS SET BRD_DELETED = 'Y', BRD_MODIFIED_BY = p_username, BRD_MODIFIED_ON = SYSDATE, BRD_VERSION = BRD_VERSION + 1
+     WHERE BRD_ID = p_brd_id AND BRD_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La marca no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_EXPN_MARGIN_ITEM_TYP_CREATE(p_ownerid IN NUMBER, p_depotid IN NUMBER, p_itemtype IN NUMBER, p_marginvalue IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_EXPN_MARGIN_ITEM_TYPES (MITT_OWNER_ID, MITT_DEPOT_ID, MITT_ITEMTYPE_ID, MITT_MARGIN_VALUE, MITT_CREATED_BY, MITT_MODIFIED_BY)
+    VALUES (p_ownerid, p_depotid, p_itemtype, p_marginvalue, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_EXPN_MARGIN_ITEM_TYP_UPDATE(p_id IN NUMBER, p_itemtype IN NUMBER, p_marginvalue IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_ITEM_TYPES SET MITT_ITEMTYPE_ID = p_itemtype, MITT_MARGIN_VALUE = p_marginvalue, MITT_MODIFIED_BY = p_username, MITT_MODIFIED_ON = SYSDATE, MITT_VERSION = MITT_VERSION + 1
+     WHERE MITT_ID = p_id AND MITT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_EXPN_MARGIN_ITEM_TYP_DELETE(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_ITEM_TYPES SET MITT_DELETED = 'Y', MITT_MODIFIED_BY = p_username, MITT_MODIFIED_ON = SYSDATE, MITT_VERSION = MITT_VERSION + 1
+     WHERE MITT_ID = p_id AND MITT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_EXPN_MARGIN_ITEM_CREATE(p_emit_owner_id IN NUMBER, p_emit_depot_id IN NUMBER, p_emit_item_id IN NUMBER, p_emit_margin_value IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_EXPN_MARGIN_ITEMS (EMIT_OWNER_ID, EMIT_DEPOT_ID, EMIT_ITEM_ID, EMIT_MARGIN_VALUE, EMIT_CREATED_BY, EMIT_MODIFIED_BY)
+    VALUES (p_emit_owner_id, p_emit_depot_id, p_emit_item_id, p_emit_margin_value, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_EXPN_MARGIN_ITEM_UPDATE(p_emit_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_emit_owner_id IN NUMBER, p_emit_depot_id IN NUMBER, p_emit_item_id IN NUMBER, p_emit_margin_value IN NUMBER) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_ITEMS SET EMIT_OWNER_ID = p_emit_owner_id, EMIT_DEPOT_ID = p_emit_depot_id, EMIT_ITEM_ID = p_emit_item_id, EMIT_MARGIN_VALUE = p_emit_margin_value, EMIT_MODIFIED_BY = p_username, EMIT_MODIFIED_ON = SYSDATE, EMIT_VERSION = EMIT_VERSION + 1
+     WHERE EMIT_ID = p_emit_id AND EMIT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_EXPN_MARGIN_ITEM_DELETE(p_emit_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_ITEMS SET EMIT_DELETED = 'Y', EMIT_MODIFIED_BY = p_username, EMIT_MODIFIED_ON = SYSDATE, EMIT_VERSION = EMIT_VERSION + 1
+     WHERE EMIT_ID = p_emit_id AND EMIT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_EXPN_MARGIN_CST_CREATE(p_emcs_owner_id IN NUMBER, p_emcs_depot_id IN NUMBER, p_emcs_customer_id IN NUMBER, p_emcs_margin_value IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_EXPN_MARGIN_CUSTOMERS (EMCS_OWNER_ID, EMCS_DEPOT_ID, EMCS_CUSTOMER_ID, EMCS_MARGIN_VALUE, EMCS_CREATED_BY, EMCS_MODIFIED_BY)
+    VALUES (p_emcs_owner_id, p_emcs_depot_id, p_emcs_customer_id, p_emcs_margin_value, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_EXPN_MARGIN_CST_UPDATE(p_emcs_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_emcs_owner_id IN NUMBER, p_emcs_depot_id IN NUMBER, p_emcs_customer_id IN NUMBER, p_emcs_margin_value IN NUMBER) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_CUSTOMERS SET EMCS_OWNER_ID = p_emcs_owner_id, EMCS_DEPOT_ID = p_emcs_depot_id, EMCS_CUSTOMER_ID = p_emcs_customer_id, EMCS_MARGIN_VALUE = p_emcs_margin_value, EMCS_MODIFIED_BY = p_username, EMCS_MODIFIED_ON = SYSDATE, EMCS_VERSION = EMCS_VERSION + 1
+     WHERE EMCS_ID = p_emcs_id AND EMCS_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_EXPN_MARGIN_CST_DELETE(p_emcs_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_CUSTOMERS SET EMCS_DELETED = 'Y', EMCS_MODIFIED_BY = p_username, EMCS_MODIFIED_ON = SYSDATE, EMCS_VERSION = EMCS_VERSION + 1
+     WHERE EMCS_ID = p_emcs_id AND EMCS_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_EXP_MRG_CST_ITM_CREATE(p_emci_owner_id IN NUMBER, p_emci_depot_id IN NUMBER, p_emci_customer_id IN NUMBER, p_emci_item_id IN NUMBER, p_emci_margin_value IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_EXPN_MARGIN_CST_ITEMS (EMCI_OWNER_ID, EMCI_DEPOT_ID, EMCI_CUSTOMER_ID, EMCI_ITEM_ID, EMCI_MARGIN_VALUE, EMCI_CREATED_BY, EMCI_MODIFIED_BY)
+    VALUES (p_emci_owner_id, p_emci_depot_id, p_emci_customer_id, p_emci_item_id, p_emci_margin_value, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_EXP_MRG_CST_ITM_UPDATE(p_emit_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_emci_owner_id IN NUMBER, p_emci_depot_id IN NUMBER, p_emci_customer_id IN NUMBER, p_emci_item_id IN NUMBER, p_emci_margin_value IN NUMBER) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_CST_ITEMS SET EMCI_OWNER_ID = p_emci_owner_id, EMCI_DEPOT_ID = p_emci_depot_id, EMCI_CUSTOMER_ID = p_emci_customer_id, EMCI_ITEM_ID = p_emci_item_id, EMCI_MARGIN_VALUE = p_emci_margin_value, EMCI_MODIFIED_BY = p_username, EMCI_MODIFIED_ON = SYSDATE, EMCI_VERSION = EMCI_VERSION + 1
+     WHERE EMCI_ID = p_emit_id AND EMCI_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_EXP_MRG_CST_ITM_DELETE(p_emci_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_EXPN_MARGIN_CST_ITEMS SET EMCI_DELETED = 'Y', EMCI_MODIFIED_BY = p_username, EMCI_MODIFIED_ON = SYSDATE, EMCI_VERSION = EMCI_VERSION + 1
+     WHERE EMCI_ID = p_emci_id AND EMCI_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El margen no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_MENU_ITEMS_CREATE(p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_MENU_ITEMS (MIT_NAME, MIT_ASSEMBLY_NAME, MIT_OBJECT_NAME, MIT_OBJECT_TYPE, MIT_ROOT_ID, MIT_TYPE_ID, MIT_SEQUENCE, MIT_SHOWDIALOG, MIT_CREATED_BY, MIT_MODIFIED_BY)
+    VALUES (p_name, p_assembly, p_object_name, p_object_type, p_root_id, p_type_id, p_sequence, p_showdialog, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_MENU_ITEMS_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_MENU_ITEMS SET MIT_NAME = p_name, MIT_ASSEMBLY_NAME = p_assembly, MIT_OBJECT_NAME = p_object_name, MIT_OBJECT_TYPE = p_object_type, MIT_ROOT_ID = p_root_id, MIT_TYPE_ID = p_type_id, MIT_SEQUENCE = p_sequence, MIT_SHOWDIALOG = p_showdialog, MIT_MODIFIED_BY = p_username, MIT_MODIFIED_ON = SYSDATE, MIT_VERSION = MIT_VERSION + 1
+     WHERE MIT_ID = p_id AND MIT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La opción de menú no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_MENU_ITEMS_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_MENU_ITEMS SET MIT_DELETED = 'Y', MIT_MODIFIED_BY = p_username, MIT_MODIFIED_ON = SYSDATE, MIT_VERSION = MIT_VERSION + 1
+     WHERE MIT_ID = p_id AND MIT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La opción de menú no existe' ELSE 'EXIT_SUCCESS' END;
   END;
 END;
 //

@@ -1,10 +1,10 @@
 -- TMT_TASKTYPES_USERS: maintenance table of ContextMaintenance (004 PrivaTo). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
 CREATE TABLE TMT_TASKTYPES_USERS (
+    TTU_ID bigint NOT NULL,
     TTU_CREATED_BY varchar(50),
     TTU_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
     TTU_DELETED varchar(1) DEFAULT 'N',
     TTU_DEPOT_ID bigint NOT NULL,
-    TTU_ID bigint NOT NULL,
     TTU_MODIFIED_BY varchar(50),
     TTU_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
     TTU_OWNER_ID bigint NOT NULL,
@@ -13,5 +13,5 @@ CREATE TABLE TMT_TASKTYPES_USERS (
     TTU_VERSION bigint NOT NULL DEFAULT 1,
     TTU_WEIGHT decimal(18,4) NOT NULL,
     TTU_WEIGHTING bigint NOT NULL,
-    PRIMARY KEY (TTU_DEPOT_ID)
+    PRIMARY KEY (TTU_ID)
 );

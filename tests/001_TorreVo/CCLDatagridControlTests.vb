@@ -21,6 +21,7 @@ Public Class GrillaPruebaForm
     Public WithEvents Grilla As New CCLDatagridControl With {.Dock = DockStyle.Fill}
     Public ReadOnly Tabla As New DataTable
     Public UsarLista As Boolean
+    Public SinColumnas As Boolean
     Public Cargas As Integer
     Public ReadOnly Eventos As New List(Of String)
 
@@ -45,8 +46,9 @@ Public Class GrillaPruebaForm
     End Sub
 
     Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
+        If SinColumnas Then Return
         Grilla.AgregarColumnas("Id", "Código", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.Entero, True, True, False, TorreVo.Controls.TipoOrden.Ascendente, False, True)
-        Grilla.AgregarColumnas("Nombre", "Nombre", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, False, True, False, TorreVo.Controls.TipoOrden.Ascendente, True, True)
+        Grilla.AgregarColumnas("Nombre", "Nombre", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, False, True, False, TorreVo.Controls.TipoOrden.Ascendente, True, True, VisibleVerColumnas:=TorreVo.Controls.CCLBoolean.Falso)
         Grilla.AgregarColumnas("Grupo", "Grupo", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.Texto, False, True, True, TorreVo.Controls.TipoOrden.NONE, True, True)
         Grilla.AgregarColumnas("Cantidad", "Cantidad", True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, False, True, True, TorreVo.Controls.TipoOrden.Descendente, True, True, 100, TorreVo.Controls.TipoDeLetra.Regular, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.NoDefinido, "", False, False)
     End Sub
@@ -192,6 +194,34 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>Columns as 008's forms register them: arguments skipped, hidden with a manual width of 0, and
+    ''' Totalizar while no totals are chosen (which must not take the last row away).</summary>
+    <Fact>
+    Public Sub ColumnasConArgumentosOmitidosAnchoCeroYTotalizar()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.Grilla.AgregarColumnas("Grupo", "Grupo", True, GetType(String))
+                                                x.Grilla.AgregarColumnas("Nombre", "Nombre", True, GetType(String), , , False, , , , False, 0)
+                                                x.Grilla.AgregarColumnas("Cantidad", "Cantidad", True, GetType(Decimal), Totalizar:=True)
+                                            End Sub)
+            Assert.Equal(50, f.Grilla.CCLDataGridView.Rows.Count)
+            Assert.Equal(50L, Celda(f, 49, "Id"))
+            Assert.Equal("G1", Celda(f, 0, "Grupo"))
+            Assert.False(f.Grilla.CCLDataGridView.Columns("Nombre").Visible)
+        End Using
+    End Sub
+
+    ''' <summary>003's indicator detail: no column registered and the designer's Cruzadas, so the columns come from the data.</summary>
+    <Fact>
+    Public Sub SinColumnasRegistradasLasTomaDeLosDatos()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.SinColumnas = True
+                                                x.Grilla.CCLTipoAdicionColumnas = CCLDatagridControl.TipoAdicionColumnas.Cruzadas
+                                            End Sub)
+            Assert.Equal(50, f.Grilla.CCLDataGridView.Rows.Count)
+            Assert.Equal("Nombre 2", Celda(f, 1, "Nombre"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CargaDesdeUnaListaDeObjetos()
         Using f As GrillaPruebaForm = Abrir(Sub(x) x.UsarLista = True)
@@ -314,6 +344,8 @@ Public Class CCLDatagridControlTests
     Public Sub EligeLasColumnasVisiblesDesdeElMenuVer()
         Using f As GrillaPruebaForm = Abrir()
             Dim Columnas As ToolStripMenuItem = CType(CType(f.Grilla.CCLToolBarr.Items("btnVer"), ToolStripDropDownButton).DropDownItems("btnColumnas"), ToolStripMenuItem)
+            ' Falso in the column chooser follows the column's visible flag.
+            Assert.True(f.Grilla.CCLDataGridView.Columns("Nombre").Visible)
             Columnas.DropDownItems("Nombre").PerformClick()
             Assert.False(f.Grilla.CCLDataGridView.Columns("Nombre").Visible)
             Assert.False(CType(Columnas.DropDownItems("Seleccionar_Todas"), ToolStripMenuItem).Checked)
@@ -363,6 +395,49 @@ Public Class CCLDatagridControlTests
             f.Grilla.CCLBotonEditar.PerformClick()
             Assert.Empty(f.Eventos)
         End Using
+    End Sub
+
+    ''' <summary>User reassignment on the database: the context menu lists the users of task type WC
+    ''' (VSC_USERS_TASKS_VO1) and the assignment form hands the task to the user chosen (SP_USER_TASK_CHANGE).</summary>
+    <Fact>
+    Public Sub ReasignaLaTareaAlUsuarioElegido()
+        Dim Tns As String = Configuration.ConfigurationManager.AppSettings("TestConnection")
+        Dim Sql = Function(Texto As String) As Object
+                      Using cn As New Oracle.DataAccess.Client.OracleConnection(Tns)
+                          cn.Open()
+                          Return New Oracle.DataAccess.Client.OracleCommand(Texto, cn).ExecuteScalar()
+                      End Using
+                  End Function
+        Dim Borrar As Action = Sub()
+                                   Sql("DELETE FROM TMT_TASKS WHERE TSK_ID = 99")
+                                   Sql("DELETE FROM TMT_TASKTYPES_USERS WHERE TTU_ID = 99")
+                                   Sql("DELETE FROM TMT_TASK_TYPES WHERE TTT_ID = 99")
+                               End Sub
+        Borrar()
+        Sql("INSERT INTO TMT_TASK_TYPES (TTT_ID, TTT_CODE, TTT_NAME) VALUES (99, 'WC', 'CONTEO')")
+        Sql("INSERT INTO TMT_TASKTYPES_USERS (TTU_ID, TTU_OWNER_ID, TTU_DEPOT_ID, TTU_TASKTYPE_ID, TTU_USER_ID, TTU_WEIGHT, TTU_WEIGHTING) VALUES (99, 1, 99, 99, 2, 1, 1)")
+        Sql("INSERT INTO TMT_TASKS (TSK_ID, TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_USER_ID, TSK_STATE) VALUES (99, 1, 99, 99, 1, 'PE')")
+        Try
+            Using Menu As New BRIVIVIAContextMenuAsignUserControl
+                Menu.Initialize(Tns, 1, 99, "admin")
+                Assert.NotNull(CType(Menu.Items("AsignarUsuarios"), ToolStripMenuItem).DropDownItems("Usuarios*2*operador"))
+            End Using
+            ' The procedure stands alone under this name (database/packages/PK_MAINTENANCE_SP_USER_TASK_CHANGE.sql).
+            Dim Conectados As New List(Of CCLVRP_CONNECTED_USERS_VO2) From {New CCLVRP_CONNECTED_USERS_VO2 With {.USR_ID = 2, .USR_NAME = "operador"}}
+            Using f As New BRIVIVIAAssingTaskForm(Tns, "PK_MAINTENANCE_SP_USER_TASK_CHANGE", 1, "", 99, "", 99, "WC", Nothing, Nothing, Conectados, "admin")
+                f.Show()
+                ' A refusal shows its message: it is closed, and the asserts below tell.
+                ConDialogo(Function(d)
+                               If d.GetType().Name <> "MessageBoxForm" Then Return False
+                               d.Close()
+                               Return True
+                           End Function, Sub() f.AcceptButton.PerformClick())
+                Assert.Equal(DialogResult.OK, f.DialogResult)
+            End Using
+            Assert.Equal(2L, CLng(Sql("SELECT TSK_USER_ID FROM TMT_TASKS WHERE TSK_ID = 99 AND TSK_ENABLED_DATE IS NOT NULL")))
+        Finally
+            Borrar()
+        End Try
     End Sub
 
 End Class

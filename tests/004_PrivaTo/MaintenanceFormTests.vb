@@ -37,8 +37,8 @@ Public Class MaintenanceFormTests
         Return CType(f.Controls.Find(Name, True)(0), T)
     End Function
 
-    ''' <summary>Every form the menu can open (a New(SecurityContext) constructor) shows and loads its
-    ''' lists without an error box.</summary>
+    ''' <summary>Every form the menu can open (a New(SecurityContext) constructor) shows, loads its
+    ''' lists and, where it is a grid query, searches without an error box.</summary>
     <Fact>
     Public Sub EveryMenuFormOpensWithoutErrors()
         Dim failed As New List(Of String)
@@ -47,6 +47,7 @@ Public Class MaintenanceFormTests
             Try
                 Using f = CType(Activator.CreateInstance(t, ctx), Form)
                     f.Show() : Pump(1500)
+                    If TypeOf f Is TorreVo.CCLIDatagridControl Then CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(300)
                 End Using
             Catch ex As Exception
                 failed.Add(t.Name & ": " & Util.GetInnerExceptionMessage2(ex))
@@ -69,6 +70,65 @@ Public Class MaintenanceFormTests
             Assert.Equal(1L, Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CantidadTotalFilasEstimadas)
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    Private Shared Sub Type(c As Control, Text As String)
+        c.Text = Text
+        c.GetType.GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(Keys.D0)})
+    End Sub
+
+    <Fact>
+    Public Sub RackPositionsFormCountsTheRangesAndCreatesThePositions()
+        Using f As New CreateTlyRackPositionsForm_Mod(ctx)
+            f.Show() : Pump(2500)
+            Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = 1L : Pump(200)
+            Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = 2L
+            Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedValue = "I"
+            Type(Ctl(Of TextBox)(f, "TxtColumnBegin"), "21")
+            Type(Ctl(Of TextBox)(f, "TxtColumnEnd"), "24")
+            Type(Ctl(Of TextBox)(f, "TxtHeightBegin"), "1")
+            Type(Ctl(Of TextBox)(f, "TxtHeightEnd"), "3")
+            Type(Ctl(Of TextBox)(f, "TxtDepthBegin"), "1")
+            Type(Ctl(Of TextBox)(f, "TxtDepthEnd"), "1")
+            ' Odd columns 21 and 23, three heights, one depth.
+            Assert.Equal("6", Ctl(Of Label)(f, "LblTotalRackPositionsValue").Text)
+            Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "DO"
+            Ctl(Of ComboBox)(f, "CmbRackPositionTypes").SelectedValue = "A" : Pump(200)
+            Assert.True(Ctl(Of ComboBox)(f, "CmbAreaInput").Visible)
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(1000)
+        End Using
+        Using c As New ContextMaintenance
+            Assert.Equal(6, c.TLY_RACK_POSITIONS.Count(Function(o) o.RCP_LANE_ID = 2 AndAlso o.RCP_COLUMN >= 21 AndAlso o.RCP_COLUMN <= 24 AndAlso o.RCP_DELETED = "N"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SecurityFormCreatesANewUserWithAFreeName()
+        Dim Before = New ServiceMaintenance().TscUserGetList("Y").Count
+        Using f As New SecurityFormBasic(ctx)
+            f.Show() : Pump(1500)
+            CType(f.GetType.GetField("_TlsUserNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
+        End Using
+        Dim Users = New ServiceMaintenance().TscUserGetList("Y")
+        Assert.Equal(Before + 1, Users.Count)
+        Assert.Equal(Users.Count, Users.Select(Function(u) u.USR_NAME).Distinct.Count)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub CountryIsCreatedThroughItsDialogAndADuplicateCodeIsRefused()
+        Dim Code = "Z" & Now.Ticks Mod 1000
+        For Each Name In {"PAIS PRUEBA", "OTRO PAIS"}
+            Using f As New CreateEditTmtCountriesForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
+                f.Show() : Pump(300)
+                Ctl(Of TextBox)(f, "COU_CODE").Text = Code
+                Ctl(Of TextBox)(f, "COU_NAME").Text = Name
+                Ctl(Of ComboBox)(f, "COU_STATE").SelectedValue = "A"
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+        Next
+        Assert.Equal("PAIS PRUEBA", New ServiceMaintenance().TmtCountriesGetByCode(Code).COU_NAME)
+        Assert.Equal(Util.GetResxMessage("TmtCountriesCodeDuplicatedAlert"), Messages.Last)
     End Sub
 
 End Class

@@ -42,3 +42,124 @@ Public Class MaintenanceServiceTests
     End Sub
 
 End Class
+
+''' <summary>The rules 004's service and DAOs rest on: the rack position procedures, the customer
+''' category procedures, the id blocks of the import wizards, the task weights, the owner's depot
+''' links and the user lists of the security forms.</summary>
+Public Class MaintenanceRulesTests
+
+    Private ReadOnly Service As IServiceMaintenance = New ServiceMaintenance
+
+    Private Shared Function NewLane() As Long
+        Using c As New ContextMaintenance
+            Dim id = Util.GetSequence("TLY_LANES_SEQ", c)
+            c.Database.ExecuteSqlCommand("INSERT INTO TLY_LANES (LAN_ID, LAN_CODE, LAN_DESCRIPTION, LAN_SECTION_ID, LAN_CREATED_BY) VALUES (:p0, :p1, 'PASILLO PRUEBA', 1, 'tester')", id, "T" & id)
+            Return id
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub RackPositionsAreCreatedForTheEvenColumnsOnceAndRefuseAnOwnerChangeWithStock()
+        Dim Lane = NewLane()
+        ' Columns 1 to 6, even only: 2, 4, 6; heights 1 to 2; one depth: 6 positions.
+        Assert.Equal("OK", Service.TlyRackPositionsCreate(1, 6, 1, 2, 1, 1, 1, "P", 1, Lane, "N", "DO", "A", 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, "N", "tester"))
+        Assert.Equal("OK", Service.TlyRackPositionsCreate(1, 6, 1, 2, 1, 1, 1, "P", 1, Lane, "N", "DO", "A", 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, "N", "tester"))
+        Dim Ids As List(Of Long)
+        Using c As New ContextMaintenance
+            Dim rows = c.TLY_RACK_POSITIONS.Where(Function(o) o.RCP_LANE_ID = Lane).ToList
+            Assert.Equal({2S, 4S, 6S}, rows.Select(Function(o) o.RCP_COLUMN).Distinct.OrderBy(Function(x) x).ToArray)
+            Assert.Equal(6, rows.Count)
+            Ids = rows.Select(Function(o) o.RCP_ID).ToList
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_LPNS = 1 WHERE RCP_ID = :p0", Ids(0))
+        End Using
+        Dim List = String.Join(",", Ids)
+        Assert.Equal("3", Service.TlyRackPositionsUpdate(List, ",", Nothing, Nothing, Nothing, 0, 0, 0, 0, "Y", 1, "N", 0, "N", Nothing, 0, 0, 0, 0, "N", Nothing, "tester"))
+        Assert.Equal("OK", Service.TlyRackPositionsUpdate(List, ",", Nothing, Nothing, Nothing, 0, 0, 0, 0, "N", 0, "N", 0, "N", Nothing, 0, 5, 0, 0, "N", Nothing, "tester"))
+        Using c As New ContextMaintenance
+            Assert.All(c.TLY_RACK_POSITIONS.Where(Function(o) o.RCP_LANE_ID = Lane).ToList, Sub(o) Assert.Equal(5D, o.RCP_HEIGHT_SIZE.Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomersQueryFiltersByNameAndStateAndCountsAllMatches()
+        Dim Count As Long
+        Dim Page = Service.TmtCustomersGetQueryString(1, 0, 1, "CST_NAME DESC", Count, "economia", Nothing, Nothing, "A", Nothing)
+        Assert.Equal(1L, Count)
+        Assert.Equal("ALMACENES LA ECONOMIA", Page.Rows(0)("CST_NAME"))
+        Service.TmtCustomersGetQueryString(1, 0, 1, "CST_NAME DESC", Count, "economia", Nothing, Nothing, Nothing, Nothing)
+        Assert.Equal(2L, Count)
+    End Sub
+
+    <Fact>
+    Public Sub CustomerCategoryCodesAreUniqueAndDeletedOnce()
+        Dim Code = "C" & Now.Ticks Mod 100000000
+        Service.TmtCustomersCategoriesCreate(New VMT_CUSTOMERS_CATEGORIES_VO1 With {.CSTC_CODE = Code, .CSTC_NAME = "PRUEBA"}, "tester")
+        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() Service.TmtCustomersCategoriesCreate(New VMT_CUSTOMERS_CATEGORIES_VO1 With {.CSTC_CODE = Code, .CSTC_NAME = "OTRA"}, "tester"))
+        Assert.Contains("ya existe", ex.Message)
+        Dim o = Service.TmtCustomersCategoriesGetByFilter(0, Code, Nothing, Nothing, 0, 0, Nothing).Single
+        Service.TmtCustomersCategoriesDeleted(CInt(o.CSTC_ID), "tester")
+        Assert.ThrowsAny(Of Exception)(Sub() Service.TmtCustomersCategoriesDeleted(CInt(o.CSTC_ID), "tester"))
+    End Sub
+
+    <Fact>
+    Public Sub ImportIdBlocksDoNotOverlapAndNumberTheRowsInOrder()
+        Using c As New ContextMaintenance
+            Dim dao As New TmtCustomersDao(c)
+            Dim First = dao.RangeSeq(3)
+            Dim Second = dao.RangeSeq(2)
+            Assert.Equal(First + 3, Second)
+            Dim Seq = First
+            Dim a As New PrivaTo.TMT_CUSTOMERS With {.CST_OWNER_ID = 1, .CST_UID = "U" & First, .CST_NAME = "A", .CST_STATE = "A"}
+            Dim b As New PrivaTo.TMT_CUSTOMERS With {.CST_OWNER_ID = 1, .CST_UID = "V" & First, .CST_NAME = "B", .CST_STATE = "A"}
+            dao.CreateMassive(a, "tester", Seq, Today)
+            dao.CreateMassive(b, "tester", Seq, Today)
+            c.SaveChanges()
+            Assert.Equal({First, First + 1, First + 2}, {a.CST_ID, b.CST_ID, Seq})
+            Assert.Contains(dao.GetListInterface(1), Function(o) o.CST_UID = "V" & First)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TaskWeightsBecomeTheUsersSharesInPercent()
+        Using c As New ContextMaintenance
+            Dim dao As New TmtTaskTypesUsersDao(c)
+            Dim User = 900000 + CLng(Now.Ticks Mod 99999)
+            For Each t In {New With {.Type = 1L, .W = 1L}, New With {.Type = 2L, .W = 3L}}
+                dao.Create(New PrivaTo.TMT_TASKTYPES_USERS With {.TTU_OWNER_ID = 1, .TTU_DEPOT_ID = 1, .TTU_USER_ID = User, .TTU_TASKTYPE_ID = t.Type, .TTU_WEIGHT = t.W}, "tester")
+            Next
+            c.SaveChanges()
+            dao.UpdateWeighting(1, 1, User)
+            c.SaveChanges()
+            Assert.Equal({25D, 75D}, dao.GetTaskTypesByUserId(1, 1, User, 0).OrderBy(Function(o) o.TTU_TASKTYPE_ID).Select(Function(o) CDec(o.TTU_WEIGHTING)).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnUnlinkedDepotIsLinkedAgainOnItsOwnRow()
+        Using c As New ContextMaintenance
+            Dim dao As New TmtOwnerDepotsDao(c)
+            Dim Depot = Service.TmtDepotsCreate(New FensaLia.TMT_DEPOTS With {.DPT_CODE = "D" & Now.Ticks Mod 10000000, .DPT_NAME = "DEPOSITO PRUEBA", .DPT_PLANT_ID = 1, .DPT_STATE = "A"}, "tester")
+            Dim link = dao.Create(New PrivaTo.TMT_OWNER_DEPOTS With {.ODP_OWNER_ID = 1, .ODP_DEPOT_ID = Depot.DPT_ID}, "tester")
+            c.SaveChanges()
+            Assert.Contains(Service.TmtOwnerDepotsGetByOwner(1), Function(o) o.ODP_ID = link.ODP_ID)
+            dao.Unlink(link.ODP_ID, "tester")
+            c.SaveChanges()
+            Assert.DoesNotContain(Service.TmtOwnerDepotsGetByOwner(1), Function(o) o.ODP_ID = link.ODP_ID)
+            Assert.Equal(link.ODP_ID, dao.GetByOwnerAndDepot(1, link.ODP_DEPOT_ID).ODP_ID)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UserListsLeaveOutMembersAndForNonAdminsTheAdministrators()
+        Using c As New ContextMaintenance
+            Dim Users As New TscUserDao(c)
+            Dim Admins = New TscGroupDao(c).GetList(True).Single(Function(g) g.GRP_NAME = FensaLia.SecurityContext.AdminRole)
+            Dim AdminMembers = New TscGroupMembersDao(c).GetListByGroup(Admins.GRP_ID).Select(Function(m) m.GRM_MEMBER_ID).ToList
+            Assert.NotEmpty(AdminMembers)
+            Assert.DoesNotContain(Users.GetListWoGroup(Admins.GRP_ID, Nothing), Function(u) AdminMembers.Contains(u.USR_ID))
+            Assert.DoesNotContain(Users.GetList("N"), Function(u) AdminMembers.Contains(u.USR_ID))
+            Assert.Contains(Users.GetList("Y"), Function(u) AdminMembers.Contains(u.USR_ID))
+        End Using
+    End Sub
+
+End Class

@@ -4,25 +4,50 @@ Imports SW_MAINTENANCE
 ''' database of database/create.sh (seed: owner 1, depot 1).</summary>
 Public Class MaintenanceDataTests
 
+    Private ReadOnly Service As IService = New Service
+
+    Public Sub New()
+        IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory) ' langFile is a path from the program folder
+    End Sub
+
     <Fact>
     Public Sub RatingTypeIsCreatedListedEditedAndDeleted()
         Dim Name = "CALIF " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Service.TmtRatingTypesInsert(New VMT_RATING_TYPES_VO1 With {.RTYP_OWNER_ID = 1, .RTYP_DEPOT_ID = 1, .RTYP_NAME = Name, .RTYP_DESCRIPTION = "Alta", .RTYP_COLOR_ARGB = "-16711936", .RTYP_COLOR_NAME = "Lime"}, "tester")
+        Dim o = Service.TmtRatingTypesGetList(0, 1, 1, Name, Nothing, 0, 0, "RTYP_NAME DESC").Single
+        Assert.Equal("Lime", o.RTYP_COLOR_NAME)
+        Assert.Equal(1, Service.TmtRatingTypesGetListCount(0, 1, 1, Name, Nothing))
+        o.RTYP_DESCRIPTION = "Media"
+        Service.TmtRatingTypesUpdate(o, "tester")
+        o = Service.TmtRatingTypesGetList(0, 1, 1, Name, Nothing, 0, 0, Nothing).Single
+        Assert.Equal("Media", o.RTYP_DESCRIPTION)
+        Service.TmtRatingTypesDelete(CInt(o.RTYP_ID), "tester")
+        Assert.Equal(0, Service.TmtRatingTypesGetListCount(0, 1, 1, Name, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub ConjunctionIsCreatedFoundEditedAndDeletedUnlessARestrictionUsesIt()
+        Dim Name = "Y" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Dim o = Service.TmtRestConjuctionsCreate(New TMT_RESTRICTION_CONJUCTIONS With {.RSC_NAME = Name, .RSC_ALIAS = "and", .RSC_STATE = "A"}, "tester")
+        Assert.True(o.RSC_ID >= 1000)
+        Assert.Equal(o.RSC_ID, Service.TmtRestConjuctionsGetByName(Name.ToLower).RSC_ID)
+        Assert.Equal(1L, Service.TmtRestConjuctionsGetCountByFilter(Name, Nothing, "A"))
+        Assert.Contains(Service.TmtRestConjuctionsGetCList(), Function(c) c.RSC_ID = o.RSC_ID)
+        o.RSC_ALIAS = "y"
+        Service.TmtRestConjuctionsUpdate(o, "tester")
+        Assert.Equal("y", Service.TmtRestConjuctionsGetByFilter(0, 0, Nothing, Name).Single.RSC_ALIAS)
+        Assert.True(Service.TmtRestConjuctionsEnabledToDeleted(o.RSC_ID))
         Using Context As New MaintenanceContext
-            Dim Dao As New TmtRatingTypesDao(Context)
-            Dao.Create(New VMT_RATING_TYPES_VO1 With {.RTYP_OWNER_ID = 1, .RTYP_DEPOT_ID = 1, .RTYP_NAME = Name, .RTYP_DESCRIPTION = "Alta", .RTYP_COLOR_ARGB = "-16711936", .RTYP_COLOR_NAME = "Lime"}, "tester")
-            Dim o = Dao.GetList(0, 1, 1, Name, Nothing, 0, 0, "RTYP_NAME DESC").Single
-            Assert.Equal("Lime", o.RTYP_COLOR_NAME)
-            Assert.Equal(1, Dao.GetListCount(0, 1, 1, Name, Nothing))
-            o.RTYP_DESCRIPTION = "Media"
-            Dao.Update(o, "tester")
+            Dim Restrictions As New TmtRestrictionsDao(Context)
+            Dim r = New TMT_RESTRICTIONS With {.RES_RULE_ID = 1, .RES_CONJUCTION_ID = o.RSC_ID, .RES_OBJECT_ID = 1, .RES_ATTRIBUTE_ID = 1, .RES_OPERATOR_ID = 1, .RES_STATE = "A"}
+            Restrictions.Create(r, "tester")
+            Context.SaveChanges()
+            Assert.False(Service.TmtRestConjuctionsEnabledToDeleted(o.RSC_ID))
+            Restrictions.Delete(r.RES_ID, "tester")
+            Context.SaveChanges()
         End Using
-        Using Context As New MaintenanceContext
-            Dim Dao As New TmtRatingTypesDao(Context)
-            Dim o = Dao.GetList(0, 1, 1, Name, Nothing, 0, 0, Nothing).Single
-            Assert.Equal("Media", o.RTYP_DESCRIPTION)
-            Dao.Delete(CInt(o.RTYP_ID), "tester")
-            Assert.Equal(0, Dao.GetListCount(0, 1, 1, Name, Nothing))
-        End Using
+        Service.TmtRestConjuctionsDelete(o.RSC_ID, "tester")
+        Assert.Null(Service.TmtRestConjuctionsGetByName(Name))
     End Sub
 
     <Fact>
@@ -47,10 +72,8 @@ Public Class MaintenanceDataTests
 
     <Fact>
     Public Sub UpdatingARatingTypeThatDoesNotExistThrowsTheProcedureMessage()
-        Using Context As New MaintenanceContext
-            Dim ex = Assert.ThrowsAny(Of Exception)(Sub() Call New TmtRatingTypesDao(Context).Update(New VMT_RATING_TYPES_VO1 With {.RTYP_ID = -5, .RTYP_NAME = "X"}, "tester"))
-            Assert.Contains("no existe", ex.Message)
-        End Using
+        Dim ex = Assert.ThrowsAny(Of Exception)(Sub() Service.TmtRatingTypesUpdate(New VMT_RATING_TYPES_VO1 With {.RTYP_ID = -5, .RTYP_NAME = "X"}, "tester"))
+        Assert.Contains("no existe", ex.Message)
     End Sub
 
 End Class

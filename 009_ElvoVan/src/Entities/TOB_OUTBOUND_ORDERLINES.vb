@@ -18,7 +18,6 @@ Partial Public Class TOB_OUTBOUND_ORDERLINES
     Public Property OOL_TAXES As String
     Public Property OOL_UOM_ID As Nullable(Of Long)
     Public Property OOL_VALUE As Nullable(Of Decimal)
-    Public Property OOL_OUTBOUNDORDER_ID As Nullable(Of Long)
     Public Property OOL_CREATED_BY As String
     Public Property OOL_CREATED_ON As Nullable(Of Date)
     Public Property OOL_MODIFIED_BY As String

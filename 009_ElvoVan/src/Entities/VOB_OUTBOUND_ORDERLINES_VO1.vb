@@ -33,5 +33,4 @@ Partial Public Class VOB_OUTBOUND_ORDERLINES_VO1
     Public Property OOL_REFERENCE2 As String
     Public Property OOL_NOTES As String
     Public Property OOL_REFERENCE3 As String
-    Public Property OOL_OUTBOUNDORDER_ID As Nullable(Of Long)
 End Class

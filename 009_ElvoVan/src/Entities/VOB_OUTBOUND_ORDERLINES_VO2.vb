@@ -2,6 +2,5 @@
 Partial Public Class VOB_OUTBOUND_ORDERLINES_VO2
     Public Property OOL_OUTORDER_ID As Long
     Public Property OOL_QTY As Nullable(Of Decimal)
-    Public Property OOL_OUTBOUNDORDER_ID As Nullable(Of Long)
     Public Property OOL_ID As Nullable(Of Long)
 End Class

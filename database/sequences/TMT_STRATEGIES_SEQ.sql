@@ -1,0 +1,2 @@
+-- Ids that 006 SWMAINTENANCE (MaintenanceContext) draws from TMT_STRATEGIES_SEQ.NEXTVAL; it starts above the seed rows' ids.
+CREATE SEQUENCE TMT_STRATEGIES_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

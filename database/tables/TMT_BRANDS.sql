@@ -1,0 +1,15 @@
+-- TMT_BRANDS: brands of an owner's items (006 brands).
+CREATE TABLE TMT_BRANDS (
+    BRD_ID bigint NOT NULL AUTO_INCREMENT,
+    BRD_OWNER_ID bigint NOT NULL,
+    BRD_CODE varchar(20),
+    BRD_NAME varchar(100),
+    BRD_DESCRIPTION varchar(200),
+    BRD_CREATED_BY varchar(50),
+    BRD_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    BRD_MODIFIED_BY varchar(50),
+    BRD_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    BRD_VERSION bigint NOT NULL DEFAULT 1,
+    BRD_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (BRD_ID)
+);

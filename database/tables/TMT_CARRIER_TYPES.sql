@@ -1,0 +1,15 @@
+-- TMT_CARRIER_TYPES: types of carrier (container) of an owner (006 carrier types).
+CREATE TABLE TMT_CARRIER_TYPES (
+    CRT_ID bigint NOT NULL AUTO_INCREMENT,
+    CRT_OWNER_ID bigint NOT NULL,
+    CRT_CODE varchar(20),
+    CRT_NAME varchar(100),
+    CRT_DESCRIPTION varchar(200),
+    CRT_CREATED_BY varchar(50),
+    CRT_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    CRT_MODIFIED_BY varchar(50),
+    CRT_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    CRT_VERSION bigint NOT NULL DEFAULT 1,
+    CRT_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (CRT_ID)
+);

@@ -1,0 +1,15 @@
+-- TMT_EXPN_MARGIN_CUSTOMERS: expiry margin in days that a customer of an owner and depot asks (006 expiry margins).
+CREATE TABLE TMT_EXPN_MARGIN_CUSTOMERS (
+    EMCS_ID bigint NOT NULL AUTO_INCREMENT,
+    EMCS_OWNER_ID bigint NOT NULL,
+    EMCS_DEPOT_ID bigint NOT NULL,
+    EMCS_CUSTOMER_ID bigint NOT NULL,
+    EMCS_MARGIN_VALUE decimal(18,4),
+    EMCS_CREATED_BY varchar(50),
+    EMCS_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    EMCS_MODIFIED_BY varchar(50),
+    EMCS_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    EMCS_VERSION bigint NOT NULL DEFAULT 1,
+    EMCS_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (EMCS_ID)
+);

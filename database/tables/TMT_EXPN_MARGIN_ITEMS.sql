@@ -1,0 +1,15 @@
+-- TMT_EXPN_MARGIN_ITEMS: expiry margin in days of an item in an owner and depot (006 expiry margins).
+CREATE TABLE TMT_EXPN_MARGIN_ITEMS (
+    EMIT_ID bigint NOT NULL AUTO_INCREMENT,
+    EMIT_OWNER_ID bigint NOT NULL,
+    EMIT_DEPOT_ID bigint NOT NULL,
+    EMIT_ITEM_ID bigint NOT NULL,
+    EMIT_MARGIN_VALUE decimal(18,4),
+    EMIT_CREATED_BY varchar(50),
+    EMIT_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    EMIT_MODIFIED_BY varchar(50),
+    EMIT_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    EMIT_VERSION bigint NOT NULL DEFAULT 1,
+    EMIT_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (EMIT_ID)
+);

@@ -1,0 +1,15 @@
+-- TMT_EXPN_MARGIN_ITEM_TYPES: expiry margin in days of an item type in an owner and depot (006 expiry margins).
+CREATE TABLE TMT_EXPN_MARGIN_ITEM_TYPES (
+    MITT_ID bigint NOT NULL AUTO_INCREMENT,
+    MITT_OWNER_ID bigint NOT NULL,
+    MITT_DEPOT_ID bigint NOT NULL,
+    MITT_ITEMTYPE_ID bigint NOT NULL,
+    MITT_MARGIN_VALUE decimal(18,4),
+    MITT_CREATED_BY varchar(50),
+    MITT_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    MITT_MODIFIED_BY varchar(50),
+    MITT_MODIFIED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+    MITT_VERSION bigint NOT NULL DEFAULT 1,
+    MITT_DELETED varchar(1) DEFAULT 'N',
+    PRIMARY KEY (MITT_ID)
+);

@@ -1,0 +1,4 @@
+-- VMT_ASSEMBLIES_VO1: the assemblies the menu may open, by the name shown.
+CREATE OR REPLACE VIEW VMT_ASSEMBLIES_VO1 AS
+SELECT TAS_NAME, TAS_ALIAS
+  FROM TMT_ASSEMBLIES;

@@ -1,0 +1,5 @@
+-- VMT_TASK_TYPE_VO1: the task types not deleted, for the rating screens.
+CREATE OR REPLACE VIEW VMT_TASK_TYPE_VO1 AS
+SELECT TTT_ID, TTT_NAME
+  FROM TMT_TASK_TYPES
+ WHERE TTT_DELETED = 'N';
