@@ -50,7 +50,7 @@ Module ApplicationModule
     Private Sub StartExeFile()
         Try
             Dim v_Info As ProcessStartInfo
-            v_Info = New ProcessStartInfo(Application.StartupPath & "\" & ExeFile)
+            v_Info = New ProcessStartInfo(Path.Combine(Application.StartupPath, ExeFile))
             v_Info.Arguments = CommandLine
             Process.Start(v_Info)
         Catch ex As Exception
