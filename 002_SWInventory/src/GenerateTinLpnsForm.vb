@@ -55,6 +55,9 @@ Public Class GenerateTinLpnsForm
             ' If DoWork failed, LpnTypes or LpnState may be Nothing and these lines throw. An
             ' empty list makes SelectedIndex = 0 throw. Either way the combo stays empty,
             ' ValidateForm then blocks saving, and Finally still restores the cursor.
+            ' An MDI child (as the menu opens it) has no binding context of its own yet, so the list
+            ' would stay empty and SelectedIndex = 0 would throw before the state is shown.
+            CmbLpnTypes.BindingContext = Me.BindingContext
             CmbLpnTypes.DataSource = LpnTypes.ToArray()
             CmbLpnTypes.DisplayMember = "LPT_DESCRIPTION"
             CmbLpnTypes.ValueMember = "LPT_CODE"

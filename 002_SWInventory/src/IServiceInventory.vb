@@ -151,5 +151,19 @@ Public Interface IServiceInventory
 
     Function TmtInventoryGetQueryResultSet(ByVal Query As String) As DataTable
 
+    ' Physical inventories, their count orders and the locations each order counts (EditTinInventories).
+    Function TinInventoriesSave(ByVal Inventory As VIN_INVENTORIES_VO1, ByVal User As String) As Long
+    Function TinInventoriesGetByKey(ByVal InventoryId As Long) As VIN_INVENTORIES_VO1
+    Function TinInventoryTasksGetList(ByVal InventoryId As Long, ByVal Count As Long) As List(Of TIN_INVENTORY_TASKS)
+    Function TinInventoryTasksCreate(ByVal InventoryId As Long, ByVal Count As Long, ByVal TaskUser As String, ByVal User As String) As Long
+    Sub TinInventoryTasksSetState(ByVal TaskId As Long, ByVal State As String, ByVal User As String)
+    Sub TinInventoryTasksDelete(ByVal TaskId As Long, ByVal User As String)
+    Function TinInventoryTasksRecount(ByVal InventoryId As Long, ByVal Count As Long, ByVal User As String) As Integer
+    Function TinInvTaskLinesCreate(ByVal TaskId As Long, ByVal LocationType As String, ByVal Locations As String, ByVal User As String) As Long
+    Function TinInvTaskLinesDelete(ByVal TaskId As Long, ByVal Locations As String) As Long
+    Function TinInvTaskLinesGetList(ByVal InventoryId As Long) As List(Of VIN_INVTASKLINES_VO1)
+    Sub TinInvTaskLinesSetCount(ByVal LineId As Long, ByVal Qty As Decimal?, ByVal User As String)
+    Function TscUsersGetList() As List(Of String)
+
 
 End Interface

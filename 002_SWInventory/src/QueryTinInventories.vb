@@ -82,6 +82,25 @@ Public Class QueryTinInventories
             MessageBox.Show(" " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
+    Private Sub TlsSelectLpn_Click(sender As Object, e As EventArgs) Handles TlsSelectLpn.Click
+        Try
+            If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+            Dim DialogForm As New EditTinInventories(ctx, Util.ActionForm.EDITAR, CType(DataGridView1.CurrentRow.DataBoundItem, VIN_INVENTORIES_VO1))
+            If DialogForm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Search(False)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(" " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
+    End Sub
+    Private Sub TlsView_ButtonClick(sender As Object, e As EventArgs) Handles TlsView.ButtonClick
+        TlsView.ShowDropDown()
+    End Sub
+    Private Sub MostrarTodoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MostrarTodoToolStripMenuItem.Click
+        For Each DCol As DataGridViewColumn In DataGridView1.Columns
+            DCol.Visible = True
+        Next
+    End Sub
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         Search(True)
 

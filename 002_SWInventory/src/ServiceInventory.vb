@@ -849,4 +849,80 @@ Friend Class ServiceInventory
 
 #End Region
 
+#Region "Inventarios"
+
+    Private Function TinInventoriesSave(Inventory As VIN_INVENTORIES_VO1, User As String) As Long Implements IServiceInventory.TinInventoriesSave
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).Save(Inventory, User)
+        End Using
+    End Function
+
+    Private Function TinInventoriesGetByKey(InventoryId As Long) As VIN_INVENTORIES_VO1 Implements IServiceInventory.TinInventoriesGetByKey
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).GetByKey(InventoryId)
+        End Using
+    End Function
+
+    Private Function TinInventoryTasksGetList(InventoryId As Long, Count As Long) As List(Of TIN_INVENTORY_TASKS) Implements IServiceInventory.TinInventoryTasksGetList
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).GetTasks(InventoryId, Count)
+        End Using
+    End Function
+
+    Private Function TinInventoryTasksCreate(InventoryId As Long, Count As Long, TaskUser As String, User As String) As Long Implements IServiceInventory.TinInventoryTasksCreate
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).CreateTask(InventoryId, Count, TaskUser, User)
+        End Using
+    End Function
+
+    Private Sub TinInventoryTasksSetState(TaskId As Long, State As String, User As String) Implements IServiceInventory.TinInventoryTasksSetState
+        Using oContext As New ContextInventory
+            Call New TinInventoriesDao(oContext).SetTaskState(TaskId, State, User)
+        End Using
+    End Sub
+
+    Private Sub TinInventoryTasksDelete(TaskId As Long, User As String) Implements IServiceInventory.TinInventoryTasksDelete
+        Using oContext As New ContextInventory
+            Call New TinInventoriesDao(oContext).DeleteTask(TaskId, User)
+        End Using
+    End Sub
+
+    Private Function TinInventoryTasksRecount(InventoryId As Long, Count As Long, User As String) As Integer Implements IServiceInventory.TinInventoryTasksRecount
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).Recount(InventoryId, Count, User)
+        End Using
+    End Function
+
+    Private Function TinInvTaskLinesCreate(TaskId As Long, LocationType As String, Locations As String, User As String) As Long Implements IServiceInventory.TinInvTaskLinesCreate
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).CreateLines(TaskId, LocationType, Locations, User)
+        End Using
+    End Function
+
+    Private Function TinInvTaskLinesDelete(TaskId As Long, Locations As String) As Long Implements IServiceInventory.TinInvTaskLinesDelete
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).DeleteLines(TaskId, Locations)
+        End Using
+    End Function
+
+    Private Function TinInvTaskLinesGetList(InventoryId As Long) As List(Of VIN_INVTASKLINES_VO1) Implements IServiceInventory.TinInvTaskLinesGetList
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).GetLines(InventoryId)
+        End Using
+    End Function
+
+    Private Sub TinInvTaskLinesSetCount(LineId As Long, Qty As Decimal?, User As String) Implements IServiceInventory.TinInvTaskLinesSetCount
+        Using oContext As New ContextInventory
+            Call New TinInventoriesDao(oContext).SetCount(LineId, Qty, User)
+        End Using
+    End Sub
+
+    Private Function TscUsersGetList() As List(Of String) Implements IServiceInventory.TscUsersGetList
+        Using oContext As New ContextInventory
+            Return oContext.TSC_USERS.Where(Function(o) o.USR_DELETED = "N").OrderBy(Function(o) o.USR_NAME).Select(Function(o) o.USR_NAME).ToList()
+        End Using
+    End Function
+
+#End Region
+
 End Class

@@ -11,7 +11,7 @@ Imports System.Text
 Imports System.Net
 Imports System.IO
 
-Module AppModule
+Public Module AppModule
 
     Public _LoginForm As LoginFrm
     Public _MenuFrm As MenuFrm

@@ -1316,7 +1316,7 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VLY_SECTIONS_VO1
                         Where (String.IsNullOrEmpty(Description) OrElse o.SEC_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
-                              (Type = 0 OrElse o.SEC_TYPE = Type) AndAlso
+                              (Type = 0 OrElse o.SEC_TYPE = CStr(Type)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.SEC_STATE = State)
                         Order By o.SEC_CODE
                         Select o
@@ -1330,7 +1330,7 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VLY_SECTIONS_VO1
                         Where (String.IsNullOrEmpty(Description) OrElse o.SEC_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
-                              (Type = 0 OrElse o.SEC_TYPE = Type) AndAlso
+                              (Type = 0 OrElse o.SEC_TYPE = CStr(Type)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.SEC_STATE = State)
                         Order By o.SEC_CODE
                         Select o
@@ -2058,7 +2058,7 @@ Partial Public Class ServiceMaintenance
 
     Public Function TmtIncidentTypesGetByName(Name As String, TaskTypeId As String, OwnerId As String, DepotId As String) As TMT_INCIDENT_TYPES Implements IServiceMaintenance.TmtIncidentTypesGetByName
         Using Context = NewContext()
-            Dim query = From o In Context.TMT_INCIDENT_TYPES Where o.TIT_DELETED = "N" AndAlso o.TIT_NAME.ToLower = Name.ToLower AndAlso o.TIT_TASKTYPE_ID = TaskTypeId AndAlso o.TIT_OWNER_ID = OwnerId AndAlso o.TIT_DEPOT_ID = DepotId Select o
+            Dim query = From o In Context.TMT_INCIDENT_TYPES Where o.TIT_DELETED = "N" AndAlso o.TIT_NAME.ToLower = Name.ToLower AndAlso o.TIT_TASKTYPE_ID = CLng(TaskTypeId) AndAlso o.TIT_OWNER_ID = CLng(OwnerId) AndAlso o.TIT_DEPOT_ID = CLng(DepotId) Select o
             Return query.FirstOrDefault
         End Using
     End Function
@@ -2240,7 +2240,7 @@ Partial Public Class ServiceMaintenance
 
     Public Function TmtCustomersGetByUid(OwnerId As Long, Uid As Long) As TMT_CUSTOMERS Implements IServiceMaintenance.TmtCustomersGetByUid
         Using Context = NewContext()
-            Dim query = From o In Context.TMT_CUSTOMERS Where o.CST_DELETED = "N" AndAlso o.CST_OWNER_ID = OwnerId AndAlso o.CST_UID = Uid Select o
+            Dim query = From o In Context.TMT_CUSTOMERS Where o.CST_DELETED = "N" AndAlso o.CST_OWNER_ID = OwnerId AndAlso o.CST_UID = CStr(Uid) Select o
             Return query.FirstOrDefault
         End Using
     End Function
@@ -2555,7 +2555,7 @@ Partial Public Class ServiceMaintenance
                               (PlantId = 0 OrElse o.TTC_PLANT_ID = PlantId) AndAlso
                               (String.IsNullOrEmpty(Carriers) OrElse o.CRR_NAME.ToLower.Contains(Carriers.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Trucker) OrElse o.TRK_NAME.ToLower.Contains(Trucker.ToLower)) AndAlso
-                              (TrkUid = 0 OrElse o.TRK_UID = TrkUid) AndAlso
+                              (TrkUid = 0 OrElse o.TRK_UID = CStr(TrkUid)) AndAlso
                               (String.IsNullOrEmpty(Plate) OrElse o.TTC_PLATE.ToLower.Contains(Plate.ToLower)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.TTC_STATE = State)
                         Order By o.CRR_NAME
@@ -2573,7 +2573,7 @@ Partial Public Class ServiceMaintenance
                               (PlantId = 0 OrElse o.TTC_PLANT_ID = PlantId) AndAlso
                               (String.IsNullOrEmpty(Carriers) OrElse o.CRR_NAME.ToLower.Contains(Carriers.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Trucker) OrElse o.TRK_NAME.ToLower.Contains(Trucker.ToLower)) AndAlso
-                              (TrkUid = 0 OrElse o.TRK_UID = TrkUid) AndAlso
+                              (TrkUid = 0 OrElse o.TRK_UID = CStr(TrkUid)) AndAlso
                               (String.IsNullOrEmpty(Plate) OrElse o.TTC_PLATE.ToLower.Contains(Plate.ToLower)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.TTC_STATE = State)
                         Order By o.CRR_NAME
@@ -2651,7 +2651,7 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VMT_TRUCKERS_VO1
                         Where (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
-                              (Uid = 0 OrElse o.TRK_UID = Uid) AndAlso
+                              (Uid = 0 OrElse o.TRK_UID = CStr(Uid)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
                         Order By o.CIT_CODE
                         Select o
@@ -2665,7 +2665,7 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VMT_TRUCKERS_VO1
                         Where (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
-                              (Uid = 0 OrElse o.TRK_UID = Uid) AndAlso
+                              (Uid = 0 OrElse o.TRK_UID = CStr(Uid)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
                         Order By o.CIT_CODE
                         Select o
@@ -2675,7 +2675,7 @@ Partial Public Class ServiceMaintenance
 
     Public Function TmtTruckersGetByUid(Uid As Long) As TMT_TRUCKERS Implements IServiceMaintenance.TmtTruckersGetByUid
         Using Context = NewContext()
-            Dim query = From o In Context.TMT_TRUCKERS Where o.TRK_DELETED = "N" AndAlso o.TRK_UID = Uid Select o
+            Dim query = From o In Context.TMT_TRUCKERS Where o.TRK_DELETED = "N" AndAlso o.TRK_UID = CStr(Uid) Select o
             Return query.FirstOrDefault
         End Using
     End Function

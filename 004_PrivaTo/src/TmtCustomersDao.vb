@@ -17,7 +17,8 @@ Public Class TmtCustomersDao
     End Function
 
     ''' <summary>
-    ''' Reserves Count ids of the customers sequence and returns the first of them.
+    ''' Reserves Count ids of the customers sequence and returns the value just before them (the
+    ''' import adds one per row before it creates the row).
     ''' </summary>
     Public Function RangeSeq(ByVal Count As Long) As Long
         Dim p_SEQ As New ObjectParameter("P_SEQ", GetType(Decimal))
@@ -26,12 +27,11 @@ Public Class TmtCustomersDao
     End Function
 
     ''' <summary>
-    ''' Adds the customer with id Seq (then moves Seq to the next id of the block) and the audit
+    ''' Adds the customer with id Seq (one of the block RangeSeq reserved) and the audit
     ''' fields at CurrentDate.
     ''' </summary>
-    Public Sub CreateMassive(ByRef o As TMT_CUSTOMERS, ByVal UName As String, ByRef Seq As Long, ByVal CurrentDate As Date)
+    Public Sub CreateMassive(ByRef o As TMT_CUSTOMERS, ByVal UName As String, ByVal Seq As Long, ByVal CurrentDate As Date)
         o.CST_ID = Seq
-        Seq += 1
         o.CST_CREATED_BY = UName
         o.CST_CREATED_ON = CurrentDate
         o.CST_MODIFIED_BY = UName

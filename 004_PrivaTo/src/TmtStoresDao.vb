@@ -14,7 +14,8 @@ Public Class TmtStoresDao
     End Function
 
     ''' <summary>
-    ''' Reserves Count ids of the stores sequence and returns the first of them.
+    ''' Reserves Count ids of the stores sequence and returns the value just before them (the
+    ''' import adds one per row before it creates the row).
     ''' </summary>
     Public Function RangeSeq(ByVal Count As Long) As Long
         Dim p_SEQ As New ObjectParameter("P_SEQ", GetType(Decimal))
@@ -35,11 +36,10 @@ Public Class TmtStoresDao
     End Function
 
     ''' <summary>
-    ''' Adds the store with id Seq (then moves Seq on) and the audit fields at CurrentDate.
+    ''' Adds the store with id Seq (one of the block RangeSeq reserved) and the audit fields at CurrentDate.
     ''' </summary>
-    Public Sub CreateMassive(ByRef o As TMT_STORES, ByVal UName As String, ByRef Seq As Long, ByVal CurrentDate As Date)
+    Public Sub CreateMassive(ByRef o As TMT_STORES, ByVal UName As String, ByVal Seq As Long, ByVal CurrentDate As Date)
         o.STR_ID = Seq
-        Seq += 1
         o.STR_CREATED_BY = UName
         o.STR_CREATED_ON = CurrentDate
         o.STR_MODIFIED_BY = UName

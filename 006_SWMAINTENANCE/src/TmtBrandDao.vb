@@ -19,7 +19,7 @@ Public Class TmtBrandDao
 
     Public Function GetList(OwnerId As Long, Skip As Long, Take As Long, SortExpression As String, Code As String, Name As String, Description As String) As List(Of VMT_BRANDS_VO1)
         Dim q = Filter(OwnerId, Code, Name, Description)
-        q = If(SortExpression IsNot Nothing, q.OrderBy(SortExpression), q.OrderBy(Function(o) o.BRD_ID))
+        q = If(String.IsNullOrEmpty(SortExpression), q.OrderBy(Function(o) o.BRD_ID), q.OrderBy(SortExpression))
         If Take = 0 AndAlso Skip = 0 Then Return q.ToList
         Return q.Skip(Skip).Take(Take).ToList
     End Function

@@ -19,7 +19,7 @@ Public Class TmtCarrierTypesDao
 
     Public Function GetList(OwnerId As Long, CtrCode As String, CtrName As String, CtrDescription As String, Skip As Long, Take As Long, SortExpression As String) As List(Of VMT_CARRIER_TYPES_VO1)
         Dim q = Filter(OwnerId, CtrCode, CtrName, CtrDescription)
-        q = If(SortExpression IsNot Nothing, q.OrderBy(SortExpression), q.OrderBy(Function(o) o.CRT_ID))
+        q = If(String.IsNullOrEmpty(SortExpression), q.OrderBy(Function(o) o.CRT_ID), q.OrderBy(SortExpression))
         If Take = 0 AndAlso Skip = 0 Then Return q.ToList
         Return q.Skip(Skip).Take(Take).ToList
     End Function

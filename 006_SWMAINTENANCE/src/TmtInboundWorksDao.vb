@@ -18,7 +18,7 @@ Public Class TmtInboundWorksDao
 
     Public Function GetList(OwnerId As Long, DepotId As Long, Name As String, Description As String, Skip As Long, Take As Long, SortExpression As String) As List(Of TMT_INBOUND_WORKS)
         Dim q = Filter(OwnerId, DepotId, Name, Description)
-        q = If(SortExpression IsNot Nothing, q.OrderBy(SortExpression), q.OrderBy(Function(o) o.IWK_ID))
+        q = If(String.IsNullOrEmpty(SortExpression), q.OrderBy(Function(o) o.IWK_ID), q.OrderBy(SortExpression))
         If Take = 0 AndAlso Skip = 0 Then Return q.ToList
         Return q.Skip(Skip).Take(Take).ToList
     End Function

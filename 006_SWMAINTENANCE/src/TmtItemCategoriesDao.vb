@@ -21,7 +21,7 @@ Public Class TmtItemCategoriesDao
 
     Public Function GetList(Id As Long, OwnerId As Long, DepotId As Long, Code As String, Name As String, RootName As String, Description As String, Skip As Long, Take As Long, SortExpression As String) As List(Of VMT_ITEM_CATEGORIES_VO1)
         Dim q = Filter(Id, OwnerId, DepotId, Code, Name, RootName, Description)
-        q = If(SortExpression IsNot Nothing, q.OrderBy(SortExpression), q.OrderBy(Function(o) o.ITC_ID))
+        q = If(String.IsNullOrEmpty(SortExpression), q.OrderBy(Function(o) o.ITC_ID), q.OrderBy(SortExpression))
         If Take = 0 AndAlso Skip = 0 Then Return q.ToList
         Return q.Skip(Skip).Take(Take).ToList
     End Function

@@ -21,7 +21,7 @@ Public Class TmtQualityStatesDao
 
     Public Function GetList(QstOwnerId As Long, QstDepotId As Long, QstName As String, QstQaTypeCode As String, QstCode As String, QstEnabled As String, QaStateTypeName As String, Skip As Long, Take As Long, SortExpression As String) As List(Of VMT_QUALITY_STATES_VO1)
         Dim q = Filter(QstOwnerId, QstDepotId, QstName, QstQaTypeCode, QstCode, QstEnabled, QaStateTypeName)
-        q = If(SortExpression IsNot Nothing, q.OrderBy(SortExpression), q.OrderBy(Function(o) o.QST_ID))
+        q = If(String.IsNullOrEmpty(SortExpression), q.OrderBy(Function(o) o.QST_ID), q.OrderBy(SortExpression))
         If Take = 0 AndAlso Skip = 0 Then Return q.ToList
         Return q.Skip(Skip).Take(Take).ToList
     End Function

@@ -39,7 +39,7 @@ Public Class TmtRestrictionAttributesDao
 
     Public Function GetByFilter(ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional Name As String = Nothing, Optional AttAlias As String = Nothing, Optional ObjectId As Long = 0, Optional DataTypeId As Long = 0, Optional State As String = Nothing, Optional Description As String = Nothing, Optional Queryable As String = Nothing) As List(Of VMT_REST_ATTRIBUTES_VO1)
         Dim qry = Filter(Name, AttAlias, ObjectId, DataTypeId, State, Description, Queryable)
-        If SortExpression IsNot Nothing Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RSA_ID)
+        If Not String.IsNullOrEmpty(SortExpression) Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RSA_ID)
         If Skip = 0 And Take = 0 Then Return qry.ToList
         Return qry.Skip(Skip).Take(Take).ToList
     End Function

@@ -33,7 +33,7 @@ Public Class TmtRestrictionDataTypesDao
 
     Public Function GetByFilter(ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional Name As String = Nothing, Optional DataTypeAlias As String = Nothing, Optional Quote As String = Nothing) As List(Of TMT_RESTRICTION_DATATYPES)
         Dim qry = Filter(Name, DataTypeAlias, Quote)
-        If SortExpression IsNot Nothing Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RDT_ID)
+        If Not String.IsNullOrEmpty(SortExpression) Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RDT_ID)
         If Skip = 0 And Take = 0 Then Return qry.ToList
         Return qry.Skip(Skip).Take(Take).ToList
     End Function

@@ -37,7 +37,7 @@ Public Class TmtRestrictionObjectsDao
 
     Public Function GetByFilter(ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional Name As String = Nothing, Optional ObjAlias As String = Nothing, Optional Description As String = Nothing, Optional TaskTypeId As Long = 0, Optional State As String = Nothing) As List(Of VMT_RESTRICTION_OBJECTS_VO2)
         Dim qry = Filter(Name, ObjAlias, Description, TaskTypeId, State)
-        If SortExpression IsNot Nothing Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RSO_ID)
+        If Not String.IsNullOrEmpty(SortExpression) Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RSO_ID)
         If Skip = 0 And Take = 0 Then Return qry.ToList
         Return qry.Skip(Skip).Take(Take).ToList
     End Function

@@ -36,7 +36,7 @@ Public Class TmtRestrictionOperandTypesDao
 
     Public Function GetByFilter(ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional DataTypeId As Long = 0, Optional IsConstant As String = Nothing, Optional OpdAlias As String = Nothing, Optional State As String = Nothing) As List(Of VMT_REST_OPERANDTYPES_VO1)
         Dim qry = Filter(DataTypeId, OpdAlias, IsConstant, State)
-        If SortExpression IsNot Nothing Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RAT_ID)
+        If Not String.IsNullOrEmpty(SortExpression) Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RAT_ID)
         If Skip = 0 And Take = 0 Then Return qry.ToList
         Return qry.Skip(Skip).Take(Take).ToList
     End Function

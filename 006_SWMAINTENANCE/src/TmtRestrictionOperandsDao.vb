@@ -37,7 +37,7 @@ Public Class TmtRestrictionOperandsDao
 
     Public Function GetByFilter(ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional Name As String = Nothing, Optional OpdAlias As String = Nothing, Optional OperandTypeId As Long = 0, Optional Description As String = Nothing, Optional State As String = Nothing) As List(Of VMT_REST_OPERANDS_VO1)
         Dim qry = Filter(Name, OpdAlias, OperandTypeId, Description, State)
-        If SortExpression IsNot Nothing Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.ROP_ID)
+        If Not String.IsNullOrEmpty(SortExpression) Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.ROP_ID)
         If Skip = 0 And Take = 0 Then Return qry.ToList
         Return qry.Skip(Skip).Take(Take).ToList
     End Function

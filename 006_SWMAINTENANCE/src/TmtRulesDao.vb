@@ -24,7 +24,7 @@ Public Class TmtRulesDao
 
     Public Function GetByFilter(Skip As Long, Take As Long, SortExpression As String, Optional OwnerId As Long = 0, Optional DepotId As Long = 0, Optional Name As String = Nothing, Optional State As String = Nothing) As List(Of VMT_RULES_VO1)
         Dim qry = Filter(OwnerId, DepotId, Name, State)
-        If SortExpression IsNot Nothing Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RUL_ID)
+        If Not String.IsNullOrEmpty(SortExpression) Then qry = OrderBy(qry, SortExpression) Else qry = qry.OrderBy(Function(o) o.RUL_ID)
         If Skip = 0 And Take = 0 Then Return qry.ToList
         Return qry.Skip(Skip).Take(Take).ToList
     End Function

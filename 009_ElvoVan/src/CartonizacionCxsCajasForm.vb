@@ -143,7 +143,7 @@ Partial Public Class CartonizacionCxsCajasForm
         Me.Close()
     End Sub
 
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements TorreVo.CCLIDatagridControl.LoadBotonesPersonalizados
         Try
             'Load de Menu Contextual
             CCLDatagridControl1.AgregarItemMenu("btnImprimir", "Imprimir", My.Resources.TlsPrint_Image, False)
@@ -154,7 +154,7 @@ Partial Public Class CartonizacionCxsCajasForm
         End Try
     End Sub
 
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements TorreVo.CCLIDatagridControl.LoadColumnas
         Try
             Using res As New Resources.ResXResourceSet(My.Resources.langFile)
 
@@ -187,7 +187,7 @@ Partial Public Class CartonizacionCxsCajasForm
     ''' Initialize is passed to the grid's starting-record calculation. Load passes True, and
     ''' refreshes after printing or on grid requests pass False.
     ''' </summary>
-    Public Sub LoadDatos(Initialize As Boolean)
+    Public Sub LoadDatos(Initialize As Boolean) Implements TorreVo.CCLIDatagridControl.LoadDatos
         Try
 
             ' The owner and depot from the security context, the process id and the order filter
@@ -202,7 +202,7 @@ Partial Public Class CartonizacionCxsCajasForm
         End Try
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements TorreVo.CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
         Catch ex As Exception
             Throw ex

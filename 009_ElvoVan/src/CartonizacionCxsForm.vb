@@ -163,7 +163,7 @@ Public Class CartonizacionCxsForm
 
 #Region "Datagrid Control"
 
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements TorreVo.CCLIDatagridControl.LoadBotonesPersonalizados
         Try
 
             ' The two child buttons hang off "btnEtiquetas" by name. Their own names must match
@@ -179,7 +179,7 @@ Public Class CartonizacionCxsForm
         End Try
     End Sub
 
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements TorreVo.CCLIDatagridControl.LoadColumnas
         Try
             Using lang As New System.Resources.ResXResourceSet(My.Resources.Resources.langFile)
 
@@ -229,7 +229,7 @@ Public Class CartonizacionCxsForm
     ''' False keeps the current page. LoadFacturas shares dtCartonizacion and EstimatedRowCount with
     ''' this method, so those fields hold whichever grid loaded last.
     ''' </summary>
-    Public Sub LoadDatos(ByVal Initialize As Boolean)
+    Public Sub LoadDatos(ByVal Initialize As Boolean) Implements TorreVo.CCLIDatagridControl.LoadDatos
         Try
 
             ' Cargar los datos en el control
@@ -261,7 +261,7 @@ Public Class CartonizacionCxsForm
         End Try
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements TorreVo.CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
 
 

@@ -170,7 +170,7 @@ Public Class CartonizacionCxsSaldosForm
         End Try
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements TorreVo.CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
 
 
         Try

@@ -20,7 +20,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
     ''' Without a row, only order processing is handled and other buttons do nothing. The Finally
     ''' block restores the cursor on every path.
     ''' </summary>
-    Private Sub CCLDatagridControl1_CCLClickBotones(ByVal NombreBoton As String, ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell, ByVal DatosSeleccionados As System.Data.DataTable)
+    Private Sub CCLDatagridControl1_CCLClickBotones(ByVal NombreBoton As String, ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell, ByVal DatosSeleccionados As System.Data.DataTable) Handles CCLDatagridControl1.CCLClickBotones
         Try
             If Row IsNot Nothing Then
                 Select Case NombreBoton
@@ -71,7 +71,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
 
                     Case "TlsProcessOrders"
                         If CCLUtilidades.Confirmacion("Esta seguro que desea procesar los pedidos", MessageBoxDefaultButton.Button2) Then
-                            Dim Frm As New CreateEditTobProcessOrdersOutboundForm(ctx, ActionForm.CREAR, Nothing)
+                            Dim Frm As New CreateEditTobProcessOrdersForm(ctx, ActionForm.CREAR, Nothing)
                             ' The grid is refreshed only when processing is confirmed with OK.
                             If Frm.ShowDialog() = DialogResult.OK Then
                                 Search(True)
@@ -82,7 +82,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
                 Select Case NombreBoton
                     Case "TlsProcessOrders"
                         If CCLUtilidades.Confirmacion("Esta seguro que desea procesar los pedidos", MessageBoxDefaultButton.Button2) Then
-                            Dim Frm As New CreateEditTobProcessOrdersOutboundForm(ctx, ActionForm.CREAR, Nothing)
+                            Dim Frm As New CreateEditTobProcessOrdersForm(ctx, ActionForm.CREAR, Nothing)
                             If Frm.ShowDialog() = DialogResult.OK Then
                                 Search(True)
                             End If
@@ -120,7 +120,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControl1_CCLEliminarFila(ByVal Row As DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell)
+    Private Sub CCLDatagridControl1_CCLEliminarFila(ByVal Row As DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell) Handles CCLDatagridControl1.CCLEliminarFila
         Try
             Me.Cursor = Cursors.WaitCursor
             Using myLangFile As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
@@ -147,7 +147,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
 #End Region
 
 
-    Private Sub CCLDatagridControl1_CCLAbriendoMenu(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs, ByVal Row As System.Data.DataRow)
+    Private Sub CCLDatagridControl1_CCLAbriendoMenu(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs, ByVal Row As System.Data.DataRow) Handles CCLDatagridControl1.CCLAbriendoMenu
         Try
             ' With nothing selected the menu is cancelled, so every step below runs with at least
             ' one selected row.

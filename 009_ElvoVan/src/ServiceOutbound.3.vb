@@ -327,8 +327,8 @@ Partial Public Class ServiceOutbound
     ''' <summary>The cities of the department (all when 0); State "I" leaves out the inactive ones.</summary>
     Public Function TmtCitiesGetCList(Optional DepartmentId As Long = Nothing, Optional State As String = "I") As List(Of TMT_CITIES_VL) Implements IServiceOutbound.TmtCitiesGetCList
         Using c As New ContextOutbound
-            Return c.TMT_CITIES.Where(Function(x) x.CIT_DELETED = "N" AndAlso (DepartmentId = 0 OrElse x.CIT_DEP_ID = DepartmentId) AndAlso (State Is Nothing OrElse x.CIT_STATE <> State)).OrderBy(Function(x) x.CIT_NAME).ToList() _
-                .Select(Function(x) New TMT_CITIES_VL With {.CIT_ID = x.CIT_ID, .CIT_NAME = x.CIT_NAME}).ToList()
+            Return {New TMT_CITIES_VL With {.CIT_ID = 0, .CIT_NAME = Util.GetResxMessage("DdlAllValuesName")}}.Concat(c.TMT_CITIES.Where(Function(x) x.CIT_DELETED = "N" AndAlso (DepartmentId = 0 OrElse x.CIT_DEP_ID = DepartmentId) AndAlso (State Is Nothing OrElse x.CIT_STATE <> State)).OrderBy(Function(x) x.CIT_NAME).ToList() _
+                .Select(Function(x) New TMT_CITIES_VL With {.CIT_ID = x.CIT_ID, .CIT_NAME = x.CIT_NAME})).ToList()
         End Using
     End Function
 

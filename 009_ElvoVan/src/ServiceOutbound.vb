@@ -193,7 +193,8 @@ Partial Public Class ServiceOutbound
 
     Public Function TobOutboundOrdersGetStates() As List(Of TMT_OUTBOUNDORDER_STATES_VL) Implements IServiceOutbound.TobOutboundOrdersGetStates
         Using c As New ContextOutbound
-            Return New TmtOutboundOrderStaresDao(c).GetCList()
+            ' The search screens read "0", the first entry, as every state.
+            Return {New TMT_OUTBOUNDORDER_STATES_VL With {.OOS_CODE = "0", .OOS_DESCRIPTION = Util.GetResxMessage("DdlAllValuesName")}}.Concat(New TmtOutboundOrderStaresDao(c).GetCList()).ToList()
         End Using
     End Function
 
@@ -321,7 +322,7 @@ Partial Public Class ServiceOutbound
 #Region "Types, customers, stores, items and units"
     Public Function TmtOutboundTypesGetCList(OwnerId As Long, DepotId As Long) As List(Of TMT_OUTBOUND_TYPES_VL) Implements IServiceOutbound.TmtOutboundTypesGetCList
         Using c As New ContextOutbound
-            Return New TmtOutboundTypesDao(c).GetCList(OwnerId, DepotId)
+            Return {New TMT_OUTBOUND_TYPES_VL With {.OBT_ID = 0, .OBT_DESCRIPTION = Util.GetResxMessage("DdlAllValuesName")}}.Concat(New TmtOutboundTypesDao(c).GetCList(OwnerId, DepotId)).ToList()
         End Using
     End Function
 

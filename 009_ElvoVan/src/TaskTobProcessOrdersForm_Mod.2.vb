@@ -153,7 +153,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
             Cursor = Cursors.WaitCursor
             'Revisa si existe un objeto seleccionado
             Select Case dgv.Name
-                Case "DgvPickingTasks"
+                Case DgvPickingTasks.CCLDataGridView.Name
                     ' With no selected row the menu is cancelled and does not show. The Finally
                     ' still restores the cursor.
                     If DgvPickingTasks.CCLDataGridView.SelectedRows.Count = 0 Then

@@ -1,4 +1,4 @@
-Imports TorreVo.BRIVIVIAUtilidades
+Imports TorreVo.CCLUtilidades
 Imports System.IO
 Imports TorreVo
 
@@ -14,7 +14,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
     ''' service calls, ends in ShowError, so a failed action only shows an error and the grid is not
     ''' reloaded.
     ''' </summary>
-    Private Sub DgvPickingTasks_BRIVIVIAClickBotonesMenuItems(ByVal sender As Object, ByVal NombreBoton As String, ByVal Row As DataRow, ByVal CurrentCell As DataGridViewCell, ByVal DatosSeleccionados As DataTable) Handles DgvPickingTasks.BRIVIVIAClickBotonesMenuItems
+    Private Sub DgvPickingTasks_BRIVIVIAClickBotonesMenuItems(ByVal sender As Object, ByVal NombreBoton As String, ByVal Row As DataRow, ByVal CurrentCell As DataGridViewCell, ByVal DatosSeleccionados As DataTable) Handles DgvPickingTasks.CCLClickBotonesMenuItems
 		Try
 			Dim e As TMT_TASKS = GetTasks(Row)
 			Select Case NombreBoton
@@ -22,7 +22,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 					If Not e Is Nothing Then
 						' When orden is a VOB_PICKING_TASKS_VO3, the form's task type is used.
 						' Otherwise the PC type is used.
-						Dim dia = New AssingTaskForm(ctx, e, If(TypeOf orden Is VOB_PICKING_TASKS_VO3, TypeTaskDoIt, Util.TaskTypes.PC.ToString), Me.DgvPickingTasks.BRIVIVIADataGridView.SelectedRows)
+						Dim dia = New AssingTaskForm(ctx, e, If(TypeOf orden Is VOB_PICKING_TASKS_VO3, TypeTaskDoIt, Util.TaskTypes.PC.ToString), Me.DgvPickingTasks.CCLDataGridView.SelectedRows)
 						If dia.ShowDialog() = DialogResult.OK Then
 							Search()
 						End If
@@ -156,7 +156,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
                         ' The TPK_ID values are joined with ";" and the trailing separator is cut
                         ' off below. With no selection, tasksid stays Nothing and Substring
                         ' throws.
-                        For Each Drow As DataRow In DgvPickingTasks.BRIVIVIADatosSeleccionados.Rows
+                        For Each Drow As DataRow In DgvPickingTasks.CCLDatosSeleccionados.Rows
                             tasksid = tasksid & Drow("TPK_ID") & ";"
                         Next
                         tasksid = tasksid.Substring(0, tasksid.Length - 1)
@@ -175,7 +175,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 						' each selected row.
 						Dim TaskId As Int64 = Row("TSK_ID")
 						Dim lastRow = DatosSeleccionados.Rows.Count - 1
-						If TorreVo.BRIVIVIAUtilidades.Confirmacion("Esta seguro que desea generar la impresión de etiquetas", MessageBoxDefaultButton.Button2) Then
+						If TorreVo.CCLUtilidades.Confirmacion("Esta seguro que desea generar la impresión de etiquetas", MessageBoxDefaultButton.Button2) Then
 							' Label data is requested before the printer lookup, so it is
 							' generated even when the user has no printer.
 							Dim dplprint = ServiceOutbound.sp_label_packinglist(CInt(oProcessVo1.PRO_ID), CInt(TaskId), Nothing, ctx.UserName)
@@ -194,7 +194,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 									sw.Close()
 								End Using
 								RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, fileName)
-								TorreVo.BRIVIVIAUtilidades.ShowAlert("Impresion generada con exito")
+								TorreVo.CCLUtilidades.ShowAlert("Impresion generada con exito")
 							End If
 						End If
 					End If
@@ -249,9 +249,9 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
     ''' </summary>
     Private Function GetTasksIds() As String
         Dim result As String = String.Empty
-        For index As Integer = 0 To DgvPickingTasks.BRIVIVIADataGridView.SelectedRows.Count - 1
+        For index As Integer = 0 To DgvPickingTasks.CCLDataGridView.SelectedRows.Count - 1
             If result <> String.Empty Then result &= ","
-            result &= DgvPickingTasks.BRIVIVIADataGridView.SelectedRows(index).Cells("TSK_ID").Value.ToString
+            result &= DgvPickingTasks.CCLDataGridView.SelectedRows(index).Cells("TSK_ID").Value.ToString
         Next
         Return result
     End Function

@@ -72,8 +72,8 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
     Public TypeTask As String
     Public TaskLabels As String()
     Dim ReportViewer1 As New ReportViewer
-    Dim TipoTareaSeleccionada As TipoTarea = TipoTarea.TODAS
-    Private RowTask As DataGridViewSelectedRowCollection = Nothing
+    Dim TipoTareaSeleccionada As TipoTarea = TipoTarea.Picking
+    Private RowTask As DataRow = Nothing
     Private htImages As New Hashtable
     Dim boolTaskConfirm As Boolean = False
     ''' <summary>

@@ -171,7 +171,7 @@ Public Class TobPickingTasksMergeForm
                                                  r.GetString("PickingRdclQtyLbl"), TotalPickingTaskLines)
             End Using
         Catch ex As Exception
-            TorreVo.BRIVIVIAUtilidades.ShowError(ex)
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             Cursor.Current = Cursors.Default
         End Try

@@ -5,6 +5,19 @@ ImageListStreamer. Usage: designer_resx.py Form1 [Form2 ...]; an existing .resx 
 import re,sys,os,zlib,struct,base64,glob
 SRC=os.path.join(os.path.dirname(os.path.abspath(__file__)),'..','src')
 blob=re.search(r'<data name="ImageList1.ImageStream"[^>]*><value>([^<]+)</value>',open(SRC+'/FindTmtCitiesForm.resx').read()).group(1)
+# That stream holds one blank 16x16 image in a 64x16 strip (room for four): its header is made to count four,
+# as many as the designers name (SetKeyName 0-3). The data is RLE (count, byte) after 'MSFt'.
+def four(blob):
+    b=base64.b64decode(blob); i=b.index(b'MSFt'); n=struct.unpack('<i',b[i-5:i-1])[0]; e=b[i+4:i+n]
+    d=bytearray(b''.join(bytes([e[k+1]])*e[k] for k in range(0,len(e)-1,2))); d[4:8]=struct.pack('<HH',4,4)
+    r=bytearray(); k=0
+    while k<len(d):
+        c=1
+        while k+c<len(d) and d[k+c]==d[k] and c<255: c+=1
+        r+=bytes([c,d[k]]); k+=c
+    data=b'MSFt'+bytes(r)
+    return base64.b64encode(b[:i-5]+struct.pack('<i',len(data))+b[i-1:i]+data+b[i+n:]).decode()
+blob=four(blob)
 def png(w=16,h=16):
     raw=b''.join(b'\x00'+b'\x00\x00\x00\x00'*w for _ in range(h))
     def ch(t,d): return struct.pack('>I',len(d))+t+d+struct.pack('>I',zlib.crc32(t+d)&0xffffffff)

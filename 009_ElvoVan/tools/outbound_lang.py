@@ -44,6 +44,13 @@ H={
 'TmtCaseTypeNameFrm':'Cajas','TmtCasesNameLbl':'Caja','TobCaseSelectPathMenuLbl':'Despachos > Guías > Cajas','TobOrdersCaseTypeSelectLbl':'Seleccione la caja',
 'FindTobPackingSlipFrmLbl':'Buscar remisiones','FindTobPackingSlipPathMenuLbl':'Despachos > Remisiones','FindTobPackingSlipTitleLbl':'Buscar remisiones',
 'TinPackingSlipOrderLbl':'Pedido','TinPackingSlipDateLbl':'Fecha','TinPackingSlipIssuerLbl':'Despachado por',
+'TaskTobProcessOrdersPackingListLabelTls':'Etiquetas de lista de empaque','TaskTobProcessOrdersConfirmTls':'Confirmar tareas','TaskTobProcessOrdersPickingListTls':'Lista de picking',
+'TaskTobProcessOrdersPickingListSkuTls':'Lista de picking por SKU','TmtTasksNameLbl':'Tarea','TmtTasksStateLbl':'Estado',
+'TobOutboundOrdersPrintOrderTls':'Imprimir pedido','TobOutboundOrdersPrintPosTls':'Imprimir pedido POS','TobOutboundOrdersProcessTls':'Procesar pedidos',
+'TobOutboundOrdersCancelTls':'Cancelar pedido','ReleaseOrderBookinngLbl':'Liberar reserva','TobOutboundOrdersMaquilaTls':'maquila','TobOutboundOrdersCreatedOnLbl':'Creado el',
+'PrintOutboundOrderTitleLbl':'Pedido {0}','TobOutboundOrdersSetupTls':'Fijar prioridad',
+'TmtTrafficControlFindFrmLbl':'Buscar vehículo','TmtTrafficControlPlateLbl':'Placa','TmtTrafficControlTruckerLbl':'Conductor','TmtTrafficControlCarrierLbl':'Transportadora',
+'TmtTrafficControlCheckInLbl':'Ingreso','FindTobProcessOrdersFrmLbl':'Buscar procesos','TobProcessOrdersTypeLbl':'Tipo de proceso','TobProcessOrdersStateLbl':'Estado',
 'DdlFirstValueName':'-- Seleccione --','TmtItemSpecsTextValue':'Valor digitado','TmtItemSpecsListValue':'Valor de una lista','DdlFirstValueId':'0','DdlAllValuesName':'Todos','Ddl50ValuesName':'50','Ddl100ValuesName':'100','Ddl200ValuesName':'200',
 }
 W={'Tob':'','Tmt':'','Tin':'','Vin':'','Tsc':'','Tly':'','App':'','Aud':'','Vo1':'','Lbl':'','Btn':'','Tls':'','Grp':'','Frm':'','Form':'',

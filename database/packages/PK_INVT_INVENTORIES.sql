@@ -5,9 +5,15 @@ SET sql_mode=ORACLE;
 -- part picks all (e.g. "PA,PB;1-20;10;" = lanes PA and PB, columns 1 to 20, height 10, any depth).
 -- The program reads it as TABLE(...) with columns LOCATION_ID and LOCATION_CODE: MariaDB has no
 -- collection types, so the function returns them as a JSON array of objects, sorted by code.
+-- TIN_INVTASKLINES_CREATE_ALL adds to a count order (TIN_INVENTORY_TASKS) a line for each location of
+-- p_locations (comma separated ids of type p_location_type, 'U' = rack position), with the quantity the
+-- LPNs there hold; a location already in an order of the same inventory and count is left out. It answers
+-- in p_returnvalue how many lines it made and in p_msg 'EXIT_SUCCESS', or why it made none.
 DELIMITER //
 CREATE OR REPLACE PACKAGE PK_INVT_INVENTORIES AS
   FUNCTION getLocations2(p_expression IN VARCHAR2, p_depot_id IN NUMBER) RETURN LONGTEXT;
+  PROCEDURE TIN_INVTASKLINES_CREATE_ALL(p_inventory_task_id IN NUMBER, p_location_type IN VARCHAR2, p_locations IN VARCHAR2,
+                                        p_created_by IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_INVT_INVENTORIES AS
@@ -38,6 +44,42 @@ CREATE OR REPLACE PACKAGE BODY PK_INVT_INVENTORIES AS
        AND (RangeFrom(v_heights) IS NULL OR r.RCP_HEIGHT BETWEEN RangeFrom(v_heights) AND RangeTo(v_heights))
        AND (RangeFrom(v_depths) IS NULL OR r.RCP_DEPTH BETWEEN RangeFrom(v_depths) AND RangeTo(v_depths));
     RETURN NVL(v_result, '[]');
+  END;
+  PROCEDURE TIN_INVTASKLINES_CREATE_ALL(p_inventory_task_id IN NUMBER, p_location_type IN VARCHAR2, p_locations IN VARCHAR2,
+                                        p_created_by IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2) AS
+    v_inventory_id NUMBER;
+    v_count NUMBER;
+    v_state VARCHAR2(2);
+  BEGIN
+    p_returnvalue := 0;
+    SELECT MAX(t.INVT_TASK_INVENTORY_ID), MAX(t.INVT_TASK_COUNT), MAX(i.INVT_STATE)
+      INTO v_inventory_id, v_count, v_state
+      FROM TIN_INVENTORY_TASKS t JOIN TIN_INVENTORIES i ON i.INVT_ID = t.INVT_TASK_INVENTORY_ID
+     WHERE t.INVT_TASK_ID = p_inventory_task_id AND t.INVT_TASK_DELETED = 'N';
+    IF v_inventory_id IS NULL THEN
+      p_msg := 'La orden de inventario no existe';
+      RETURN;
+    END IF;
+    IF v_state = 'CE' THEN
+      p_msg := 'El inventario está cerrado';
+      RETURN;
+    END IF;
+    INSERT INTO TIN_INVTASKLINES (ITL_TASK_ID, ITL_LOCATION_TYPE, ITL_LOCATION_ID, ITL_QTY_SYSTEM, ITL_CREATED_BY)
+    SELECT p_inventory_task_id, p_location_type, r.RCP_ID,
+           (SELECT NVL(SUM(i.LPI_QTY), 0) FROM TIN_LPNS p JOIN TIN_LPNITEMS i ON i.LPI_LPN_ID = p.LPN_ID AND i.LPI_DELETED = 'N'
+             WHERE p.LPN_LOCATION_TYPE = p_location_type AND p.LPN_LOCATION_ID = r.RCP_ID AND p.LPN_DELETED = 'N'),
+           p_created_by
+      FROM TLY_RACK_POSITIONS r
+     WHERE FIND_IN_SET(r.RCP_ID, REPLACE(p_locations, ' ', '')) > 0
+       AND NOT EXISTS (SELECT 1 FROM TIN_INVTASKLINES l JOIN TIN_INVENTORY_TASKS t ON t.INVT_TASK_ID = l.ITL_TASK_ID
+                        WHERE t.INVT_TASK_INVENTORY_ID = v_inventory_id AND t.INVT_TASK_COUNT = v_count AND t.INVT_TASK_DELETED = 'N'
+                          AND l.ITL_LOCATION_TYPE = p_location_type AND l.ITL_LOCATION_ID = r.RCP_ID);
+    p_returnvalue := ROW_COUNT();
+    IF p_returnvalue = 0 THEN
+      p_msg := 'Las ubicaciones ya están en otra orden de este conteo';
+      RETURN;
+    END IF;
+    p_msg := 'EXIT_SUCCESS';
   END;
 END;
 //

@@ -1,13 +1,18 @@
 SET sql_mode=ORACLE;
 -- PK_MAINTENANCE: maintenance procedures called through ContextMaintenance (004).
 -- SP_TMT_ITEMS_SEQ / SP_TMT_CUSTOMERS_SEQ / SP_TMT_STORES_SEQ reserve p_inc ids of the table's
--- sequence and return the first in p_seq (the import wizards number their rows from it).
+-- sequence and return in p_seq the value just before them: the import wizards add one per row.
 -- PK_CREATE_TLY_RACKPOSITIONS creates the positions of a lane for every column (all, even "P" or odd
 -- "I", every p_range-th), height and depth of the ranges that do not exist yet; p_msg 'OK'.
 -- PK_EDIT_TLY_RACKPOSITIONS changes the positions whose ids p_list holds (separated by p_char): the
 -- fields given, or flagged 'Y' in the *_CHG arguments. It refuses with p_msg '1' (multi-reference
 -- off while a position holds more than one LPN), '2' (state change of a position holding LPNs),
 -- '3' (owner change) or '4' (item change of a position holding LPNs); else 'OK'.
+-- PK_MAINTENANCE.SP_USER_TASK_CHANGE (001 TorreVo BRIVIVIAContextMenuAsignUserDao.SpUserTaskChange, 009 ElvoVan
+-- ContextOutbound): hands the open tasks (pending PE or active AC) whose ids p_TASK_ID lists (separated by commas)
+-- to the user p_USER_ID, within owner p_OWNER_ID and depot p_DEPOT_ID, and only those of the task type codes
+-- p_TASK_TYPES lists when it is given. p_ENABLE_TASKS 'Y' (or 'S') also enables them (TSK_ENABLED_DATE).
+-- p_MSG is EXIT_SUCCESS, else the message to show.
 DELIMITER //
 CREATE OR REPLACE PACKAGE PK_MAINTENANCE AS
   PROCEDURE SP_TMT_ITEMS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER);
@@ -25,6 +30,9 @@ CREATE OR REPLACE PACKAGE PK_MAINTENANCE AS
     p_item_chg IN VARCHAR2, p_item_id IN NUMBER, p_qtylpns_chg IN VARCHAR2, p_qtylpns IN VARCHAR2, p_uom_id IN NUMBER,
     p_height_size IN NUMBER, p_width_size IN NUMBER, p_depth_size IN NUMBER, p_pia_chg IN VARCHAR2, p_pia IN VARCHAR2,
     p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_USER_TASK_CHANGE(p_OWNER_ID IN VARCHAR2, p_DEPOT_ID IN NUMBER,
+      p_TASK_ID IN VARCHAR2, p_TASK_TYPES IN VARCHAR2, p_ENABLE_TASKS IN VARCHAR2, p_USER_ID IN NUMBER,
+      p_UNAME IN VARCHAR2, p_MSG OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
@@ -35,6 +43,7 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
     FOR i IN 2 .. NVL(p_inc, 1) LOOP
       v_last := TMT_ITEMS_SEQ.NEXTVAL;
     END LOOP;
+    p_seq := p_seq - 1;
   END;
 
   PROCEDURE SP_TMT_CUSTOMERS_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
@@ -44,6 +53,7 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
     FOR i IN 2 .. NVL(p_inc, 1) LOOP
       v_last := TMT_CUSTOMERS_SEQ.NEXTVAL;
     END LOOP;
+    p_seq := p_seq - 1;
   END;
 
   PROCEDURE SP_TMT_STORES_SEQ(p_inc IN NUMBER, p_seq OUT NUMBER) AS
@@ -53,6 +63,7 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
     FOR i IN 2 .. NVL(p_inc, 1) LOOP
       v_last := TMT_STORES_SEQ.NEXTVAL;
     END LOOP;
+    p_seq := p_seq - 1;
   END;
 
   PROCEDURE PK_CREATE_TLY_RACKPOSITIONS(p_column_begin IN NUMBER, p_column_end IN NUMBER, p_height_begin IN NUMBER,
@@ -147,6 +158,31 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
       RCP_VERSION = RCP_VERSION + 1
     WHERE INSTR(v_ids, p_char || RCP_ID || p_char) > 0;
     p_msg := 'OK';
+  END;
+  PROCEDURE SP_USER_TASK_CHANGE(p_OWNER_ID IN VARCHAR2, p_DEPOT_ID IN NUMBER,
+      p_TASK_ID IN VARCHAR2, p_TASK_TYPES IN VARCHAR2, p_ENABLE_TASKS IN VARCHAR2, p_USER_ID IN NUMBER,
+      p_UNAME IN VARCHAR2, p_MSG OUT VARCHAR2)
+  AS
+      v_count NUMBER;
+  BEGIN
+      SELECT COUNT(*) INTO v_count FROM TSC_USERS WHERE USR_ID = p_USER_ID AND USR_DELETED = 'N';
+      IF v_count = 0 THEN
+          p_MSG := 'El usuario ' || p_USER_ID || ' no existe.';
+          RETURN;
+      END IF;
+      UPDATE TMT_TASKS k
+         SET k.TSK_USER_ID = p_USER_ID,
+             k.TSK_ENABLED_DATE = CASE WHEN p_ENABLE_TASKS IN ('Y', 'S') THEN NVL(k.TSK_ENABLED_DATE, SYSDATE) ELSE k.TSK_ENABLED_DATE END
+       WHERE INSTR(',' || REPLACE(p_TASK_ID, ' ', '') || ',', ',' || k.TSK_ID || ',') > 0
+         AND k.TSK_OWNER_ID = p_OWNER_ID AND k.TSK_DEPOT_ID = p_DEPOT_ID
+         AND k.TSK_STATE IN ('PE', 'AC') AND k.TSK_DELETED = 'N'
+         AND (p_TASK_TYPES IS NULL OR EXISTS (SELECT 1 FROM TMT_TASK_TYPES t WHERE t.TTT_ID = k.TSK_TYPE_ID
+              AND INSTR(',' || REPLACE(p_TASK_TYPES, ' ', '') || ',', ',' || t.TTT_CODE || ',') > 0));
+      IF SQL%ROWCOUNT = 0 THEN
+          p_MSG := 'No hay tareas abiertas ' || p_TASK_ID || ' que asignar.';
+      ELSE
+          p_MSG := 'EXIT_SUCCESS';
+      END IF;
   END;
 END;
 //

@@ -41,6 +41,17 @@ CREATE OR REPLACE PACKAGE PK_MNTCE_MAIN AS
   PROCEDURE SP_TMT_MENU_ITEMS_CREATE(p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_TMT_MENU_ITEMS_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_TMT_MENU_ITEMS_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_QUALITY_STATES_CREATE(p_qst_qa_type_code IN VARCHAR2, p_qst_code IN VARCHAR2, p_qst_name IN VARCHAR2, p_qst_owner_id IN NUMBER, p_qst_depot_id IN NUMBER, p_qst_enabled IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_QUALITY_STATES_UPDATE(p_qst_id IN NUMBER, p_qst_qa_type_code IN VARCHAR2, p_qst_code IN VARCHAR2, p_qst_name IN VARCHAR2, p_qst_enabled IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TMT_QUALITY_STATES_DELETE(p_qst_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TOB_STRATEGIES_CREATE(p_name IN VARCHAR2, p_description IN VARCHAR2, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_state IN VARCHAR2, p_default IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_str_id IN OUT VARCHAR2);
+  PROCEDURE SP_TOB_STRATEGIES_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_state IN VARCHAR2, p_default IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TOB_STRATEGIES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TOB_STRATEGY_LINES_UPDATE(p_id IN NUMBER, p_strategy IN NUMBER, p_lines IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_TOB_STRATEGY_LINES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_PROCESSORDER_TYPE_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_split IN VARCHAR2, p_packing IN VARCHAR2, p_stage_allocation IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_PROCESSORDER_TYPE_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_split IN VARCHAR2, p_packing IN VARCHAR2, p_stage_allocation IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_PROCESSORDER_TYPE_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
@@ -277,14 +288,14 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
 
   PROCEDURE SP_TMT_MENU_ITEMS_CREATE(p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
   BEGIN
-    INSERT INTO TMT_MENU_ITEMS (MIT_NAME, MIT_ASSEMBLY_NAME, MIT_OBJECT_NAME, MIT_OBJECT_TYPE, MIT_ROOT_ID, MIT_TYPE_ID, MIT_SEQUENCE, MIT_SHOWDIALOG, MIT_CREATED_BY, MIT_MODIFIED_BY)
-    VALUES (p_name, p_assembly, p_object_name, p_object_type, p_root_id, p_type_id, p_sequence, p_showdialog, p_username, p_username);
+    INSERT INTO TMT_MENU_ITEMS (MIT_NAME, MIT_ASSEMBLY_NAME, MIT_OBJECT_NAME, MIT_OBJECT_TYPE, MIT_ROOT_ID, MIT_TYPE_ID, MIT_SEQUENCE, MIT_INSTANCES, MIT_SHOWDIALOG, MIT_CREATED_BY, MIT_MODIFIED_BY)
+    VALUES (p_name, p_assembly, p_object_name, p_object_type, p_root_id, p_type_id, p_sequence, p_instances, p_showdialog, p_username, p_username);
     p_msg := 'EXIT_SUCCESS';
   END;
 
   PROCEDURE SP_TMT_MENU_ITEMS_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_assembly IN VARCHAR2, p_object_name IN VARCHAR2, p_object_type IN VARCHAR2, p_root_id IN NUMBER, p_type_id IN NUMBER, p_sequence IN NUMBER, p_instances IN NUMBER, p_showdialog IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
   BEGIN
-    UPDATE TMT_MENU_ITEMS SET MIT_NAME = p_name, MIT_ASSEMBLY_NAME = p_assembly, MIT_OBJECT_NAME = p_object_name, MIT_OBJECT_TYPE = p_object_type, MIT_ROOT_ID = p_root_id, MIT_TYPE_ID = p_type_id, MIT_SEQUENCE = p_sequence, MIT_SHOWDIALOG = p_showdialog, MIT_MODIFIED_BY = p_username, MIT_MODIFIED_ON = SYSDATE, MIT_VERSION = MIT_VERSION + 1
+    UPDATE TMT_MENU_ITEMS SET MIT_NAME = p_name, MIT_ASSEMBLY_NAME = p_assembly, MIT_OBJECT_NAME = p_object_name, MIT_OBJECT_TYPE = p_object_type, MIT_ROOT_ID = p_root_id, MIT_TYPE_ID = p_type_id, MIT_SEQUENCE = p_sequence, MIT_INSTANCES = p_instances, MIT_SHOWDIALOG = p_showdialog, MIT_MODIFIED_BY = p_username, MIT_MODIFIED_ON = SYSDATE, MIT_VERSION = MIT_VERSION + 1
      WHERE MIT_ID = p_id AND MIT_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La opción de menú no existe' ELSE 'EXIT_SUCCESS' END;
   END;
@@ -294,6 +305,114 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
     UPDATE TMT_MENU_ITEMS SET MIT_DELETED = 'Y', MIT_MODIFIED_BY = p_username, MIT_MODIFIED_ON = SYSDATE, MIT_VERSION = MIT_VERSION + 1
      WHERE MIT_ID = p_id AND MIT_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La opción de menú no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_QUALITY_STATES_CREATE(p_qst_qa_type_code IN VARCHAR2, p_qst_code IN VARCHAR2, p_qst_name IN VARCHAR2, p_qst_owner_id IN NUMBER, p_qst_depot_id IN NUMBER, p_qst_enabled IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+    v_found NUMBER;
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TMT_QA_STATES WHERE QST_CODE = p_qst_code AND QST_OWNER_ID = p_qst_owner_id AND QST_DEPOT_ID = p_qst_depot_id AND QST_DELETED = 'N';
+    IF v_found > 0 THEN
+      p_msg := 'El código del estado de calidad ya existe';
+      RETURN;
+    END IF;
+    INSERT INTO TMT_QA_STATES (QST_OWNER_ID, QST_DEPOT_ID, QST_QA_TYPE_CODE, QST_CODE, QST_NAME, QST_ENABLED, QST_CREATED_BY, QST_MODIFIED_BY)
+    VALUES (p_qst_owner_id, p_qst_depot_id, p_qst_qa_type_code, p_qst_code, p_qst_name, p_qst_enabled, p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TMT_QUALITY_STATES_UPDATE(p_qst_id IN NUMBER, p_qst_qa_type_code IN VARCHAR2, p_qst_code IN VARCHAR2, p_qst_name IN VARCHAR2, p_qst_enabled IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_QA_STATES SET QST_QA_TYPE_CODE = p_qst_qa_type_code, QST_CODE = p_qst_code, QST_NAME = p_qst_name, QST_ENABLED = p_qst_enabled, QST_MODIFIED_BY = p_username, QST_MODIFIED_ON = SYSDATE, QST_VERSION = QST_VERSION + 1
+     WHERE QST_ID = p_qst_id AND QST_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El estado de calidad no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TMT_QUALITY_STATES_DELETE(p_qst_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_QA_STATES SET QST_DELETED = 'Y', QST_MODIFIED_BY = p_username, QST_MODIFIED_ON = SYSDATE, QST_VERSION = QST_VERSION + 1
+     WHERE QST_ID = p_qst_id AND QST_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El estado de calidad no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  -- An outbound strategy marked as default makes it the only default of its owner and depot.
+  PROCEDURE SP_TOB_STRATEGIES_CREATE(p_name IN VARCHAR2, p_description IN VARCHAR2, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_state IN VARCHAR2, p_default IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_str_id IN OUT VARCHAR2) AS
+    v_found NUMBER;
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TOB_STRATEGIES WHERE STR_OWNER_ID = p_owner_id AND STR_DEPOT_ID = p_depot_id AND STR_NAME = p_name AND STR_DELETED = 'N';
+    IF v_found > 0 THEN
+      p_msg := 'Ya existe una estrategia con ese nombre';
+      RETURN;
+    END IF;
+    IF p_default = 'Y' THEN
+      UPDATE TOB_STRATEGIES SET STR_DEFAULT = 'N' WHERE STR_OWNER_ID = p_owner_id AND STR_DEPOT_ID = p_depot_id AND STR_DELETED = 'N';
+    END IF;
+    INSERT INTO TOB_STRATEGIES (STR_NAME, STR_DESCRIPTION, STR_OWNER_ID, STR_DEPOT_ID, STR_STATE, STR_DEFAULT, STR_CREATED_BY, STR_MODIFIED_BY)
+    VALUES (p_name, p_description, p_owner_id, p_depot_id, p_state, p_default, p_username, p_username);
+    p_str_id := LAST_INSERT_ID();
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TOB_STRATEGIES_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_state IN VARCHAR2, p_default IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    IF p_default = 'Y' THEN
+      UPDATE TOB_STRATEGIES t JOIN TOB_STRATEGIES s ON s.STR_OWNER_ID = t.STR_OWNER_ID AND s.STR_DEPOT_ID = t.STR_DEPOT_ID
+         SET t.STR_DEFAULT = 'N' WHERE s.STR_ID = p_id AND t.STR_ID <> p_id;
+    END IF;
+    UPDATE TOB_STRATEGIES SET STR_NAME = p_name, STR_DESCRIPTION = p_description, STR_STATE = p_state, STR_DEFAULT = p_default,
+           STR_MODIFIED_BY = p_username, STR_MODIFIED_ON = SYSDATE, STR_VERSION = STR_VERSION + 1
+     WHERE STR_ID = p_id AND STR_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La estrategia no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TOB_STRATEGIES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TOB_STRATEGIES SET STR_DELETED = 'Y', STR_MODIFIED_BY = p_username, STR_MODIFIED_ON = SYSDATE, STR_VERSION = STR_VERSION + 1
+     WHERE STR_ID = p_id AND STR_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La estrategia no existe' ELSE 'EXIT_SUCCESS' END;
+    UPDATE TOB_STRATEGY_LINES SET SST_DELETED = 'Y', SST_MODIFIED_BY = p_username, SST_MODIFIED_ON = SYSDATE WHERE SST_STRATEGY_ID = p_id AND SST_DELETED = 'N';
+  END;
+
+  PROCEDURE SP_TOB_STRATEGY_LINES_UPDATE(p_id IN NUMBER, p_strategy IN NUMBER, p_lines IN NUMBER, p_date_from IN DATE, p_date_to IN DATE, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TOB_STRATEGY_LINES SET SST_STRATEGY_ID = p_strategy, SST_LINE_ID = p_lines, SST_FROM = p_date_from, SST_TO = p_date_to,
+           SST_MODIFIED_BY = p_username, SST_MODIFIED_ON = SYSDATE, SST_VERSION = SST_VERSION + 1
+     WHERE SST_ID = p_id AND SST_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La línea de la estrategia no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_TOB_STRATEGY_LINES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TOB_STRATEGY_LINES SET SST_DELETED = 'Y', SST_MODIFIED_BY = p_username, SST_MODIFIED_ON = SYSDATE, SST_VERSION = SST_VERSION + 1
+     WHERE SST_ID = p_id AND SST_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La línea de la estrategia no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_PROCESSORDER_TYPE_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_split IN VARCHAR2, p_packing IN VARCHAR2, p_stage_allocation IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+    v_found NUMBER;
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TOB_PROCESS_ORDER_TYPES WHERE POT_OWNER_ID = p_owner_id AND POT_DEPOT_ID = p_depot_id AND POT_NAME = p_name AND POT_DELETED = 'N';
+    IF v_found > 0 THEN
+      p_msg := 'Ya existe un tipo de orden de proceso con ese nombre';
+      RETURN;
+    END IF;
+    INSERT INTO TOB_PROCESS_ORDER_TYPES (POT_OWNER_ID, POT_DEPOT_ID, POT_NAME, POT_DESCRIPTION, POT_SPLIT, POT_PACKING, POT_STAGE_ALLOCATION, POT_CREATED_BY, POT_MODIFIED_BY)
+    VALUES (p_owner_id, p_depot_id, p_name, p_description, NVL(p_split, 'N'), NVL(p_packing, 'N'), NVL(p_stage_allocation, 'N'), p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_PROCESSORDER_TYPE_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_split IN VARCHAR2, p_packing IN VARCHAR2, p_stage_allocation IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TOB_PROCESS_ORDER_TYPES SET POT_NAME = p_name, POT_DESCRIPTION = p_description, POT_SPLIT = p_split, POT_PACKING = p_packing, POT_STAGE_ALLOCATION = p_stage_allocation,
+           POT_MODIFIED_BY = p_username, POT_MODIFIED_ON = SYSDATE, POT_VERSION = POT_VERSION + 1
+     WHERE POT_ID = p_id AND POT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de orden de proceso no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_PROCESSORDER_TYPE_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TOB_PROCESS_ORDER_TYPES SET POT_DELETED = 'Y', POT_MODIFIED_BY = p_username, POT_MODIFIED_ON = SYSDATE, POT_VERSION = POT_VERSION + 1
+     WHERE POT_ID = p_id AND POT_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de orden de proceso no existe' ELSE 'EXIT_SUCCESS' END;
   END;
 END;
 //

@@ -8,3 +8,23 @@ INSERT INTO TMT_ASSEMBLIES (TAS_NAME, TAS_ALIAS) VALUES
 ('SWInbound.dll', 'Recepción'),
 ('ElvoVan.dll', 'Despachos'),
 ('DalvaTro.dll', 'Reportes');
+
+-- The kinds of EAN an EAN structure is written for.
+INSERT INTO TMT_EANS (EAN_ID, EAN_CODE, EAN_DESCRIPTION) VALUES
+(1, 'EAN13', 'EAN-13'), (2, 'EAN14', 'EAN-14 (DUN-14)'), (3, 'EAN8', 'EAN-8'), (4, 'EAN128', 'GS1-128');
+
+-- Interface runs: their states and results, and the SAP billing interfaces of owner 1 in depot 1.
+INSERT INTO TMT_INTERFACE_PRC_STATES (INPS_ID, INPS_CODE, INPS_NAME) VALUES (1, 'RUN', 'En proceso'), (2, 'END', 'Terminado');
+INSERT INTO TMT_INTERFACE_PRC_RESULTS (INPR_ID, INPR_CODE, INPR_NAME) VALUES (1, 'OK', 'Exitoso'), (2, 'ERR', 'Con errores');
+INSERT INTO TMT_INTERFACES (INT_OWNER_ID, INT_DEPOT_ID, INT_CODE, INT_NAME) VALUES
+(1, 1, 'SAP_IB', 'SAP - Facturación de recepciones'), (1, 1, 'SAP_OB', 'SAP - Facturación de despachos');
+
+-- Data types of the restriction engine (RDT_QUOTE: what encloses a constant of the type in a rule's syntax).
+INSERT INTO TMT_RESTRICTION_DATATYPES (RDT_ID, RDT_NAME, RDT_ALIAS, RDT_QUOTE, RDT_STATE, RDT_CREATED_BY) VALUES
+(1, 'NUMBER', 'Número', '', 'A', 'admin'), (2, 'VARCHAR2', 'Texto', '''', 'A', 'admin'), (3, 'DATE', 'Fecha', '''', 'A', 'admin');
+
+-- How a rule takes the quantity, and the labels a picking rule may print.
+INSERT INTO TMT_RULE_QUANTITY_FUNCTIONS (RQF_ID, RQF_NAME, RQF_TASK_TYPE_ID) VALUES
+(1, 'Cantidad del pedido', 1), (2, 'Estiba completa', 1), (3, 'Capacidad de la ubicación', 2);
+INSERT INTO TMT_PICK_LABEL_TYPES (PLT_ID, PLT_CODE, PLT_NAME, PLT_DESCRIPTION) VALUES
+(1, 'ORD', 'Por pedido', 'Una etiqueta por pedido'), (2, 'SKU', 'Por material', 'Una etiqueta por material');

@@ -14,6 +14,7 @@ CREATE TABLE TMT_ITEMS (
     MAI_PACKAGING decimal(18,6),
     MAI_UOM_INBOUND_ID bigint,
     MAI_UOM_OUTBOUND_ID bigint,
+    MAI_UOM_SC_ID bigint,
     MAI_UOM_TRACKING varchar(2),
     MAI_UOM_INPUTS varchar(2),
     MAI_UOM_OUTPUTS varchar(2),

@@ -1,5 +1,26 @@
--- TMT_RULES: maintenance table of ContextMaintenance (004 PrivaTo). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
+-- TMT_RULES: the rules of the restriction engine (004 PrivaTo reads RUL_ID; 006 SWMAINTENANCE maintains the rest). Oracle NUMBER as bigint, VARCHAR2 as varchar, DATE as datetime.
 CREATE TABLE TMT_RULES (
     RUL_ID bigint NOT NULL,
+    RUL_NAME varchar(200),
+    RUL_DESCRIPTION varchar(400),
+    RUL_TASK_TYPE_ID bigint NOT NULL,
+    RUL_QTY_FUNCTION_ID bigint,
+    RUL_OWNER_ID bigint,
+    RUL_DEPOT_ID bigint,
+    RUL_STATE varchar(2),
+    RUL_PICK_LABELTYPE varchar(20),
+    RUL_PICK_BY_ORDER varchar(1),
+    RUL_TASK_BY_ORDER varchar(1),
+    RUL_POPULATION decimal(18,4),
+    RUL_SYNTAX varchar(4000),
+    RUL_VALIDATE_LPN varchar(1),
+    RUL_VALIDATE_SKU varchar(1),
+    RUL_VALIDATE_LOCATION varchar(1),
+    RUL_CREATED_BY varchar(50),
+    RUL_CREATED_ON datetime DEFAULT CURRENT_TIMESTAMP,
+    RUL_MODIFIED_BY varchar(50),
+    RUL_MODIFIED_ON datetime DEFAULT CURRENT_TIMESTAMP,
+    RUL_VERSION bigint NOT NULL DEFAULT 1,
+    RUL_DELETED varchar(1) DEFAULT 'N',
     PRIMARY KEY (RUL_ID)
 );

@@ -422,9 +422,8 @@ Public Class CCLDatagridControlTests
                 Menu.Initialize(Tns, 1, 99, "admin")
                 Assert.NotNull(CType(Menu.Items("AsignarUsuarios"), ToolStripMenuItem).DropDownItems("Usuarios*2*operador"))
             End Using
-            ' The procedure stands alone under this name (database/packages/PK_MAINTENANCE_SP_USER_TASK_CHANGE.sql).
             Dim Conectados As New List(Of CCLVRP_CONNECTED_USERS_VO2) From {New CCLVRP_CONNECTED_USERS_VO2 With {.USR_ID = 2, .USR_NAME = "operador"}}
-            Using f As New BRIVIVIAAssingTaskForm(Tns, "PK_MAINTENANCE_SP_USER_TASK_CHANGE", 1, "", 99, "", 99, "WC", Nothing, Nothing, Conectados, "admin")
+            Using f As New BRIVIVIAAssingTaskForm(Tns, "PK_MAINTENANCE.SP_USER_TASK_CHANGE", 1, "", 99, "", 99, "WC", Nothing, Nothing, Conectados, "admin")
                 f.Show()
                 ' A refusal shows its message: it is closed, and the asserts below tell.
                 ConDialogo(Function(d)

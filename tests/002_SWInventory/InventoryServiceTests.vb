@@ -85,6 +85,42 @@ Public Class InventoryServiceTests
     End Sub
 
     <Fact>
+    Public Sub LocationSearchExpandsLanesAndRangesAndPages()
+        ' EditTinInventories' search: "platform;column;height;depth", pages of 5.
+        Assert.Equal({"PA-02-10-1"}, Service.GetLocations("PA;2;;", 1, 0, 5).Values.Cast(Of String).ToArray)
+        Assert.Equal({"PA-01-10-1", "PB-01-10-1"}, Service.GetLocations("PA,PB;1;10;", 1, 0, 5).Values.Cast(Of String).OrderBy(Function(c) c).ToArray)
+        Assert.Equal(3L, Service.GetCountLocations(";;;", 1))
+        Assert.Equal(0L, Service.GetCountLocations("PA;1-2;11-20;", 1))
+    End Sub
+
+    <Fact>
+    Public Sub CountOrdersTakeEachLocationOnceAndRecountTheDifferences()
+        Dim Inventory As New VIN_INVENTORIES_VO1 With {.INVT_NAME = "PRUEBA " & Guid.NewGuid.ToString("N"), .INVT_OWNER_ID = 1, .INVT_DEPOT_ID = 1, .INVT_STATE = "PE", .INVT_COUNTS = 2}
+        Inventory.INVT_ID = Service.TinInventoriesSave(Inventory, "admin")
+        Assert.Equal(Inventory.INVT_NAME, Service.GeneralInventoryGetList(1, 1, 0, 50, "INVT_NAME Ascending", Inventory.INVT_NAME, "PE").Single.INVT_NAME)
+        Dim First = Service.TinInventoryTasksCreate(Inventory.INVT_ID, 1, "admin", "admin")
+        Dim Other = Service.TinInventoryTasksCreate(Inventory.INVT_ID, 1, "operador", "admin")
+        ' The drop from the pending locations: ids of PA-01-10-1 and PA-02-10-1.
+        Assert.Equal(2L, Service.TinInvTaskLinesCreate(First, "U", String.Join(",", Service.GetLocations("PA;;;", 1, 0, 5).Keys.Cast(Of String)), "admin"))
+        Assert.Contains("otra orden", Assert.ThrowsAny(Of Exception)(Function() Service.TinInvTaskLinesCreate(Other, "U", "1", "admin")).Message)
+        Dim Lines = Service.TinInvTaskLinesGetList(Inventory.INVT_ID)
+        Service.TinInvTaskLinesSetCount(Lines(0).ITL_ID, Lines(0).ITL_QTY_SYSTEM, "admin")
+        Service.TinInvTaskLinesSetCount(Lines(1).ITL_ID, Lines(1).ITL_QTY_SYSTEM - 1, "admin")
+        Assert.Contains("conteos registrados", Assert.ThrowsAny(Of Exception)(Sub() Service.TinInventoryTasksDelete(First, "admin")).Message)
+        Service.TinInventoryTasksDelete(Other, "admin")
+
+        Assert.Equal(1, Service.TinInventoryTasksRecount(Inventory.INVT_ID, 1, "admin"))
+        Dim Recount = Service.TinInventoryTasksGetList(Inventory.INVT_ID, 2).Single
+        Assert.Equal("admin", Recount.INVT_TASK_USER)
+        Assert.Equal({Lines(1).RCP_CODE}, Service.TinInvTaskLinesGetList(Inventory.INVT_ID).Where(Function(o) o.INVT_TASK_COUNT = 2).Select(Function(o) o.RCP_CODE).ToArray)
+        ' The inventory has two counts: no third.
+        Assert.ThrowsAny(Of Exception)(Function() Service.TinInventoryTasksRecount(Inventory.INVT_ID, 2, "admin"))
+        Inventory.INVT_STATE = "CE"
+        Service.TinInventoriesSave(Inventory, "admin")
+        Assert.Contains("cerrado", Assert.ThrowsAny(Of Exception)(Function() Service.TinInvTaskLinesCreate(Recount.INVT_TASK_ID, "U", "3", "admin")).Message)
+    End Sub
+
+    <Fact>
     Public Sub ItemSearchFiltersBySkuAndTypeAsTheSearchFormAsks()
         ' The form passes Deleted "N" after the price; it must not land in the DAO's price.
         Dim Found = Service.TmtItemsGetByFilter(1, 0, 50, "MAI_SKU Ascending", "sku-1", "", 0, 0D, "N", Nothing)
@@ -129,11 +165,12 @@ Public Class InventoryFormsTests
 
     <Fact>
     Public Sub PositionPickerFiltersByLaneStateAndPairColumns()
-        Dim Codes = Function(Lane As Long, PairOdd As String, State As String) Service.TlyRackPositionsByFilter(1, 0, 50, "RCP_CODE Ascending", 0, Lane, 0, 0, PairOdd, 0, Nothing, State).Select(Function(o) o.RCP_CODE).ToArray
-        Assert.Equal({"PA-01-10-1", "PA-02-10-1"}, Codes(1, Nothing, Nothing))
-        Assert.Equal({"PA-02-10-1"}, Codes(0, "P", Nothing))
-        Assert.Equal({"PB-01-10-1"}, Codes(0, Nothing, "BL"))
-        Assert.Equal(3L, Service.TlyRackPositionsCountByFilter(1))
+        ' "Sel" in a combo sends "" as SelectPositionForm does.
+        Dim Codes = Function(Lane As Long, PairOdd As String, State As String) Service.TlyRackPositionsByFilter(1, 0, 50, "RCP_CODE Ascending", 0, Lane, 0, 0, PairOdd, 0, "", State).Select(Function(o) o.RCP_CODE).ToArray
+        Assert.Equal({"PA-01-10-1", "PA-02-10-1"}, Codes(1, "", ""))
+        Assert.Equal({"PA-02-10-1"}, Codes(0, "P", ""))
+        Assert.Equal({"PB-01-10-1"}, Codes(0, "", "BL"))
+        Assert.Equal(3L, Service.TlyRackPositionsCountByFilter(1, 0, 0, 0, 0, "", 0, "", ""))
         Assert.Equal({"Sel", "PASILLO A", "PASILLO B"}, Service.TlyLanesGetCList(1).Select(Function(o) o.LAN_DESCRIPTION).ToArray)
     End Sub
 
@@ -144,8 +181,12 @@ Public Class InventoryFormsTests
         End If
         Dim Printer = Service.TmtPrintersGetByUser(1, "admin")
         Assert.Null(Service.TmtPrintersGetByUser(1, "operador"))
+        ' As GenerateTinLpnsForm prints: the labels of the generated keys, one file each.
+        Dim Keys = Service.TinLpnsGenerate(1, 1, "PL", 2, "admin")
+        Dim Labels = Service.GetPlatformLabels(1, Keys)
+        Assert.Equal(Keys.Split(","c).Select(Function(k) Service.VinLpnsVo6GetByKey(CLng(k)).LPN_CODE), Labels.Select(Function(l) l.Split(vbCr)(3).Substring(15)))
         Dim Label = Path.GetTempFileName()
-        Dim Dpl = ChrW(2) & "L" & vbCr & "D11" & vbCr & "1e6305000800030LPN" & Guid.NewGuid().ToString("N") & vbCr & "E" & vbCr
+        Dim Dpl = Labels.Last
         File.WriteAllText(Label, Dpl)
         Assert.True(SWInventory.RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, Label))
         Dim Printed = "/var/tmp/" & Printer.PRT_NAME & ".prn"

@@ -61,15 +61,17 @@ Public Class MaintenanceFormTests
     Public Sub InputAreasQueryListsTheAreasOfTheSection()
         Dim Name = "AREA " & Now.Ticks
         Dim Service As IServiceMaintenance = New ServiceMaintenance
-        Service.TlyInputAreasCreate(New PrivaTo.TLY_INPUT_AREAS With {.INA_NAME = Name, .INA_SECTION_ID = 1, .INA_STATE = "A"}, "admin")
+        Dim Section = MaintenanceRulesTests.NewSection(1)
+        Service.TlyInputAreasCreate(New PrivaTo.TLY_INPUT_AREAS With {.INA_NAME = Name, .INA_SECTION_ID = Section, .INA_STATE = "A"}, "admin")
         Using f As New QueryTlyInputAreasForm_Mod(ctx)
             f.Show() : Pump(2500)
             Ctl(Of TextBox)(f, "TxtName").Text = Name
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
-            If Environment.GetEnvironmentVariable("SHOT") IsNot Nothing Then Process.Start("import", "-window root " & Environment.GetEnvironmentVariable("SHOT")).WaitForExit()
             Assert.Equal(1L, Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CantidadTotalFilasEstimadas)
         End Using
         Assert.Empty(Messages)
+        MaintenanceRulesTests.SoftDelete("TLY_INPUT_AREAS", "INA", "INA_SECTION_ID = " & Section)
+        MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
     Private Shared Sub Type(c As Control, Text As String)
@@ -79,10 +81,12 @@ Public Class MaintenanceFormTests
 
     <Fact>
     Public Sub RackPositionsFormCountsTheRangesAndCreatesThePositions()
+        Dim Lane = MaintenanceRulesTests.NewLane(1)
+        Dim Section = New ServiceMaintenance().TlyLanesGetById(Lane).LAN_SECTION_ID
         Using f As New CreateTlyRackPositionsForm_Mod(ctx)
             f.Show() : Pump(2500)
-            Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = 1L : Pump(200)
-            Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = 2L
+            Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section : Pump(200)
+            Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = Lane
             Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedValue = "I"
             Type(Ctl(Of TextBox)(f, "TxtColumnBegin"), "21")
             Type(Ctl(Of TextBox)(f, "TxtColumnEnd"), "24")
@@ -98,8 +102,32 @@ Public Class MaintenanceFormTests
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(1000)
         End Using
         Using c As New ContextMaintenance
-            Assert.Equal(6, c.TLY_RACK_POSITIONS.Count(Function(o) o.RCP_LANE_ID = 2 AndAlso o.RCP_COLUMN >= 21 AndAlso o.RCP_COLUMN <= 24 AndAlso o.RCP_DELETED = "N"))
+            Assert.Equal(6, c.TLY_RACK_POSITIONS.Count(Function(o) o.RCP_LANE_ID = Lane AndAlso o.RCP_DEPOT_ID = 1))
         End Using
+        MaintenanceRulesTests.SoftDelete("TLY_RACK_POSITIONS", "RCP", "RCP_LANE_ID = " & Lane)
+        MaintenanceRulesTests.SoftDelete("TLY_LANES", "LAN", "LAN_ID = " & Lane)
+        MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
+    End Sub
+
+    ''' <summary>The import's last step (the Excel reading before it needs OleDb, which Mono lacks)
+    ''' saves the allowed rows of the checked table and skips the others.</summary>
+    <Fact>
+    Public Sub CustomerImportSavesTheAllowedRowsOnly()
+        Dim Uid = "IMP" & Now.Ticks Mod 10000000
+        Dim t As New DataTable
+        For Each c In {"NIT", "NOMBRE", "CONTACTO", "DIRECCION", "TELEFONO_1", "TELEFONO_2", "CORREO_ELECTRONICO", "ESTADO", "CODIGO", "EAN_13", "PERMITIDO"}
+            t.Columns.Add(c, GetType(String))
+        Next
+        t.Columns.Add("CITY_ID", GetType(Long))
+        t.Rows.Add(Uid & "A", "CLIENTE A", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, "A", DBNull.Value, DBNull.Value, Util.GetResxMessage("TmtItemsInterfaceAllowedAlert"), 1L)
+        t.Rows.Add(Uid & "B", "CLIENTE B", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, "A", DBNull.Value, DBNull.Value, Util.GetResxMessage("TmtInterfaceNotAllowedAlert"), 1L)
+        Using f As New InterfaceCustomersForm3(ctx)
+            f.Initialize(ctx, New Hashtable From {{"table", t}})
+            f.Show() : Pump(3000)
+        End Using
+        Dim Saved = New ServiceMaintenance().TmtCustomersGetByFilter(1, 0, 0, Nothing, Nothing, Nothing, Uid)
+        Assert.Equal({Uid & "A"}, Saved.Select(Function(o) o.CST_UID).ToArray)
+        MaintenanceRulesTests.SoftDelete("TMT_CUSTOMERS", "CST", "CST_UID LIKE '" & Uid & "%'")
     End Sub
 
     <Fact>
@@ -113,6 +141,10 @@ Public Class MaintenanceFormTests
         Assert.Equal(Before + 1, Users.Count)
         Assert.Equal(Users.Count, Users.Select(Function(u) u.USR_NAME).Distinct.Count)
         Assert.Empty(Messages)
+        Using c As New ContextMaintenance
+            Call New TscUserDao(c).Delete(Users.OrderByDescending(Function(u) u.USR_ID).First, "tester")
+            c.SaveChanges()
+        End Using
     End Sub
 
     <Fact>
@@ -127,8 +159,10 @@ Public Class MaintenanceFormTests
                 Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
             End Using
         Next
-        Assert.Equal("PAIS PRUEBA", New ServiceMaintenance().TmtCountriesGetByCode(Code).COU_NAME)
+        Dim Country = New ServiceMaintenance().TmtCountriesGetByCode(Code)
+        Assert.Equal("PAIS PRUEBA", Country.COU_NAME)
         Assert.Equal(Util.GetResxMessage("TmtCountriesCodeDuplicatedAlert"), Messages.Last)
+        Call New ServiceMaintenance().TmtCountriesDelete(Country.COU_ID, "tester")
     End Sub
 
 End Class

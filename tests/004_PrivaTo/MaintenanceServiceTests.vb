@@ -28,17 +28,18 @@ Public Class MaintenanceServiceTests
     <Fact>
     Public Sub InputAreaIsCreatedListedEditedAndSoftDeleted()
         Dim Name = "ENTRADA " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-        Dim o = Service.TlyInputAreasCreate(New TLY_INPUT_AREAS With {.INA_NAME = Name, .INA_SECTION_ID = 1, .INA_STATE = "A"}, "tester")
+        Dim Section = MaintenanceRulesTests.NewSection()
+        Dim o = Service.TlyInputAreasCreate(New TLY_INPUT_AREAS With {.INA_NAME = Name, .INA_SECTION_ID = Section, .INA_STATE = "A"}, "tester")
         Assert.True(o.INA_ID >= 1000)
-        Dim Rows = Service.TlyInputAreasGetByFilter(1, 1, Name.ToLower, "A", 0, 50, Nothing)
+        Dim Rows = Service.TlyInputAreasGetByFilter(MaintenanceRulesTests.Other, Section, Name.ToLower, "A", 0, 50, Nothing)
         Assert.Equal(Name, Rows.Single.INA_NAME)
-        Assert.Equal(1L, Service.TlyInputAreasGetByFilterCount(1, 1, Name, "A"))
+        Assert.Equal(1L, Service.TlyInputAreasGetByFilterCount(MaintenanceRulesTests.Other, Section, Name, "A"))
         o.INA_NAME = Name & " 2"
         Service.TlyInputAreasUpdate(o, "tester")
-        Assert.Equal(Name & " 2", Service.TlyInputAreasGetByName(1, Name.ToLower & " 2").INA_NAME)
+        Assert.Equal(Name & " 2", Service.TlyInputAreasGetByName(Section, Name.ToLower & " 2").INA_NAME)
         Assert.True(Service.TlyInputAreasEnabledToDeleted(o.INA_ID))
         Service.TlyInputAreasDelete(o.INA_ID, "tester")
-        Assert.Equal(0L, Service.TlyInputAreasGetByFilterCount(1, 1, Name, Nothing))
+        Assert.Equal(0L, Service.TlyInputAreasGetByFilterCount(MaintenanceRulesTests.Other, Section, Name, Nothing))
     End Sub
 
 End Class
@@ -50,20 +51,32 @@ Public Class MaintenanceRulesTests
 
     Private ReadOnly Service As IServiceMaintenance = New ServiceMaintenance
 
-    Private Shared Function NewLane() As Long
-        Using c As New ContextMaintenance
-            Dim id = Util.GetSequence("TLY_LANES_SEQ", c)
-            c.Database.ExecuteSqlCommand("INSERT INTO TLY_LANES (LAN_ID, LAN_CODE, LAN_DESCRIPTION, LAN_SECTION_ID, LAN_CREATED_BY) VALUES (:p0, :p1, 'PASILLO PRUEBA', 1, 'tester')", id, "T" & id)
-            Return id
-        End Using
+    ''' <summary>Test data goes to owner, plant and depot 77, which no seed row and no other test use.</summary>
+    Friend Const Other As Long = 77
+
+    ''' <summary>A new section of the depot (77 unless given).</summary>
+    Friend Shared Function NewSection(Optional Depot As Long = Other) As Long
+        Return New ServiceMaintenance().TlySectionsCreate(New PrivaTo.TLY_SECTIONS With {.SEC_CODE = "S" & Now.Ticks Mod 100000, .SEC_DESCRIPTION = "SECCION PRUEBA", .SEC_DEPOT_ID = Depot, .SEC_TYPE = "1", .SEC_STATE = "A"}, "tester").SEC_ID
     End Function
+
+    ''' <summary>A new lane in a new section of the depot (77 unless given).</summary>
+    Friend Shared Function NewLane(Optional Depot As Long = Other) As Long
+        Return New ServiceMaintenance().TlyLanesCreate(New PrivaTo.TLY_LANES With {.LAN_CODE = "T" & Now.Ticks Mod 100000, .LAN_DESCRIPTION = "PASILLO PRUEBA", .LAN_SECTION_ID = NewSection(Depot), .LAN_STATE = "A"}, "tester").LAN_ID
+    End Function
+
+    ''' <summary>Marks the rows of a test deleted, so that the seed data other tests count stays as it was.</summary>
+    Friend Shared Sub SoftDelete(Table As String, Prefix As String, Where As String)
+        Using c As New ContextMaintenance
+            c.Database.ExecuteSqlCommand("UPDATE " & Table & " SET " & Prefix & "_DELETED = 'Y' WHERE " & Where)
+        End Using
+    End Sub
 
     <Fact>
     Public Sub RackPositionsAreCreatedForTheEvenColumnsOnceAndRefuseAnOwnerChangeWithStock()
         Dim Lane = NewLane()
         ' Columns 1 to 6, even only: 2, 4, 6; heights 1 to 2; one depth: 6 positions.
-        Assert.Equal("OK", Service.TlyRackPositionsCreate(1, 6, 1, 2, 1, 1, 1, "P", 1, Lane, "N", "DO", "A", 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, "N", "tester"))
-        Assert.Equal("OK", Service.TlyRackPositionsCreate(1, 6, 1, 2, 1, 1, 1, "P", 1, Lane, "N", "DO", "A", 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, "N", "tester"))
+        Assert.Equal("OK", Service.TlyRackPositionsCreate(1, 6, 1, 2, 1, 1, 1, "P", Other, Lane, "N", "DO", "A", 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, "N", "tester"))
+        Assert.Equal("OK", Service.TlyRackPositionsCreate(1, 6, 1, 2, 1, 1, 1, "P", Other, Lane, "N", "DO", "A", 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, "N", "tester"))
         Dim Ids As List(Of Long)
         Using c As New ContextMaintenance
             Dim rows = c.TLY_RACK_POSITIONS.Where(Function(o) o.RCP_LANE_ID = Lane).ToList
@@ -102,20 +115,16 @@ Public Class MaintenanceRulesTests
     End Sub
 
     <Fact>
-    Public Sub ImportIdBlocksDoNotOverlapAndNumberTheRowsInOrder()
+    Public Sub ImportIdBlocksDoNotOverlapAndTheRowsTakeTheNextIds()
         Using c As New ContextMaintenance
             Dim dao As New TmtCustomersDao(c)
-            Dim First = dao.RangeSeq(3)
-            Dim Second = dao.RangeSeq(2)
-            Assert.Equal(First + 3, Second)
-            Dim Seq = First
-            Dim a As New PrivaTo.TMT_CUSTOMERS With {.CST_OWNER_ID = 1, .CST_UID = "U" & First, .CST_NAME = "A", .CST_STATE = "A"}
-            Dim b As New PrivaTo.TMT_CUSTOMERS With {.CST_OWNER_ID = 1, .CST_UID = "V" & First, .CST_NAME = "B", .CST_STATE = "A"}
-            dao.CreateMassive(a, "tester", Seq, Today)
-            dao.CreateMassive(b, "tester", Seq, Today)
+            Dim Before = dao.RangeSeq(3)
+            Assert.Equal(Before + 3, dao.RangeSeq(2))
+            Dim a As New PrivaTo.TMT_CUSTOMERS With {.CST_OWNER_ID = Other, .CST_UID = "U" & Before, .CST_NAME = "A", .CST_STATE = "A"}
+            dao.CreateMassive(a, "tester", Before + 1, Today)
             c.SaveChanges()
-            Assert.Equal({First, First + 1, First + 2}, {a.CST_ID, b.CST_ID, Seq})
-            Assert.Contains(dao.GetListInterface(1), Function(o) o.CST_UID = "V" & First)
+            Assert.Equal(Before + 1, a.CST_ID)
+            Assert.Contains(dao.GetListInterface(Other), Function(o) o.CST_UID = "U" & Before)
         End Using
     End Sub
 
@@ -125,12 +134,12 @@ Public Class MaintenanceRulesTests
             Dim dao As New TmtTaskTypesUsersDao(c)
             Dim User = 900000 + CLng(Now.Ticks Mod 99999)
             For Each t In {New With {.Type = 1L, .W = 1L}, New With {.Type = 2L, .W = 3L}}
-                dao.Create(New PrivaTo.TMT_TASKTYPES_USERS With {.TTU_OWNER_ID = 1, .TTU_DEPOT_ID = 1, .TTU_USER_ID = User, .TTU_TASKTYPE_ID = t.Type, .TTU_WEIGHT = t.W}, "tester")
+                dao.Create(New PrivaTo.TMT_TASKTYPES_USERS With {.TTU_OWNER_ID = Other, .TTU_DEPOT_ID = Other, .TTU_USER_ID = User, .TTU_TASKTYPE_ID = t.Type, .TTU_WEIGHT = t.W}, "tester")
             Next
             c.SaveChanges()
-            dao.UpdateWeighting(1, 1, User)
+            dao.UpdateWeighting(Other, Other, User)
             c.SaveChanges()
-            Assert.Equal({25D, 75D}, dao.GetTaskTypesByUserId(1, 1, User, 0).OrderBy(Function(o) o.TTU_TASKTYPE_ID).Select(Function(o) CDec(o.TTU_WEIGHTING)).ToArray)
+            Assert.Equal({25D, 75D}, dao.GetTaskTypesByUserId(Other, Other, User, 0).OrderBy(Function(o) o.TTU_TASKTYPE_ID).Select(Function(o) CDec(o.TTU_WEIGHTING)).ToArray)
         End Using
     End Sub
 
@@ -138,14 +147,14 @@ Public Class MaintenanceRulesTests
     Public Sub AnUnlinkedDepotIsLinkedAgainOnItsOwnRow()
         Using c As New ContextMaintenance
             Dim dao As New TmtOwnerDepotsDao(c)
-            Dim Depot = Service.TmtDepotsCreate(New FensaLia.TMT_DEPOTS With {.DPT_CODE = "D" & Now.Ticks Mod 10000000, .DPT_NAME = "DEPOSITO PRUEBA", .DPT_PLANT_ID = 1, .DPT_STATE = "A"}, "tester")
-            Dim link = dao.Create(New PrivaTo.TMT_OWNER_DEPOTS With {.ODP_OWNER_ID = 1, .ODP_DEPOT_ID = Depot.DPT_ID}, "tester")
+            Dim Depot = Service.TmtDepotsCreate(New FensaLia.TMT_DEPOTS With {.DPT_CODE = "D" & Now.Ticks Mod 10000000, .DPT_NAME = "DEPOSITO PRUEBA", .DPT_PLANT_ID = Other, .DPT_STATE = "A"}, "tester")
+            Dim link = dao.Create(New PrivaTo.TMT_OWNER_DEPOTS With {.ODP_OWNER_ID = Other, .ODP_DEPOT_ID = Depot.DPT_ID}, "tester")
             c.SaveChanges()
-            Assert.Contains(Service.TmtOwnerDepotsGetByOwner(1), Function(o) o.ODP_ID = link.ODP_ID)
+            Assert.Contains(Service.TmtOwnerDepotsGetByOwner(Other), Function(o) o.ODP_ID = link.ODP_ID)
             dao.Unlink(link.ODP_ID, "tester")
             c.SaveChanges()
-            Assert.DoesNotContain(Service.TmtOwnerDepotsGetByOwner(1), Function(o) o.ODP_ID = link.ODP_ID)
-            Assert.Equal(link.ODP_ID, dao.GetByOwnerAndDepot(1, link.ODP_DEPOT_ID).ODP_ID)
+            Assert.DoesNotContain(Service.TmtOwnerDepotsGetByOwner(Other), Function(o) o.ODP_ID = link.ODP_ID)
+            Assert.Equal(link.ODP_ID, dao.GetByOwnerAndDepot(Other, link.ODP_DEPOT_ID).ODP_ID)
         End Using
     End Sub
 

@@ -41,6 +41,9 @@ Public Class WaybillScreenTests
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
             Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
             Assert.Equal(1, Grid.Rows.Count)
+            ' Only the styled columns show after a search, and the courier's menus are on the tool bar.
+            Assert.Equal(8, Grid.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Visible))
+            Assert.True(Ctl(Of ToolStripDropDownButton)(f, "TlsExport").Visible And Ctl(Of ToolStripDropDownButton)(f, "TlsPrint").Visible)
             Grid.Rows(0).Selected = True
             Ctl(Of ToolStripMenuItem)(f, "ServicioWebToolStripMenuItem").PerformClick() : Pump(500)
             Dim Sent = New TobWayBillsDao(New ContextOutbound).GetById(1)

@@ -54,9 +54,9 @@ Public Class ReportsTests
     <Fact>
     Public Sub InventoryLocationsByRackAndBySku()
         Dim Rows = Service.VinInventoryLocationsGetList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0, 0, Nothing, 2, 0, "P", 0, Nothing, 0, 0)
-        Assert.Equal({"LPN0101"}, Rows.Select(Function(o) o.LPN_CODE).ToArray)
+        Assert.Equal({"LPN0101", "LPN0002"}, Rows.Select(Function(o) o.LPN_CODE).ToArray)
         Assert.Equal("PA-2-10", Rows(0).LPN_LOCATION)
-        Assert.Equal({"MUELLE 1"}, Service.VinInventoryLocationsGetListBySkuId(1, 1, 1).Where(Function(o) o.LPN_LOCATION IsNot Nothing).Select(Function(o) o.LPN_LOCATION).ToArray)
+        Assert.Equal({"MUELLE 1", "PA-1-10"}, Service.VinInventoryLocationsGetListBySkuId(1, 1, 1).Where(Function(o) o.LPN_LOCATION IsNot Nothing).Select(Function(o) o.LPN_LOCATION).ToArray)
     End Sub
 
     <Fact>
@@ -64,7 +64,8 @@ Public Class ReportsTests
         Assert.Equal({"PB-01-10-1"}, Service.VlyRackPositionsVo2GetByFilter(1, BLState:=True).Select(Function(o) o.RCP_CODE).ToArray)
         Dim Totals = Service.VlyRackPositionsVo2GetTotalByState(1)
         Assert.Equal({"BL", "DO"}, Totals.Select(Function(o) o.RCP_STATE).ToArray)
-        Assert.Equal({1D, 2D}, Totals.Select(Function(o) o.TOTAL).ToArray)
+        ' Other parts' tests may add free positions: the total agrees with the state filter.
+        Assert.Equal({1D, Service.VlyRackPositionsVo2GetByFilter(1, DOState:=True).Count}, Totals.Select(Function(o) o.TOTAL).ToArray)
     End Sub
 
     <Fact>
@@ -125,12 +126,14 @@ Public Class ReportsTests
         Assert.Equal(2L, Service.TobPackingGetTotalCasesVo1(1, 1, OutboundOrderId:=701))
     End Sub
 
-    <Fact>
-    Public Sub ReportScreenRendersItsRowsAndParameters()
+    <Theory>
+    <InlineData(GetType(SummaryInsurancesForm))>
+    <InlineData(GetType(InsurancesForm))>
+    Public Sub ReportScreenRendersItsRowsAndParameters(Screen As Type)
         Dim Ctx As New FensaLia.SecurityContext()
         Ctx.Login("admin", "admin", New FensaLia.TMT_CITIES With {.CIT_ID = 1}, New FensaLia.TMT_PLANTS With {.PLT_ID = 1},
                   New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "LOCAL")
-        Using f As New SummaryInsurancesForm(Ctx)
+        Using f As Form = Activator.CreateInstance(Screen, Ctx)
             Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
             CType(f.GetType().GetProperty("DtpStartDate", Flags).GetValue(f), DateTimePicker).Value = #12/2/2026#
             CType(f.GetType().GetProperty("DtpEndDate", Flags).GetValue(f), DateTimePicker).Value = #12/3/2026#
