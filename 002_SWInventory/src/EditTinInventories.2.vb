@@ -325,8 +325,9 @@ Partial Public Class EditTinInventories
         LblTitle.Text = If(Inventory.INVT_ID = 0, "Nuevo inventario", Inventory.INVT_NAME)
         ' Count orders need a saved inventory; a closed one only shows its results.
         TabControlDetalle.Enabled = Inventory.INVT_ID <> 0
-        BtnGuardar.Enabled = Inventory.INVT_STATE <> "CE"
-        BtnCerrarSinAjustar.Enabled = Inventory.INVT_ID <> 0 AndAlso Inventory.INVT_STATE <> "CE"
+        ' The designer hides both buttons: saving is for an open inventory, closing for a saved one.
+        BtnGuardar.Visible = Inventory.INVT_STATE <> "CE"
+        BtnCerrarSinAjustar.Visible = Inventory.INVT_ID <> 0 AndAlso Inventory.INVT_STATE <> "CE"
         If Inventory.INVT_ID <> 0 Then
             LoadTasks()
             LoadResults()
@@ -468,8 +469,13 @@ Partial Public Class EditTinInventories
                                                            (TxtPisoRS.Text.Trim = String.Empty OrElse o.RCP_HEIGHT.ToString = TxtPisoRS.Text.Trim) AndAlso Has(o.RCP_PAIR_ODD, TxtPIRS.Text) AndAlso
                                                            Has(o.LPN_CODES, TxtPaletaRS.Text) AndAlso Has(o.SKUS, TxtRefRS.Text)).ToList()
         DataGridViewConteos.DataSource = Rows
-        For Each ColumnName In {"INVT_TASK_INVENTORY_ID", "ITL_LOCATION_ID", "ITL_ID"}
-            DataGridViewConteos.Columns(ColumnName).Visible = False
+        Dim Headers As New Dictionary(Of String, String) From {{"ITL_TASK_ID", "OT"}, {"INVT_TASK_COUNT", "Conteo"}, {"INVT_TASK_USER", "Usuario"}, {"INVT_TASK_STATE", "Estado OT"},
+            {"RCP_CODE", "Ubicación"}, {"LAN_CODE", "Pasillo"}, {"RCP_COLUMN", "Columna"}, {"RCP_HEIGHT", "Altura"}, {"RCP_DEPTH", "Profundidad"}, {"RCP_PAIR_ODD", "P/I"},
+            {"LPN_CODES", "Etiquetas"}, {"SKUS", "Referencias"}, {"ITL_QTY_SYSTEM", "Sistema"}, {"ITL_QTY_COUNTED", "Contado"}, {"ITL_DIFFERENCE", "Diferencia"},
+            {"ITL_COUNTED_BY", "Contado por"}, {"ITL_COUNTED_ON", "Fecha conteo"}}
+        For Each DCol As DataGridViewColumn In DataGridViewConteos.Columns
+            DCol.Visible = Headers.ContainsKey(DCol.DataPropertyName)
+            If DCol.Visible Then DCol.HeaderText = Headers(DCol.DataPropertyName)
         Next
         DataGridViewEtqPendientes.DataSource = TaskLines.Where(Function(o) Not o.ITL_QTY_COUNTED.HasValue).Select(Function(o) New With {o.ITL_TASK_ID, o.INVT_TASK_COUNT, o.RCP_CODE, o.LPN_CODES}).ToList()
         LblStatus.Text = String.Format("{0} de {1} líneas", Rows.Count, TaskLines.Count)
@@ -521,7 +527,7 @@ Partial Public Class EditTinInventories
     End Sub
 
     Private Function SelectedResults() As List(Of VIN_INVTASKLINES_VO1)
-        Return DataGridViewConteos.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, VIN_INVTASKLINES_VO1)).ToList()
+        Return DataGridViewConteos.SelectedCells.Cast(Of DataGridViewCell)().Select(Function(c) CType(c.OwningRow.DataBoundItem, VIN_INVTASKLINES_VO1)).Distinct().ToList()
     End Function
 
     Private Sub RegistrarConteoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrarConteoToolStripMenuItem.Click, EliminarConteosToolStripMenuItem.Click

@@ -76,7 +76,18 @@ Partial Public Class SecurityForm_
     End Sub
 
     Private Sub TlsUserNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlsUserNew.Click
-
+        Try
+            Dim NewUser As New TSC_USERS With {.USR_NAME = GetAvailableUserName()}
+            NewUser.USR_PASSWORD = NewUser.USR_NAME & 123
+            Call New TscUserDao(Context).Create(NewUser, ctx.UserName)
+            Context.SaveChanges()
+            Dim Item As New MyListViewItem With {.ValueItem = NewUser, .Text = NewUser.USR_NAME}
+            Item.SubItems.Add(NewUser.USR_DESCRIPTION)
+            UListViewUsers.Items.Add(Item)
+            Item.Selected = True
+        Catch ex As Exception
+            MessageBox.Show(Util.GetInnerExceptionMessage(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
     ''' <summary>
     ''' Builds "Usuario" plus the first number whose Exist check is False, for example "Usuario1".
@@ -91,7 +102,7 @@ Partial Public Class SecurityForm_
             ' Stops at the first name found, so lower numbers come first.
             If UserAvailable <> "" Then Exit For
 
-            Exist = False
+            Exist = New TscUserDao(Context).ExistsUser("Usuario" & i.ToString)
 
             If Not Exist Then UserAvailable = "Usuario" & i.ToString
 

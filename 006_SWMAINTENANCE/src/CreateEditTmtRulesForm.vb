@@ -415,7 +415,7 @@ Public Class CreateEditTmtRulesForm
 
     End Sub
 
-    Private Sub CmbRuleTypes_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CmbRuleTypes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbTaskTypes.SelectedIndexChanged
         ' "0" means no task type. Changing the type asks before deleting the stored restrictions,
         ' since objects are loaded per task type.
         If FlatLoad AndAlso CmbTaskTypes.SelectedValue <> "0" Then

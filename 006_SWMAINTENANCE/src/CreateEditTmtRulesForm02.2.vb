@@ -422,6 +422,7 @@ Partial Public Class CreateEditTmtRulesForm02
             CmbConjuctions.Width = 80
             CmbConjuctions.FlatStyle = FlatStyle.Popup
             DataGridView1.Controls.Add(CmbConjuctions)
+            AddHandler CmbConjuctions.SelectedValueChanged, AddressOf CmbConjuctions_SelectedValueChanged
 
             CmbObjects = New ComboBox
             CmbObjects.Visible = False

@@ -445,7 +445,7 @@ Public Class CreateEditTmtStrategiesForm_01
         Close()
     End Sub
 
-    Private Sub DataGridView1_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+    Private Sub DataGridView1_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles DataGridView1.CellBeginEdit
         Try
             ' The picker is shown only over the From and To date columns and hidden for any other
             ' cell.
@@ -471,7 +471,7 @@ Public Class CreateEditTmtStrategiesForm_01
 
     End Sub
 
-    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
         Try
             If DataGridView1.Focused AndAlso (DataGridView1.Columns(e.ColumnIndex).Name = "SRL_FROM" Or DataGridView1.Columns(e.ColumnIndex).Name = "SRL_TO") Then
                 ' Only the date part is stored, without the time of day from the picker.

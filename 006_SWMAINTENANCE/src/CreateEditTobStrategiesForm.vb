@@ -342,7 +342,7 @@ Public Class CreateEditTobStrategiesForm
         End Try
     End Sub
 
-    Private Sub CCLDatagridControl_CCLEditarClick(sender As Object, e As EventArgs)
+    Private Sub CCLDatagridControl_CCLEditarClick(sender As Object, e As EventArgs) Handles CCLDatagridControl.CCLEditarClick
         Try
 
         Catch ex As Exception

@@ -66,7 +66,7 @@ Public Class FindTmtRestrictionSortCriteriaForm
 
     End Sub
 
-    Private Sub BtnCancel_Click(sender As Object, e As EventArgs)
+    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         o = Nothing
         Me.Close()

@@ -171,7 +171,7 @@ Public Class QueryCarrierTypesForm
         LoadDatos(False)
     End Sub
 
-    Private Sub Search_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Search_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TxtName.KeyUp, TxtCode.KeyUp
         If (e.KeyCode.Equals(Keys.Enter)) Then
             LoadDatos(True)
         End If

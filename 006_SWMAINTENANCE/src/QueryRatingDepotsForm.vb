@@ -149,7 +149,7 @@ Public Class QueryRatingDepotsForm
         Search(False)
     End Sub
 
-    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs) Handles CmbScale.KeyUp
 
         If e.KeyCode.Equals(Keys.Enter) Then
             Search(True)

@@ -148,7 +148,7 @@ Public Class QueryRatingTaskForm_Mod
         Me.Search(False)
     End Sub
 
-    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs) Handles CmbTaskType.KeyUp
         If (e.KeyCode.Equals(Keys.Enter)) Then
             Me.Search()
         End If

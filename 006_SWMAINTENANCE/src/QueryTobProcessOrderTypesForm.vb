@@ -199,7 +199,7 @@ Public Class QueryTobProcessOrderTypesForm
         LoadDatos(False)
     End Sub
 
-    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, TxtDescription.KeyUp
 
         If e.KeyCode.Equals(Keys.Enter) Then
             LoadDatos(True)

@@ -373,7 +373,7 @@ Public Class QueryTibInboundOrdersForm_Mod
 
                         ' Now.Ticks gives each temporary file its own name. The file is created in
                         ' the current working directory.
-                        Dim sPath As String = System.IO.Directory.GetCurrentDirectory() & "\tmpdplfile" & Now.Ticks & ".dat"
+                        Dim sPath As String = System.IO.Path.Combine(System.IO.Directory.GetCurrentDirectory(), "tmpdplfile" & Now.Ticks & ".dat")
                         Debug.WriteLine(sPath)
 
                         Using objWriter As System.IO.StreamWriter = System.IO.File.CreateText(sPath)
@@ -580,7 +580,7 @@ Public Class QueryTibInboundOrdersForm_Mod
                                         ' Each label is written to its own temporary file in the
                                         ' current working directory and sent as a separate raw
                                         ' print job. Now.Ticks keeps the names apart.
-                                        Dim sPathTemp = System.IO.Directory.GetCurrentDirectory() & "\" & "tmpdplfile" & Now.Ticks & ".dat"
+                                        Dim sPathTemp = System.IO.Directory.GetCurrentDirectory() & System.IO.Path.DirectorySeparatorChar & "tmpdplfile" & Now.Ticks & ".dat"
                                         Using objWriter As System.IO.StreamWriter = System.IO.File.CreateText(sPathTemp)
                                             objWriter.Write(sTxt)
                                             objWriter.Close()

@@ -123,6 +123,8 @@ Public Class MainForm
             Me.PanelInfo.Visible = False
             _LoginForm.ReInitialize()
             _LoginForm.ShowDialog()
+            ' Dalvodex's login dialog brings back its own menu window; this one shows its bars again.
+            InitializeSecurityContext()
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
         Finally

@@ -52,6 +52,9 @@ CREATE OR REPLACE PACKAGE PK_MNTCE_MAIN AS
   PROCEDURE SP_PROCESSORDER_TYPE_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_split IN VARCHAR2, p_packing IN VARCHAR2, p_stage_allocation IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_PROCESSORDER_TYPE_UPDATE(p_id IN NUMBER, p_name IN VARCHAR2, p_description IN VARCHAR2, p_split IN VARCHAR2, p_packing IN VARCHAR2, p_stage_allocation IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_PROCESSORDER_TYPE_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_ITEM_CATEGORIES_CREATE(p_ownerid IN NUMBER, p_depotid IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_root_id IN NUMBER, p_rsni IN VARCHAR2, p_item_lot IN VARCHAR2, p_item_serial IN VARCHAR2, p_item_created_date IN VARCHAR2, p_item_expiry_date IN VARCHAR2, p_item_weighing IN VARCHAR2, p_item_outbound_serial IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_ITEM_CATEGORIES_UPDATE(p_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_root_id IN NUMBER, p_rsni IN VARCHAR2, p_item_lot IN VARCHAR2, p_item_serial IN VARCHAR2, p_item_created_date IN VARCHAR2, p_item_expiry_date IN VARCHAR2, p_item_weighing IN VARCHAR2, p_item_outbound_serial IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_ITEM_CATEGORIES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
@@ -413,6 +416,49 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
     UPDATE TOB_PROCESS_ORDER_TYPES SET POT_DELETED = 'Y', POT_MODIFIED_BY = p_username, POT_MODIFIED_ON = SYSDATE, POT_VERSION = POT_VERSION + 1
      WHERE POT_ID = p_id AND POT_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de orden de proceso no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  -- A category's code is unique in its owner and depot; one with live child categories is not deleted.
+  PROCEDURE SP_ITEM_CATEGORIES_CREATE(p_ownerid IN NUMBER, p_depotid IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_root_id IN NUMBER, p_rsni IN VARCHAR2, p_item_lot IN VARCHAR2, p_item_serial IN VARCHAR2, p_item_created_date IN VARCHAR2, p_item_expiry_date IN VARCHAR2, p_item_weighing IN VARCHAR2, p_item_outbound_serial IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+    v_found NUMBER;
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TMT_ITEM_CATEGORIES WHERE ITC_OWNER_ID = p_ownerid AND ITC_DEPOT_ID = p_depotid AND ITC_CODE = p_code AND ITC_DELETED = 'N';
+    IF v_found > 0 THEN
+      p_msg := 'Ya existe una categoría con ese código';
+      RETURN;
+    END IF;
+    INSERT INTO TMT_ITEM_CATEGORIES (ITC_OWNER_ID, ITC_DEPOT_ID, ITC_CODE, ITC_NAME, ITC_DESCRIPTION, ITC_ROOT_ID, ITC_RSNI, ITC_ITEM_LOT, ITC_ITEM_SERIAL,
+                                     ITC_ITEM_CREATED_DATE, ITC_ITEM_EXPIRY_DATE, ITC_ITEM_WEIGHING, ITC_ITEM_OUTBOUND_SERIAL, ITC_CREATED_BY, ITC_MODIFIED_BY)
+    VALUES (p_ownerid, p_depotid, p_code, p_name, p_description, NULLIF(p_root_id, 0), NVL(p_rsni, 'N'), NVL(p_item_lot, 'N'), NVL(p_item_serial, 'N'),
+            NVL(p_item_created_date, 'N'), NVL(p_item_expiry_date, 'N'), NVL(p_item_weighing, 'N'), NVL(p_item_outbound_serial, 'N'), p_username, p_username);
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_ITEM_CATEGORIES_UPDATE(p_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_root_id IN NUMBER, p_rsni IN VARCHAR2, p_item_lot IN VARCHAR2, p_item_serial IN VARCHAR2, p_item_created_date IN VARCHAR2, p_item_expiry_date IN VARCHAR2, p_item_weighing IN VARCHAR2, p_item_outbound_serial IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    IF p_root_id = p_id THEN
+      p_msg := 'Una categoría no puede depender de sí misma';
+      RETURN;
+    END IF;
+    UPDATE TMT_ITEM_CATEGORIES SET ITC_CODE = p_code, ITC_NAME = p_name, ITC_DESCRIPTION = p_description, ITC_ROOT_ID = NULLIF(p_root_id, 0),
+           ITC_RSNI = NVL(p_rsni, 'N'), ITC_ITEM_LOT = NVL(p_item_lot, 'N'), ITC_ITEM_SERIAL = NVL(p_item_serial, 'N'), ITC_ITEM_CREATED_DATE = NVL(p_item_created_date, 'N'),
+           ITC_ITEM_EXPIRY_DATE = NVL(p_item_expiry_date, 'N'), ITC_ITEM_WEIGHING = NVL(p_item_weighing, 'N'), ITC_ITEM_OUTBOUND_SERIAL = NVL(p_item_outbound_serial, 'N'),
+           ITC_MODIFIED_BY = p_username, ITC_MODIFIED_ON = SYSDATE, ITC_VERSION = ITC_VERSION + 1
+     WHERE ITC_ID = p_id AND ITC_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La categoría no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_ITEM_CATEGORIES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+    v_found NUMBER;
+  BEGIN
+    SELECT COUNT(*) INTO v_found FROM TMT_ITEM_CATEGORIES WHERE ITC_ROOT_ID = p_id AND ITC_DELETED = 'N';
+    IF v_found > 0 THEN
+      p_msg := 'La categoría tiene subcategorías';
+      RETURN;
+    END IF;
+    UPDATE TMT_ITEM_CATEGORIES SET ITC_DELETED = 'Y', ITC_MODIFIED_BY = p_username, ITC_MODIFIED_ON = SYSDATE, ITC_VERSION = ITC_VERSION + 1
+     WHERE ITC_ID = p_id AND ITC_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La categoría no existe' ELSE 'EXIT_SUCCESS' END;
   END;
 END;
 //

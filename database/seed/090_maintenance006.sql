@@ -28,3 +28,18 @@ INSERT INTO TMT_RULE_QUANTITY_FUNCTIONS (RQF_ID, RQF_NAME, RQF_TASK_TYPE_ID) VAL
 (1, 'Cantidad del pedido', 1), (2, 'Estiba completa', 1), (3, 'Capacidad de la ubicación', 2);
 INSERT INTO TMT_PICK_LABEL_TYPES (PLT_ID, PLT_CODE, PLT_NAME, PLT_DESCRIPTION) VALUES
 (1, 'ORD', 'Por pedido', 'Una etiqueta por pedido'), (2, 'SKU', 'Por material', 'Una etiqueta por material');
+
+-- The parts an EAN structure of owner 1 in depot 1 may cut from a code.
+INSERT INTO TMT_EAN_STRUCTURE_OBJECTS (STRO_OWNER_ID, STRO_DEPOT_ID, STRO_NAME, STRO_ALIAS, STRO_DESCRIPTION) VALUES
+(1, 1, 'PREFIX', 'Prefijo', 'Prefijo de la empresa'), (1, 1, 'SKU', 'Material', 'Código del material'),
+(1, 1, 'WEIGHT', 'Peso', 'Peso variable'), (1, 1, 'CHECK', 'Dígito de control', 'Dígito de control');
+
+-- The kinds of location an LPN may stand in (U rack position, M dock, Z traffic area), offered by the owner-depot parameters.
+INSERT INTO TLY_LOCATION_TYPES (LCT_CODE, LCT_DESCRIPTION) VALUES ('U', 'Ubicación'), ('M', 'Muelle'), ('Z', 'Zona de tránsito');
+
+-- The kinds of dispatch task.
+INSERT INTO TOB_OUTBOUNDTASK_TYPES (OTT_ID, OTT_NAME) VALUES (1, 'Despacho por pedido'), (2, 'Despacho por ruta'), (3, 'Despacho consolidado');
+
+-- A process order type of owner 1 in depot 1, which the owner-depot parameters offer.
+INSERT INTO TOB_PROCESS_ORDER_TYPES (POT_OWNER_ID, POT_DEPOT_ID, POT_CODE, POT_NAME, POT_DESCRIPTION, POT_SPLIT, POT_PACKING, POT_STAGE_ALLOCATION, POT_CREATED_BY)
+VALUES (1, 1, 'STD', 'Estándar', 'Orden de proceso estándar', 'N', 'Y', 'N', 'admin');

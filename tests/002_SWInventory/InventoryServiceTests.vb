@@ -97,6 +97,17 @@ Public Class InventoryServiceTests
     Public Sub CountOrdersTakeEachLocationOnceAndRecountTheDifferences()
         Dim Inventory As New VIN_INVENTORIES_VO1 With {.INVT_NAME = "PRUEBA " & Guid.NewGuid.ToString("N"), .INVT_OWNER_ID = 1, .INVT_DEPOT_ID = 1, .INVT_STATE = "PE", .INVT_COUNTS = 2}
         Inventory.INVT_ID = Service.TinInventoriesSave(Inventory, "admin")
+        Try
+            CountOrders(Inventory)
+        Finally
+            ' The seed's inventories stay as the query test counts them.
+            Using c As New ContextInventory
+                c.Database.ExecuteSqlCommand("UPDATE TIN_INVENTORIES SET INVT_DELETED = 'Y' WHERE INVT_ID = :p0", Inventory.INVT_ID)
+            End Using
+        End Try
+    End Sub
+
+    Private Sub CountOrders(Inventory As VIN_INVENTORIES_VO1)
         Assert.Equal(Inventory.INVT_NAME, Service.GeneralInventoryGetList(1, 1, 0, 50, "INVT_NAME Ascending", Inventory.INVT_NAME, "PE").Single.INVT_NAME)
         Dim First = Service.TinInventoryTasksCreate(Inventory.INVT_ID, 1, "admin", "admin")
         Dim Other = Service.TinInventoryTasksCreate(Inventory.INVT_ID, 1, "operador", "admin")
@@ -165,12 +176,11 @@ Public Class InventoryFormsTests
 
     <Fact>
     Public Sub PositionPickerFiltersByLaneStateAndPairColumns()
-        ' "Sel" in a combo sends "" as SelectPositionForm does.
-        Dim Codes = Function(Lane As Long, PairOdd As String, State As String) Service.TlyRackPositionsByFilter(1, 0, 50, "RCP_CODE Ascending", 0, Lane, 0, 0, PairOdd, 0, "", State).Select(Function(o) o.RCP_CODE).ToArray
-        Assert.Equal({"PA-01-10-1", "PA-02-10-1"}, Codes(1, "", ""))
-        Assert.Equal({"PA-02-10-1"}, Codes(0, "P", ""))
-        Assert.Equal({"PB-01-10-1"}, Codes(0, "", "BL"))
-        Assert.Equal(3L, Service.TlyRackPositionsCountByFilter(1, 0, 0, 0, 0, "", 0, "", ""))
+        Dim Codes = Function(Lane As Long, PairOdd As String, State As String) Service.TlyRackPositionsByFilter(1, 0, 50, "RCP_CODE Ascending", 0, Lane, 0, 0, PairOdd, 0, Nothing, State).Select(Function(o) o.RCP_CODE).ToArray
+        Assert.Equal({"PA-01-10-1", "PA-02-10-1"}, Codes(1, Nothing, Nothing))
+        Assert.Equal({"PA-02-10-1"}, Codes(0, "P", Nothing))
+        Assert.Equal({"PB-01-10-1"}, Codes(0, Nothing, "BL"))
+        Assert.Equal(3L, Service.TlyRackPositionsCountByFilter(1))
         Assert.Equal({"Sel", "PASILLO A", "PASILLO B"}, Service.TlyLanesGetCList(1).Select(Function(o) o.LAN_DESCRIPTION).ToArray)
     End Sub
 

@@ -33,6 +33,12 @@ Public Class MaintenanceFormTests
         While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
     End Sub
 
+    ''' <summary>Pumps until the condition holds (the forms load their lists on a worker), 15 s at most.</summary>
+    Private Shared Sub WaitFor(Condition As Func(Of Boolean))
+        Dim t = Now.AddSeconds(15)
+        While Not Condition() AndAlso Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+    End Sub
+
     Private Shared Function Ctl(Of T As Control)(f As Form, Name As String) As T
         Return CType(f.Controls.Find(Name, True)(0), T)
     End Function
@@ -64,7 +70,7 @@ Public Class MaintenanceFormTests
         Dim Section = MaintenanceRulesTests.NewSection(1)
         Service.TlyInputAreasCreate(New PrivaTo.TLY_INPUT_AREAS With {.INA_NAME = Name, .INA_SECTION_ID = Section, .INA_STATE = "A"}, "admin")
         Using f As New QueryTlyInputAreasForm_Mod(ctx)
-            f.Show() : Pump(2500)
+            f.Show() : WaitFor(Function() Ctl(Of Button)(f, "BtnSearch").Enabled)
             Ctl(Of TextBox)(f, "TxtName").Text = Name
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
             Assert.Equal(1L, Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CantidadTotalFilasEstimadas)
@@ -84,7 +90,7 @@ Public Class MaintenanceFormTests
         Dim Lane = MaintenanceRulesTests.NewLane(1)
         Dim Section = New ServiceMaintenance().TlyLanesGetById(Lane).LAN_SECTION_ID
         Using f As New CreateTlyRackPositionsForm_Mod(ctx)
-            f.Show() : Pump(2500)
+            f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbUoms").DataSource IsNot Nothing) : Pump(200)
             Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section : Pump(200)
             Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = Lane
             Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedValue = "I"

@@ -28,18 +28,19 @@ Public Class MaintenanceServiceTests
     <Fact>
     Public Sub InputAreaIsCreatedListedEditedAndSoftDeleted()
         Dim Name = "ENTRADA " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-        Dim Section = MaintenanceRulesTests.NewSection()
+        Dim Section = MaintenanceRulesTests.NewSection(1)
         Dim o = Service.TlyInputAreasCreate(New TLY_INPUT_AREAS With {.INA_NAME = Name, .INA_SECTION_ID = Section, .INA_STATE = "A"}, "tester")
         Assert.True(o.INA_ID >= 1000)
-        Dim Rows = Service.TlyInputAreasGetByFilter(MaintenanceRulesTests.Other, Section, Name.ToLower, "A", 0, 50, Nothing)
+        Dim Rows = Service.TlyInputAreasGetByFilter(1, Section, Name.ToLower, "A", 0, 50, Nothing)
         Assert.Equal(Name, Rows.Single.INA_NAME)
-        Assert.Equal(1L, Service.TlyInputAreasGetByFilterCount(MaintenanceRulesTests.Other, Section, Name, "A"))
+        Assert.Equal(1L, Service.TlyInputAreasGetByFilterCount(1, Section, Name, "A"))
         o.INA_NAME = Name & " 2"
         Service.TlyInputAreasUpdate(o, "tester")
         Assert.Equal(Name & " 2", Service.TlyInputAreasGetByName(Section, Name.ToLower & " 2").INA_NAME)
         Assert.True(Service.TlyInputAreasEnabledToDeleted(o.INA_ID))
         Service.TlyInputAreasDelete(o.INA_ID, "tester")
-        Assert.Equal(0L, Service.TlyInputAreasGetByFilterCount(MaintenanceRulesTests.Other, Section, Name, Nothing))
+        Assert.Equal(0L, Service.TlyInputAreasGetByFilterCount(1, Section, Name, Nothing))
+        MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
 End Class

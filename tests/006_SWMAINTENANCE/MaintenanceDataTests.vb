@@ -76,4 +76,113 @@ Public Class MaintenanceDataTests
         Assert.Contains("no existe", ex.Message)
     End Sub
 
+    Private Shared Function NewName(Prefix As String) As String
+        Return Prefix & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    <Fact>
+    Public Sub EanStructureWithALineIsCreatedListedAndDeleted()
+        Dim Description = NewName("ESTR ")
+        Dim Id = Service.TmtEanStructureInsert(New VMT_EAN_STRUCTURE_VO1 With {.ESTR_OWNER_ID = 1, .ESTR_DEPOT_ID = 1, .ESTR_EAN_ID = 1, .ESTR_EAN_LENGTH = 13, .ESTR_DESCRIPTION = Description}, "tester")
+        Dim o = Service.TmtEanStructureGetList(1, 1, 0, Nothing, 0, Description, 0, 0, Nothing).Single
+        Assert.Equal(Id, CLng(o.ESTR_ID))
+        Assert.Equal("EAN-13", o.EAN_DESCRIPTION)
+        Dim Part = Service.TmtEanStructureObjectsGetList().First(Function(x) x.STRO_NAME = "SKU")
+        Service.TmtEanStructureLinesInsert(New VMT_EAN_STRUCTURE_LINES_VO1 With {.STRL_STRUCTURE_ID = Id, .STRL_OBJECT_ID = Part.STRO_ID, .STRL_EXPRESSION = "3-12"}, "tester")
+        Assert.Equal("Material", Service.TmtEanStructureLinesGetList(Id).Single.STRO_ALIAS)
+        Service.TmtEanStructureDelete(CInt(Id), "tester")
+        Assert.Equal(0, Service.TmtEanStructureGetListCount(1, 1, 0, Nothing, 0, Description))
+    End Sub
+
+    <Fact>
+    Public Sub SapBillingRunSendsTheInboundOrdersOfItsRangeOnce()
+        Dim Order = NewName("SAP")
+        Using Context As New MaintenanceContext, Cmd As New Oracle.DataAccess.Client.OracleCommand("INSERT INTO TIB_INBOUND_ORDERS (IBO_ID, IBO_OWNER_ID, IBO_DEPOT_ID, IBO_ORDER, IBO_ORDER_DATE, IBO_PROVIDER_ID, IBO_INBOUNDTYPE_ID, IBO_STATE, IBO_CREATED_ON, IBO_MODIFIED_ON, IBO_VERSION, IBO_DELETED) " &
+                "SELECT NVL(MAX(IBO_ID), 0) + 1, 1, 1, :ord, '2090-03-05 10:00:00', 1, 1, 'PE', SYSDATE, SYSDATE, 1, 'N' FROM TIB_INBOUND_ORDERS", CType(Context.Database.Connection, Oracle.DataAccess.Client.OracleConnection))
+            Cmd.Connection.Open()
+            Cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("ord", Oracle.DataAccess.Client.OracleDbType.Varchar2) With {.Value = Order})
+            Cmd.ExecuteNonQuery()
+        End Using
+        Dim Count As Long
+        Dim Rows = Service.sp_fact_inbound_orders_vo1(1, 1, #3/5/2090#, #3/6/2090#, 0, 20, "IBO_ORDER DESC", Count)
+        Assert.Contains(Rows.Rows.Cast(Of DataRow), Function(r) r("IBO_ORDER").ToString = Order)
+        Dim Run = Service.sp_fact_inbound_orders(1, 1, "tester", #3/5/2090#, #3/6/2090#)
+        Assert.Equal(0, Service.sp_fact_inbound_orders_vo1(1, 1, #3/5/2090#, #3/6/2090#, 0, 20, Nothing, Count).Rows.Count)
+        Dim Runs = Service.GetInterfaceProcessVo1(1, 1, Count, p_inpf_key:="ORDER", p_inpf_value:=Order)
+        Assert.Equal(Run, CLng(Runs.Rows.Cast(Of DataRow).Single()("INP_ID")))
+        Assert.Equal("Terminado", Runs.Rows(0)("INPS_NAME"))
+    End Sub
+
+    <Fact>
+    Public Sub QualityStateCodeIsUniqueInItsDepot()
+        Dim Code = NewName("Q").Substring(0, 8)
+        Dim o = New VMT_QUALITY_STATES_VO1 With {.QST_OWNER_ID = 1, .QST_DEPOT_ID = 1, .QST_QA_TYPE_CODE = "1", .QST_CODE = Code, .QST_NAME = "Retenido", .QST_ENABLED = "Y"}
+        Service.TmtQualityStatesInsert(o, "tester")
+        Dim Saved = Service.TmtQualityStatesGetList(1, 1, Nothing, Nothing, Code, Nothing, Nothing, 0, 0, Nothing).Single
+        Assert.Equal("DISPONIBLE", Saved.QA_STATE_TYPE_NAME)
+        Assert.Contains("ya existe", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtQualityStatesInsert(o, "tester")).Message)
+        Service.TmtQualityStatesDelete(Saved.QST_ID, "tester")
+        Assert.Equal(0, Service.TmtQualityStatesGetListCount(1, 1, Nothing, Nothing, Code, Nothing, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub OnlyTheLastDefaultOutboundStrategyStaysDefault()
+        Dim First = Service.TobStrategiesCreate(New VOB_STRATEGIES_VO1 With {.STR_NAME = NewName("EST "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_STATE = "A", .STR_DEFAULT = "Y"}, "tester")
+        Dim Second = Service.TobStrategiesCreate(New VOB_STRATEGIES_VO1 With {.STR_NAME = NewName("EST "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_STATE = "A", .STR_DEFAULT = "Y"}, "tester")
+        Dim Defaults = Service.TobStrategiesGetList(1, 1, 0, Nothing, Nothing, Nothing, "Y", 0, 0, Nothing)
+        Assert.Equal(Second, Defaults.Single.STR_ID)
+        Service.TobStrategiesDelete(CInt(First), "tester")
+        Service.TobStrategiesDelete(CInt(Second), "tester")
+    End Sub
+
+    <Fact>
+    Public Sub ProcessOrderTypeAndMenuItemKeepWhatIsSaved()
+        Dim Name = NewName("POT ")
+        Service.TobProcessOrderTypesCreate(New VOB_PROCESS_ORDER_TYPES_VO1 With {.POT_OWNER_ID = 1, .POT_DEPOT_ID = 1, .POT_NAME = Name, .POT_SPLIT = "Y", .POT_PACKING = "N", .POT_STAGE_ALLOCATION = "N"}, "tester")
+        Dim Pot = Service.TobProcessOrderTypesGetList(1, 1, Name, Nothing, 0, 0, Nothing).Single
+        Assert.Equal("Y", Pot.POT_SPLIT)
+        Service.TobProcessOrderTypesDelete(CInt(Pot.POT_ID), "tester")
+        Assert.Equal(0, Service.TobProcessOrderTypesGetListCount(1, 1, Name, Nothing))
+        Dim Menu = NewName("MENU ")
+        Service.TmtMenuItemsCreate(New VMT_MENU_ITEMS_VO1 With {.MIT_NAME = Menu, .MIT_ASSEMBLY_NAME = "SWMAINTENANCE.dll", .MIT_OBJECT_NAME = "QueryBrandsForm", .MIT_OBJECT_TYPE = "F", .MIT_TYPE_ID = 2, .MIT_SEQUENCE = 1, .MIT_INSTANCES = 2, .MIT_SHOWDIALOG = "N"}, "tester")
+        Dim Item = Service.TmtMenuItemsGetList(Menu, Nothing, Nothing, 0, 0, 0, Nothing).Single
+        Assert.Equal(2D, Item.MIT_INSTANCES)
+        Service.TmtMenuItemsDelete(CInt(Item.MIT_ID), "tester")
+    End Sub
+
+    <Fact>
+    Public Sub ItemCategoryWithSubcategoriesIsNotDeleted()
+        Dim Code = NewName("C").Substring(0, 8)
+        Service.TmtItemCategoriesCreate(New VMT_ITEM_CATEGORIES_VO1 With {.ITC_OWNER_ID = 1, .ITC_DEPOT_ID = 1, .ITC_CODE = Code, .ITC_NAME = "Bebidas " & Code, .ITC_ITEM_LOT = "Y"}, "tester")
+        Dim Parent = Service.TmtItemCategoriesGetList(0, 1, 1, Code, Nothing, Nothing, Nothing, 0, 0, Nothing).Single
+        Service.TmtItemCategoriesCreate(New VMT_ITEM_CATEGORIES_VO1 With {.ITC_OWNER_ID = 1, .ITC_DEPOT_ID = 1, .ITC_CODE = Code & "H", .ITC_NAME = "Jugos", .ITC_ROOT_ID = Parent.ITC_ID}, "tester")
+        Dim Child = Service.TmtItemCategoriesGetList(0, 1, 1, Code & "H", Nothing, Nothing, Nothing, 0, 0, Nothing).Single
+        Assert.Equal(Parent.ITC_NAME, Child.ITC_ROOT_NAME)
+        Assert.Equal("N", Child.ITC_ITEM_LOT)
+        Assert.Contains("subcategorías", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtItemCategoriesDelete(CInt(Parent.ITC_ID), "tester")).Message)
+        Service.TmtItemCategoriesDelete(CInt(Child.ITC_ID), "tester")
+        Service.TmtItemCategoriesDelete(CInt(Parent.ITC_ID), "tester")
+        Assert.Equal(0, Service.TmtItemCategoriesGetListCount(0, 1, 1, Code, Nothing, Nothing, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub ClonedRuleKeepsItsRestrictionsUnderANewId()
+        Dim Name = NewName("REGLA ")
+        Dim RuleId, CloneId As Long
+        Using Context As New MaintenanceContext
+            Dim Rules As New TmtRulesDao(Context)
+            Dim r = Rules.Create(New TMT_RULES With {.RUL_NAME = Name, .RUL_TASK_TYPE_ID = 1, .RUL_OWNER_ID = 1, .RUL_DEPOT_ID = 1, .RUL_STATE = "A"}, "tester")
+            Context.SaveChanges()
+            RuleId = r.RUL_ID
+            Call New TmtRestrictionsDao(Context).Create(New TMT_RESTRICTIONS With {.RES_RULE_ID = RuleId, .RES_OBJECT_ID = 1, .RES_ATTRIBUTE_ID = 1, .RES_OPERATOR_ID = 1, .RES_VALUE = "7", .RES_STATE = "A"}, "tester")
+            Context.SaveChanges()
+        End Using
+        Service.TmtRulesClone(RuleId, 1, 1, "tester")
+        CloneId = Service.TmtRulesFind(1, 1, 1, Name).Single(Function(x) x.RUL_ID <> RuleId).RUL_ID
+        Using Context As New MaintenanceContext
+            Assert.Equal("7", Context.TMT_RESTRICTIONS.Single(Function(x) x.RES_RULE_ID = CloneId).RES_VALUE)
+        End Using
+        Assert.Contains("no existe", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtRulesClone(-1, 1, 1, "tester")).Message)
+    End Sub
+
 End Class

@@ -51,4 +51,18 @@ Public Class SWMaintenanceFormTests
         End Using
         Assert.Empty(Messages)
     End Sub
+    <Fact>
+    Public Sub FormsOnTheAddedEntitySetsOpenFromTheMenuAndSearchWithTheirTexts()
+        For Each Name In {"QueryEanStructureForm_Mod", "QueryInterfacesProcessForm", "QueryProcessInterfaceInboundSapForm", "QueryItemFieldsForm",
+                          "QueryQualityStatesForm", "QueryTmtRestAttributesForm_Mod", "QueryTmtRestOperandTypesForm", "QueryTobProcessOrderTypesForm", "QueryTmtRulesForm",
+                          "QueryBrandsForm", "QueryTmtItemCategoriesForm", "QueryOwnerDepotsForm"}
+            Using f = CType(Activator.CreateInstance(GetType(Service).Assembly.GetType("SW_MAINTENANCE." & Name, True), ctx), Form)
+                f.Show() : Pump(800)
+                Dim Search = f.Controls.Find("BtnSearch", True)
+                If Search.Length > 0 Then CType(Search(0), Button).PerformClick() : Pump(800)
+                If Name = "QueryEanStructureForm_Mod" Then Assert.Equal("Estructuras EAN", Ctl(Of Label)(f, "LblTitle").Text)
+            End Using
+        Next
+        Assert.Empty(Messages)
+    End Sub
 End Class

@@ -7,10 +7,21 @@ Imports FensaLia
 Public Class OutboundScreensTests
 
     Private ReadOnly ctx As New SecurityContext
+    Private ReadOnly Messages As New List(Of String)
+    Private WithEvents Answer As New Timer With {.Interval = 200}
 
     Public Sub New()
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
+        Answer.Start()
+    End Sub
+
+    ''' <summary>Message boxes are answered Yes and their texts kept, so an error shows in the assertion.</summary>
+    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+            Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+            f.DialogResult = DialogResult.Yes
+        Next
     End Sub
 
     Private Shared Sub Pump(ms As Integer)
@@ -28,6 +39,7 @@ Public Class OutboundScreensTests
             f.Show() : Pump(1500)
             Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(800)
+            Assert.Empty(Messages)
             Assert.Equal({701L, 702L, 1001L}, Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("OBO_ID").Value)).OrderBy(Function(i) i))
             Ctl(Of ComboBox)(f, "CmbStates").SelectedValue = "PE"
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(800)
