@@ -8,6 +8,7 @@ CREATE TABLE TMT_PROVIDERS (
     PRV_CITY_ID bigint,
     PRV_ADDRESS varchar(200),
     PRV_PHONE1 varchar(30),
+    PRV_PHONE2 varchar(30),
     PRV_EMAIL varchar(100),
     PRV_STATE varchar(1),
     PRV_CREATED_BY varchar(50),

@@ -13,7 +13,7 @@ Public Class InboundFormTests
 
     Public Sub New()
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
-        ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
+        ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
         Answer.Start()
     End Sub
 
@@ -86,5 +86,53 @@ Public Class InboundFormTests
         End Using
         Assert.Equal({"Es necesario ingresar el lote para el material SKU-1001 ", "Es necesario ingresar la fecha de vencimiento para el material SKU-1001 ",
                       "Es necesario ingresar el serial para el material SKU-1002 "}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub CtlLabelsOfTheSelectedOrderGoRawToTheUsersPrinter()
+        Using P = Process.Start(New ProcessStartInfo("lpstat", "-p ETIQUETAS") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            P.WaitForExit()
+            If P.ExitCode <> 0 Then Process.Start("bash", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "tests", "002_SWInventory", "cups-queue.sh")).WaitForExit(60000)
+        End Using
+        Dim Printed = "/var/tmp/ETIQUETAS.prn"
+        If File.Exists(Printed) Then File.Delete(Printed)
+        Using f As New QueryTibInboundOrdersForm_Mod(ctx)
+            f.Show() : Pump(2500)
+            Ctl(Of TextBox)(f, "TxtDocument").Text = "REC-0003"
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+            Grid.CCLDataGridView.Rows(0).Selected = True
+            Grid.CCLMenu.Items("PrintLabelsCtl").PerformClick() : Pump(500)
+        End Using
+        ' Order 3 has 2 cases: labels 0, 1 and 2, one job each; the queue's file keeps the last.
+        Assert.Equal({"Confirma la impresion de 3.000000 Etiquetas?"}, Messages)
+        Dim t = Now.AddSeconds(20)
+        While Not (File.Exists(Printed) AndAlso File.ReadAllText(Printed).Contains("CAJA 2 /")) AndAlso Now < t : Threading.Thread.Sleep(200) : End While
+        Dim Label = File.ReadAllText(Printed)
+        Assert.StartsWith(ChrW(2) & "L" & vbCr, Label)
+        Assert.Contains("ORDEN REC-0003  ID 3" & vbCr, Label)
+        Assert.Contains("PROVEEDOR FERRETERIA EL PERNO" & vbCr, Label)
+        Assert.Contains(" admin  CAJA 2 / 2.000000" & vbCr, Label)
+        Assert.DoesNotContain(":IBO_", Label) : Assert.DoesNotContain(":LABEL", Label)
+        For Each Temp In Directory.GetFiles(".", "tmpdplfile*.dat") : File.Delete(Temp) : Next
+    End Sub
+
+    <Fact>
+    Public Sub FindFormGivesBackEveryOrderTheUserSelected()
+        Using f As New FindTibInboundOrdersForm_Mod(ctx)
+            AddHandler f.Shown, Sub()
+                                    Pump(2500)
+                                    Ctl(Of TextBox)(f, "TxtDocument").Text = "REC-000"
+                                    Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
+                                    For Each r As DataGridViewRow In Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView.Rows
+                                        r.Selected = {"REC-0001", "REC-0003"}.Contains(r.Cells("IBO_ORDER").Value)
+                                    Next
+                                    Ctl(Of Button)(f, "BtnSelect").PerformClick()
+                                End Sub
+            Dim Picked = f.ShowDialog().OrderBy(Function(o) o.IBO_ID).ToList
+            Assert.Equal({1L, 3L}, Picked.Select(Function(o) o.IBO_ID))
+            Assert.Equal({"PENDIENTE", "COMPLETADA"}, Picked.Select(Function(o) o.IOS_DESCRIPTION))
+            Assert.Equal("FERRETERIA EL PERNO", Picked(1).PRV_NAME)
+        End Using
     End Sub
 End Class
