@@ -36,3 +36,14 @@ VALUES (1, 1, 1, 1, 20, 30, 10, 6000, 4.5, 12, 'admin', 'admin', 'N'),
        (3, 1, 2, NULL, 40, 50, 30, 60000, 18.0, 40, 'admin', 'admin', 'N');
 INSERT INTO TOB_WAYBILLS_PACKINGSLIPS (WPS_ID, WPS_WAYBILL_ID, WPS_PACKINGSLIP_ID, WPS_CREATED_BY, WPS_MODIFIED_BY, WPS_DELETED)
 VALUES (1, 1, 5001, 'admin', 'admin', 'N');
+-- The outbound orders query's guarded actions (QueryTobOutboundOrdersForm_Mod), granted to ADMINISTRADORES.
+INSERT INTO TSC_RESOURCES (RSC_NAME, RSC_DESCRIPTION, RSC_CREATED_BY, RSC_DELETED)
+VALUES ('OutboundOrdersPrintLabels', 'DESPACHO: IMPRIMIR ETIQUETAS DE PEDIDOS', 'admin', 'N'),
+       ('InboundProcessOrdersLbl', 'DESPACHO: PROCESAR PEDIDOS', 'admin', 'N'),
+       ('OutboundOrdersPrintInvoiceVtuLabels', 'DESPACHO: FACTURAS DEL CLIENTE', 'admin', 'N'),
+       ('OutboundOrdersCancel', 'DESPACHO: CANCELAR PEDIDOS', 'admin', 'N'),
+       ('ReleaseOrderBookinng', 'DESPACHO: LIBERAR RESERVA DE PEDIDOS', 'admin', 'N'),
+       ('OutboundOrdersPos', 'DESPACHO: IMPRIMIR PEDIDO POS', 'admin', 'N');
+INSERT INTO TSC_GROUP_RESOURCES (GRR_GROUP_ID, GRR_RESOURCE_ID, GRR_CREATED_BY, GRR_DELETED)
+SELECT 1, RSC_ID, 'admin', 'N' FROM TSC_RESOURCES WHERE RSC_NAME IN ('OutboundOrdersPrintLabels', 'InboundProcessOrdersLbl',
+       'OutboundOrdersPrintInvoiceVtuLabels', 'OutboundOrdersCancel', 'ReleaseOrderBookinng', 'OutboundOrdersPos');

@@ -9,7 +9,7 @@
 //   variables and get their values back after the call. MariaDB has no ref cursors: a procedure opens
 //   one by ending with a plain SELECT, and the n-th RefCursor output parameter receives the n-th result
 //   set the call returns (so the procedure declares no argument for it).
-// - Oracle stores and compares an empty string as NULL: the program's own parameters send "" as NULL.
+// - Oracle stores and compares an empty string as NULL: parameters send "" as NULL.
 // - TABLE(fn(...)): MariaDB has no table functions, so such a function returns a JSON array (of values,
 //   read as COLUMN_VALUE, or of objects whose keys are the columns) and the stand-in reads it through
 //   JSON_TABLE; the columns are taken from the array's first element, so an empty array gives only
@@ -187,7 +187,7 @@ namespace Oracle.DataAccess.Client
             var cmd = NewCommand(connection, CommandText);
             if (Generated)
             {
-                foreach (OracleParameter p in _parameters) cmd.Parameters.Add(p.ToMySql("@" + OracleParameterCollection.Plain(p.ParameterName)));
+                foreach (OracleParameter p in _parameters) cmd.Parameters.Add(p.ToMySql("@" + OracleParameterCollection.Plain(p.ParameterName), true));
                 return cmd;
             }
             Bind(cmd);

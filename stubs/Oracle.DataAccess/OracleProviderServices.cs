@@ -49,8 +49,9 @@ namespace Oracle.DataAccess.Client
         {
             var generated = Generator.CreateCommandDefinition(providerManifest, commandTree).CreateCommand();
             // MySql.Data.Entity writes a LIKE on a parameter (Contains, StartsWith, EndsWith) as the literal
-            // '%p__linq__0%', which matches the parameter's name: the pattern is built from its value instead.
-            var text = Regex.Replace(generated.CommandText, @"'(%?)(p__linq__\d+)(%?)'", "CONCAT('$1', @$2, '$3')");
+            // '%p__linq__0%', which matches the parameter's name: the pattern is built from its value instead,
+            // and a NULL value adds nothing, as Oracle's || does.
+            var text = Regex.Replace(generated.CommandText, @"'(%?)(p__linq__\d+)(%?)'", "CONCAT_WS('', '$1', @$2, '$3')");
             var prototype = new OracleCommand { CommandText = text, CommandType = generated.CommandType, Generated = true };
             foreach (DbParameter p in generated.Parameters)
             {

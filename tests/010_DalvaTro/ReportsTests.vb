@@ -37,6 +37,7 @@ Public Class ReportsTests
     Public Sub KardexBySkuReasonAndDates()
         Assert.Equal({1L, 2L}, Service.VinKardexVo1GetByFilter(1, Sku:="sku-1001").Select(Function(o) o.KAR_ID).ToArray)
         Assert.Equal({2L}, Service.VinKardexVo1GetByFilter(1, Reason:="OU").Select(Function(o) o.KAR_ID).ToArray)
+        Assert.Equal({1L, 2L}, Service.VinKardexVo1GetByFilter(1, Description:="tornillo").Select(Function(o) o.KAR_ID).ToArray)
         Assert.Equal({1L, 3L}, Service.VinKardexVo1GetByFilter(1, FilterDate:=True, DateBegin:=#11/20/2026#, DateEnd:=#11/21/2026#).Select(Function(o) o.KAR_ID).ToArray)
     End Sub
 
@@ -49,6 +50,16 @@ Public Class ReportsTests
         ' The classification is counted as the classification (no seeded item has one), not read as a number.
         Assert.Equal(0L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, "A"))
         Assert.Equal(60D + 48D, Page(1).LPI_QTY.Value)
+    End Sub
+
+    <Fact>
+    Public Sub PalletStockAtTheEndOfADay()
+        ' Only movements up to the day count; a rack position reads lane-column-height, the second unit is the item's.
+        Dim Rows = Service.VinLpnContentInventoryGetListVO1(1, 1, #12/1/2026#)
+        Assert.Equal({"LPN0101"}, Rows.Select(Function(o) o.LPN_CODE).ToArray)
+        Assert.Equal({"PA-2-10", "CAJA"}, {Rows(0).LPN_LOCATION, Rows(0).UOM_SC})
+        Assert.Equal({2.5D, 4800D}, {Rows(0).LPI_QTY_SC.Value, Rows(0).MAI_TOTAL_PRICE.Value})
+        Assert.Equal({"MUELLE 1", "PA-2-10"}, Service.VinLpnContentInventoryGetListVO1(1, 1, #12/2/2026#).Select(Function(o) o.LPN_LOCATION).OrderBy(Function(l) l).ToArray)
     End Sub
 
     <Fact>
@@ -112,6 +123,8 @@ Public Class ReportsTests
         Assert.Equal({801L}, Delivered.Select(Function(o) o.TPS_ID).ToArray)
         Assert.Equal(50D, Delivered(0).OOL_QTY_DELIVERY.Value)
         Assert.Empty(Service.VobDeliveryOrdersVo1GetCList(1, 1, FilterDate:=True, StartDate:=#12/3/2026#, EndDate:=#12/4/2026#))
+        ' Empty text boxes are no filter: Oracle takes "" as NULL.
+        Assert.Equal({801L}, Service.VobDeliveryOrdersVo1GetCList(1, 1, 0, "", "", 0, 0, False, Nothing, Nothing).Select(Function(o) o.TPS_ID).ToArray)
         Assert.Equal({"SKU-1002"}, Service.VobIncompleteShipmentsVo1GetByFilter(1, 1, 701).Select(Function(o) o.MAI_SKU).ToArray)
     End Sub
 
@@ -121,7 +134,7 @@ Public Class ReportsTests
         Assert.Equal(3, Service.RPT_OUTBOUNDLINES_PROCESS_VO1GetByFilter(1, 1, "", 1, "").Count)
         Dim Tasks = Service.VobOutboundTasksVo3ByFilter(1, 1, CityId:=101, ProcessId:=1)
         Assert.Equal({"MEDELLIN"}, Tasks.Select(Function(o) o.CIT_NAME).ToArray)
-        Assert.Equal({1L, 2L}, Service.TobPackingOrdersGetListVo2(1, 1, 1, 0, "PED-701", Nothing, 0, Nothing, Nothing, Nothing).Select(Function(o) o.TPL_ID.Value).ToArray)
+        Assert.Equal({1L, 2L}, Service.TobPackingOrdersGetListVo2(1, 1, 1, 0, "701", Nothing, 0, Nothing, Nothing, Nothing).Select(Function(o) o.TPL_ID.Value).ToArray)
         ' Cases are counted per LPN: LPN0102 holds two lines.
         Assert.Equal(2L, Service.TobPackingGetTotalCasesVo1(1, 1, OutboundOrderId:=701))
     End Sub

@@ -121,6 +121,9 @@ Public Class OracleStubTests
             Assert.Equal({"admin"}, db.TSC_USERS.Where(Function(u) u.USR_NAME.Contains(part)).Select(Function(u) u.USR_NAME).ToArray())
             Assert.Equal({"admin"}, db.TSC_USERS.Where(Function(u) u.USR_NAME.StartsWith(head)).Select(Function(u) u.USR_NAME).ToArray())
             Assert.Empty(db.TSC_USERS.Where(Function(u) u.USR_NAME.StartsWith(part)).ToList())
+            ' Oracle's empty string is NULL, and NULL adds nothing to a pattern: an empty filter matches every name.
+            Dim none = ""
+            Assert.Contains("admin", db.TSC_USERS.Where(Function(u) u.USR_NAME.Contains(none)).Select(Function(u) u.USR_NAME).ToList())
         End Using
     End Sub
 
