@@ -10,6 +10,7 @@
 //   one by ending with a plain SELECT, and the n-th RefCursor output parameter receives the n-th result
 //   set the call returns (so the procedure declares no argument for it).
 // - Oracle stores and compares an empty string as NULL: parameters send "" as NULL.
+// - TRUNC(a) - TRUNC(b), the days between two dates in Oracle, runs as DATEDIFF(a, b).
 // - TABLE(fn(...)): MariaDB has no table functions, so such a function returns a JSON array (of values,
 //   read as COLUMN_VALUE, or of objects whose keys are the columns) and the stand-in reads it through
 //   JSON_TABLE; the columns are taken from the array's first element, so an empty array gives only
@@ -243,8 +244,11 @@ namespace Oracle.DataAccess.Client
                 }
                 else text.Append(c);
             }
-            cmd.CommandText = Tables(cmd, text.ToString());
+            cmd.CommandText = Tables(cmd, DayDifference.Replace(text.ToString(), "DATEDIFF($1, $2)"));
         }
+
+        /// <summary>Oracle subtracts two dates as the days between them; MariaDB subtracts their digits.</summary>
+        private static readonly Regex DayDifference = new Regex(@"TRUNC\s*\(([^()]*(?:\([^()]*\))?[^()]*)\)\s*-\s*TRUNC\s*\(([^()]*(?:\([^()]*\))?[^()]*)\)", RegexOptions.IgnoreCase);
 
         private static readonly Regex TableCall = new Regex(@"\bTABLE\s*\(", RegexOptions.IgnoreCase);
 

@@ -128,13 +128,14 @@ Public Class OracleStubTests
     End Sub
 
     <Fact>
-    Public Sub TableFunctionRowsAndEmptyStringAsNull()
+    Public Sub TableFunctionEmptyStringAndDayDifferenceAsInOracle()
         Using cn = Open()
             Dim ddl As New Oracle.DataAccess.Client.OracleCommand("CREATE OR REPLACE FUNCTION F_STUB_ROWS(p_n IN NUMBER) RETURN LONGTEXT AS BEGIN " &
                 "RETURN JSON_ARRAY(JSON_OBJECT('ID', p_n, 'NAME', 'uno'), JSON_OBJECT('ID', p_n + 1, 'NAME', 'dos')); END;", cn)
             ddl.ExecuteNonQuery()
             Try
-                Dim cmd As New Oracle.DataAccess.Client.OracleCommand("SELECT NAME, NVL(:p_text, 'vacio') AS TEXT FROM TABLE(F_STUB_ROWS(:p_n)) WHERE ID = 8", cn)
+                Dim cmd As New Oracle.DataAccess.Client.OracleCommand("SELECT NAME, NVL(:p_text, 'vacio') AS TEXT, " &
+                    "TRUNC(TIMESTAMP '2026-12-15 10:00:00') - TRUNC(TIMESTAMP '2026-12-01 18:00:00') AS DAYS FROM TABLE(F_STUB_ROWS(:p_n)) WHERE ID = 8", cn)
                 cmd.BindByName = True
                 cmd.Parameters.Add("p_n", 7)
                 cmd.Parameters.Add("p_text", "")
@@ -143,6 +144,7 @@ Public Class OracleStubTests
                 Assert.Equal(1, rows.Rows.Count)
                 Assert.Equal("dos", rows.Rows(0)("NAME"))
                 Assert.Equal("vacio", rows.Rows(0)("TEXT"))
+                Assert.Equal(14, CInt(rows.Rows(0)("DAYS")))
             Finally
                 ddl.CommandText = "DROP FUNCTION F_STUB_ROWS"
                 ddl.ExecuteNonQuery()
