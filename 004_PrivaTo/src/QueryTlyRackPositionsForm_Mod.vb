@@ -30,6 +30,14 @@ Public Class QueryTlyRackPositionsForm_Mod
         AddColumn("RLS_NAME", "TlyRackPositionsStateLbl", GetType(String))
         AddColumn("OWN_NAME", "TmtOwnersNameLbl", GetType(String))
         AddColumn("QUANTITY_LPNS", "TlyRackPositionsAllowedLpnsLbl", GetType(Long))
+        For Each Column As String In {"RCP_RACK_TYPE_ID", "RCP_INPUT_AREA_ID", "RCP_PICKING_AREA_ID", "RCP_SUPPLY_AREA_ID", "RCP_OWNER_ID", "RCP_ITEM_ID", "RCP_ALLOWED_LPNS", "RCP_UOM_ID"}
+            AddColumn(Column, Nothing, GetType(Long), False)
+        Next
+        For Each Column As String In {"RCP_HEIGHT_SIZE", "RCP_WIDTH_SIZE", "RCP_DEPTH_SIZE"}
+            AddColumn(Column, Nothing, GetType(Decimal), False)
+        Next
+        AddColumn("RCP_MULTIREFERENCE", Nothing, GetType(String), False)
+        AddColumn("RCP_PIA", Nothing, GetType(String), False)
     End Sub
 
     Protected Overrides Function Query(Skip As Long, Take As Long, Sort As String) As List(Of VLY_RACK_POSITIONS_VO1)

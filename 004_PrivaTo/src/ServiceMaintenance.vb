@@ -845,11 +845,11 @@ Partial Public Class ServiceMaintenance
     Public Function TmtCasesGetByFilter(OwnerId As Long, DepotId As Long, Skip As Long, Take As Long, SortExpression As String, Optional Description As String = Nothing, Optional Code As String = Nothing, Optional State As String = Nothing) As List(Of VMT_CASES_VO1) Implements IServiceMaintenance.TmtCasesGetByFilter
         Using Context = NewContext()
             Dim query = From o In Context.VMT_CASES_VO1
-                        Where True AndAlso
-                              True AndAlso
+                        Where (OwnerId = 0 OrElse o.CSE_OWNER_ID = OwnerId) AndAlso
+                              (DepotId = 0 OrElse o.CSE_DEPOT_ID = DepotId) AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.CSE_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Code) OrElse o.CSE_CODE.ToLower.Contains(Code.ToLower)) AndAlso
-                              True
+                              (String.IsNullOrEmpty(State) OrElse o.CSE_STATE = State)
                         Order By o.CSE_CODE
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -861,11 +861,11 @@ Partial Public Class ServiceMaintenance
     Public Function TmtCasesGetCountByFilter(OwnerId As Long, DepotId As Long, Optional Description As String = Nothing, Optional Code As String = Nothing, Optional State As String = Nothing) As Long Implements IServiceMaintenance.TmtCasesGetCountByFilter
         Using Context = NewContext()
             Dim query = From o In Context.VMT_CASES_VO1
-                        Where True AndAlso
-                              True AndAlso
+                        Where (OwnerId = 0 OrElse o.CSE_OWNER_ID = OwnerId) AndAlso
+                              (DepotId = 0 OrElse o.CSE_DEPOT_ID = DepotId) AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.CSE_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Code) OrElse o.CSE_CODE.ToLower.Contains(Code.ToLower)) AndAlso
-                              True
+                              (String.IsNullOrEmpty(State) OrElse o.CSE_STATE = State)
                         Order By o.CSE_CODE
                         Select o
             Return query.LongCount
@@ -892,6 +892,12 @@ Partial Public Class ServiceMaintenance
             Current.CSE_HEIGHT = o.CSE_HEIGHT
             Current.CSE_DEPTH = o.CSE_DEPTH
             Current.CSE_VOLUME = o.CSE_VOLUME
+            Current.CSE_TYPE = o.CSE_TYPE
+            Current.CSE_UOM_ID = o.CSE_UOM_ID
+            Current.CSE_STATE = o.CSE_STATE
+            Current.CSE_MODIFIED_BY = UName
+            Current.CSE_MODIFIED_ON = Util.GetCurrentDate(Context)
+            Current.CSE_VERSION += 1
             Context.SaveChanges()
             Return Current
         End Using
@@ -949,7 +955,7 @@ Partial Public Class ServiceMaintenance
             Dim query = From o In Context.VIN_UOMS_VO1
                         Where (OwnerId = 0 OrElse o.UOM_OWNER_ID = OwnerId) AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.UOM_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
-                              True AndAlso
+                              (UomType = 0 OrElse o.UOM_TYPE_ID = UomType) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.UOM_STATE = State)
                         Order By o.UOM_CODE
                         Select o
@@ -964,7 +970,7 @@ Partial Public Class ServiceMaintenance
             Dim query = From o In Context.VIN_UOMS_VO1
                         Where (OwnerId = 0 OrElse o.UOM_OWNER_ID = OwnerId) AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.UOM_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
-                              True AndAlso
+                              (UomType = 0 OrElse o.UOM_TYPE_ID = UomType) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.UOM_STATE = State)
                         Order By o.UOM_CODE
                         Select o
@@ -1435,6 +1441,8 @@ Partial Public Class ServiceMaintenance
             Current.LAN_DESCRIPTION = o.LAN_DESCRIPTION
             Current.LAN_SECTION_ID = o.LAN_SECTION_ID
             Current.LAN_STATE = o.LAN_STATE
+            Current.LAN_TYPE = o.LAN_TYPE
+            Current.LAN_ORDER = o.LAN_ORDER
             Current.LAN_MODIFIED_BY = UName
             Current.LAN_MODIFIED_ON = Util.GetCurrentDate(Context)
             Current.LAN_VERSION += 1
@@ -1450,7 +1458,7 @@ Partial Public Class ServiceMaintenance
                               (DepotId = 0 OrElse o.DPT_ID = DepotId) AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.LAN_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
                               (SectionId = 0 OrElse o.LAN_SECTION_ID = SectionId) AndAlso
-                              (String.IsNullOrEmpty(Type) OrElse o.SEC_TYPE = Type) AndAlso
+                              (String.IsNullOrEmpty(Type) OrElse o.LAN_TYPE = Type) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.LAN_STATE = State)
                         Order By o.LAN_CODE
                         Select o
@@ -1467,7 +1475,7 @@ Partial Public Class ServiceMaintenance
                               (DepotId = 0 OrElse o.DPT_ID = DepotId) AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.LAN_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
                               (SectionId = 0 OrElse o.LAN_SECTION_ID = SectionId) AndAlso
-                              (String.IsNullOrEmpty(Type) OrElse o.SEC_TYPE = Type) AndAlso
+                              (String.IsNullOrEmpty(Type) OrElse o.LAN_TYPE = Type) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.LAN_STATE = State)
                         Order By o.LAN_CODE
                         Select o
@@ -1510,13 +1518,13 @@ Partial Public Class ServiceMaintenance
                               (LaneId = 0 OrElse o.RCP_LANE_ID = LaneId) AndAlso
                               (Column = 0 OrElse o.RCP_COLUMN = Column) AndAlso
                               (Height = 0 OrElse o.RCP_HEIGHT = Height) AndAlso
-                              True AndAlso
+                              (String.IsNullOrEmpty(PairOdd) OrElse PairOdd = "T" OrElse (PairOdd = "P" AndAlso o.RCP_COLUMN Mod 2 = 0) OrElse (PairOdd = "I" AndAlso o.RCP_COLUMN Mod 2 = 1)) AndAlso
                               (Depth = 0 OrElse o.RCP_DEPTH = Depth) AndAlso
                               (String.IsNullOrEmpty(TypeRack) OrElse o.RCP_TYPE.ToLower.Contains(TypeRack.ToLower)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.RCP_STATE = State) AndAlso
-                              True AndAlso
-                              True AndAlso
-                              True
+                              (OwnerId = 0 OrElse o.RCP_OWNER_ID = OwnerId) AndAlso
+                              (ItemId = 0 OrElse o.RCP_ITEM_ID = ItemId) AndAlso
+                              (String.IsNullOrEmpty(Pia) OrElse o.RCP_PIA = Pia)
                         Order By o.RCP_CODE
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -1535,13 +1543,13 @@ Partial Public Class ServiceMaintenance
                               (LaneId = 0 OrElse o.RCP_LANE_ID = LaneId) AndAlso
                               (Column = 0 OrElse o.RCP_COLUMN = Column) AndAlso
                               (Height = 0 OrElse o.RCP_HEIGHT = Height) AndAlso
-                              True AndAlso
+                              (String.IsNullOrEmpty(PairOdd) OrElse PairOdd = "T" OrElse (PairOdd = "P" AndAlso o.RCP_COLUMN Mod 2 = 0) OrElse (PairOdd = "I" AndAlso o.RCP_COLUMN Mod 2 = 1)) AndAlso
                               (Depth = 0 OrElse o.RCP_DEPTH = Depth) AndAlso
                               (String.IsNullOrEmpty(TypeRack) OrElse o.RCP_TYPE.ToLower.Contains(TypeRack.ToLower)) AndAlso
                               (String.IsNullOrEmpty(State) OrElse o.RCP_STATE = State) AndAlso
-                              True AndAlso
-                              True AndAlso
-                              True
+                              (OwnerId = 0 OrElse o.RCP_OWNER_ID = OwnerId) AndAlso
+                              (ItemId = 0 OrElse o.RCP_ITEM_ID = ItemId) AndAlso
+                              (String.IsNullOrEmpty(Pia) OrElse o.RCP_PIA = Pia)
                         Order By o.RCP_CODE
                         Select o
             Return query.LongCount
@@ -1673,7 +1681,7 @@ Partial Public Class ServiceMaintenance
             Dim query = From o In Context.VLY_PLATFORMS_VO1
                         Where o.PTF_DELETED = "N" AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.PTF_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.DPT_STATE = State) AndAlso
+                              (String.IsNullOrEmpty(State) OrElse o.PTF_STATE = State) AndAlso
                               (DepotId = 0 OrElse o.DPT_ID = DepotId)
                         Order By o.PTF_CODE
                         Select o
@@ -1688,7 +1696,7 @@ Partial Public Class ServiceMaintenance
             Dim query = From o In Context.VLY_PLATFORMS_VO1
                         Where o.PTF_DELETED = "N" AndAlso
                               (String.IsNullOrEmpty(Description) OrElse o.PTF_DESCRIPTION.ToLower.Contains(Description.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.DPT_STATE = State) AndAlso
+                              (String.IsNullOrEmpty(State) OrElse o.PTF_STATE = State) AndAlso
                               (DepotId = 0 OrElse o.DPT_ID = DepotId)
                         Order By o.PTF_CODE
                         Select o
@@ -2460,10 +2468,10 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VMT_CARRIERS_VO1
                         Where (OwnerId = 0 OrElse o.CRR_OWNER_ID = OwnerId) AndAlso
-                              (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
-                              True AndAlso
+                              (String.IsNullOrEmpty(Name) OrElse o.CRR_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                              (String.IsNullOrEmpty(Contact) OrElse o.CRR_CONTACT.ToLower.Contains(Contact.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Uid) OrElse o.CRR_UID.ToLower.Contains(Uid.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
+                              (String.IsNullOrEmpty(State) OrElse o.CRR_STATE = State)
                         Order By o.CRR_NAME
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -2476,10 +2484,10 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VMT_CARRIERS_VO1
                         Where (OwnerId = 0 OrElse o.CRR_OWNER_ID = OwnerId) AndAlso
-                              (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
-                              True AndAlso
+                              (String.IsNullOrEmpty(Name) OrElse o.CRR_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                              (String.IsNullOrEmpty(Contact) OrElse o.CRR_CONTACT.ToLower.Contains(Contact.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Uid) OrElse o.CRR_UID.ToLower.Contains(Uid.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
+                              (String.IsNullOrEmpty(State) OrElse o.CRR_STATE = State)
                         Order By o.CRR_NAME
                         Select o
             Return query.LongCount
@@ -2517,6 +2525,11 @@ Partial Public Class ServiceMaintenance
             Dim Current As TMT_CARRIERS = Context.TMT_CARRIERS.Find(o.CRR_ID)
             Current.CRR_UID = o.CRR_UID
             Current.CRR_NAME = o.CRR_NAME
+            Current.CRR_CONTACT = o.CRR_CONTACT
+            Current.CRR_CITY_ID = o.CRR_CITY_ID
+            Current.CRR_ADDRESS = o.CRR_ADDRESS
+            Current.CRR_PHONE = o.CRR_PHONE
+            Current.CRR_EMAIL = o.CRR_EMAIL
             Current.CRR_STATE = o.CRR_STATE
             Current.CRR_OWNER_ID = o.CRR_OWNER_ID
             Context.SaveChanges()
@@ -3060,9 +3073,9 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VLY_TRAFFIC_AREAS_VO1
                         Where (DepotId = 0 OrElse o.DPT_ID = DepotId) AndAlso
-                              True AndAlso
+                              (SectionId = 0 OrElse o.TRA_SECTION_ID = SectionId) AndAlso
                               (String.IsNullOrEmpty(Name) OrElse o.TRA_DESCRIPTION.ToLower.Contains(Name.ToLower)) AndAlso
-                              True
+                              (String.IsNullOrEmpty(State) OrElse o.TRA_STATE = State)
                         Order By o.TRA_CODE
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -3075,9 +3088,9 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             Dim query = From o In Context.VLY_TRAFFIC_AREAS_VO1
                         Where (DepotId = 0 OrElse o.DPT_ID = DepotId) AndAlso
-                              True AndAlso
+                              (SectionId = 0 OrElse o.TRA_SECTION_ID = SectionId) AndAlso
                               (String.IsNullOrEmpty(Name) OrElse o.TRA_DESCRIPTION.ToLower.Contains(Name.ToLower)) AndAlso
-                              True
+                              (String.IsNullOrEmpty(State) OrElse o.TRA_STATE = State)
                         Order By o.TRA_CODE
                         Select o
             Return query.LongCount
@@ -3100,6 +3113,9 @@ Partial Public Class ServiceMaintenance
             Dim Current As TLY_TRAFFIC_AREAS = Context.TLY_TRAFFIC_AREAS.Find(o.TRA_ID)
             Current.TRA_CODE = o.TRA_CODE
             Current.TRA_DESCRIPTION = o.TRA_DESCRIPTION
+            Current.TRA_SECTION_ID = o.TRA_SECTION_ID
+            Current.TRA_STATE = o.TRA_STATE
+            Current.TRA_PICKING_ENABLED = o.TRA_PICKING_ENABLED
             Current.TRA_DEPOT_ID = o.TRA_DEPOT_ID
             Context.SaveChanges()
             Return Current

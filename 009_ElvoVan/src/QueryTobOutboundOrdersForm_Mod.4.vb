@@ -4,7 +4,7 @@ Imports TorreVo
 
 ''' <summary>
 ''' The outbound orders query: its start, filters and search, the grid's columns, buttons and menu (whose
-''' actions are in .2 and .3), and the order editors it opens.
+''' actions are in .2 and .3), and the order editor it opens (with the user's right to print line labels).
 ''' </summary>
 Partial Public Class QueryTobOutboundOrdersForm_Mod
 
@@ -202,6 +202,8 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
             Add("OBO_CREATED_BY", r.GetString("AudCreatedByLbl"), GetType(String), 100, True)
             Add("OBO_CREATED_ON", r.GetString("AudCreatedOnLbl"), GetType(Date), 120, True)
             Add("OBO_STATE", "OBO_STATE", GetType(String), 0, False)
+            Add("OBO_OWNER_ID", "OBO_OWNER_ID", GetType(Long), 0, False)
+            Add("OBO_DEPOT_ID", "OBO_DEPOT_ID", GetType(Long), 0, False)
         End Using
     End Sub
 
@@ -251,11 +253,11 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
     End Sub
 
     Private Sub CCLDatagridControl1_CCLAbrirFormularioDeAdicion() Handles CCLDatagridControl1.CCLAbrirFormularioDeAdicion
-        If New CreateEditTobOutboundOrdersForm_Mod(ctx, Util.ActionForm.CREAR).ShowDialog() = DialogResult.OK Then Search(True)
+        If New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, boolInboundOrdersPrintLabels).ShowDialog() = DialogResult.OK Then Search(True)
     End Sub
 
     Private Sub CCLDatagridControl1_CCLAbrirFormularioDeEdicion(Row As DataRow, CurrentCell As DataGridViewCell) Handles CCLDatagridControl1.CCLAbrirFormularioDeEdicion
-        If New CreateEditTobOutboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, Row).ShowDialog() = DialogResult.OK Then Search(False)
+        If New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, boolInboundOrdersPrintLabels, Row).ShowDialog() = DialogResult.OK Then Search(False)
     End Sub
 
 End Class

@@ -51,6 +51,8 @@ H={
 'PrintOutboundOrderTitleLbl':'Pedido {0}','TobOutboundOrdersSetupTls':'Fijar prioridad',
 'TmtTrafficControlFindFrmLbl':'Buscar vehículo','TmtTrafficControlPlateLbl':'Placa','TmtTrafficControlTruckerLbl':'Conductor','TmtTrafficControlCarrierLbl':'Transportadora',
 'TmtTrafficControlCheckInLbl':'Ingreso','FindTobProcessOrdersFrmLbl':'Buscar procesos','TobProcessOrdersTypeLbl':'Tipo de proceso','TobProcessOrdersStateLbl':'Estado',
+'TobOutboundOrderLinesPackagingLbl':'Empaque','TobOutboundOrderLinesQtyCsLbl':'Cajas','TobOutboundOrderLinesPickedQtyLbl':'Cantidad alistada',
+'TobOutboundOrderLinesDeliveryQtyLbl':'Cantidad despachada',
 'DdlFirstValueName':'-- Seleccione --','TmtItemSpecsTextValue':'Valor digitado','TmtItemSpecsListValue':'Valor de una lista','DdlFirstValueId':'0','DdlAllValuesName':'Todos','Ddl50ValuesName':'50','Ddl100ValuesName':'100','Ddl200ValuesName':'200',
 }
 W={'Tob':'','Tmt':'','Tin':'','Vin':'','Tsc':'','Tly':'','App':'','Aud':'','Vo1':'','Lbl':'','Btn':'','Tls':'','Grp':'','Frm':'','Form':'',

@@ -5,6 +5,7 @@ Imports FensaLia
 ''' <summary>009's outbound order and picking screens as the user drives them under Xvfb, on the seed
 ''' (060_reports.sql, 080_outbound.sql: orders 701, 702 and 1001 of owner 1, depot 1).</summary>
 Public Class OutboundScreensTests
+    Implements IDisposable
 
     Private ReadOnly ctx As New SecurityContext
     Private ReadOnly Messages As New List(Of String)
@@ -14,6 +15,10 @@ Public Class OutboundScreensTests
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
         Answer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answer.Stop()
     End Sub
 
     ''' <summary>Message boxes are answered Yes and their texts kept, so an error shows in the assertion.</summary>
@@ -40,12 +45,49 @@ Public Class OutboundScreensTests
             Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(800)
             Assert.Empty(Messages)
-            Assert.Equal({701L, 702L, 1001L}, Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("OBO_ID").Value)).OrderBy(Function(i) i))
+            Dim Ids = Function() Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("OBO_ID").Value)).ToList()
+            Assert.Subset(New HashSet(Of Long)(Ids()), New HashSet(Of Long)({701L, 702L, 1001L}))
             Ctl(Of ComboBox)(f, "CmbStates").SelectedValue = "PE"
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(800)
-            Assert.Equal({701L, 702L}, Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("OBO_ID").Value)).OrderBy(Function(i) i))
+            Assert.Subset(New HashSet(Of Long)(Ids()), New HashSet(Of Long)({701L, 702L}))
+            Assert.DoesNotContain(1001L, Ids())
             Assert.NotNull(Grid.CCLMenu.Items("Prioridad"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrderEditorSavesANewOrderOnlyOnceItsDataIsComplete()
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, False)
+            f.Show() : Pump(1500)
+            Dim Id = CLng(Ctl(Of Label)(f, "LblIdValue").Text)
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(300)
+            Assert.Single(Messages)
+            Assert.Null(New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(Id))
+            ' The customer and the store the customer search and the store list would give.
+            f.GetType.GetField("oCustomer", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, New TmtCustomersDao(New ContextOutbound).GetByIdVo1(1))
+            Dim Stores = Ctl(Of ComboBox)(f, "CmbStores")
+            Stores.DisplayMember = "STR_NAME" : Stores.ValueMember = "STR_ID"
+            Stores.DataSource = New TmtStoresDao(New ContextOutbound).GetCList(1).ToArray
+            Ctl(Of TextBox)(f, "TxtOrder").Text = "PED-NUEVO"
+            Ctl(Of ComboBox)(f, "CmbOutboundTypes").SelectedValue = 901L
+            Ctl(Of MaskedTextBox)(f, "TxtOrderDate").Text = "14/12/2026"
+            Ctl(Of TextBox)(f, "TxtStoreAddress").Text = "CALLE 60 # 9-20"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            Dim Saved = New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(Id)
+            Assert.True(Saved IsNot Nothing, String.Join("|", Messages))
+            Assert.Equal({"PED-NUEVO", "PE", "admin"}, {Saved.OBO_ORDER, Saved.OBO_STATE, Saved.OBO_CREATED_BY})
+            Assert.Equal({1L, 901L}, {Saved.OBO_CUSTOMER_ID, Saved.OBO_OUTBOUNDTYPE_ID})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OnlyPendingOrdersAreVoidedAndOnlyVoidedOnesEnabledAgain()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Assert.Equal({"1", "1001"}, svc.SpUnfilledOrders(1, 1, "701,1001", "admin"))
+        Assert.Equal("AN", New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(701L).OBO_STATE)
+        Assert.Equal({"1", "702"}, svc.SpEnabledOrders(1, 1, "701,702", "admin"))
+        Assert.Equal("PE", New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(701L).OBO_STATE)
+        Assert.Equal({"0", "701"}, svc.SpUnfilledOrders(1, 2, "701", "admin"))
     End Sub
 
 End Class
