@@ -65,4 +65,26 @@ Public Class SWMaintenanceFormTests
         Next
         Assert.Empty(Messages)
     End Sub
+    <Fact>
+    Public Sub BrandAndItemCategoryAreCreatedFromTheirNewForms()
+        Dim Code = "B" & Now.Ticks.ToString.Substring(10)
+        Using f As New CreateEditBrandsForm(ctx, Util.ActionForm.CREATE)
+            f.Show() : Pump(500)
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(300)
+            Ctl(Of TextBox)(f, "TxtCode").Text = Code
+            Ctl(Of TextBox)(f, "TxtName").Text = "Marca " & Code
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Dim Service As IService = New Service
+        Assert.Equal(1, Service.TmtBrandGetListCount(1, Code, Nothing, Nothing))
+        Using f As New CreateEditTmtItemCategoriesForm(ctx, Util.ActionForm.CREATE)
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtCode").Text = Code
+            Ctl(Of TextBox)(f, "TxtName").Text = "Categoría " & Code
+            Ctl(Of CheckBox)(f, "ChkLot").Checked = True
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal("Y", Service.TmtItemCategoriesGetList(0, 1, 1, Code, Nothing, Nothing, Nothing, 0, 0, Nothing).Single.ITC_ITEM_LOT)
+        Assert.Equal("Debe ingresar código.", Messages.First)
+    End Sub
 End Class
