@@ -36,6 +36,7 @@ Public Class QueryTlyRackPositionsForm_Mod
         For Each Column As String In {"RCP_HEIGHT_SIZE", "RCP_WIDTH_SIZE", "RCP_DEPTH_SIZE"}
             AddColumn(Column, Nothing, GetType(Decimal), False)
         Next
+        AddColumn("RCP_STATE", Nothing, GetType(String), False)
         AddColumn("RCP_MULTIREFERENCE", Nothing, GetType(String), False)
         AddColumn("RCP_PIA", Nothing, GetType(String), False)
     End Sub

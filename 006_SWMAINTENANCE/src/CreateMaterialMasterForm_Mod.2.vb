@@ -92,7 +92,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
             Me.CmbState.SelectedValue = 0
             Me.CmbClasification.SelectedValue = 0
             Me.CmbManageUnity.SelectedValue = 0
-            Me.CmbPackageUnity.SelectedValue = o
+            Me.CmbPackageUnity.SelectedValue = 0
             Me.CmbInUnity.SelectedValue = 0
             Me.CmbOutUnity.SelectedValue = 0
             Me.TxtPickingMin.Text = String.Empty

@@ -63,7 +63,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlUnidadMedida_CCLAgregarClick(sender As Object, e As EventArgs)
+    Private Sub CCLDatagridControlUnidadMedida_CCLAgregarClick(sender As Object, e As EventArgs) Handles CCLDatagridControlUnidadMedida.CCLAgregarClick
         Try
             ' Set when a unit row is added. Saving or deleting a row sets it back to False.
             changeTab = True
@@ -71,7 +71,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlUnidadMedida_CCLCeldaModificada(Row As DataRow, sender As Object, e As DataGridViewCellEventArgs, RowState As DataRowState, NombreColumna As String, TipoAccesoDatos As TorreVo.CCLDatagridControl.TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String)
+    Private Sub CCLDatagridControlUnidadMedida_CCLCeldaModificada(Row As DataRow, sender As Object, e As DataGridViewCellEventArgs, RowState As DataRowState, NombreColumna As String, TipoAccesoDatos As TorreVo.CCLDatagridControl.TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String) Handles CCLDatagridControlUnidadMedida.CCLCeldaModificada
         Try
             ModificarUnidadMedida(Row)
         Catch ex As Exception
@@ -79,7 +79,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlUnidadMedida_CCLConsultarDatos(dtgControl As CCLDatagridControl)
+    Private Sub CCLDatagridControlUnidadMedida_CCLConsultarDatos(dtgControl As CCLDatagridControl) Handles CCLDatagridControlUnidadMedida.CCLConsultarDatos
         Try
             LoadMeasureUnit(_Row("MAI_ID"))
         Catch ex As Exception
@@ -87,7 +87,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlUnidadMedida_CCLEliminarFila(Row As DataRow, CurrentCell As DataGridViewCell)
+    Private Sub CCLDatagridControlUnidadMedida_CCLEliminarFila(Row As DataRow, CurrentCell As DataGridViewCell) Handles CCLDatagridControlUnidadMedida.CCLEliminarFila
         Try
             Dim mensaje As Boolean
             mensaje = MessageBox.Show(Util.GetResxMessage("TmtQueryMaterialMasterDeleteUomsConfirm"), _
@@ -122,7 +122,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlUnidadMedida_CCLFilaModificada(Row As Object, sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub CCLDatagridControlUnidadMedida_CCLFilaModificada(Row As Object, sender As Object, e As DataGridViewCellEventArgs) Handles CCLDatagridControlUnidadMedida.CCLFilaModificada
         Try
             ModificarUnidadMedida(Row)
         Catch ex As Exception
@@ -172,7 +172,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlUnidadMedida_CCLGuardarFilaNueva(Row As DataRow, CurrentCell As DataGridViewCell, TipoAcceso As TorreVo.CCLDatagridControl.TipoDeAccesoADatos)
+    Private Sub CCLDatagridControlUnidadMedida_CCLGuardarFilaNueva(Row As DataRow, CurrentCell As DataGridViewCell, TipoAcceso As TorreVo.CCLDatagridControl.TipoDeAccesoADatos) Handles CCLDatagridControlUnidadMedida.CCLGuardarFilaNueva
         Try
             Try
                 newUoms = New VMT_ITEM_UOMS_VO1
@@ -274,7 +274,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlAuditoria_CCLConsultarDatos(dtgControl As CCLDatagridControl)
+    Private Sub CCLDatagridControlAuditoria_CCLConsultarDatos(dtgControl As CCLDatagridControl) Handles CCLDatagridControlAuditoria.CCLConsultarDatos
         Try
             LoadAuditory(_Row("MAI_ID"))
         Catch ex As Exception
@@ -288,7 +288,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
     ''' Runs after the background load has filled the table. Internal id and price columns are
     ''' hidden, and the remaining columns get display headers and widths.
     ''' </summary>
-    Private Sub CCLDatagridControlInventario_CCLBackgroundWorkerDataTableRunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
+    Private Sub CCLDatagridControlInventario_CCLBackgroundWorkerDataTableRunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles CCLDatagridControlInventario.CCLBackgroundWorkerRunWorkerCompleted
         Try
             CCLDatagridControlInventario.ModificarColumna("LPN_ID",
                              False,
@@ -386,7 +386,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlInventario_CCLConsultarDatos(dtgControl As CCLDatagridControl)
+    Private Sub CCLDatagridControlInventario_CCLConsultarDatos(dtgControl As CCLDatagridControl) Handles CCLDatagridControlInventario.CCLConsultarDatos
         Try
             LoadInventory(_Row("MAI_ID"))
         Catch ex As Exception
@@ -394,7 +394,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlMovimiento_CCLConsultarDatos(dtgControl As CCLDatagridControl)
+    Private Sub CCLDatagridControlMovimiento_CCLConsultarDatos(dtgControl As CCLDatagridControl) Handles CCLDatagridControlMovimiento.CCLConsultarDatos
         Try
             LoadMovements(_Row("MAI_ID"))
         Catch ex As Exception
@@ -406,7 +406,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
 
 #Region "Conteos Cíclicos"
 
-    Private Sub CCLDatagridControlConteosCiclicos_CCLConsultarDatos(ByVal dtgControl As TorreVo.CCLDatagridControl)
+    Private Sub CCLDatagridControlConteosCiclicos_CCLConsultarDatos(ByVal dtgControl As TorreVo.CCLDatagridControl) Handles CCLDatagridControlConfiguracionInventario.CCLConsultarDatos
         Try
             LoadConfiguracionInventario(_Row("MAI_ID"))
         Catch ex As Exception
@@ -414,7 +414,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlConfiguracionInventario_CCLEliminarFila(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell)
+    Private Sub CCLDatagridControlConfiguracionInventario_CCLEliminarFila(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell) Handles CCLDatagridControlConfiguracionInventario.CCLEliminarFila
         Try
             ' Button2 makes the second button the default, so pressing Enter does not confirm the
             ' delete.

@@ -11,7 +11,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
 
 #Region "Pestaña Gestión de Inventario "
 
-    Private Sub CCLDatagridControlConfiguracionInventario_CCLGuardarFilaNueva(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell, ByVal TipoAcceso As TorreVo.CCLDatagridControl.TipoDeAccesoADatos)
+    Private Sub CCLDatagridControlConfiguracionInventario_CCLGuardarFilaNueva(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell, ByVal TipoAcceso As TorreVo.CCLDatagridControl.TipoDeAccesoADatos) Handles CCLDatagridControlConfiguracionInventario.CCLGuardarFilaNueva
         Try
             ' The returned id is stored on the row, so later cell edits update this record instead
             ' of creating another.
@@ -26,7 +26,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlConfiguracionInventario_CCLCeldaModificada(ByVal Row As System.Data.DataRow, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal RowState As System.Data.DataRowState, ByVal NombreColumna As String, ByVal TipoAccesoDatos As TorreVo.CCLDatagridControl.TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String)
+    Private Sub CCLDatagridControlConfiguracionInventario_CCLCeldaModificada(ByVal Row As System.Data.DataRow, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal RowState As System.Data.DataRowState, ByVal NombreColumna As String, ByVal TipoAccesoDatos As TorreVo.CCLDatagridControl.TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String) Handles CCLDatagridControlConfiguracionInventario.CCLCeldaModificada
         Try
             ' Every edited cell resends all fields of the row, not only the changed one.
             service.UpdateCycleCounting(Row("ICC_ID"), ctx.UserName, _Row("MAI_ID"), Row("ICC_FRECUENCY"), Row("ICC_INTERVAL"), Row("ICC_START_DATE"), Row("ICC_END_DATE"), Row("ICC_USERTASK"), Row("ICC_ALERT"))
@@ -35,7 +35,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlConfiguracionInventario_CCLValidarCelda(ByVal Row As Object, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub CCLDatagridControlConfiguracionInventario_CCLValidarCelda(ByVal Row As Object, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles CCLDatagridControlConfiguracionInventario.CCLValidarCelda
         Try
             If Not CCLDatagridControlConfiguracionInventario.CCLDataGridView.AgregandoFilaNueva Then
                 If CCLDatagridControlConfiguracionInventario.CCLDataGridView.Columns(e.ColumnIndex).Name = "ICC_START_DATE" Or CCLDatagridControlConfiguracionInventario.CCLDataGridView.Columns(e.ColumnIndex).Name = "ICC_END_DATE" Then
@@ -57,7 +57,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
 
 #Region "Pestaña Máximos Minimos"
 
-    Private Sub CCLDatagridControlMaximosMinimos_CCLAgregarClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CCLDatagridControlMaximosMinimos_CCLAgregarClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CCLDatagridControlMaximosMinimos.CCLAgregarClick
         Try
             ' Marks an add in progress; save and delete clear it. Any exception here is ignored.
             changeTab = True
@@ -67,7 +67,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlMaximosMinimos_CCLConsultarDatos(ByVal dtgControl As TorreVo.CCLDatagridControl)
+    Private Sub CCLDatagridControlMaximosMinimos_CCLConsultarDatos(ByVal dtgControl As TorreVo.CCLDatagridControl) Handles CCLDatagridControlMaximosMinimos.CCLConsultarDatos
         Try
             LoadReplenishLocations(_Row("MAI_ID"))
         Catch ex As Exception
@@ -75,7 +75,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlMaximosMinimos_CCLEliminarFila(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell)
+    Private Sub CCLDatagridControlMaximosMinimos_CCLEliminarFila(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell) Handles CCLDatagridControlMaximosMinimos.CCLEliminarFila
         Try
             Dim result As Boolean = CCLUtilidades.Confirmacion("Esta seguro que desea eliminar el registro seleccionado", MessageBoxDefaultButton.Button2)
             If result Then
@@ -97,7 +97,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
         End Try
     End Sub
 
-    Private Sub CCLDatagridControlMaximosMinimos_CCLGuardarFilaNueva(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell, ByVal TipoAcceso As TorreVo.CCLDatagridControl.TipoDeAccesoADatos)
+    Private Sub CCLDatagridControlMaximosMinimos_CCLGuardarFilaNueva(ByVal Row As System.Data.DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell, ByVal TipoAcceso As TorreVo.CCLDatagridControl.TipoDeAccesoADatos) Handles CCLDatagridControlMaximosMinimos.CCLGuardarFilaNueva
         Try
             Row("RPL_ID") = service.TmtMaterialMasterCreateReplenishLocations(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Row("RCP_CODE"), _Row("MAI_ID"), Row("RPL_STOCK_MIN"), Row("RPL_STOCK_MAX"), ctx.UserName)
         Catch ex As Exception
@@ -113,7 +113,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
 
     End Sub
 
-    Private Sub CCLDatagridControlMaximosMinimos_CCLCeldaModificada(ByVal Row As System.Data.DataRow, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal RowState As System.Data.DataRowState, ByVal NombreColumna As String, ByVal TipoAccesoDatos As TorreVo.CCLDatagridControl.TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String)
+    Private Sub CCLDatagridControlMaximosMinimos_CCLCeldaModificada(ByVal Row As System.Data.DataRow, ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs, ByVal RowState As System.Data.DataRowState, ByVal NombreColumna As String, ByVal TipoAccesoDatos As TorreVo.CCLDatagridControl.TipoDeAccesoADatos, ByRef CeldaConError As Boolean, ByRef MensajeError As String) Handles CCLDatagridControlMaximosMinimos.CCLCeldaModificada
         Try
             ModificarMaximosMinimos(Row)
         Catch ex As Exception
@@ -177,7 +177,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
     End Sub
 #End Region
 
-    Private Sub CmbCategory_Click(sender As Object, e As System.EventArgs)
+    Private Sub CmbCategory_Click(sender As Object, e As System.EventArgs) Handles CmbCategory.Click
         Try
             Dim category As List(Of VMT_ITEM_CATEGORIES_VO1) = service.TmtGetListItemCategories(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID)
 

@@ -44,7 +44,7 @@ Public Class CreatedEditBookingOrderPkForm
             dgvc.Visible = False
         Next
         Using LangRes As New Resources.ResXResourceSet(My.Resources.langFile)
-            Call ApplyCustomStyleDColumn(DataGridView1, "MAI_SKU", LangRes.GetString("TmtItemsSkuLbl"))
+            Call ApplyCustomStyleDColumn(DataGridView1, "MAI_SKU", LangRes.GetString("TmtItemsSkuLbl"), 100, 0)
             Call ApplyCustomStyleDColumn(DataGridView1, "MAI_DESCRIPTION", LangRes.GetString("TmtItemsDescriptionLbl"), 280, 2)
             Call ApplyCustomStyleDColumn(DataGridView1, "OOL_QTY", LangRes.GetString("TobOutboundOrderLinesQtyLbl"), 110, 3)
             Call ApplyCustomStyleDColumn(DataGridView1, "LBK_QTY", LangRes.GetString("TobOutboundOrderLinesBookingQtyLbl"), 110, 4)

@@ -269,7 +269,7 @@ Public Class MainForm
   End Sub
 
   Private Sub PickingSaldosToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PickingSaldosToolStripMenuItem.Click
-    Dim frm As New PickingTaskReaderForm(ctx)
+    Dim frm As New PickingTaskReaderForm_Original_OnLine(ctx)
     frm.MdiParent = Me
     frm.Show()
   End Sub
@@ -293,7 +293,7 @@ Public Class MainForm
   End Sub
 
   Private Sub PickingEnCiegoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PickingEnCiegoToolStripMenuItem.Click
-    Dim frm As New PickingTaskReaderValidatingForm_Blind(ctx)
+    Dim frm As New PickingTaskReaderValidatingForm(ctx)
     frm.MdiParent = Me
     frm.Show()
   End Sub

@@ -11,6 +11,12 @@ keys = set()
 for f in glob.glob(os.path.join(SRC, '**', '*.vb'), recursive=True):
     keys |= set(re.findall(r'(?:GetString|GetResxMessage)\("([A-Za-z0-9_]+)"\)', open(f, encoding='utf-8-sig', errors='replace').read()))
 keys |= {'TmtItemSpecsTextValue', 'TmtItemSpecsListValue'}
+# Column texts CreateEditBookingOrderLineForm.ShowColumns names through a table.
+# Texts the process query and search name through tables.
+keys |= {'QueryTobProcessOrdersBookingTls', 'QueryTobProcessOrdersCartonizeTls', 'QueryTobProcessOrdersLinesTls', 'QueryTobProcessOrdersManageTasksTls',
+         'QueryTobProcessOrdersProgressLbl', 'QueryTobProcessOrdersStageLbl', 'QueryTobProcessOrdersTasksTls', 'QueryTobProcessOrdersRefreshTls', 'TobOutboundOrdersOrderLbl', 'TobProcessOrdersTypeLbl'}
+keys |= {'QueryTobPackingSlipIdLbl', 'QueryTobPackingSlipPurchaseOrderLbl', 'QueryTobPackingSlipDateLbl', 'QueryTobPackingSlipReceiverLbl', 'AudCreatedByLbl', 'AudCreatedOnLbl', 'OrderPickingDescriptionLbl', 'TobProcessOrdersStateLbl', 'TobProcessOrdersIdLbl', 'TobProcessOrdersQuantityLbl', 'TobProcessOrdersManageTaskOrdersLbl'}
+keys |= {'CreateEditBookingOrderLineLocationLbl', 'CreateEditBookingOrderLineExpiryLbl', 'CreateEditBookingOrderLineAvailableLbl', 'CreateEditBookingOrderLineCreatedByLbl'}
 keys = sorted(keys)
 have = {}
 for f in glob.glob(os.path.join(ROOT, '0*', 'src', 'Resources', '*.resx')):
@@ -19,6 +25,16 @@ for f in glob.glob(os.path.join(ROOT, '0*', 'src', 'Resources', '*.resx')):
         v = d.find('value')
         if v is not None and v.text: have.setdefault(d.get('name'), v.text)
 H={
+'QueryTobPackingSlipFrmLbl':'Albaranes de salida','QueryTobPackingSlipIdLbl':'Albarán','QueryTobPackingSlipPurchaseOrderLbl':'Orden de compra',
+'QueryTobPackingSlipDateLbl':'Fecha','QueryTobPackingSlipReceiverLbl':'Recibe','QueryTobPackingSlipPrintManyTls':'Imprimir seleccionados',
+'QueryTobProcessOrdersFrmLbl':'Preparación de pedidos','QueryTobProcessOrdersBookingTls':'Reservas','QueryTobProcessOrdersTasksTls':'Tareas de picking',
+'QueryTobProcessOrdersManageTasksTls':'Asignar tareas','QueryTobProcessOrdersLinesTls':'Líneas','QueryTobProcessOrdersCartonizeTls':'Cartonización',
+'QueryTobProcessOrdersProgressLbl':'Avance','QueryTobProcessOrdersRefreshTls':'Actualizar','QueryTobProcessOrdersStageLbl':'Ubicación de alistamiento',
+'TobOutboundOrdersOrderLbl':'Pedido','TobProcessOrdersTypeLbl':'Tipo de proceso','QueryTobProcessOrdersMsgBoxConfirmDeleteAlert':'¿Desea eliminar el proceso seleccionado?',
+'CreateEditBookingOrderLineFrmLbl':'Reserva de la línea','CreateEditBookingOrderLineTitleLbl':'Reservar existencias para la línea',
+'CreateEditBookingOrderLineCriteriaLbl':'Buscar por','CreateEditBookingOrderLineBookBtn':'Reservar','CreateEditBookingOrderLineReleaseBtn':'Liberar',
+'CreateEditBookingOrderLineQtyAlert':'La cantidad debe ser mayor que cero y no superar {0}.','CreateEditBookingOrderLineExpiryLbl':'Vencimiento',
+'CreateEditBookingOrderLineAvailableLbl':'Disponible','CreateEditBookingOrderLineCreatedByLbl':'Reservado por','CreateEditBookingOrderLineLocationLbl':'Ubicación',
 'AppSearchBtn':'Buscar','AppNewTls':'Nuevo','AppOpenTls':'Abrir','AppViewTls':'Ver','AppDeleteTls':'Eliminar','AppPrintTls':'Imprimir','AppAddTls':'Agregar',
 'AppSaveBtn':'Guardar','AppCloseBtn':'Cerrar','AppSelectBtn':'Seleccionar','AppRowCountLbl':'Registros: ','AppMsgBoxMessageTitle':'Mensaje',
 'AppMsgBoxAlertTitle':'Alerta','AppMsgBoxConfirmTitle':'Confirmar','AppError':'Error','AppMessage':'Mensaje','AppMessageConfirm':'Confirmar','AppSaveAndCloseBtn':'Guardar y cerrar','AppCancelBtn':'Cancelar',

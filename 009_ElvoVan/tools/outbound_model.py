@@ -8,7 +8,10 @@ import re, glob, os, html
 SRC = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 ROOT = os.path.join(SRC, '..', '..')
 # Views whose rows repeat the first id: their keys (EF keeps one object per key).
-KEYS = {'VOB_WAYBILLS_VO4': ['WAY_ID', 'MAI_SKU'], 'VOB_WAYBILLS_VO3': ['WAY_ID', 'LINE']}
+KEYS = {'VOB_PROCESS_OUTORDERLINES_VO2': ['PRO_ID', 'MAI_ID'], 'VOB_WAYBILLS_VO4': ['WAY_ID', 'MAI_SKU'], 'VOB_WAYBILLS_VO3': ['WAY_ID', 'LINE']}
+# Columns another part named differently in a table both read: entity property -> column.
+COLUMNS = {'TOB_OUTBOUND_ORDERLINES': {'OOL_OUTORDER_ID': 'OOL_ORDER_ID', 'OOL_QTY_BOOKED': 'OOL_QTY_BOOKING'}}
+def col(t, n): return COLUMNS.get(t, {}).get(n, n)
 # Output parameters are text: the callers pass ObjectParameter(name, "") and read Value as a string.
 OUT_TYPES = {}
 proj = open(os.path.join(SRC, 'ElvoVan.vbproj')).read()
@@ -28,7 +31,7 @@ for f in vbfiles():
     s = open(f, encoding='utf-8-sig', errors='replace').read()
     for m in re.finditer(r'^\s*(?:Partial\s+)?(?:Public\s+)?(?:Partial\s+)?Class\s+(\w+)\s*$(.*?)^\s*End Class', s, re.M | re.S):
         props = classes.setdefault(m.group(1), [])
-        for p in re.finditer(r'^\s*Public Property (\w+)(?:\(\))? As (Nullable\(Of (\w+)\)|(\w+)\?|(\w+(?:\(\))?))\s*$', m.group(2), re.M):
+        for p in re.finditer(r'^\s*(?:Public )?Property (\w+)(?:\(\))? As (Nullable\(Of (\w+)\)|(\w+)\?|(\w+(?:\(\))?))\s*$', m.group(2), re.M):
             t = p.group(3) or p.group(4) or p.group(5)
             if t in VB: props.append((p.group(1), VB[t], bool(p.group(3) or p.group(4)) or VB[t] in ('String', 'Binary')))
 for f in glob.glob(os.path.join(ROOT, '011_FensaLia', 'src', '*.cs')):
@@ -49,7 +52,7 @@ for n, t in sets:
         f = os.path.join(DB, d, t + '.sql')
         if os.path.exists(f):
             sql = open(f).read().upper()
-            classes[t] = [p for p in classes[t] if re.search(r'\b' + p[0] + r'\b', sql)]
+            classes[t] = [p for p in classes[t] if re.search(r'\b' + col(t, p[0]) + r'\b', sql)]
 sets = [(n, t) for n, t in sets if classes[t]]
 def key(t, props):
     if t in KEYS: return KEYS[t]
@@ -74,9 +77,11 @@ for i in range(3, 10):
             ps[a.group(1)] = a.group(3) or a.group(4)
         params = []
         for o in order:
-            if o.endswith('Parameter') and o[:-9] in ps:
+            a = o[:-9]
+            if o.endswith('Parameter') and a not in ps and a.startswith('p') and 'p_' + a[1:] in ps: a = 'p_' + a[1:]  # pX for p_X
+            if o.endswith('Parameter') and a in ps:
                 pn = re.search(r'New ObjectParameter\("(\w+)"', body[body.find(o + ' As ObjectParameter'):]).group(1)
-                params.append((pn, 'In', VB[ps[o[:-9]]]))
+                params.append((pn, 'In', VB[ps[a]]))
             elif o in ps:
                 params.append((o, 'Out', OUT_TYPES.get(o.upper(), 'String')))
         pkg, proc = (name.split('_SP_', 1)[0], 'SP_' + name.split('_SP_', 1)[1]) if '_SP_' in name else ('PK_OUTBOUND', name[len('PK_OUTBOUND_'):])
@@ -104,7 +109,7 @@ for n, t in sets:
     kind = 'Views' if t[0] == 'V' or t.endswith('_VL') or t.startswith('RPT') else 'Tables'
     s_.append('    <EntitySet Name="%s" EntityType="Self.%s" Schema="dalvodex" Table="%s" store:Type="%s" />' % (t, t, t, kind))
     m_.append('    <EntitySetMapping Name="%s"><EntityTypeMapping TypeName="ContextOutboundModel.%s"><MappingFragment StoreEntitySet="%s">' % (n, t, t))
-    m_ += ['      <ScalarProperty Name="%s" ColumnName="%s" />' % (p[0], p[0]) for p in classes[t]]
+    m_ += ['      <ScalarProperty Name="%s" ColumnName="%s" />' % (p[0], col(t, p[0])) for p in classes[t]]
     m_.append('    </MappingFragment></EntityTypeMapping></EntitySetMapping>')
 for name, store, params in funcs:
     c.append('    <FunctionImport Name="%s">' % name)
@@ -114,10 +119,10 @@ for name, store, params in funcs:
 c.append('  </EntityContainer>'); s_.append('  </EntityContainer>')
 for n, t in sets:
     props = classes[t]; k = key(t, props)
-    for body, fn in ((c, prop_csdl), (s_, prop_ssdl)):
+    for body, fn, nm in ((c, prop_csdl, lambda n: n), (s_, prop_ssdl, lambda n: col(t, n))):
         body.append('  <EntityType Name="%s">' % t)
-        body.append('    <Key>' + ''.join('<PropertyRef Name="%s" />' % x for x in k) + '</Key>')
-        body += ['    ' + fn(p[0], p[1], p[2] and p[0] not in k) for p in props]
+        body.append('    <Key>' + ''.join('<PropertyRef Name="%s" />' % nm(x) for x in k) + '</Key>')
+        body += ['    ' + fn(nm(p[0]), p[1], p[2] and p[0] not in k) for p in props]
         body.append('  </EntityType>')
 for name, store, params in funcs:
     s_.append('  <Function Name="%s" Aggregate="false" BuiltIn="false" NiladicFunction="false" IsComposable="false" ParameterTypeSemantics="AllowImplicitConversion" StoreFunctionName="%s" Schema="dalvodex">' % (name, store))

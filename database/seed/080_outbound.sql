@@ -47,3 +47,6 @@ VALUES ('OutboundOrdersPrintLabels', 'DESPACHO: IMPRIMIR ETIQUETAS DE PEDIDOS', 
 INSERT INTO TSC_GROUP_RESOURCES (GRR_GROUP_ID, GRR_RESOURCE_ID, GRR_CREATED_BY, GRR_DELETED)
 SELECT 1, RSC_ID, 'admin', 'N' FROM TSC_RESOURCES WHERE RSC_NAME IN ('OutboundOrdersPrintLabels', 'InboundProcessOrdersLbl',
        'OutboundOrdersPrintInvoiceVtuLabels', 'OutboundOrdersCancel', 'ReleaseOrderBookinng', 'OutboundOrdersPos');
+-- The states of a picking process.
+INSERT INTO TOB_PROCESSORDER_STATES (POS_CODE, POS_DESCRIPTION)
+VALUES ('PE', 'PENDIENTE'), ('BK', 'RESERVADO'), ('PS', 'EN PROCESO'), ('PK', 'EN PICKING'), ('CP', 'COMPLETADO'), ('CA', 'CANCELADO');

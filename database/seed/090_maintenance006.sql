@@ -43,3 +43,10 @@ INSERT INTO TOB_OUTBOUNDTASK_TYPES (OTT_ID, OTT_NAME) VALUES (1, 'Despacho por p
 -- A process order type of owner 1 in depot 1, which the owner-depot parameters offer.
 INSERT INTO TOB_PROCESS_ORDER_TYPES (POT_OWNER_ID, POT_DEPOT_ID, POT_CODE, POT_NAME, POT_DESCRIPTION, POT_SPLIT, POT_PACKING, POT_STAGE_ALLOCATION, POT_CREATED_BY)
 VALUES (1, 1, 'STD', 'Estándar', 'Orden de proceso estándar', 'N', 'Y', 'N', 'admin');
+
+-- The frequencies that an item's cycle counts repeat at.
+INSERT INTO TMT_SCHDLR_FREQUENCIES (SCFQ_CODE, SCFQ_NAME, SCFQ_DESCRIPTION) VALUES
+ ('D', 'Diario', 'Cada día'), ('W', 'Semanal', 'Cada semana'), ('M', 'Mensual', 'Cada mes');
+
+-- A quality state of owner 1 in depot 1, which the item master offers as an item's initial state.
+INSERT INTO TMT_QA_STATES (QST_OWNER_ID, QST_DEPOT_ID, QST_QA_TYPE_CODE, QST_CODE, QST_NAME, QST_CREATED_BY) VALUES (1, 1, 'DISP', 'LIB', 'LIBERADO', 'admin');

@@ -115,6 +115,41 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
+    ''' <summary>The rack position query's Editar opens the mass edit with the values the chosen
+    ''' position holds (seed position 1: rack type 1, owner 1, one LPN allowed, height 150), and its
+    ''' Guardar saves the changed allowed LPNs through PK_MAINTENANCE.</summary>
+    <Fact>
+    Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesIt()
+        Dim Shown As String = Nothing
+        Using f As New QueryTlyRackPositionsForm_Mod(ctx)
+            Dim Member = Function(Name As String) f.GetType.BaseType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+            f.Show() : Pump(1000)
+            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "PA-01-10-1"
+            CType(Member("BtnSearch"), Button).PerformClick() : Pump(1500)
+            Dim Grid = CType(Member("CCLDatagridControl1"), TorreVo.CCLDatagridControl)
+            Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+            View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Dim Opened As New Timer With {.Interval = 100}
+            AddHandler Opened.Tick, Sub()
+                                        Dim Edit = Application.OpenForms.OfType(Of EditTlyRackPositionsForm).FirstOrDefault
+                                        If Edit Is Nothing Then Exit Sub
+                                        Opened.Stop() : WaitFor(Function() Ctl(Of CheckBox)(Edit, "ChkOwner").Checked) : Pump(300)
+                                        Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text
+                                        Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text = "2"
+                                        Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500)
+                                    End Sub
+            Opened.Start()
+            Grid.CCLBotonEditar.PerformClick() : Pump(500)
+            Opened.Dispose()
+        End Using
+        Assert.Equal("1|PROPIETARIO A|1|150.0000", Shown)
+        Assert.Equal(Util.GetResxMessage("TlyRackPositionsEditedAlert"), Messages.Last)
+        Using c As New ContextMaintenance
+            Assert.Equal(2L, c.TLY_RACK_POSITIONS.Find(1L).RCP_ALLOWED_LPNS)
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1 WHERE RCP_ID = 1")
+        End Using
+    End Sub
+
     ''' <summary>The import's last step (the Excel reading before it needs OleDb, which Mono lacks)
     ''' saves the allowed rows of the checked table and skips the others.</summary>
     <Fact>
@@ -151,6 +186,117 @@ Public Class MaintenanceFormTests
             Call New TscUserDao(c).Delete(Users.OrderByDescending(Function(u) u.USR_ID).First, "tester")
             c.SaveChanges()
         End Using
+    End Sub
+
+    ''' <summary>SecurityFormAdvanced's groups tab: Nuevo adds a group under a free name, leaving the
+    ''' name box saves the typed name, Eliminar marks the group deleted.</summary>
+    <Fact>
+    Public Sub SecurityFormAdvancedCreatesRenamesAndDeletesAGroup()
+        Dim Name = "GRUPO " & Now.Ticks Mod 1000000
+        Using f As New SecurityFormAdvanced(ctx)
+            f.Show() : Pump(1500)
+            Dim Click = Sub(Button As String) CType(f.GetType.GetField("_" & Button, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick()
+            Ctl(Of TabControl)(f, "TabMain").SelectedIndex = 1 : Pump(500)
+            Click("TlsGroupsNew") : Pump(300)
+            Dim Txt = CType(f.GetType.GetField("_TxtGroupsName", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox)
+            Txt.Text = Name
+            Txt.GetType.GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Txt, {EventArgs.Empty}) : Pump(300)
+            Using c As New ContextMaintenance
+                Assert.Equal("N", c.TSC_GROUPS.Single(Function(g) g.GRP_NAME = Name).GRP_DELETED)
+            End Using
+            Click("TlsGroupsDelete") : Pump(300)
+        End Using
+        Using c As New ContextMaintenance
+            Assert.Equal("Y", c.TSC_GROUPS.Single(Function(g) g.GRP_NAME = Name).GRP_DELETED)
+        End Using
+        Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>Answers the open pick list with the rows that show one of the names in a visible column (ticked where the
+    ''' list takes several), while the returned handler stays added to Answer.</summary>
+    Private Function PickRows(ParamArray Names As String()) As EventHandler
+        Dim Pick As EventHandler = Sub()
+                                       Dim p = Application.OpenForms.OfType(Of PickListForm).FirstOrDefault(Function(x) x.Visible)
+                                       If p Is Nothing Then Exit Sub
+                                       Dim g = p.Controls.OfType(Of DataGridView).First
+                                       For Each r In g.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells.Cast(Of DataGridViewCell).Any(Function(c) c.Visible AndAlso Names.Contains(CStr(If(TypeOf c.Value Is String, c.Value, "")))))
+                                           If g.Columns.Contains("Chk") Then r.Cells("Chk").Value = True Else g.CurrentCell = r.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                                       Next
+                                       GetType(PickListForm).GetMethod("Accept", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(p, Nothing)
+                                   End Sub
+        AddHandler Answer.Tick, Pick
+        Return Pick
+    End Function
+
+    ''' <summary>The printer users dialog: the printer and the user come from their pick lists, the user
+    ''' is made the printer's default and Guardar saves the link.</summary>
+    <Fact>
+    Public Sub PrinterUsersDialogLinksAUserAsTheDefault()
+        Dim Service As IServiceMaintenance = New ServiceMaintenance
+        Dim Printer = Service.TmtPrintersCreate(New PrivaTo.TMT_PRINTERS With {.PRT_NAME = "IMPRESORA " & Now.Ticks Mod 1000000, .PRT_DESCRIPTION = "PRUEBA", .PRT_PORT = "LPT9", .PRT_PLANT_ID = 1}, "tester")
+        Dim Pick = PickRows(Printer.PRT_NAME, "admin")
+        Using f As New CreateEditTmtPrinterUsersForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : Pump(1000)
+            Ctl(Of Button)(f, "BtnPrinters").PerformClick() : Pump(300)
+            Ctl(Of Button)(f, "BtnLink").PerformClick() : Pump(300)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Grid.Rows(0).Cells("PRM_DEFAULT").Value = "Y"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Pick
+        Using c As New ContextMaintenance
+            Dim Link = c.TMT_PRINTER_USERS.Single(Function(o) o.PRM_PRINTER_ID = Printer.PRT_ID)
+            Assert.Equal({"admin", "Y", "N"}, {c.TSC_USERS.Find(Link.PRM_USER_ID).USR_NAME, Link.PRM_DEFAULT, Link.PRM_DELETED})
+        End Using
+        Assert.Equal(Util.GetResxMessage("TmtPrinterUsersCreatedAlert"), Messages.Last)
+        MaintenanceRulesTests.SoftDelete("TMT_PRINTER_USERS", "PRM", "PRM_PRINTER_ID = " & Printer.PRT_ID)
+        MaintenanceRulesTests.SoftDelete("TMT_PRINTERS", "PRT", "PRT_ID = " & Printer.PRT_ID)
+    End Sub
+
+    ''' <summary>The task types per user dialog: the user and the task type come from their pick lists,
+    ''' the weight typed in the grid is saved with the weighting that PK_MAINTENANCE recomputes.</summary>
+    <Fact>
+    Public Sub TaskTypesUsersDialogLinksATaskTypeWithItsWeight()
+        Dim Pick = PickRows("operador", "SEPARACION")
+        Using f As New CreateEditTmtTaskTypesUsersForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : Pump(1000)
+            Ctl(Of Button)(f, "BtnUser").PerformClick() : Pump(300)
+            Ctl(Of Button)(f, "BtnLink").PerformClick() : Pump(300)
+            Ctl(Of DataGridView)(f, "DataGridView1").Rows(0).Cells("TTU_WEIGHT").Value = 5D
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Pick
+        Using c As New ContextMaintenance
+            Dim Link = c.TMT_TASKTYPES_USERS.Single(Function(o) o.TTU_USER_ID = 2 AndAlso o.TTU_OWNER_ID = 1 AndAlso o.TTU_DEPOT_ID = 1 AndAlso o.TTU_DELETED = "N")
+            Assert.Equal({1D, 5D}, {CDec(Link.TTU_TASKTYPE_ID), CDec(Link.TTU_WEIGHT)})
+        End Using
+        Assert.Equal(Util.GetResxMessage("TmtTaskTypesUsersCreatedAlert"), Messages.Last)
+        MaintenanceRulesTests.SoftDelete("TMT_TASKTYPES_USERS", "TTU", "TTU_USER_ID = 2")
+    End Sub
+
+    ''' <summary>The store dialog: customer from its pick list, country, department and city from the
+    ''' cascading lists; Guardar creates the store, upper-casing its name.</summary>
+    <Fact>
+    Public Sub StoreDialogCreatesTheCustomersStoreInTheChosenCity()
+        Dim Code = "T" & Now.Ticks Mod 1000000
+        Dim Pick = PickRows("FERRETERIA CENTRAL")
+        Using f As New CreateEditTmtStoresForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbCountry").DataSource IsNot Nothing) : Pump(300)
+            Ctl(Of Button)(f, "BtnCustomers").PerformClick() : Pump(300)
+            Ctl(Of ComboBox)(f, "CmbCountry").SelectedValue = 1L : Pump(200)
+            Ctl(Of ComboBox)(f, "CmbDepartment").SelectedValue = 5L : Pump(200)
+            Ctl(Of ComboBox)(f, "CmbCity").SelectedValue = 101L
+            Ctl(Of TextBox)(f, "TxtName").Text = "tienda medellin"
+            Ctl(Of TextBox)(f, "TxtCode").Text = Code
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Pick
+        Using c As New ContextMaintenance
+            Dim Store = c.TMT_STORES.Single(Function(o) o.STR_CODE = Code)
+            Assert.Equal({"4", "101", "TIENDA MEDELLIN"}, {CStr(Store.STR_CUSTOMER_ID), CStr(Store.STR_CITY_ID), Store.STR_NAME})
+        End Using
+        Assert.Equal(Util.GetResxMessage("TmtStoresCreatedAlert"), Messages.Last)
+        MaintenanceRulesTests.SoftDelete("TMT_STORES", "STR", "STR_CODE = '" & Code & "'")
     End Sub
 
     <Fact>

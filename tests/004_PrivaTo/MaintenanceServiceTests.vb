@@ -72,6 +72,32 @@ Public Class MaintenanceRulesTests
         End Using
     End Sub
 
+    ''' <summary>Seed positions of depot 1: PA-01-10-1 and PB-01-10-1 (column 1) and PA-02-10-1
+    ''' (column 2), all of owner 1 with PIA "N".</summary>
+    <Fact>
+    Public Sub RackPositionFiltersSelectByColumnParityOwnerAndPia()
+        Dim Codes = Function(PairOdd As String, Owner As Long, Pia As String) Service.TlyRackPositionsByFilter(1, 0, 0, Nothing, PairOdd:=PairOdd, OwnerId:=Owner, Pia:=Pia).Select(Function(o) o.RCP_CODE).Where(Function(c) c Like "P?-0?-10-1").OrderBy(Function(c) c).ToArray
+        Assert.Equal({"PA-02-10-1"}, Codes("P", 1, "N"))
+        Assert.Equal({"PA-01-10-1", "PB-01-10-1"}, Codes("I", 0, Nothing))
+        Assert.Empty(Codes("T", 1, "Y"))
+        Assert.Empty(Codes(Nothing, Other, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub TrafficAreasAndCarriersFilterBySectionStateAndContact()
+        Dim Section = NewSection(1)
+        Dim Area = Service.TlyTrafficAreasCreate(New PrivaTo.TLY_TRAFFIC_AREAS With {.TRA_CODE = "TR", .TRA_DESCRIPTION = "TRANSITO", .TRA_DEPOT_ID = 1, .TRA_SECTION_ID = Section, .TRA_STATE = "A", .TRA_PICKING_ENABLED = "N"}, "tester")
+        Assert.Equal(Area.TRA_ID, Service.TlyTrafficAreasGetByFilter(1, Section, Nothing, "A").Single.TRA_ID)
+        Assert.Equal(0L, Service.TlyTrafficAreasGetByFilterCount(1, Section, Nothing, "I"))
+        Dim Contact = "CONTACTO " & Now.Ticks
+        Dim Carrier = Service.TmtCarriersCreate(New PrivaTo.TMT_CARRIERS With {.CRR_OWNER_ID = Other, .CRR_UID = "C" & Now.Ticks Mod 100000, .CRR_NAME = "TRANSPORTES PRUEBA", .CRR_CONTACT = Contact, .CRR_CITY_ID = 1, .CRR_STATE = "A"}, "tester")
+        Assert.Equal(Carrier.CRR_ID, Service.TmtCarriersGetByFilter(Other, 0, 0, Nothing, "prueba", Contact.ToLower, Nothing, "A").Single.CRR_ID)
+        Assert.Equal(0L, Service.TmtCarriersGetCountByFilter(Other, Nothing, "OTRO"))
+        SoftDelete("TLY_TRAFFIC_AREAS", "TRA", "TRA_ID = " & Area.TRA_ID)
+        SoftDelete("TMT_CARRIERS", "CRR", "CRR_ID = " & Carrier.CRR_ID)
+        SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
+    End Sub
+
     <Fact>
     Public Sub RackPositionsAreCreatedForTheEvenColumnsOnceAndRefuseAnOwnerChangeWithStock()
         Dim Lane = NewLane()

@@ -185,4 +185,17 @@ Public Class MaintenanceDataTests
         Assert.Contains("no existe", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtRulesClone(-1, 1, 1, "tester")).Message)
     End Sub
 
+    <Fact>
+    Public Sub ItemUnitAndReplenishLocationRefuseRepeatsAndUnknownPositions()
+        Dim ItemId = Service.TmtMaterialMasterGetList(1, 0, 0, Nothing, "SKU-1002", Nothing, 0, Nothing, Nothing, Nothing, Nothing).Single.MAI_ID
+        Dim Unit As New VMT_ITEM_UOMS_VO1 With {.ITU_ITEM_ID = ItemId, .ITU_UOM_ID = 2, .ITU_NUMERATOR_VALUE = 12, .ITU_DENOMINATOR_VALUE = 1, .ITU_EACH_VALUE = 12}
+        Unit.ITU_ID = Service.TmtMaterialMasterInsertUoms(Unit, "tester")
+        Assert.Contains("ya tiene", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtMaterialMasterInsertUoms(Unit, "tester")).Message)
+        Assert.True(Service.TmtGetListItemUoms(ItemId).Single(Function(u) u.ITU_ID = Unit.ITU_ID).ITU_EACH_VALUE = 12D)
+        Service.TmtMaterialMasterDeleteUoms(Unit.ITU_ID, "tester")
+        Assert.Contains("NO-EXISTE", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtMaterialMasterCreateReplenishLocations(1, 1, "NO-EXISTE", ItemId, 1, 5, "tester")).Message)
+        Dim Id = Service.TmtMaterialMasterCreateReplenishLocations(1, 1, "PA-02-10-1", ItemId, 1, 5, "tester")
+        Assert.Equal("PA-02-10-1", Service.TmtGetListReplenishLocations(ItemId).Single(Function(r) r.RPL_ID = Id).RCP_CODE)
+        Service.TmtMaterialMasterDeleteReplenishLocations(Id, "tester")
+    End Sub
 End Class

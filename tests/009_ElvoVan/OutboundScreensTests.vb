@@ -90,4 +90,18 @@ Public Class OutboundScreensTests
         Assert.Equal({"0", "701"}, svc.SpUnfilledOrders(1, 2, "701", "admin"))
     End Sub
 
+    <Fact>
+    Public Sub PackingSlipQueryListsTheDepotsSlipsAndFiltersByOrder()
+        Using f As New QueryTobPackingSlipForm_Mod(ctx)
+            f.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Dim Ids = Function() Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("TPS_ID").Value)).ToList()
+            Assert.Subset(New HashSet(Of Long)(Ids()), New HashSet(Of Long)({801L, 5001L}))
+            Ctl(Of TextBox)(f, "TxtDocument").Text = "PED-1001"
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Assert.Equal({5001L}, Ids().ToArray)
+            Assert.Empty(Messages)
+        End Using
+    End Sub
+
 End Class

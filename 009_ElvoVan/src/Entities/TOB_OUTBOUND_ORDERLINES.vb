@@ -15,7 +15,7 @@ Partial Public Class TOB_OUTBOUND_ORDERLINES
     Public Property OOL_QTY_PICKED As Nullable(Of Decimal)
     Public Property OOL_REFERENCE As String
     Public Property OOL_STATE As String
-    Public Property OOL_TAXES As String
+    Public Property OOL_TAXES As Nullable(Of Decimal)
     Public Property OOL_UOM_ID As Nullable(Of Long)
     Public Property OOL_VALUE As Nullable(Of Decimal)
     Public Property OOL_CREATED_BY As String

@@ -3,6 +3,8 @@ Partial Public Class VIN_LPNITEMS_VO1
     Public Property LPI_ID As Long
     Public Property LPI_LPN_ID As Long
     Public Property LPN_CODE As String
+    Public Property LPN_OWNER_ID As Nullable(Of Long)
+    Public Property LPN_DEPOT_ID As Nullable(Of Long)
     Public Property LPN_LOCATION As String
     Public Property LPI_ITEM_ID As Long
     Public Property MAI_SKU As String

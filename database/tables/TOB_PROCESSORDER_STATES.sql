@@ -1,0 +1,6 @@
+-- TOB_PROCESSORDER_STATES: the states of a picking process (TOB_PROCESS_ORDERS.PRO_STATE): code and description.
+CREATE TABLE TOB_PROCESSORDER_STATES (
+    POS_CODE varchar(5) NOT NULL,
+    POS_DESCRIPTION varchar(100),
+    PRIMARY KEY (POS_CODE)
+);

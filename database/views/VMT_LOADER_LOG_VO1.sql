@@ -1,0 +1,3 @@
+-- VMT_LOADER_LOG_VO1: view of MaintenanceContext (006) and ContextOutbound (009): the lines a load process left out, and why.
+CREATE OR REPLACE VIEW VMT_LOADER_LOG_VO1 AS
+SELECT ILDRG_ID, ILDRG_PROCESS_ID, ILDRG_LINE, ILDRG_ERROR_MESSAGE FROM TMT_ITEMS_LOADER_LOG;

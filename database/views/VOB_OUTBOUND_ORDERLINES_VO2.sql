@@ -1,0 +1,13 @@
+-- VOB_OUTBOUND_ORDERLINES_VO2: the lines of the outbound orders for booking (009 CreateEditBookingOrderForm):
+-- item, unit, ordered and booked quantity (TBK_QTY), and the stock of the item in its order's owner and
+-- depot still free to book (IBOUND_QTY: received LPN quantity less what is booked).
+CREATE OR REPLACE VIEW VOB_OUTBOUND_ORDERLINES_VO2 AS
+SELECT l.OOL_ID, l.OOL_ORDER_ID AS OOL_OUTORDER_ID, l.OOL_ITEM_ID, m.MAI_SKU, m.MAI_DESCRIPTION, u.UOM_DESCRIPTION, l.OOL_QTY,
+       COALESCE(l.OOL_QTY_BOOKING, 0) AS TBK_QTY,
+       (SELECT COALESCE(SUM(i.LPI_QTY - i.LPI_QTY_BOOKING), 0) FROM TIN_LPNITEMS i JOIN TIN_LPNS n ON n.LPN_ID = i.LPI_LPN_ID AND n.LPN_DELETED = 'N'
+         WHERE i.LPI_ITEM_ID = l.OOL_ITEM_ID AND i.LPI_DELETED = 'N' AND n.LPN_OWNER_ID = o.OBO_OWNER_ID AND n.LPN_DEPOT_ID = o.OBO_DEPOT_ID) AS IBOUND_QTY
+  FROM TOB_OUTBOUND_ORDERLINES l
+  JOIN TOB_OUTBOUND_ORDERS o ON o.OBO_ID = l.OOL_ORDER_ID
+  JOIN TMT_ITEMS m ON m.MAI_ID = l.OOL_ITEM_ID
+  LEFT JOIN TIN_UOMS u ON u.UOM_ID = l.OOL_UOM_ID
+ WHERE l.OOL_DELETED = 'N';

@@ -1,0 +1,116 @@
+Imports System.Reflection
+Imports ElvoVan
+Imports FensaLia
+
+''' <summary>009's booking of order lines and process items as the user drives the line dialogs under Xvfb,
+''' on the seed (040/060: free stock of items 2 and 3 in owner 1, depot 1; process 1 holds orders 701, 702).</summary>
+Public Class BookingScreensTests
+    Implements IDisposable
+
+    Private ReadOnly ctx As New SecurityContext
+    Private ReadOnly Messages As New List(Of String)
+    Private WithEvents Answer As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
+        Answer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answer.Stop()
+    End Sub
+
+    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+            Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+            f.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    Private Shared Sub Pump(ms As Integer)
+        Dim t = Now.AddMilliseconds(ms)
+        While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+    End Sub
+
+    Private Shared Function Ctl(Of T)(f As Form, Name As String) As T
+        Return CType(f.GetType.GetField("_" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), T)
+    End Function
+
+    Private Shared Function Booked(f As Form) As Decimal
+        Return Ctl(Of DataGridView)(f, "DgvBookings").Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.Cells("LPB_QTY").Value))
+    End Function
+
+    <Fact>
+    Public Sub OrderIsBookedThenALineBookingIsReleasedAndTheRestDeleted()
+        Dim Service As New ServiceOutbound, OrderId As Long
+        Using c As New ContextOutbound
+            OrderId = New TobOutboundOrdersDao(c).Create(New TOB_OUTBOUND_ORDERS With {.OBO_OWNER_ID = 1, .OBO_DEPOT_ID = 1, .OBO_ORDER = "PED-RESERVA", .OBO_STATE = "PE"}, "admin").OBO_ID
+            Call New TobOutboundOrderLinesDao(c).Create(New TOB_OUTBOUND_ORDERLINES With {.OOL_OUTORDER_ID = OrderId, .OOL_ITEM_ID = 3, .OOL_UOM_ID = 1, .OOL_QTY = 5, .OOL_QTY_BOOKED = 0}, "admin")
+            c.SaveChanges()
+        End Using
+        Service.CreateBooking(OrderId, 1, 1, 0, "admin")
+        Dim Line = Service.TobOutboundOrderLinesGetListVo2(OrderId).Single
+        Assert.Equal({5D, 25D}, {Line.TBK_QTY.Value, Line.IBOUND_QTY.Value})
+        Using f As New CreateEditBookingOrderLineForm(ctx, Service.TobOutboundOrdersVo1GetByKey(1, 1, OrderId), Line)
+            f.Show() : Pump(800)
+            Assert.Equal(5D, Booked(f))
+            Ctl(Of TextBox)(f, "TxtQty").Text = "1"
+            Ctl(Of Button)(f, "BtnBook").PerformClick() : Pump(500)
+            Assert.Single(Messages)
+            Assert.Equal(5D, Booked(f))
+            Ctl(Of Button)(f, "BtnRelease").PerformClick() : Pump(500)
+            Assert.Equal(0D, Booked(f))
+            Ctl(Of TextBox)(f, "TxtQty").Text = "2"
+            Ctl(Of Button)(f, "BtnBook").PerformClick() : Pump(500)
+            Assert.Equal(2D, Booked(f))
+        End Using
+        Assert.Equal(2D, Service.TobOutboundOrderLinesGetListVo2(OrderId).Single.TBK_QTY.Value)
+        Service.DeleteBooking(OrderId, 1, 1, "admin")
+        Dim After = Service.TobOutboundOrderLinesGetListVo2(OrderId).Single
+        Assert.Equal({0D, 30D}, {After.TBK_QTY.Value, After.IBOUND_QTY.Value})
+    End Sub
+
+    <Fact>
+    Public Sub ProcessItemIsBookedWithinItsFreeStockAndReleased()
+        Dim Service As New ServiceOutbound, Count As Decimal
+        Dim Row = Service.TobProcessOrdersGetByFilter(1, 1, 0, 50, Nothing, Count, ProcessId:=1).Rows(0)
+        Dim Item = Service.VobProcessOutOrderVo1GetCList(1, 1, 1).Single(Function(l) l.MAI_ID = 3)
+        Using f As New CreateEditBookingOrderLinesPkForm(ctx, Item, Row)
+            f.Show() : Pump(800)
+            Ctl(Of TextBox)(f, "TxtQty").Text = "40"
+            Ctl(Of Button)(f, "BtnBook").PerformClick() : Pump(500)
+            Assert.Single(Messages)
+            Ctl(Of TextBox)(f, "TxtQty").Text = "4"
+            Ctl(Of Button)(f, "BtnBook").PerformClick() : Pump(500)
+            Assert.Equal(4D, Booked(f))
+            Assert.Equal(4D, Service.VobProcessOutOrderVo1GetCList(1, 1, 1).Single(Function(l) l.MAI_ID = 3).LBK_QTY.Value)
+            Ctl(Of Button)(f, "BtnRelease").PerformClick() : Pump(500)
+            Assert.Equal(0D, Booked(f))
+        End Using
+        Assert.Equal(30D, Service.VobProcessOutOrderVo1GetCList(1, 1, 1).Single(Function(l) l.MAI_ID = 3).INB_QTY.Value)
+    End Sub
+
+    <Fact>
+    Public Sub ProcessQueryFindsProcessesByOrderAndDeletesAPendingOne()
+        Using c As New ContextOutbound
+            c.TOB_PROCESS_ORDERS.Add(New TOB_PROCESS_ORDERS With {.PRO_ID = 9101, .PRO_OWNER_ID = 1, .PRO_DEPOT_ID = 1, .PRO_DESCRIPTION = "OLA TARDE",
+                                     .PRO_STATE = "PE", .PRO_CREATED_BY = "admin", .PRO_CREATED_ON = Now, .PRO_DELETED = "N"})
+            c.TOB_PROCESS_ORDERLINES.Add(New TOB_PROCESS_ORDERLINES With {.POL_PROCESS_ID = 9101, .POL_OUTBOUNDORDER_ID = 702, .POL_CREATED_ON = Now})
+            c.SaveChanges()
+        End Using
+        Using f As New QueryTobProcessOrdersForm_Mod(ctx)
+            f.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Dim Ids = Function() Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("PRO_ID").Value)).ToList()
+            Ctl(Of TextBox)(f, "TxtOrder").Text = "702"
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Assert.Equal({1L, 9101L}, Ids().OrderBy(Function(i) i).ToArray)
+            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("PRO_ID").Value) = 9101).Cells(0)
+            Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(500)
+            Assert.Equal({1L}, Ids().ToArray)
+        End Using
+        Assert.Empty(New ContextOutbound().TOB_PROCESS_ORDERLINES.Where(Function(l) l.POL_PROCESS_ID = 9101))
+    End Sub
+
+End Class
