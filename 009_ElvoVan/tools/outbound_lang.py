@@ -16,6 +16,8 @@ keys |= {'TmtItemSpecsTextValue', 'TmtItemSpecsListValue'}
 keys |= {'QueryTobProcessOrdersBookingTls', 'QueryTobProcessOrdersCartonizeTls', 'QueryTobProcessOrdersLinesTls', 'QueryTobProcessOrdersManageTasksTls',
          'QueryTobProcessOrdersProgressLbl', 'QueryTobProcessOrdersStageLbl', 'QueryTobProcessOrdersTasksTls', 'QueryTobProcessOrdersRefreshTls', 'TobOutboundOrdersOrderLbl', 'TobProcessOrdersTypeLbl'}
 keys |= {'QueryTobPackingSlipIdLbl', 'QueryTobPackingSlipPurchaseOrderLbl', 'QueryTobPackingSlipDateLbl', 'QueryTobPackingSlipReceiverLbl', 'AudCreatedByLbl', 'AudCreatedOnLbl', 'OrderPickingDescriptionLbl', 'TobProcessOrdersStateLbl', 'TobProcessOrdersIdLbl', 'TobProcessOrdersQuantityLbl', 'TobProcessOrdersManageTaskOrdersLbl'}
+keys |= {'QueryOrdersPlanningNameLbl', 'QueryOrdersPlanningTypeLbl', 'QueryOrdersPlanningIdLbl', 'QueryOrdersPlanningWavesLbl', 'QueryOrdersPlanningOrdersLbl',
+         'QueryOrdersPlanningHandlingLbl', 'QueryOrdersPlanningPackingLbl'}
 keys |= {'CreateEditBookingOrderLineLocationLbl', 'CreateEditBookingOrderLineExpiryLbl', 'CreateEditBookingOrderLineAvailableLbl', 'CreateEditBookingOrderLineCreatedByLbl'}
 keys = sorted(keys)
 have = {}
@@ -25,6 +27,9 @@ for f in glob.glob(os.path.join(ROOT, '0*', 'src', 'Resources', '*.resx')):
         v = d.find('value')
         if v is not None and v.text: have.setdefault(d.get('name'), v.text)
 H={
+'QueryOrdersPlanningFrmLbl':'Órdenes de planificación','QueryOrdersPlanningNameLbl':'Nombre','QueryOrdersPlanningTypeLbl':'Tipo de planeación',
+'QueryOrdersPlanningIdLbl':'Planeación','QueryOrdersPlanningWavesLbl':'Olas','QueryOrdersPlanningOrdersLbl':'Pedidos','QueryOrdersPlanningHandlingLbl':'Unidades',
+'QueryOrdersPlanningPackingLbl':'Empaques','QueryOrdersPlanningMsgBoxConfirmDeleteAlert':'¿Desea eliminar la planeación seleccionada?',
 'QueryTobPackingSlipFrmLbl':'Albaranes de salida','QueryTobPackingSlipIdLbl':'Albarán','QueryTobPackingSlipPurchaseOrderLbl':'Orden de compra',
 'QueryTobPackingSlipDateLbl':'Fecha','QueryTobPackingSlipReceiverLbl':'Recibe','QueryTobPackingSlipPrintManyTls':'Imprimir seleccionados',
 'QueryTobProcessOrdersFrmLbl':'Preparación de pedidos','QueryTobProcessOrdersBookingTls':'Reservas','QueryTobProcessOrdersTasksTls':'Tareas de picking',

@@ -119,6 +119,32 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_ITEMS AS
 
   PROCEDURE SP_TMT_ITEMS_UPDATE(p_mai_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_mai_itemtype_id IN NUMBER, p_mai_description IN VARCHAR2, p_mai_state IN VARCHAR2, p_mai_price IN NUMBER, p_mai_uom_handling_id IN NUMBER, p_mai_uom_inbound_id IN NUMBER, p_mai_uom_outbound_id IN NUMBER, p_mai_weighing IN VARCHAR2, p_mai_serial_number IN VARCHAR2, p_mai_lot IN VARCHAR2, p_mai_expiry_date IN VARCHAR2, p_mai_created_date IN VARCHAR2, p_mai_sku2 IN VARCHAR2, p_mai_slotting_classification IN VARCHAR2, p_mai_uom_packing_id IN NUMBER, p_mai_stock_min IN NUMBER, p_mai_stock_max IN NUMBER, p_mai_picking_min IN NUMBER, p_mai_picking_max IN NUMBER, p_mai_tolerance IN NUMBER, p_mai_qa_state_default IN NUMBER, p_mai_shelf_life IN NUMBER, p_mai_category_id IN NUMBER, p_mai_brand_id IN NUMBER, p_mai_provider_id IN NUMBER) AS
   BEGIN
+    -- Each column the update changes is written down in the item's audit.
+    INSERT INTO TMT_ITEM_AUDIT (IAU_ITEM_ID, IAU_COLUMN_NAME, IAU_OLD_VALUE, IAU_NEW_VALUE, IAU_CREATED_BY)
+    SELECT p_mai_id, c.n, c.o, c.v, p_username FROM (
+           SELECT 'MAI_SKU2' AS n, CAST(MAI_SKU2 AS CHAR) AS o, CAST(p_mai_sku2 AS CHAR) AS v FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_SKU2 <=> p_mai_sku2)
+     UNION ALL SELECT 'MAI_DESCRIPTION', CAST(MAI_DESCRIPTION AS CHAR), CAST(p_mai_description AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_DESCRIPTION <=> p_mai_description)
+     UNION ALL SELECT 'MAI_ITEMTYPE_ID', CAST(MAI_ITEMTYPE_ID AS CHAR), CAST(p_mai_itemtype_id AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_ITEMTYPE_ID <=> p_mai_itemtype_id)
+     UNION ALL SELECT 'MAI_STATE', CAST(MAI_STATE AS CHAR), CAST(p_mai_state AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_STATE <=> p_mai_state)
+     UNION ALL SELECT 'MAI_PRICE', CAST(MAI_PRICE AS CHAR), CAST(p_mai_price AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_PRICE <=> p_mai_price)
+     UNION ALL SELECT 'MAI_UOM_HANDLING_ID', CAST(MAI_UOM_HANDLING_ID AS CHAR), CAST(p_mai_uom_handling_id AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_UOM_HANDLING_ID <=> p_mai_uom_handling_id)
+     UNION ALL SELECT 'MAI_UOM_INBOUND_ID', CAST(MAI_UOM_INBOUND_ID AS CHAR), CAST(p_mai_uom_inbound_id AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_UOM_INBOUND_ID <=> p_mai_uom_inbound_id)
+     UNION ALL SELECT 'MAI_UOM_OUTBOUND_ID', CAST(MAI_UOM_OUTBOUND_ID AS CHAR), CAST(p_mai_uom_outbound_id AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_UOM_OUTBOUND_ID <=> p_mai_uom_outbound_id)
+     UNION ALL SELECT 'MAI_UOM_PACKING_ID', CAST(MAI_UOM_PACKING_ID AS CHAR), CAST(p_mai_uom_packing_id AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_UOM_PACKING_ID <=> p_mai_uom_packing_id)
+     UNION ALL SELECT 'MAI_WEIGHING', CAST(MAI_WEIGHING AS CHAR), CAST(p_mai_weighing AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_WEIGHING <=> p_mai_weighing)
+     UNION ALL SELECT 'MAI_SERIAL_NUMBER', CAST(MAI_SERIAL_NUMBER AS CHAR), CAST(p_mai_serial_number AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_SERIAL_NUMBER <=> p_mai_serial_number)
+     UNION ALL SELECT 'MAI_LOT', CAST(MAI_LOT AS CHAR), CAST(p_mai_lot AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_LOT <=> p_mai_lot)
+     UNION ALL SELECT 'MAI_EXPIRY_DATE', CAST(MAI_EXPIRY_DATE AS CHAR), CAST(p_mai_expiry_date AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_EXPIRY_DATE <=> p_mai_expiry_date)
+     UNION ALL SELECT 'MAI_CREATED_DATE', CAST(MAI_CREATED_DATE AS CHAR), CAST(p_mai_created_date AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_CREATED_DATE <=> p_mai_created_date)
+     UNION ALL SELECT 'MAI_SLOTTING_CLASSIFICATION', CAST(MAI_SLOTTING_CLASSIFICATION AS CHAR), CAST(p_mai_slotting_classification AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_SLOTTING_CLASSIFICATION <=> p_mai_slotting_classification)
+     UNION ALL SELECT 'MAI_STOCK_MIN', CAST(MAI_STOCK_MIN AS CHAR), CAST(p_mai_stock_min AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_STOCK_MIN <=> p_mai_stock_min)
+     UNION ALL SELECT 'MAI_STOCK_MAX', CAST(MAI_STOCK_MAX AS CHAR), CAST(p_mai_stock_max AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_STOCK_MAX <=> p_mai_stock_max)
+     UNION ALL SELECT 'MAI_PICKING_MIN', CAST(MAI_PICKING_MIN AS CHAR), CAST(p_mai_picking_min AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_PICKING_MIN <=> p_mai_picking_min)
+     UNION ALL SELECT 'MAI_PICKING_MAX', CAST(MAI_PICKING_MAX AS CHAR), CAST(p_mai_picking_max AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_PICKING_MAX <=> p_mai_picking_max)
+     UNION ALL SELECT 'MAI_TOLERANCE', CAST(MAI_TOLERANCE AS CHAR), CAST(p_mai_tolerance AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_TOLERANCE <=> p_mai_tolerance)
+     UNION ALL SELECT 'MAI_QA_STATE_DEFAULT', CAST(MAI_QA_STATE_DEFAULT AS CHAR), CAST(p_mai_qa_state_default AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_QA_STATE_DEFAULT <=> p_mai_qa_state_default)
+     UNION ALL SELECT 'MAI_SHELF_LIFE', CAST(MAI_SHELF_LIFE AS CHAR), CAST(p_mai_shelf_life AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_SHELF_LIFE <=> p_mai_shelf_life)
+     UNION ALL SELECT 'MAI_CATEGORY_ID', CAST(MAI_CATEGORY_ID AS CHAR), CAST(p_mai_category_id AS CHAR) FROM TMT_ITEMS WHERE MAI_ID = p_mai_id AND NOT (MAI_CATEGORY_ID <=> p_mai_category_id)) c;
     UPDATE TMT_ITEMS SET MAI_ITEMTYPE_ID = p_mai_itemtype_id, MAI_DESCRIPTION = p_mai_description, MAI_STATE = p_mai_state, MAI_PRICE = p_mai_price,
            MAI_UOM_HANDLING_ID = p_mai_uom_handling_id, MAI_UOM_INBOUND_ID = p_mai_uom_inbound_id, MAI_UOM_OUTBOUND_ID = p_mai_uom_outbound_id,
            MAI_WEIGHING = p_mai_weighing, MAI_SERIAL_NUMBER = p_mai_serial_number, MAI_LOT = p_mai_lot, MAI_EXPIRY_DATE = p_mai_expiry_date,

@@ -3,10 +3,21 @@ SET sql_mode=ORACLE;
 -- 'EXIT_SUCCESS', else the message to show.
 -- SP_DELETE_PROCESS_VLD allows deleting a process that is pending (PE) and holds no live bookings;
 -- SP_DELETE_PROCESS marks it deleted and lets its orders go (its TOB_PROCESS_ORDERLINES rows).
+-- SP_ORDERS_PLANNING_CREATE / _UPDATE / _DELETE keep the order plans (p_OPN_ID: the new plan's id; a name
+-- must be given); SP_ORDERPLANNING_LINES_CREATE adds to a plan the processes whose ids p_processorder_ids lists
+-- (comma-separated) and that it does not hold yet; SP_ORDEPLANNING_LINES_DELETE removes the plan lines whose
+-- ids p_opl_ids lists.
 DELIMITER //
 CREATE OR REPLACE PACKAGE PK_OUTB_MAIN AS
   PROCEDURE SP_DELETE_PROCESS_VLD(p_process_id IN NUMBER, p_msg OUT VARCHAR2);
   PROCEDURE SP_DELETE_PROCESS(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_ORDERS_PLANNING_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_opn_name IN VARCHAR2, p_orderplanning_type_id IN NUMBER,
+                                      p_opn_description IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2, p_opn_id OUT VARCHAR2);
+  PROCEDURE SP_ORDERS_PLANNING_UPDATE(p_opn_id IN NUMBER, p_opn_name IN VARCHAR2, p_orderplanning_type_id IN NUMBER, p_opn_description IN VARCHAR2,
+                                      p_username IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_ORDERS_PLANNING_DELETE(p_opn_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_ORDERPLANNING_LINES_CREATE(p_orderplanning_id IN NUMBER, p_processorder_ids IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_ORDEPLANNING_LINES_DELETE(p_opl_ids IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
@@ -36,6 +47,58 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
       UPDATE TOB_PROCESS_ORDERS SET PRO_DELETED = 'Y', PRO_MODIFIED_BY = p_username, PRO_MODIFIED_ON = SYSDATE WHERE PRO_ID = p_process_id;
       COMMIT;
     END IF;
+  END;
+
+  PROCEDURE SP_ORDERS_PLANNING_CREATE(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_opn_name IN VARCHAR2, p_orderplanning_type_id IN NUMBER,
+                                      p_opn_description IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2, p_opn_id OUT VARCHAR2) AS
+  BEGIN
+    IF TRIM(p_opn_name) IS NULL THEN
+      p_msg := 'La planeación necesita un nombre.';
+      RETURN;
+    END IF;
+    INSERT INTO TOB_ORDERS_PLANNING (OPN_OWNER_ID, OPN_DEPOT_ID, OPN_NAME, OPN_DESCRIPTION, OPN_ORDERPLANNING_TYPE_ID, OPN_CREATED_BY, OPN_MODIFIED_BY)
+    VALUES (p_owner_id, p_depot_id, p_opn_name, p_opn_description, p_orderplanning_type_id, p_username, p_username);
+    p_opn_id := LAST_INSERT_ID();
+    COMMIT;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_ORDERS_PLANNING_UPDATE(p_opn_id IN NUMBER, p_opn_name IN VARCHAR2, p_orderplanning_type_id IN NUMBER, p_opn_description IN VARCHAR2,
+                                      p_username IN VARCHAR2, p_msg OUT VARCHAR2) AS
+  BEGIN
+    IF TRIM(p_opn_name) IS NULL THEN
+      p_msg := 'La planeación necesita un nombre.';
+      RETURN;
+    END IF;
+    UPDATE TOB_ORDERS_PLANNING SET OPN_NAME = p_opn_name, OPN_ORDERPLANNING_TYPE_ID = p_orderplanning_type_id, OPN_DESCRIPTION = p_opn_description,
+           OPN_MODIFIED_BY = p_username, OPN_MODIFIED_ON = SYSDATE WHERE OPN_ID = p_opn_id AND OPN_DELETED = 'N';
+    COMMIT;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_ORDERS_PLANNING_DELETE(p_opn_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2) AS
+  BEGIN
+    DELETE FROM TOB_ORDERPLANNING_LINES WHERE OPL_ORDERPLANNING_ID = p_opn_id;
+    UPDATE TOB_ORDERS_PLANNING SET OPN_DELETED = 'Y', OPN_MODIFIED_BY = p_username, OPN_MODIFIED_ON = SYSDATE WHERE OPN_ID = p_opn_id;
+    COMMIT;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_ORDERPLANNING_LINES_CREATE(p_orderplanning_id IN NUMBER, p_processorder_ids IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TOB_ORDERPLANNING_LINES (OPL_ORDERPLANNING_ID, OPL_PROCESSORDER_ID, OPL_CREATED_BY)
+    SELECT p_orderplanning_id, p.PRO_ID, p_username FROM TOB_PROCESS_ORDERS p
+     WHERE FIND_IN_SET(CAST(p.PRO_ID AS CHAR), REPLACE(p_processorder_ids, ' ', '')) > 0 AND p.PRO_DELETED = 'N'
+       AND NOT EXISTS (SELECT 1 FROM TOB_ORDERPLANNING_LINES x WHERE x.OPL_ORDERPLANNING_ID = p_orderplanning_id AND x.OPL_PROCESSORDER_ID = p.PRO_ID);
+    COMMIT;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_ORDEPLANNING_LINES_DELETE(p_opl_ids IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2) AS
+  BEGIN
+    DELETE FROM TOB_ORDERPLANNING_LINES WHERE FIND_IN_SET(CAST(OPL_ID AS CHAR), REPLACE(p_opl_ids, ' ', '')) > 0;
+    COMMIT;
+    p_msg := 'EXIT_SUCCESS';
   END;
 END;
 //

@@ -115,11 +115,13 @@ Public Class SWMaintenanceFormTests
             Assert.Equal(2L, Ctl(Of ComboBox)(f, "CmbPackageUnity").SelectedValue)
             Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1 : Pump(800)
             Assert.Equal(2L, Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlUnidadMedida").CantidadTotalFilasEstimadas)
+            For Each Page In {3, 4, 5, 7, 8, 9} : Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = Page : Pump(600) : Next
             Ctl(Of TextBox)(f, "TxtDescription").Text = "Editado " & Sku
             Ctl(Of CheckBox)(f, "ChbLot").Checked = False
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
         End Using
         Item = Service.TmtMaterialMasterGetSpific(1, Item.MAI_ID)
+        Assert.Equal({"MAI_DESCRIPTION", "MAI_LOT"}, Service.TmtGetListItemAudit(Item.MAI_ID).Select(Function(c) c.IAU_COLUMN_NAME).OrderBy(Function(c) c))
         Assert.Equal({"Editado " & Sku, "N", "6.000000"}, {Item.MAI_DESCRIPTION, Item.MAI_LOT, Item.MAI_PACKAGING.Value.ToString(Globalization.CultureInfo.InvariantCulture)})
         Assert.Equal({"¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
     End Sub

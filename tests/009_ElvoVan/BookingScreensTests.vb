@@ -49,9 +49,16 @@ Public Class BookingScreensTests
             Call New TobOutboundOrderLinesDao(c).Create(New TOB_OUTBOUND_ORDERLINES With {.OOL_OUTORDER_ID = OrderId, .OOL_ITEM_ID = 3, .OOL_UOM_ID = 1, .OOL_QTY = 5, .OOL_QTY_BOOKED = 0}, "admin")
             c.SaveChanges()
         End Using
-        Service.CreateBooking(OrderId, 1, 1, 0, "admin")
+        Using f As New CreateEditBookingOrderForm(ctx)
+            f.Show() : Pump(500)
+            Ctl(Of Label)(f, "LblOrderIdValue").Text = OrderId.ToString
+            Ctl(Of ToolStripButton)(f, "TlsRefresh").PerformClick() : Pump(300)
+            Ctl(Of ToolStripButton)(f, "TlsNew").PerformClick() : Pump(800)
+            Dim Listed = CType(Ctl(Of DataGridView)(f, "DataGridView1").Rows(0).DataBoundItem, VOB_OUTBOUND_ORDERLINES_VO2)
+            Assert.Equal({5D, 25D}, {Listed.TBK_QTY.Value, Listed.IBOUND_QTY.Value})
+        End Using
+        Messages.Clear()
         Dim Line = Service.TobOutboundOrderLinesGetListVo2(OrderId).Single
-        Assert.Equal({5D, 25D}, {Line.TBK_QTY.Value, Line.IBOUND_QTY.Value})
         Using f As New CreateEditBookingOrderLineForm(ctx, Service.TobOutboundOrdersVo1GetByKey(1, 1, OrderId), Line)
             f.Show() : Pump(800)
             Assert.Equal(5D, Booked(f))
@@ -75,6 +82,10 @@ Public Class BookingScreensTests
     Public Sub ProcessItemIsBookedWithinItsFreeStockAndReleased()
         Dim Service As New ServiceOutbound, Count As Decimal
         Dim Row = Service.TobProcessOrdersGetByFilter(1, 1, 0, 50, Nothing, Count, ProcessId:=1).Rows(0)
+        Using f As New CreatedEditBookingOrderPkForm(ctx, Row)
+            f.Show() : Pump(500)
+            Assert.Equal({1L, 2L, 3L}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_PROCESS_OUTORDERLINES_VO2).MAI_ID).OrderBy(Function(i) i).ToArray)
+        End Using
         Dim Item = Service.VobProcessOutOrderVo1GetCList(1, 1, 1).Single(Function(l) l.MAI_ID = 3)
         Using f As New CreateEditBookingOrderLinesPkForm(ctx, Item, Row)
             f.Show() : Pump(800)
@@ -93,10 +104,12 @@ Public Class BookingScreensTests
 
     <Fact>
     Public Sub ProcessQueryFindsProcessesByOrderAndDeletesAPendingOne()
+        Dim Id As Long
         Using c As New ContextOutbound
-            c.TOB_PROCESS_ORDERS.Add(New TOB_PROCESS_ORDERS With {.PRO_ID = 9101, .PRO_OWNER_ID = 1, .PRO_DEPOT_ID = 1, .PRO_DESCRIPTION = "OLA TARDE",
+            Id = c.TOB_PROCESS_ORDERS.Max(Function(p) p.PRO_ID) + 1
+            c.TOB_PROCESS_ORDERS.Add(New TOB_PROCESS_ORDERS With {.PRO_ID = Id, .PRO_OWNER_ID = 1, .PRO_DEPOT_ID = 1, .PRO_DESCRIPTION = "OLA TARDE",
                                      .PRO_STATE = "PE", .PRO_CREATED_BY = "admin", .PRO_CREATED_ON = Now, .PRO_DELETED = "N"})
-            c.TOB_PROCESS_ORDERLINES.Add(New TOB_PROCESS_ORDERLINES With {.POL_PROCESS_ID = 9101, .POL_OUTBOUNDORDER_ID = 702, .POL_CREATED_ON = Now})
+            c.TOB_PROCESS_ORDERLINES.Add(New TOB_PROCESS_ORDERLINES With {.POL_PROCESS_ID = Id, .POL_OUTBOUNDORDER_ID = 702, .POL_CREATED_ON = Now})
             c.SaveChanges()
         End Using
         Using f As New QueryTobProcessOrdersForm_Mod(ctx)
@@ -105,12 +118,31 @@ Public Class BookingScreensTests
             Dim Ids = Function() Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("PRO_ID").Value)).ToList()
             Ctl(Of TextBox)(f, "TxtOrder").Text = "702"
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
-            Assert.Equal({1L, 9101L}, Ids().OrderBy(Function(i) i).ToArray)
-            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("PRO_ID").Value) = 9101).Cells(0)
+            Assert.Equal({1L, Id}, Ids().OrderBy(Function(i) i).ToArray)
+            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("PRO_ID").Value) = Id).Cells(0)
             Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(500)
             Assert.Equal({1L}, Ids().ToArray)
         End Using
-        Assert.Empty(New ContextOutbound().TOB_PROCESS_ORDERLINES.Where(Function(l) l.POL_PROCESS_ID = 9101))
+        Assert.Empty(New ContextOutbound().TOB_PROCESS_ORDERLINES.Where(Function(l) l.POL_PROCESS_ID = Id))
+    End Sub
+
+    <Fact>
+    Public Sub OrderPlanIsListedWithItsProcessesAndDeleted()
+        Dim Service As New ServiceOutbound
+        Dim Name = "PLAN " & Now.Ticks
+        Dim Id = Service.TobOrderPlanningCreate(New TOB_ORDERS_PLANNING With {.OPN_OWNER_ID = 1, .OPN_DEPOT_ID = 1, .OPN_NAME = Name, .OPN_ORDERPLANNING_TYPE_ID = 1}, "admin")
+        Service.TobOrderPlanningLinesCreate(New TOB_ORDERPLANNING_LINES With {.OPL_ORDERPLANNING_ID = Id}, "admin", "1")
+        Using f As New QueryOrdersPlanningForm(ctx)
+            f.Show() : Pump(800)
+            Ctl(Of TextBox)(f, "TxtName").Text = Name
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Dim Plan = CType(Grid.Rows.Cast(Of DataGridViewRow).Single.DataBoundItem, DataRowView).Row
+            Assert.Equal({"DIARIA", "1", "2", "66"}, {Plan("OPT_NAME").ToString, Plan("OPN_QTY_WAVES").ToString, Plan("OPN_QTY_ORDERS").ToString, CDec(Plan("OPN_QTY_HANDLING")).ToString("0")})
+            Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(500)
+            Assert.Equal(0, Grid.Rows.Count)
+        End Using
+        Assert.Empty(Service.TobOrderPlanningLinesGetList(Id))
     End Sub
 
 End Class
