@@ -146,12 +146,12 @@ Public Class SelectPositionForm
 
     Private Sub Search(ByVal Initialize As Boolean)
         Try
-            Dim PairOddColumn As String = ""
-            Dim LocationState As String = ""
+            Dim PairOddColumn As String = Nothing
+            Dim LocationState As String = Nothing
             Dim Column As Long
             Dim Height As Long
             Dim Depth As Long
-            Dim TypeRackPosition As String = ""
+            Dim TypeRackPosition As String = Nothing
 
             Dim LaneId As Long
             Dim SectionId As Long

@@ -50,8 +50,9 @@ namespace Oracle.DataAccess.Client
             var generated = Generator.CreateCommandDefinition(providerManifest, commandTree).CreateCommand();
             // MySql.Data.Entity writes a LIKE on a parameter (Contains, StartsWith, EndsWith) as the literal
             // '%p__linq__0%', which matches the parameter's name: the pattern is built from its value instead,
-            // and a NULL value adds nothing, as Oracle's || does.
+            // and a NULL value adds nothing, as Oracle's || does; so too where it searches with LOCATE (IndexOf).
             var text = Regex.Replace(generated.CommandText, @"'(%?)(p__linq__\d+)(%?)'", "CONCAT_WS('', '$1', @$2, '$3')");
+            text = Regex.Replace(text, @"LOCATE\(((?:LOWER|UPPER)\(@p__linq__\d+\)|@p__linq__\d+),", "LOCATE(IFNULL($1, ''),");
             var prototype = new OracleCommand { CommandText = text, CommandType = generated.CommandType, Generated = true };
             foreach (DbParameter p in generated.Parameters)
             {

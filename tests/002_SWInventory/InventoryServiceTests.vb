@@ -168,6 +168,8 @@ Public Class InventoryFormsTests
                                    Form.BtnSearch.PerformClick()
                                    Form.DataGridView1.SelectAll()
                                    Form.BtnSelect.PerformClick()
+                                   ' With nothing found the dialog stays open: close it so the test fails instead of waiting.
+                                   If Form.Visible Then Form.Close()
                                End Sub
         Dim Picked As List(Of VMT_ITEMS_VO1) = Form.ShowDialog()
         Assert.Equal(DialogResult.OK, Form.DialogResult)
@@ -176,6 +178,7 @@ Public Class InventoryFormsTests
 
     <Fact>
     Public Sub PositionPickerFiltersByLaneStateAndPairColumns()
+        ' "Sel" leaves a filter at Nothing, as SelectPositionForm sends it.
         Dim Codes = Function(Lane As Long, PairOdd As String, State As String) Service.TlyRackPositionsByFilter(1, 0, 50, "RCP_CODE Ascending", 0, Lane, 0, 0, PairOdd, 0, Nothing, State).Select(Function(o) o.RCP_CODE).ToArray
         Assert.Equal({"PA-01-10-1", "PA-02-10-1"}, Codes(1, Nothing, Nothing))
         Assert.Equal({"PA-02-10-1"}, Codes(0, "P", Nothing))
