@@ -337,6 +337,14 @@ Public Class ContextInventory
         Return DirectCast(Me, IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INVT_INVENTORIES_TIN_INVTASKLINES_CREATE_ALL", p_INVENTORY_TASK_IDParameter, p_LOCATION_TYPEParameter, p_LOCATIONSParameter, p_CREATED_BYParameter, p_RETURNVALUE, p_MSG)
     End Function
 
+    Public Overridable Function PK_INVT_INVENTORIES_TIN_INVENTORIES_CLOSE_ADJUST(p_INVENTORY_ID As Nullable(Of Decimal), p_USERNAME As String, p_RETURNVALUE As ObjectParameter, p_MSG As ObjectParameter) As Integer
+        Dim p_INVENTORY_IDParameter As ObjectParameter = If(p_INVENTORY_ID.HasValue, New ObjectParameter("P_INVENTORY_ID", p_INVENTORY_ID), New ObjectParameter("P_INVENTORY_ID", GetType(Decimal)))
+
+        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+
+        Return DirectCast(Me, IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INVT_INVENTORIES_TIN_INVENTORIES_CLOSE_ADJUST", p_INVENTORY_IDParameter, p_USERNAMEParameter, p_RETURNVALUE, p_MSG)
+    End Function
+
     Public Overridable Function PK_INVT_MAIN_SP_TIN_LPNS_GENERATE(p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_LPN_TYPE As String, p_COUNT As Nullable(Of Decimal), p_USERNAME As String, p_KEYS As ObjectParameter, p_MSG As ObjectParameter) As Integer
         Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Decimal)))
 

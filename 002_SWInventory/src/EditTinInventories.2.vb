@@ -328,6 +328,7 @@ Partial Public Class EditTinInventories
         ' The designer hides both buttons: saving is for an open inventory, closing for a saved one.
         BtnGuardar.Visible = Inventory.INVT_STATE <> "CE"
         BtnCerrarSinAjustar.Visible = Inventory.INVT_ID <> 0 AndAlso Inventory.INVT_STATE <> "CE"
+        BtnCerrarYAjustar.Visible = BtnCerrarSinAjustar.Visible
         If Inventory.INVT_ID <> 0 Then
             LoadTasks()
             LoadResults()
@@ -360,6 +361,22 @@ Partial Public Class EditTinInventories
             ServiceInventory.TinInventoriesSave(Inventory, ctx.UserName)
             Saved = True
             LoadInventory()
+        Catch ex As Exception
+            MessageBox.Show(GetInnerExceptionMessage(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closes the inventory and sets the stock of each counted location to its last count (the rule is at
+    ''' PK_INVT_INVENTORIES.TIN_INVENTORIES_CLOSE_ADJUST).
+    ''' </summary>
+    Private Sub BtnCerrarYAjustar_Click(sender As Object, e As EventArgs) Handles BtnCerrarYAjustar.Click
+        Try
+            If MessageBox.Show("¿Cerrar el inventario y ajustar las existencias de cada ubicación a su último conteo?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
+            Dim Adjusted = ServiceInventory.TinInventoriesCloseAndAdjust(Inventory.INVT_ID, ctx.UserName)
+            Saved = True
+            LoadInventory()
+            MessageBox.Show(String.Format("Inventario cerrado, {0} ubicaciones ajustadas", Adjusted), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(GetInnerExceptionMessage(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

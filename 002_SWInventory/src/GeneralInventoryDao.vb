@@ -15,7 +15,7 @@ Public Class GeneralInventoryDao
     ''' Returns one page of inventories for an owner and depot. Skip and Take both 0 return every
     ''' row; any exception is caught and the result is then Nothing.
     ''' </summary>
-    Public Function GetCList(OwnerId As Long, DepotId As Long, Skip As Long, Take As Long, SortExpression As String, Optional ByVal Name As String = Nothing, Optional StateFiltert As String = Nothing) As List(Of VIN_INVENTORIES_VO1)
+    Public Function GetCList(OwnerId As Long, DepotId As Long, Skip As Long, Take As Long, SortExpression As String, Optional ByVal Name As String = Nothing, Optional StateFiltert As String = Nothing, Optional Deleted As String = "N") As List(Of VIN_INVENTORIES_VO1)
         GetCList = Nothing
         Try
 
@@ -23,7 +23,7 @@ Public Class GeneralInventoryDao
             ' case-insensitive substring, state matching exact.
             Dim iQ1 As IQueryable(Of VIN_INVENTORIES_VO1) = Me.Context.VIN_INVENTORIES_VO1.Where(Function(o) o.INVT_OWNER_ID = OwnerId AndAlso o.INVT_DEPOT_ID = DepotId AndAlso _
                                                                                                           (o.INVT_NAME.ToUpper.Contains(Name.ToUpper) Or Name Is Nothing) AndAlso _
-                                                                                                          (o.INVT_STATE = StateFiltert Or StateFiltert Is Nothing)
+                                                                                                          (o.INVT_STATE = StateFiltert Or StateFiltert Is Nothing) AndAlso (o.INVT_DELETED = Deleted Or Deleted Is Nothing)
                                                                                                     ).Select(Function(o) o)
 
             If Not SortExpression Is Nothing Then
@@ -49,13 +49,13 @@ Public Class GeneralInventoryDao
     ''' Keep the filter identical to GetCList so the count matches the list; a caught exception
     ''' leaves 0.
     ''' </summary>
-    Public Function GetCountList(OwnerId As Long, DepotId As Long, Optional ByVal Name As String = Nothing, Optional StateFiltert As String = Nothing) As Long
+    Public Function GetCountList(OwnerId As Long, DepotId As Long, Optional ByVal Name As String = Nothing, Optional StateFiltert As String = Nothing, Optional Deleted As String = "N") As Long
         GetCountList = Nothing
         Try
 
             Dim iQ1 As IQueryable(Of VIN_INVENTORIES_VO1) = Me.Context.VIN_INVENTORIES_VO1.Where(Function(o) o.INVT_OWNER_ID = OwnerId AndAlso o.INVT_DEPOT_ID = DepotId AndAlso _
                                                                                                           (o.INVT_NAME.ToUpper.Contains(Name.ToUpper) Or Name Is Nothing) AndAlso _
-                                                                                                          (o.INVT_STATE = StateFiltert Or StateFiltert Is Nothing)
+                                                                                                          (o.INVT_STATE = StateFiltert Or StateFiltert Is Nothing) AndAlso (o.INVT_DELETED = Deleted Or Deleted Is Nothing)
                                                                                                     ).Select(Function(o) o)
 
 

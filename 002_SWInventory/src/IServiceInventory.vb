@@ -128,9 +128,9 @@ Public Interface IServiceInventory
     ''' name depend on that spelling.
     ''' </summary>
     Function GeneralInventoryGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, _
-                                  Optional ByVal Name As String = Nothing, Optional ByVal StateFiltert As String = Nothing) As List(Of VIN_INVENTORIES_VO1)
+                                  Optional ByVal Name As String = Nothing, Optional ByVal StateFiltert As String = Nothing, Optional ByVal Deleted As String = "N") As List(Of VIN_INVENTORIES_VO1)
     Function GeneralInventoryCountGetList(ByVal OwnerId As Long, ByVal DepotId As Long, Optional ByVal Name As String = Nothing, _
-                                          Optional ByVal StateFiltert As String = Nothing) As Long
+                                          Optional ByVal StateFiltert As String = Nothing, Optional ByVal Deleted As String = "N") As Long
 
     ''' <summary>
     ''' The count for the same Expression and DepotId comes from GetCountLocations. Both must
@@ -163,6 +163,7 @@ Public Interface IServiceInventory
     Function TinInvTaskLinesDelete(ByVal TaskId As Long, ByVal Locations As String) As Long
     Function TinInvTaskLinesGetList(ByVal InventoryId As Long) As List(Of VIN_INVTASKLINES_VO1)
     Sub TinInvTaskLinesSetCount(ByVal LineId As Long, ByVal Qty As Decimal?, ByVal User As String)
+    Function TinInventoriesCloseAndAdjust(ByVal InventoryId As Long, ByVal User As String) As Long
     Function TscUsersGetList() As List(Of String)
 
 

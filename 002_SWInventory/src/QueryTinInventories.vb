@@ -101,6 +101,20 @@ Public Class QueryTinInventories
             DCol.Visible = True
         Next
     End Sub
+    ''' <summary>
+    ''' View > Order lists the columns shown; picking one sorts by it as a click on its header does.
+    ''' </summary>
+    Private Sub TlsView_DropDownOpening(sender As Object, e As EventArgs) Handles TlsView.DropDownOpening
+        OrdenarToolStripMenuItem1.DropDownItems.Clear()
+        For Each DCol As DataGridViewColumn In DataGridView1.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex)
+            Dim Index = DCol.Index
+            CType(OrdenarToolStripMenuItem1.DropDownItems.Add(DCol.HeaderText, Nothing, Sub() SortDatagridView1(DataGridView1, Nothing, New DataGridViewCellMouseEventArgs(Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))), ToolStripMenuItem).Checked = (Index = SelectedColumnIndex)
+        Next
+    End Sub
+    Private Sub ShowDeletedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowDeletedToolStripMenuItem.Click
+        ShowDeletedToolStripMenuItem.Checked = Not ShowDeletedToolStripMenuItem.Checked
+        Search(True)
+    End Sub
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         Search(True)
 
@@ -139,10 +153,10 @@ Public Class QueryTinInventories
 
             ' CurrentIndex is a zero-based row offset and Range is the page size, so pages cover
             ' rows 0-49, 50-99, and so on.
-            DataGridView1.DataSource = ServiceInventory.GeneralInventoryGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CurrentIndex, Range, SortExpression, TxtDescription.Text, StateValue)
+            DataGridView1.DataSource = ServiceInventory.GeneralInventoryGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CurrentIndex, Range, SortExpression, TxtDescription.Text, StateValue, If(ShowDeletedToolStripMenuItem.Checked, Nothing, "N"))
             ' The count uses the same owner, depot, description and state filters, so the
             ' navigator total matches the listed rows.
-            EstimatedRowCount = ServiceInventory.GeneralInventoryCountGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtDescription.Text, StateValue)
+            EstimatedRowCount = ServiceInventory.GeneralInventoryCountGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtDescription.Text, StateValue, If(ShowDeletedToolStripMenuItem.Checked, Nothing, "N"))
             ApplyCustomStyleDG1()
             Me.InitializeNavigator()
 

@@ -750,11 +750,11 @@ Friend Class ServiceInventory
 #Region " Consulta General "
     'GeneralInventoryGetList
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++(10/07/2017)
-    Public Function GeneralInventoryGetList(OwnerId As Long, DepotId As Long, Skip As Long, Take As Long, SortExpression As String, Optional Name As String = Nothing, Optional StateFiltert As String = Nothing) As System.Collections.Generic.List(Of VIN_INVENTORIES_VO1) Implements IServiceInventory.GeneralInventoryGetList
+    Public Function GeneralInventoryGetList(OwnerId As Long, DepotId As Long, Skip As Long, Take As Long, SortExpression As String, Optional Name As String = Nothing, Optional StateFiltert As String = Nothing, Optional Deleted As String = "N") As System.Collections.Generic.List(Of VIN_INVENTORIES_VO1) Implements IServiceInventory.GeneralInventoryGetList
         Try
             Using oContext As New ContextInventory
                 Dim oDao As New GeneralInventoryDao(oContext)
-                Return oDao.GetCList(OwnerId, DepotId, Skip, Take, SortExpression, Name, StateFiltert)
+                Return oDao.GetCList(OwnerId, DepotId, Skip, Take, SortExpression, Name, StateFiltert, Deleted)
             End Using
         Catch
         End Try
@@ -764,11 +764,11 @@ Friend Class ServiceInventory
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++(10/07/2017)
     Public Function GeneralInventoryCountGetList(OwnerId As Long, DepotId As Long,
                                                  Optional Name As String = Nothing,
-                                                 Optional StateFilter As String = Nothing) As Long Implements IServiceInventory.GeneralInventoryCountGetList
+                                                 Optional StateFilter As String = Nothing, Optional Deleted As String = "N") As Long Implements IServiceInventory.GeneralInventoryCountGetList
         Try
             Using oContext As New ContextInventory
                 Dim oDao As New GeneralInventoryDao(oContext)
-                Return oDao.GetCountList(OwnerId, DepotId, Name, StateFilter)
+                Return oDao.GetCountList(OwnerId, DepotId, Name, StateFilter, Deleted)
             End Using
         Catch
         End Try
@@ -916,6 +916,12 @@ Friend Class ServiceInventory
             Call New TinInventoriesDao(oContext).SetCount(LineId, Qty, User)
         End Using
     End Sub
+
+    Private Function TinInventoriesCloseAndAdjust(InventoryId As Long, User As String) As Long Implements IServiceInventory.TinInventoriesCloseAndAdjust
+        Using oContext As New ContextInventory
+            Return New TinInventoriesDao(oContext).CloseAndAdjust(InventoryId, User)
+        End Using
+    End Function
 
     Private Function TscUsersGetList() As List(Of String) Implements IServiceInventory.TscUsersGetList
         Using oContext As New ContextInventory

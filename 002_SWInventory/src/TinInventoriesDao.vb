@@ -99,6 +99,18 @@ Public Class TinInventoriesDao
     End Function
 
     ''' <summary>
+    ''' Closes the inventory and sets each counted location's stock to its last count (the rule is at
+    ''' PK_INVT_INVENTORIES.TIN_INVENTORIES_CLOSE_ADJUST); returns how many locations changed.
+    ''' </summary>
+    Public Function CloseAndAdjust(ByVal InventoryId As Long, ByVal User As String) As Long
+        Dim p_returnvalue As New ObjectParameter("p_returnvalue", GetType(Decimal))
+        Dim p_msg As New ObjectParameter("p_msg", "")
+        Context.PK_INVT_INVENTORIES_TIN_INVENTORIES_CLOSE_ADJUST(InventoryId, User, p_returnvalue, p_msg)
+        If CStr(p_msg.Value) <> "EXIT_SUCCESS" Then Throw New Exception(CStr(p_msg.Value))
+        Return CLng(p_returnvalue.Value)
+    End Function
+
+    ''' <summary>
     ''' The lines of every order of the inventory, by count, order and location.
     ''' </summary>
     Public Function GetLines(ByVal InventoryId As Long) As List(Of VIN_INVTASKLINES_VO1)

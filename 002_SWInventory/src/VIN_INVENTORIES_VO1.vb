@@ -11,4 +11,5 @@ Public Class VIN_INVENTORIES_VO1
     Public Property INVT_DATE_START As Date?
     Public Property INVT_DATE_END As Date?
     Public Property INVT_NOTES As String
+    Public Property INVT_DELETED As String
 End Class

@@ -1,7 +1,3 @@
-Imports System.ComponentModel
-Imports System.Data.OleDb
-Imports System.IO
-
 ''' <summary>
 ''' Second step of the import wizards (Interface*Form2): reads the sheet chosen in the first step,
 ''' takes a new load process id (Uid), writes the sheet's rows to Temp\&lt;name&gt;_&lt;Uid&gt;.csv as the
@@ -23,7 +19,7 @@ Public Class InterfaceFileForm2
     Friend WithEvents DataGridView1 As DataGridView
     Friend WithEvents LoadingCircle1 As LoadingCircle
     Friend WithEvents LblCount As Label
-    Private WithEvents BackgroundWorker1 As New BackgroundWorker
+    Private WithEvents BackgroundWorker1 As New System.ComponentModel.BackgroundWorker
 
     ''' <summary>FileName is the base name of the data and control files; ColumnCount how many
     ''' columns of the sheet the control file reads.</summary>
@@ -79,19 +75,19 @@ Public Class InterfaceFileForm2
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
-    Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ErrorText = Nothing
             Rows = ReadSheet(Parameters("archivo"), Parameters("hoja"), Parameters("tipoArchivo"))
             Uid = service.TmtInterfaceItemsGetSecuence().ToString()
-            Directory.CreateDirectory(Directory.GetCurrentDirectory() & "\Temp")
-            File.WriteAllText(Directory.GetCurrentDirectory() & "\Temp\" & FileName & "_" & Uid & ".csv", DataFile(Uid, ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Rows, ColumnCount))
+            IO.Directory.CreateDirectory(IO.Directory.GetCurrentDirectory() & "\Temp")
+            IO.File.WriteAllText(IO.Directory.GetCurrentDirectory() & "\Temp\" & FileName & "_" & Uid & ".csv", DataFile(Uid, ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Rows, ColumnCount))
         Catch ex As Exception
             ErrorText = Util.GetResxMessage("TmtInterfaceReadAlert") & ex.Message
         End Try
     End Sub
 
-    Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+    Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         LoadingCircle1.Active = False
         LoadingCircle1.Visible = False
         If ErrorText IsNot Nothing Then
@@ -121,8 +117,8 @@ Public Class InterfaceFileForm2
             cnStr = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
         End If
         Dim Table As New DataTable()
-        Using cn As New OleDbConnection(cnStr)
-            Using da As New OleDbDataAdapter("SELECT * FROM [" & sSheetName & "]", cn)
+        Using cn As New System.Data.OleDb.OleDbConnection(cnStr)
+            Using da As New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM [" & sSheetName & "]", cn)
                 da.Fill(Table)
             End Using
         End Using

@@ -9,11 +9,19 @@ SET sql_mode=ORACLE;
 -- p_locations (comma separated ids of type p_location_type, 'U' = rack position), with the quantity the
 -- LPNs there hold; a location already in an order of the same inventory and count is left out. It answers
 -- in p_returnvalue how many lines it made and in p_msg 'EXIT_SUCCESS', or why it made none.
+-- TIN_INVENTORIES_CLOSE_ADJUST closes the inventory (CE, end date) and sets the stock of each location it
+-- counted to that location's last count: the counted line of the highest count number that has a quantity.
+-- A count is of a location, not of an item, so the difference between that count and what the live LPN
+-- lines there hold now is a gain added to the location's first line (lowest LPI_ID), or a loss taken from
+-- its lines in LPI_ID order, a line left at 0 deleted (as SP_TRANSFER2 does). Every location is checked
+-- first: one counted above 0 that holds no line has no item to take the gain, and then nothing is done.
+-- It answers in p_returnvalue how many locations changed and in p_msg 'EXIT_SUCCESS', or why nothing was done.
 DELIMITER //
 CREATE OR REPLACE PACKAGE PK_INVT_INVENTORIES AS
   FUNCTION getLocations2(p_expression IN VARCHAR2, p_depot_id IN NUMBER) RETURN LONGTEXT;
   PROCEDURE TIN_INVTASKLINES_CREATE_ALL(p_inventory_task_id IN NUMBER, p_location_type IN VARCHAR2, p_locations IN VARCHAR2,
                                         p_created_by IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2);
+  PROCEDURE TIN_INVENTORIES_CLOSE_ADJUST(p_inventory_id IN NUMBER, p_username IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_INVT_INVENTORIES AS
@@ -79,6 +87,69 @@ CREATE OR REPLACE PACKAGE BODY PK_INVT_INVENTORIES AS
       p_msg := 'Las ubicaciones ya están en otra orden de este conteo';
       RETURN;
     END IF;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+  PROCEDURE TIN_INVENTORIES_CLOSE_ADJUST(p_inventory_id IN NUMBER, p_username IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2) AS
+    CURSOR c_counts IS
+      SELECT l.ITL_LOCATION_TYPE, l.ITL_LOCATION_ID, l.ITL_QTY_COUNTED, r.RCP_CODE
+        FROM TIN_INVTASKLINES l
+        JOIN TIN_INVENTORY_TASKS t ON t.INVT_TASK_ID = l.ITL_TASK_ID AND t.INVT_TASK_DELETED = 'N'
+        JOIN TLY_RACK_POSITIONS r ON r.RCP_ID = l.ITL_LOCATION_ID
+       WHERE t.INVT_TASK_INVENTORY_ID = p_inventory_id AND l.ITL_QTY_COUNTED IS NOT NULL
+         AND t.INVT_TASK_COUNT = (SELECT MAX(t2.INVT_TASK_COUNT) FROM TIN_INVTASKLINES l2
+                                    JOIN TIN_INVENTORY_TASKS t2 ON t2.INVT_TASK_ID = l2.ITL_TASK_ID AND t2.INVT_TASK_DELETED = 'N'
+                                   WHERE t2.INVT_TASK_INVENTORY_ID = p_inventory_id AND l2.ITL_QTY_COUNTED IS NOT NULL
+                                     AND l2.ITL_LOCATION_TYPE = l.ITL_LOCATION_TYPE AND l2.ITL_LOCATION_ID = l.ITL_LOCATION_ID);
+    v_state VARCHAR2(2);
+    v_held DECIMAL(18,6);
+    v_first NUMBER;
+    v_rest DECIMAL(18,6);
+    v_take DECIMAL(18,6);
+  BEGIN
+    p_returnvalue := 0;
+    SELECT MAX(INVT_STATE) INTO v_state FROM TIN_INVENTORIES WHERE INVT_ID = p_inventory_id AND INVT_DELETED = 'N';
+    IF v_state IS NULL THEN
+      p_msg := 'El inventario no existe';
+      RETURN;
+    END IF;
+    IF v_state = 'CE' THEN
+      p_msg := 'El inventario está cerrado';
+      RETURN;
+    END IF;
+    FOR v_pass IN 1 .. 2 LOOP
+      FOR c IN c_counts LOOP
+        SELECT NVL(SUM(i.LPI_QTY), 0), MIN(i.LPI_ID) INTO v_held, v_first
+          FROM TIN_LPNS p JOIN TIN_LPNITEMS i ON i.LPI_LPN_ID = p.LPN_ID AND i.LPI_DELETED = 'N'
+         WHERE p.LPN_LOCATION_TYPE = c.ITL_LOCATION_TYPE AND p.LPN_LOCATION_ID = c.ITL_LOCATION_ID AND p.LPN_DELETED = 'N';
+        IF v_pass = 1 AND v_first IS NULL AND c.ITL_QTY_COUNTED > 0 THEN
+          p_msg := 'La ubicación ' || c.RCP_CODE || ' no tiene líneas donde ajustar el conteo';
+          RETURN;
+        END IF;
+        IF v_pass = 2 AND c.ITL_QTY_COUNTED > v_held THEN
+          UPDATE TIN_LPNITEMS SET LPI_QTY = LPI_QTY + (c.ITL_QTY_COUNTED - v_held), LPI_MODIFIED_BY = p_username,
+                 LPI_MODIFIED_ON = SYSDATE, LPI_VERSION = LPI_VERSION + 1
+           WHERE LPI_ID = v_first;
+          p_returnvalue := p_returnvalue + 1;
+        ELSIF v_pass = 2 AND c.ITL_QTY_COUNTED < v_held THEN
+          v_rest := v_held - c.ITL_QTY_COUNTED;
+          FOR i IN (SELECT i.LPI_ID, i.LPI_QTY FROM TIN_LPNS p JOIN TIN_LPNITEMS i ON i.LPI_LPN_ID = p.LPN_ID AND i.LPI_DELETED = 'N'
+                     WHERE p.LPN_LOCATION_TYPE = c.ITL_LOCATION_TYPE AND p.LPN_LOCATION_ID = c.ITL_LOCATION_ID AND p.LPN_DELETED = 'N'
+                     ORDER BY i.LPI_ID) LOOP
+            EXIT WHEN v_rest <= 0;
+            v_take := LEAST(i.LPI_QTY, v_rest);
+            UPDATE TIN_LPNITEMS
+               SET LPI_DELETED = CASE WHEN LPI_QTY - v_take = 0 THEN 'Y' ELSE 'N' END, LPI_QTY = LPI_QTY - v_take,
+                   LPI_MODIFIED_BY = p_username, LPI_MODIFIED_ON = SYSDATE, LPI_VERSION = LPI_VERSION + 1
+             WHERE LPI_ID = i.LPI_ID;
+            v_rest := v_rest - v_take;
+          END LOOP;
+          p_returnvalue := p_returnvalue + 1;
+        END IF;
+      END LOOP;
+    END LOOP;
+    UPDATE TIN_INVENTORIES SET INVT_STATE = 'CE', INVT_DATE_END = SYSDATE, INVT_MODIFIED_BY = p_username, INVT_MODIFIED_ON = SYSDATE,
+           INVT_VERSION = INVT_VERSION + 1
+     WHERE INVT_ID = p_inventory_id;
     p_msg := 'EXIT_SUCCESS';
   END;
 END;

@@ -131,6 +131,61 @@ Public Class InventoryServiceTests
         Assert.Contains("cerrado", Assert.ThrowsAny(Of Exception)(Function() Service.TinInvTaskLinesCreate(Recount.INVT_TASK_ID, "U", "3", "admin")).Message)
     End Sub
 
+    ''' <summary>A new inventory of depot 1 with one count order on the rack positions given, counted as given.</summary>
+    Private Function CountedInventory(ParamArray Counts As KeyValuePair(Of Long, Decimal)()) As VIN_INVENTORIES_VO1
+        Dim Inventory As New VIN_INVENTORIES_VO1 With {.INVT_NAME = "PRUEBA " & Guid.NewGuid.ToString("N"), .INVT_OWNER_ID = 1, .INVT_DEPOT_ID = 1, .INVT_STATE = "PE", .INVT_COUNTS = 2}
+        Inventory.INVT_ID = Service.TinInventoriesSave(Inventory, "admin")
+        Service.TinInvTaskLinesCreate(Service.TinInventoryTasksCreate(Inventory.INVT_ID, 1, "admin", "admin"), "U", String.Join(",", Counts.Select(Function(c) c.Key)), "admin")
+        For Each Row In Service.TinInvTaskLinesGetList(Inventory.INVT_ID)
+            Service.TinInvTaskLinesSetCount(Row.ITL_ID, Counts.Single(Function(c) c.Key = Row.ITL_LOCATION_ID).Value, "admin")
+        Next
+        Return Inventory
+    End Function
+
+    ''' <summary>Puts LPN0001's lines back as they were and takes the inventory out of the query test's count.</summary>
+    Private Sub Restore(Inventory As VIN_INVENTORIES_VO1, Lines As List(Of VIN_LPNITEMS_VO4))
+        Using c As New ContextInventory
+            For Each Row In Lines
+                c.Database.ExecuteSqlCommand("UPDATE TIN_LPNITEMS SET LPI_QTY = :p0, LPI_DELETED = 'N' WHERE LPI_ID = :p1", Row.LPI_QTY, Row.LPI_ID)
+            Next
+            c.Database.ExecuteSqlCommand("UPDATE TIN_INVENTORIES SET INVT_DELETED = 'Y' WHERE INVT_ID = :p0", Inventory.INVT_ID)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloseAndAdjustLeavesTheLastCountOnTheLocation()
+        ' PA-01-10-1 (id 1) holds LPN0001: 120 of SKU-1001 and 48 of SKU-1002.
+        Dim Before = Service.VinLpnItemsVo4ListByLpnCode("LPN0001")
+        Dim Inventory = CountedInventory(New KeyValuePair(Of Long, Decimal)(1, 160))
+        Try
+            ' The recount (count 2) is the last count: 150 against 168.
+            Service.TinInventoryTasksRecount(Inventory.INVT_ID, 1, "admin")
+            Service.TinInvTaskLinesSetCount(Service.TinInvTaskLinesGetList(Inventory.INVT_ID).Single(Function(o) o.INVT_TASK_COUNT = 2).ITL_ID, 150, "admin")
+            Assert.Equal(1L, Service.TinInventoriesCloseAndAdjust(Inventory.INVT_ID, "admin"))
+            Assert.Equal(150D, Service.VinLpnItemsVo4ListByLpnCode("LPN0001").Sum(Function(o) o.LPI_QTY))
+            ' The loss comes off the first line.
+            Assert.Equal(Line("LPN0001", "SKU-1002").LPI_QTY, Before.Single(Function(o) o.MAI_SKU = "SKU-1002").LPI_QTY)
+            Assert.Equal("CE", Service.TinInventoriesGetByKey(Inventory.INVT_ID).INVT_STATE)
+            Assert.Contains("cerrado", Assert.ThrowsAny(Of Exception)(Function() Service.TinInventoriesCloseAndAdjust(Inventory.INVT_ID, "admin")).Message)
+        Finally
+            Restore(Inventory, Before)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CloseAndAdjustRefusesAGainWhereNoLineCanTakeIt()
+        ' PB-01-10-1 (id 3) holds no LPN, so a count of 5 there names no item: nothing is adjusted or closed.
+        Dim Before = Service.VinLpnItemsVo4ListByLpnCode("LPN0001")
+        Dim Inventory = CountedInventory(New KeyValuePair(Of Long, Decimal)(1, 150), New KeyValuePair(Of Long, Decimal)(3, 5))
+        Try
+            Assert.Contains("PB-01-10-1", Assert.ThrowsAny(Of Exception)(Function() Service.TinInventoriesCloseAndAdjust(Inventory.INVT_ID, "admin")).Message)
+            Assert.Equal(Before.Sum(Function(o) o.LPI_QTY), Service.VinLpnItemsVo4ListByLpnCode("LPN0001").Sum(Function(o) o.LPI_QTY))
+            Assert.Equal("PE", Service.TinInventoriesGetByKey(Inventory.INVT_ID).INVT_STATE)
+        Finally
+            Restore(Inventory, Before)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ItemSearchFiltersBySkuAndTypeAsTheSearchFormAsks()
         ' The form passes Deleted "N" after the price; it must not land in the DAO's price.
@@ -174,6 +229,38 @@ Public Class InventoryFormsTests
         Dim Picked As List(Of VMT_ITEMS_VO1) = Form.ShowDialog()
         Assert.Equal(DialogResult.OK, Form.DialogResult)
         Assert.Equal({"SKU-1001", "SKU-1002"}, Picked.Select(Function(o) o.MAI_SKU).OrderBy(Function(s) s).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub InventoryQueryShowsDeletedOnlyUnderShowDeletedAndSortsFromOrder()
+        Dim Name = "BORRADO " & Guid.NewGuid.ToString("N")
+        Dim Id = Service.TinInventoriesSave(New VIN_INVENTORIES_VO1 With {.INVT_NAME = Name, .INVT_OWNER_ID = 1, .INVT_DEPOT_ID = 1, .INVT_STATE = "PE", .INVT_COUNTS = 1}, "admin")
+        Using c As New ContextInventory
+            c.Database.ExecuteSqlCommand("UPDATE TIN_INVENTORIES SET INVT_DELETED = 'Y' WHERE INVT_ID = :p0", Id)
+        End Using
+        Dim Form As New QueryTinInventories(LoggedIn())
+        Dim Rows As New List(Of Integer)
+        Dim Sorted As SortOrder
+        AddHandler Form.Shown, Sub()
+                                   Dim Wait = Stopwatch.StartNew
+                                   While Form.DataGridView1.Columns.Count = 0 AndAlso Wait.ElapsedMilliseconds < 20000
+                                       Application.DoEvents()
+                                   End While
+                                   Form.TxtDescription.Text = Name
+                                   Form.BtnSearch.PerformClick()
+                                   Rows.Add(Form.DataGridView1.Rows.Count)
+                                   Form.ShowDeletedToolStripMenuItem.PerformClick()
+                                   Rows.Add(Form.DataGridView1.Rows.Count)
+                                   ' View > Order lists the shown columns; the name's entry sorts by it.
+                                   Form.TlsView.ShowDropDown()
+                                   Form.OrdenarToolStripMenuItem1.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = Form.DataGridView1.Columns("INVT_NAME").HeaderText).PerformClick()
+                                   Sorted = Form.DataGridView1.Columns("INVT_NAME").HeaderCell.SortGlyphDirection
+                                   Rows.Add(Form.DataGridView1.Rows.Count)
+                                   Form.Close()
+                               End Sub
+        Form.ShowDialog()
+        Assert.Equal({0, 1, 1}, Rows)
+        Assert.Equal(SortOrder.Ascending, Sorted)
     End Sub
 
     <Fact>

@@ -115,7 +115,7 @@ Public Class SWMaintenanceFormTests
             Assert.Equal(2L, Ctl(Of ComboBox)(f, "CmbPackageUnity").SelectedValue)
             Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1 : Pump(800)
             Assert.Equal(2L, Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlUnidadMedida").CantidadTotalFilasEstimadas)
-            For Each Page In {3, 4, 5, 7, 8, 9} : Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = Page : Pump(600) : Next
+            For Each Page In {2, 3, 4, 5, 7, 8, 9} : Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = Page : Pump(600) : Next
             Ctl(Of TextBox)(f, "TxtDescription").Text = "Editado " & Sku
             Ctl(Of CheckBox)(f, "ChbLot").Checked = False
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
