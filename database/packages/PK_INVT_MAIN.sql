@@ -18,6 +18,10 @@ CREATE OR REPLACE PACKAGE PK_INVT_MAIN AS
   PROCEDURE SP_TMT_CARRIER_TYPES_CREATE(p_owner_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_TMT_CARRIER_TYPES_UPDATE(p_id IN NUMBER, p_owner_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_TMT_CARRIER_TYPES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  -- 006 SWMAINTENANCE's initial inventory import (InterfaceItemsIB*): puts each right line that SQL*Loader loaded for the process
+  -- (TIN_INVENTORY_LOADER) on its LPN (created, stored at the location, when no LPN has its code) and logs (TMT_ITEMS_LOADER_LOG) why
+  -- each other line was left out; dates come as dd/mm/yyyy.
+  PROCEDURE SP_INVENTORY_IMPORT_WIZARD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_inserted_rows IN OUT VARCHAR2, p_rows_read IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_INVT_MAIN AS
@@ -113,6 +117,66 @@ CREATE OR REPLACE PACKAGE BODY PK_INVT_MAIN AS
     UPDATE TMT_CARRIER_TYPES SET CRT_DELETED = 'Y', CRT_MODIFIED_BY = p_username, CRT_MODIFIED_ON = SYSDATE, CRT_VERSION = CRT_VERSION + 1
      WHERE CRT_ID = p_id AND CRT_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El tipo de contenedor no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_INVENTORY_IMPORT_WIZARD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_inserted_rows IN OUT VARCHAR2, p_rows_read IN OUT VARCHAR2) AS
+    v_read NUMBER := 0;
+    v_inserted NUMBER := 0;
+    v_item NUMBER;
+    v_location NUMBER;
+    v_lpn NUMBER;
+    v_lpn_owner NUMBER;
+    v_lpn_depot NUMBER;
+    v_lpn_location NUMBER;
+    v_lot VARCHAR2(1);
+    v_expiry VARCHAR2(1);
+    v_serial VARCHAR2(1);
+    v_date DATE;
+    v_err VARCHAR2(500);
+  BEGIN
+    FOR r IN (SELECT * FROM TIN_INVENTORY_LOADER WHERE INLDR_PROCESS_ID = p_process_id ORDER BY INLDR_LINE) LOOP
+      v_read := v_read + 1;
+      v_err := NULL;
+      SELECT MAX(MAI_ID), MAX(MAI_LOT), MAX(MAI_EXPIRY_DATE), MAX(MAI_SERIAL_NUMBER) INTO v_item, v_lot, v_expiry, v_serial
+        FROM TMT_ITEMS WHERE MAI_OWNER_ID = r.INLDR_OWNER_ID AND MAI_SKU = r.INLDR_SKU AND MAI_DELETED = 'N';
+      SELECT MAX(RCP_ID) INTO v_location FROM VLY_RACK_POSITIONS_VO1 WHERE SEC_DEPOT_ID = r.INLDR_DEPOT_ID AND RCP_CODE = r.INLDR_LOCATION AND RCP_DELETED = 'N';
+      SELECT MAX(LPN_ID), MAX(LPN_OWNER_ID), MAX(LPN_DEPOT_ID), MAX(LPN_LOCATION_ID) INTO v_lpn, v_lpn_owner, v_lpn_depot, v_lpn_location
+        FROM TIN_LPNS WHERE LPN_CODE = r.INLDR_LPN;
+      v_date := CASE WHEN r.INLDR_EXPIRY_DATE REGEXP '^[0-9]{1,2}/[0-9]{1,2}/[0-9]{4}$' THEN STR_TO_DATE(r.INLDR_EXPIRY_DATE, '%d/%m/%Y') END;
+      IF v_item IS NULL THEN
+        v_err := 'El SKU ' || r.INLDR_SKU || ' no existe';
+      ELSIF v_location IS NULL THEN
+        v_err := 'La ubicación ' || r.INLDR_LOCATION || ' no existe';
+      ELSIF r.INLDR_LPN IS NULL THEN
+        v_err := 'El LPN es obligatorio';
+      ELSIF v_lpn IS NOT NULL AND (v_lpn_owner <> r.INLDR_OWNER_ID OR v_lpn_depot <> r.INLDR_DEPOT_ID OR NVL(v_lpn_location, 0) <> v_location) THEN
+        v_err := 'El LPN ' || r.INLDR_LPN || ' ya existe en otra ubicación';
+      ELSIF NOT (NVL(r.INLDR_QTY, '') REGEXP '^[0-9]+([.][0-9]+)?$') OR NOT (r.INLDR_QTY REGEXP '[1-9]') THEN
+        v_err := 'La cantidad ' || r.INLDR_QTY || ' debe ser un número mayor que cero';
+      ELSIF v_lot = 'Y' AND r.INLDR_LOT IS NULL THEN
+        v_err := 'El material ' || r.INLDR_SKU || ' exige lote';
+      ELSIF r.INLDR_EXPIRY_DATE IS NOT NULL AND v_date IS NULL OR v_expiry = 'Y' AND v_date IS NULL THEN
+        v_err := 'La fecha de vencimiento debe ser dd/mm/aaaa';
+      ELSIF v_serial = 'Y' AND r.INLDR_SERIAL IS NULL THEN
+        v_err := 'El material ' || r.INLDR_SKU || ' exige serial';
+      END IF;
+      IF v_err IS NULL THEN
+        IF v_lpn IS NULL THEN
+          INSERT INTO TIN_LPNS (LPN_CODE, LPN_TYPE, LPN_STATE, LPN_OWNER_ID, LPN_DEPOT_ID, LPN_LOCATION_TYPE, LPN_LOCATION_ID, LPN_INTERFACE, LPN_CREATED_BY, LPN_MODIFIED_BY)
+          VALUES (r.INLDR_LPN, 'PL', 'RI', r.INLDR_OWNER_ID, r.INLDR_DEPOT_ID, 'U', v_location, 'CI', p_username, p_username);
+          v_lpn := LAST_INSERT_ID();
+        END IF;
+        INSERT INTO TIN_LPNITEMS (LPI_LPN_ID, LPI_ITEM_ID, LPI_UOM_ID, LPI_QTY, LPI_QA_STATE_ID, LPI_LOT, LPI_SERIAL, LPI_EXPIRY_DATE, LPI_INBOUND_DATE, LPI_CREATED_BY, LPI_MODIFIED_BY)
+        SELECT v_lpn, MAI_ID, MAI_UOM_HANDLING_ID, r.INLDR_QTY, MAI_QA_STATE_DEFAULT, r.INLDR_LOT, r.INLDR_SERIAL, v_date, SYSDATE, p_username, p_username
+          FROM TMT_ITEMS WHERE MAI_ID = v_item;
+        v_inserted := v_inserted + 1;
+      ELSE
+        INSERT INTO TMT_ITEMS_LOADER_LOG (ILDRG_PROCESS_ID, ILDRG_LINE, ILDRG_ERROR_MESSAGE, ILDRG_CREATED_BY) VALUES (p_process_id, r.INLDR_LINE, v_err, p_username);
+      END IF;
+    END LOOP;
+    p_rows_read := v_read;
+    p_inserted_rows := v_inserted;
+    p_msg := 'EXIT_SUCCESS';
   END;
 END;
 //

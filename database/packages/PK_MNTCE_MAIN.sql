@@ -55,6 +55,9 @@ CREATE OR REPLACE PACKAGE PK_MNTCE_MAIN AS
   PROCEDURE SP_ITEM_CATEGORIES_CREATE(p_ownerid IN NUMBER, p_depotid IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_root_id IN NUMBER, p_rsni IN VARCHAR2, p_item_lot IN VARCHAR2, p_item_serial IN VARCHAR2, p_item_created_date IN VARCHAR2, p_item_expiry_date IN VARCHAR2, p_item_weighing IN VARCHAR2, p_item_outbound_serial IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_ITEM_CATEGORIES_UPDATE(p_id IN NUMBER, p_code IN VARCHAR2, p_name IN VARCHAR2, p_description IN VARCHAR2, p_root_id IN NUMBER, p_rsni IN VARCHAR2, p_item_lot IN VARCHAR2, p_item_serial IN VARCHAR2, p_item_created_date IN VARCHAR2, p_item_expiry_date IN VARCHAR2, p_item_weighing IN VARCHAR2, p_item_outbound_serial IN VARCHAR2, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
   PROCEDURE SP_ITEM_CATEGORIES_DELETED(p_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
+  -- The import wizards' procedures, as PK_MNTCE_ITEMS's: each right line of the process is saved, each other line logged (TMT_ITEMS_LOADER_LOG) with why.
+  PROCEDURE SP_MARGIN_ITEMS_IMPORT_WIZARD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_inserted_rows IN OUT VARCHAR2, p_read_rows IN OUT VARCHAR2);
+  PROCEDURE SP_INBOUNDWORKS_IMPORT_WIZARD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_inserted_rows IN OUT VARCHAR2, p_read_rows IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
@@ -459,6 +462,85 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_MAIN AS
     UPDATE TMT_ITEM_CATEGORIES SET ITC_DELETED = 'Y', ITC_MODIFIED_BY = p_username, ITC_MODIFIED_ON = SYSDATE, ITC_VERSION = ITC_VERSION + 1
      WHERE ITC_ID = p_id AND ITC_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'La categoría no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_MARGIN_ITEMS_IMPORT_WIZARD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_inserted_rows IN OUT VARCHAR2, p_read_rows IN OUT VARCHAR2) AS
+    v_read NUMBER := 0;
+    v_inserted NUMBER := 0;
+    v_item NUMBER;
+    v_found NUMBER;
+    v_err VARCHAR2(500);
+  BEGIN
+    FOR r IN (SELECT * FROM TMT_EXPN_MARGIN_ITEMS_LOADER WHERE EMLDR_PROCESS_ID = p_process_id ORDER BY EMLDR_LINE) LOOP
+      v_read := v_read + 1;
+      v_err := NULL;
+      SELECT MAX(MAI_ID) INTO v_item FROM TMT_ITEMS WHERE MAI_OWNER_ID = r.EMLDR_OWNER_ID AND MAI_SKU = r.EMLDR_SKU AND MAI_DELETED = 'N';
+      SELECT COUNT(*) INTO v_found FROM TMT_EXPN_MARGIN_ITEMS
+       WHERE EMIT_OWNER_ID = r.EMLDR_OWNER_ID AND EMIT_DEPOT_ID = r.EMLDR_DEPOT_ID AND EMIT_ITEM_ID = v_item AND EMIT_DELETED = 'N';
+      IF v_item IS NULL THEN
+        v_err := 'El SKU ' || r.EMLDR_SKU || ' no existe';
+      ELSIF v_found > 0 THEN
+        v_err := 'El material ' || r.EMLDR_SKU || ' ya tiene margen de vencimiento';
+      ELSIF NOT (NVL(r.EMLDR_MARGIN_VALUE, '') REGEXP '^[0-9]+([.][0-9]+)?$') THEN
+        v_err := 'El margen ' || r.EMLDR_MARGIN_VALUE || ' no es un número';
+      END IF;
+      IF v_err IS NULL THEN
+        INSERT INTO TMT_EXPN_MARGIN_ITEMS (EMIT_OWNER_ID, EMIT_DEPOT_ID, EMIT_ITEM_ID, EMIT_MARGIN_VALUE, EMIT_CREATED_BY, EMIT_MODIFIED_BY)
+        VALUES (r.EMLDR_OWNER_ID, r.EMLDR_DEPOT_ID, v_item, r.EMLDR_MARGIN_VALUE, p_username, p_username);
+        v_inserted := v_inserted + 1;
+      ELSE
+        INSERT INTO TMT_ITEMS_LOADER_LOG (ILDRG_PROCESS_ID, ILDRG_LINE, ILDRG_ERROR_MESSAGE, ILDRG_CREATED_BY) VALUES (p_process_id, r.EMLDR_LINE, v_err, p_username);
+      END IF;
+    END LOOP;
+    p_read_rows := v_read;
+    p_inserted_rows := v_inserted;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  -- Dates come as dd/mm/yyyy (InterfaceFileForm2.DataFile).
+  PROCEDURE SP_INBOUNDWORKS_IMPORT_WIZARD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_inserted_rows IN OUT VARCHAR2, p_read_rows IN OUT VARCHAR2) AS
+    v_read NUMBER := 0;
+    v_inserted NUMBER := 0;
+    v_item NUMBER;
+    v_work NUMBER;
+    v_found NUMBER;
+    v_from DATE;
+    v_to DATE;
+    v_err VARCHAR2(500);
+  BEGIN
+    FOR r IN (SELECT * FROM TMT_ITEM_INBOUNDWORKS_LOADER WHERE IWLDR_PROCESS_ID = p_process_id ORDER BY IWLDR_LINE) LOOP
+      v_read := v_read + 1;
+      v_err := NULL;
+      SELECT MAX(MAI_ID) INTO v_item FROM TMT_ITEMS WHERE MAI_OWNER_ID = r.IWLDR_OWNER_ID AND MAI_SKU = r.IWLDR_SKU AND MAI_DELETED = 'N';
+      SELECT MAX(IWK_ID) INTO v_work FROM TMT_INBOUND_WORKS
+       WHERE IWK_OWNER_ID = r.IWLDR_OWNER_ID AND IWK_DEPOT_ID = r.IWLDR_DEPOT_ID AND IWK_CODE = r.IWLDR_IWK_CODE AND IWK_ENABLED = 'Y' AND IWK_DELETED = 'N';
+      SELECT COUNT(*) INTO v_found FROM TMT_ITEM_INBOUNDWORKS WHERE IIW_ITEM_ID = v_item AND IIW_INBOUNDWORK_ID = v_work AND IIW_DELETED = 'N';
+      v_from := CASE WHEN r.IWLDR_DATE_FROM REGEXP '^[0-9]{1,2}/[0-9]{1,2}/[0-9]{4}$' THEN STR_TO_DATE(r.IWLDR_DATE_FROM, '%d/%m/%Y') END;
+      v_to := CASE WHEN r.IWLDR_DATE_TO REGEXP '^[0-9]{1,2}/[0-9]{1,2}/[0-9]{4}$' THEN STR_TO_DATE(r.IWLDR_DATE_TO, '%d/%m/%Y') END;
+      IF v_item IS NULL THEN
+        v_err := 'El SKU ' || r.IWLDR_SKU || ' no existe';
+      ELSIF v_work IS NULL THEN
+        v_err := 'La labor de recepción ' || r.IWLDR_IWK_CODE || ' no existe o no está habilitada';
+      ELSIF v_found > 0 THEN
+        v_err := 'El material ya tiene la labor de recepción ' || r.IWLDR_IWK_CODE;
+      ELSIF v_from IS NULL OR v_to IS NULL THEN
+        v_err := 'Las fechas deben ser dd/mm/aaaa';
+      ELSIF v_from > v_to THEN
+        v_err := 'La fecha desde no puede ser mayor que la fecha hasta';
+      ELSIF NOT (NVL(r.IWLDR_SEQUENCE, '0') REGEXP '^[0-9]+$') THEN
+        v_err := 'La secuencia ' || r.IWLDR_SEQUENCE || ' no es un número entero';
+      END IF;
+      IF v_err IS NULL THEN
+        INSERT INTO TMT_ITEM_INBOUNDWORKS (IIW_ITEM_ID, IIW_INBOUNDWORK_ID, IIW_DATE_FROM, IIW_DATE_TO, IIW_SEQUENCE, IIW_CREATED_BY, IIW_MODIFIED_BY)
+        VALUES (v_item, v_work, v_from, v_to, NVL(r.IWLDR_SEQUENCE, 0), p_username, p_username);
+        v_inserted := v_inserted + 1;
+      ELSE
+        INSERT INTO TMT_ITEMS_LOADER_LOG (ILDRG_PROCESS_ID, ILDRG_LINE, ILDRG_ERROR_MESSAGE, ILDRG_CREATED_BY) VALUES (p_process_id, r.IWLDR_LINE, v_err, p_username);
+      END IF;
+    END LOOP;
+    p_read_rows := v_read;
+    p_inserted_rows := v_inserted;
+    p_msg := 'EXIT_SUCCESS';
   END;
 END;
 //

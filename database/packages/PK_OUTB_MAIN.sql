@@ -18,6 +18,9 @@ CREATE OR REPLACE PACKAGE PK_OUTB_MAIN AS
   PROCEDURE SP_ORDERS_PLANNING_DELETE(p_opn_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
   PROCEDURE SP_ORDERPLANNING_LINES_CREATE(p_orderplanning_id IN NUMBER, p_processorder_ids IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
   PROCEDURE SP_ORDEPLANNING_LINES_DELETE(p_opl_ids IN VARCHAR2, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
+  -- 006 SWMAINTENANCE's invoice import (InterfaceInvoice*): writes the invoice number of each outbound order that the loaded lines of a
+  -- process name (TOB_INVOICES_LOADER), logs (TMT_ITEMS_LOADER_LOG) why each other line was left out; p_updated_rows how many were written.
+  PROCEDURE SP_TOB_INVOICES_UPDATE(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_updated_rows IN OUT VARCHAR2, p_rows_read IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
@@ -98,6 +101,37 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
   BEGIN
     DELETE FROM TOB_ORDERPLANNING_LINES WHERE FIND_IN_SET(CAST(OPL_ID AS CHAR), REPLACE(p_opl_ids, ' ', '')) > 0;
     COMMIT;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_TOB_INVOICES_UPDATE(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_updated_rows IN OUT VARCHAR2, p_rows_read IN OUT VARCHAR2) AS
+    v_read NUMBER := 0;
+    v_updated NUMBER := 0;
+    v_order NUMBER;
+    v_err VARCHAR2(500);
+  BEGIN
+    FOR r IN (SELECT * FROM TOB_INVOICES_LOADER WHERE OILDR_PROCESS_ID = p_process_id ORDER BY OILDR_LINE) LOOP
+      v_read := v_read + 1;
+      v_err := NULL;
+      SELECT MAX(OBO_ID) INTO v_order FROM TOB_OUTBOUND_ORDERS
+       WHERE OBO_OWNER_ID = r.OILDR_OWNER_ID AND OBO_DEPOT_ID = r.OILDR_DEPOT_ID AND OBO_ORDER = r.OILDR_ORDER_NUMBER AND OBO_DELETED = 'N';
+      IF v_order IS NULL THEN
+        v_err := 'El pedido ' || r.OILDR_ORDER_NUMBER || ' no existe';
+      ELSIF r.OILDR_INVOICE_NUMBER IS NULL THEN
+        v_err := 'El número de factura es obligatorio';
+      ELSIF r.OILDR_INVOICE_DATE IS NOT NULL AND NOT (r.OILDR_INVOICE_DATE REGEXP '^[0-9]{1,2}/[0-9]{1,2}/[0-9]{4}$' AND STR_TO_DATE(r.OILDR_INVOICE_DATE, '%d/%m/%Y') IS NOT NULL) THEN
+        v_err := 'La fecha de la factura debe ser dd/mm/aaaa';
+      END IF;
+      IF v_err IS NULL THEN
+        UPDATE TOB_OUTBOUND_ORDERS SET OBO_INVOICE = r.OILDR_INVOICE_NUMBER, OBO_MODIFIED_BY = p_username, OBO_MODIFIED_ON = SYSDATE, OBO_VERSION = OBO_VERSION + 1
+         WHERE OBO_ID = v_order;
+        v_updated := v_updated + 1;
+      ELSE
+        INSERT INTO TMT_ITEMS_LOADER_LOG (ILDRG_PROCESS_ID, ILDRG_LINE, ILDRG_ERROR_MESSAGE, ILDRG_CREATED_BY) VALUES (p_process_id, r.OILDR_LINE, v_err, p_username);
+      END IF;
+    END LOOP;
+    p_rows_read := v_read;
+    p_updated_rows := v_updated;
     p_msg := 'EXIT_SUCCESS';
   END;
 END;
