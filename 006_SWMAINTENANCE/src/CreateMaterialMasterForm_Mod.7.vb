@@ -30,6 +30,12 @@ Partial Public Class CreateMaterialMasterForm_Mod
                                               AddressOf CmbManageUnity_Click, AddressOf CmbPackageUnity_Click, AddressOf CmbInUnity_Click, AddressOf CmbOutUnity_Click, AddressOf CmbCategory_Click}
                 Fill(Me, EventArgs.Empty)
             Next
+            ' The owner's brands and providers, with a "-" row (0) for none.
+            CmbBrand.DataSource = {New VMT_BRANDS_VO1 With {.BRD_NAME = "-"}}.Concat(service.TmtBrandGetListCmb(ctx.Owner.OWN_ID)).ToList
+            CmbBrand.DisplayMember = "BRD_NAME" : CmbBrand.ValueMember = "BRD_ID"
+            ListProviders = {New VMT_PROVIDERS_VO1 With {.PRV_NAME = "-"}}.Concat(service.TmtProvidersGetListCmb(ctx.Owner.OWN_ID)).ToList
+            CmbProvider.DataSource = ListProviders
+            CmbProvider.DisplayMember = "PRV_NAME" : CmbProvider.ValueMember = "PRV_ID"
             If action = Util.ActionForm.CREATE Then
                 Clean()
                 ' The pages of the item's lists need a saved item: they stay closed while creating.
@@ -60,6 +66,8 @@ Partial Public Class CreateMaterialMasterForm_Mod
                 ChbWeight.Checked = o.MAI_WEIGHING = "Y"
                 ChbEndDate.Checked = o.MAI_EXPIRY_DATE = "Y"
                 ChbCreateDate.Checked = o.MAI_CREATED_DATE = "Y"
+                CmbBrand.SelectedValue = If(o.MAI_BRAND_ID, 0L)
+                CmbProvider.SelectedValue = If(o.MAI_PROVIDER_ID, 0L)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, Util.GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -175,6 +183,8 @@ Partial Public Class CreateMaterialMasterForm_Mod
         o.MAI_WEIGHING = If(ChbWeight.Checked, "Y", "N")
         o.MAI_EXPIRY_DATE = If(ChbEndDate.Checked, "Y", "N")
         o.MAI_CREATED_DATE = If(ChbCreateDate.Checked, "Y", "N")
+        o.MAI_BRAND_ID = If(CLng(CmbBrand.SelectedValue) = 0, Nothing, CType(CLng(CmbBrand.SelectedValue), Long?))
+        o.MAI_PROVIDER_ID = If(CLng(CmbProvider.SelectedValue) = 0, Nothing, CType(CLng(CmbProvider.SelectedValue), Long?))
         If action = Util.ActionForm.CREATE Then
             service.TmtMaterialMasterInsert(o, ctx.UserName)
         Else

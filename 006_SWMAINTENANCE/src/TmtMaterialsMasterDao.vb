@@ -134,7 +134,7 @@ Public Class TmtMaterialsMasterDao
         End Try
     End Function
 
-    ''' <summary>Creates the item. The view carries no brand or provider, so none is sent.</summary>
+    ''' <summary>Creates the item.</summary>
     Public Sub Insert(o As VMT_ITEMS_VO1, UName As String)
         Dim ExecResult As New ObjectParameter("p_msg", "")
         Dim NewId As New ObjectParameter("P_MAI_ID", GetType(Decimal))
@@ -142,7 +142,7 @@ Public Class TmtMaterialsMasterDao
                                                    o.MAI_UOM_INBOUND_ID, o.MAI_UOM_OUTBOUND_ID, o.MAI_WEIGHING, o.MAI_SERIAL_NUMBER, o.MAI_LOT, o.MAI_EXPIRY_DATE,
                                                    o.MAI_CREATED_DATE, UName, ExecResult, NewId, o.MAI_SKU2, o.MAI_SLOTTING_CLASSIFICATION, o.MAI_UOM_PACKING_ID,
                                                    o.MAI_STOCK_MIN, o.MAI_STOCK_MAX, o.MAI_PICKING_MIN, o.MAI_PICKING_MAX, o.MAI_TOLERANCE, o.MAI_QA_STATE_DEFAULT,
-                                                   o.MAI_PACKAGING, o.MAI_SHELF_LIFE, o.MAI_CATEGORY_ID, Nothing, Nothing)
+                                                   o.MAI_PACKAGING, o.MAI_SHELF_LIFE, o.MAI_CATEGORY_ID, o.MAI_BRAND_ID, o.MAI_PROVIDER_ID)
         Check(ExecResult)
         o.MAI_ID = CLng(NewId.Value)
     End Sub
@@ -152,7 +152,7 @@ Public Class TmtMaterialsMasterDao
         Context.PK_MNTCE_ITEMS_SP_TMT_ITEMS_UPDATE(o.MAI_ID, UName, ExecResult, o.MAI_ITEMTYPE_ID, o.MAI_DESCRIPTION, o.MAI_STATE, o.MAI_PRICE, o.MAI_UOM_HANDLING_ID,
                                                    o.MAI_UOM_INBOUND_ID, o.MAI_UOM_OUTBOUND_ID, o.MAI_WEIGHING, o.MAI_SERIAL_NUMBER, o.MAI_LOT, o.MAI_EXPIRY_DATE,
                                                    o.MAI_CREATED_DATE, o.MAI_SKU2, o.MAI_SLOTTING_CLASSIFICATION, o.MAI_UOM_PACKING_ID, o.MAI_STOCK_MIN, o.MAI_STOCK_MAX,
-                                                   o.MAI_PICKING_MIN, o.MAI_PICKING_MAX, o.MAI_TOLERANCE, o.MAI_QA_STATE_DEFAULT, o.MAI_SHELF_LIFE, o.MAI_CATEGORY_ID, Nothing, Nothing)
+                                                   o.MAI_PICKING_MIN, o.MAI_PICKING_MAX, o.MAI_TOLERANCE, o.MAI_QA_STATE_DEFAULT, o.MAI_SHELF_LIFE, o.MAI_CATEGORY_ID, o.MAI_BRAND_ID, o.MAI_PROVIDER_ID)
         Check(ExecResult)
     End Sub
 

@@ -55,6 +55,8 @@ Public Class VMT_ITEMS_VO1
     Public Property CODE_39 As String
     Public Property MAI_SHELF_LIFE As Long?
     Public Property MAI_CATEGORY_ID As Long?
+    Public Property MAI_BRAND_ID As Long?
+    Public Property MAI_PROVIDER_ID As Long?
     Public Property ITC_NAME As String
 
 End Class

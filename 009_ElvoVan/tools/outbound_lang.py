@@ -19,6 +19,8 @@ keys |= {'QueryTobPackingSlipIdLbl', 'QueryTobPackingSlipPurchaseOrderLbl', 'Que
 keys |= {'QueryOrdersPlanningNameLbl', 'QueryOrdersPlanningTypeLbl', 'QueryOrdersPlanningIdLbl', 'QueryOrdersPlanningWavesLbl', 'QueryOrdersPlanningOrdersLbl',
          'QueryOrdersPlanningHandlingLbl', 'QueryOrdersPlanningPackingLbl'}
 keys |= {'CreateEditBookingOrderLineLocationLbl', 'CreateEditBookingOrderLineExpiryLbl', 'CreateEditBookingOrderLineAvailableLbl', 'CreateEditBookingOrderLineCreatedByLbl'}
+# Column texts of the outbound task query, named through a table.
+keys |= {'QueryTobOutboundTaskElapsedTimeLbl', 'QueryTobOutboundTaskTrackingNumberLbl'}
 keys = sorted(keys)
 have = {}
 for f in glob.glob(os.path.join(ROOT, '0*', 'src', 'Resources', '*.resx')):
@@ -28,7 +30,7 @@ for f in glob.glob(os.path.join(ROOT, '0*', 'src', 'Resources', '*.resx')):
         if v is not None and v.text: have.setdefault(d.get('name'), v.text)
 H={
 'QueryOrdersPlanningFrmLbl':'Órdenes de planificación','QueryOrdersPlanningNameLbl':'Nombre','QueryOrdersPlanningTypeLbl':'Tipo de planeación',
-'QueryOrdersPlanningIdLbl':'Planeación','QueryOrdersPlanningWavesLbl':'Olas','QueryOrdersPlanningOrdersLbl':'Pedidos','QueryOrdersPlanningHandlingLbl':'Unidades',
+'QueryOrdersPlanningIdLbl':'Planeación','QueryTobOutboundTaskFrmLbl':'Tareas de despacho','QueryTobOutboundTaskElapsedTimeLbl':'Tiempo transcurrido','QueryTobOutboundTaskTrackingNumberLbl':'Número de guía','QueryOrdersPlanningWavesLbl':'Olas','QueryOrdersPlanningOrdersLbl':'Pedidos','QueryOrdersPlanningHandlingLbl':'Unidades',
 'QueryOrdersPlanningPackingLbl':'Empaques','QueryOrdersPlanningMsgBoxConfirmDeleteAlert':'¿Desea eliminar la planeación seleccionada?',
 'QueryTobPackingSlipFrmLbl':'Albaranes de salida','QueryTobPackingSlipIdLbl':'Albarán','QueryTobPackingSlipPurchaseOrderLbl':'Orden de compra',
 'QueryTobPackingSlipDateLbl':'Fecha','QueryTobPackingSlipReceiverLbl':'Recibe','QueryTobPackingSlipPrintManyTls':'Imprimir seleccionados',

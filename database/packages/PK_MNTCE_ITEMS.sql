@@ -102,11 +102,11 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_ITEMS AS
     INSERT INTO TMT_ITEMS (MAI_OWNER_ID, MAI_SKU, MAI_SKU2, MAI_DESCRIPTION, MAI_ITEMTYPE_ID, MAI_STATE, MAI_SLOTTING_CLASSIFICATION, MAI_PRICE,
            MAI_UOM_HANDLING_ID, MAI_UOM_PACKING_ID, MAI_PACKAGING, MAI_UOM_INBOUND_ID, MAI_UOM_OUTBOUND_ID, MAI_WEIGHING, MAI_SERIAL_NUMBER, MAI_LOT,
            MAI_EXPIRY_DATE, MAI_CREATED_DATE, MAI_STOCK_MIN, MAI_STOCK_MAX, MAI_PICKING_MIN, MAI_PICKING_MAX, MAI_TOLERANCE, MAI_QA_STATE_DEFAULT,
-           MAI_SHELF_LIFE, MAI_CATEGORY_ID, MAI_CREATED_BY, MAI_MODIFIED_BY)
+           MAI_SHELF_LIFE, MAI_CATEGORY_ID, MAI_BRAND_ID, MAI_PROVIDER_ID, MAI_CREATED_BY, MAI_MODIFIED_BY)
     VALUES (p_mai_owner_id, p_mai_sku, p_mai_sku2, p_mai_description, p_mai_itemtype_id, p_mai_state, p_mai_slotting_classification, p_mai_price,
            p_mai_uom_handling_id, p_mai_uom_packing_id, p_mai_packaging, p_mai_uom_inbound_id, p_mai_uom_outbound_id, p_mai_weighing, p_mai_serial_number, p_mai_lot,
            p_mai_expiry_date, p_mai_created_date, p_mai_stock_min, p_mai_stock_max, p_mai_picking_min, p_mai_picking_max, p_mai_tolerance, p_mai_qa_state_default,
-           p_mai_shelf_life, p_mai_category_id, p_username, p_username);
+           p_mai_shelf_life, p_mai_category_id, p_mai_brand_id, p_mai_provider_id, p_username, p_username);
     p_mai_id := LAST_INSERT_ID();
     -- The item is handled in the units it was given: one row each, the packing unit holding the packaging.
     INSERT INTO TMT_ITEM_UOMS (ITU_ITEM_ID, ITU_UOM_ID, ITU_NUMERATOR_VALUE, ITU_DENOMINATOR_VALUE, ITU_EACH_VALUE, ITU_CREATED_BY, ITU_MODIFIED_BY)
@@ -151,7 +151,7 @@ CREATE OR REPLACE PACKAGE BODY PK_MNTCE_ITEMS AS
            MAI_CREATED_DATE = p_mai_created_date, MAI_SKU2 = p_mai_sku2, MAI_SLOTTING_CLASSIFICATION = p_mai_slotting_classification,
            MAI_UOM_PACKING_ID = p_mai_uom_packing_id, MAI_STOCK_MIN = p_mai_stock_min, MAI_STOCK_MAX = p_mai_stock_max, MAI_PICKING_MIN = p_mai_picking_min,
            MAI_PICKING_MAX = p_mai_picking_max, MAI_TOLERANCE = p_mai_tolerance, MAI_QA_STATE_DEFAULT = p_mai_qa_state_default,
-           MAI_SHELF_LIFE = p_mai_shelf_life, MAI_CATEGORY_ID = p_mai_category_id,
+           MAI_SHELF_LIFE = p_mai_shelf_life, MAI_CATEGORY_ID = p_mai_category_id, MAI_BRAND_ID = p_mai_brand_id, MAI_PROVIDER_ID = p_mai_provider_id,
            MAI_MODIFIED_BY = p_username, MAI_MODIFIED_ON = SYSDATE, MAI_VERSION = MAI_VERSION + 1
      WHERE MAI_ID = p_mai_id AND MAI_DELETED = 'N';
     p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El material no existe' ELSE 'EXIT_SUCCESS' END;

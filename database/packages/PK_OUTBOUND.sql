@@ -14,6 +14,10 @@ CREATE OR REPLACE PACKAGE PK_OUTBOUND AS
   PROCEDURE SP_OBO_PRIORITY_CHANGE(p_orders IN VARCHAR2, p_value IN NUMBER, p_uname IN VARCHAR2,
                                    p_processed OUT VARCHAR2, p_skipped OUT VARCHAR2, p_msg OUT VARCHAR2);
   PROCEDURE SP_OUTBOUNDORDER_VLD(p_outbound_order_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
+  PROCEDURE SP_PROCESS_PKTASK_INC_VLD(p_process_order_id IN NUMBER, p_picking_task_id IN NUMBER, p_owner_id IN NUMBER,
+                                      p_depot_id IN NUMBER, p_msg OUT VARCHAR2);
+  PROCEDURE SP_PROCESS_PKTASK_INC(p_process_order_id IN NUMBER, p_picking_task_id IN NUMBER, p_owner_id IN NUMBER,
+                                  p_depot_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
@@ -74,6 +78,52 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
     ELSE
       p_msg := 'El pedido ' || p_outbound_order_id || ' no está pendiente (estado ' || v_state || '): no se puede modificar.';
     END IF;
+  END;
+  -- The re-pick task (009 task screen): a picking task that ended (CP completed or CA cancelled) with lines
+  -- not wholly picked gets a new pending task of the same type and priority in its process, with one line
+  -- for each such line and the quantity still to pick. The _VLD one only checks.
+  PROCEDURE SP_PROCESS_PKTASK_INC_VLD(p_process_order_id IN NUMBER, p_picking_task_id IN NUMBER, p_owner_id IN NUMBER,
+                                      p_depot_id IN NUMBER, p_msg OUT VARCHAR2) AS
+    v_task NUMBER;
+    v_count NUMBER;
+  BEGIN
+    SELECT MAX(p.TPK_TASK_ID) INTO v_task FROM TOB_PICKING_TASKS p JOIN TMT_TASKS k ON k.TSK_ID = p.TPK_TASK_ID
+     WHERE p.TPK_ID = p_picking_task_id AND p.TPK_PROCESS_ORDER_ID = p_process_order_id AND k.TSK_STATE IN ('CP', 'CA')
+       AND k.TSK_OWNER_ID = p_owner_id AND k.TSK_DEPOT_ID = p_depot_id;
+    IF v_task IS NULL THEN
+      p_msg := 'La tarea ' || p_picking_task_id || ' no ha terminado en el proceso ' || p_process_order_id || '.';
+      RETURN;
+    END IF;
+    SELECT COUNT(*) INTO v_count FROM TOB_PICKING_TASKLINES WHERE TPL_TASK_ID = v_task AND TPL_QTY_SELECTED < TPL_QTY;
+    IF v_count = 0 THEN
+      p_msg := 'La tarea ' || p_picking_task_id || ' no tiene cantidades pendientes por recoger.';
+    ELSE
+      p_msg := 'EXIT_SUCCESS';
+    END IF;
+  END;
+  PROCEDURE SP_PROCESS_PKTASK_INC(p_process_order_id IN NUMBER, p_picking_task_id IN NUMBER, p_owner_id IN NUMBER,
+                                  p_depot_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2) AS
+    v_task NUMBER;
+    v_new NUMBER;
+    v_tpk NUMBER;
+  BEGIN
+    SP_PROCESS_PKTASK_INC_VLD(p_process_order_id, p_picking_task_id, p_owner_id, p_depot_id, p_msg);
+    IF p_msg <> 'EXIT_SUCCESS' THEN
+      RETURN;
+    END IF;
+    SELECT TPK_TASK_ID INTO v_task FROM TOB_PICKING_TASKS WHERE TPK_ID = p_picking_task_id;
+    INSERT INTO TMT_TASKS (TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_STATE, TSK_PRIORITY, TSK_CREATED_BY)
+    SELECT TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, 'PE', TSK_PRIORITY, p_uname FROM TMT_TASKS WHERE TSK_ID = v_task;
+    v_new := LAST_INSERT_ID();
+    SELECT NVL(MAX(TPK_ID), 0) + 1 INTO v_tpk FROM TOB_PICKING_TASKS;
+    INSERT INTO TOB_PICKING_TASKS (TPK_ID, TPK_TASK_ID, TPK_PROCESS_ORDER_ID, TPK_LOCATIONDST_TYPE, TPK_LOCATIONDST_ID, TPK_LOCATIONDST,
+                                   TPK_CREATED_BY, TPK_MODIFIED_BY)
+    SELECT v_tpk, v_new, TPK_PROCESS_ORDER_ID, TPK_LOCATIONDST_TYPE, TPK_LOCATIONDST_ID, TPK_LOCATIONDST, p_uname, p_uname
+      FROM TOB_PICKING_TASKS WHERE TPK_ID = p_picking_task_id;
+    INSERT INTO TOB_PICKING_TASKLINES (TPL_TASK_ID, TPL_PROCESS_ID, TPL_ORDER_ID, TPL_ITEM_ID, TPL_LPN_SRC, TPL_LPN_DST, TPL_QTY, TPL_QTY_SELECTED)
+    SELECT v_new, TPL_PROCESS_ID, TPL_ORDER_ID, TPL_ITEM_ID, TPL_LPN_SRC, TPL_LPN_DST, TPL_QTY - TPL_QTY_SELECTED, 0
+      FROM TOB_PICKING_TASKLINES WHERE TPL_TASK_ID = v_task AND TPL_QTY_SELECTED < TPL_QTY;
+    p_msg := 'EXIT_SUCCESS';
   END;
 END;
 //

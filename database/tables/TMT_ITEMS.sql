@@ -36,6 +36,8 @@ CREATE TABLE TMT_ITEMS (
     MAI_CODE_39 varchar(50),
     MAI_SHELF_LIFE bigint,
     MAI_CATEGORY_ID bigint,
+    MAI_BRAND_ID bigint,
+    MAI_PROVIDER_ID bigint,
     MAI_CREATED_BY varchar(50),
     MAI_CREATED_ON datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
     MAI_MODIFIED_BY varchar(50),

@@ -102,6 +102,7 @@ Public Class SWMaintenanceFormTests
             Ctl(Of TextBox)(f, "TxtPacking").Text = "6"
             Ctl(Of ComboBox)(f, "CmbInitialState").SelectedIndex = 1
             Ctl(Of CheckBox)(f, "ChbLot").Checked = True
+            Ctl(Of ComboBox)(f, "CmbProvider").SelectedValue = 2L
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
         End Using
         Dim Service As IService = New Service
@@ -112,10 +113,10 @@ Public Class SWMaintenanceFormTests
         Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(Item.MAI_ID, DBNull.Value))
             f.Show() : Pump(800)
             If Environment.GetEnvironmentVariable("SHOT") IsNot Nothing Then Process.Start("import", "-window root " & Environment.GetEnvironmentVariable("SHOT")).WaitForExit()
-            Assert.Equal(2L, Ctl(Of ComboBox)(f, "CmbPackageUnity").SelectedValue)
+            Assert.Equal({2L, 2L, 0L}, {Ctl(Of ComboBox)(f, "CmbPackageUnity").SelectedValue, Ctl(Of ComboBox)(f, "CmbProvider").SelectedValue, Ctl(Of ComboBox)(f, "CmbBrand").SelectedValue})
             Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1 : Pump(800)
             Assert.Equal(2L, Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlUnidadMedida").CantidadTotalFilasEstimadas)
-            For Each Page In {2, 3, 4, 5, 7, 8, 9} : Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = Page : Pump(600) : Next
+            For Each Page In {2, 3, 4, 5, 6, 7, 8, 9} : Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = Page : Pump(600) : Next
             Ctl(Of TextBox)(f, "TxtDescription").Text = "Editado " & Sku
             Ctl(Of CheckBox)(f, "ChbLot").Checked = False
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
@@ -125,29 +126,97 @@ Public Class SWMaintenanceFormTests
         Assert.Equal({"Editado " & Sku, "N", "6.000000"}, {Item.MAI_DESCRIPTION, Item.MAI_LOT, Item.MAI_PACKAGING.Value.ToString(Globalization.CultureInfo.InvariantCulture)})
         Assert.Equal({"¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
     End Sub
+    ''' <summary>A wizard's load and import steps on a sheet: the data file as step 2 writes it, the SQL*Loader stand-in with
+    ''' the wizard's control file, then step 4 in the wizard window; returns step 4's processed, right and wrong counts and its log.</summary>
+    Private Function Import(Name As String, Uid As String, Wizard As Type, Step4 As Type, Sheet As DataTable) As String()
+        Dim Files = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Temp", Name & "_" & Uid)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Files))
+        IO.File.WriteAllText(Files & ".csv", InterfaceFileForm2.DataFile(Uid, 1, 1, Sheet, Sheet.Columns.Count))
+        Dim Loader = Process.Start(New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "SqlLoader", "SQLLDR"),
+            String.Format("dalvodex/dalvodex@//127.0.0.1:3306/dalvodex CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources", Name & ".ctl"), Files)) With {.UseShellExecute = False})
+        Loader.WaitForExit()
+        Assert.Contains(Sheet.Rows.Count & " Rows successfully loaded.", IO.File.ReadAllText(Files & ".log"))
+        Using w = CType(Activator.CreateInstance(Wizard, ctx), Form)
+            w.Show() : Pump(300)
+            Dim f As Object = Activator.CreateInstance(Step4, ctx)
+            f.MdiParent = w
+            f.Initialize(ctx, Uid, Sheet.Rows.Count.ToString) : f.Show() : Pump(1500)
+            Return {Ctl(Of Label)(f, "LblProcess").Text, Ctl(Of Label)(f, "LblRight").Text, Ctl(Of Label)(f, "LblWrong").Text, Ctl(Of TextBox)(f, "TxtEventLog").Text.Trim}
+        End Using
+    End Function
+
+    Private Shared Function Sheet(Columns As String, ParamArray Rows()() As Object) As DataTable
+        Dim t As New DataTable
+        For Each Name In Columns.Split(","c) : t.Columns.Add(Name) : Next
+        For Each Row In Rows : t.Rows.Add(Row) : Next
+        Return t
+    End Function
+
+    ''' <summary>A new item of owner 1 (type 1, unit 1), so that an import finds nothing of it yet.</summary>
+    Private Shared Function NewItem(Service As IService, Sku As String) As VMT_ITEMS_VO1
+        Dim o As New VMT_ITEMS_VO1 With {.MAI_OWNER_ID = 1, .MAI_SKU = Sku, .MAI_DESCRIPTION = Sku, .MAI_ITEMTYPE_ID = 1, .MAI_STATE = "A", .MAI_PRICE = 1,
+            .MAI_UOM_HANDLING_ID = 1, .MAI_UOM_INBOUND_ID = 1, .MAI_UOM_OUTBOUND_ID = 1, .MAI_QA_STATE_DEFAULT = 1, .MAI_LOT = "N", .MAI_SERIAL_NUMBER = "N",
+            .MAI_WEIGHING = "N", .MAI_EXPIRY_DATE = "N", .MAI_CREATED_DATE = "N"}
+        Service.TmtMaterialMasterInsert(o, "test")
+        Return o
+    End Function
+
     <Fact>
     Public Sub ItemImportLoadsTheDataFileAndImportsTheRightLines()
         Dim Service As IService = New Service
         Dim Uid = Service.TmtInterfaceItemsGetSecuence().ToString, Sku = "IMP" & Uid
-        Dim Sheet As New DataTable
-        For Each Name In {"SKU", "SKU2", "DESCRIPCION", "TIPO", "ESTADO", "PRECIO", "UNIDAD", "LOTE", "SERIAL", "VENCE"} : Sheet.Columns.Add(Name) : Next
-        Sheet.Rows.Add(Sku, Nothing, "Caja; grande ""XL""", "GEN", "A", "10.5", "UN", "Y", "N", "N")
-        Sheet.Rows.Add(Sku & "B", Nothing, "Otra", "NOEXISTE", "A", "1", "UN", "N", "N", "N")
-        Dim Files = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Temp", "mntce_items_" & Uid)
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Files))
-        IO.File.WriteAllText(Files & ".csv", InterfaceFileForm2.DataFile(Uid, 1, 1, Sheet, 10))
-        Dim Loader = Process.Start(New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "SqlLoader", "SQLLDR"),
-            String.Format("dalvodex/dalvodex@//127.0.0.1:3306/dalvodex CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources", "mntce_items.ctl"), Files)) With {.UseShellExecute = False})
-        Loader.WaitForExit()
-        Assert.Contains("2 Rows successfully loaded.", IO.File.ReadAllText(Files & ".log"))
-        Using Wizard As New InterfaceItemsMDI(ctx)
-            Wizard.Show() : Pump(300)
-            Dim Import As New InterfaceItemsForm4(ctx) With {.MdiParent = Wizard}
-            Import.Initialize(ctx, Uid, "2") : Import.Show() : Pump(1500)
-            Assert.Equal({"2", "1", "1"}, {Ctl(Of Label)(Import, "LblProcess").Text, Ctl(Of Label)(Import, "LblRight").Text, Ctl(Of Label)(Import, "LblWrong").Text})
-            Assert.Equal("Linea <2>: El tipo de material NOEXISTE no existe", Ctl(Of TextBox)(Import, "TxtEventLog").Text.Trim)
-        End Using
+        Assert.Equal({"2", "1", "1", "Linea <2>: El tipo de material NOEXISTE no existe"},
+                     Import("mntce_items", Uid, GetType(InterfaceItemsMDI), GetType(InterfaceItemsForm4), Sheet("SKU,SKU2,DESCRIPCION,TIPO,ESTADO,PRECIO,UNIDAD,LOTE,SERIAL,VENCE",
+                        {Sku, Nothing, "Caja; grande ""XL""", "GEN", "A", "10.5", "UN", "Y", "N", "N"}, {Sku & "B", Nothing, "Otra", "NOEXISTE", "A", "1", "UN", "N", "N", "N"})))
         Assert.Equal("Caja; grande ""XL""", Service.TmtMaterialMasterGetList(1, 0, 0, Nothing, Sku, Nothing, 0, Nothing, Nothing, Nothing, Nothing).Single.MAI_DESCRIPTION)
         Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub MarginImportGivesTheItemItsMarginOnce()
+        Dim Service As IService = New Service
+        Dim Uid = Service.TmtInterfaceItemsGetSecuence().ToString, Item = NewItem(Service, "MRG" & Uid)
+        Assert.Equal({"3", "1", "2", "Linea <3>: El material MRG" & Uid & " ya tiene margen de vencimiento" & vbCrLf & "Linea <1>: El margen 1x no es un número"},
+                     Import("expnmarginitems", Uid, GetType(InterfaceMarginExpirationMDI), GetType(InterfaceMarginExpirationForm4), Sheet("SKU,MARGEN", {Item.MAI_SKU, "1x"}, {Item.MAI_SKU, "15"}, {Item.MAI_SKU, "20"})))
+    End Sub
+
+    <Fact>
+    Public Sub InboundWorkImportChecksTheWorkAndTheDates()
+        Dim Service As IService = New Service
+        Dim Uid = Service.TmtInterfaceItemsGetSecuence().ToString, Item = NewItem(Service, "IWK" & Uid)
+        Service.TmtInboundWorksCreate(New TMT_INBOUND_WORKS With {.IWK_OWNER_ID = 1, .IWK_DEPOT_ID = 1, .IWK_CODE = "W" & Uid, .IWK_NAME = "Etiquetar", .IWK_ENABLED = "Y"}, "test")
+        Assert.Equal({"3", "1", "2", "Linea <3>: La labor de recepción NOEXISTE no existe o no está habilitada" & vbCrLf & "Linea <1>: La fecha desde no puede ser mayor que la fecha hasta"},
+                     Import("iteminbworks", Uid, GetType(InterfaceRegulatoryMDI), GetType(InterfaceRegulatoryForm4), Sheet("SKU,LABOR,DESDE,HASTA,SECUENCIA",
+                        {Item.MAI_SKU, "W" & Uid, "02/01/2027", "01/01/2027", "1"}, {Item.MAI_SKU, "W" & Uid, "01/12/2026", "31/12/2026", "2"}, {Item.MAI_SKU, "NOEXISTE", "01/12/2026", "31/12/2026", "3"})))
+    End Sub
+
+    <Fact>
+    Public Sub InventoryImportPutsTheLinesOnTheirLpnAtTheLocation()
+        Dim Service As IService = New Service
+        Dim Uid = Service.TmtInterfaceItemsGetSecuence().ToString, Item = NewItem(Service, "INV" & Uid)
+        ' The LPN goes at PA-01-10-1, whose stock 002's tests count: it is taken away again at the end.
+        Try
+            Assert.Equal({"3", "1", "2", "Linea <3>: La cantidad 0 debe ser un número mayor que cero" & vbCrLf & "Linea <2>: La ubicación NOEXISTE no existe"},
+                         Import("invt_inventory", Uid, GetType(InterfaceItemsIBMDI), GetType(InterfaceItemsIBForm4), Sheet("UBICACION,LPN,SKU,CANTIDAD,LOTE,VENCE,SERIAL",
+                            {"PA-01-10-1", "L" & Uid, Item.MAI_SKU, "7", "L1", "31/12/2027", Nothing}, {"NOEXISTE", "L" & Uid, Item.MAI_SKU, "1", Nothing, Nothing, Nothing},
+                            {"PA-01-10-1", "L" & Uid, Item.MAI_SKU, "0", Nothing, Nothing, Nothing})))
+            Dim Stock = Service.TmtGetInventoryItemsQueryResultSet(Service.TmtGetInventoryItemsQueryString(1, 1, Nothing, 0, 10, Item.MAI_ID)("1")).Rows(0)
+            Assert.Equal({"L" & Uid, "PA-01-10-1", "7", "L1", "2027-12-31"}, {Stock("LPN_CODE"), Stock("LPN_LOCATION"), CDec(Stock("LPI_EACH_QTY")).ToString("0"), Stock("LPI_LOT"), CDate(Stock("LPI_EXPIRY_DATE")).ToString("yyyy-MM-dd")})
+        Finally
+            Using c As New MaintenanceContext
+                c.Database.ExecuteSqlCommand("UPDATE TIN_LPNS SET LPN_DELETED = 'Y' WHERE LPN_CODE = :p0", "L" & Uid)
+            End Using
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceImportWritesTheInvoiceOfTheOrder()
+        Dim Service As IService = New Service
+        Dim Uid = Service.TmtInterfaceItemsGetSecuence().ToString
+        Assert.Equal({"2", "1", "1", "Linea <2>: El pedido NOEXISTE no existe"},
+                     Import("tob_invoices", Uid, GetType(InterfaceInvoiceMDI), GetType(InterfaceInvoiceForm4), Sheet("PEDIDO,FACTURA,FECHA", {"PED-1001", "F" & Uid, "15/12/2026"}, {"NOEXISTE", "F1", Nothing})))
+        Using c As New MaintenanceContext
+            Assert.Equal("F" & Uid, c.Database.SqlQuery(Of String)("SELECT OBO_INVOICE FROM TOB_OUTBOUND_ORDERS WHERE OBO_ORDER = 'PED-1001'").Single)
+        End Using
     End Sub
 End Class

@@ -36,4 +36,21 @@ Public Class OutboundDataTests
         Assert.Equal("OLA MAÑANA", Service.Vob1ProcessOrdersGetById(1).PRO_DESCRIPTION)
     End Sub
 
+    <Fact>
+    Public Sub OutboundTaskIsListedWithItsPackingSlipAndFilteredByState()
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_TASKS (TSK_ID, TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_USER_ID, TSK_STATE, TSK_PRIORITY) VALUES (904, 1, 1, 2, 2, 'AC', 1)")
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_OUTBOUND_TASKS (TOB_ID, TOB_TASK_ID, TOB_PACKING_SLIP_ID, TOB_CASES) VALUES (904, 904, 801, 2)")
+            Try
+                Dim Service As New ServiceOutbound, Count As Long
+                Dim Rows = Service.TobOutboundTasksGetListVO1(1, 1, 0, 0, Nothing, 801, 0, 0, Nothing, False, False, True, False, False, False, False, Count)
+                Assert.Equal({"904", "801", "operador"}, {Rows.Rows(0)("TSK_ID").ToString, Rows.Rows(0)("OTP_PACKINGSLIPS").ToString, Rows.Rows(0)("USR_NAME").ToString})
+                Assert.Equal(0L, Service.TobOutboundTasksGetCountVO1(1, 1, 801, 0, 0, Nothing, False, True, False, False, False, False, False))
+            Finally
+                c.Database.ExecuteSqlCommand("DELETE FROM TOB_OUTBOUND_TASKS WHERE TOB_ID = 904")
+                c.Database.ExecuteSqlCommand("DELETE FROM TMT_TASKS WHERE TSK_ID = 904")
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -10,11 +10,14 @@ Public Class PickingTaskTests
     Public Sub New()
         Run("INSERT INTO TMT_TASKS (TSK_ID, TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_USER_ID, TSK_STATE, TSK_PRIORITY) VALUES (901, 1, 1, 1, NULL, 'PE', 5), (902, 1, 1, 1, 2, 'AC', 5), (903, 1, 1, 1, 2, 'CP', 5)")
         Run("INSERT INTO TOB_PICKING_TASKS (TPK_ID, TPK_TASK_ID, TPK_PROCESS_ORDER_ID) VALUES (901, 901, 1), (902, 902, 1), (903, 903, 1)")
+        Run("INSERT INTO TOB_PICKING_TASKLINES (TPL_ID, TPL_TASK_ID, TPL_PROCESS_ID, TPL_ORDER_ID, TPL_ITEM_ID, TPL_QTY) VALUES (9901, 901, 1, 701, 1, 4), (9902, 901, 1, 701, 2, 6), (9903, 902, 1, 702, 1, 5)")
+        Run("INSERT INTO TOB_PICKING_TASKLINES (TPL_ID, TPL_TASK_ID, TPL_PROCESS_ID, TPL_ORDER_ID, TPL_ITEM_ID, TPL_QTY, TPL_QTY_SELECTED) VALUES (9904, 903, 1, 702, 2, 8, 3)")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run("DELETE FROM TOB_PICKING_TASKS WHERE TPK_ID IN (901, 902, 903)")
-        Run("DELETE FROM TMT_TASKS WHERE TSK_ID IN (901, 902, 903)")
+        Run("DELETE FROM TOB_PICKING_TASKLINES WHERE TPL_ID IN (9901, 9902, 9903, 9904) OR TPL_TASK_ID IN (SELECT TPK_TASK_ID FROM TOB_PICKING_TASKS WHERE TPK_ID >= 901 AND TPK_PROCESS_ORDER_ID = 1)")
+        Run("DELETE FROM TMT_TASKS WHERE TSK_ID IN (SELECT TPK_TASK_ID FROM TOB_PICKING_TASKS WHERE TPK_ID >= 901 AND TPK_PROCESS_ORDER_ID = 1)")
+        Run("DELETE FROM TOB_PICKING_TASKS WHERE TPK_ID >= 901 AND TPK_PROCESS_ORDER_ID = 1")
     End Sub
 
     Private Shared Sub Run(Sql As String)
@@ -29,15 +32,26 @@ Public Class PickingTaskTests
         End Using
     End Function
 
-    <Fact>
-    Public Sub TaskScreenListsTheProcessTasks()
+    Private Shared Function Login() As SecurityContext
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         Dim ctx As New SecurityContext
         ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
-        Using f As New TaskTobProcessOrdersForm_Mod(ctx, 1, "PK")
-            f.Show()
-            Dim t = Now.AddMilliseconds(1500)
-            While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+        Return ctx
+    End Function
+
+    Private Shared Function Ctl(Of T)(f As Form, Name As String) As T
+        Return CType(f.GetType.GetField("_" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), T)
+    End Function
+
+    Private Shared Sub Pump(ms As Integer)
+        Dim t = Now.AddMilliseconds(ms)
+        While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+    End Sub
+
+    <Fact>
+    Public Sub TaskScreenListsTheProcessTasks()
+        Using f As New TaskTobProcessOrdersForm_Mod(Login(), 1, "PK")
+            f.Show() : Pump(1500)
             Dim Grid = CType(f.GetType.GetField("_DgvPickingTasks", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TorreVo.CCLDatagridControl)
             Dim Ids = Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("TPK_ID").Value)).ToList()
             Assert.Equal({901L, 902L, 903L}, Ids.OrderBy(Function(i) i).ToArray)
@@ -69,6 +83,74 @@ Public Class PickingTaskTests
         Assert.Equal({1L, 1L}, {State(901).TSK_USER_ID.Value, State(902).TSK_USER_ID.Value})
         svc.TmtTasksUpdateUserAll("901", Nothing, "admin")
         Assert.Null(State(901).TSK_USER_ID)
+    End Sub
+
+    Private Shared Function Lines(TpkId As Long) As Long()
+        Return New ServiceOutbound().VobPickingTaskLinesVo1(TpkId, Nothing).Select(Function(l) l.TPL_ID).OrderBy(Function(i) i).ToArray
+    End Function
+
+    <Fact>
+    Public Sub TaskIsSplitByItsChosenLinesAndMergedBack()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Assert.Throws(Of Exception)(Sub() svc.SpPickingTaskSplit(1, 1, 1, 901, "9901,9902", "admin"))
+        svc.SpPickingTaskSplit(1, 1, 1, 901, "9902", "admin")
+        Assert.Equal({9901L}, Lines(901))
+        Dim NewTask = svc.TobPickingTasksVo3GetList(1, 0, 0, Nothing).Single(Function(t) t.TPK_ID > 903)
+        Assert.Equal({9902L}, Lines(NewTask.TPK_ID))
+        Assert.Equal({"PE", "5"}, {NewTask.TSK_STATE, NewTask.TSK_PRIORITY.ToString})
+        Assert.Equal({"2", "903"}, svc.SpPickingTaskMerge(1, 1, 1, 901, NewTask.TPK_ID & ",902,903", "admin"))
+        Assert.Equal({9901L, 9902L, 9903L}, Lines(901))
+        Assert.Equal("CA", State(902).TSK_STATE)
+    End Sub
+
+    <Fact>
+    Public Sub RePickTaskTakesWhatAnEndedTaskLeftUnpicked()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Assert.Throws(Of Exception)(Sub() svc.SpProcessPktaskIncVld(1, 902, 1, 1))
+        Assert.True(svc.SpProcessPktaskIncVld(1, 903, 1, 1))
+        svc.SpProcessPktaskInc(1, 903, 1, 1, "admin")
+        Dim NewTask = svc.TobPickingTasksVo3GetList(1, 0, 0, Nothing).Single(Function(t) t.TPK_ID > 903)
+        Assert.Equal({"PE", "5"}, {NewTask.TSK_STATE, NewTask.TPL_QTY.Value.ToString("0")})
+    End Sub
+
+    <Fact>
+    Public Sub LabelsAreOnePerTaskAndOnePerLineOfTheTask()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Dim Labels = svc.GetOutboundTaskPickingLabels(1, 1, "901;902")
+        Assert.Equal(2, Labels.Count)
+        Assert.Contains("TAREA 901 PROCESO 1", Labels(0))
+        Assert.Empty(svc.GetOutboundTaskPickingLabels(1, 2, "901"))
+        Dim Lines = svc.sp_label_packinglist(1, 901, Nothing, "admin")
+        Assert.Equal(2, Lines.Split({"PRINT 1,1"}, StringSplitOptions.None).Length - 1)
+        Assert.Contains("PEDIDO ", Lines)
+    End Sub
+
+    <Fact>
+    Public Sub OutboundTaskQueryListsADispatchTaskAndCancelsIt()
+        Run("INSERT INTO TMT_TASKS (TSK_ID, TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_USER_ID, TSK_STATE, TSK_PRIORITY) VALUES (904, 1, 1, 2, 2, 'PE', 1)")
+        Run("INSERT INTO TOB_OUTBOUND_TASKS (TOB_ID, TOB_TASK_ID, TOB_PACKING_SLIP_ID, TOB_CASES) VALUES (904, 904, 801, 2)")
+        Try
+            Using f As New QueryTobOutboundTaskForm_Mod(Login())
+                f.Show() : Pump(800)
+                Ctl(Of TextBox)(f, "TxtPackingSlip").Text = "801"
+                Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+                Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+                Assert.Equal({904L}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("TSK_ID").Value)).ToArray)
+                Grid.Rows(0).Selected = True
+                Dim Answer As New Timer With {.Interval = 200}
+                AddHandler Answer.Tick, Sub()
+                                            For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                                m.DialogResult = DialogResult.Yes
+                                            Next
+                                        End Sub
+                Answer.Start()
+                Ctl(Of ToolStripButton)(f, "TlsCancel").PerformClick() : Answer.Stop()
+                Assert.Equal("CA", State(904).TSK_STATE)
+            End Using
+        Finally
+            Run("DELETE FROM TOB_OUTBOUND_TASKS WHERE TOB_ID = 904")
+            Run("DELETE FROM TMT_TASKS WHERE TSK_ID = 904")
+        End Try
     End Sub
 
 End Class
