@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 dotnet build Warehouse.sln -nologo -v q || exit 1
 runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe | head -1)"
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none -xml bin/TestResults.xml "$@" | tee bin/TestOutput.txt
+timeout 2700 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none -xml bin/TestResults.xml "$@" | tee bin/TestOutput.txt
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
