@@ -15,6 +15,13 @@ Public Class WaybillServiceFixture
         info.RedirectStandardOutput = True
         server = Process.Start(info)
         server.StandardOutput.ReadLine() ' "listening on ..." once the listener is up
+        ' Under Mono the first SOAP client of an AppDomain puts System.Web's configuration system in place,
+        ' which ignores the test domain's Tests.dll.config (the program's own domain keeps its .config):
+        ' make that happen once here and put the domain's own back.
+        Dim system = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim own = system.GetValue(Nothing)
+        Call New JRpcServerSoapManagerService().Dispose()
+        system.SetValue(Nothing, own)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
