@@ -1,27 +1,29 @@
 #!/usr/bin/env bash
 # Builds every project and runs the tests under Mono and Xvfb, one test class at a time on a freshly
 # loaded database (the parts' tests share its seed data); the last line is "N passed, N failed".
-# For now it fails only when the build fails or no test ran: some tests still fail (see the issues).
+# It fails when the build fails, a test fails or no test ran.
 set -o pipefail
 cd "$(dirname "$0")"
 dotnet build Warehouse.sln -nologo -v q || exit 1
 runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe | head -1)"
 export MONO_IOMAP=all
 rm -f bin/TestResults-*.xml bin/TestOutput.txt
-for class in $(grep -rhoP '^Public Class \K\w+Tests\b' tests | sort -u); do
+export CLASSES="$(grep -rhoP '^Public Class \K\w+Tests\b' tests | sort -u)"
+for class in $CLASSES; do
     bash database/create.sh >/dev/null
     timeout 420 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none \
         -class "Tests.$class" -xml "bin/TestResults-$class.xml" "$@" 2>&1 | tee -a bin/TestOutput.txt
 done
 python3 - <<'PY'
-import glob, xml.etree.ElementTree as ET
+import os, xml.etree.ElementTree as ET
 passed = failed = 0
-for f in glob.glob("bin/TestResults-*.xml"):
+for c in os.environ["CLASSES"].split():
+    f = f"bin/TestResults-{c}.xml"  # missing when the class did not finish in time
     try:
         for a in ET.parse(f).getroot().iter("assembly"):
             passed += int(a.get("passed")); failed += int(a.get("failed")) + int(a.get("errors", 0))
     except Exception:
         failed += 1
 print(f"{passed} passed, {failed} failed")
-raise SystemExit(0 if passed else 1)
+raise SystemExit(0 if passed and not failed else 1)
 PY

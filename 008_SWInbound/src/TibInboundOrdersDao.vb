@@ -32,14 +32,19 @@ Public Class TibInboundOrdersDao
     ''' Orders of the owner and depot; an empty text, a 0 id or a Nothing date leaves that filter off.
     ''' </summary>
     Private Function Filter(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Order As String, ByVal ProviderId As Long, ByVal State As String, ByVal ServiceDate As Date?, ByVal Id As Long, ByVal InboundTypeId As Long, ByVal Note As String, ByVal PurchaseOrder As String, ByVal Invoice As String) As IQueryable(Of VIB_INBOUND_ORDERS_VO1)
-        Order = If(Order, "") : State = If(State, "") : Note = If(Note, "") : PurchaseOrder = If(PurchaseOrder, "") : Invoice = If(Invoice, "")
-        Return From o In Context.VIB_INBOUND_ORDERS_VO1
-               Where o.IBO_OWNER_ID = OwnerId AndAlso o.IBO_DEPOT_ID = DepotId AndAlso
-                     (Order = "" OrElse o.IBO_ORDER.IndexOf(Order) >= 0) AndAlso (ProviderId = 0 OrElse o.IBO_PROVIDER_ID = ProviderId) AndAlso
-                     (State = "" OrElse o.IBO_STATE = State) AndAlso (ServiceDate Is Nothing OrElse o.IBO_SERVICE_DATE = ServiceDate) AndAlso
-                     (Id = 0 OrElse o.IBO_ID = Id) AndAlso (InboundTypeId = 0 OrElse o.IBO_INBOUNDTYPE_ID = InboundTypeId) AndAlso
-                     (Note = "" OrElse o.IBO_NOTE.IndexOf(Note) >= 0) AndAlso (PurchaseOrder = "" OrElse o.IBO_PURCHASE_ORDER.IndexOf(PurchaseOrder) >= 0) AndAlso
-                     (Invoice = "" OrElse o.IBO_INVOICE.IndexOf(Invoice) >= 0)
+        ' Each filter is added only when given: Oracle compares '' as NULL, so a test such as
+        ' (Note = "" OrElse ...) in the query itself would never hold.
+        Dim q = From o In Context.VIB_INBOUND_ORDERS_VO1 Where o.IBO_OWNER_ID = OwnerId AndAlso o.IBO_DEPOT_ID = DepotId
+        If Not String.IsNullOrEmpty(Order) Then q = q.Where(Function(o) o.IBO_ORDER.IndexOf(Order) >= 0)
+        If ProviderId <> 0 Then q = q.Where(Function(o) o.IBO_PROVIDER_ID = ProviderId)
+        If Not String.IsNullOrEmpty(State) Then q = q.Where(Function(o) o.IBO_STATE = State)
+        If ServiceDate IsNot Nothing Then q = q.Where(Function(o) o.IBO_SERVICE_DATE = ServiceDate)
+        If Id <> 0 Then q = q.Where(Function(o) o.IBO_ID = Id)
+        If InboundTypeId <> 0 Then q = q.Where(Function(o) o.IBO_INBOUNDTYPE_ID = InboundTypeId)
+        If Not String.IsNullOrEmpty(Note) Then q = q.Where(Function(o) o.IBO_NOTE.IndexOf(Note) >= 0)
+        If Not String.IsNullOrEmpty(PurchaseOrder) Then q = q.Where(Function(o) o.IBO_PURCHASE_ORDER.IndexOf(PurchaseOrder) >= 0)
+        If Not String.IsNullOrEmpty(Invoice) Then q = q.Where(Function(o) o.IBO_INVOICE.IndexOf(Invoice) >= 0)
+        Return q
     End Function
 
     ''' <summary>
