@@ -13,6 +13,7 @@ Public Class CreateEditTmtCasesForm_Mod
         AddNumber("CSE_WIDTH", "TmtCasesWidthLbl", True, True)
         AddNumber("CSE_HEIGHT", "TmtCasesHeightLbl", True, True)
         AddNumber("CSE_DEPTH", "TmtCasesDepthLbl", True, True)
+        AddState("CSE_STATE", "TmtCasesStateLbl")
     End Sub
 
     Protected Overrides Function CheckRules() As String
@@ -23,6 +24,8 @@ Public Class CreateEditTmtCasesForm_Mod
 
     Protected Overrides Sub Save()
         Entity.CSE_VOLUME = Entity.CSE_WIDTH * Entity.CSE_HEIGHT * Entity.CSE_DEPTH
+        ' A new case belongs to the session's owner and depot, where the query lists it.
+        If Action = Util.ActionForm.CREAR Then Entity.CSE_OWNER_ID = ctx.Owner.OWN_ID : Entity.CSE_DEPOT_ID = ctx.Depot.DPT_ID
         If Action = Util.ActionForm.CREAR Then Service.TmtCasesCreate(Entity, ctx.UserName) Else Service.TmtCasesUpdate(Entity, ctx.UserName)
     End Sub
 End Class

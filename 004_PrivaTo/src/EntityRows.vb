@@ -20,7 +20,8 @@ Public Module EntityRows
     End Function
 
     ''' <summary>
-    ''' A DataRow (of a one-row table) holding the object's scalar properties.
+    ''' A DataRow (of a one-row table) holding the object's scalar properties, empty values as "" or 0
+    ''' as the query grids give them.
     ''' </summary>
     Public Function ObjectToRow(o As Object) As DataRow
         If o Is Nothing Then Return Nothing
@@ -31,7 +32,7 @@ Public Module EntityRows
         Next
         Dim r = dt.NewRow()
         For Each p In props
-            r(p.Name) = If(p.GetValue(o), DBNull.Value)
+            r(p.Name) = If(p.GetValue(o), If(p.PropertyType Is GetType(String), "", Activator.CreateInstance(dt.Columns(p.Name).DataType)))
         Next
         dt.Rows.Add(r)
         Return r

@@ -12,7 +12,7 @@ Public MustInherit Class QueryMaintenanceForm(Of T)
 
     Protected ctx As SecurityContext
     Protected Service As IServiceMaintenance = New ServiceMaintenance
-    Protected WithEvents CCLDatagridControl1 As New TorreVo.CCLDatagridControl With {.Dock = DockStyle.Fill, .CCLTipoDeEdicion = TorreVo.CCLDatagridControl.TipoEdicion.FormularioExterno}
+    Protected WithEvents CCLDatagridControl1 As New TorreVo.CCLDatagridControl With {.Dock = DockStyle.Fill, .CCLTipoDeEdicion = TorreVo.CCLDatagridControl.TipoEdicion.FormularioExterno, .CCLTipoDeAdicion = TorreVo.CCLDatagridControl.TipoAdicion.FormularioExterno}
     Protected WithEvents BtnSearch As New Button With {.Width = 90, .Height = 26}
     Private ReadOnly LblTitle As New Label With {.Dock = DockStyle.Top, .Height = 30, .Font = New Drawing.Font("Microsoft Sans Serif", 11, Drawing.FontStyle.Bold)}
     Private ReadOnly Filters As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 40, .Padding = New Padding(6)}

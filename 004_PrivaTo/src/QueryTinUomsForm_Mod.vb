@@ -150,7 +150,7 @@ Public Class QueryTinUomsForm_Mod
             ' The delete handler reads UOM_ID from the selected row, so this column must stay
             ' defined.
             CCLDatagridControl1.AgregarColumnas("UOM_ID", "UOM_ID", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBoxPlano, True, False, True, TorreVo.Controls.TipoOrden.Ascendente2, True, True, 80, TorreVo.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Verdadero, "", False, False, Nothing)
-            CCLDatagridControl1.AgregarColumnas("UOM_OWNER_ID", "UOM_OWNER_ID", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBoxPlano, True, False, True, TorreVo.Controls.TipoOrden.Ascendente2, True, True, 80, TorreVo.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Verdadero, "", False, False, Nothing)
+            CCLDatagridControl1.AgregarColumnas("UOM_OWNER_ID", "UOM_OWNER_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBoxPlano, True, False, True, TorreVo.Controls.TipoOrden.Ascendente2, True, True, 80, TorreVo.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Verdadero, "", False, False, Nothing)
             CCLDatagridControl1.AgregarColumnas("UOM_TYPE_ID", "UOM_TYPE_ID", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBoxPlano, True, False, True, TorreVo.Controls.TipoOrden.Ascendente2, True, True, 80, TorreVo.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, TorreVo.Controls.CCLBoolean.Verdadero, "", False, False, Nothing)
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)

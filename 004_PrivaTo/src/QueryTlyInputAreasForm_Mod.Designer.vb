@@ -281,8 +281,8 @@ Partial Class QueryTlyInputAreasForm_Mod
         Me.CCLDatagridControl1.CCLPermiteVisualizarVer = True
         Me.CCLDatagridControl1.CCLSeleccionMultiple = False
         Me.CCLDatagridControl1.CCLTipoAdicionColumnas = TorreVo.CCLDatagridControl.TipoAdicionColumnas.SinNinguna
-        Me.CCLDatagridControl1.CCLTipoDeAdicion = TorreVo.CCLDatagridControl.TipoAdicion.EnMemoria
-        Me.CCLDatagridControl1.CCLTipoDeEdicion = TorreVo.CCLDatagridControl.TipoEdicion.EnMemoria
+        Me.CCLDatagridControl1.CCLTipoDeAdicion = TorreVo.CCLDatagridControl.TipoAdicion.FormularioExterno
+        Me.CCLDatagridControl1.CCLTipoDeEdicion = TorreVo.CCLDatagridControl.TipoEdicion.FormularioExterno
         Me.CCLDatagridControl1.CCLTipoSeleccion = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.CCLDatagridControl1.CCLTituloAgregar = "Agregar"
         Me.CCLDatagridControl1.CCLTituloEdicion = "Editar"

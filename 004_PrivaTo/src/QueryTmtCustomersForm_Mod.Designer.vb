@@ -334,7 +334,7 @@ Partial Class QueryTmtCustomersForm_Mod
         Me.CCLDatagridControl1.CCLPermiteVisualizarVer = True
         Me.CCLDatagridControl1.CCLSeleccionMultiple = False
         Me.CCLDatagridControl1.CCLTipoAdicionColumnas = TorreVo.CCLDatagridControl.TipoAdicionColumnas.DesdeBaseDeDatos
-        Me.CCLDatagridControl1.CCLTipoDeAdicion = TorreVo.CCLDatagridControl.TipoAdicion.NoAutorizado
+        Me.CCLDatagridControl1.CCLTipoDeAdicion = TorreVo.CCLDatagridControl.TipoAdicion.FormularioExterno
         Me.CCLDatagridControl1.CCLTipoDeEdicion = TorreVo.CCLDatagridControl.TipoEdicion.Lista
         Me.CCLDatagridControl1.CCLTipoSeleccion = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.CCLDatagridControl1.CCLTituloAgregar = "Agregar"

@@ -28,6 +28,14 @@ Public Class QueryTmtStoresForm_Mod
         AddColumn("STR_ADDRESS", "TmtStoresAddressLbl", GetType(String))
         AddColumn("STR_PHONE1", "TmtStoresPhone1Lbl", GetType(String))
         AddColumn("STR_EAN13", "TmtStoresEan13Lbl", GetType(String))
+        ' The rest of the row the store dialog reads.
+        For Each c In {"STR_CODE2", "STR_EMAIL", "STR_PHONE2", "CIT_NAME", "STRATEGIES_NAME"}
+            AddColumn(c, Nothing, GetType(String), False)
+        Next
+        For Each c In {"STR_CITY_ID", "CST_OWNER_ID", "STRATEGIES_ID"}
+            AddColumn(c, Nothing, GetType(Long), False)
+        Next
+        AddColumn("STR_STRATEGY_ID", Nothing, GetType(Decimal), False)
     End Sub
 
     ''' <summary>

@@ -876,6 +876,11 @@ Partial Public Class ServiceMaintenance
         Using Context = NewContext()
             o.CSE_ID = Util.GetSequence("TMT_CASES_SEQ", Context)
             Dim Now As Date = Util.GetCurrentDate(Context)
+            o.CSE_CREATED_BY = UName
+            o.CSE_CREATED_ON = Now
+            o.CSE_MODIFIED_BY = UName
+            o.CSE_MODIFIED_ON = Now
+            o.CSE_VERSION = 1
             o.CSE_DELETED = "N"
             Context.TMT_CASES.Add(o)
             Context.SaveChanges()
@@ -2829,9 +2834,6 @@ Partial Public Class ServiceMaintenance
             Current.RPA_NAME = o.RPA_NAME
             Current.RPA_SECTION_ID = o.RPA_SECTION_ID
             Current.RPA_STATE = o.RPA_STATE
-            Current.RPA_CODE = o.RPA_CODE
-            Current.RPA_PARTIAL_ALLOCATED = o.RPA_PARTIAL_ALLOCATED
-            Current.RPA_STRATEGY_ID = o.RPA_STRATEGY_ID
             Current.RPA_MODIFIED_BY = UName
             Current.RPA_MODIFIED_ON = Util.GetCurrentDate(Context)
             Current.RPA_VERSION += 1

@@ -79,6 +79,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             ' the loaded lines arrive.
             LoadBotonesPersonalizados()
             LoadColumnas()
+            AddHandler CCLDatagridControl1.CCLDataGridView.DataError, AddressOf DataGridView1_DataError
             LoadDatos(True)
 
             StartWorker1()

@@ -198,7 +198,7 @@ Public Class QueryTaskInProcessForm
 
         If DataGridView1.SelectedRows.Count > 0 Then
             Dim oVobPickingTaskVo1 As VOB_PICKING_TASKS_VO1 = DataGridView1.SelectedRows(0).DataBoundItem
-            Dim frm As TaskInProcessForm = New TaskInProcessForm(ctx, Nothing)
+            Dim frm As TaskInProcessForm = New TaskInProcessForm(ctx, ServiceOutbound.VobPickingTasksVo3(oVobPickingTaskVo1.TPK_ID))
 
             ' The list reloads only when the task window returns OK.
             If frm.ShowDialog() = DialogResult.OK Then

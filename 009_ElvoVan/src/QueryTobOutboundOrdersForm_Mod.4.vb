@@ -144,6 +144,13 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
         If e.KeyCode = Keys.Enter Then Search(True)
     End Sub
 
+    ''' <summary>The form's context menu items do the job of the grid menu item they stand for (.3).</summary>
+    Private Sub ContextMenuItems_Click(sender As Object, e As EventArgs) Handles TlsSend.Click, TlsMenuItemIncrement.Click, TlsMenuItemDecrement.Click, TlsMenuItemSetUp.Click, TlsUnfilled.Click, TlsEnabled.Click
+        Dim Job = New Dictionary(Of Object, String) From {{TlsSend, "EnviarInterfaz"}, {TlsMenuItemIncrement, "PrioridadAumentar"}, {TlsMenuItemDecrement, "PrioridadDisminuir"},
+            {TlsMenuItemSetUp, "Setup"}, {TlsUnfilled, "AnularPedido"}, {TlsEnabled, "HabilitarPedido"}}(sender)
+        CCLDatagridControl1.CCLMenu.Items.Find(Job, True)(0).PerformClick()
+    End Sub
+
     ''' <summary>The ids of the selected orders, joined with commas (5, 9 and 12 give "5,9,12").</summary>
     Private Function GetOrderIds() As String
         Return String.Join(",", CCLDatagridControl1.CCLDatosSeleccionados.Rows.Cast(Of DataRow).Select(Function(r) r("OBO_ID").ToString))

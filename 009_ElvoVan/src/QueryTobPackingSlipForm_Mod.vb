@@ -87,7 +87,9 @@ Public Class QueryTobPackingSlipForm_Mod
 
     Private Sub TlsPrint_Click(sender As Object, e As EventArgs) Handles TlsPrint.Click, DataGridView1.DoubleClick
         If DataGridView1.CurrentRow Is Nothing Then Return
-        ShowForm(New PrintPackingSlipOutboundForm(ctx, False, CType(DataGridView1.CurrentRow.DataBoundItem, VOB_OUTBOUND_PACKINGSLIP_VO1)))
+        Dim Slip = CType(DataGridView1.CurrentRow.DataBoundItem, VOB_OUTBOUND_PACKINGSLIP_VO1)
+        ' The report lists the lines of the slips in tpsIds, here only this one.
+        ShowForm(New PrintPackingSlipOutboundForm(ctx, False, Slip, New List(Of Long) From {Slip.TPS_ID}))
     End Sub
 
     Private Sub TlsPrintMany_Click(sender As Object, e As EventArgs) Handles TlsPrintMany.Click

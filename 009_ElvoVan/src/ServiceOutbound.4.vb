@@ -67,13 +67,13 @@ Partial Public Class ServiceOutbound
 
     Public Function GetListPickingTaskLinesVO4(OwnerId As Long, DepotId As Long, TpkId As Long) As List(Of VOB_PICKING_TASKLINES_VO4) Implements IServiceOutbound.GetListPickingTaskLinesVO4
         Using c As New ContextOutbound
-            Return c.VOB_PICKING_TASKLINES_VO4.Where(Function(l) l.TPK_ID = TpkId).OrderBy(Function(l) l.ORDEN).ToList()
+            Return c.VOB_PICKING_TASKLINES_VO4.AsNoTracking.Where(Function(l) l.TPK_ID = TpkId).OrderBy(Function(l) l.ORDEN).ToList()
         End Using
     End Function
 
     Public Function GetListPickingTaskLinesVO5(OwnerId As Long, DepotId As Long, TpkId As Long) As List(Of VOB_PICKING_TASKLINES_VO5) Implements IServiceOutbound.GetListPickingTaskLinesVO5
         Using c As New ContextOutbound
-            Return c.VOB_PICKING_TASKLINES_VO5.Where(Function(l) l.TPK_ID = TpkId).OrderBy(Function(l) l.ORDEN).ToList()
+            Return c.VOB_PICKING_TASKLINES_VO5.AsNoTracking.Where(Function(l) l.TPK_ID = TpkId).OrderBy(Function(l) l.ORDEN).ToList()
         End Using
     End Function
 
@@ -96,7 +96,10 @@ Partial Public Class ServiceOutbound
         Using c As New ContextOutbound
             Dim Msg = OutText("p_MSG"), QtyDist = OutText("p_QTY_DIST"), QtyDistTask = OutText("p_QTY_DIST_TASK"), SkuOut = OutText("p_MAI_SKU_OUT")
             c.PK_PICKING_SP_PROCESS_PICKING_LINE3(OwnerId, DepotId, p_tpk_id, p_mai_sku, p_qty, p_username, Msg, QtyDist, QtyDistTask, SkuOut)
-            Return PickingLine(Msg, QtyDist, QtyDistTask, SkuOut)
+            ' Here the quantities given back are the validated ones.
+            Dim Line = PickingLine(Msg, QtyDist, QtyDistTask, SkuOut)
+            Line.qty_validated = Line.qty_collected : Line.processqty_validated = Line.processqty_collected
+            Return Line
         End Using
     End Function
 

@@ -8,7 +8,7 @@ import re, glob, os, html
 SRC = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 ROOT = os.path.join(SRC, '..', '..')
 # Views whose rows repeat the first id: their keys (EF keeps one object per key).
-KEYS = {'VOB_PROCESS_OUTORDERLINES_VO2': ['PRO_ID', 'MAI_ID'], 'VOB_PICKING_TASKLINES_VO1': ['TPK_ID', 'TPL_ID'], 'VOB_WAYBILLS_VO4': ['WAY_ID', 'MAI_SKU'], 'VOB_WAYBILLS_VO3': ['WAY_ID', 'LINE']}
+KEYS = {'VOB_PROCESS_OUTORDERLINES_VO2': ['PRO_ID', 'MAI_ID'], 'VOB_PROCESS_ORDERLINES_VO2': ['PRO_ID', 'OBO_ID', 'MAI_ID', 'UOM_ID'], 'VOB_PICKING_TASKLINES_VO1': ['TPK_ID', 'TPL_ID'], 'VOB_WAYBILLS_VO4': ['WAY_ID', 'MAI_SKU'], 'VOB_WAYBILLS_VO3': ['WAY_ID', 'LINE'], 'VMT_LOADER_LOG_VO1': ['ILDRG_PROCESS_ID', 'ILDRG_LINE', 'ILDRG_ERROR_MESSAGE']}
 # Columns another part named differently in a table both read: entity property -> column.
 COLUMNS = {'TOB_OUTBOUND_ORDERLINES': {'OOL_OUTORDER_ID': 'OOL_ORDER_ID', 'OOL_QTY_BOOKED': 'OOL_QTY_BOOKING'}}
 def col(t, n): return COLUMNS.get(t, {}).get(n, n)

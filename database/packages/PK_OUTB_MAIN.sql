@@ -21,9 +21,25 @@ CREATE OR REPLACE PACKAGE PK_OUTB_MAIN AS
   -- 006 SWMAINTENANCE's invoice import (InterfaceInvoice*): writes the invoice number of each outbound order that the loaded lines of a
   -- process name (TOB_INVOICES_LOADER), logs (TMT_ITEMS_LOADER_LOG) why each other line was left out; p_updated_rows how many were written.
   PROCEDURE SP_TOB_INVOICES_UPDATE(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_updated_rows IN OUT VARCHAR2, p_rows_read IN OUT VARCHAR2);
+  -- SP_OUTBOUNDORDERS_IMPORT_WZRD: 009's order import wizard (InterfaceOutboundOrdersSPMDI) stages a sheet's rows in
+  -- TOB_OUTBOUND_ORDERS_LOADER under a load process; each row is a line of the order N_ORDER, which the first of its rows
+  -- creates (pending) with the customer (CUSTOMER_NIT), type, stores, cities and dates (dd/mm/aaaa) it names. A row that
+  -- can't be taken is logged (TMT_ITEMS_LOADER_LOG) with why; p_inserted_rows: lines created, p_rows_read: rows read.
+  PROCEDURE SP_OUTBOUNDORDERS_IMPORT_WZRD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2, p_inserted_rows OUT VARCHAR2, p_rows_read OUT VARCHAR2);
+  -- SP_OUTBOUND_COMPLETE: ends a dispatch (TOB_OUTBOUND_TASKS.TOB_ID) of the owner's depot once every packing slip it
+  -- carries (TOB_OUTBOUNDTASK_PSLIPS) is certified: its warehouse task is completed.
+  PROCEDURE SP_OUTBOUND_COMPLETE(p_tob_id IN NUMBER, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
+  FUNCTION F_DATE_OK(p_date IN VARCHAR2) RETURN NUMBER AS
+  BEGIN
+    IF p_date IS NULL OR (p_date REGEXP '^[0-9]{1,2}/[0-9]{1,2}/[0-9]{4}$' AND DATE_ADD(STR_TO_DATE(p_date, '%d/%m/%Y'), INTERVAL 0 DAY) IS NOT NULL) THEN
+      RETURN 1;
+    END IF;
+    RETURN 0;
+  END;
+
   PROCEDURE SP_DELETE_PROCESS_VLD(p_process_id IN NUMBER, p_msg OUT VARCHAR2) AS
     v_state VARCHAR2(5);
     v_booked NUMBER;
@@ -132,6 +148,104 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
     END LOOP;
     p_rows_read := v_read;
     p_updated_rows := v_updated;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_OUTBOUNDORDERS_IMPORT_WZRD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2, p_inserted_rows OUT VARCHAR2, p_rows_read OUT VARCHAR2) AS
+    v_read NUMBER := 0;
+    v_inserted NUMBER := 0;
+    v_last NUMBER;
+    v_err VARCHAR2(500);
+    v_order NUMBER; v_customer NUMBER; v_type NUMBER; v_item NUMBER; v_uom NUMBER;
+    v_store NUMBER; v_city NUMBER; v_store2 NUMBER; v_city2 NUMBER;
+  BEGIN
+    SELECT NVL(MAX(OBO_ID), 0) INTO v_last FROM TOB_OUTBOUND_ORDERS;
+    FOR r IN (SELECT * FROM TOB_OUTBOUND_ORDERS_LOADER WHERE OOLDR_PROCESS_ID = p_process_id ORDER BY OOLDR_LINE) LOOP
+      v_read := v_read + 1;
+      v_err := NULL;
+      SELECT MAX(OBO_ID) INTO v_order FROM TOB_OUTBOUND_ORDERS
+       WHERE OBO_OWNER_ID = r.OOLDR_OWNER_ID AND OBO_DEPOT_ID = r.OOLDR_DEPOT_ID AND OBO_ORDER = r.N_ORDER AND OBO_DELETED = 'N';
+      SELECT MAX(CST_ID) INTO v_customer FROM TMT_CUSTOMERS WHERE CST_OWNER_ID = r.OOLDR_OWNER_ID AND CST_UID = r.CUSTOMER_NIT AND CST_DELETED = 'N';
+      SELECT MAX(OBT_ID) INTO v_type FROM TMT_OUTBOUND_TYPES
+       WHERE OBT_OWNER_ID = r.OOLDR_OWNER_ID AND OBT_DEPOT_ID = r.OOLDR_DEPOT_ID AND OBT_CODE = r.OUTBOUNDTYPE_CODE;
+      SELECT MAX(MAI_ID), MAX(MAI_UOM_HANDLING_ID) INTO v_item, v_uom FROM TMT_ITEMS WHERE MAI_OWNER_ID = r.OOLDR_OWNER_ID AND MAI_SKU = r.SKU;
+      IF r.UOM_CODE IS NOT NULL THEN
+        SELECT MAX(UOM_ID) INTO v_uom FROM TIN_UOMS WHERE UOM_OWNER_ID = r.OOLDR_OWNER_ID AND UOM_CODE = r.UOM_CODE;
+      END IF;
+      SELECT MAX(STR_ID), MAX(STR_CITY_ID) INTO v_store, v_city FROM TMT_STORES WHERE STR_CUSTOMER_ID = v_customer AND STR_CODE = r.STORE_CODE;
+      SELECT MAX(STR_ID), MAX(STR_CITY_ID) INTO v_store2, v_city2 FROM TMT_STORES WHERE STR_CUSTOMER_ID = v_customer AND STR_CODE = r.STORE2_CODE;
+      IF r.CITY_CODE IS NOT NULL THEN
+        SELECT MAX(CIT_ID) INTO v_city FROM TMT_CITIES WHERE CIT_CODE = r.CITY_CODE;
+      END IF;
+      IF r.STORE2_CITY_CODE IS NOT NULL THEN
+        SELECT MAX(CIT_ID) INTO v_city2 FROM TMT_CITIES WHERE CIT_CODE = r.STORE2_CITY_CODE;
+      END IF;
+      IF r.N_ORDER IS NULL THEN
+        v_err := 'El número del pedido es obligatorio';
+      ELSIF v_order <= v_last THEN
+        v_err := 'El pedido ' || r.N_ORDER || ' ya existe';
+      ELSIF v_customer IS NULL THEN
+        v_err := 'El cliente ' || r.CUSTOMER_NIT || ' no existe';
+      ELSIF v_type IS NULL THEN
+        v_err := 'El tipo de salida ' || r.OUTBOUNDTYPE_CODE || ' no existe';
+      ELSIF v_item IS NULL THEN
+        v_err := 'El SKU ' || r.SKU || ' no existe';
+      ELSIF v_uom IS NULL THEN
+        v_err := 'La unidad ' || r.UOM_CODE || ' no existe';
+      ELSIF (r.STORE_CODE IS NOT NULL AND v_store IS NULL) OR (r.STORE2_CODE IS NOT NULL AND v_store2 IS NULL) THEN
+        v_err := 'La tienda ' || NVL2(v_store, r.STORE2_CODE, r.STORE_CODE) || ' no existe';
+      ELSIF (r.CITY_CODE IS NOT NULL AND v_city IS NULL) OR (r.STORE2_CITY_CODE IS NOT NULL AND v_city2 IS NULL) THEN
+        v_err := 'La ciudad ' || NVL2(v_city, r.STORE2_CITY_CODE, r.CITY_CODE) || ' no existe';
+      ELSIF NOT NVL(r.QTY, '') REGEXP '^[0-9]+([.][0-9]+)?$' OR CAST(r.QTY AS DECIMAL(18,6)) <= 0 THEN
+        v_err := 'La cantidad debe ser un número mayor que cero';
+      ELSIF NOT NVL(r.VALUE, '0') REGEXP '^[0-9]+([.][0-9]+)?$' OR NOT NVL(r.PRIORITY, '0') REGEXP '^[0-9]+$' THEN
+        v_err := 'El valor y la prioridad deben ser números';
+      ELSIF F_DATE_OK(r.ORDER_DATE) + F_DATE_OK(r.SERVICE_DATE) + F_DATE_OK(r.SERVICE_DATE_MIN) + F_DATE_OK(r.SERVICE_DATE_MAX) < 4 THEN
+        v_err := 'Las fechas deben ser dd/mm/aaaa';
+      END IF;
+      IF v_err IS NULL THEN
+        IF v_order IS NULL THEN
+          v_order := TOB_OUTBOUND_ORDERS_SEQ.NEXTVAL;
+          INSERT INTO TOB_OUTBOUND_ORDERS (OBO_ID, OBO_OWNER_ID, OBO_DEPOT_ID, OBO_ORDER, OBO_ORDER2, OBO_PURCHASE_ORDER, OBO_ORDER_DATE,
+                 OBO_CUSTOMER_ID, OBO_STORE_ID, OBO_STORE_CITY_ID, OBO_STORE_ADDRESS, OBO_STORE_PHONE, OBO_STORE2_ID, OBO_STORE2_CITY_ID,
+                 OBO_STORE2_ADDRESS, OBO_STORE2_PHONE, OBO_OUTBOUNDTYPE_ID, OBO_SERVICE_DATE, OBO_SERVICE_DATE_MIN, OBO_SERVICE_DATE_MAX,
+                 OBO_NOTE, OBO_STATE, OBO_PRIORITY, OBO_CREATED_BY, OBO_MODIFIED_BY)
+          VALUES (v_order, r.OOLDR_OWNER_ID, r.OOLDR_DEPOT_ID, r.N_ORDER, r.ORDER2, r.PURCHASE_ORDER, STR_TO_DATE(r.ORDER_DATE, '%d/%m/%Y'),
+                 v_customer, v_store, v_city, r.STORE_ADDRESS, r.STORE_PHONE, v_store2, v_city2, r.STORE2_ADDRESS, r.STORE2_PHONE, v_type,
+                 STR_TO_DATE(r.SERVICE_DATE, '%d/%m/%Y'), STR_TO_DATE(r.SERVICE_DATE_MIN, '%d/%m/%Y'), STR_TO_DATE(r.SERVICE_DATE_MAX, '%d/%m/%Y'),
+                 r.NOTE, 'PE', NVL(r.PRIORITY, 0), p_username, p_username);
+        END IF;
+        INSERT INTO TOB_OUTBOUND_ORDERLINES (OOL_ID, OOL_ORDER_ID, OOL_ITEM_ID, OOL_UOM_ID, OOL_QTY, OOL_REFERENCE, OOL_VALUE, OOL_CREATED_BY, OOL_MODIFIED_BY)
+        VALUES (TOB_OUTBOUND_ORDERLINES_SEQ.NEXTVAL, v_order, v_item, v_uom, r.QTY, r.REFERENCE, r.VALUE, p_username, p_username);
+        v_inserted := v_inserted + 1;
+      ELSE
+        INSERT INTO TMT_ITEMS_LOADER_LOG (ILDRG_PROCESS_ID, ILDRG_LINE, ILDRG_ERROR_MESSAGE, ILDRG_CREATED_BY) VALUES (p_process_id, r.OOLDR_LINE, v_err, p_username);
+      END IF;
+    END LOOP;
+    COMMIT;
+    p_rows_read := v_read;
+    p_inserted_rows := v_inserted;
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_OUTBOUND_COMPLETE(p_tob_id IN NUMBER, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2) AS
+    v_task NUMBER;
+    v_open NUMBER;
+  BEGIN
+    SELECT MAX(t.TOB_TASK_ID), COUNT(*) INTO v_task, v_open FROM TOB_OUTBOUND_TASKS t
+      JOIN TIN_PACKING_SLIP s ON s.TPS_ID = t.TOB_PACKING_SLIP_ID AND s.TPS_OWNER_ID = p_owner_id AND s.TPS_DEPOT_ID = p_depot_id
+     WHERE t.TOB_ID = p_tob_id;
+    IF v_open = 0 THEN
+      p_msg := 'El despacho ' || p_tob_id || ' no existe.';
+      RETURN;
+    END IF;
+    SELECT COUNT(*) INTO v_open FROM TOB_OUTBOUNDTASK_PSLIPS WHERE OTP_OUTBOUNDTASK_ID = p_tob_id AND OTP_CONFIRMED = 'N' AND OTP_DELETED = 'N';
+    IF v_open > 0 THEN
+      p_msg := 'El despacho ' || p_tob_id || ' tiene ' || v_open || ' remisiones sin certificar.';
+      RETURN;
+    END IF;
+    UPDATE TMT_TASKS SET TSK_STATE = 'CP', TSK_END_DATE = SYSDATE WHERE TSK_ID = v_task;
+    COMMIT;
     p_msg := 'EXIT_SUCCESS';
   END;
 END;

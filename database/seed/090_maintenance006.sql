@@ -49,4 +49,4 @@ INSERT INTO TMT_SCHDLR_FREQUENCIES (SCFQ_CODE, SCFQ_NAME, SCFQ_DESCRIPTION) VALU
  ('D', 'Diario', 'Cada día'), ('W', 'Semanal', 'Cada semana'), ('M', 'Mensual', 'Cada mes');
 
 -- A quality state of owner 1 in depot 1, which the item master offers as an item's initial state.
-INSERT INTO TMT_QA_STATES (QST_OWNER_ID, QST_DEPOT_ID, QST_QA_TYPE_CODE, QST_CODE, QST_NAME, QST_CREATED_BY) VALUES (1, 1, 'DISP', 'LIB', 'LIBERADO', 'admin');
+INSERT INTO TMT_QA_STATES (QST_OWNER_ID, QST_DEPOT_ID, QST_QA_TYPE_CODE, QST_CODE, QST_NAME, QST_CREATED_BY) VALUES (1, 1, '1', 'LIB', 'LIBERADO', 'admin');

@@ -1,14 +1,15 @@
 -- VOB_PICKING_TASKS_VO1: the picking tasks with their warehouse task (state, priority, user, type) and
--- their lines' count, quantities and progress; dates as text (009 task screens and picking readers).
+-- their lines' count, quantities and progress; dates as ISO text, which the readers' typed data set takes as dates
+-- in any culture (009 task screens and picking readers).
 CREATE OR REPLACE VIEW VOB_PICKING_TASKS_VO1 AS
 SELECT p.TPK_ID, p.TPK_PROCESS_ORDER_ID, p.TPK_CURRENTLINE_ID, p.TPK_LOCATIONDST_TYPE, p.TPK_LOCATIONDST_ID, p.TPK_LOCATIONDST,
-       k.TSK_ID, DATE_FORMAT(k.TSK_ENABLED_DATE, '%d/%m/%Y %H:%i:%s') AS TSK_ENABLED_DATE, k.TSK_STATE, k.TSK_PRIORITY, k.TSK_USER_ID,
+       k.TSK_ID, DATE_FORMAT(k.TSK_ENABLED_DATE, '%Y-%m-%d %H:%i:%s') AS TSK_ENABLED_DATE, k.TSK_STATE, k.TSK_PRIORITY, k.TSK_USER_ID,
        CASE k.TSK_STATE WHEN 'PE' THEN 'Pendiente' WHEN 'AC' THEN 'Activa' WHEN 'PS' THEN 'Pausada'
                         WHEN 'CP' THEN 'Completada' WHEN 'CA' THEN 'Cancelada' ELSE k.TSK_STATE END AS TST_DESCRIPTION,
        u.USR_NAME, CAST(l.NLINES AS DECIMAL(18,0)) AS TOB_PKTASKLINES_COUNT, l.QTY AS TPL_QTY, l.QTY_SELECTED AS TPL_QTY_SELECTED,
        CAST(CASE WHEN COALESCE(l.QTY, 0) = 0 THEN 0 ELSE l.QTY_SELECTED / l.QTY END AS DECIMAL(18,6)) AS TPL_TASK_PROGRESS,
-       p.TPK_CREATED_BY, DATE_FORMAT(p.TPK_CREATED_ON, '%d/%m/%Y %H:%i:%s') AS TPK_CREATED_ON,
-       p.TPK_MODIFIED_BY, DATE_FORMAT(p.TPK_MODIFIED_ON, '%d/%m/%Y %H:%i:%s') AS TPK_MODIFIED_ON, p.TPK_VERSION,
+       p.TPK_CREATED_BY, DATE_FORMAT(p.TPK_CREATED_ON, '%Y-%m-%d %H:%i:%s') AS TPK_CREATED_ON,
+       p.TPK_MODIFIED_BY, DATE_FORMAT(p.TPK_MODIFIED_ON, '%Y-%m-%d %H:%i:%s') AS TPK_MODIFIED_ON, p.TPK_VERSION,
        t.TTT_CODE, t.TTT_NAME AS TSK_NAME, p.TPK_CURRENTLINE_ID AS TPL_ID, l.QTY_VALIDATED AS TPL_QTY_VALIDATED
   FROM TOB_PICKING_TASKS p
   JOIN TMT_TASKS k ON k.TSK_ID = p.TPK_TASK_ID

@@ -1,12 +1,13 @@
 -- VOB_PROCESS_ORDERS_VO1: the picking processes with their state and type, stage location (Z: traffic area,
 -- M: platform), picking progress, the number of orders they hold, those orders' ids and numbers, and the
--- last picking completion of those orders (009 process query, booking and task screens).
+-- last picking completion of those orders (009 process query, booking and task screens); the process editor reads
+-- an unset description, type or stage type as ''.
 CREATE OR REPLACE VIEW VOB_PROCESS_ORDERS_VO1 AS
-SELECT p.PRO_ID, p.PRO_OWNER_ID, p.PRO_DEPOT_ID, p.PRO_DESCRIPTION, p.PRO_STATE, s.POS_DESCRIPTION, p.PRO_ENABLED,
-       COALESCE(p.PRO_TYPE_ID, 0) AS PRO_TYPE_ID, t.POT_NAME, t.POT_SPLIT, p.PRO_TYPE, p.PRO_ROOT_ID,
+SELECT p.PRO_ID, p.PRO_OWNER_ID, p.PRO_DEPOT_ID, COALESCE(p.PRO_DESCRIPTION, '') AS PRO_DESCRIPTION, p.PRO_STATE, s.POS_DESCRIPTION, p.PRO_ENABLED,
+       COALESCE(p.PRO_TYPE_ID, 0) AS PRO_TYPE_ID, t.POT_NAME, t.POT_SPLIT, COALESCE(p.PRO_TYPE, '') AS PRO_TYPE, p.PRO_ROOT_ID,
        (SELECT CAST(CASE WHEN SUM(k.TPL_QTY) = 0 THEN 0 ELSE SUM(k.TPL_QTY_SELECTED) / SUM(k.TPL_QTY) END AS DECIMAL(18,6))
           FROM TOB_PICKING_TASKLINES k WHERE k.TPL_PROCESS_ID = p.PRO_ID) AS PRO_PROGRESS,
-       p.PRO_BOOKING_BPS, p.PRO_STAGE_TYPE, p.PRO_STAGE_ID,
+       p.PRO_BOOKING_BPS, COALESCE(p.PRO_STAGE_TYPE, '') AS PRO_STAGE_TYPE, p.PRO_STAGE_ID,
        CASE p.PRO_STAGE_TYPE WHEN 'Z' THEN (SELECT a.TRA_DESCRIPTION FROM TLY_TRAFFIC_AREAS a WHERE a.TRA_ID = p.PRO_STAGE_ID)
                              WHEN 'M' THEN (SELECT f.PTF_DESCRIPTION FROM TLY_PLATFORMS f WHERE f.PTF_ID = p.PRO_STAGE_ID) END AS PRO_STAGE,
        CAST((SELECT COUNT(*) FROM TOB_PROCESS_ORDERLINES l WHERE l.POL_PROCESS_ID = p.PRO_ID) AS DECIMAL(18,0)) AS PRO_LINES,

@@ -299,6 +299,54 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TMT_STORES", "STR", "STR_CODE = '" & Code & "'")
     End Sub
 
+    ''' <summary>The grids' Agregar and Editar open the table's dialog (Editar with the columns the
+    ''' dialog reads from the row); the opened dialog is closed unsaved.</summary>
+    <Fact>
+    Public Sub QueryGridsOpenTheirDialogsForAddAndEdit()
+        Dim Opened As New List(Of String)
+        Dim Close As EventHandler = Sub()
+                                        For Each d In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal AndAlso o.GetType.Name <> "MessageBoxForm").ToList
+                                            Opened.Add(d.GetType.Name) : d.DialogResult = DialogResult.Cancel
+                                        Next
+                                    End Sub
+        AddHandler Answer.Tick, Close
+        For Each t In {GetType(QueryTlyLanesForm_Mod), GetType(QueryTinUomsForm_Mod), GetType(QueryTlyInputAreasForm_Mod), GetType(QueryTmtStoresForm_Mod), GetType(QueryTmtCustomersForm_Mod)}
+            Using f = CType(Activator.CreateInstance(t, ctx), Form)
+                f.Show() : Pump(1500)
+                CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
+                Dim Grid = CType(f.Controls.Find("CCLDatagridControl1", True).FirstOrDefault, TorreVo.CCLDatagridControl)
+                If Grid Is Nothing Then Grid = CType(t.BaseType.GetProperty("CCLDatagridControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TorreVo.CCLDatagridControl)
+                Grid.CCLBotonAgregar.PerformClick() : Pump(300)
+                Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+                View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                Grid.CCLBotonEditar.PerformClick() : Pump(300)
+            End Using
+        Next
+        RemoveHandler Answer.Tick, Close
+        Assert.Empty(Messages)
+        Assert.Equal({"CreateEditTlyLanesForm_Mod", "CreateEditTlyLanesForm_Mod", "CreateEditTinUomsForm_Mod", "CreateEditTinUomsForm_Mod", "CreateEditTlyInputAreasForm_Mod", "CreateEditTlyInputAreasForm_Mod",
+                      "CreateEditTmtStoresForm_Mod", "CreateEditTmtStoresForm_Mod", "CreateEditTmtCustomersForm_Mod", "CreateEditTmtCustomersForm_Mod"}, Opened.ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub CaseCreatedThroughItsDialogIsListedForTheSessionsOwnerAndDepot()
+        Dim Code = "K" & Now.Ticks Mod 100000
+        Using f As New CreateEditTmtCasesForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
+            f.Show() : Pump(300)
+            Ctl(Of TextBox)(f, "CSE_CODE").Text = Code
+            Ctl(Of TextBox)(f, "CSE_DESCRIPTION").Text = "CAJA PRUEBA"
+            Ctl(Of TextBox)(f, "CSE_WIDTH").Text = "2"
+            Ctl(Of TextBox)(f, "CSE_HEIGHT").Text = "3"
+            Ctl(Of TextBox)(f, "CSE_DEPTH").Text = "4"
+            Ctl(Of ComboBox)(f, "CSE_STATE").SelectedValue = "A"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Dim Listed = New ServiceMaintenance().TmtCasesGetByFilter(1, 1, 0, 0, Nothing, Nothing, Code, "A").Single
+        Assert.Equal(24D, Listed.CSE_VOLUME)
+        Assert.Equal(Util.GetResxMessage("TmtCasesCreatedAlert"), Messages.Last)
+        MaintenanceRulesTests.SoftDelete("TMT_CASES", "CSE", "CSE_CODE = '" & Code & "'")
+    End Sub
+
     <Fact>
     Public Sub CountryIsCreatedThroughItsDialogAndADuplicateCodeIsRefused()
         Dim Code = "Z" & Now.Ticks Mod 1000

@@ -120,6 +120,20 @@ Public Class MaintenanceRulesTests
         End Using
     End Sub
 
+    ''' <summary>The supply area dialog edits the name, section and state only; the rest of the row stays.</summary>
+    <Fact>
+    Public Sub SupplyAreaEditKeepsTheFieldsTheDialogDoesNotShow()
+        Dim Section = NewSection()
+        Dim o = Service.TlySupplyAreasCreate(New PrivaTo.TLY_SUPPLY_AREAS With {.RPA_CODE = "AB", .RPA_NAME = "ABASTECIMIENTO", .RPA_SECTION_ID = Section, .RPA_STATE = "A", .RPA_PARTIAL_ALLOCATED = "Y"}, "tester")
+        Service.TlySupplyAreasUpdate(New PrivaTo.TLY_SUPPLY_AREAS With {.RPA_ID = o.RPA_ID, .RPA_NAME = "OTRO", .RPA_SECTION_ID = Section, .RPA_STATE = "I"}, "tester")
+        Using c As New ContextMaintenance
+            Dim Saved = c.TLY_SUPPLY_AREAS.Find(o.RPA_ID)
+            Assert.Equal({"OTRO", "I", "AB", "Y"}, {Saved.RPA_NAME, Saved.RPA_STATE, Saved.RPA_CODE, Saved.RPA_PARTIAL_ALLOCATED})
+        End Using
+        SoftDelete("TLY_SUPPLY_AREAS", "RPA", "RPA_ID = " & o.RPA_ID)
+        SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
+    End Sub
+
     <Fact>
     Public Sub CustomersQueryFiltersByNameAndStateAndCountsAllMatches()
         Dim Count As Long

@@ -91,6 +91,60 @@ Public Class OutboundScreensTests
     End Sub
 
     <Fact>
+    Public Sub OrderIsCopiedWithItsLinesAndOnlyAnOpenOneIsCancelled()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Dim Copy = svc.TobOutboundOrdersCopy(701, "admin")
+        Using c As New ContextOutbound
+            Assert.Equal({"PE", "701"}, {c.TOB_OUTBOUND_ORDERS.Find(Copy).OBO_STATE, c.TOB_OUTBOUND_ORDERS.Find(Copy).OBO_ROOT_ID.ToString})
+            Assert.Equal(c.TOB_OUTBOUND_ORDERLINES.Count(Function(l) l.OOL_OUTORDER_ID = 701), c.TOB_OUTBOUND_ORDERLINES.Count(Function(l) l.OOL_OUTORDER_ID = Copy))
+        End Using
+        Assert.Equal(2, svc.sp_label_outboundorder(1, 1, Copy, 0, 0, "admin").Split({"PRINT 1,1"}, StringSplitOptions.None).Length - 1)
+        Assert.Equal("EXIT_SUCCESS", svc.SpReleaseOrderBookinngLbl(1, 1, Copy, "admin"))
+        svc.SpCancelOrders(1, 1, Copy, "admin")
+        Assert.Equal("CA", New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(Copy).OBO_STATE)
+        Assert.Throws(Of Exception)(Sub() svc.SpCancelOrders(1, 1, 1001, "admin"))
+    End Sub
+
+    <Fact>
+    Public Sub ProcessTakesOnlyTheOrdersNoOpenProcessHolds()
+        Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(702, "admin")
+        Using c As New ContextOutbound
+            Dim Valid = New TobProcessOrderLinesDao(c).Validate("701," & Copy)
+            Assert.Equal({Copy.ToString, "1", "1"}, {Valid(0), Valid(1), Valid(3)})
+            Assert.Contains("proceso 1", Valid(2))
+            Dim Dao As New TobProcessOrdersDao(c)
+            Dim Id = Dao.GetUID
+            Dao.SpProOrdersAndLines("CREAR", Id, Valid(0), 1, 1, 1, "OLA TARDE", "admin", Nothing, 0, 0)
+            Assert.Equal({Copy}, c.TOB_PROCESS_ORDERLINES.Where(Function(l) l.POL_PROCESS_ID = Id).Select(Function(l) l.POL_OUTBOUNDORDER_ID).ToArray)
+        End Using
+        ' The process's lines report: one row an order and item.
+        Assert.Equal(3, New ServiceOutbound().VobProcessOrderLineGetList(1).Count)
+    End Sub
+
+    <Fact>
+    Public Sub PackingSlipIsMadeOfAnOrdersFreeCasesAndPrintedByItem()
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_CASES (CSE_LPN_ID, CSE_ORDER_ID, CSE_ITEM_ID, CSE_QTY) VALUES (1, 702, 2, 4), (1, 702, 2, 6)")
+            Dim Made = New TinPackingSlipDao(c).SpCreatePackingSlip("701,702", 1, 1, 0, 0, Today, "", "admin")
+            Assert.Equal({"1", "701"}, Made.Take(2))
+            Dim Slip = c.TIN_PACKING_SLIP.Where(Function(p) p.TPS_ORDER_ID = 702).Single.TPS_ID
+            Dim Lines = New ServiceOutbound().VobOutPackingSlipFullVo1GetCList(New List(Of Long) From {Slip})
+            Assert.Equal({"702", "10"}, {Lines.Single.OBO_ID.ToString, Lines.Single.PSL_QTY_PR.Value.ToString("0")})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ItemSearchOfTheEditorsGivesTheOwnersItemsWithTheirFreeStock()
+        Using f As New FindTmtItemsForm(ctx, 1)
+            f.Show() : Pump(800)
+            Ctl(Of TextBox)(f, "TxtSku").Text = "SKU-100"
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Dim Items = Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VMT_ITEMS_VO2)).ToList
+            Assert.Equal({"SKU-1001:110:12", "SKU-1002:96:24"}, Items.OrderBy(Function(i) i.MAI_SKU).Select(Function(i) i.MAI_SKU & ":" & i.MAI_QTY_AVAILABLE.Value.ToString("0") & ":" & i.MAI_PACKAGING))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PackingSlipQueryListsTheDepotsSlipsAndFiltersByOrder()
         Using f As New QueryTobPackingSlipForm_Mod(ctx)
             f.Show() : Pump(800)

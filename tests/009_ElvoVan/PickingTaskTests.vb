@@ -126,6 +126,62 @@ Public Class PickingTaskTests
     End Sub
 
     <Fact>
+    Public Sub ScannerPicksAndValidatesByTheItemsSkuUpToWhatTheTaskAsks()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Assert.Throws(Of Exception)(Sub() svc.sp_process_picking_line2(1, 1, 901, "SKU-1001", 5, "admin"))
+        Assert.Equal("SKU-1001", svc.sp_process_picking_line2(1, 1, 901, "SKU-1001", 3, "admin").Sku)
+        Assert.Equal({"AC", "3"}, {State(901).TSK_STATE, svc.GetListPickingTaskLinesVO4(1, 1, 901).First(Function(l) l.MAI_SKU = "SKU-1001").TPL_QTY_SELECTED.Value.ToString("0")})
+        Assert.Equal(2, svc.GetListPickingTaskLinesVO4(1, 1, 901).Count)
+        Assert.Equal(2D, svc.sp_process_picking_line3(1, 1, 901, "SKU-1001", 2, "admin").qty_validated)
+        Assert.Throws(Of Exception)(Sub() svc.sp_process_picking_line3(1, 1, 901, "SKU-1001", 2, "admin"))
+        svc.sp_closelpn_pickingtask2(901, "LC", 1, "admin")
+        Assert.Equal("CP", State(901).TSK_STATE)
+        svc.TaskTobProcessOrdersConfirmCreate(1, 1, "902", "admin")
+        Assert.Equal({"CP", "5"}, {State(902).TSK_STATE, svc.VobPickingTaskLinesVo1(902, Nothing).Single.TPL_QTY_SELECTED.Value.ToString("0")})
+        Assert.Throws(Of Exception)(Sub() svc.TaskTobProcessOrdersConfirmCreate(1, 1, "902;903", "admin"))
+    End Sub
+
+    <Fact>
+    Public Sub AuditCountsPickedUnitsOfTheCheckedTasksByTheItemRead()
+        Run("UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = TPL_QTY WHERE TPL_ID IN (9901, 9902)")
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Assert.Equal({"1", "2"}, svc.sp_process_rqf_vo1(1, 1, 1).Rows.Cast(Of DataRow).Select(Function(r) r("RQF_ID").ToString))
+        Dim Count As Long
+        Assert.Equal(3, svc.sp_qry_process_tasks_vo1(1, 1, 1, 1, Count, "", 0, 0).Rows.Count)
+        Assert.Throws(Of Exception)(Sub() svc.sp_audit_picking_tasks(1, 1, "901", 1, "SKU-1001", 5, "admin"))
+        Dim Read = svc.sp_audit_picking_tasks(1, 1, "901", 1, "SKU-1001", 4, "admin")
+        Assert.Equal({"4", "4", "N"}, {Read.qty_validated.ToString("0"), Read.processqty_validated.ToString("0"), Read.Complete})
+        Assert.Equal("Y", svc.sp_audit_picking_tasks(1, 1, "901", 1, "SKU-1002", 6, "admin").Complete)
+        svc.sp_delete_picking_validate(1, 1, 901, "admin")
+        Assert.Equal({"0", "0"}, svc.sp_qry_process_tasklines_vo1(1, 1, "901", Count, "", 0, 0).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("TPL_QTY_VALIDATED")).ToString("0")))
+    End Sub
+
+    <Fact>
+    Public Sub DesktopPickingFillsAnOpenedLpnWithTheChosenLines()
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Dim Lpn = svc.VinLpnsVo6GetByCode(1, 1, "LPN0002")
+        Assert.Throws(Of Exception)(Sub() svc.SpProPickingManyLines(901, Lpn.LPN_ID, "9901:2", "admin"))
+        svc.SpOpenLpnPickingTask(901, Lpn.LPN_ID, "admin")
+        Assert.Throws(Of Exception)(Sub() svc.SpProPickingManyLines(901, Lpn.LPN_ID, "9901:2;9902:7", "admin"))
+        svc.SpProPickingManyLines(901, Lpn.LPN_ID, "9901:2;9902:6", "admin")
+        Assert.Equal({"2:LPN0002", "6:LPN0002"}, svc.VobPickingTaskLinesVo1(901, Nothing).OrderBy(Function(l) l.TPL_ID).Select(Function(l) l.TPL_QTY_SELECTED.Value.ToString("0") & ":" & l.CONTAINER_CODE))
+        Run("UPDATE TIN_LPNS SET LPN_STATE = 'RI' WHERE LPN_CODE = 'LPN0002'")
+    End Sub
+
+    <Fact>
+    Public Sub ProcessTasksOfTheChosenTypesGoToAConnectedUser()
+        Run("INSERT INTO TRP_CONNECTION_LOGS (LOG_USER_NAME, LOG_OWNER_ID, LOG_DEPOT_ID, LOG_LOG_TYPE) VALUES ('operador', 1, 1, 'D')")
+        Dim svc As IServiceOutbound = New ServiceOutbound
+        Dim User = svc.VrpConnectedUsersVo2GetAllUsers(1, 1, Nothing).Single
+        Assert.Equal({"operador", "2"}, {User.USR_NAME, User.QTY_TASKS.Value.ToString("0")})
+        svc.SpProUserTaskChange(1, 1, 1, "PW", "Y", User.USR_ID, "admin")
+        Assert.Null(State(901).TSK_USER_ID)
+        svc.SpProUserTaskChange(1, 1, 1, "PK", "Y", User.USR_ID, "admin")
+        Assert.Equal({"AC", "2", "CP"}, {State(901).TSK_STATE, State(901).TSK_USER_ID.ToString, State(903).TSK_STATE})
+        Run("DELETE FROM TRP_CONNECTION_LOGS")
+    End Sub
+
+    <Fact>
     Public Sub OutboundTaskQueryListsADispatchTaskAndCancelsIt()
         Run("INSERT INTO TMT_TASKS (TSK_ID, TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_USER_ID, TSK_STATE, TSK_PRIORITY) VALUES (904, 1, 1, 2, 2, 'PE', 1)")
         Run("INSERT INTO TOB_OUTBOUND_TASKS (TOB_ID, TOB_TASK_ID, TOB_PACKING_SLIP_ID, TOB_CASES) VALUES (904, 904, 801, 2)")

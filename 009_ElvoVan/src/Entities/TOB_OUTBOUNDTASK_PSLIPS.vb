@@ -9,4 +9,5 @@ Partial Public Class TOB_OUTBOUNDTASK_PSLIPS
     Public Property OTP_VERSION As Nullable(Of Long)
     Public Property OTP_CONFIRMED As String
     Public Property OTP_PACKINGSLIP_ID As Nullable(Of Long)
+    Public Property OTP_OUTBOUNDTASK_ID As Nullable(Of Long)
 End Class

@@ -1,0 +1,2 @@
+-- Ids of TLY_PLATFORMS (004 ContextMaintenance reads TLY_PLATFORMS_SEQ.NEXTVAL); it starts above the seed rows' ids.
+CREATE SEQUENCE TLY_PLATFORMS_SEQ START WITH 1000 INCREMENT BY 1 NOCACHE;

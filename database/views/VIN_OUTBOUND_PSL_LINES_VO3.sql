@@ -1,0 +1,8 @@
+-- VIN_OUTBOUND_PSL_LINES_VO3: what a packing slip carries, one line an item: the closed cases (TOB_CASES) of the slip
+-- summed by item (009 OutboundReaderPackingSlipValidatingForm checks the SKUs read against it).
+CREATE OR REPLACE VIEW VIN_OUTBOUND_PSL_LINES_VO3 AS
+SELECT MIN(c.CSE_ID) AS PSL_ID, c.CSE_PACKING_SLIP_ID AS PSL_PACKINGSLIP_ID, m.MAI_SKU, m.MAI_DESCRIPTION, SUM(c.CSE_QTY) AS PSL_QTY
+  FROM TOB_CASES c
+  JOIN TMT_ITEMS m ON m.MAI_ID = c.CSE_ITEM_ID
+ WHERE c.CSE_PACKING_SLIP_ID IS NOT NULL AND c.CSE_DELETED = 'N'
+ GROUP BY c.CSE_PACKING_SLIP_ID, m.MAI_SKU, m.MAI_DESCRIPTION;
