@@ -98,10 +98,10 @@ Partial Public Class SecurityForm
     ''' Hashtable tolerates one writer with concurrent readers. If the background worker and the UI
     ''' thread could both write one of these, the writes need a lock.
     ''' </summary>
-    Private hUsersMembers As Hashtable
-    Private hGroupsMembers As Hashtable
-    Private hGroupResources As Hashtable
-    Private hDepotMembers As Hashtable
-    Private hOwnerMembers As Hashtable
+    Private hUsersMembers As New Hashtable
+    Private hGroupsMembers As New Hashtable
+    Private hGroupResources As New Hashtable
+    Private hDepotMembers As New Hashtable
+    Private hOwnerMembers As New Hashtable
 
 End Class

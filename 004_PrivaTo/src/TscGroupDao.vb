@@ -43,6 +43,8 @@ Public Class TscGroupDao
         o.GRP_MODIFIED_ON = o.GRP_CREATED_ON
         o.GRP_VERSION = 1
         o.GRP_DELETED = "N"
+        ' A group is not an administrators' group unless said so; the lists leave out only "Y".
+        If o.GRP_ADMIN Is Nothing Then o.GRP_ADMIN = "N"
         Context.TSC_GROUPS.Add(o)
         Return o
     End Function

@@ -171,6 +171,32 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TMT_CUSTOMERS", "CST", "CST_UID LIKE '" & Uid & "%'")
     End Sub
 
+    ''' <summary>The store import's check step marks a row of an unknown city not allowed (so the import
+    ''' waits for the skip choice), and the last step saves the other row for the customer of its NIT.</summary>
+    <Fact>
+    Public Sub StoreImportChecksTheRowsAndSavesTheAllowedOne()
+        Dim Code = "IMP" & Now.Ticks Mod 1000000
+        Dim Check As New InterfaceStoresForm2
+        Check.Initialize(ctx, New Hashtable From {{"tipoArchivo", ""}})
+        For Each c In {"NOMBRE", "CODIGO", "NIT_CLIENTE", "CIUDAD", "CONTACTO", "DIRECCION", "TELEFONO_1", "TELEFONO_2", "CORREO_ELECTRONICO", "EAN_13"}
+            Check.t.Columns.Add(c, GetType(String))
+        Next
+        Check.t.Rows.Add(Nothing, Nothing, DBNull.Value, DBNull.Value, "TIENDA NORTE", Code & "A", "900100200-1", "11001")
+        Check.t.Rows.Add(Nothing, Nothing, DBNull.Value, DBNull.Value, "TIENDA SUR", Code & "B", "900100200-1", "99999")
+        Check.Show() : Pump(300)
+        Assert.False(Check.ValidateConstrains())
+        Using f As New InterfaceStoresForm3(ctx)
+            f.Initialize(ctx, Check.GetParametros())
+            f.Show() : Pump(3000)
+        End Using
+        Check.Dispose()
+        Using c As New ContextMaintenance
+            Dim Saved = c.TMT_STORES.Where(Function(o) o.STR_CODE.StartsWith(Code)).ToList
+            Assert.Equal({Code & "A|1|1"}, Saved.Select(Function(o) o.STR_CODE & "|" & o.STR_CUSTOMER_ID & "|" & o.STR_CITY_ID).ToArray)
+        End Using
+        MaintenanceRulesTests.SoftDelete("TMT_STORES", "STR", "STR_CODE LIKE '" & Code & "%'")
+    End Sub
+
     <Fact>
     Public Sub SecurityFormCreatesANewUserWithAFreeName()
         Dim Before = New ServiceMaintenance().TscUserGetList("Y").Count
@@ -210,6 +236,32 @@ Public Class MaintenanceFormTests
             Assert.Equal("Y", c.TSC_GROUPS.Single(Function(g) g.GRP_NAME = Name).GRP_DELETED)
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>SecurityForm (administrators' groups left out): choosing a user shows it, a new group
+    ''' saved with Guardar is listed among the groups it manages.</summary>
+    <Fact>
+    Public Sub SecurityFormShowsTheChosenUserAndListsItsNewGroup()
+        Dim Before As Integer
+        Using c As New ContextMaintenance
+            Before = New TscGroupDao(c).GetList(False).Count
+        End Using
+        Using f As New SecurityForm(ctx)
+            f.Show() : Pump(1500)
+            Dim Users = Ctl(Of ListView)(f, "LswUsers")
+            Users.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "operador").Selected = True : Pump(300)
+            Assert.Equal("operador", Ctl(Of TextBox)(f, "TxtUserName").Text)
+            Ctl(Of TabControl)(f, "TabMain").SelectedIndex = 1 : Pump(500)
+            CType(f.GetType.GetField("_TlsGroupsNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(300)
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(300)
+        End Using
+        Assert.Empty(Messages)
+        Using c As New ContextMaintenance
+            Dim Groups = New TscGroupDao(c).GetList(False)
+            Assert.Equal(Before + 1, Groups.Count)
+            Call New TscGroupDao(c).Delete(Groups.OrderByDescending(Function(g) g.GRP_ID).First, "tester")
+            c.SaveChanges()
+        End Using
     End Sub
 
     ''' <summary>Answers the open pick list with the rows that show one of the names in a visible column (ticked where the
