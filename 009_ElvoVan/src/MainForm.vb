@@ -298,6 +298,17 @@ Public Class MainForm
     frm.Show()
   End Sub
 
+  Private Sub CartonizacionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CartonizacionToolStripMenuItem.Click
+    ' Cartonization works on one process: each process the user picks opens in its own window.
+    Dim Chosen = New FindTobProcessOrdersForm_Mod(ctx).ShowDialog()
+    If Chosen Is Nothing Then Return
+    For Each l In Chosen
+      Dim frm As New CartonizacionCxsForm(ctx, l.OPL_PROCESSORDER_ID)
+      frm.MdiParent = Me
+      frm.Show()
+    Next
+  End Sub
+
   Private Sub CertificaciónDespachoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CertificaciónDespachoToolStripMenuItem.Click
     Dim frm As New OutboundDispatchValidatingForm(ctx)
     frm.MdiParent = Me
