@@ -610,10 +610,11 @@ Partial Public Class CCLDatagridControl
         End Get
     End Property
 
-    ''' <summary>The first row of the page to query; Initialize starts again at the first page.</summary>
+    ''' <summary>The first row of the page to query; Initialize starts again at the first page and marks the load as a new data source.</summary>
     Public ReadOnly Property CCLPaginacionRegistroInicial(Optional ByVal Initialize As Boolean = False) As Long
         Get
             If Initialize Then numPaginacionRegistroInicial = 0
+            _InitializeDatasource = Initialize
             Return numPaginacionRegistroInicial
         End Get
     End Property

@@ -48,6 +48,7 @@ Public Class CartonizationTests
         If File.Exists(Printed) Then File.Delete(Printed)
         Using f As New CartonizacionCxsForm(ctx, 11)
             f.Show() : Pump(2000)
+            Assert.Empty(Messages)
             Dim Grid = CType(f.GetType.GetField("_CCLDatagridControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TorreVo.CCLDatagridControl)
             Dim Rows = Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).ToList
             Assert.Equal({"1101", "1102"}, Rows.Select(Function(r) r.Cells("OBO_ID").Value.ToString).ToArray)
