@@ -49,14 +49,14 @@ Public Class CreateEditMenuItemsForm
                 ' MIT_ID is taken from the row so the update on save targets the same entry.
                 o.MIT_ID = _Row("MIT_ID")
                 o.MIT_NAME = _Row("MIT_NAME")
-                o.MIT_ASSEMBLY_NAME = _Row("MIT_ASSEMBLY_NAME")
-                o.MIT_OBJECT_NAME = _Row("MIT_OBJECT_NAME")
-                o.MIT_ROOT_ID = _Row("MIT_ROOT_ID")
+                o.MIT_ASSEMBLY_NAME = If(IsDBNull(_Row("MIT_ASSEMBLY_NAME")), Nothing, _Row("MIT_ASSEMBLY_NAME"))
+                o.MIT_OBJECT_NAME = If(IsDBNull(_Row("MIT_OBJECT_NAME")), Nothing, _Row("MIT_OBJECT_NAME"))
+                o.MIT_ROOT_ID = If(IsDBNull(_Row("MIT_ROOT_ID")), Nothing, _Row("MIT_ROOT_ID"))
                 o.MIT_TYPE_ID = _Row("MIT_TYPE_ID")
-                o.MIT_SEQUENCE = _Row("MIT_SEQUENCE")
-                o.MIT_INSTANCES = _Row("MIT_INSTANCES")
+                o.MIT_SEQUENCE = CDec(_Row("MIT_SEQUENCE"))
+                o.MIT_INSTANCES = CDec(_Row("MIT_INSTANCES"))
                 o.MIT_SHOWDIALOG = _Row("MIT_SHOWDIALOG")
-                o.TAS_ALIAS = _Row("TAS_ALIAS")
+                o.TAS_ALIAS = If(IsDBNull(_Row("TAS_ALIAS")), Nothing, _Row("TAS_ALIAS"))
 
                 TxtName.Text = o.MIT_NAME
                 TxtResource.Text = o.MIT_OBJECT_NAME

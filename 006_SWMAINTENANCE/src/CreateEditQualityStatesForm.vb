@@ -33,7 +33,7 @@ Public Class CreateEditQualityStatesForm
                 ' Edit mode needs the Row given to the constructor; a missing row or column
                 ' throws, and the Catch below shows it as a message.
                 o.QST_ID = _Row("QST_ID")
-                o.QST_OWNER_ID = _Row("QST_OWNER_ID")
+                o.QST_OWNER_ID = GetNullableLong(_Row("QST_OWNER_ID").ToString)
                 o.QST_CODE = _Row("QST_CODE")
                 o.QST_NAME = _Row("QST_NAME")
                 o.QST_QA_TYPE_CODE = _Row("QST_QA_TYPE_CODE")

@@ -27,13 +27,13 @@ Public Class TmtRestrictionAttributesDao
     Private Function Filter(Name As String, AttAlias As String, ObjectId As Long, DataTypeId As Long, State As String, Description As String, Queryable As String) As IQueryable(Of VMT_REST_ATTRIBUTES_VO1)
         Return From o In Context.VMT_REST_ATTRIBUTES_VO1
                Where o.RSA_DELETED = "N" _
-               AndAlso (Name Is Nothing OrElse o.RSA_NAME.ToLower.Contains(Name.ToLower)) _
-               AndAlso (AttAlias Is Nothing OrElse o.RSA_ALIAS.ToLower.Contains(AttAlias.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(Name) OrElse o.RSA_NAME.ToLower.Contains(Name.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(AttAlias) OrElse o.RSA_ALIAS.ToLower.Contains(AttAlias.ToLower)) _
                AndAlso (ObjectId = 0 OrElse o.RSA_OBJECT_ID = ObjectId) _
                AndAlso (DataTypeId = 0 OrElse o.RSA_DATA_TYPE_ID = DataTypeId) _
-               AndAlso (State Is Nothing OrElse o.RSA_STATE = State) _
-               AndAlso (Description Is Nothing OrElse o.RSA_DESCRIPTION.ToLower.Contains(Description.ToLower)) _
-               AndAlso (Queryable Is Nothing OrElse o.RSA_QUERYABLE = Queryable)
+               AndAlso (String.IsNullOrEmpty(State) OrElse o.RSA_STATE = State) _
+               AndAlso (String.IsNullOrEmpty(Description) OrElse o.RSA_DESCRIPTION.ToLower.Contains(Description.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(Queryable) OrElse o.RSA_QUERYABLE = Queryable)
                Select o
     End Function
 

@@ -25,9 +25,9 @@ Public Class TmtRestrictionConjuctionsDao
     Private Function Filter(Name As String, CnjAlias As String, State As String) As IQueryable(Of TMT_RESTRICTION_CONJUCTIONS)
         Return From o In Context.TMT_RESTRICTION_CONJUCTIONS
                Where o.RSC_DELETED = "N" _
-               AndAlso (Name Is Nothing OrElse o.RSC_NAME.ToLower.Contains(Name.ToLower)) _
-               AndAlso (CnjAlias Is Nothing OrElse o.RSC_ALIAS.ToLower.Contains(CnjAlias.ToLower)) _
-               AndAlso (State Is Nothing OrElse o.RSC_STATE = State)
+               AndAlso (String.IsNullOrEmpty(Name) OrElse o.RSC_NAME.ToLower.Contains(Name.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(CnjAlias) OrElse o.RSC_ALIAS.ToLower.Contains(CnjAlias.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(State) OrElse o.RSC_STATE = State)
                Select o
     End Function
 

@@ -25,9 +25,9 @@ Public Class TmtRestrictionDataTypesDao
     Private Function Filter(Name As String, DataTypeAlias As String, Quote As String) As IQueryable(Of TMT_RESTRICTION_DATATYPES)
         Return From o In Context.TMT_RESTRICTION_DATATYPES
                Where o.RDT_DELETED = "N" _
-               AndAlso (Name Is Nothing OrElse o.RDT_NAME.ToLower.Contains(Name.ToLower)) _
-               AndAlso (DataTypeAlias Is Nothing OrElse o.RDT_ALIAS.ToLower.Contains(DataTypeAlias.ToLower)) _
-               AndAlso (Quote Is Nothing OrElse o.RDT_QUOTE = Quote)
+               AndAlso (String.IsNullOrEmpty(Name) OrElse o.RDT_NAME.ToLower.Contains(Name.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(DataTypeAlias) OrElse o.RDT_ALIAS.ToLower.Contains(DataTypeAlias.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(Quote) OrElse o.RDT_QUOTE = Quote)
                Select o
     End Function
 

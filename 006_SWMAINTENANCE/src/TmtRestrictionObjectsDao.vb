@@ -27,11 +27,11 @@ Public Class TmtRestrictionObjectsDao
     Private Function Filter(Name As String, ObjAlias As String, Description As String, TaskTypeId As Long, State As String) As IQueryable(Of VMT_RESTRICTION_OBJECTS_VO2)
         Return From o In Context.VMT_RESTRICTION_OBJECTS_VO2
                Where o.RSO_DELETED = "N" _
-               AndAlso (Name Is Nothing OrElse o.RSO_NAME.ToLower.Contains(Name.ToLower)) _
-               AndAlso (ObjAlias Is Nothing OrElse o.RSO_ALIAS.ToLower.Contains(ObjAlias.ToLower)) _
-               AndAlso (Description Is Nothing OrElse o.RSO_DESCRIPTION.ToLower.Contains(Description.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(Name) OrElse o.RSO_NAME.ToLower.Contains(Name.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(ObjAlias) OrElse o.RSO_ALIAS.ToLower.Contains(ObjAlias.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(Description) OrElse o.RSO_DESCRIPTION.ToLower.Contains(Description.ToLower)) _
                AndAlso (TaskTypeId = 0 OrElse o.RSO_TASK_TYPE_ID = TaskTypeId) _
-               AndAlso (State Is Nothing OrElse o.RSO_STATE = State)
+               AndAlso (String.IsNullOrEmpty(State) OrElse o.RSO_STATE = State)
                Select o
     End Function
 

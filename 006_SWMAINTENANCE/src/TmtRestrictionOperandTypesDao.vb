@@ -28,9 +28,9 @@ Public Class TmtRestrictionOperandTypesDao
         Return From o In Context.VMT_REST_OPERANDTYPES_VO1
                Where o.RAT_DELETED = "N" _
                AndAlso (DataTypeId = 0 OrElse o.RAT_DATA_TYPE_ID = DataTypeId) _
-               AndAlso (OpdAlias Is Nothing OrElse o.RAT_ALIAS.ToLower.Contains(OpdAlias.ToLower)) _
-               AndAlso (IsConstant Is Nothing OrElse o.RAT_IS_CONSTANT = IsConstant) _
-               AndAlso (State Is Nothing OrElse o.RAT_STATE = State)
+               AndAlso (String.IsNullOrEmpty(OpdAlias) OrElse o.RAT_ALIAS.ToLower.Contains(OpdAlias.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(IsConstant) OrElse o.RAT_IS_CONSTANT = IsConstant) _
+               AndAlso (String.IsNullOrEmpty(State) OrElse o.RAT_STATE = State)
                Select o
     End Function
 

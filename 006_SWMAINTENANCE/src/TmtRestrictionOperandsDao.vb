@@ -27,11 +27,11 @@ Public Class TmtRestrictionOperandsDao
     Private Function Filter(Name As String, OpdAlias As String, OperandTypeId As Long, Description As String, State As String) As IQueryable(Of VMT_REST_OPERANDS_VO1)
         Return From o In Context.VMT_REST_OPERANDS_VO1
                Where o.ROP_DELETED = "N" _
-               AndAlso (Name Is Nothing OrElse o.ROP_NAME.ToLower.Contains(Name.ToLower)) _
-               AndAlso (OpdAlias Is Nothing OrElse o.ROP_ALIAS.ToLower.Contains(OpdAlias.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(Name) OrElse o.ROP_NAME.ToLower.Contains(Name.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(OpdAlias) OrElse o.ROP_ALIAS.ToLower.Contains(OpdAlias.ToLower)) _
                AndAlso (OperandTypeId = 0 OrElse o.ROP_OPERANDTYPE_ID = OperandTypeId) _
-               AndAlso (Description Is Nothing OrElse o.ROP_DESCRIPTION.ToLower.Contains(Description.ToLower)) _
-               AndAlso (State Is Nothing OrElse o.ROP_STATE = State)
+               AndAlso (String.IsNullOrEmpty(Description) OrElse o.ROP_DESCRIPTION.ToLower.Contains(Description.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(State) OrElse o.ROP_STATE = State)
                Select o
     End Function
 

@@ -17,8 +17,8 @@ Public Class TmtRulesDao
                Where o.RUL_DELETED = "N" _
                AndAlso (OwnerId = 0 OrElse o.RUL_OWNER_ID = OwnerId) _
                AndAlso (DepotId = 0 OrElse o.RUL_DEPOT_ID = DepotId) _
-               AndAlso (Name Is Nothing OrElse o.RUL_NAME.ToLower.Contains(Name.ToLower)) _
-               AndAlso (State Is Nothing OrElse o.RUL_STATE = State)
+               AndAlso (String.IsNullOrEmpty(Name) OrElse o.RUL_NAME.ToLower.Contains(Name.ToLower)) _
+               AndAlso (String.IsNullOrEmpty(State) OrElse o.RUL_STATE = State)
                Select o
     End Function
 
@@ -43,7 +43,7 @@ Public Class TmtRulesDao
         Return (From o In Context.TMT_RULES
                 Where o.RUL_DELETED = "N" AndAlso o.RUL_STATE = "A" AndAlso o.RUL_TASK_TYPE_ID = TaskTypeId _
                 AndAlso o.RUL_OWNER_ID = OwnerId AndAlso o.RUL_DEPOT_ID = DepotId _
-                AndAlso (Name Is Nothing OrElse o.RUL_NAME.ToLower.Contains(Name.ToLower))
+                AndAlso (String.IsNullOrEmpty(Name) OrElse o.RUL_NAME.ToLower.Contains(Name.ToLower))
                 Order By o.RUL_NAME
                 Select o).ToList
     End Function

@@ -19,7 +19,7 @@ Public Class TmtStrategiesDao
                 AndAlso (OwnerId = 0 OrElse o.STR_OWNER_ID = OwnerId) _
                 AndAlso (DepotId = 0 OrElse o.STR_DEPOT_ID = DepotId) _
                 AndAlso (TaskTypeId = 0 OrElse o.STR_TASK_TYPE_ID = TaskTypeId) _
-                AndAlso (State Is Nothing OrElse o.STR_STATE = State)
+                AndAlso (String.IsNullOrEmpty(State) OrElse o.STR_STATE = State)
                 Order By o.STR_NAME
                 Select o).ToList
     End Function

@@ -22,6 +22,11 @@ CREATE OR REPLACE PACKAGE PK_INVT_INVENTORIES AS
   PROCEDURE TIN_INVTASKLINES_CREATE_ALL(p_inventory_task_id IN NUMBER, p_location_type IN VARCHAR2, p_locations IN VARCHAR2,
                                         p_created_by IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2);
   PROCEDURE TIN_INVENTORIES_CLOSE_ADJUST(p_inventory_id IN NUMBER, p_username IN VARCHAR2, p_returnvalue OUT NUMBER, p_msg OUT VARCHAR2);
+  PROCEDURE SP_INVT_CYCLE_COUNTING_CREATE(p_icc_item_id IN NUMBER, p_icc_frecuency IN VARCHAR2, p_icc_interval IN NUMBER, p_icc_start_date IN DATE, p_icc_end_date IN DATE,
+                                          p_icc_usertask IN VARCHAR2, p_icc_alert IN VARCHAR2, p_username IN VARCHAR2, p_icc_id IN OUT NUMBER, p_msg IN OUT VARCHAR2);
+  PROCEDURE SP_INVT_CYCLE_COUNTING_UPDATE(p_icc_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_icc_item_id IN NUMBER, p_icc_frecuency IN VARCHAR2, p_icc_interval IN NUMBER,
+                                          p_icc_start_date IN DATE, p_icc_end_date IN DATE, p_icc_usertask IN VARCHAR2, p_icc_alert IN VARCHAR2);
+  PROCEDURE SP_INVT_CYCLE_COUNTING_DELETE(p_icc_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2);
 END;
 //
 CREATE OR REPLACE PACKAGE BODY PK_INVT_INVENTORIES AS
@@ -151,6 +156,30 @@ CREATE OR REPLACE PACKAGE BODY PK_INVT_INVENTORIES AS
            INVT_VERSION = INVT_VERSION + 1
      WHERE INVT_ID = p_inventory_id;
     p_msg := 'EXIT_SUCCESS';
+  END;
+  -- 006 item master: an item's cycle-count schedules (TMT_ITEM_CYCLE_COUNTING), 'EXIT_SUCCESS' or why not.
+  PROCEDURE SP_INVT_CYCLE_COUNTING_CREATE(p_icc_item_id IN NUMBER, p_icc_frecuency IN VARCHAR2, p_icc_interval IN NUMBER, p_icc_start_date IN DATE, p_icc_end_date IN DATE,
+                                          p_icc_usertask IN VARCHAR2, p_icc_alert IN VARCHAR2, p_username IN VARCHAR2, p_icc_id IN OUT NUMBER, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    INSERT INTO TMT_ITEM_CYCLE_COUNTING (ICC_ITEM_ID, ICC_FRECUENCY, ICC_INTERVAL, ICC_START_DATE, ICC_END_DATE, ICC_USERTASK, ICC_ALERT, ICC_CREATED_BY, ICC_MODIFIED_BY)
+    VALUES (p_icc_item_id, p_icc_frecuency, p_icc_interval, p_icc_start_date, p_icc_end_date, p_icc_usertask, p_icc_alert, p_username, p_username);
+    p_icc_id := LAST_INSERT_ID();
+    p_msg := 'EXIT_SUCCESS';
+  END;
+
+  PROCEDURE SP_INVT_CYCLE_COUNTING_UPDATE(p_icc_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2, p_icc_item_id IN NUMBER, p_icc_frecuency IN VARCHAR2, p_icc_interval IN NUMBER,
+                                          p_icc_start_date IN DATE, p_icc_end_date IN DATE, p_icc_usertask IN VARCHAR2, p_icc_alert IN VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_ITEM_CYCLE_COUNTING SET ICC_ITEM_ID = p_icc_item_id, ICC_FRECUENCY = p_icc_frecuency, ICC_INTERVAL = p_icc_interval, ICC_START_DATE = p_icc_start_date,
+           ICC_END_DATE = p_icc_end_date, ICC_USERTASK = p_icc_usertask, ICC_ALERT = p_icc_alert, ICC_MODIFIED_BY = p_username, ICC_MODIFIED_ON = SYSDATE
+     WHERE ICC_ID = p_icc_id AND ICC_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El conteo cíclico no existe' ELSE 'EXIT_SUCCESS' END;
+  END;
+
+  PROCEDURE SP_INVT_CYCLE_COUNTING_DELETE(p_icc_id IN NUMBER, p_username IN VARCHAR2, p_msg IN OUT VARCHAR2) AS
+  BEGIN
+    UPDATE TMT_ITEM_CYCLE_COUNTING SET ICC_DELETED = 'Y', ICC_MODIFIED_BY = p_username, ICC_MODIFIED_ON = SYSDATE WHERE ICC_ID = p_icc_id AND ICC_DELETED = 'N';
+    p_msg := CASE WHEN ROW_COUNT() = 0 THEN 'El conteo cíclico no existe' ELSE 'EXIT_SUCCESS' END;
   END;
 END;
 //

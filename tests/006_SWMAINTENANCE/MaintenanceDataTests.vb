@@ -76,6 +76,23 @@ Public Class MaintenanceDataTests
         Assert.Contains("no existe", ex.Message)
     End Sub
 
+    <Fact>
+    Public Sub RestrictionListWithEmptySearchTextsShowsEveryRow()
+        ' The query forms send their empty text boxes as "", which the database gets as NULL.
+        Assert.Equal(3L, Service.TmtRestDataTypesGetCountByFilter("", "", ""))
+        Assert.Equal({"DATE", "NUMBER", "VARCHAR2"}, Service.TmtRestDataTypesGetByFilter(0, 0, "RDT_NAME Ascending", "", "", "").Select(Function(o) o.RDT_NAME))
+    End Sub
+
+    <Fact>
+    Public Sub ItemCycleCountIsScheduledChangedAndDeleted()
+        Dim Id = Service.CreateCycleCounting(1, "W", 2, #1/1/2027#, #6/30/2027#, "admin", True, 1, 1, "tester")
+        Service.UpdateCycleCounting(Id, "tester", 1, "M", 1, #2/1/2027#, #6/30/2027#, "admin", False)
+        Dim o = Service.VmtGetListItemCycleCounting(1).Single(Function(c) c.ICC_ID = Id)
+        Assert.Equal({"M", "Mensual", "N", "2027-02-01"}, {o.ICC_FRECUENCY, o.SCFQ_NAME, o.ICC_ALERT, o.ICC_START_DATE.ToString("yyyy-MM-dd")})
+        Service.DeleteCycleCounting(Id, "tester")
+        Assert.DoesNotContain(Service.VmtGetListItemCycleCounting(1), Function(c) c.ICC_ID = Id)
+    End Sub
+
     Private Shared Function NewName(Prefix As String) As String
         Return Prefix & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
     End Function

@@ -133,7 +133,8 @@ Public Class SWMaintenanceFormTests
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Files))
         IO.File.WriteAllText(Files & ".csv", InterfaceFileForm2.DataFile(Uid, 1, 1, Sheet, Sheet.Columns.Count))
         Dim Loader = Process.Start(New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "SqlLoader", "SQLLDR"),
-            String.Format("dalvodex/dalvodex@//127.0.0.1:3306/dalvodex CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources", Name & ".ctl"), Files)) With {.UseShellExecute = False})
+            String.Format("dalvodex/dalvodex@//127.0.0.1:{2}/dalvodex CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources", Name & ".ctl"), Files,
+                Text.RegularExpressions.Regex.Match(Configuration.ConfigurationManager.ConnectionStrings("MaintenanceContext").ConnectionString, "PORT=(\d+)").Groups(1).Value)) With {.UseShellExecute = False})
         Loader.WaitForExit()
         Assert.Contains(Sheet.Rows.Count & " Rows successfully loaded.", IO.File.ReadAllText(Files & ".log"))
         Using w = CType(Activator.CreateInstance(Wizard, ctx), Form)
