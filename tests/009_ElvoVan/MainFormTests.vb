@@ -33,6 +33,12 @@ Public Class MainFormTests
             Wizards.Add(String.Join(",", w.MdiChildren.Select(Function(c) c.GetType.Name)))
             w.Close()
         Next
+        ' Cartonization asks for its process first: 11 (085_cartonization.sql) is chosen.
+        For Each d In Application.OpenForms.OfType(Of FindTobProcessOrdersForm_Mod).Where(Function(o) o.Modal AndAlso o.Visible).ToList
+            Dim g = Ctl(Of DataGridView)(d, "DataGridView1")
+            For Each r As DataGridViewRow In g.Rows : r.Selected = CLng(r.Cells("PRO_ID").Value) = 11 : Next
+            Ctl(Of Button)(d, "BtnSelect").PerformClick()
+        Next
     End Sub
 
     Private Shared Sub Pump(ms As Integer)
@@ -68,7 +74,8 @@ Public Class MainFormTests
         Dim Opened = f.MdiChildren.Select(Function(c) c.GetType.Name).Distinct.ToList
         Assert.Empty(Messages)
         Assert.Equal({"SelectOrderByFileForm1"}, Wizards)
-        Assert.Equal(12, Opened.Count)
+        Assert.Equal(13, Opened.Count)
+        Assert.Contains("CartonizacionCxsForm", Opened)
         Assert.Contains("OutboundReaderPackingSlipValidatingForm", Opened)
         Assert.Contains("OutboundDispatchValidatingForm", Opened)
         f.Dispose()
