@@ -153,7 +153,10 @@ INSERT INTO TMT_MENU_ITEMS (MIT_ID, MIT_ROOT_ID, MIT_NAME, MIT_TYPE_ID, MIT_SEQU
 (9005, 107, 'Query Tob Process Orders Form Mod', 1, 107114, 'ElvoVan.dll', 'QueryTobProcessOrdersForm_Mod', 'WF', 'N', 'admin', 'N'),
 (9006, 107, 'Query Tob Packing Slip Form Mod', 1, 107115, 'ElvoVan.dll', 'QueryTobPackingSlipForm_Mod', 'WF', 'N', 'admin', 'N'),
 (9007, 107, 'Query Orders Planning Form', 1, 107116, 'ElvoVan.dll', 'QueryOrdersPlanningForm', 'WF', 'N', 'admin', 'N'),
-(9008, 107, 'Query Tob Outbound Task Form Mod', 1, 107117, 'ElvoVan.dll', 'QueryTobOutboundTaskForm_Mod', 'WF', 'N', 'admin', 'N');
+(9008, 107, 'Query Tob Outbound Task Form Mod', 1, 107117, 'ElvoVan.dll', 'QueryTobOutboundTaskForm_Mod', 'WF', 'N', 'admin', 'N'),
+(9009, 107, 'Interface Outbound Orders SP MDI', 1, 107118, 'ElvoVan.dll', 'InterfaceOutboundOrdersSPMDI', 'WF', 'Y', 'admin', 'N'),
+(9010, 107, 'Outbound Reader Packing Slip Validating Form', 1, 107119, 'ElvoVan.dll', 'OutboundReaderPackingSlipValidatingForm', 'WF', 'N', 'admin', 'N'),
+(9011, 107, 'Outbound Dispatch Validating Form', 1, 107120, 'ElvoVan.dll', 'OutboundDispatchValidatingForm', 'WF', 'N', 'admin', 'N');
 INSERT INTO TSC_RESOURCES (RSC_NAME, RSC_DESCRIPTION, RSC_CREATED_BY, RSC_DELETED)
 SELECT n, CONCAT('MENU: ', n), 'admin', 'N' FROM (
     SELECT 'QueryTobOutboundOrdersForm_Mod' AS n UNION ALL
@@ -162,7 +165,10 @@ SELECT n, CONCAT('MENU: ', n), 'admin', 'N' FROM (
     SELECT 'QueryTobProcessOrdersForm_Mod' AS n UNION ALL
     SELECT 'QueryTobPackingSlipForm_Mod' AS n UNION ALL
     SELECT 'QueryOrdersPlanningForm' AS n UNION ALL
-    SELECT 'QueryTobOutboundTaskForm_Mod' AS n
+    SELECT 'QueryTobOutboundTaskForm_Mod' AS n UNION ALL
+    SELECT 'InterfaceOutboundOrdersSPMDI' AS n UNION ALL
+    SELECT 'OutboundReaderPackingSlipValidatingForm' AS n UNION ALL
+    SELECT 'OutboundDispatchValidatingForm' AS n
 ) r WHERE NOT EXISTS (SELECT 1 FROM TSC_RESOURCES x WHERE x.RSC_NAME = r.n);
 INSERT INTO TSC_RESOURCES (RSC_NAME, RSC_DESCRIPTION, RSC_CREATED_BY, RSC_DELETED)
 SELECT n, CONCAT('MENU: ', n), 'admin', 'N' FROM (
