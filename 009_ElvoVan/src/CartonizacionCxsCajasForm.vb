@@ -148,6 +148,7 @@ Partial Public Class CartonizacionCxsCajasForm
             'Load de Menu Contextual
             CCLDatagridControl1.AgregarItemMenu("btnImprimir", "Imprimir", My.Resources.TlsPrint_Image, False)
             CCLDatagridControl1.AgregarBotonDesplegable("EtiquetasEmpaqueToolStripMenuItem", "Etiquetas de Empaque", My.Resources.exporttodatabase)
+            CCLDatagridControl1.AgregarBotonDesplegable("EtiquetasEmpaqueToolStripMenuItem", "GenerarPlanoToolStripMenuItem", "Generar Plano")
 
         Catch ex As Exception
             Throw ex

@@ -130,6 +130,7 @@ Public Class CartonizacionCxsSaldosForm
             ' The item name must match the "btnImprimir" case in the menu item handler.
             CCLDatagridControl1.AgregarItemMenu("btnImprimir", "Imprimir", My.Resources.TlsPrint_Image, False)
             CCLDatagridControl1.AgregarBotonDesplegable("EtiquetasEmpaqueToolStripMenuItem", "Etiquetas de Empaque", My.Resources.exporttodatabase)
+            CCLDatagridControl1.AgregarBotonDesplegable("EtiquetasEmpaqueToolStripMenuItem", "GenerarPlanoToolStripMenuItem", "Generar Plano")
         Catch ex As Exception
             Throw ex
         End Try

@@ -83,6 +83,25 @@ Public Class CartonizationTests
     End Sub
 
     <Fact>
+    Public Sub GenerarPlanoUnderThePackingLabelsButtonNumbersTheCasesOfTheProcess()
+        Dim Count As Decimal
+        Using c As New ContextOutbound
+            ' Another test of the class may have cartonized process 11 already.
+            c.Database.ExecuteSqlCommand("DELETE FROM TOB_PROCESS_CRTN_CXS WHERE PCC_PROCESS_ID = 11")
+            c.Database.ExecuteSqlCommand("DELETE FROM TOB_LABELS_CRTN_CS WHERE LCS_PRO_ID = 11")
+            c.Database.ExecuteSqlCommand("DELETE FROM TOB_LABELS_CRTN_CM WHERE LCM_PRO_ID = 11")
+        End Using
+        Using f As New CartonizacionCxsCajasForm(ctx, 11, "1101")
+            f.Show() : Pump(1500)
+            Assert.Empty(svc.sp_cartonizacion_cxs_cajas(1, 1, 0, 20, "", Count, 11, "1101").Rows)
+            Dim Grid = CType(f.GetType.GetField("_CCLDatagridControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TorreVo.CCLDatagridControl)
+            CType(Grid.CCLToolBarr.Items("EtiquetasEmpaqueToolStripMenuItem"), ToolStripDropDownButton).DropDownItems("GenerarPlanoToolStripMenuItem").PerformClick() : Pump(500)
+        End Using
+        Assert.Empty(Messages)
+        Assert.Equal({"1", "2", "3", "4"}, Column(svc.sp_cartonizacion_cxs_cajas(1, 1, 0, 20, "", Count, 11, "1101"), "LCS_CURRENT_CASE"))
+    End Sub
+
+    <Fact>
     Public Sub EdiInvoiceFilesAreOnePerInvoiceWithItsPickedLines()
         Dim Files = svc.GetOrders_Edi_Factura(1, 1, "CTL", "'FV-1101','FV-1102'").Split({"<EOF>"}, StringSplitOptions.None)
         Assert.Equal({"CTL_FV-1101.edi", "CTL_FV-1102.edi"}, Files.Select(Function(x) x.Split({"<NAME>"}, StringSplitOptions.None)(0)).ToArray)
