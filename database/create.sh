@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Starts MariaDB (the stand-in for the Oracle server) on 127.0.0.1:3306 if it is not running, then
 # creates the database dalvodex and its user anew and loads every SQL file of this folder in order:
-# tables, sequences, views, packages (procedures, created under sql_mode=ORACLE), seed data.
+# tables, sequences, views, packages (procedures, created under sql_mode=ORACLE), seed data; then the
+# invoicing system's stand-in (../stubs/InvoicingSystem), which 009 reaches through TMT_INTERFACE_DS.
 set -e -o pipefail
 cd "$(dirname "$0")"
 DATA=${DALVODEX_DB_DIR:-/var/tmp/dalvodex-db}
@@ -25,7 +26,7 @@ client -e "DROP DATABASE IF EXISTS dalvodex; CREATE DATABASE dalvodex CHARACTER 
 CREATE USER IF NOT EXISTS 'dalvodex'@'127.0.0.1' IDENTIFIED BY 'dalvodex';
 CREATE USER IF NOT EXISTS 'dalvodex'@'localhost' IDENTIFIED BY 'dalvodex';
 GRANT ALL ON dalvodex.* TO 'dalvodex'@'127.0.0.1'; GRANT ALL ON dalvodex.* TO 'dalvodex'@'localhost';"
-for dir in tables sequences views packages seed; do
+for dir in tables sequences views packages seed ../stubs/InvoicingSystem; do
     for f in $(ls "$dir"/*.sql 2>/dev/null | sort); do
         client dalvodex < "$f" || { echo "database: $f failed" >&2; exit 1; }
     done
