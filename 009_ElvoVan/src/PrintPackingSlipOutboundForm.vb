@@ -79,7 +79,7 @@ Public Class PrintPackingSlipOutboundForm
     Private Sub RefreshReport()
         Try
             ReportViewer1.Visible = True
-            ReportManyPackingSlipLines()
+            If ManyPackingSlip Then ReportManyPackingSlipLines() Else ReportPackingSlipLines()
 
         Catch ex As Exception
             ShowError(ex)

@@ -72,7 +72,7 @@ Public Class PrintPackingSlipOutboundFormNoSerial
     Private Sub RefreshReport()
         Try
             Me.ReportViewer1.Visible = True
-            ReportManyPackingSlipLines()
+            If ManyPackingSlip Then ReportManyPackingSlipLines() Else ReportPackingSlipLines()
         Catch ex As Exception
             ShowError(ex)
         End Try

@@ -301,7 +301,7 @@ Partial Public Class ServiceOutbound
     ''' <summary>The users of the owner and depot with their task types and how many tasks each holds.</summary>
     Public Function TobProcessOrdersGetTaskType(OwnerId As Long, DepotId As Long, SortExpression As String, Optional User As String = Nothing, Optional LogType As String = Nothing, Optional AllTypes As Boolean = False, Optional TaskTypes As String = Nothing) As List(Of VRP_TMCONNECTED_USERS_VO2) Implements IServiceOutbound.TobProcessOrdersGetTaskType
         Using c As New ContextOutbound
-            Dim q = c.VRP_TMCONNECTED_USERS_VO2.Where(Function(u) u.TTU_OWNER_ID = OwnerId AndAlso u.TTU_DEPOT_ID = DepotId)
+            Dim q = c.VRP_TMCONNECTED_USERS_VO2.AsNoTracking.Where(Function(u) u.TTU_OWNER_ID = OwnerId AndAlso u.TTU_DEPOT_ID = DepotId)
             If Not String.IsNullOrEmpty(User) Then q = q.Where(Function(u) u.USR_NAME.Contains(User))
             If Not String.IsNullOrEmpty(LogType) Then q = q.Where(Function(u) u.LOG_LOG_TYPE = LogType)
             If Not AllTypes AndAlso Not String.IsNullOrEmpty(TaskTypes) Then
@@ -369,10 +369,12 @@ Partial Public Class ServiceOutbound
         End Using
     End Sub
 
+    ''' <summary>The invoice files of every order in the picking processes of the given orders (ids joined by ";").</summary>
     Public Function GetProcessOrders_SP_Invoice(OwnerId As Long, DepotId As Long, p_obo_ids As String) As List(Of _SpInvoiceDao) Implements IServiceOutbound.GetProcessOrders_SP_Invoice
         Using c As New ContextOutbound
-            Dim Ids = p_obo_ids.Split(","c).Where(Function(s) s.Trim <> "").Select(Function(s) CLng(s)).ToList()
-            Dim Orders = c.TOB_PROCESS_ORDERLINES.Where(Function(l) Ids.Contains(l.POL_PROCESS_ID)).Select(Function(l) l.POL_OUTBOUNDORDER_ID).Distinct().ToList()
+            Dim Ids = p_obo_ids.Split(";"c, ","c).Where(Function(s) s.Trim <> "").Select(Function(s) CLng(s)).ToList()
+            Dim Processes = c.TOB_PROCESS_ORDERLINES.Where(Function(l) Ids.Contains(l.POL_OUTBOUNDORDER_ID)).Select(Function(l) l.POL_PROCESS_ID).Distinct().ToList()
+            Dim Orders = c.TOB_PROCESS_ORDERLINES.Where(Function(l) Processes.Contains(l.POL_PROCESS_ID)).Select(Function(l) l.POL_OUTBOUNDORDER_ID).Distinct().ToList()
             If Orders.Count = 0 Then Return New List(Of _SpInvoiceDao)
             Return New TobOutboundOrdersDao(c).GetOrders_SP_Invoice(OwnerId, DepotId, String.Join(",", Orders))
         End Using

@@ -59,6 +59,12 @@ Public Class InvoiceFilesTests
     End Sub
 
     <Fact>
+    Public Sub CustomerInvoicesOfAnOrderAreThoseOfEveryOrderOfItsProcess()
+        Dim Files = New ServiceOutbound().GetProcessOrders_SP_Invoice(1, 1, "1101")
+        Assert.Equal({"FV-1101.pdf", "FV-1102.pdf"}, Files.Select(Function(x) x.filename).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub OrdersWithoutInvoiceFilesGiveTheInvoicingSystemsMessage()
         Dim ex = Assert.Throws(Of Exception)(Function() New ServiceOutbound().GetOrders_SP_Invoice(1, 1, "701;702"))
         Assert.Equal("No hay facturas para los pedidos 701;702", ex.Message)

@@ -158,4 +158,32 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    ''' <summary>Printing the chosen slip from the packing slip query shows that slip's lines, one a closed case (801's
+    ''' three cases, 060_reports.sql), with the slip as the report's header.</summary>
+    <Fact>
+    Public Sub PrintOfOneSlipShowsItsCasesAsTheReportLines()
+        Dim Lines As List(Of VIN_PACKING_SLIPLINES_VO1) = Nothing, Header As Long
+        Dim Drive As New Timer With {.Interval = 300}
+        AddHandler Drive.Tick, Sub()
+                                   Dim d = Application.OpenForms.OfType(Of PrintPackingSlipOutboundForm).FirstOrDefault
+                                   If d Is Nothing Then Return
+                                   Drive.Stop()
+                                   Dim Report = Ctl(Of Microsoft.Reporting.WinForms.ReportViewer)(d, "ReportViewer1").LocalReport
+                                   Lines = TryCast(Report.DataSources("DataSet1")?.Value, List(Of VIN_PACKING_SLIPLINES_VO1))
+                                   Header = CType(Report.DataSources("DataSet2").Value, List(Of VOB_OUTBOUND_PACKINGSLIP_VO1)).Single.TPS_ID
+                                   d.Close()
+                               End Sub
+        Using f As New QueryTobPackingSlipForm_Mod(ctx)
+            f.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("TPS_ID").Value) = 801).Cells(0)
+            Drive.Start()
+            Ctl(Of ToolStripButton)(f, "TlsPrint").PerformClick()
+            Drive.Stop()
+        End Using
+        Assert.Empty(Messages)
+        Assert.Equal({"1:801", "2:801", "3:801"}, Lines.Select(Function(l) l.PSL_ID & ":" & l.PSL_PACKINGSLIP_ID))
+        Assert.Equal(801L, Header)
+    End Sub
+
 End Class

@@ -209,4 +209,60 @@ Public Class PickingTaskTests
         End Try
     End Sub
 
+    ''' <summary>The process screen's "manage tasks" dialog lists the connected user by task type, on the terminal and among
+    ''' all users, and hands the chosen user the process's picking tasks, activating them.</summary>
+    <Fact>
+    Public Sub ManageTasksDialogHandsTheProcessTasksToAConnectedUser()
+        Run("INSERT INTO TRP_CONNECTION_LOGS (LOG_USER_NAME, LOG_TERMINAL_UID, LOG_OWNER_ID, LOG_DEPOT_ID, LOG_LOG_TYPE) VALUES ('operador', 'RF-01', 1, 1, 'I')")
+        Run("INSERT INTO TMT_TASKTYPES_USERS (TTU_ID, TTU_OWNER_ID, TTU_DEPOT_ID, TTU_TASKTYPE_ID, TTU_USER_ID, TTU_WEIGHT, TTU_WEIGHTING) VALUES (901, 1, 1, 1, 2, 1, 50), (902, 1, 1, 2, 2, 1, 50)")
+        Dim Seen As New List(Of String), Messages As New List(Of String)
+        Dim Answer As New Timer With {.Interval = 200}, Drive As New Timer With {.Interval = 300}
+        AddHandler Answer.Tick, Sub()
+                                    For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                        Messages.Add(CStr(m.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m)))
+                                        m.DialogResult = DialogResult.Yes
+                                    Next
+                                End Sub
+        AddHandler Drive.Tick, Sub()
+                                   Dim d = Application.OpenForms.OfType(Of ManageTaskByProcessForm).FirstOrDefault
+                                   If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Return
+                                   Drive.Stop()
+                                   Try
+                                       Ctl(Of Button)(d, "BtnSearch").PerformClick()
+                                       Dim ByType = Ctl(Of DataGridView)(d, "DgvByTaskType")
+                                       Seen.AddRange(CType(ByType.DataSource, List(Of VRP_TMCONNECTED_USERS_VO2)).Select(Function(u) u.USR_NAME & ":" & u.TTT_CODE & ":" & u.QTY_TASKS))
+                                       Seen.AddRange(CType(Ctl(Of DataGridView)(d, "DgvOnlyTerminal").DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("USR_NAME")) & ":" & CStr(r("TOTAL_QTY_TASKS"))))
+                                       Seen.AddRange(CType(Ctl(Of DataGridView)(d, "DgvAllUsersConnected").DataSource, List(Of VRP_CONNECTED_USERS_VO2)).Select(Function(u) u.USR_NAME & ":" & u.LOG_LOG_TYPE))
+                                       ByType.Rows(0).Selected = True
+                                       Dim Menu = Ctl(Of ContextMenuStrip)(d, "ContextMenuStrip1")
+                                       ' A right click on the grid: Mono's menu learns the grid it opens on as the click would tell it.
+                                       Menu.GetType.GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Menu, {ByType})
+                                       Menu.Show(ByType, New Point(5, 5)) : Menu.Close()
+                                       Ctl(Of ToolStripMenuItem)(d, "TlsSelect").PerformClick()
+                                       Ctl(Of CheckBox)(d, "ChkPickingAssing").Checked = True
+                                       Ctl(Of CheckBox)(d, "ChkActiveTasks").Checked = True
+                                       Ctl(Of Button)(d, "BtnSelected").PerformClick()
+                                       If d.Visible Then d.Close()
+                                   Catch ex As Exception
+                                       Messages.Add(ex.ToString) : d.Close()
+                                   End Try
+                               End Sub
+        Try
+            Using f As New QueryTobProcessOrdersForm_Mod(Login())
+                f.Show() : Pump(800)
+                Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+                Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("PRO_ID").Value) = 1).Cells(0)
+                Answer.Start() : Drive.Start()
+                Ctl(Of ToolStripButton)(f, "TlsManageTasks").PerformClick()
+            End Using
+            Assert.Equal({"operador:2", "operador:I", "operador:PK:2", "operador:PW:0"}, Seen.OrderBy(Function(x) x, StringComparer.Ordinal))
+            Assert.Equal(2, Messages.Count) ' the confirmation and the notice of the assignment
+            Assert.Equal({"AC", "2"}, {State(901).TSK_STATE, State(901).TSK_USER_ID.ToString})
+        Finally
+            Answer.Stop() : Drive.Stop()
+            Run("DELETE FROM TMT_TASKTYPES_USERS WHERE TTU_ID IN (901, 902)")
+            Run("DELETE FROM TRP_CONNECTION_LOGS")
+        End Try
+    End Sub
+
 End Class
