@@ -10,16 +10,9 @@ export MONO_IOMAP=all
 rm -f bin/TestResults-*.xml bin/TestOutput.txt
 export CLASSES="$(grep -rhoP '^Public Class \K\w+Tests\b' tests | sort -u)"
 for class in $CLASSES; do
-    # 001's export dialog updates its labels from its worker thread; under Mono that races now and
-    # then (a stack overflow, or an empty file), so a class that crashed or failed runs again on a
-    # fresh database, three times at most; the last run counts.
-    for try in 1 2 3; do
-        rm -f "bin/TestResults-$class.xml"
-        bash database/create.sh >/dev/null
-        timeout 420 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none \
-            -class "Tests.$class" -xml "bin/TestResults-$class.xml" "$@" 2>&1 | tee -a bin/TestOutput.txt
-        grep -q '<assembly .* failed="0" .* errors="0"' "bin/TestResults-$class.xml" 2>/dev/null && break
-    done
+    bash database/create.sh >/dev/null
+    timeout 420 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none \
+        -class "Tests.$class" -xml "bin/TestResults-$class.xml" "$@" 2>&1 | tee -a bin/TestOutput.txt
 done
 python3 - <<'PY'
 import os, xml.etree.ElementTree as ET

@@ -76,7 +76,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                 Dim d As New SetTextCallback(AddressOf SetLabel)
                 ' Invoke runs the update on the UI thread and waits for it, so the worker pauses
                 ' for every label, title and bar change.
-                Me.Invoke(d, New Object() {LabelControl, text})
+                LabelControl.Invoke(d, New Object() {LabelControl, text})
             Else
                 LabelControl.Text = text
             End If
@@ -89,7 +89,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
         Try
             If TextBoxControl.InvokeRequired Then
                 Dim d As New SetTextCallback(AddressOf SetLabel)
-                Me.Invoke(d, New Object() {TextBoxControl, text})
+                TextBoxControl.Invoke(d, New Object() {TextBoxControl, text})
             Else
                 TextBoxControl.Text = text
             End If
@@ -115,7 +115,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
         Try
             If ProgressBar.InvokeRequired Then
                 Dim d As New SetProgressBarCallback(AddressOf SetValueProgressBar)
-                Me.Invoke(d, New Object() {ProgressBar, Value})
+                ProgressBar.Invoke(d, New Object() {ProgressBar, Value})
             Else
                 ' Values above Maximum are ignored because ProgressBar.Value throws outside
                 ' Minimum..Maximum. Callers count from 1, which matches Minimum.
