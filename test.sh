@@ -6,7 +6,7 @@ set -o pipefail
 cd "$(dirname "$0")"
 dotnet build Warehouse.sln -nologo -v q || exit 1
 runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe | head -1)"
-export MONO_IOMAP=all
+export MONO_IOMAP=all LANG=es_CO.UTF-8  # the program's culture (see README, Run)
 rm -f bin/TestResults-*.xml bin/TestOutput.txt
 export CLASSES="$(grep -rhoP '^Public Class \K\w+Tests\b' tests | sort -u)"
 for class in $CLASSES; do
