@@ -6,12 +6,12 @@ set -o pipefail
 cd "$(dirname "$0")"
 dotnet build Warehouse.sln -nologo -v q || exit 1
 runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe | head -1)"
-export MONO_IOMAP=all LANG=es_CO.UTF-8  # the program's culture (see README, Run)
+export MONO_IOMAP=all
 rm -f bin/TestResults-*.xml bin/TestOutput.txt
 export CLASSES="$(grep -rhoP '^Public Class \K\w+Tests\b' tests | sort -u)"
 for class in $CLASSES; do
     bash database/create.sh >/dev/null
-    timeout 420 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none \
+    LANG=es_CO.UTF-8 timeout 420 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none \
         -class "Tests.$class" -xml "bin/TestResults-$class.xml" "$@" 2>&1 | tee -a bin/TestOutput.txt
 done
 python3 - <<'PY'

@@ -203,7 +203,7 @@ Public Class KardexForm
             ' Both dates are passed even when ChkDates is off; IsDate decides whether they apply.
             ' The end is sent as the next midnight so that picking day 10 still covers movements
             ' during day 10.
-            Dim VinKardexVo1 As List(Of VIN_KARDEX_VO1) = ServiceReports.VinKardexVo1GetByFilter(ctx.Owner.OWN_ID, Sku, Sku2, TxtDescription.Text, TxtLot.Text, OrderId, CmbReason.SelectedValue, PakingSlip, Classfication, IsDate, DateBegin, DateEnd.AddDays(1), TxtOrder)
+            Dim VinKardexVo1 As List(Of VIN_KARDEX_VO1) = ServiceReports.VinKardexVo1GetByFilter(ctx.Owner.OWN_ID, Sku, Sku2, TxtDescription.Text, IIf(TxtLot.Text = "", Nothing, TxtLot.Text), OrderId, CmbReason.SelectedValue, PakingSlip, Classfication, IsDate, DateBegin, DateEnd.AddDays(1), TxtOrder)
             ' Clearing first stops repeated searches from piling up data sources. "DataSet1" and
             ' "DataSet2" must match the dataset names in the report.
             ReportViewer1.LocalReport.DataSources.Clear()

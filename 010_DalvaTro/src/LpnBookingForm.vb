@@ -161,7 +161,7 @@ Public Class LpnBookingForm
             Dim tmpDateEnd = New DateTime(DtpDateEnd.Value.Year, DtpDateEnd.Value.Month, DtpDateEnd.Value.Day, 23, 0, 0)
 
 
-            Dim EgList As List(Of VIN_LPN_BOOKINGS_VO3) = ServiceReports.VinLpnBookingGetByFilter(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtLpn.Text, TxtSku.Text, TypeBooking, Reference, tmpDateBegin, tmpDateEnd.AddDays(1), Nothing, TxtTrackingNum.Text, usedates)
+            Dim EgList As List(Of VIN_LPN_BOOKINGS_VO3) = ServiceReports.VinLpnBookingGetByFilter(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtLpn.Text, TxtSku.Text, TypeBooking, Reference, tmpDateBegin, tmpDateEnd.AddDays(1), If(TxtOrderId.Text.Trim() = "", New Long?(), CLng(TxtOrderId.Text)), TxtTrackingNum.Text, usedates)
 
 
             ' Clearing first keeps repeated searches from adding more sources with the same names.

@@ -62,7 +62,10 @@ Public Class PickingZoneTasksForm
     Private Sub RefreshReport()
 
         Dim process As Long
-        Dim orderId As String
+        Dim orderId As Long
+        Dim order As String
+        Dim purchaseOrder As String
+        Dim lpnCode As String
         Dim caseCode As String
         Dim sku As String
 
@@ -122,22 +125,24 @@ Public Class PickingZoneTasksForm
             ' sent as 0. A digit string too long for a Long throws OverflowException, which the
             ' Catch below turns into a message box.
             process = CLng(IIf(CStr(Me.TxtProcess.Text) = "", Nothing, CStr(Me.TxtProcess.Text)))
+            orderId = CLng(IIf(CStr(Me.TxtOrderId.Text) = "", Nothing, CStr(Me.TxtOrderId.Text)))
             ' Empty text fields are sent as Nothing, never as an empty string.
-            orderId = CStr(IIf(CStr(Me.TxtOrderId.Text) = "", Nothing, CStr(Me.TxtOrderId.Text)))
+            order = CStr(IIf(CStr(Me.TxtOrder.Text) = "", Nothing, CStr(Me.TxtOrder.Text)))
+            purchaseOrder = CStr(IIf(CStr(Me.TxtPurchaseOrder.Text) = "", Nothing, CStr(Me.TxtPurchaseOrder.Text)))
+            lpnCode = CStr(IIf(CStr(Me.TxtLpnCode.Text) = "", Nothing, CStr(Me.TxtLpnCode.Text)))
 
             caseCode = CStr(IIf(CStr(Me.TxtCaseCode.Text) = "", Nothing, CStr(Me.TxtCaseCode.Text)))
             sku = CStr(IIf(CStr(Me.TxtSku.Text) = "", Nothing, CStr(Me.TxtSku.Text)))
 
-            ' Arguments are positional. Only process, order id, case code and SKU come from the
-            ' form. The other positions always get 0L or Nothing.
+            ' Arguments are positional. The task id is not on the form and always gets 0L.
             sourceList = ServiceReports.TobPackingOrdersGetListVo2(ctx.Owner.OWN_ID,
                                                              ctx.Depot.DPT_ID,
                                                              process,
-                                                             0L,
                                                              orderId,
-                                                             Nothing,
+                                                             order,
+                                                             purchaseOrder,
                                                              0L,
-                                                             Nothing,
+                                                             lpnCode,
                                                              caseCode,
                                                              sku)
 

@@ -44,18 +44,18 @@ Public Class TmtTaskUsersDao
     End Function
 
     ''' <summary>
-    ''' The same filters over the daily totals; the dates bound TSK_DATE.
+    ''' The same filters over the daily totals; the dates bound TSK_DATE, DateEnd being the first
+    ''' day left out (the form sends the day after the last one shown).
     ''' </summary>
     Public Function GetListVo3(OwnerId As Long, DepotId As Long, TaskTypeId As Long, AllState As Boolean, PendingState As Boolean, ActiveState As Boolean, PausedState As Boolean, WPState As Boolean, CompleteState As Boolean, CanceledState As Boolean, UName As String, FilterDate As Boolean, DateBegin As Date, DateEnd As Date) As List(Of VMT_TASKS_USERS_VO3)
         Dim st = States(AllState, PendingState, ActiveState, PausedState, WPState, CompleteState, CanceledState)
         Dim AnyState As Boolean = st Is Nothing
         If AnyState Then st = New List(Of String)
         Dim AnyUser As Boolean = String.IsNullOrEmpty(UName)
-        Dim DayEnd As Date = DateEnd.Date.AddDays(1)
         Return (From o In Context.VMT_TASKS_USERS_VO3
                 Where o.TSK_OWNER_ID = OwnerId AndAlso o.TSK_DEPOT_ID = DepotId AndAlso (TaskTypeId = 0 OrElse o.TSK_TYPE_ID = TaskTypeId) _
                     AndAlso (AnyState OrElse st.Contains(o.TSK_STATE)) AndAlso (AnyUser OrElse o.USR_NAME = UName) _
-                    AndAlso (Not FilterDate OrElse (o.TSK_DATE >= DateBegin.Date AndAlso o.TSK_DATE < DayEnd))
+                    AndAlso (Not FilterDate OrElse (o.TSK_DATE >= DateBegin.Date AndAlso o.TSK_DATE < DateEnd.Date))
                 Order By o.TSK_DATE, o.USR_NAME
                 Select o).ToList()
     End Function

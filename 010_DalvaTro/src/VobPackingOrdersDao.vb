@@ -14,9 +14,9 @@ Public Class VobPackingOrdersDao
     Public Function GetListVo2(OwnerId As Long, DepotId As Long, ProcessId As Long, OutboundOrderId As Long, OutboundOrder As String, PurchaseOrder As String, TaskId As Long, LpnSrcCode As String, LpnDstCode As String, MaiSku As String) As List(Of VOB_PACKING_ORDERS_VO2)
 
         Try
-            ' The order number is always matched exactly. The other optional filters match
-            ' anything when passed 0 or Nothing. Rows come back sorted by order number.
-            Dim query = Context.VOB_PACKING_ORDERS_VO2.Where(Function(l) l.PRO_OWNER_ID = OwnerId And l.PRO_DEPOT_ID = DepotId And l.PRO_ROOT_ID = ProcessId And (l.OBO_ID = OutboundOrderId Or OutboundOrderId = 0) And l.OBO_ORDER = OutboundOrder And (l.OBO_PURCHASE_ORDER = PurchaseOrder Or PurchaseOrder Is Nothing) And (l.TSK_ID = TaskId Or TaskId = 0) And (l.LPN_SRC = LpnSrcCode Or LpnSrcCode Is Nothing) And (l.LPN_DST = LpnDstCode Or LpnDstCode Is Nothing) And (l.MAI_SKU = MaiSku Or MaiSku Is Nothing)).OrderBy(Function(l) l.OBO_ORDER).Select(Function(l) l).ToList()
+            ' The optional filters match anything when passed 0 or Nothing. Rows come back sorted
+            ' by order number.
+            Dim query = Context.VOB_PACKING_ORDERS_VO2.Where(Function(l) l.PRO_OWNER_ID = OwnerId And l.PRO_DEPOT_ID = DepotId And l.PRO_ROOT_ID = ProcessId And (l.OBO_ID = OutboundOrderId Or OutboundOrderId = 0) And (l.OBO_ORDER = OutboundOrder Or OutboundOrder Is Nothing) And (l.OBO_PURCHASE_ORDER = PurchaseOrder Or PurchaseOrder Is Nothing) And (l.TSK_ID = TaskId Or TaskId = 0) And (l.LPN_SRC = LpnSrcCode Or LpnSrcCode Is Nothing) And (l.LPN_DST = LpnDstCode Or LpnDstCode Is Nothing) And (l.MAI_SKU = MaiSku Or MaiSku Is Nothing)).OrderBy(Function(l) l.OBO_ORDER).Select(Function(l) l).ToList()
             Return query
         Catch ex As Exception
             Throw ex

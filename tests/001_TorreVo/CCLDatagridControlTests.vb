@@ -322,7 +322,7 @@ Public Class CCLDatagridControlTests
         File.Delete(Archivo)
         Assert.Equal(51, Lineas.Length)
         Assert.Equal("Id|Nombre|Grupo|Cantidad", Lineas(0))
-        Assert.Equal("1|Nombre 1|G1|1.5", Lineas(1))
+        Assert.Equal("1|Nombre 1|G1|1,5", Lineas(1))
     End Sub
 
     <Fact>

@@ -117,7 +117,7 @@ Public Class MaintenanceFormTests
 
     ''' <summary>The rack position query's Editar opens the mass edit with the values the chosen
     ''' position holds (seed position 1: rack type 1, owner 1, one LPN allowed, height 150), and its
-    ''' Guardar saves the changed allowed LPNs through PK_MAINTENANCE.</summary>
+    ''' Guardar saves the changed allowed LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
     <Fact>
     Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesIt()
         Dim Shown As String = Nothing
@@ -136,17 +136,20 @@ Public Class MaintenanceFormTests
                                         Opened.Stop() : WaitFor(Function() Ctl(Of CheckBox)(Edit, "ChkOwner").Checked) : Pump(300)
                                         Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text
                                         Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text = "2"
+                                        Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,5"
                                         Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500)
                                     End Sub
             Opened.Start()
             Grid.CCLBotonEditar.PerformClick() : Pump(500)
             Opened.Dispose()
         End Using
-        Assert.Equal("1|PROPIETARIO A|1|150.0000", Shown)
+        Assert.Equal("1|PROPIETARIO A|1|150,0000", Shown)
         Assert.Equal(Util.GetResxMessage("TlyRackPositionsEditedAlert"), Messages.Last)
         Using c As New ContextMaintenance
-            Assert.Equal(2L, c.TLY_RACK_POSITIONS.Find(1L).RCP_ALLOWED_LPNS)
-            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1 WHERE RCP_ID = 1")
+            Dim Position = c.TLY_RACK_POSITIONS.Find(1L)
+            Assert.Equal(2L, Position.RCP_ALLOWED_LPNS)
+            Assert.Equal(2.5D, Position.RCP_HEIGHT_SIZE)
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1, RCP_HEIGHT_SIZE = 150 WHERE RCP_ID = 1")
         End Using
     End Sub
 

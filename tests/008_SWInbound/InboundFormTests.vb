@@ -105,7 +105,7 @@ Public Class InboundFormTests
             Grid.CCLMenu.Items("PrintLabelsCtl").PerformClick() : Pump(500)
         End Using
         ' Order 3 has 2 cases: labels 0, 1 and 2, one job each; the queue's file keeps the last.
-        Assert.Equal({"Confirma la impresion de 3.000000 Etiquetas?"}, Messages)
+        Assert.Equal({"Confirma la impresion de 3,000000 Etiquetas?"}, Messages)
         Dim t = Now.AddSeconds(20)
         While Not (File.Exists(Printed) AndAlso File.ReadAllText(Printed).Contains("CAJA 2 /")) AndAlso Now < t : Threading.Thread.Sleep(200) : End While
         Dim Label = File.ReadAllText(Printed)

@@ -17,6 +17,28 @@ Public Class ReportsTests
         Directory.SetCurrentDirectory(Cwd)
     End Sub
 
+    Private Shared ReadOnly Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+
+    Private Shared Function Login() As FensaLia.SecurityContext
+        Dim Ctx As New FensaLia.SecurityContext()
+        Ctx.Login("admin", "admin", New FensaLia.TMT_CITIES With {.CIT_ID = 1}, New FensaLia.TMT_PLANTS With {.PLT_ID = 1},
+                  New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "LOCAL")
+        Return Ctx
+    End Function
+
+    ''' <summary>Opens a report screen as the menu does, lets its lists load, sets its filter boxes
+    ''' (found by name), runs its search and gives the rows it handed the viewer as DataSet1.</summary>
+    Private Shared Function Search(Screen As Type, Filters As Action(Of Func(Of String, Object))) As IEnumerable
+        Using f As Form = Activator.CreateInstance(Screen, Login())
+            f.Show()
+            Dim t = Now.AddSeconds(2)
+            While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+            Filters(Function(Name) f.Controls.Find(Name, True)(0))
+            f.GetType().GetMethod("RefreshReport", Flags).Invoke(f, Nothing)
+            Return CType(f.Controls.Find("ReportViewer1", True)(0), Microsoft.Reporting.WinForms.ReportViewer).LocalReport.DataSources("DataSet1").Value
+        End Using
+    End Function
+
     <Fact>
     Public Sub SummaryInsurancesByOwnerDepotAndDates()
         Assert.Equal({1L, 2L}, Service.TinSummaryInsurancesGetList(1, 1, #12/1/2026#, #12/2/2026#).Select(Function(o) o.SMI_ID).ToArray)
@@ -42,6 +64,22 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub KardexScreenWithEmptyBoxesKeepsTheMovementsThatCarryALot()
+        Using c As New ContextReports
+            c.Database.ExecuteSqlCommand("UPDATE TIN_KARDEX SET KAR_LOT = 'L2611' WHERE KAR_ID = 2")
+            Try
+                Dim Rows As List(Of VIN_KARDEX_VO1) = Search(GetType(KardexForm), Sub(Ctl)
+                                                                                             Ctl("ChkDates").Checked = False
+                                                                                             Ctl("TxtSku").Text = "SKU-1001"
+                                                                                         End Sub)
+                Assert.Equal({1L, 2L}, Rows.Select(Function(o) o.KAR_ID).ToArray)
+            Finally
+                c.Database.ExecuteSqlCommand("UPDATE TIN_KARDEX SET KAR_LOT = NULL WHERE KAR_ID = 2")
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InventoryItemsPageAndCount()
         Dim Page = Service.VinInventoryItemsGetList(1, 1, Nothing, Nothing, Nothing, Nothing, 0, 2, "MAI_SKU Descending")
         Assert.Equal({"SKU-2001", "SKU-1002"}, Page.Select(Function(o) o.MAI_SKU).ToArray)
@@ -59,6 +97,8 @@ Public Class ReportsTests
         Assert.Equal({"LPN0101"}, Rows.Select(Function(o) o.LPN_CODE).ToArray)
         Assert.Equal({"PA-2-10", "CAJA"}, {Rows(0).LPN_LOCATION, Rows(0).UOM_SC})
         Assert.Equal({2.5D, 4800D}, {Rows(0).LPI_QTY_SC.Value, Rows(0).MAI_TOTAL_PRICE.Value})
+        ' Days in stock run from the line's creation (1 December) to today.
+        Assert.Equal(CDec((Today - #12/1/2026#).Days), Rows(0).LPI_DAYS.Value)
         Assert.Equal({"MUELLE 1", "PA-2-10"}, Service.VinLpnContentInventoryGetListVO1(1, 1, #12/2/2026#).Select(Function(o) o.LPN_LOCATION).OrderBy(Function(l) l).ToArray)
     End Sub
 
@@ -87,10 +127,33 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
-    Public Sub UserTasksByStateAndPerDay()
+    Public Sub LpnBookingScreenTakesTheOrderNumber()
+        Using c As New ContextReports
+            c.Database.ExecuteSqlCommand("INSERT INTO TIN_LPN_BOOKINGS (LPB_ID, LPB_LPNITEM_ID, LPB_TYPE_REFERENCE, LPB_REFERENCE, LPB_ORDER_ID, LPB_QTY, LPB_CREATED_BY, LPB_CREATED_ON) " &
+                                         "VALUES (99, 102, 'O', '701', 701, 5, 'admin', TIMESTAMP '2026-12-02 10:00:00')")
+            Try
+                Dim Rows As List(Of VIN_LPN_BOOKINGS_VO3) = Search(GetType(LpnBookingForm), Sub(Ctl) Ctl("TxtOrderId").Text = "602")
+                Assert.Equal({"LPN0101"}, Rows.Select(Function(o) o.LPN_CODE).ToArray)
+            Finally
+                c.Database.ExecuteSqlCommand("DELETE FROM TIN_LPN_BOOKINGS WHERE LPB_ID = 99")
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UserTasksByState()
         Assert.Equal({2L, 3L}, Service.TmtTaskUsersVo2GetList(1, 1, PendingState:=True, ActiveState:=True).Select(Function(o) o.TSK_ID).OrderBy(Function(i) i).ToArray)
-        Dim Days = Service.TmtTaskUsersV03GetList(1, 1, TaskTypeId:=1, AllState:=True, FilterDate:=True, DateBegin:=#12/1/2026#, DateEnd:=#12/2/2026#)
-        Assert.Equal({"CP", "AC"}, Days.Select(Function(o) o.TSK_STATE).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub UserTasksByDatesScreenTakesTheChosenDaysOnly()
+        Dim Days As List(Of VMT_TASKS_USERS_VO3) = Search(GetType(UserTasksByDatesForm), Sub(Ctl)
+                                                                                            Ctl("ChkAllStates").Checked = True
+                                                                                            Ctl("ChkDates").Checked = True
+                                                                                            Ctl("DtpDateBegin").Value = #12/1/2026#
+                                                                                            Ctl("DtpDateEnd").Value = #12/1/2026#
+                                                                                        End Sub)
+        Assert.Equal({"CP"}, Days.Select(Function(o) o.TSK_STATE).ToArray)
     End Sub
 
     <Fact>
@@ -139,15 +202,38 @@ Public Class ReportsTests
         Assert.Equal(2L, Service.TobPackingGetTotalCasesVo1(1, 1, OutboundOrderId:=701))
     End Sub
 
+    <Fact>
+    Public Sub PickingZoneTasksScreenFiltersByProcessAloneAndByItsOtherBoxes()
+        Dim Lines = Function(Box As String, Value As String) CType(Search(GetType(PickingZoneTasksForm), Sub(Ctl)
+                                                                                                          Ctl("TxtProcess").Text = "1"
+                                                                                                          If Box IsNot Nothing Then Ctl(Box).Text = Value
+                                                                                                      End Sub), List(Of VOB_PACKING_ORDERS_VO2)).Select(Function(o) o.TPL_ID.Value).ToArray
+        Assert.Equal({1L, 2L}, Lines(Nothing, Nothing))
+        Assert.Equal({2L}, Lines("TxtLpnCode", "LPN0101"))
+        Assert.Empty(Lines("TxtPurchaseOrder", "OC-9002"))
+    End Sub
+
+    ''' <summary>Order 701 came through the interface on 1 December; its two cases closed on the 2nd.</summary>
+    <Fact>
+    Public Sub PackingScreenCountsTheClosedCasesOfTheChosenDays()
+        Dim Cases = Function(Interfaced As Date, Closed As Date?) CType(Search(GetType(PackingForm), Sub(Ctl)
+                                                                                                     Ctl("ChkDatesInterface").Checked = True
+                                                                                                     Ctl("DtpDateBegin").Value = Interfaced
+                                                                                                     Ctl("DtpDateEnd").Value = Interfaced
+                                                                                                     Ctl("ChkDates").Checked = Closed.HasValue
+                                                                                                     Ctl("DtpDateCloseBegin").Value = Closed.GetValueOrDefault(Interfaced)
+                                                                                                     Ctl("DtpDateCloseEnd").Value = Closed.GetValueOrDefault(Interfaced)
+                                                                                                 End Sub), List(Of VOB_PACKING_TOTALS))(0).TOTAL_CASES
+        Assert.Equal(2L, Cases(#12/1/2026#, Nothing))
+        Assert.Equal(2L, Cases(#12/1/2026#, #12/2/2026#))
+        Assert.Equal(0L, Cases(#12/2/2026#, Nothing))
+    End Sub
+
     <Theory>
     <InlineData(GetType(SummaryInsurancesForm))>
     <InlineData(GetType(InsurancesForm))>
     Public Sub ReportScreenRendersItsRowsAndParameters(Screen As Type)
-        Dim Ctx As New FensaLia.SecurityContext()
-        Ctx.Login("admin", "admin", New FensaLia.TMT_CITIES With {.CIT_ID = 1}, New FensaLia.TMT_PLANTS With {.PLT_ID = 1},
-                  New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "LOCAL")
-        Using f As Form = Activator.CreateInstance(Screen, Ctx)
-            Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Using f As Form = Activator.CreateInstance(Screen, Login())
             CType(f.GetType().GetProperty("DtpStartDate", Flags).GetValue(f), DateTimePicker).Value = #12/2/2026#
             CType(f.GetType().GetProperty("DtpEndDate", Flags).GetValue(f), DateTimePicker).Value = #12/3/2026#
             f.Show()
