@@ -223,6 +223,12 @@ Public Class CCLDataGridView : Inherits DataGridView
         End Try
     End Sub
 
+    ''' <summary>Mono adds a row bound to the data without OnRowsAdded: the grid calls this for the
+    ''' row its Agregar adds, so the row gets the defaults below before it is committed.</summary>
+    Friend Sub FilaAgregada(ByVal Fila As Integer)
+        OnRowsAdded(New DataGridViewRowsAddedEventArgs(Fila, 1))
+    End Sub
+
     ''' <summary>
     ''' _boolCargando is raised while defaults are written so the value-changed and cell events
     ''' overridden below are suppressed. Numeric text columns always get 0. Other text columns are

@@ -67,6 +67,9 @@ End Class
 
 Public Class BRIVIVIADataGridViewCheckBoxColumn
     Inherits DataGridViewCheckBoxColumn
+    Public Sub New()
+        CellTemplate = New BRIVIVIADataGridViewCheckBoxCell
+    End Sub
     Public Property ColumnaPermiteNulos As Boolean = False
     Public Property ColumnaTipoControl As Controls.TipoCampoDataGridView = Controls.TipoCampoDataGridView.CheckBox
     Public Property ColumnaSoloLectura As Boolean = False
@@ -94,6 +97,21 @@ Public Class BRIVIVIADataGridViewCheckBoxColumn
         Columna.ColumnaTotalizar = Me.ColumnaTotalizar
         Columna.ColumnaTag = Me.ColumnaTag
         Return Columna
+    End Function
+End Class
+
+''' <summary>
+''' The grid keeps a check box's value as the text "True" or "False" (its columns take the type the
+''' host gives, String for homologated values). Mono's cell draws and toggles only Boolean values, so
+''' the cell hands it that text as the Boolean it stands for.
+''' </summary>
+Public Class BRIVIVIADataGridViewCheckBoxCell
+    Inherits DataGridViewCheckBoxCell
+    Protected Overrides Function GetValue(rowIndex As Integer) As Object
+        Dim Valor As Object = MyBase.GetValue(rowIndex)
+        Dim Marcada As Boolean
+        If TypeOf Valor Is String AndAlso Boolean.TryParse(Valor, Marcada) Then Return Marcada
+        Return Valor
     End Function
 End Class
 

@@ -91,6 +91,16 @@ Partial Public Class CCLDatagridControl
     End Sub
 
     Private Sub _AbrirFormularioDeEdicion(Row As System.Data.DataRow, CurrentCell As System.Windows.Forms.DataGridViewCell)
+        ' The form edits the row as its source holds it: a copy whose homologated check boxes hold
+        ' their values again instead of the grid's True and False.
+        If Row IsNot Nothing Then
+            Dim Fuente As DataTable = Row.Table.Clone()
+            Fuente.ImportRow(Row)
+            For Each Columna As DatagridControlDataSet.ColumnasRow In dsDatagridControl.Columnas.Select("checkboxvalorhomologado")
+                Fuente.Rows(0)(Columna.nombre) = GetValueCheckBox(Columna.nombre, Row)
+            Next
+            Row = Fuente.Rows(0)
+        End If
         RaiseEvent CCLAbrirFormularioDeEdicion(Row, CurrentCell)
     End Sub
 
@@ -350,6 +360,7 @@ Partial Public Class CCLDatagridControl
                         ' BRIVIVIACurrentRow return it with RowState Added, which the check
                         ' above relies on the next time add is pressed.
                         bsDatagridControl.AddNew()
+                        dtgControl.FilaAgregada(bsDatagridControl.Position)
                         bsDatagridControl.EndEdit()
 
                         Row = BRIVIVIACurrentRow()

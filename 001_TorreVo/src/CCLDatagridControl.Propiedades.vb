@@ -64,11 +64,12 @@ Partial Public Class CCLDatagridControl
         ConOrigenDeDatos = NOCONEXION
     End Enum
 
-    ''' <summary>EnGrilla edits in place, NoEditable ignores edits, any other value asks the host's form.</summary>
+    ''' <summary>EnGrilla edits in place, NoEditable ignores edits, any other value asks the host's form.
+    ''' The designers give the numbers: 1 edits in place, 2 opens the host's form, 3 edits nothing.</summary>
     Public Enum TipoEdicion As Integer
-        EnGrilla = 0
-        NoEditable = 1
+        EnGrilla = 1
         FormularioExterno = 2
+        NoEditable = 3
         Grilla = EnGrilla
         EdicionEnGrilla = EnGrilla
         EnMismaCelda = EnGrilla

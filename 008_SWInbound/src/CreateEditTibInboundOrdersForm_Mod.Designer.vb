@@ -700,7 +700,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(852, 418)
+        Me.ClientSize = New System.Drawing.Size(852, 560)
         Me.ControlBox = False
         Me.Controls.Add(Me.PnlItems)
         Me.Controls.Add(Me.PnlHeader)
