@@ -200,6 +200,8 @@ Partial Public Class CCLDatagridControl
             Next
             dsDatagridControl.filtro.Clear()
             DataGridSoloLectura(True, False)
+            ' The grouping list is rebuilt from the rows without the filter, as after a filter.
+            InitializeListView(False)
             ActualizarTotales()
         Catch ex As Exception
             Throw ex

@@ -271,6 +271,12 @@ Public Class CCLDatagridControlTests
             f.Grilla.BorrarFiltros()
             Assert.Equal(50, f.Grilla.BindingSource.Count)
             Assert.Equal(0, f.Grilla.CCLDatos.filtro.Count)
+
+            ' Ver > Agrupamiento after the filter is cleared groups every row again.
+            Dim Agrupamiento = CType(CType(f.Grilla.CCLToolBarr.Items("btnVer"), ToolStripDropDownButton).DropDownItems("btnAgrupamiento"), ToolStripMenuItem)
+            f.Grilla.CCLToolBarr.Items("btnVer").PerformClick()
+            Agrupamiento.DropDownItems("Grupo").PerformClick()
+            Assert.Equal(50, Buscar(Of ListView)(f.Grilla).Items.Cast(Of ListViewItem).Count(Function(i) i.Tag IsNot Nothing))
         End Using
     End Sub
 
