@@ -223,6 +223,14 @@ Public Class CCLDataGridView : Inherits DataGridView
         End Try
     End Sub
 
+    ''' <summary>Mono moves the selection to the clicked cell whatever the button. As on Windows, a right
+    ''' click on a selected row keeps the selection, so the context menu acts on every selected row.</summary>
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        Dim Celda As HitTestInfo = HitTest(e.X, e.Y)
+        If e.Button = MouseButtons.Right AndAlso Celda.RowIndex >= 0 AndAlso Rows(Celda.RowIndex).Selected Then Return
+        MyBase.OnMouseDown(e)
+    End Sub
+
     ''' <summary>Mono adds a row bound to the data without OnRowsAdded: the grid calls this for the
     ''' row its Agregar adds, so the row gets the defaults below before it is committed.</summary>
     Friend Sub FilaAgregada(ByVal Fila As Integer)

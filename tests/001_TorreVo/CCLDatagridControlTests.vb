@@ -403,6 +403,28 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>A right click inside a selection of several rows keeps them selected, so the host's menu
+    ''' can act on all of them; a left click selects the clicked row alone.</summary>
+    <Fact>
+    Public Sub ClicDerechoEnLaSeleccionLaConserva()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.Grilla.CCLSeleccionMultiple = True
+                                                x.Grilla.CCLTipoSeleccion = DataGridViewSelectionMode.FullRowSelect
+                                            End Sub)
+            Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+            Grilla.ClearSelection()
+            For Each i In {1, 2, 3} : Grilla.Rows(i).Selected = True : Next
+            Dim Clic = Sub(Boton As MouseButtons)
+                           Dim Celda As Drawing.Rectangle = Grilla.GetCellDisplayRectangle(1, 2, False)
+                           GetType(DataGridView).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grilla, New Object() {New MouseEventArgs(Boton, 1, Celda.X + 5, Celda.Y + 5, 0)})
+                       End Sub
+            Clic(MouseButtons.Right)
+            Assert.Equal(3, Grilla.SelectedRows.Count)
+            Clic(MouseButtons.Left)
+            Assert.Equal(1, Grilla.SelectedRows.Count)
+        End Using
+    End Sub
+
     ''' <summary>User reassignment on the database: the context menu lists the users of task type WC
     ''' (VSC_USERS_TASKS_VO1) and the assignment form hands the task to the user chosen (SP_USER_TASK_CHANGE).</summary>
     <Fact>
