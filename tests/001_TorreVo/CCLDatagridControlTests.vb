@@ -271,6 +271,12 @@ Public Class CCLDatagridControlTests
             f.Grilla.BorrarFiltros()
             Assert.Equal(50, f.Grilla.BindingSource.Count)
             Assert.Equal(0, f.Grilla.CCLDatos.filtro.Count)
+
+            ' Ver > Agrupamiento after the filter is cleared groups every row again.
+            Dim Agrupamiento = CType(CType(f.Grilla.CCLToolBarr.Items("btnVer"), ToolStripDropDownButton).DropDownItems("btnAgrupamiento"), ToolStripMenuItem)
+            f.Grilla.CCLToolBarr.Items("btnVer").PerformClick()
+            Agrupamiento.DropDownItems("Grupo").PerformClick()
+            Assert.Equal(50, Buscar(Of ListView)(f.Grilla).Items.Cast(Of ListViewItem).Count(Function(i) i.Tag IsNot Nothing))
         End Using
     End Sub
 
@@ -394,6 +400,28 @@ Public Class CCLDatagridControlTests
             f.Grilla.CCLTipoDeEdicion = CCLDatagridControl.TipoEdicion.NoEditable
             f.Grilla.CCLBotonEditar.PerformClick()
             Assert.Empty(f.Eventos)
+        End Using
+    End Sub
+
+    ''' <summary>A right click inside a selection of several rows keeps them selected, so the host's menu
+    ''' can act on all of them; a left click selects the clicked row alone.</summary>
+    <Fact>
+    Public Sub ClicDerechoEnLaSeleccionLaConserva()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.Grilla.CCLSeleccionMultiple = True
+                                                x.Grilla.CCLTipoSeleccion = DataGridViewSelectionMode.FullRowSelect
+                                            End Sub)
+            Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+            Grilla.ClearSelection()
+            For Each i In {1, 2, 3} : Grilla.Rows(i).Selected = True : Next
+            Dim Clic = Sub(Boton As MouseButtons)
+                           Dim Celda As Drawing.Rectangle = Grilla.GetCellDisplayRectangle(1, 2, False)
+                           GetType(DataGridView).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grilla, New Object() {New MouseEventArgs(Boton, 1, Celda.X + 5, Celda.Y + 5, 0)})
+                       End Sub
+            Clic(MouseButtons.Right)
+            Assert.Equal(3, Grilla.SelectedRows.Count)
+            Clic(MouseButtons.Left)
+            Assert.Equal(1, Grilla.SelectedRows.Count)
         End Using
     End Sub
 
