@@ -212,8 +212,9 @@ Public Class LoginFrm
 
     Private Sub LoginForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Me.DialogResult <> DialogResult.OK Then
-            ' Cerrar la aplicación
-            Application.Exit()
+            ' Cerrar la aplicación (Application.Exit, called in this modal dialog, raises FormClosing
+            ' again and leaves the main window's loop running under Mono)
+            Environment.Exit(0)
         End If
     End Sub
 

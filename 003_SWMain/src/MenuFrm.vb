@@ -603,7 +603,7 @@ Public Class MenuFrm
                 ' ReInitialize runs before the modal login dialog, so the dialog opens in its
                 ' reset state.
                 _LoginForm.ReInitialize()
-                _LoginForm.ShowDialog()
+                If Not Exiting Then _LoginForm.ShowDialog()
             Catch ex As Exception
                 Debug.WriteLine(ex.Message)
             End Try
@@ -677,11 +677,16 @@ Public Class MenuFrm
 
     ' This formula will close all opened forms under this MDI parent container (in essence, the application)  
     ' whenever the MDI Parent from closed.
+    Private Exiting As Boolean
+
     Private Sub MDIParent_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
         Handles Me.FormClosing
+        ' Under Mono, Application.Exit raises FormClosing again: only the first one logs out and exits.
+        If Exiting Then Return
+        Exiting = True
         Try
-            ' Logout is only attempted for an authenticated session. The Finally block exits the
-            ' application even if logout fails.
+            ' Logout is only attempted for an authenticated session, without the login dialog, since
+            ' the program ends. The Finally block exits the application even if logout fails.
             If ctx.IsAuthenticated Then
                 Logout()
             End If
