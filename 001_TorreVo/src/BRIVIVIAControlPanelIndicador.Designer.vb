@@ -69,7 +69,7 @@ Partial Class CCLControlPanelIndicador
         Me.lblPuntaje.ForeColor = System.Drawing.Color.White
         Me.lblPuntaje.Location = New System.Drawing.Point(49, 9)
         Me.lblPuntaje.Name = "lblPuntaje"
-        Me.lblPuntaje.Size = New System.Drawing.Size(85, 11)
+        Me.lblPuntaje.Size = New System.Drawing.Size(85, 13)
         Me.lblPuntaje.TabIndex = 0
         Me.lblPuntaje.Text = "90"
         Me.lblPuntaje.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -85,4 +85,42 @@ Public Class SWMainTests
         Directory.SetCurrentDirectory(cwd)
         Assert.Empty(Svc.TscResourcesByUserList("operador"))
     End Sub
+
+    ''' <summary>Closing the main window as Dalvodex runs it (Application.Exit raises FormClosing again under
+    ''' Mono): one logout row, the session ended, no login dialog, and Close returns.</summary>
+    <Fact>
+    Public Sub ClosingTheMenuLogsOutOnceWithoutTheLoginDialog()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        Dim ctx = LoginSession("admin", "admin", "ALMACEN PRINCIPAL")
+        Dim dialogShown = False
+        AppModule._LoginForm = New LoginFrm(ctx)
+        AddHandler AppModule._LoginForm.Shown, Sub()
+                                                   dialogShown = True
+                                                   AppModule._LoginForm.DialogResult = DialogResult.OK
+                                               End Sub
+        AppModule._MenuFrm = New MenuFrm(ctx)
+        AppModule._MenuFrm.Show()
+        AppModule._MenuFrm.Close()
+        Assert.False(ctx.IsAuthenticated)
+        Assert.False(dialogShown)
+        Using db As New ContextMain
+            Assert.Equal(1, db.TRP_CONNECTION_LOGS.Count(Function(l) l.LOG_USER_NAME = "admin" AndAlso l.LOG_LOG_TYPE = "O"))
+        End Using
+    End Sub
+
+    ''' <summary>The Indicadores panel: each tile of the seed's KPI rows holds "current/target" in a label high
+    ''' enough for its font's line (Mono draws no line that does not fit).</summary>
+    <Fact>
+    Public Sub IndicatorTilesShowTheirValue()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        Dim ctx = LoginSession("admin", "admin", "ALMACEN PRINCIPAL")
+        Using frm As New MenuFrm(ctx)
+            GetType(MenuFrm).GetMethod("InitializeControlPanelIndicadores", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+            Dim tiles = frm.Controls.Find("pnlDetalleIndicadores", True).Single().Controls.OfType(Of TorreVo.CCLControlPanelIndicador)().ToList()
+            Assert.Equal({1.0000D & "/" & 5.0000D, 1.0000D & "/" & 0.0000D}, tiles.Select(Function(t) t.CCLPuntaje).ToArray())
+            For Each lbl In tiles.Select(Function(t) t.CCLLabelIndicador)
+                Assert.True(lbl.ClientSize.Height >= lbl.Font.Height, $"{lbl.ClientSize.Height} px for a {lbl.Font.Height} px line")
+            Next
+        End Using
+    End Sub
 End Class
