@@ -139,6 +139,7 @@ Public Class CreateEditTmtPrinterUsersForm_Mod
         ' The grid gets an array holding the same objects as lUsers, so cell edits to PRM_DEFAULT
         ' reach those objects. Adding or removing a user needs a fresh ToArray and rebind.
         DataGridView1.DataSource = UsersTmp.ToArray()
+        ApplyCustomStyleDG1()
         For Each user As VMT_PRINTER_USERS_VO1 In UsersTmp
             ' hUsers is keyed by user ID and lets BtnLink skip users already listed. Hashtable.Add
             ' throws on a duplicate key, so GetByPrinterId must return at most one row per user.
@@ -485,6 +486,7 @@ Public Class CreateEditTmtPrinterUsersForm_Mod
             '
             If oForm.DialogResult = Windows.Forms.DialogResult.OK Then
                 DataGridView1.DataSource = lUsers.ToArray()
+                ApplyCustomStyleDG1()
                 UsersBtns()
                 CountRows()
             End If
@@ -503,6 +505,7 @@ Public Class CreateEditTmtPrinterUsersForm_Mod
             lUsers.Remove(oPrinterUserVO1)
             ' The bound array cannot shrink, so the grid is rebound from lUsers after the removal.
             DataGridView1.DataSource = lUsers.ToArray()
+            ApplyCustomStyleDG1()
             UsersBtns()
         End If
     End Sub

@@ -127,6 +127,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
 
         Dim lData = Me.TmtTaskTypesUsersDao.GetTaskTypesByUserId(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, o.TTU_USER_ID, 0)
         DataGridView1.DataSource = lData.ToArray()
+        Call ApplyCustomStyleDG1()
 
         For Each vo In lData
             ' Hashtable.Add throws on a duplicate task type ID, which ends the loop at that row.
@@ -448,6 +449,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
             ' The grid and counters are refreshed only when the dialog returns OK.
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 DataGridView1.DataSource = lUsers.ToArray()
+                Call ApplyCustomStyleDG1()
                 Call TaskTypesBtns()
                 Call CountRows()
             End If
@@ -467,6 +469,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
             TmtTaskTypesUsersDao.Unlink(vmtt.TTU_ID, ctx.UserName)
             lUsers.Remove(vmtt)
             DataGridView1.DataSource = lUsers.ToArray()
+            Call ApplyCustomStyleDG1()
             Call TaskTypesBtns()
         End If
     End Sub

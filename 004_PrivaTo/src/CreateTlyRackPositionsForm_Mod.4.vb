@@ -140,6 +140,7 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
         CmbLane.DisplayMember = "LAN_DESCRIPTION"
         CmbLane.ValueMember = "LAN_ID"
         CmbLane.SelectedIndex = 0
+        CmbLane.Enabled = CLng(CmbSection.SelectedValue) <> 0
     End Sub
 
     ''' <summary>

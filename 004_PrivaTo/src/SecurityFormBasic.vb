@@ -763,6 +763,7 @@ Public Class SecurityFormBasic
                     hOwnerMembers.Add(usr.USR_ID, usr)
                 End If
             Next
+            Context.SaveChanges()
 
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)

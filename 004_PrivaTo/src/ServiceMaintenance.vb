@@ -1079,10 +1079,10 @@ Partial Public Class ServiceMaintenance
     Public Function TmtOwnersGetByFilter(Skip As Long, Take As Long, SortExpression As String, Optional Name As String = Nothing, Optional Contact As String = Nothing, Optional Uid As String = Nothing, Optional State As String = Nothing) As List(Of VMT_OWNERS_VO1) Implements IServiceMaintenance.TmtOwnersGetByFilter
         Using Context = NewContext()
             Dim query = From o In Context.VMT_OWNERS_VO1
-                        Where (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                        Where (String.IsNullOrEmpty(Name) OrElse o.OWN_NAME.ToLower.Contains(Name.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Contact) OrElse o.OWN_CONTACT.ToLower.Contains(Contact.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Uid) OrElse o.OWN_UID.ToLower.Contains(Uid.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
+                              (String.IsNullOrEmpty(State) OrElse o.OWN_STATE = State)
                         Order By o.CIT_CODE
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -1094,10 +1094,10 @@ Partial Public Class ServiceMaintenance
     Public Function TmtOwnersGetCountByFilter(Optional Name As String = Nothing, Optional Contact As String = Nothing, Optional Uid As String = Nothing, Optional State As String = Nothing) As Long Implements IServiceMaintenance.TmtOwnersGetCountByFilter
         Using Context = NewContext()
             Dim query = From o In Context.VMT_OWNERS_VO1
-                        Where (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                        Where (String.IsNullOrEmpty(Name) OrElse o.OWN_NAME.ToLower.Contains(Name.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Contact) OrElse o.OWN_CONTACT.ToLower.Contains(Contact.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Uid) OrElse o.OWN_UID.ToLower.Contains(Uid.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
+                              (String.IsNullOrEmpty(State) OrElse o.OWN_STATE = State)
                         Order By o.CIT_CODE
                         Select o
             Return query.LongCount
@@ -2668,9 +2668,9 @@ Partial Public Class ServiceMaintenance
     Public Function TmtTruckersGetByFilter(Optional Name As String = Nothing, Optional Uid As Long = Nothing, Optional State As String = Nothing, Optional Skip As Long = Nothing, Optional Take As Long = Nothing, Optional SortExpression As String = Nothing) As List(Of VMT_TRUCKERS_VO1) Implements IServiceMaintenance.TmtTruckersGetByFilter
         Using Context = NewContext()
             Dim query = From o In Context.VMT_TRUCKERS_VO1
-                        Where (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                        Where (String.IsNullOrEmpty(Name) OrElse o.TRK_NAME.ToLower.Contains(Name.ToLower)) AndAlso
                               (Uid = 0 OrElse o.TRK_UID = CStr(Uid)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
+                              (String.IsNullOrEmpty(State) OrElse o.TRK_STATE = State)
                         Order By o.CIT_CODE
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -2682,9 +2682,9 @@ Partial Public Class ServiceMaintenance
     Public Function TmtTruckersGetByFilterCount(Optional Name As String = Nothing, Optional Uid As Long = Nothing, Optional State As String = Nothing) As Long Implements IServiceMaintenance.TmtTruckersGetByFilterCount
         Using Context = NewContext()
             Dim query = From o In Context.VMT_TRUCKERS_VO1
-                        Where (String.IsNullOrEmpty(Name) OrElse o.COU_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                        Where (String.IsNullOrEmpty(Name) OrElse o.TRK_NAME.ToLower.Contains(Name.ToLower)) AndAlso
                               (Uid = 0 OrElse o.TRK_UID = CStr(Uid)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.COU_STATE = State)
+                              (String.IsNullOrEmpty(State) OrElse o.TRK_STATE = State)
                         Order By o.CIT_CODE
                         Select o
             Return query.LongCount
@@ -2789,8 +2789,8 @@ Partial Public Class ServiceMaintenance
             Dim query = From o In Context.VLY_SUPPLY_AREAS_VO1
                         Where (DepotId = 0 OrElse o.DPT_ID = DepotId) AndAlso
                               (SectionId = 0 OrElse o.RPA_SECTION_ID = SectionId) AndAlso
-                              (String.IsNullOrEmpty(Name) OrElse o.DPT_NAME.ToLower.Contains(Name.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.DPT_STATE = State)
+                              (String.IsNullOrEmpty(Name) OrElse o.RPA_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                              (String.IsNullOrEmpty(State) OrElse o.RPA_STATE = State)
                         Order By o.RPA_NAME
                         Select o
             If Not String.IsNullOrEmpty(SortExpression) Then query = Util.OrderBy(query, SortExpression)
@@ -2804,8 +2804,8 @@ Partial Public Class ServiceMaintenance
             Dim query = From o In Context.VLY_SUPPLY_AREAS_VO1
                         Where (DepotId = 0 OrElse o.DPT_ID = DepotId) AndAlso
                               (SectionId = 0 OrElse o.RPA_SECTION_ID = SectionId) AndAlso
-                              (String.IsNullOrEmpty(Name) OrElse o.DPT_NAME.ToLower.Contains(Name.ToLower)) AndAlso
-                              (String.IsNullOrEmpty(State) OrElse o.DPT_STATE = State)
+                              (String.IsNullOrEmpty(Name) OrElse o.RPA_NAME.ToLower.Contains(Name.ToLower)) AndAlso
+                              (String.IsNullOrEmpty(State) OrElse o.RPA_STATE = State)
                         Order By o.RPA_NAME
                         Select o
             Return query.LongCount
