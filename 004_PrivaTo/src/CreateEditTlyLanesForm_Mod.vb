@@ -40,16 +40,9 @@ Public Class CreateEditTlyLanesForm_Mod
                     .SEC_STATE = _Row("SEC_STATE"),
                     .SEC_TYPE = _Row("SEC_TYPE")
                 }
-                ' The row holds the lane type's display text, but CmbType selects by CODE, so it
-                ' is mapped to the code here. Any other text leaves LAN_TYPE unset, and the type
-                ' combo keeps its first item.
-                If _Row("LAN_TYPE") = "PASILLO ESTRECHO" Then
-                    o.LAN_TYPE = "E"
-                Else
-                    If _Row("LAN_TYPE") = "PASILLO ANCHO" Then
-                        o.LAN_TYPE = "A"
-                    End If
-                End If
+                ' The row holds the lane type's code, which CmbType selects by; a lane without a
+                ' type selects the combo's first item.
+                o.LAN_TYPE = _Row("LAN_TYPE").ToString
         End Select
 
     End Sub

@@ -92,6 +92,7 @@ Public Class MaintenanceFormTests
         Using f As New CreateTlyRackPositionsForm_Mod(ctx)
             f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbUoms").DataSource IsNot Nothing) : Pump(200)
             Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section : Pump(200)
+            Assert.True(Ctl(Of ComboBox)(f, "CmbLane").Enabled)
             Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = Lane
             Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedValue = "I"
             Type(Ctl(Of TextBox)(f, "TxtColumnBegin"), "21")
@@ -280,6 +281,16 @@ Public Class MaintenanceFormTests
         Return Pick
     End Function
 
+    ''' <summary>Types the text into the first row's cell as the user does (the cell must take input),
+    ''' with no other column of the grid's row type shown.</summary>
+    Private Shared Sub TypeInCell(Grid As DataGridView, Column As String, Text As String)
+        Assert.Equal({Column}, Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso Not c.ReadOnly).Select(Function(c) c.Name).ToArray)
+        Grid.CurrentCell = Grid.Rows(0).Cells(Column)
+        Assert.True(Grid.BeginEdit(True))
+        Grid.EditingControl.Text = Text
+        Grid.EndEdit()
+    End Sub
+
     ''' <summary>The printer users dialog: the printer and the user come from their pick lists, the user
     ''' is made the printer's default and Guardar saves the link.</summary>
     <Fact>
@@ -291,8 +302,7 @@ Public Class MaintenanceFormTests
             f.Show() : Pump(1000)
             Ctl(Of Button)(f, "BtnPrinters").PerformClick() : Pump(300)
             Ctl(Of Button)(f, "BtnLink").PerformClick() : Pump(300)
-            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
-            Grid.Rows(0).Cells("PRM_DEFAULT").Value = "Y"
+            TypeInCell(Ctl(Of DataGridView)(f, "DataGridView1"), "PRM_DEFAULT", "Y")
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
         RemoveHandler Answer.Tick, Pick
@@ -314,7 +324,7 @@ Public Class MaintenanceFormTests
             f.Show() : Pump(1000)
             Ctl(Of Button)(f, "BtnUser").PerformClick() : Pump(300)
             Ctl(Of Button)(f, "BtnLink").PerformClick() : Pump(300)
-            Ctl(Of DataGridView)(f, "DataGridView1").Rows(0).Cells("TTU_WEIGHT").Value = 5D
+            TypeInCell(Ctl(Of DataGridView)(f, "DataGridView1"), "TTU_WEIGHT", "5")
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
         RemoveHandler Answer.Tick, Pick
@@ -415,6 +425,105 @@ Public Class MaintenanceFormTests
         Assert.Equal("PAIS PRUEBA", Country.COU_NAME)
         Assert.Equal(Util.GetResxMessage("TmtCountriesCodeDuplicatedAlert"), Messages.Last)
         Call New ServiceMaintenance().TmtCountriesDelete(Country.COU_ID, "tester")
+    End Sub
+
+    ''' <summary>The lanes query's Editar shows the chosen lane's type, order and state.</summary>
+    <Fact>
+    Public Sub LaneEditShowsTheLanesTypeOrderAndState()
+        Dim Section = MaintenanceRulesTests.NewSection(1)
+        Dim Lane = New ServiceMaintenance().TlyLanesCreate(New PrivaTo.TLY_LANES With {.LAN_CODE = "L" & Now.Ticks Mod 100000, .LAN_DESCRIPTION = "PASILLO TIPO", .LAN_SECTION_ID = Section, .LAN_STATE = "I", .LAN_TYPE = "P", .LAN_ORDER = 7}, "tester")
+        Dim Shown As String = Nothing
+        Dim Read As EventHandler = Sub()
+                                       Dim d = Application.OpenForms.OfType(Of CreateEditTlyLanesForm_Mod).FirstOrDefault
+                                       If d Is Nothing OrElse Ctl(Of ComboBox)(d, "CmbState").DataSource Is Nothing Then Exit Sub
+                                       Pump(200)
+                                       Shown = Ctl(Of ComboBox)(d, "CmbType").SelectedValue & "|" & Ctl(Of TextBox)(d, "TxtOrder").Text & "|" & Ctl(Of ComboBox)(d, "CmbState").SelectedValue
+                                       d.DialogResult = DialogResult.Cancel
+                                   End Sub
+        AddHandler Answer.Tick, Read
+        Using f As New QueryTlyLanesForm_Mod(ctx)
+            f.Show() : Pump(1000)
+            CType(f.GetType.GetField("TxtDescription", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "PASILLO TIPO"
+            CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
+            Dim Grid = CType(f.GetType.BaseType.GetProperty("CCLDatagridControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TorreVo.CCLDatagridControl)
+            Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+            View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Grid.CCLBotonEditar.PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Read
+        Assert.Equal("P|7|I", Shown)
+        MaintenanceRulesTests.SoftDelete("TLY_LANES", "LAN", "LAN_ID = " & Lane.LAN_ID)
+        MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
+    End Sub
+
+    ''' <summary>SecurityFormBasic's owners tab: a user added to the owner's members is saved.</summary>
+    <Fact>
+    Public Sub SecurityFormBasicSavesTheOwnersNewMember()
+        MaintenanceRulesTests.SoftDelete("TSC_OWNER_MEMBERS", "OWM", "OWM_OWNER_ID = 1 AND OWM_MEMBER_ID = 2")
+        Dim Pick As EventHandler = Sub()
+                                       Dim p = Application.OpenForms.OfType(Of SeleccionarPropietariosForm).FirstOrDefault(Function(x) x.Visible)
+                                       If p Is Nothing Then Exit Sub
+                                       Dim g = Ctl(Of DataGridView)(p, "DataGridView1")
+                                       Dim r = g.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(x) CStr(x.Cells("USR_NAME").Value) = "operador")
+                                       If r Is Nothing Then Exit Sub
+                                       r.Cells("Chk").Value = True
+                                       Ctl(Of Button)(p, "BtnAccept").PerformClick()
+                                   End Sub
+        AddHandler Answer.Tick, Pick
+        Using f As New SecurityFormBasic(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TabControl)(f, "TabMain").SelectedIndex = SecurityFormBasic.Tab.TbOwners : Pump(500)
+            Ctl(Of ListView)(f, "LswOwners").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "PROPIETARIO A").Selected = True : Pump(300)
+            CType(f.GetType.GetField("_TlsOwnerMembersNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Pick
+        Assert.Empty(Messages)
+        Using c As New ContextMaintenance
+            Assert.Equal(1, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
+        End Using
+    End Sub
+
+    ''' <summary>The printers query's Eliminar deletes the chosen printer and says so.</summary>
+    <Fact>
+    Public Sub PrinterDeletedFromTheQueryIsReportedDeleted()
+        Dim Printer = New ServiceMaintenance().TmtPrintersCreate(New PrivaTo.TMT_PRINTERS With {.PRT_NAME = "BORRAR " & Now.Ticks Mod 1000000, .PRT_DESCRIPTION = "PRUEBA", .PRT_PORT = "LPT8", .PRT_PLANT_ID = 1}, "tester")
+        Using f As New QueryTmtPrintersForm_Mod(ctx)
+            f.Show() : Pump(1000)
+            Ctl(Of TextBox)(f, "TxtName").Text = Printer.PRT_NAME
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+            Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+            View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Grid.CCLBotonEliminar.PerformClick() : Pump(1000)
+        End Using
+        Using c As New ContextMaintenance
+            Assert.Equal("Y", c.TMT_PRINTERS.Find(Printer.PRT_ID).PRT_DELETED)
+        End Using
+        Assert.Equal("El registro se eliminó correctamente.", Messages.Last)
+    End Sub
+
+    ''' <summary>Every menu row whose form is an MDI container (the import wizards) opens it as a
+    ''' dialog: MenuFrm cannot hold an MDI container as its child.</summary>
+    <Fact>
+    Public Sub MenuRowsOfMdiContainersOpenAsDialogs()
+        Dim Rows As List(Of String)
+        Using c As New ContextMaintenance
+            Rows = c.Database.SqlQuery(Of String)("SELECT CONCAT(MIT_ASSEMBLY_NAME, '|', MIT_OBJECT_NAME, '|', MIT_SHOWDIALOG) FROM TMT_MENU_ITEMS WHERE MIT_DELETED = 'N' AND MIT_OBJECT_NAME IS NOT NULL").ToList
+        End Using
+        Dim Containers As New List(Of String)
+        For Each r In Rows.Select(Function(x) x.Split("|"c))
+            Dim t = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, r(0))).GetTypes.FirstOrDefault(Function(x) x.Name = r(1) AndAlso GetType(Form).IsAssignableFrom(x))
+            If t Is Nothing OrElse t.GetConstructor({GetType(SecurityContext).MakeByRefType()}) Is Nothing Then Continue For
+            Try
+                Using f = CType(Activator.CreateInstance(t, ctx), Form)
+                    If f.IsMdiContainer Then Containers.Add(r(1) & "|" & r(2))
+                End Using
+            Catch
+            End Try
+        Next
+        Assert.Contains("InterfaceCustomersMDI|Y", Containers)
+        Assert.Contains("InterfaceItemsMDI|Y", Containers)
+        Assert.All(Containers, Sub(x) Assert.EndsWith("|Y", x))
     End Sub
 
 End Class

@@ -120,6 +120,41 @@ Public Class MaintenanceRulesTests
         End Using
     End Sub
 
+    ''' <summary>The owner, trucker and supply area queries filter by the row's own name and state
+    ''' (seed: owner PROPIETARIO A and supply area ABASTECIMIENTO 1 in COLOMBIA's cities, depot 1).</summary>
+    <Fact>
+    Public Sub OwnerTruckerAndSupplyAreaQueriesFilterByTheirOwnNameAndState()
+        Assert.Equal({"PROPIETARIO A"}, Service.TmtOwnersGetByFilter(0, 0, Nothing, "propietario a", State:="A").Select(Function(o) o.OWN_NAME).ToArray)
+        Assert.Equal(0L, Service.TmtOwnersGetCountByFilter("colom"))
+        Dim Trucker = Service.TmtTruckersCreate(New PrivaTo.TMT_TRUCKERS With {.TRK_UID = CStr(Now.Ticks Mod 100000000), .TRK_NAME = "CONDUCTOR PRUEBA", .TRK_CITY_ID = 1, .TRK_STATE = "I"}, "tester")
+        Assert.Equal(1L, Service.TmtTruckersGetByFilterCount("conductor prueba", CLng(Trucker.TRK_UID), "I"))
+        Assert.Equal("ABASTECIMIENTO 1", Service.TlySupplyAreasGetByFilter(1, 0, "abastecimiento 1", "A").Single.RPA_NAME)
+        Assert.Equal(0L, Service.TlySupplyAreasGetByFilterCount(1, 0, "almacen"))
+        SoftDelete("TMT_TRUCKERS", "TRK", "TRK_ID = " & Trucker.TRK_ID)
+    End Sub
+
+    ''' <summary>The terminals query names each terminal's own type (seed terminal 1: TERMINAL RF).</summary>
+    <Fact>
+    Public Sub TerminalsQueryNamesTheTerminalsType()
+        Assert.Equal("TERMINAL RF", Service.TmtTerminalsGetByFilter(Name:="ESTACION 1").Single.TTT_NAME)
+    End Sub
+
+    ''' <summary>An inbound type is created under a new id; every id sequence starts above its table's seed rows.</summary>
+    <Fact>
+    Public Sub InboundTypeIsCreatedAndEverySequenceStartsAboveItsTablesRows()
+        Dim Created = Service.TmtInboundTypesCreate(New PrivaTo.TMT_INBOUND_TYPES With {.IBT_OWNER_ID = Other, .IBT_DEPOT_ID = Other, .IBT_CODE = "N" & Now.Ticks Mod 1000, .IBT_DESCRIPTION = "PRUEBA", .IBT_STATE = "A"}, "tester")
+        Dim Low As New List(Of String)
+        Using c As New ContextMaintenance
+            Assert.Equal("PRUEBA", c.TMT_INBOUND_TYPES.Find(Created.IBT_ID).IBT_DESCRIPTION)
+            For Each Pair In c.Database.SqlQuery(Of String)("SELECT CONCAT(s.TABLE_NAME, '|', k.TABLE_NAME, '|', k.COLUMN_NAME) FROM information_schema.TABLES s JOIN information_schema.KEY_COLUMN_USAGE k ON k.TABLE_SCHEMA = s.TABLE_SCHEMA AND CONCAT(k.TABLE_NAME, '_seq') = LOWER(s.TABLE_NAME) AND k.CONSTRAINT_NAME = 'PRIMARY' WHERE s.TABLE_SCHEMA = DATABASE() AND s.TABLE_TYPE = 'SEQUENCE'").ToList.Select(Function(x) x.Split("|"c))
+                Dim Top = c.Database.SqlQuery(Of Long)("SELECT COALESCE(MAX(" & Pair(2) & "), 0) FROM " & Pair(1)).Single
+                If Util.GetSequence(Pair(0), c) <= Top Then Low.Add(Pair(0))
+            Next
+        End Using
+        Assert.Empty(Low)
+        SoftDelete("TMT_INBOUND_TYPES", "IBT", "IBT_ID = " & Created.IBT_ID)
+    End Sub
+
     ''' <summary>The supply area dialog edits the name, section and state only; the rest of the row stays.</summary>
     <Fact>
     Public Sub SupplyAreaEditKeepsTheFieldsTheDialogDoesNotShow()
