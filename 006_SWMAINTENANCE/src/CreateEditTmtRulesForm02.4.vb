@@ -383,11 +383,11 @@ Partial Public Class CreateEditTmtRulesForm02
                 ' Changing the operator clears the operand type and the operand, so no values
                 ' chosen under the previous operator stay on the row.
                 DataGridView1.Rows(CType(idRow, Integer)).Cells("RAT_ALIAS").Value = ""
-                DataGridView1.Rows(CType(idRow, Integer)).Cells("RES_OPERANDTYPE_ID").Value = "0"
+                DataGridView1.Rows(CType(idRow, Integer)).Cells("RES_OPERANDTYPE_ID").Value = 0L
                 DataGridView1.Rows(CType(idRow, Integer)).Cells("RAT_IS_CONSTANT").Value = ""
 
                 DataGridView1.Rows(CType(idRow, Integer)).Cells("ROP_ALIAS").Value = ""
-                DataGridView1.Rows(CType(idRow, Integer)).Cells("RES_OPERAND_ID").Value = "0"
+                DataGridView1.Rows(CType(idRow, Integer)).Cells("RES_OPERAND_ID").Value = 0L
 
                 ' Operators without an operand lock all three operand cells. Operators with one
                 ' unlock them. Any other flag value leaves their ReadOnly state as it was.
@@ -442,7 +442,7 @@ Partial Public Class CreateEditTmtRulesForm02
                     ' A constant operand is typed into RES_VALUE, so any operand picked from the
                     ' list is cleared.
                     DataGridView1.Rows(CType(idRow, Integer)).Cells("ROP_ALIAS").Value = ""
-                    DataGridView1.Rows(CType(idRow, Integer)).Cells("RES_OPERAND_ID").Value = "0"
+                    DataGridView1.Rows(CType(idRow, Integer)).Cells("RES_OPERAND_ID").Value = 0L
 
                 ElseIf DataGridView1.Rows(CType(idRow, Integer)).Cells("RAT_IS_CONSTANT").Value = "N" Then
 

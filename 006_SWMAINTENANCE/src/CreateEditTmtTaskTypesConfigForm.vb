@@ -135,6 +135,7 @@ Public Class CreateEditTmtTaskTypesConfigForm
         ' Rows come from OwnerId and DepotId, while the labels above show the names from o.
         Dim lVo1 = Me.TmtTaskTypesConfigDao.GetTaskTypesByOwnerAndDepot(OwnerId, DepotId)
         Me.DataGridView1.DataSource = lVo1.ToArray
+        Me.ApplyCustomStyleDG1()
         For Each Vo1 In lVo1
             Me.hTaskTypes.Add(Vo1.TTC_TASKTYPE_ID, Vo1)
             Me.lVo1TaskTypesConfig.Add(Vo1)
@@ -263,6 +264,7 @@ Public Class CreateEditTmtTaskTypesConfigForm
                 ' Rebinding to a fresh array makes the grid show the list changes; a plain List
                 ' raises no change events.
                 Me.DataGridView1.DataSource = lVo1TaskTypesConfig.ToArray
+                Me.ApplyCustomStyleDG1()
                 Me.TaskTypesBtns()
                 Me.CountRows()
             End If
@@ -278,6 +280,7 @@ Public Class CreateEditTmtTaskTypesConfigForm
             Me.TmtTaskTypesConfigDao.Unlink(Vo1.TTC_ID, Me.ctx.UserName)
             lVo1TaskTypesConfig.Remove(Vo1)
             Me.DataGridView1.DataSource = lVo1TaskTypesConfig.ToArray
+            Me.ApplyCustomStyleDG1()
             Me.TaskTypesBtns()
             Me.CountRows()
         End If

@@ -18,6 +18,10 @@ Public Class CreateEditTobStrategiesForm
 
 
     Private Strategy As Long
+    ''' <summary>From the menu: a new strategy.</summary>
+    Public Sub New(ByRef ctx As SecurityContext)
+        Me.New(ctx, Util.ActionForm.CREATE)
+    End Sub
     ''' <summary>
     ''' Passing Row is optional, but any action other than CREATE reads the strategy from it on
     ''' Load.

@@ -54,7 +54,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
                 ' The package unit is only checked once its list has been loaded. A packing value
                 ' is required only when a package unit is selected.
                 If CmbPackageUnity.DataSource IsNot Nothing Then
-                    If (Not String.IsNullOrEmpty(Me.CmbPackageUnity.SelectedValue)) Then
+                    If CLng(Me.CmbPackageUnity.SelectedValue) <> 0 Then
                         errorMessage += IIf(String.IsNullOrEmpty(Me.TxtPacking.Text), Util.GetResxMessage("TmtQueryMaterialMasterPickingErrorMessage") + vbCr, String.Empty)
                     End If
                 End If

@@ -248,9 +248,9 @@ Partial Public Class CreateMaterialMasterForm_Mod
     End Sub
     Private Sub txtTolerancia_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles txtTolerancia.Validating
         Try
-            ' Empty text is not numeric either, so the box cannot be left empty. Cancelling keeps
-            ' focus here until the value is a number from 0 to 100.
-            If Not IsNumeric(txtTolerancia.Text) Then
+            ' The box may be left empty (no tolerance). Cancelling keeps focus here until the
+            ' value is a number from 0 to 100.
+            If txtTolerancia.Text <> "" AndAlso Not IsNumeric(txtTolerancia.Text) Then
                 e.Cancel = True
             Else
                 If Not (CDec(txtTolerancia.Text) >= 0 And CDec(txtTolerancia.Text) <= 100) Then

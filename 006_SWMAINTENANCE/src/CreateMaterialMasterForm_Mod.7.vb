@@ -1,6 +1,11 @@
 Partial Public Class CreateMaterialMasterForm_Mod
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>From the menu: a new item.</summary>
+    Public Sub New(ByRef ctx As FensaLia.SecurityContext)
+        Me.New(ctx, Util.ActionForm.CREATE)
+    End Sub
+
     ''' <summary>
     ''' Opens the item master to create an item (Row Nothing) or to edit the item of a row of the
     ''' item list, which carries MAI_ID and MAI_CATEGORY_ID.

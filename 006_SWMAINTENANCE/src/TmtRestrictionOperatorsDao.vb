@@ -60,7 +60,7 @@ Public Class TmtRestrictionOperatorsDao
                         AndAlso (o.ROP_NAME.ToLower.Contains(Name.ToLower) Or Name = Nothing) _
                         AndAlso (o.ROP_STATE.ToLower.Contains(State.ToLower) Or State Is Nothing) _
                         AndAlso (o.ROP_ALIAS.ToLower.Contains(OprAlias.ToLower) Or OprAlias Is Nothing) _
-                        AndAlso (o.ROP_HASOPERAND.ToLower = HasOperand.ToLower Or HasOperand Is Nothing)
+                        AndAlso (o.ROP_HASOPERAND.ToLower = HasOperand.ToLower Or String.IsNullOrEmpty(HasOperand))
                         Select o
             If SortExpression IsNot Nothing Then
                 qry = OrderBy(qry, SortExpression)
@@ -80,10 +80,10 @@ Public Class TmtRestrictionOperatorsDao
         Try
             Dim qry = From o In Context.TMT_RESTRICTION_OPERATORS _
                         Where o.ROP_DELETED = "N" _
-                        AndAlso (o.ROP_NAME = Name Or Name = Nothing) _
+                        AndAlso (o.ROP_NAME.ToLower.Contains(Name.ToLower) Or Name = Nothing) _
                         AndAlso (o.ROP_STATE.ToLower.Contains(State.ToLower) Or State Is Nothing) _
                         AndAlso (o.ROP_ALIAS.ToLower.Contains(OprAlias.ToLower) Or OprAlias Is Nothing) _
-                        AndAlso (o.ROP_HASOPERAND.ToLower = HasOperand.ToLower Or HasOperand Is Nothing)
+                        AndAlso (o.ROP_HASOPERAND.ToLower = HasOperand.ToLower Or String.IsNullOrEmpty(HasOperand))
                         Select o
             GetCountByFilter = qry.Count
         Catch Ex As Exception

@@ -22,7 +22,7 @@ Public Class TmtTableNamesDao
     Public Function GetCListColumns(ObjectName As String) As List(Of ComboItemTextDto)
         Dim List As New List(Of ComboItemTextDto)
         List.Add(New ComboItemTextDto(DropDownListFirstValue(1), DropDownListFirstValue(0)))
-        For Each Name In Context.Database.SqlQuery(Of String)("SELECT UPPER(COLUMN_NAME) FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND UPPER(TABLE_NAME) = UPPER(@p0) ORDER BY ORDINAL_POSITION", ObjectName).ToList
+        For Each Name In Context.Database.SqlQuery(Of String)("SELECT COLUMN_NAME FROM USER_TAB_COLUMNS WHERE TABLE_NAME = UPPER(:name) ORDER BY COLUMN_ID", New Oracle.DataAccess.Client.OracleParameter("name", ObjectName)).ToList
             List.Add(New ComboItemTextDto(Name, Name))
         Next
         Return List

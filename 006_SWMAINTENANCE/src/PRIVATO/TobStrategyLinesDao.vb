@@ -20,7 +20,7 @@ Public Class TobStrategyLinesDao
             q1 = q1.Where(Function(o) o.SST_STRATEGY_ID = SstStretegyId)
             q1 = From o In q1 Select o
             ' Sorting is applied before paging so that each page follows the requested order.
-            If SortExpression IsNot Nothing Then q1 = q1.OrderBy(SortExpression)
+            If Not String.IsNullOrEmpty(SortExpression) Then q1 = q1.OrderBy(SortExpression) Else q1 = q1.OrderBy(Function(o) o.SST_SEQUENCE)
             ' A Long compared to Nothing tests for zero, so Skip 0 with Take 0 returns every line
             ' of the strategy.
             If Take = Nothing And Skip = Nothing Then
