@@ -250,8 +250,8 @@ Partial Public Class CreateMaterialMasterForm_Mod
         Try
             ' The box may be left empty (no tolerance). Cancelling keeps focus here until the
             ' value is a number from 0 to 100.
-            If txtTolerancia.Text <> "" AndAlso Not IsNumeric(txtTolerancia.Text) Then
-                e.Cancel = True
+            If Not IsNumeric(txtTolerancia.Text) Then
+                e.Cancel = txtTolerancia.Text <> ""
             Else
                 If Not (CDec(txtTolerancia.Text) >= 0 And CDec(txtTolerancia.Text) <= 100) Then
                     TorreVo.CCLUtilidades.ShowAlert("Es necesario ingresar valores entre 0 y 100")
