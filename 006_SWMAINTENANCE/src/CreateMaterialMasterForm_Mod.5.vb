@@ -248,10 +248,10 @@ Partial Public Class CreateMaterialMasterForm_Mod
     End Sub
     Private Sub txtTolerancia_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles txtTolerancia.Validating
         Try
-            ' Empty text is not numeric either, so the box cannot be left empty. Cancelling keeps
-            ' focus here until the value is a number from 0 to 100.
+            ' The box may be left empty (no tolerance). Cancelling keeps focus here until the
+            ' value is a number from 0 to 100.
             If Not IsNumeric(txtTolerancia.Text) Then
-                e.Cancel = True
+                e.Cancel = txtTolerancia.Text <> ""
             Else
                 If Not (CDec(txtTolerancia.Text) >= 0 And CDec(txtTolerancia.Text) <= 100) Then
                     TorreVo.CCLUtilidades.ShowAlert("Es necesario ingresar valores entre 0 y 100")
