@@ -3,7 +3,8 @@ Imports System.Resources
 ''' <summary>
 ''' The picking processes of the owner and depot (MainForm "Preparación de pedidos"): filters by id,
 ''' description, order number and state; the toolbar creates and edits a process (CreateEditTobProcessOrdersForm),
-''' deletes a pending one, books its stock (CreatedEditBookingOrderPkForm), opens its picking tasks
+''' deletes a pending one, books its stock (CreatedEditBookingOrderPkForm), makes its picking tasks from that stock
+''' (SpProcessOrdersVld/SpProcessOrders), opens its picking tasks
 ''' (TaskTobProcessOrdersForm_Mod), hands its tasks to users (ManageTaskByProcessForm), shows its lines
 ''' (ProcessOrderLinesForm) and its cartonization (CartonizacionCxsForm).
 ''' </summary>
@@ -18,7 +19,7 @@ Public Class QueryTobProcessOrdersForm_Mod
     Friend WithEvents CmbStates As New ComboBox With {.Width = 130, .DropDownStyle = ComboBoxStyle.DropDownList}
     Friend WithEvents BtnSearch As New Button With {.Width = 90}
     Friend WithEvents ToolStrip1 As New ToolStrip
-    Friend WithEvents TlsNew, TlsOpen, TlsDelete, TlsBooking, TlsTasks, TlsManageTasks, TlsLines, TlsCartonize, TlsRefresh As ToolStripButton
+    Friend WithEvents TlsNew, TlsOpen, TlsDelete, TlsBooking, TlsProcess, TlsTasks, TlsManageTasks, TlsLines, TlsCartonize, TlsRefresh As ToolStripButton
     Friend WithEvents DataGridView1 As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .MultiSelect = False,
         .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoGenerateColumns = False}
     Friend WithEvents LblCount As New Label With {.Dock = DockStyle.Left, .AutoSize = True}
@@ -40,10 +41,10 @@ Public Class QueryTobProcessOrdersForm_Mod
             BtnClose.Text = r.GetString("AppCloseBtn")
             Dim Tool = Function(Key As String) New ToolStripButton(r.GetString(Key))
             TlsNew = Tool("AppNewTls") : TlsOpen = Tool("AppOpenTls") : TlsDelete = Tool("AppDeleteTls")
-            TlsBooking = Tool("QueryTobProcessOrdersBookingTls") : TlsTasks = Tool("QueryTobProcessOrdersTasksTls")
+            TlsBooking = Tool("QueryTobProcessOrdersBookingTls") : TlsProcess = Tool("TobOutboundOrdersProcessTls") : TlsTasks = Tool("QueryTobProcessOrdersTasksTls")
             TlsManageTasks = Tool("QueryTobProcessOrdersManageTasksTls") : TlsLines = Tool("QueryTobProcessOrdersLinesTls")
             TlsCartonize = Tool("QueryTobProcessOrdersCartonizeTls") : TlsRefresh = Tool("QueryTobProcessOrdersRefreshTls")
-            ToolStrip1.Items.AddRange({TlsNew, TlsOpen, TlsDelete, New ToolStripSeparator, TlsBooking, TlsTasks, TlsManageTasks, TlsLines, TlsCartonize, New ToolStripSeparator, TlsRefresh})
+            ToolStrip1.Items.AddRange({TlsNew, TlsOpen, TlsDelete, New ToolStripSeparator, TlsBooking, TlsProcess, TlsTasks, TlsManageTasks, TlsLines, TlsCartonize, New ToolStripSeparator, TlsRefresh})
             For Each C In {({"PRO_ID", "TobProcessOrdersIdLbl"}), ({"PRO_DESCRIPTION", "OrderPickingDescriptionLbl"}), ({"POT_NAME", "TobProcessOrdersTypeLbl"}),
                            ({"POS_DESCRIPTION", "TobProcessOrdersStateLbl"}), ({"PRO_LINES", "TobProcessOrdersQuantityLbl"}), ({"OBO_ORDERS", "TobProcessOrdersManageTaskOrdersLbl"}),
                            ({"PRO_PROGRESS", "QueryTobProcessOrdersProgressLbl"}), ({"PRO_STAGE", "QueryTobProcessOrdersStageLbl"}), ({"PRO_CREATED_BY", "AudCreatedByLbl"}), ({"PRO_CREATED_ON", "AudCreatedOnLbl"})}
@@ -122,6 +123,24 @@ Public Class QueryTobProcessOrdersForm_Mod
 
     Private Sub TlsBooking_Click(sender As Object, e As EventArgs) Handles TlsBooking.Click
         Open(Function(r) New CreatedEditBookingOrderPkForm(ctx, r))
+    End Sub
+
+    ''' <summary>Makes the picking tasks of the selected process from its booked stock, once the validation allows it.</summary>
+    Private Sub TlsProcess_Click(sender As Object, e As EventArgs) Handles TlsProcess.Click
+        Dim Row = Selected()
+        If Row Is Nothing Then Return
+        Try
+            Dim Id = CLng(Row("PRO_ID"))
+            ServiceOutbound.SpProcessOrdersVld(Id, ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Nothing)
+            Using r As New ResXResourceSet(My.Resources.langFile)
+                If MessageBox.Show(r.GetString("QueryTobProcessOrdersMsgBoxConfirmProcessAlert"), r.GetString("AppMsgBoxConfirmTitle"), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return
+                ServiceOutbound.SpProcessOrders(Id, ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Nothing, ctx.UserName)
+                MessageBox.Show(r.GetString("QueryTobProcessOrdersProcessedAlert"), r.GetString("AppMsgBoxMessageTitle"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Using
+        Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(ex)
+        End Try
+        Search()
     End Sub
 
     Private Sub TlsTasks_Click(sender As Object, e As EventArgs) Handles TlsTasks.Click

@@ -1,0 +1,131 @@
+Imports System.Reflection
+Imports ElvoVan
+Imports FensaLia
+
+''' <summary>009's outbound flow from the menu's screens under Xvfb, on the seed (095_outbound_flow.sql: staging area 1,
+''' the plate TKL482, numeric second SKUs, task destinations): a process's picking tasks made from its booked stock, the
+''' scanner picking of a seeded task, and a packing slip loaded on the seeded vehicle.</summary>
+Public Class OutboundFlowTests
+    Implements IDisposable
+
+    Private ReadOnly ctx As New SecurityContext
+    Private ReadOnly Messages As New List(Of String)
+    Private WithEvents Answer As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
+        Answer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answer.Stop()
+    End Sub
+
+    ''' <summary>Answers Yes to each message box and keeps its text; picks the first vehicle in the plate search.</summary>
+    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" Then
+                Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                f.DialogResult = DialogResult.Yes
+            ElseIf TypeOf f Is FindTmtTrafficControlForm AndAlso Ctl(Of DataGridView)(f, "DataGridView1").RowCount > 0 Then
+                Ctl(Of Button)(f, "BtnSelect").PerformClick()
+            End If
+        Next
+    End Sub
+
+    Private Shared Sub Pump(ms As Integer)
+        Dim t = Now.AddMilliseconds(ms)
+        While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+    End Sub
+
+    Private Shared Function Ctl(Of T)(f As Form, Name As String) As T
+        Return CType(f.GetType.GetField("_" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), T)
+    End Function
+
+    ''' <summary>A pending order of 5 of the first item and 4 of the second in a process staged at area 1; the order is booked
+    ''' when asked.</summary>
+    Private Shared Function NewProcess(Items As Long(), Book As Boolean) As Long
+        Dim OrderId As Long, Id As Long
+        Using c As New ContextOutbound
+            OrderId = New TobOutboundOrdersDao(c).Create(New TOB_OUTBOUND_ORDERS With {.OBO_OWNER_ID = 1, .OBO_DEPOT_ID = 1, .OBO_ORDER = "PED-FLUJO", .OBO_STATE = "PE"}, "admin").OBO_ID
+            For i = 0 To 1
+                Call New TobOutboundOrderLinesDao(c).Create(New TOB_OUTBOUND_ORDERLINES With {.OOL_OUTORDER_ID = OrderId, .OOL_ITEM_ID = Items(i), .OOL_UOM_ID = 1, .OOL_QTY = 5 - i, .OOL_QTY_BOOKED = 0}, "admin")
+            Next
+            c.SaveChanges()
+            Dim Dao As New TobProcessOrdersDao(c)
+            Id = Dao.GetUID
+            Dao.SpProOrdersAndLines("CREAR", Id, OrderId.ToString, 1, 1, 1, "OLA FLUJO", "admin", "Z", 1, 1)
+        End Using
+        If Book Then Call New ServiceOutbound().CreateBooking(OrderId, 1, 1, 0, "admin")
+        Return Id
+    End Function
+
+    Private Sub ProcessFromScreen(Id As Long)
+        Using f As New QueryTobProcessOrdersForm_Mod(ctx)
+            f.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("PRO_ID").Value) = Id).Cells(0)
+            Ctl(Of ToolStripButton)(f, "TlsProcess").PerformClick() : Pump(600)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProcessScreenMakesOnePickingTaskOfTheBookedStockToTheStage()
+        Dim Unbooked = NewProcess({2, 3}, False)
+        ProcessFromScreen(Unbooked)
+        Assert.Contains("no tiene existencias reservadas", Messages.Single)
+        Dim Id = NewProcess({2, 3}, True)
+        Messages.Clear()
+        ProcessFromScreen(Id)
+        Assert.Equal(2, Messages.Count)
+        Dim svc As New ServiceOutbound
+        Dim Task = svc.TobPickingTasksVo3GetList(Id, 0, 0, Nothing).Single
+        Assert.Equal({"PE", "PK", "Z", "1", "ZONA DE ALISTAMIENTO 1", "9"}, {Task.TSK_STATE, Task.TTT_CODE, Task.TPK_LOCATIONDST_TYPE, Task.TPK_LOCATIONDST_ID.ToString, Task.TPK_LOCATIONDST, Task.TPL_QTY.Value.ToString("0")})
+        Assert.Equal({"LPN0002:3:4", "LPN0001:2:5"}, svc.VobPickingTaskLinesVo1(Task.TPK_ID, Nothing).OrderBy(Function(l) l.MAI_SKU2).Reverse.Select(Function(l) l.LPN_CODE & ":" & l.MAI_SKU2.Last & ":" & l.TPL_QTY.Value.ToString("0")))
+        Assert.Equal("PK", New ContextOutbound().TOB_PROCESS_ORDERS.Find(Id).PRO_STATE)
+        Assert.Throws(Of Exception)(Sub() svc.SpProcessOrdersVld(Id, 1, 1, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub ScannerPicksATaskOfTheProcessByTheItemsSecondSkuToItsDestination()
+        Dim Id = NewProcess({4, 5}, True)
+        Dim svc As New ServiceOutbound
+        svc.SpProcessOrders(Id, 1, 1, Nothing, "admin")
+        Dim Task = svc.TobPickingTasksVo3GetList(Id, 0, 0, Nothing).Single
+        Using f As New PickingTaskReaderForm_Original_OnLine(ctx)
+            f.Show() : Pump(800)
+            Dim Enter = Sub(Box As String)
+                            f.GetType.GetMethod(Box & "_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Ctl(Of TextBox)(f, Box), New KeyPressEventArgs(ChrW(13))})
+                            Pump(1500)
+                        End Sub
+            Ctl(Of TextBox)(f, "TxtTaskId").Text = Task.TSK_ID.ToString
+            Enter("TxtTaskId")
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView
+            Assert.Equal({770104L, 770105L}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("MAI_SKU2").Value)).OrderBy(Function(s) s).ToArray)
+            Ctl(Of TextBox)(f, "TxtCantidad").Text = "3"
+            Ctl(Of TextBox)(f, "TxtSku").Text = "770104"
+            Enter("TxtSku")
+            Assert.Empty(Messages)
+        End Using
+        Assert.Equal({"AC", "3"}, {svc.TobPickingTasksVo1GetListByTaskId(Task.TSK_ID).Single.TSK_STATE, svc.GetListPickingTaskLinesVO4(1, 1, Task.TPK_ID).Single(Function(l) l.MAI_SKU = "7702001").TPL_QTY_SELECTED.Value.ToString("0")})
+    End Sub
+
+    <Fact>
+    Public Sub PackingSlipIsLoadedOnTheSeededVehiclePlate()
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_CASES (CSE_LPN_ID, CSE_ORDER_ID, CSE_ITEM_ID, CSE_QTY) VALUES (1, 702, 3, 12)")
+        End Using
+        Using f As New CreateManyPackingSlipsForm(ctx)
+            f.Show() : Pump(800)
+            Ctl(Of Button)(f, "BtnPlate").PerformClick() : Pump(300)
+            Assert.Equal("TKL482 (PEDRO RAMIREZ)", Ctl(Of Label)(f, "LblPlateValue").Text)
+            Dim Orders = CType(f.GetType.GetField("ListOutboundOrders", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), List(Of VOB_OUTBOUND_ORDERS_VO1))
+            Orders.Add(New VOB_OUTBOUND_ORDERS_VO1 With {.OBO_ID = 702})
+            Ctl(Of DataGridView)(f, "DataGridView1").DataSource = Orders.ToArray
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(1L, New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = 702).TPS_TRAFICCONTROL_ID.Value)
+    End Sub
+
+End Class
