@@ -91,7 +91,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
         ' Muestra el tipo de orden
         CmbOutboundTypes.SelectedValue = Order.OBO_OUTBOUNDTYPE_ID
         'Muestra la fecha de la orden
-        TxtOrderDate.Text = Order.OBO_ORDER_DATE.ToString("dd/MM/yyyy")
+        TxtOrderDate.Text = Order.OBO_ORDER_DATE.Value.ToString("dd/MM/yyyy")
 
         'Muestra la fecha del servicio
         If Order.OBO_SERVICE_DATE IsNot Nothing Then TxtServiceDate.Text = Order.OBO_SERVICE_DATE.Value.ToString("dd/MM/yyyy")

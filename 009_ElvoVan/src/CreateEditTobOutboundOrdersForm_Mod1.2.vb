@@ -236,7 +236,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
 
         CmbOutboundTypes.SelectedValue = Order.OBO_OUTBOUNDTYPE_ID
         ' Dates are shown as day/month/year, for example 05/03/2024.
-        TxtOrderDate.Text = Order.OBO_ORDER_DATE.ToString("dd/MM/yyyy")
+        TxtOrderDate.Text = Order.OBO_ORDER_DATE.Value.ToString("dd/MM/yyyy")
 
         If Order.OBO_SERVICE_DATE IsNot Nothing Then
             TxtServiceDate.Text = Order.OBO_SERVICE_DATE.Value.ToString("dd/MM/yyyy")

@@ -16,7 +16,7 @@ Public Class TobOutboundOrderLinesDao
         Return Util.GetSequence("TOB_OUTBOUND_ORDERLINES_SEQ", Context)
     End Function
 
-    ''' <summary>Adds the line the editor filled (o may be a VOB_OUTBOUND_ORDERLINES_VO1 or a TOB_OUTBOUND_ORDERLINES).</summary>
+    ''' <summary>Adds the line the editor filled (o may be a VOB_OUTBOUND_ORDERLINES_VO1 or a TOB_OUTBOUND_ORDERLINES), and gives o the new line's id, which the editors read back.</summary>
     Function Create(o As Object, UName As String) As TOB_OUTBOUND_ORDERLINES
         Dim Line As New TOB_OUTBOUND_ORDERLINES
         For Each p In GetType(TOB_OUTBOUND_ORDERLINES).GetProperties()
@@ -24,6 +24,7 @@ Public Class TobOutboundOrderLinesDao
             If src IsNot Nothing AndAlso p.CanWrite Then p.SetValue(Line, src.GetValue(o, Nothing), Nothing)
         Next
         If Line.OOL_ID = 0 Then Line.OOL_ID = GetUID()
+        o.OOL_ID = Line.OOL_ID
         Line.OOL_CREATED_BY = UName
         Line.OOL_CREATED_ON = Now
         Line.OOL_MODIFIED_BY = UName
