@@ -214,9 +214,9 @@ Public Class FindOutBoundOrdersForm_Mod
             ' CCLPaginacionRegistroInicial.
             Me.CCLDatagridControl1.DataSource(Of VOB_OUTBOUND_ORDERS_VO1)(ServiceOutbound.TobOutboundOrdersGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtDocument.Text,
                   CustomerID, StateCode, serviceDateFrom, serviceDateTo, OutboundTypeId, CmbStores.SelectedValue, Long.Parse(CmbCity.SelectedValue),
-                  serviceDateMinFrom, serviceDateMinTo, serviceDateMaxFrom, serviceDateMaxTo, Nothing, Nothing, Nothing, Me.CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), Me.CCLDatagridControl1.CCLPaginacionCantidadRegistros, Me.CCLDatagridControl1.CCLOrdenamiento(""), ID, ChkOnlyCopy.Checked, TxtPurchaseOrder.Text, Nothing, Nothing, ctx.Depot.DPT_ID, Nothing, carrierTypeId, TxtTrackingNumber.Text, Nothing, Nothing),
+                  serviceDateMinFrom, serviceDateMinTo, serviceDateMaxFrom, serviceDateMaxTo, Nothing, Nothing, Nothing, Me.CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), Me.CCLDatagridControl1.CCLPaginacionCantidadRegistros, Me.CCLDatagridControl1.CCLOrdenamiento(""), ID, ChkOnlyCopy.Checked, TxtPurchaseOrder.Text, Nothing, Nothing, Nothing, Nothing, carrierTypeId, TxtTrackingNumber.Text, Nothing, Nothing),
                   ServiceOutbound.TobOutboundOrdersCountGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtDocument.Text, CustomerID, StateCode, serviceDateFrom, serviceDateTo, OutboundTypeId,
-                  CmbStores.SelectedValue, Long.Parse(CmbCity.SelectedValue), serviceDateMinFrom, serviceDateMinTo, serviceDateMaxFrom, serviceDateMaxTo, Nothing, Nothing, Nothing, ID, ChkOnlyCopy.Checked, TxtPurchaseOrder.Text, Nothing, Nothing, ctx.Depot.DPT_ID, Nothing, carrierTypeId, TxtTrackingNumber.Text, Nothing, Nothing))
+                  CmbStores.SelectedValue, Long.Parse(CmbCity.SelectedValue), serviceDateMinFrom, serviceDateMinTo, serviceDateMaxFrom, serviceDateMaxTo, Nothing, Nothing, Nothing, ID, ChkOnlyCopy.Checked, TxtPurchaseOrder.Text, Nothing, Nothing, Nothing, Nothing, carrierTypeId, TxtTrackingNumber.Text, Nothing, Nothing))
 
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
