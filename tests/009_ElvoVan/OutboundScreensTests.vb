@@ -72,6 +72,7 @@ Public Class OutboundScreensTests
             Ctl(Of ComboBox)(f, "CmbOutboundTypes").SelectedValue = 901L
             Ctl(Of MaskedTextBox)(f, "TxtOrderDate").Text = "14/12/2026"
             Ctl(Of TextBox)(f, "TxtStoreAddress").Text = "CALLE 60 # 9-20"
+            Ctl(Of TextBox)(f, "TxtPriority").Text = "3"
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
             Dim Saved = New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(Id)
             Assert.True(Saved IsNot Nothing, String.Join("|", Messages))
@@ -184,6 +185,56 @@ Public Class OutboundScreensTests
         Assert.Empty(Messages)
         Assert.Equal({"1:801", "2:801", "3:801"}, Lines.Select(Function(l) l.PSL_ID & ":" & l.PSL_PACKINGSLIP_ID))
         Assert.Equal(801L, Header)
+    End Sub
+
+    Private Shared Function OrderRow(Id As Long) As DataRow
+        Dim t As New DataTable
+        For Each c In {"OBO_OWNER_ID", "OBO_DEPOT_ID", "OBO_ID"} : t.Columns.Add(c, GetType(Long)) : Next
+        Return t.Rows.Add(1L, 1L, Id)
+    End Function
+
+    ''' <summary>A copy of order 1001 (pending, with its store and date) opened from the order query's Editar shows its
+    ''' header; an item added through the item search and deleted again in the same session is deleted in the
+    ''' database, not only in the grid.</summary>
+    <Fact>
+    Public Sub EditorShowsTheOrderAndDeletesALineAddedInTheSameSession()
+        Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(1001, "admin")
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of FindTmtItemsForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Return
+                                  Pick.Stop()
+                                  Ctl(Of TextBox)(d, "TxtSku").Text = "SKU-1002"
+                                  Ctl(Of Button)(d, "BtnSearch").PerformClick() : Pump(500)
+                                  d.GetType.GetMethod("AddItemToList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, Nothing)
+                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
+                              End Sub
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, OrderRow(Copy))
+            f.Show() : Pump(2000)
+            Assert.Equal({Copy.ToString, "10/12/2026"}, {Ctl(Of Label)(f, "LblIdValue").Text, Ctl(Of MaskedTextBox)(f, "TxtOrderDate").Text})
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+            Pick.Start()
+            f.GetType.GetMethod("TlsAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            Pump(300)
+            Dim Added = Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Last
+            Assert.Equal("SKU-1002", Added.Cells("MAI_SKU").Value)
+            Grid.CCLDataGridView.CurrentCell = Added.Cells("MAI_SKU")
+            Grid.CCLBotonEliminar.PerformClick() : Pump(500)
+        End Using
+        Using c As New ContextOutbound
+            Assert.Equal("Y", c.TOB_OUTBOUND_ORDERLINES.Single(Function(l) l.OOL_OUTORDER_ID = Copy AndAlso l.OOL_ITEM_ID = 2).OOL_DELETED)
+        End Using
+    End Sub
+
+    ''' <summary>The order search that booking, process and packing slips open lists the depot's pending orders.</summary>
+    <Fact>
+    Public Sub OrderSearchListsThePendingOrdersOfTheDepot()
+        Using f As New FindOutBoundOrdersForm_Mod(ctx, "PE")
+            f.Show() : Pump(1500)
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(800)
+            Dim Ids = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("OBO_ID").Value))
+            Assert.Subset(New HashSet(Of Long)(Ids), New HashSet(Of Long)({701L, 702L}))
+        End Using
     End Sub
 
 End Class
