@@ -166,7 +166,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
 
     ''' <summary>
     ''' Checks a dd/MM/yyyy date once its day, month or year is typed (KeyUp) or when the box is left
-    ''' (Leave); an impossible date is reported and the box keeps the focus.
+    ''' (Leave); an impossible date is reported, and while typing the box keeps the focus (refocused from
+    ''' Leave, Mono sends every later click back to the box, Cerrar included).
     ''' </summary>
     Private Sub CheckDate(Box As MaskedTextBox, Typing As Boolean, Message As String)
         If Typing AndAlso Not {2, 5, 10}.Contains(Box.Text.Length) Then Exit Sub
@@ -179,7 +180,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             numAnio = If(Parts.Length > 2 AndAlso Parts(2).Trim <> "", CInt(Parts(2)), 0)
             If (Not Typing OrElse (numDia <> 0 AndAlso numMes <> 0 AndAlso numAnio <> 0)) AndAlso Not Util.ValidarFecha(numDia, numMes, numAnio) Then Throw New Exception(Message)
         Catch ex As Exception
-            Box.Focus()
+            If Typing Then Box.Focus()
             CCLUtilidades.ShowError(New Exception(Message))
         Finally
             boolValidandoFechas = False
