@@ -8,7 +8,7 @@ cd "$(dirname "$0")"
 DATA=${DALVODEX_DB_DIR:-/var/tmp/dalvodex-db}
 PORT=${DALVODEX_DB_PORT:-3306}
 SOCK=$DATA/mysqld.sock
-client() { mariadb --protocol=socket -S "$SOCK" -uroot "$@"; }
+client() { mariadb --protocol=socket -S "$SOCK" -uroot --default-character-set=utf8mb4 "$@"; }
 if ! mariadb-admin --protocol=socket -S "$SOCK" -uroot ping >/dev/null 2>&1; then
     if [ ! -d "$DATA/mysql" ]; then
         mkdir -p "$DATA"
