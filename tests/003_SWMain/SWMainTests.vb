@@ -92,21 +92,30 @@ Public Class SWMainTests
     Public Sub ClosingTheMenuLogsOutOnceWithoutTheLoginDialog()
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         Dim ctx = LoginSession("admin", "admin", "ALMACEN PRINCIPAL")
-        Dim dialogShown = False
-        AppModule._LoginForm = New LoginFrm(ctx)
-        AddHandler AppModule._LoginForm.Shown, Sub()
-                                                   dialogShown = True
-                                                   AppModule._LoginForm.DialogResult = DialogResult.OK
-                                               End Sub
+        Dim login As New OpenedLogin(ctx)
+        AppModule._LoginForm = login
         AppModule._MenuFrm = New MenuFrm(ctx)
         AppModule._MenuFrm.Show()
         AppModule._MenuFrm.Close()
         Assert.False(ctx.IsAuthenticated)
-        Assert.False(dialogShown)
+        Assert.False(login.Opened)
         Using db As New ContextMain
             Assert.Equal(1, db.TRP_CONNECTION_LOGS.Count(Function(l) l.LOG_USER_NAME = "admin" AndAlso l.LOG_LOG_TYPE = "O"))
         End Using
     End Sub
+
+    ''' <summary>The login dialog, noting that it was opened and closing at once with OK.</summary>
+    Private Class OpenedLogin
+        Inherits LoginFrm
+        Public Opened As Boolean
+        Public Sub New(ctx As FensaLia.SecurityContext)
+            MyBase.New(ctx)
+        End Sub
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            Opened = True
+            BeginInvoke(Sub() DialogResult = DialogResult.OK)
+        End Sub
+    End Class
 
     ''' <summary>The Indicadores panel: each tile of the seed's KPI rows holds "current/target" in a label high
     ''' enough for its font's line (Mono draws no line that does not fit).</summary>
