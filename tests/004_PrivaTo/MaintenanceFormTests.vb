@@ -148,7 +148,7 @@ Public Class MaintenanceFormTests
         Using c As New ContextMaintenance
             Dim Position = c.TLY_RACK_POSITIONS.Find(1L)
             Assert.Equal(2L, Position.RCP_ALLOWED_LPNS)
-            Assert.Equal(2.5D, Position.RCP_HEIGHT_SIZE)
+            Assert.Equal(2.5D, Position.RCP_HEIGHT_SIZE.Value)
             c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1, RCP_HEIGHT_SIZE = 150 WHERE RCP_ID = 1")
         End Using
     End Sub

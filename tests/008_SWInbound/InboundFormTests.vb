@@ -112,7 +112,7 @@ Public Class InboundFormTests
         Assert.StartsWith(ChrW(2) & "L" & vbCr, Label)
         Assert.Contains("ORDEN REC-0003  ID 3" & vbCr, Label)
         Assert.Contains("PROVEEDOR FERRETERIA EL PERNO" & vbCr, Label)
-        Assert.Contains(" admin  CAJA 2 / 2.000000" & vbCr, Label)
+        Assert.Contains(" admin  CAJA 2 / 2,000000" & vbCr, Label)
         Assert.DoesNotContain(":IBO_", Label) : Assert.DoesNotContain(":LABEL", Label)
         For Each Temp In Directory.GetFiles(".", "tmpdplfile*.dat") : File.Delete(Temp) : Next
     End Sub
