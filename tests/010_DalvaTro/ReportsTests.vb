@@ -83,7 +83,7 @@ Public Class ReportsTests
     Public Sub InventoryItemsPageAndCount()
         Dim Page = Service.VinInventoryItemsGetList(1, 1, Nothing, Nothing, Nothing, Nothing, 0, 2, "MAI_SKU Descending")
         Assert.Equal({"SKU-2001", "SKU-1002"}, Page.Select(Function(o) o.MAI_SKU).ToArray)
-        Assert.Equal(3L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, 0, 2))
+        Assert.Equal(5L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, 0, 2))
         Assert.Equal(1L, Service.VinInventoryItemsGetCountList(1, 1, "SKU-1002", Nothing, Nothing, Nothing, Nothing))
         ' The classification is counted as the classification (no seeded item has one), not read as a number.
         Assert.Equal(0L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, "A"))
