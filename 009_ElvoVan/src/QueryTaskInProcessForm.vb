@@ -36,6 +36,13 @@ Public Class QueryTaskInProcessForm
 
     End Sub
 
+    ''' <summary>
+    ''' Opened from the menu, with no process: Load asks for the process, as MainForm's cartonization does.
+    ''' </summary>
+    Public Sub New(ByRef _ctx As SecurityContext)
+        Me.New(_ctx, 0)
+    End Sub
+
 #End Region
 
 #Region "Background Workers"
@@ -186,6 +193,14 @@ Public Class QueryTaskInProcessForm
     Private Sub QueryTaskInProcessForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
+            If ProcessId = 0 Then
+                Dim Chosen = New FindTobProcessOrdersForm_Mod(ctx).ShowDialog()
+                If Chosen Is Nothing OrElse Chosen.Count = 0 Then
+                    BeginInvoke(New MethodInvoker(AddressOf Close))
+                    Exit Sub
+                End If
+                ProcessId = Chosen(0).OPL_PROCESSORDER_ID
+            End If
             LblProcessIdValue.Text = CStr(ProcessId)
             StartWorker1()
 

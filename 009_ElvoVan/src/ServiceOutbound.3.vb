@@ -38,7 +38,7 @@ Partial Public Class ServiceOutbound
 
     Public Function VobOutboundTasksVo4(TaskId As Long) As List(Of VOB_OUTBOUND_TASKS_VO4) Implements IServiceOutbound.VobOutboundTasksVo4
         Using c As New ContextOutbound
-            Return c.VOB_OUTBOUND_TASKS_VO4.Where(Function(t) t.TOB_ID = TaskId).OrderBy(Function(t) t.LPN_CODE).ToList()
+            Return c.VOB_OUTBOUND_TASKS_VO4.Where(Function(t) t.TSK_ID = TaskId).OrderBy(Function(t) t.LPN_CODE).ToList()
         End Using
     End Function
 

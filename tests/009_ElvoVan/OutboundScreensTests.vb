@@ -237,4 +237,45 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    ''' <summary>Desktop picking from Dalvodex's menu (a form of its own there): it asks for the process and lists its
+    ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql).</summary>
+    <Fact>
+    Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
+        Dim Choose As New Timer With {.Interval = 300}
+        AddHandler Choose.Tick, Sub()
+                                    Dim d = Application.OpenForms.OfType(Of FindTobProcessOrdersForm_Mod).FirstOrDefault
+                                    If d Is Nothing OrElse Ctl(Of DataGridView)(d, "DataGridView1").Rows.Count = 0 Then Return
+                                    Choose.Stop()
+                                    Dim Grid = Ctl(Of DataGridView)(d, "DataGridView1")
+                                    Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("PRO_ID").Value) = 11).Cells("PRO_ID")
+                                    Ctl(Of Button)(d, "BtnSelect").PerformClick()
+                                End Sub
+        Choose.Start()
+        Using f = CType(Activator.CreateInstance(GetType(QueryTaskInProcessForm), ctx), Form)
+            f.Show() : Pump(1500)
+            Dim Tasks = Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_PICKING_TASKS_VO1).TPK_ID)
+            Assert.Equal({1101L}, Tasks.ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>The outbound task query prints the LPNs its selected dispatch task carries (dispatch 1 with slips 801
+    ''' and 5001, 060_reports.sql and 080_outbound.sql, as warehouse task 3).</summary>
+    <Fact>
+    Public Sub OutboundTaskQueryPrintsTheLpnsOfTheSelectedTask()
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_TASKS SET TOB_TASK_ID = 3 WHERE TOB_ID = 1")
+        End Using
+        Using f As New QueryTobOutboundTaskForm_Mod(ctx)
+            f.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("TSK_ID").Value) = 3).Cells("TSK_ID")
+            Ctl(Of ToolStripButton)(f, "TlsLpnAssociates").PerformClick() : Pump(800)
+            Dim Print = Application.OpenForms.OfType(Of PrintLpnAssociatesForm).Single
+            Dim Lpns = CType(Ctl(Of Microsoft.Reporting.WinForms.ReportViewer)(Print, "ReportViewer1").LocalReport.DataSources("DataSet1").Value, List(Of VOB_OUTBOUND_TASKS_VO4))
+            Print.Close()
+            Assert.Empty(Messages)
+            Assert.Equal({"101:801:701", "102:801:701"}, Lpns.Select(Function(l) l.LPN_ID & ":" & l.TPS_ID & ":" & l.OBO_ID))
+        End Using
+    End Sub
+
 End Class
