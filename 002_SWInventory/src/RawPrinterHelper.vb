@@ -7,10 +7,11 @@ Public Class RawPrinterHelper
     ''' <summary>
     ''' Queues the file on the named printer with `lp -d printer -o raw file`. Returns True once
     ''' the spooler has accepted the job; a refusal (unknown printer, missing file) throws with the
-    ''' spooler's message.
+    ''' spooler's message. The program's paths are Windows paths, so a backslash in the file name
+    ''' separates folders, as on Windows.
     ''' </summary>
     Public Shared Function SendFileToPrinter(szPrinterName As String, szFileName As String) As Boolean
-        Dim Info As New ProcessStartInfo("lp", String.Format("-d {0} -o raw {1}", Quote(szPrinterName), Quote(szFileName)))
+        Dim Info As New ProcessStartInfo("lp", String.Format("-d {0} -o raw {1}", Quote(szPrinterName), Quote(szFileName.Replace("\"c, IO.Path.DirectorySeparatorChar))))
         Info.UseShellExecute = False
         Info.RedirectStandardOutput = True
         Info.RedirectStandardError = True

@@ -293,7 +293,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             WaybillsLines = TobWayBillsLinesDao.GetListVO1(o.WAY_ID)
             DataGridView1.DataSource = WaybillsLines.ToArray
             For Each wl In WaybillsLines 'Support to DeliveryNote Option
-                hCaseTypes.Add(wl.LPN_CODE, wl.LPN_CODE)
+                If wl.LPN_CODE IsNot Nothing Then hCaseTypes.Add(wl.LPN_CODE, wl.LPN_CODE)
             Next
 
             TxtNote.Text = oOWay.WAY_NOTES

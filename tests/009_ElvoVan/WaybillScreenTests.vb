@@ -56,4 +56,48 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
+    ''' <summary>Dispatch labels of waybill 1 (three packages) go to the printer the user picks (queue ETIQUETAS, a
+    ''' file, tests/002_SWInventory/cups-queue.sh), sent from worker threads that the program outlives.</summary>
+    <Fact>
+    Public Sub DispatchLabelsOfAWaybillGoToThePickedPrinter()
+        Process.Start("bash", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "tests", "002_SWInventory", "cups-queue.sh")).WaitForExit(60000)
+        Dim Printed = "/var/tmp/ETIQUETAS.prn"
+        If File.Exists(Printed) Then File.Delete(Printed)
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of FindTmtPrintersForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not d.Visible Then Return
+                                  Dim List = CType(d.GetType.GetField("_LstPrinters", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), ListView)
+                                  If List.Items.Count = 0 Then Return
+                                  Pick.Stop()
+                                  List.Items.Cast(Of ListViewItem).Single(Function(i) CType(i.Tag, TMT_PRINTERS).PRT_NAME = "ETIQUETAS").Selected = True
+                                  CType(d.GetType.GetField("_BtnOk", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
+                              End Sub
+        Using f As New QueryTobWaybillsForm(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TextBox)(f, "TxtWaybillsId").Text = "1"
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Ctl(Of DataGridView)(f, "DataGridView1").Rows(0).Selected = True
+            Pick.Start()
+            f.GetType.GetMethod("DespachoToolStripMenuItem_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            Dim t = Now.AddSeconds(20)
+            While Not (File.Exists(Printed) AndAlso File.ReadAllText(Printed).Contains("GUIA")) AndAlso Now < t : Pump(200) : End While
+        End Using
+        Assert.True(File.Exists(Printed), String.Join("|", Messages))
+        Assert.Contains(" GUIA ", File.ReadAllText(Printed))
+    End Sub
+
+    ''' <summary>The waybill editor opened on waybill 1 (two of its three packages carry no LPN) shows the waybill's
+    ''' observations, content, declared value and reference.</summary>
+    <Fact>
+    Public Sub WaybillEditorShowsTheWaybillWhosePackagesHaveNoLpn()
+        Dim Waybill = New TobWayBillsDao(New ContextOutbound).GetByFilter(1, 1, 1, 0, 0).Single
+        Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.EDITAR, Waybill)
+            f.Show() : Pump(1500)
+            Assert.Equal({"ENTREGAR EN HORARIO DE OFICINA", "PRENDAS DE VESTIR", "250000,0000", "PED-1001"},
+                         {"TxtNote", "TxtContent", "TxtCost", "TxtReference"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
+            Assert.Equal(3, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
+        End Using
+    End Sub
+
 End Class
