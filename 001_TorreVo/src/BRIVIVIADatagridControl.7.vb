@@ -471,6 +471,9 @@ Partial Public Class CCLDatagridControl
             pbBarraEspera.Visible = False
             Application.DoEvents()
             dtgControl.Visible = True
+            ' Mono lays out no hidden control, so the grid missed the resizes made while it loaded:
+            ' it takes again the room its anchors give it below the toolbar.
+            dtgControl.Size = New Size(Panel1.ClientSize.Width, Panel1.ClientSize.Height - dtgControl.Top)
             Application.DoEvents()
             dtgControl.BringToFront()
             Application.DoEvents()
