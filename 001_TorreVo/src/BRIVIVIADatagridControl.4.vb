@@ -583,6 +583,12 @@ Partial Public Class CCLDatagridControl
                 strNombreColumna = dataGridViewColumn.Name
                 If Not dtgControl(dataGridViewColumn).ColumnaEditarConDobleClic Then
                     For Each dgvRow As DataGridViewRow In dtgControl.Rows
+                        ' Mono keeps every cell of a read-only row locked. As on Windows, the row is
+                        ' opened and its other cells keep the lock each on its own.
+                        If dgvRow.ReadOnly Then
+                            For Each Celda As DataGridViewCell In dgvRow.Cells : Celda.ReadOnly = True : Next
+                            dgvRow.ReadOnly = False
+                        End If
                         dgvRow.Cells(strNombreColumna).ReadOnly = False
                         dgvRow.Cells(dataGridViewColumn.Name).Style.BackColor = _ColorGrillaEdicion
                         If dtgControl(dataGridViewColumn).ColumnaTipoControl = TorreVo.Controls.TipoCampoDataGridView.ComboBox Then

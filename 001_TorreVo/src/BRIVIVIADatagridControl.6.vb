@@ -502,6 +502,9 @@ Partial Public Class CCLDatagridControl
 
     Private Sub dtgControl_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dtgControl.CellValidating
         Dim OldCellConError As Boolean
+        ' The EndEdit below validates the cell again under Mono (Windows does not reenter): that
+        ' second pass is left to the first.
+        If boolCellValidating Then Exit Sub
         Try
             OldCellConError = CeldaConError
             ' The flag is raised only around EndEdit. CeldaConError is read after EndEdit has run.
