@@ -360,6 +360,9 @@ Partial Public Class CCLDatagridControl
                         ' BRIVIVIACurrentRow return it with RowState Added, which the check
                         ' above relies on the next time add is pressed.
                         bsDatagridControl.AddNew()
+                        ' Mono neither moves to the new row nor gives it OnRowsAdded's defaults, as
+                        ' Windows does.
+                        bsDatagridControl.Position = bsDatagridControl.Count - 1
                         dtgControl.FilaAgregada(bsDatagridControl.Position)
                         bsDatagridControl.EndEdit()
 

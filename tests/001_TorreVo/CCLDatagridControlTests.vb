@@ -403,6 +403,83 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>Agregar in the grid gives the new row the defaults of its columns (the key, which allows no
+    ''' null, gets 0), so the row is added.</summary>
+    <Fact>
+    Public Sub AgregarEnLaGrillaDaValoresALaFilaNueva()
+        Using f As GrillaPruebaForm = Abrir(Sub(x) x.Grilla.CCLTipoDeAdicion = CCLDatagridControl.TipoAdicion.EnGrilla)
+            Dim Avisos As New List(Of String)
+            ConDialogo(Function(d)
+                           If d.GetType().Name <> "MessageBoxForm" Then Return False
+                           Avisos.Add(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
+                           d.Close()
+                           Return True
+                       End Function, Sub() f.Grilla.CCLBotonAgregar.PerformClick())
+            Assert.Empty(Avisos)
+            Assert.Equal(51, f.Grilla.CCLDatos.Datos.Rows.Count)
+            Assert.Equal(0L, f.Grilla.FilaActual("Id"))
+        End Using
+    End Sub
+
+    Private Shared Function Contexto() As FensaLia.SecurityContext
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        Dim ctx As New FensaLia.SecurityContext
+        ctx.Login("admin", "admin", Nothing, Nothing, New FensaLia.TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "t")
+        Return ctx
+    End Function
+
+    ''' <summary>Answers Yes to every message box while Accion runs.</summary>
+    Private Shared Sub AceptandoMensajes(Accion As Action)
+        ConDialogo(Function(d)
+                       If d.GetType().Name <> "MessageBoxForm" Then Return False
+                       d.DialogResult = DialogResult.Yes
+                       Return True
+                   End Function, Accion)
+    End Sub
+
+    ''' <summary>006's process order types (seed STD: POT_SPLIT 'N', POT_PACKING 'Y'): the Y/N boxes show their
+    ''' value, and Editar hands the form the row with Y/N, so saving it keeps Empaque 'Y'.</summary>
+    <Fact>
+    Public Sub CasillasYNMuestranSuValorYElFormularioDeEdicionLasRecibe()
+        Using f As New SW_MAINTENANCE.QueryTobProcessOrderTypesForm(Contexto())
+            f.Show()
+            Dim Grilla = CType(f.Controls.Find("CCLDatagridControl1", True)(0), CCLDatagridControl)
+            CType(f.Controls.Find("BtnSearch", True)(0), Button).PerformClick()
+            Esperar(Function() Grilla.CCLDataGridView.Rows.Count > 0)
+            Assert.Equal({False, True}, {Grilla.CCLDataGridView.Rows(0).Cells("POT_SPLIT").Value, Grilla.CCLDataGridView.Rows(0).Cells("POT_PACKING").Value})
+            Grilla.CCLBotonEditar.PerformClick()
+            Using Edicion = Application.OpenForms.OfType(Of SW_MAINTENANCE.CreateEditTobProcessOrderTypesForm).Single()
+                Assert.True(CType(Edicion.Controls.Find("ChkPacking", True)(0), CheckBox).Checked)
+                AceptandoMensajes(Sub() CType(Edicion.Controls.Find("BtnSave", True)(0), Button).PerformClick())
+            End Using
+        End Using
+        Dim Tipo = New SW_MAINTENANCE.Service().TobProcessOrderTypesGetList(1, 1, "", "", 0, 0, Nothing).Single(Function(t) t.POT_CODE = "STD")
+        Assert.Equal({"N", "Y"}, {Tipo.POT_SPLIT, Tipo.POT_PACKING})
+    End Sub
+
+    ''' <summary>008's inbound order (seed order 2, designer TipoEdicion 1): the lot and quantity typed in a
+    ''' line's cells are saved with the order.</summary>
+    <Fact>
+    Public Sub LaOrdenDeReciboGuardaLoEscritoEnSusLineas()
+        Dim Orden As New DataTable
+        For Each c In {"IBO_OWNER_ID", "IBO_DEPOT_ID", "IBO_ID"} : Orden.Columns.Add(c, GetType(Long)) : Next
+        Using f As New SWInbound.CreateEditTibInboundOrdersForm_Mod(Contexto(), SWInbound.Util.ActionForm.EDITAR, False, Orden.Rows.Add(1, 1, 2))
+            f.Show()
+            Dim Lineas As DataGridView = CType(f.Controls.Find("CCLDatagridControl1", True)(0), CCLDatagridControl).CCLDataGridView
+            Esperar(Function() Lineas.Rows.Count > 0 AndAlso Lineas.Visible)
+            For Each Dato As String() In {({"IOL_LOT", "L-77"}), ({"IOL_QTY", "30"})}
+                Lineas.CurrentCell = Lineas.Rows(0).Cells(Dato(0))
+                Lineas.BeginEdit(True)
+                Lineas.EditingControl.Text = Dato(1)
+                Assert.True(Lineas.EndEdit())
+            Next
+            AceptandoMensajes(Sub() CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick())
+        End Using
+        Dim Linea = New SWInbound.ServiceInbound().TibInboundOrderLinesGetListVO1(2, 0, 0, Nothing).Single()
+        Assert.Equal("L-77", Linea.IOL_LOT)
+        Assert.Equal(30D, Linea.IOL_QTY.Value)
+    End Sub
+
     ''' <summary>A right click inside a selection of several rows keeps them selected, so the host's menu
     ''' can act on all of them; a left click selects the clicked row alone.</summary>
     <Fact>
