@@ -466,7 +466,7 @@ Public Class CCLDatagridControlTests
         Using f As New SWInbound.CreateEditTibInboundOrdersForm_Mod(Contexto(), SWInbound.Util.ActionForm.EDITAR, False, Orden.Rows.Add(1, 1, 2))
             f.Show()
             Dim Lineas As DataGridView = CType(f.Controls.Find("CCLDatagridControl1", True)(0), CCLDatagridControl).CCLDataGridView
-            Esperar(Function() Lineas.Rows.Count > 0 AndAlso Lineas.Visible)
+            Esperar(Function() Lineas.Rows.Count > 0 AndAlso Lineas.Visible AndAlso f.Controls.Find("TxtOrder", True)(0).Text = "REC-0002")
             For Each Dato As String() In {({"IOL_LOT", "L-77"}), ({"IOL_QTY", "30"})}
                 Lineas.CurrentCell = Lineas.Rows(0).Cells(Dato(0))
                 Lineas.BeginEdit(True)
