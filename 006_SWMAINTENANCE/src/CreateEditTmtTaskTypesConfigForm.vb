@@ -312,6 +312,7 @@ Public Class CreateEditTmtTaskTypesConfigForm
                 Me.oTaskTypesConfig = Me.TmtTaskTypesConfigDao.Update(oRow.Cells("TTC_ID").Value, Me.ctx.UserName)
                 Me.TmtTaskTypesConfigDao.Update(oRow.Cells("TTC_ID").Value, Me.ctx.UserName, oRow.Cells("TTC_TASKS_QTY").Value)
             Next
+            Me.Context.SaveChanges()
 
 
         Catch ex As Exception
