@@ -102,8 +102,15 @@ Partial Public Class SWMaintenanceFormTests
         Ctl(Of TextBox)(f, "txtTolerancia").Focus() : Pump(100)
         Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
         Assert.True(f.IsDisposed)
-        Assert.Null(New Service().TmtMaterialMasterGetList(1, 0, 0, Nothing, Sku, Nothing, 0, Nothing, Nothing, Nothing, Nothing).Single.MAI_TOLERANCE)
-        Assert.Equal({"¿Desea crear el material?", "Material creado correctamente."}, Messages)
+        Dim Item = New Service().TmtMaterialMasterGetList(1, 0, 0, Nothing, Sku, Nothing, 0, Nothing, Nothing, Nothing, Nothing).Single
+        Assert.Null(Item.MAI_TOLERANCE)
+        Dim Rows As New DataTable
+        Rows.Columns.Add("MAI_ID", GetType(Long)) : Rows.Columns.Add("MAI_CATEGORY_ID")
+        f = New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(Item.MAI_ID, DBNull.Value))
+        f.Show() : Pump(800)
+        Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+        Assert.True(f.IsDisposed)
+        Assert.Equal({"¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
     End Sub
 
     <Fact>
