@@ -153,7 +153,7 @@ Public Class CreateEditExpnMarginItemForm
             service.CopyObject(ctx.Owner, OwnerTmp)
 
             Dim frm As New FindTmtItemsForm(ctx, OwnerTmp)
-            Dim client As VMT_ITEMS_VO1
+            Dim client As SWInventory.VMT_ITEMS_VO1
             client = frm.ShowDialog()
             ' A Nothing result leaves the current product and text boxes unchanged.
             If Not client Is Nothing Then

@@ -21,8 +21,9 @@ Public Class CreateEditQualityStatesForm
     End Sub
     Private Sub CreateObject()
         o = New VMT_QUALITY_STATES_VO1()
-        ' A new record always takes the owner of the current security context.
+        ' A new record always takes the owner and depot of the current security context.
         o.QST_OWNER_ID = ctx.Owner.OWN_ID
+        o.QST_DEPOT_ID = ctx.Depot.DPT_ID
     End Sub
     Private Sub CreateEditQualityStatesForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try

@@ -21,7 +21,7 @@ Public Class QueryEanStructureForm_Mod
 
     Private Sub QueryExpnMarginItemForm_Mod_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-
+            Me.LoadColumnas()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -114,7 +114,14 @@ Public Class QueryEanStructureForm_Mod
 
     Public Sub LoadColumnas() Implements TorreVo.CCLIDatagridControl.LoadColumnas
         Try
-
+            ' ESTR_ID comes first: the delete reads the id from column 0 of the current row.
+            Me.CCLDatagridControl1.AgregarColumnas("ESTR_ID", "ESTR_ID", True, GetType(System.Decimal), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("EAN_DESCRIPTION", Util.GetResxMessage("AppCodeLbl"), True, GetType(System.String), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, True, True, TorreVo.Controls.TipoOrden.Ascendente, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("ESTR_DESCRIPTION", Util.GetResxMessage("AppDescriptionLbl"), True, GetType(System.String), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("ESTR_EAN_LENGTH", Util.GetResxMessage("AppLenghtLbl"), True, GetType(System.Decimal), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("ESTR_OWNER_ID", "ESTR_OWNER_ID", True, GetType(System.Decimal), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("ESTR_DEPOT_ID", "ESTR_DEPOT_ID", True, GetType(System.Decimal), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("ESTR_EAN_ID", "ESTR_EAN_ID", True, GetType(System.Decimal), TorreVo.Controls.TipoCampoDataGridView.CampoTexto, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex.Message)
         End Try

@@ -117,7 +117,7 @@ Public Class QueryRatingDepotsForm
             CCLDatagridControl1.DataSource(Of VMT_RATING_DEPOTS_VO1)(service.TmtRatingDepotsGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Nothing, IIf(CmbScale.SelectedValue <> Nothing, CmbScale.SelectedValue, Nothing), AuxDateFrom, AuxDateTo,
                                                                                                     CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), CCLDatagridControl1.CCLPaginacionCantidadRegistros,
                                                                                                     CCLDatagridControl1.CCLOrdenamiento("RDPT_DATE_FROM Desc")),
-                                                                    service.TmtRatingDepotsGetListCount(0, ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, IIf(CmbScale.SelectedValue <> Nothing, CmbScale.SelectedValue, Nothing), AuxDateFrom, AuxDateTo))
+                                                                    service.TmtRatingDepotsGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Nothing, IIf(CmbScale.SelectedValue <> Nothing, CmbScale.SelectedValue, Nothing), AuxDateFrom, AuxDateTo))
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -210,9 +210,9 @@ Public Class QueryRatingTypesForm : Implements TorreVo.CCLIDatagridControl
                 MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
 
                 ' Only a Yes answer deletes; the Yes button is the default. The id comes from the
-                ' first grid column of the current row. Reloading with False keeps the grid's
-                ' paging position.
-                service.TmtRatingTypesDelete(CInt(CCLDatagridControl1.CCLDataGridView.Item(0, CCLDatagridControl1.CCLDataGridView.CurrentRow.Index).Value), ctx.UserName)
+                ' row's hidden RTYP_ID column. Reloading with False keeps the grid's paging
+                ' position.
+                service.TmtRatingTypesDelete(CInt(Row("RTYP_ID")), ctx.UserName)
                 LoadDatos(False)
                 MessageBox.Show(GetResxMessage("TmtRatingTypesDeleteMessage"), GetResxMessage("AppMessage"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             End If
