@@ -172,6 +172,16 @@ Public Class QueryRatingDepotsForm
     Public Sub LoadColumnas() Implements TorreVo.CCLIDatagridControl.LoadColumnas
 
         Try
+            ' The id comes first: the delete reads it from column 0 of the current row.
+            CCLDatagridControl1.AgregarColumnas("RDPT_ID", "RDPT_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RTYP_NAME", Util.GetResxMessage("AppScaleLbl"), True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_DATE_FROM", Util.GetResxMessage("AppValidityLbl"), True, GetType(Date), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_DATE_TO", Util.GetResxMessage("AppValidityLbl"), True, GetType(Date), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_MIN_VALUE_SCORE", Util.GetResxMessage("AppMinValueScoreLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_MAX_VALUE_SCORE", Util.GetResxMessage("AppMaxValueScoreLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_OWNER_ID", "RDPT_OWNER_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_DEPOT_ID", "RDPT_DEPOT_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("RDPT_RATING_TYPE_ID", "RDPT_RATING_TYPE_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
         End Try

@@ -44,6 +44,7 @@ Public Class QueryRatingTaskForm_Mod
 
     Private Sub QueryQualityStatesForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
+            Me.LoadColumnas()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -174,7 +175,21 @@ Public Class QueryRatingTaskForm_Mod
     Public Sub LoadColumnas() Implements TorreVo.CCLIDatagridControl.LoadColumnas
 
         Try
-
+            ' The id comes first: the delete reads it from column 0 of the current row.
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_ID", "RTSK_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("TTT_NAME", Util.GetResxMessage("AppTaskLbl"), True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTYP_NAME", Util.GetResxMessage("AppScaleLbl"), True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_DATE_FROM", Util.GetResxMessage("AppValidityLbl"), True, GetType(Date), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_DATE_TO", Util.GetResxMessage("AppValidityLbl"), True, GetType(Date), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_EACH_QTY", Util.GetResxMessage("AppEachQtyLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_MIN_VALUE", Util.GetResxMessage("AppMinValueLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_MIN_VALUE_SCORE", Util.GetResxMessage("AppMinValueScoreLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_MAX_VALUE", Util.GetResxMessage("AppMaxValueLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_MAX_VALUE_SCORE", Util.GetResxMessage("AppMaxValueScoreLbl"), True, GetType(Decimal), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_OWNER_ID", "RTSK_OWNER_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_DEPOT_ID", "RTSK_DEPOT_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_TASK_TYPE_ID", "RTSK_TASK_TYPE_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            Me.CCLDatagridControl1.AgregarColumnas("RTSK_RATING_TYPE_ID", "RTSK_RATING_TYPE_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
         End Try

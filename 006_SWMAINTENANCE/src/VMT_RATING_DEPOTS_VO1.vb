@@ -10,4 +10,5 @@ Public Class VMT_RATING_DEPOTS_VO1
     Public Property RDPT_DATE_TO As Nullable(Of Date)
     Public Property RDPT_MIN_VALUE_SCORE As Nullable(Of Decimal)
     Public Property RDPT_MAX_VALUE_SCORE As Nullable(Of Decimal)
+    Public Property RTYP_NAME As String
 End Class

@@ -14,4 +14,6 @@ Public Class VMT_RATING_TASKS_VO1
     Public Property RTSK_MAX_VALUE As Nullable(Of Decimal)
     Public Property RTSK_MIN_VALUE_SCORE As Nullable(Of Decimal)
     Public Property RTSK_MAX_VALUE_SCORE As Nullable(Of Decimal)
+    Public Property TTT_NAME As String
+    Public Property RTYP_NAME As String
 End Class

@@ -3,47 +3,21 @@ Imports FensaLia
 Imports SW_MAINTENANCE
 
 ''' <summary>006's query screens, ratings, menu items, label designer and SAP interface screens as the
-''' user drives them, under Xvfb (seed: owner 1, depot 1); message boxes are answered Yes and their
-''' texts kept in Messages, and an item search dialog takes its first row.</summary>
-Public Class MaintenanceScreensTests
-    Implements IDisposable
+''' user drives them, with the harness of SWMaintenanceFormTests; an item search dialog takes its
+''' first row.</summary>
+Partial Public Class SWMaintenanceFormTests
 
-    Private ReadOnly Messages As New List(Of String)
-    Private WithEvents Answer As New Timer With {.Interval = 200}
-    Private ReadOnly ctx As New SecurityContext
     Private ReadOnly Service As IService = New Service
 
-    Public Sub New()
-        IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
-        ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_NAME = "ALMACEN PRINCIPAL"}, New TMT_OWNERS With {.OWN_ID = 1, .OWN_NAME = "PROPIETARIO A"}, "t")
-        Answer.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answer.Dispose()
-    End Sub
-
-    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
-        For Each f In Application.OpenForms.Cast(Of Form).ToList
-            If f.GetType.Name = "MessageBoxForm" Then
-                Messages.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                f.DialogResult = DialogResult.Yes
-            ElseIf f.GetType.Name = "FindTmtItemsForm" AndAlso Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count > 0 Then
+    Private Sub PickFirstItem(sender As Object, e As EventArgs) Handles Answer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "FindTmtItemsForm").ToList
+            If Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count > 0 Then
                 Ctl(Of Button)(f, "BtnSelect").PerformClick()
-            ElseIf f.GetType.Name = "FindTmtItemsForm" AndAlso Ctl(Of Button)(f, "BtnSearch").Enabled Then
+            ElseIf Ctl(Of Button)(f, "BtnSearch").Enabled Then
                 Ctl(Of Button)(f, "BtnSearch").PerformClick()
             End If
         Next
     End Sub
-
-    Private Shared Sub Pump(ms As Integer)
-        Dim t = Now.AddMilliseconds(ms)
-        While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
-    End Sub
-
-    Private Shared Function Ctl(Of T As Control)(f As Control, Name As String) As T
-        Return CType(f.Controls.Find(Name, True)(0), T)
-    End Function
 
     Private Shared Function Grid(f As Form) As TorreVo.CCLDatagridControl
         Return Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
@@ -105,6 +79,52 @@ Public Class MaintenanceScreensTests
             f.Show() : Pump(500)
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(500)
             Assert.NotEqual("", Ctl(Of TextBox)(f, "TxtSku").Text)
+        End Using
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RatingTypeIsDeletedFromItsQuery()
+        Dim Name = "BORRAR " & Now.Ticks
+        Service.TmtRatingTypesInsert(New VMT_RATING_TYPES_VO1 With {.RTYP_OWNER_ID = 1, .RTYP_DEPOT_ID = 1, .RTYP_NAME = Name, .RTYP_COLOR_NAME = "Red"}, "admin")
+        Using f As New QueryRatingTypesForm(ctx)
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtName").Text = Name
+            Assert.Equal({Name}, Search(f, "RTYP_NAME"))
+            Dim Row = CType(Grid(f).CCLDataGridView.CurrentRow.DataBoundItem, DataRowView).Row
+            GetType(QueryRatingTypesForm).GetMethod("CCLDatagridControl1_CCLEliminarFila", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Row, Grid(f).CCLDataGridView.CurrentCell})
+            Pump(500)
+        End Using
+        Assert.Equal(0, Service.TmtRatingTypesGetListCount(0, 1, 1, Name, Nothing))
+    End Sub
+
+    ''' <summary>A rating type of owner 1 in depot 1 with one rating of task type 1 and one of the depot, from today on.</summary>
+    Private Function NewRatings() As String
+        Dim Name = "ESCALA " & Now.Ticks
+        Service.TmtRatingTypesInsert(New VMT_RATING_TYPES_VO1 With {.RTYP_OWNER_ID = 1, .RTYP_DEPOT_ID = 1, .RTYP_NAME = Name, .RTYP_COLOR_NAME = "Red"}, "admin")
+        Dim Id = Service.TmtRatingTypesGetList(0, 1, 1, Name, Nothing, 0, 0, Nothing).Single.RTYP_ID
+        Service.TmtRatingTaskInsert(New VMT_RATING_TASKS_VO1 With {.RTSK_OWNER_ID = 1, .RTSK_DEPOT_ID = 1, .RTSK_TASK_TYPE_ID = 1, .RTSK_RATING_TYPE_ID = Id, .RTSK_DATE_FROM = Today, .RTSK_DATE_TO = Today.AddDays(30),
+                                    .RTSK_EACH_QTY = 1, .RTSK_MIN_VALUE = 10, .RTSK_MIN_VALUE_SCORE = 50, .RTSK_MAX_VALUE = 20, .RTSK_MAX_VALUE_SCORE = 100}, "admin")
+        Service.TmtRatingDepotsInsert(New VMT_RATING_DEPOTS_VO1 With {.RDPT_OWNER_ID = 1, .RDPT_DEPOT_ID = 1, .RDPT_RATING_TYPE_ID = Id, .RDPT_DATE_FROM = Today, .RDPT_DATE_TO = Today.AddDays(30), .RDPT_MIN_VALUE_SCORE = 50, .RDPT_MAX_VALUE_SCORE = 100}, "admin")
+        Return Name
+    End Function
+
+    <Fact>
+    Public Sub RatingTaskQueryListsTheRatingOfTheTask()
+        Dim Name = NewRatings()
+        Using f As New QueryRatingTaskForm_Mod(ctx)
+            f.Show() : Pump(500)
+            Assert.Contains(Name, Search(f, "RTYP_NAME"))
+        End Using
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RatingDepotsQueryListsTheRatingOfTheDepot()
+        Dim Name = NewRatings()
+        Using f As New QueryRatingDepotsForm(ctx)
+            f.Show() : Pump(500)
+            Assert.Contains(Name, Search(f, "RTYP_NAME"))
         End Using
         Assert.Empty(Messages)
     End Sub
