@@ -145,6 +145,9 @@ Public Class MenuFrm
             Me.ToolStrip.Visible = True
             Me.LblDepotValue.Text = ctx.Depot.DPT_NAME
             Me.LblOwnerValue.Text = ctx.Owner.OWN_NAME
+            ' Each login builds the menu again before hiding what the user may not open, so entries
+            ' added since the last login show.
+            Initialize()
             Authorized()
         Else
             Me.MenuStrip.Enabled = False

@@ -313,8 +313,9 @@ Public Class CreateEditMenuItemsForm
             ' appears among the top-level entries.
             CmbRoot.InsertNode(CmbRoot.CCLDefaultNodeName, CmbRoot.CCLDefaultNodeValue, "0")
             For indexList As Integer = 0 To zones.Count - 1
-                ' Each entry is placed under the node whose value equals its MIT_ROOT_ID.
-                CmbRoot.InsertNode(zones(indexList).MIT_NAME, zones(indexList).MIT_ID, zones(indexList).MIT_ROOT_ID.ToString)
+                ' Each entry is placed under the node whose value equals its MIT_ROOT_ID; a top-level
+                ' menu (no MIT_ROOT_ID) under "0", as MenuFrm places it.
+                CmbRoot.InsertNode(zones(indexList).MIT_NAME, zones(indexList).MIT_ID, If(zones(indexList).MIT_ROOT_ID, 0).ToString)
             Next
             CmbRoot.CreateNodes("0", Nothing)
             CmbRoot.ExpandAllNodes()

@@ -128,4 +128,29 @@ Partial Public Class SWMaintenanceFormTests
         End Using
         Assert.Empty(Messages)
     End Sub
+
+    ''' <summary>A menu entry saved under a top-level menu picked in the parent tree, then the next login
+    ''' of the main menu (as LoginFrm calls it) shows it under that menu.</summary>
+    <Fact>
+    Public Sub MenuItemSavedUnderAMenuShowsAtTheNextLogin()
+        Dim Name = "Marcas " & Now.Ticks
+        Using menu As New SWMain.MenuFrm(ctx)
+            GetType(SWMain.MenuFrm).GetMethod("Initialize", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(menu, Nothing)
+            Using f As New CreateEditMenuItemsForm(ctx, Util.ActionForm.CREATE)
+                f.Show() : Pump(500)
+                Ctl(Of TextBox)(f, "TxtName").Text = Name
+                Ctl(Of ComboBox)(f, "CmbAssembly").SelectedValue = "SWMAINTENANCE.dll"
+                Ctl(Of TextBox)(f, "TxtResource").Text = "QueryBrandsForm"
+                Ctl(Of TextBox)(f, "TxtSequence").Text = "41999"
+                Dim Root = Ctl(Of TorreVo.CCLComboBoxTreeViewControl)(f, "CmbRoot")
+                GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Root, {EventArgs.Empty})
+                Root.CCLSelectedValue = "41"
+                Assert.NotNull(Root.CCLSelectedNode)
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+            menu.InitializeSecurityContext()
+            Dim Administracion = menu.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).Single(Function(m) m.Name = "41")
+            Assert.Contains(Name, Administracion.DropDownItems.Cast(Of ToolStripItem).Select(Function(m) m.Text))
+        End Using
+    End Sub
 End Class
