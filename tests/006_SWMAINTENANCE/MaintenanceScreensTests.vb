@@ -153,4 +153,27 @@ Partial Public Class SWMaintenanceFormTests
             Assert.Contains(Name, Administracion.DropDownItems.Cast(Of ToolStripItem).Select(Function(m) m.Text))
         End Using
     End Sub
+
+    ''' <summary>The seed link (items, label 1 with two texts and a code) in the label settings, and its
+    ''' design: each text of the label paired with a column of the link's query, committed with OK.</summary>
+    <Fact>
+    Public Sub LabelLinkIsListedAndItsTwoTextsArePairedWithColumns()
+        Using f As New LabelSettingsForm(ctx)
+            f.Show() : Pump(1500)
+            Dim Links = Ctl(Of DataGridView)(f, "DataGridView1")
+            Assert.Equal("Materiales", Links.Rows(0).Cells("Denominacion").Value)
+            Using d As New EditLabelSettingsForm(ctx, CType(Links.Rows(0).DataBoundItem, AsociacionEtiquetaBE))
+                d.Show() : Pump(2000)
+                Dim Attributes = Ctl(Of ListBox)(d, "ListAtributos"), Texts = Ctl(Of ListBox)(d, "ListControls")
+                For Each Pair In {New String() {"MAI_SKU", "TxtSku"}, New String() {"MAI_DESCRIPTION", "TxtDescripcion"}}
+                    Attributes.SelectedItem = Pair(0)
+                    Texts.SelectedItem = Texts.Items.OfType(Of TextoEtiquetaBE).Single(Function(t) t.Nombre = Pair(1))
+                    Ctl(Of Button)(d, "BtnAdicionar").PerformClick() : Pump(200)
+                Next
+                Ctl(Of Button)(d, "OK_Button").PerformClick() : Pump(300)
+            End Using
+        End Using
+        Assert.Equal(2, Scalar(Of Integer)("SELECT COUNT(*) FROM TMT_LABEL_LINKS_DETAILS WHERE LLD_LABEL_LINK_ID = 1 AND LLD_OBJECT_TYPE = 'T' AND LLD_DELETED = 'N'"))
+        Assert.Empty(Messages)
+    End Sub
 End Class

@@ -1,0 +1,10 @@
+-- 006 label designer seed: one label of owner 1 (two texts and a code) and one link that prints it for the
+-- items, whose query's columns the label settings pair with the label's texts and code.
+INSERT INTO TMT_LABELS (LBL_ID, LBL_OWNER_ID, LBL_NAME, LBL_WIDTH, LBL_HEIGHT) VALUES (1, 1, 'Etiqueta de material', 400, 200);
+INSERT INTO TMT_LABEL_TEXTS (LBT_ID, LBT_LABEL_ID, LBL_NAME, LBT_TEXT, LBT_X, LBT_Y, LBT_FONT_FAMILY, LBT_FONT_SIZE, LBT_HEIGHT, LBT_ROTATION, LBT_STYLE) VALUES
+(1, 1, 'TxtSku', 'SKU', 20, 20, 'Arial', 12, 20, 0, 'Bold'),
+(2, 1, 'TxtDescripcion', 'DESCRIPCION', 20, 60, 'Arial', 10, 16, 0, 'Regular');
+INSERT INTO TMT_LABEL_CODES (LBC_ID, LBC_LABEL_ID, LBC_NAME, LBC_CODE, LBC_X, LBC_Y, LBC_CODE_TYPE, LBC_HEIGHT, LBC_ROTATION, LBC_NARROW_BAR, LBC_WIDE_BAR) VALUES
+(1, 1, 'CodSku', '0000000000000', 20, 100, 'CODE128', 60, 0, 2, 4);
+INSERT INTO TMT_LABEL_LINKS (LLB_ID, LLB_CODE, LLB_NAME, LLB_TABLENAME, LLB_LABEL_ID, LLB_OWNER_ID, LLB_QUERY, LLB_PRIMARY_KEY) VALUES
+(1, 'ITEMS', 'Materiales', 'TMT_ITEMS', 1, 1, 'SELECT MAI_ID, MAI_SKU, MAI_DESCRIPTION FROM TMT_ITEMS', 'MAI_ID');
