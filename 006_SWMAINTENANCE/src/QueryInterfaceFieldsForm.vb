@@ -26,6 +26,9 @@ Public Class QueryInterfaceFieldsForm
         _Row = Row
         ' Called after InitializeComponent, because it writes to the designer controls.
         SetResources()
+        ' Under Mono an MDI child's Activated can come before its Load, so what Load would set up
+        ' (the columns and o) is set up here, before the form is shown.
+        CreateEditExpnMarginItemForm_Load(Me, EventArgs.Empty)
     End Sub
 
     Private Sub CreateObject()
@@ -33,19 +36,19 @@ Public Class QueryInterfaceFieldsForm
 
     Private Sub CreateEditLpnSettingsForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Try
-            ' Runs each time the form is activated, so the grid reloads from the first page. On
-            ' first show, Load has already set o by this point.
+            ' Runs each time the form is activated, so the grid reloads from the first page. The
+            ' constructor has already set o.
             LoadDatos(True)
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
 
-    Private Sub CreateEditExpnMarginItemForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CreateEditExpnMarginItemForm_Load(sender As Object, e As EventArgs)
         Try
 
-            ' Hides the save button even though SetResources showed it, because the constructor
-            ' runs before Load.
+            ' Hides the save button even though SetResources showed it, because this runs after
+            ' SetResources.
             BtnSave.Visible = False
 
             LoadColumnas()

@@ -25,13 +25,16 @@ Public Class QueryInterfaceLogsForm
         Me.action = action
         _Row = Row
         SetResources()
+        ' Under Mono an MDI child's Activated can come before its Load, so what Load would set up
+        ' (the columns and o) is set up here, before the form is shown.
+        CreateEditExpnMarginItemForm_Load(Me, EventArgs.Empty)
     End Sub
     Private Sub CreateObject()
 
     End Sub
     ''' <summary>
     ''' Activated fires again each time the form regains focus, so the grid is reloaded with
-    ''' Initialize = True every time, after Load has set o on the first showing.
+    ''' Initialize = True every time; the constructor has set o.
     ''' </summary>
     Private Sub CreateEditLpnSettingsForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Try
@@ -41,11 +44,11 @@ Public Class QueryInterfaceLogsForm
             CCLUtilidades.ShowError(ex.Message)
         End Try
     End Sub
-    Private Sub CreateEditExpnMarginItemForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CreateEditExpnMarginItemForm_Load(sender As Object, e As EventArgs)
         Try
 
-            ' SetResources runs in the constructor and shows this button, so it must be hidden
-            ' here, after construction, for it to stay hidden.
+            ' SetResources shows this button, so it must be hidden here, after SetResources, for
+            ' it to stay hidden.
             BtnSave.Visible = False
             Call LoadColumnas()
             Call LoadDetalleColumnasTipoComboBox()

@@ -76,6 +76,14 @@ Public Class QueryProcessInterfaceInboundSapForm
 
     Public Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
         Try
+            ' The columns of the orders that PK_INTERFACES.SP_FACT_INBOUND_ORDERS_VO1 returns.
+            CCLDatagridControl1.AgregarColumnas("IBO_ID", "IBO_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("IBO_ORDER", "Pedido", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("IBO_ORDER2", "Pedido 2", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("IBO_PURCHASE_ORDER", "Orden de compra", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("IBO_INVOICE", "Factura", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("IBO_ORDER_DATE", "Fecha", True, GetType(Date), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("IBO_STATE", "Estado", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
         End Try

@@ -112,7 +112,14 @@ Public Class QueryProcessInterfaceOutboundSapForm
     Sub LoadColumnas() Implements CCLIDatagridControl.LoadColumnas
 
         Try
-
+            ' The columns of the orders that PK_INTERFACES.SP_FACT_OUTBOUND_ORDERS_VO1 returns.
+            CCLDatagridControl1.AgregarColumnas("OBO_ID", "OBO_ID", True, GetType(Long), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, False, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("OBO_ORDER", "Pedido", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("OBO_ORDER2", "Pedido 2", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("OBO_PURCHASE_ORDER", "Orden de compra", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("OBO_INVOICE", "Factura", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("OBO_ORDER_DATE", "Fecha", True, GetType(Date), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
+            CCLDatagridControl1.AgregarColumnas("OBO_STATE", "Estado", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.SinOrden, True, True, 100, TorreVo.Controls.TipoDeLetra.Normal)
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
         End Try

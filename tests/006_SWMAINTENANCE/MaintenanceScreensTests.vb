@@ -176,4 +176,46 @@ Partial Public Class SWMaintenanceFormTests
         Assert.Equal(2, Scalar(Of Integer)("SELECT COUNT(*) FROM TMT_LABEL_LINKS_DETAILS WHERE LLD_LABEL_LINK_ID = 1 AND LLD_OBJECT_TYPE = 'T' AND LLD_DELETED = 'N'"))
         Assert.Empty(Messages)
     End Sub
+
+    ''' <summary>An inbound billing run of today's orders, then its Logs and Campos screens as child windows
+    ''' of the main window, as Query Interfaces Process opens them: each lists the run's rows.</summary>
+    <Fact>
+    Public Sub InterfaceRunLogsAndFieldsListTheRunsRows()
+        Using c As New MaintenanceContext
+            c.Database.ExecuteSqlCommand("UPDATE TIB_INBOUND_ORDERS SET IBO_ORDER_DATE = CURRENT_DATE, IBO_INTERFACE = 'N' WHERE IBO_OWNER_ID = 1 AND IBO_DEPOT_ID = 1")
+        End Using
+        Dim Run = Service.sp_fact_inbound_orders(1, 1, "admin", Today, Today.AddDays(1))
+        Using c As New MaintenanceContext
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_INTERFACE_LOGS (INL_INTPROCESS_ID, INL_DESCRIPTION) VALUES (:p0, 'Enviado')", Run)
+        End Using
+        Dim Runs As New DataTable
+        Runs.Columns.Add("INP_ID", GetType(Long))
+        Using Main As New Form With {.IsMdiContainer = True}
+            Main.Show()
+            For Each f As Form In {New QueryInterfaceLogsForm(ctx, Runs.Rows.Add(Run)), New QueryInterfaceFieldsForm(ctx, Runs.Rows.Add(Run))}
+                f.MdiParent = Main
+                f.Show() : Pump(1500)
+                Assert.NotEqual(0, Grid(f).CCLDataGridView.Rows.Count)
+            Next
+        End Using
+        Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>The SAP reports list the orders of today that a billing run would send.</summary>
+    <Fact>
+    Public Sub SapReportsListTheOrdersToBill()
+        Using c As New MaintenanceContext
+            c.Database.ExecuteSqlCommand("UPDATE TIB_INBOUND_ORDERS SET IBO_ORDER_DATE = CURRENT_DATE, IBO_INTERFACE = 'N' WHERE IBO_OWNER_ID = 1 AND IBO_DEPOT_ID = 1")
+            c.Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_ORDER_DATE = CURRENT_DATE, OBO_INTERFACE = 'N' WHERE OBO_OWNER_ID = 1 AND OBO_DEPOT_ID = 1")
+        End Using
+        Using f As New QueryProcessInterfaceInboundSapForm(ctx)
+            f.Show() : Pump(500)
+            Assert.Contains(Scalar(Of String)("SELECT MIN(IBO_ORDER) FROM TIB_INBOUND_ORDERS WHERE IBO_OWNER_ID = 1 AND IBO_DEPOT_ID = 1"), Search(f, "IBO_ORDER"))
+        End Using
+        Using f As New QueryProcessInterfaceOutboundSapForm(ctx)
+            f.Show() : Pump(500)
+            Assert.Contains(Scalar(Of String)("SELECT MIN(OBO_ORDER) FROM TOB_OUTBOUND_ORDERS WHERE OBO_OWNER_ID = 1 AND OBO_DEPOT_ID = 1"), Search(f, "OBO_ORDER"))
+        End Using
+        Assert.Empty(Messages)
+    End Sub
 End Class
