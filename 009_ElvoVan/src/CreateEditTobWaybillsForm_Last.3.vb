@@ -216,6 +216,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             Dim oForm As New FindTinPackingSlipForm(ctx, Nothing, False)
             Dim oTmp As List(Of VOB_OUTBOUND_PACKINGSLIP_VO1) = oForm.ShowDialog()
             If (oTmp IsNot Nothing) And (oForm.DialogResult = DialogResult.OK) Then
+                oPackingSlip = oTmp(0)
             End If
             If (oPackingSlip IsNot Nothing AndAlso oForm.DialogResult = DialogResult.OK) Then
                 ' Only slips in state PE are loaded. Any other state clears oPackingSlip and shows
