@@ -660,11 +660,18 @@ Partial Public Class CCLDatagridControl
         End Get
     End Property
 
-    ''' <summary>The rows of the selected cells (or rows), as a copy of the grid's data table.</summary>
+    ''' <summary>The rows of the selected cells (or rows), or of the grouped list's selected items, as a copy of the grid's data table.</summary>
     <Browsable(False)>
     Public ReadOnly Property CCLDatosSeleccionados() As DatagridControlDataSet.DatosDataTable
         Get
             dtDatosSeleccionados = CType(dsDatagridControl.Datos.Clone, DatagridControlDataSet.DatosDataTable)
+            ' Grouped, the rows are shown in the list view, whose items keep their data row in Tag.
+            If DatosAgrupados() Then
+                For Each Elemento As ListViewItem In ListView1.SelectedItems
+                    If TypeOf Elemento.Tag Is DataRow Then dtDatosSeleccionados.ImportRow(Elemento.Tag)
+                Next
+                Return dtDatosSeleccionados
+            End If
             Dim Indices As New SortedSet(Of Integer)
             For Each Celda As DataGridViewCell In dtgControl.SelectedCells
                 Indices.Add(Celda.RowIndex)

@@ -38,6 +38,12 @@ Public Class CartonizationTests
         Return dt.Rows.Cast(Of DataRow).Select(Function(r) r(Name).ToString).ToArray
     End Function
 
+    ''' <summary>Selects every order row of the pivot list, where the form shows its rows.</summary>
+    Private Shared Sub SelectInTheGroupedList(Grid As TorreVo.CCLDatagridControl)
+        Dim List = CType(Grid.GetType.GetField("_ListView1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), ListView)
+        For Each Item In List.Items.Cast(Of ListViewItem).Where(Function(i) TypeOf i.Tag Is DataRow) : Item.Selected = True : Next
+    End Sub
+
     <Fact>
     Public Sub ProcessIsCartonizedOnOpeningAndItsDispatchLabelsGoToThePrinter()
         Using P = Process.Start(New ProcessStartInfo("lpstat", "-p ETIQUETAS") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
@@ -53,7 +59,7 @@ Public Class CartonizationTests
             Dim Rows = Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow).ToList
             Assert.Equal({"1101", "1102"}, Rows.Select(Function(r) r.Cells("OBO_ID").Value.ToString).ToArray)
             Assert.Equal({"4", "1"}, Rows.Select(Function(r) r.Cells("PKO_CASE_COUNT").Value.ToString).ToArray)
-            For Each r In Rows : r.Selected = True : Next
+            SelectInTheGroupedList(Grid)
             Grid.CCLMenu.Items("btnImprimirEtiquetasDespacho").PerformClick() : Pump(800)
         End Using
         Assert.Contains("Confirmar empaque remisión imprimir etiquetas", Messages)
@@ -114,5 +120,26 @@ Public Class CartonizationTests
         Dim Lines = New TinPackingSlipLinesDao(New ContextOutbound).GetListByOrderId(701)
         Assert.Equal({"SKU-1001", "SKU-1002", "SKU-1001"}, Lines.Select(Function(l) l.PSL_ITEM_SKU).ToArray)
         Assert.Equal({10D, 20D, 20D}, Lines.Select(Function(l) l.PSL_QTY_PR).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub RowsSelectedInTheGroupedListReachTheBoxLabels()
+        Dim Orders As New List(Of String)
+        Using Catcher As New Timer With {.Interval = 200}
+            AddHandler Catcher.Tick, Sub()
+                                         For Each d In Application.OpenForms.OfType(Of CartonizacionCxsCajasForm).ToList
+                                             Orders.Add(d.GetType.GetField("_p_orders", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)) : d.Close()
+                                         Next
+                                     End Sub
+            Catcher.Start()
+            Using f As New CartonizacionCxsForm(ctx, 11)
+                f.Show() : Pump(2000)
+                Dim Grid = CType(f.GetType.GetField("_CCLDatagridControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TorreVo.CCLDatagridControl)
+                SelectInTheGroupedList(Grid)
+                CType(Grid.CCLToolBarr.Items("btnEtiquetas"), ToolStripDropDownButton).DropDownItems("btnEtiquetasCajas").PerformClick() : Pump(500)
+            End Using
+        End Using
+        Assert.Empty(Messages)
+        Assert.Equal({"1101,1102"}, Orders)
     End Sub
 End Class
