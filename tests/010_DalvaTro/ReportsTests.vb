@@ -207,7 +207,7 @@ Public Class ReportsTests
         Dim Lines = Function(Box As String, Value As String) CType(Search(GetType(PickingZoneTasksForm), Sub(Ctl)
                                                                                                           Ctl("TxtProcess").Text = "1"
                                                                                                           If Box IsNot Nothing Then Ctl(Box).Text = Value
-                                                                                                      End Sub), List(Of VOB_PACKING_ORDERS_VO2)).Select(Function(o) o.TPL_ID.Value).ToArray
+                                                                                                      End Sub), List(Of VOB_PACKING_ORDERS_VO2)).Select(Function(o) o.TPL_ID.Value).OrderBy(Function(i) i).ToArray
         Assert.Equal({1L, 2L}, Lines(Nothing, Nothing))
         Assert.Equal({2L}, Lines("TxtLpnCode", "LPN0101"))
         Assert.Empty(Lines("TxtPurchaseOrder", "OC-9002"))
