@@ -128,4 +128,20 @@ Public Class OutboundFlowTests
         Assert.Equal(1L, New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = 702).TPS_TRAFICCONTROL_ID.Value)
     End Sub
 
+    <Fact>
+    Public Sub ClosedPickingTaskGivesItsOrderAPackingSlipOfWhatWasPicked()
+        Dim Id = NewProcess({4, 5}, True)
+        Dim svc As New ServiceOutbound
+        svc.SpProcessOrders(Id, 1, 1, Nothing, "admin")
+        Dim Task = svc.TobPickingTasksVo3GetList(Id, 0, 0, Nothing).Single
+        svc.sp_process_picking_line2(1, 1, Task.TPK_ID, "770104", 5, "admin")
+        svc.sp_process_picking_line2(1, 1, Task.TPK_ID, "770105", 3, "admin")
+        svc.sp_closelpn_pickingtask2(Task.TPK_ID, Task.TPK_LOCATIONDST_TYPE, Task.TPK_LOCATIONDST_ID, "admin")
+        Dim OrderId = New ContextOutbound().TOB_PROCESS_ORDERLINES.First(Function(l) l.POL_PROCESS_ID = Id).POL_OUTBOUNDORDER_ID
+        Assert.Equal("1", svc.SpCreatePackingSlip(OrderId.ToString, 1, 1, 0, 1, Today, Nothing, "admin")(0))
+        Using c As New ContextOutbound
+            Assert.Equal({"7702001:5", "7702002:3"}, New TinPackingSlipLinesDao(c).GetListByOrderId(OrderId).Select(Function(l) l.PSL_ITEM_SKU & ":" & l.PSL_QTY_PR.ToString("0")).OrderBy(Function(s) s))
+        End Using
+    End Sub
+
 End Class
