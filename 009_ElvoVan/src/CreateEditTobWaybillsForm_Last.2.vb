@@ -502,6 +502,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             Select Case Action
                 Case ActionForm.CREAR
                     TobWayBillsDao.Create(oWayBills, ctx.UserName)
+                    Call New TobWaybillsPackingslipDao(Context).Create(oWayBills.WAY_ID, oPackingSlip.TPS_ID, ctx.UserName)
                 Case ActionForm.EDITAR
                     TobWayBillsDao.Update(oWayBills, ctx.UserName)
             End Select

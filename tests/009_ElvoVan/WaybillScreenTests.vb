@@ -100,4 +100,35 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
+    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending) carries
+    ''' that slip, as the waybills screen lists it.</summary>
+    <Fact>
+    Public Sub NewWaybillCarriesThePackingSlipChosenInTheEditor()
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of FindTinPackingSlipForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not d.Visible Then Return
+                                  Dim Grid = CType(d.GetType.GetField("_DataGridView1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), DataGridView)
+                                  If Grid.RowCount = 0 Then
+                                      CType(d.GetType.GetField("_TxtPackingSlipId", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), TextBox).Text = "801"
+                                      CType(d.GetType.GetField("_BtnSearch", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
+                                      Return
+                                  End If
+                                  Pick.Stop()
+                                  Grid.Rows(0).Selected = True
+                                  CType(d.GetType.GetField("_BtnSelect", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
+                              End Sub
+        Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
+            f.Show() : Pump(1500)
+            Pick.Start()
+            Ctl(Of Button)(f, "BtnPackingSlip").PerformClick() : Pump(300)
+            Ctl(Of TextBox)(f, "TxtContent").Text = "ROPA"
+            Ctl(Of TextBox)(f, "TxtCost").Text = "1000"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Dim Made = New ContextOutbound().VOB_WAYBILLS_VO1.OrderByDescending(Function(w) w.WAY_ID).First
+        Assert.True(Made.WAY_ID > 901, String.Join("|", Messages))
+        Assert.Equal("801", Made.WPS_PACKINGSLIP_ID)
+    End Sub
+
 End Class
