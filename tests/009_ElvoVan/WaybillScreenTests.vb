@@ -100,10 +100,11 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending) carries
+    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of an order given its store) carries
     ''' that slip, as the waybills screen lists it.</summary>
     <Fact>
     Public Sub NewWaybillCarriesThePackingSlipChosenInTheEditor()
+        Call New ContextOutbound().Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = 1 WHERE OBO_ID = 701")
         Dim Pick As New Timer With {.Interval = 300}
         AddHandler Pick.Tick, Sub()
                                   Dim d = Application.OpenForms.OfType(Of FindTinPackingSlipForm).FirstOrDefault
