@@ -127,6 +127,7 @@ Public Class WaybillScreenTests
             Ctl(Of TextBox)(f, "TxtCost").Text = "1000"
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
+        Answer.Stop()
         Dim Made = New ContextOutbound().VOB_WAYBILLS_VO1.OrderByDescending(Function(w) w.WAY_ID).First
         Assert.True(Made.WAY_ID > 901, String.Join("|", Messages))
         Assert.Equal("801", Made.WPS_PACKINGSLIP_ID)
