@@ -146,14 +146,23 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
-    Public Sub UserTasksByDatesScreenTakesTheChosenDaysOnly()
-        Dim Days As List(Of VMT_TASKS_USERS_VO3) = Search(GetType(UserTasksByDatesForm), Sub(Ctl)
-                                                                                            Ctl("ChkAllStates").Checked = True
-                                                                                            Ctl("ChkDates").Checked = True
-                                                                                            Ctl("DtpDateBegin").Value = #12/1/2026#
-                                                                                            Ctl("DtpDateEnd").Value = #12/1/2026#
-                                                                                        End Sub)
-        Assert.Equal({"CP"}, Days.Select(Function(o) o.TSK_STATE).ToArray)
+    Public Sub UserTasksByDatesScreenListsEachChosenDayOnce()
+        ' A task of the same user, type and state as task 1 (CP, 1/12), two days later.
+        Using c As New ContextReports
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_TASKS (TSK_ID, TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_USER_ID, TSK_STATE, TSK_CREATED_ON) " &
+                                         "VALUES (99, 1, 1, 1, 2, 'CP', TIMESTAMP '2026-12-03 09:00:00')")
+            Try
+                Dim Days As List(Of VMT_TASKS_USERS_VO3) = Search(GetType(UserTasksByDatesForm), Sub(Ctl)
+                                                                                                    Ctl("ChkAllStates").Checked = True
+                                                                                                    Ctl("ChkDates").Checked = True
+                                                                                                    Ctl("DtpDateBegin").Value = #12/1/2026#
+                                                                                                    Ctl("DtpDateEnd").Value = #12/3/2026#
+                                                                                                End Sub)
+                Assert.Equal({"1 CP", "2 PE", "2 AC", "3 CP"}, Days.Select(Function(o) o.TSK_DATE.Day & " " & o.TSK_STATE).ToArray)
+            Finally
+                c.Database.ExecuteSqlCommand("DELETE FROM TMT_TASKS WHERE TSK_ID = 99")
+            End Try
+        End Using
     End Sub
 
     <Fact>
