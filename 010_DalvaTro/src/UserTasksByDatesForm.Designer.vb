@@ -171,10 +171,10 @@ Partial Class UserTasksByDatesForm
         '
         'ChkAllStates
         '
-        Me.ChkAllStates.AutoSize = True
+        Me.ChkAllStates.AutoSize = False
         Me.ChkAllStates.Location = New System.Drawing.Point(17, 19)
         Me.ChkAllStates.Name = "ChkAllStates"
-        Me.ChkAllStates.Size = New System.Drawing.Size(45, 17)
+        Me.ChkAllStates.Size = New System.Drawing.Size(104, 30)
         Me.ChkAllStates.TabIndex = 0
         Me.ChkAllStates.Text = "ALL"
         Me.ChkAllStates.UseVisualStyleBackColor = True

@@ -166,6 +166,16 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub UserTasksByDatesScreenPendingBoxTakesItsClick()
+        Using f As New UserTasksByDatesForm(Login())
+            f.Show()
+            Dim Pending As Control = f.Controls.Find("ChkPending", True)(0)
+            ' The control a click on the pending box reaches, under Mono's fonts.
+            Assert.Same(Pending, Pending.Parent.GetChildAtPoint(New Drawing.Point(Pending.Left + 6, Pending.Top + Pending.Height \ 2)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MaterialTransactionsByReasonFlagsAndDates()
         Dim Rows = Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, "01/12/2026", "01/12/2026", Nothing, Putway:=True)
         Assert.Equal({2L}, Rows.Select(Function(o) o.TRL_ID).ToArray)
