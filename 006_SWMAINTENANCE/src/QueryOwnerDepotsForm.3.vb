@@ -64,7 +64,7 @@ Partial Public Class QueryOwnerDepotsForm
                 If (o.ODP_PUTAWAY_STRATEGY_ID IsNot Nothing) Then
                     Dim strategy As VMT_STRATEGIES_VO1 = ServiceMaintenance.TmtStrategiesGetById(o.ODP_PUTAWAY_STRATEGY_ID)
                     If (strategy IsNot Nothing) Then
-                        If (strategy.STR_STATE <> PrivaTo.Util.StateMaintenance.A.ToString) Then
+                        If (strategy.STR_STATE = PrivaTo.Util.StateMaintenance.A.ToString) Then
                             CmbPtwStrategy.SelectedValue = o.ODP_PUTAWAY_STRATEGY_ID
                             TxtPtwStrategyDsc.Text = strategy.STR_NAME
                         Else
@@ -77,7 +77,7 @@ Partial Public Class QueryOwnerDepotsForm
                 If (o.ODP_DELIVERY_STRATEGY_ID IsNot Nothing) Then
                     Dim strategy As VOB_STRATEGIES_VO1 = ServiceMaintenance.VobStrategiesGetById(o.ODP_DELIVERY_STRATEGY_ID)
                     If (strategy IsNot Nothing) Then
-                        If (strategy.STR_STATE <> PrivaTo.Util.StateMaintenance.A.ToString) Then
+                        If (strategy.STR_STATE = PrivaTo.Util.StateMaintenance.A.ToString) Then
                             CmbPckStrategy.SelectedValue = strategy.STR_ID
                             TxtPckStrategyDsc.Text = strategy.STR_NAME
                         Else

@@ -133,4 +133,29 @@ Partial Public Class SWMaintenanceFormTests
             Assert.Equal(7L, c.Database.SqlQuery(Of Long)("SELECT TTC_TASKS_QTY FROM TMT_TASKTYPES_CONFIG WHERE TTC_ID = 9231").Single)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub OwnerDepotParametersSavedAreShownOnReopeningAndKeptByTheNextSave()
+        Using c As New MaintenanceContext
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_STRATEGIES (STR_ID, STR_NAME, STR_OWNER_ID, STR_DEPOT_ID, STR_TASK_TYPE_ID, STR_STATE, STR_DELETED) VALUES (9331, 'ZONA', 1, 1, 2, 'A', 'N')")
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_STRATEGIES (STR_ID, STR_NAME, STR_OWNER_ID, STR_DEPOT_ID, STR_STATE, STR_DELETED) VALUES (9331, 'RUTA', 1, 1, 'A', 'N')")
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_TASKTYPES_CONFIG (TTC_ID, TTC_TASKTYPE_ID, TTC_OWNER_ID, TTC_DEPOT_ID, TTC_TASKS_QTY, TTC_DELETED) VALUES (9331, 1, 1, 1, 5, 'N')")
+        End Using
+        Dim Boxes = {"TxtValidity", "TxtWaitMinutes", "TxtPtwInterval"}, Lists = {"CmbPtwStrategy", "CmbPckStrategy", "CmbProcessorder_type"}
+        Using f As New QueryOwnerDepotsForm(ctx)
+            f.Show() : Pump(800)
+            For i = 0 To 2
+                Ctl(Of TextBox)(f, Boxes(i)).Text = {"30", "15", "60"}(i)
+                Ctl(Of ComboBox)(f, Lists(i)).SelectedValue = {9331L, 9331L, 1L}(i)
+            Next
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+        End Using
+        For Each Round In {1, 2}
+            Using f As New QueryOwnerDepotsForm(ctx)
+                f.Show() : Pump(800)
+                Assert.Equal({"30", "15", "60", "9331", "9331", "1"}, Boxes.Select(Function(b) Ctl(Of TextBox)(f, b).Text).Concat(Lists.Select(Function(l) Convert.ToString(Ctl(Of ComboBox)(f, l).SelectedValue))))
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+            End Using
+        Next
+    End Sub
 End Class
