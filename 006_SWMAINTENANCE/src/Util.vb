@@ -163,9 +163,10 @@ Public Class Util
         Dim result() As String
         Dim res As Boolean
         Dim PointAllowed As Boolean = False
-        result = text.Split(New Char(0) {"."c})
+        Dim sep As Char = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator(0)
+        result = text.Split(New Char(0) {sep})
         If Not charText.Equals(Microsoft.VisualBasic.ChrW(Keys.Back)) Then
-            If (Not Char.IsDigit(charText) And (Not charText.Equals("."c) Or text.IndexOf(".") > -1)) Then
+            If (Not Char.IsDigit(charText) And (Not charText.Equals(sep) Or text.IndexOf(sep) > -1)) Then
                 PointAllowed = True
             Else
                 If Not result Is Nothing Then
@@ -177,9 +178,9 @@ Public Class Util
                             res = True
                         End If
 
-                        If result(0).Length > MaxStart And Not charText.Equals("."c) Then PointAllowed = IIf(res, False, True)
+                        If result(0).Length > MaxStart And Not charText.Equals(sep) Then PointAllowed = IIf(res, False, True)
                     Else
-                        If (result(0).Length > MaxStart And Not charText.Equals("."c)) Then PointAllowed = True
+                        If (result(0).Length > MaxStart And Not charText.Equals(sep)) Then PointAllowed = True
                     End If
                 End If
             End If

@@ -96,7 +96,11 @@ Public Class SWMaintenanceFormTests
             Ctl(Of TextBox)(f, "TxtDescription").Text = "Material " & Sku
             Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedValue = 1L
             Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "A"
-            Ctl(Of TextBox)(f, "TxtPrice").Text = "12"
+            For Each c In "12,5"
+                Dim Key As New KeyPressEventArgs(c)
+                GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of TextBox)(f, "TxtPrice"), {Key})
+                If Not Key.Handled Then Ctl(Of TextBox)(f, "TxtPrice").AppendText(c)
+            Next
             For Each Name In {"CmbManageUnity", "CmbInUnity", "CmbOutUnity"} : Ctl(Of ComboBox)(f, Name).SelectedValue = 1L : Next
             Ctl(Of ComboBox)(f, "CmbPackageUnity").SelectedValue = 2L
             Ctl(Of TextBox)(f, "TxtPacking").Text = "6"
@@ -108,6 +112,7 @@ Public Class SWMaintenanceFormTests
         Dim Service As IService = New Service
         Dim Item = Service.TmtMaterialMasterGetList(1, 0, 0, Nothing, Sku, Nothing, 0, Nothing, Nothing, Nothing, Nothing).Single
         Assert.Equal({"Y", "N"}, {Item.MAI_LOT, Item.MAI_SERIAL_NUMBER})
+        Assert.Equal(12.5D, Item.MAI_PRICE)
         Dim Rows As New DataTable
         Rows.Columns.Add("MAI_ID", GetType(Long)) : Rows.Columns.Add("MAI_CATEGORY_ID")
         Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(Item.MAI_ID, DBNull.Value))
