@@ -218,4 +218,21 @@ Partial Public Class SWMaintenanceFormTests
         End Using
         Assert.Empty(Messages)
     End Sub
+
+    ''' <summary>A margin edited to 12,5 (es-CO) is stored as 12.5.</summary>
+    <Fact>
+    Public Sub MarginItemEditedWithAFractionIsStoredAsTyped()
+        Dim ItemId = Scalar(Of Long)("SELECT MIN(MAI_ID) FROM TMT_ITEMS WHERE MAI_OWNER_ID = 1")
+        Service.TmtExpnMarginItemInsert(New VMT_EXPN_MARGIN_ITEMS_VO1 With {.EMIT_OWNER_ID = 1, .EMIT_DEPOT_ID = 1, .EMIT_ITEM_ID = ItemId, .EMIT_MARGIN_VALUE = 7}, "admin")
+        Dim Id = Scalar(Of Long)("SELECT MAX(EMIT_ID) FROM TMT_EXPN_MARGIN_ITEMS")
+        Dim Rows As New DataTable
+        For Each Name In {"EMIT_ID", "EMIT_OWNER_ID", "EMIT_DEPOT_ID", "EMIT_ITEM_ID", "EMIT_MARGIN_VALUE", "MAI_SKU", "MAI_DESCRIPTION"} : Rows.Columns.Add(Name) : Next
+        Using f As New CreateEditExpnMarginItemForm(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(Id, 1, 1, ItemId, 7, "SKU", "Material"))
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtMarginValue").Text = "12,5"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(12.5D, Scalar(Of Decimal)("SELECT EMIT_MARGIN_VALUE FROM TMT_EXPN_MARGIN_ITEMS WHERE EMIT_ID = :p0", Id))
+    End Sub
+
 End Class
