@@ -197,6 +197,7 @@ Partial Public Class SWMaintenanceFormTests
                 f.Show() : Pump(1500)
                 Assert.NotEqual(0, Grid(f).CCLDataGridView.Rows.Count)
             Next
+            Assert.Equal("1", Convert.ToString(Grid(Main.MdiChildren.OfType(Of QueryInterfaceFieldsForm).Single).CCLDataGridView.Rows(0).Cells("rn").Value))
         End Using
         Assert.Empty(Messages)
     End Sub
