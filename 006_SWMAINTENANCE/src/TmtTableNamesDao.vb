@@ -12,7 +12,7 @@ Public Class TmtTableNamesDao
     Public Function GetByCList() As List(Of ComboItemTextDto)
         Dim List As New List(Of ComboItemTextDto)
         List.Add(New ComboItemTextDto(DropDownListFirstValue(1), DropDownListFirstValue(0)))
-        For Each Name In Context.Database.SqlQuery(Of String)("SELECT UPPER(TABLE_NAME) FROM information_schema.TABLES WHERE TABLE_SCHEMA = DATABASE() ORDER BY 1").ToList
+        For Each Name In Context.Database.SqlQuery(Of String)("SELECT OBJECT_NAME FROM USER_OBJECTS WHERE OBJECT_TYPE IN ('TABLE', 'VIEW') ORDER BY 1").ToList
             List.Add(New ComboItemTextDto(Name, Name))
         Next
         Return List

@@ -236,4 +236,14 @@ Partial Public Class SWMaintenanceFormTests
         Assert.Equal(12.5D, Scalar(Of Decimal)("SELECT EMIT_MARGIN_VALUE FROM TMT_EXPN_MARGIN_ITEMS WHERE EMIT_ID = :p0", Id))
     End Sub
 
+    ''' <summary>The restriction object's list of names offers the schema's tables and views.</summary>
+    <Fact>
+    Public Sub RestrictionObjectListsTheTablesAndViews()
+        Using f As New CreateEditTmtRestrictionObjectsForm(ctx, Util.ActionForm.CREATE)
+            f.Show() : Pump(1500)
+            Dim Names = CType(Ctl(Of ComboBox)(f, "CmbName").DataSource, ComboItemTextDto()).Select(Function(n) n.Value).ToList
+            Assert.Contains("TMT_ITEMS", Names)
+            Assert.Contains("VMT_OWNER_DEPOTS_VO1", Names)
+        End Using
+    End Sub
 End Class
