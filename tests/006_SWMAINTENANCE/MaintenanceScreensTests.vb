@@ -197,6 +197,7 @@ Partial Public Class SWMaintenanceFormTests
                 f.Show() : Pump(1500)
                 Assert.NotEqual(0, Grid(f).CCLDataGridView.Rows.Count)
             Next
+            Assert.Equal("1", Convert.ToString(Grid(Main.MdiChildren.OfType(Of QueryInterfaceFieldsForm).Single).CCLDataGridView.Rows(0).Cells("rn").Value))
         End Using
         Assert.Empty(Messages)
     End Sub
@@ -217,5 +218,32 @@ Partial Public Class SWMaintenanceFormTests
             Assert.Contains(Scalar(Of String)("SELECT MIN(OBO_ORDER) FROM TOB_OUTBOUND_ORDERS WHERE OBO_OWNER_ID = 1 AND OBO_DEPOT_ID = 1"), Search(f, "OBO_ORDER"))
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>A margin edited to 12,5 (es-CO) is stored as 12.5.</summary>
+    <Fact>
+    Public Sub MarginItemEditedWithAFractionIsStoredAsTyped()
+        Dim ItemId = Scalar(Of Long)("SELECT MIN(MAI_ID) FROM TMT_ITEMS WHERE MAI_OWNER_ID = 1")
+        Service.TmtExpnMarginItemInsert(New VMT_EXPN_MARGIN_ITEMS_VO1 With {.EMIT_OWNER_ID = 1, .EMIT_DEPOT_ID = 1, .EMIT_ITEM_ID = ItemId, .EMIT_MARGIN_VALUE = 7}, "admin")
+        Dim Id = Scalar(Of Long)("SELECT MAX(EMIT_ID) FROM TMT_EXPN_MARGIN_ITEMS")
+        Dim Rows As New DataTable
+        For Each Name In {"EMIT_ID", "EMIT_OWNER_ID", "EMIT_DEPOT_ID", "EMIT_ITEM_ID", "EMIT_MARGIN_VALUE", "MAI_SKU", "MAI_DESCRIPTION"} : Rows.Columns.Add(Name) : Next
+        Using f As New CreateEditExpnMarginItemForm(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(Id, 1, 1, ItemId, 7, "SKU", "Material"))
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtMarginValue").Text = "12,5"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(12.5D, Scalar(Of Decimal)("SELECT EMIT_MARGIN_VALUE FROM TMT_EXPN_MARGIN_ITEMS WHERE EMIT_ID = :p0", Id))
+    End Sub
+
+    ''' <summary>The restriction object's list of names offers the schema's tables and views.</summary>
+    <Fact>
+    Public Sub RestrictionObjectListsTheTablesAndViews()
+        Using f As New CreateEditTmtRestrictionObjectsForm(ctx, Util.ActionForm.CREATE)
+            f.Show() : Pump(1500)
+            Dim Names = CType(Ctl(Of ComboBox)(f, "CmbName").DataSource, ComboItemTextDto()).Select(Function(n) n.Value).ToList
+            Assert.Contains("TMT_ITEMS", Names)
+            Assert.Contains("VMT_OWNER_DEPOTS_VO1", Names)
+        End Using
     End Sub
 End Class
