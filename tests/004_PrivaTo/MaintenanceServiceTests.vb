@@ -219,6 +219,20 @@ Public Class MaintenanceRulesTests
         End Using
     End Sub
 
+    ''' <summary>The task types per user query lists one line per user of the owner and depot.</summary>
+    <Fact>
+    Public Sub TaskTypesPerUserQueryListsEachUserOnItsOwnLine()
+        Dim Owner = 800000 + CLng(Now.Ticks Mod 99999)
+        Using c As New ContextMaintenance
+            Dim dao As New TmtTaskTypesUsersDao(c)
+            For Each User In {1L, 2L}
+                dao.Create(New PrivaTo.TMT_TASKTYPES_USERS With {.TTU_OWNER_ID = Owner, .TTU_DEPOT_ID = Other, .TTU_USER_ID = User, .TTU_TASKTYPE_ID = 1, .TTU_WEIGHT = User}, "tester")
+            Next
+            c.SaveChanges()
+        End Using
+        Assert.Equal({1L, 2L}, Service.TmtTaskTypesUsersGetByFilter(Owner, Other).Select(Function(o) o.TTU_USER_ID).OrderBy(Function(x) x).ToArray)
+    End Sub
+
     <Fact>
     Public Sub AnUnlinkedDepotIsLinkedAgainOnItsOwnRow()
         Using c As New ContextMaintenance
