@@ -779,6 +779,7 @@ Public Class SecurityFormBasic
             TscOwnerMembersDao.Unlink(selMember.OWM_ID, ctx.UserName)
             LswOwnersMembers.Items.Remove(GetOSelectedItemUser())
             hOwnerMembers.Remove(selMember.OWM_MEMBER_ID)
+            Context.SaveChanges()
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
         Finally

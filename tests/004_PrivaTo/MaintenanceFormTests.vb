@@ -459,9 +459,10 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
-    ''' <summary>SecurityFormBasic's owners tab: a user added to the owner's members is saved.</summary>
+    ''' <summary>SecurityFormBasic's owners tab: a user added to the owner's members is saved, and so is
+    ''' its delete when the form is closed right after.</summary>
     <Fact>
-    Public Sub SecurityFormBasicSavesTheOwnersNewMember()
+    Public Sub SecurityFormBasicSavesTheOwnersNewMemberAndItsDelete()
         MaintenanceRulesTests.SoftDelete("TSC_OWNER_MEMBERS", "OWM", "OWM_OWNER_ID = 1 AND OWM_MEMBER_ID = 2")
         Dim Pick As EventHandler = Sub()
                                        Dim p = Application.OpenForms.OfType(Of SeleccionarPropietariosForm).FirstOrDefault(Function(x) x.Visible)
@@ -478,11 +479,16 @@ Public Class MaintenanceFormTests
             Ctl(Of TabControl)(f, "TabMain").SelectedIndex = SecurityFormBasic.Tab.TbOwners : Pump(500)
             Ctl(Of ListView)(f, "LswOwners").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "PROPIETARIO A").Selected = True : Pump(300)
             CType(f.GetType.GetField("_TlsOwnerMembersNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
+            RemoveHandler Answer.Tick, Pick
+            Using c As New ContextMaintenance
+                Assert.Equal(1, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
+            End Using
+            Ctl(Of ListView)(f, "LswOwnersMembers").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "operador").Selected = True : Pump(300)
+            CType(f.GetType.GetField("_TlsOwnerMembersDelete", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
         End Using
-        RemoveHandler Answer.Tick, Pick
         Assert.Empty(Messages)
         Using c As New ContextMaintenance
-            Assert.Equal(1, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
+            Assert.Equal(0, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
         End Using
     End Sub
 
