@@ -357,10 +357,10 @@ Partial Public Class ServiceMaintenance
     End Function
 
     ''' <summary>
-    ''' All columns ("T"), only even ("P") or only odd ("I") columns.
+    ''' All columns (""), only even ("P") or only odd ("I") columns.
     ''' </summary>
     Public Function TlyRackPositionsGetPairOddColumns() As List(Of TLY_RACK_POSITIONS_COL_VL) Implements IServiceMaintenance.TlyRackPositionsGetPairOddColumns
-        Return CodeList(Of TLY_RACK_POSITIONS_COL_VL)({"T", "P", "I"}, "TlyRackPositionsColumns")
+        Return CodeList(Of TLY_RACK_POSITIONS_COL_VL)({"", "P", "I"}, "TlyRackPositionsColumns")
     End Function
 
     ''' <summary>

@@ -3,7 +3,7 @@ SET sql_mode=ORACLE;
 -- SP_TMT_ITEMS_SEQ / SP_TMT_CUSTOMERS_SEQ / SP_TMT_STORES_SEQ reserve p_inc ids of the table's
 -- sequence and return in p_seq the value just before them: the import wizards add one per row.
 -- PK_CREATE_TLY_RACKPOSITIONS creates the positions of a lane for every column (all, even "P" or odd
--- "I", every p_range-th), height and depth of the ranges that do not exist yet; p_msg 'OK'.
+-- "I"), height (every p_range-th) and depth of the ranges that do not exist yet; p_msg 'OK'.
 -- PK_EDIT_TLY_RACKPOSITIONS changes the positions whose ids p_list holds (separated by p_char): the
 -- fields given, or flagged 'Y' in the *_CHG arguments. It refuses with p_msg '1' (multi-reference
 -- off while a position holds more than one LPN), '2' (state change of a position holding LPNs),
@@ -93,6 +93,7 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
     v_lane VARCHAR2(20);
     v_found NUMBER;
     v_col NUMBER;
+    v_h NUMBER;
     v_step NUMBER := GREATEST(NVL(p_range, 1), 1);
   BEGIN
     SELECT COUNT(*) INTO v_found FROM TLY_LANES WHERE LAN_ID = p_lane_id;
@@ -104,24 +105,26 @@ CREATE OR REPLACE PACKAGE BODY PK_MAINTENANCE AS
     v_col := p_column_begin;
     WHILE v_col <= p_column_end LOOP
       IF NVL(p_pair_odd, 'T') = 'T' OR (p_pair_odd = 'P' AND MOD(v_col, 2) = 0) OR (p_pair_odd = 'I' AND MOD(v_col, 2) = 1) THEN
-        FOR h IN p_height_begin .. p_height_end LOOP
+        v_h := p_height_begin;
+        WHILE v_h <= p_height_end LOOP
           FOR d IN p_depth_begin .. p_depth_end LOOP
             SELECT COUNT(*) INTO v_found FROM TLY_RACK_POSITIONS
-             WHERE RCP_LANE_ID = p_lane_id AND RCP_COLUMN = v_col AND RCP_HEIGHT = h AND RCP_DEPTH = d AND RCP_DELETED = 'N';
+             WHERE RCP_LANE_ID = p_lane_id AND RCP_COLUMN = v_col AND RCP_HEIGHT = v_h AND RCP_DEPTH = d AND RCP_DELETED = 'N';
             IF v_found = 0 THEN
               INSERT INTO TLY_RACK_POSITIONS (RCP_LANE_ID, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_TYPE, RCP_RACK_TYPE_ID,
                 RCP_MULTIREFERENCE, RCP_OWNER_ID, RCP_ITEM_ID, RCP_WIDTH_SIZE, RCP_HEIGHT_SIZE, RCP_DEPTH_SIZE, RCP_STATE,
                 RCP_INPUT_AREA_ID, RCP_SUPPLY_AREA_ID, RCP_PICKING_AREA_ID, RCP_UOM_ID, RCP_ALLOWED_LPNS, RCP_PIA, RCP_CODE,
                 RCP_DEPOT_ID, RCP_CREATED_BY, RCP_MODIFIED_BY)
-              VALUES (p_lane_id, v_col, h, d, p_type, NULLIF(p_rack_type_id, 0), p_multireference, NULLIF(p_owner_id, 0),
+              VALUES (p_lane_id, v_col, v_h, d, p_type, NULLIF(p_rack_type_id, 0), p_multireference, NULLIF(p_owner_id, 0),
                 NULLIF(p_item_id, 0), p_width_size, p_height_size, p_depth_size, p_state, NULLIF(p_input_area_id, 0),
                 NULLIF(p_supply_area_id, 0), NULLIF(p_picking_area_id, 0), NULLIF(p_uom_id, 0), p_qty_lpns, p_pia,
-                v_lane || '-' || LPAD(v_col, 2, '0') || '-' || LPAD(h, 2, '0') || '-' || d, p_depot_id, p_uname, p_uname);
+                v_lane || '-' || LPAD(v_col, 2, '0') || '-' || LPAD(v_h, 2, '0') || '-' || d, p_depot_id, p_uname, p_uname);
             END IF;
           END LOOP;
+          v_h := v_h + v_step;
         END LOOP;
       END IF;
-      v_col := v_col + v_step;
+      v_col := v_col + 1;
     END LOOP;
     p_msg := 'OK';
   END;

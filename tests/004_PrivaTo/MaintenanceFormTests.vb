@@ -94,22 +94,25 @@ Public Class MaintenanceFormTests
             Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section : Pump(200)
             Assert.True(Ctl(Of ComboBox)(f, "CmbLane").Enabled)
             Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = Lane
-            Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedValue = "I"
+            Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedIndex = 0
             Type(Ctl(Of TextBox)(f, "TxtColumnBegin"), "21")
             Type(Ctl(Of TextBox)(f, "TxtColumnEnd"), "24")
             Type(Ctl(Of TextBox)(f, "TxtHeightBegin"), "1")
             Type(Ctl(Of TextBox)(f, "TxtHeightEnd"), "3")
+            Type(Ctl(Of TextBox)(f, "TxtRange"), "2")
             Type(Ctl(Of TextBox)(f, "TxtDepthBegin"), "1")
             Type(Ctl(Of TextBox)(f, "TxtDepthEnd"), "1")
-            ' Odd columns 21 and 23, three heights, one depth.
-            Assert.Equal("6", Ctl(Of Label)(f, "LblTotalRackPositionsValue").Text)
+            ' "Todas": columns 21 to 24, heights 1 and 3 (Rango 2), one depth.
+            Assert.Equal("8", Ctl(Of Label)(f, "LblTotalRackPositionsValue").Text)
             Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "DO"
             Ctl(Of ComboBox)(f, "CmbRackPositionTypes").SelectedValue = "A" : Pump(200)
             Assert.True(Ctl(Of ComboBox)(f, "CmbAreaInput").Visible)
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(1000)
         End Using
         Using c As New ContextMaintenance
-            Assert.Equal(6, c.TLY_RACK_POSITIONS.Count(Function(o) o.RCP_LANE_ID = Lane AndAlso o.RCP_DEPOT_ID = 1))
+            Dim Rows = c.TLY_RACK_POSITIONS.Where(Function(o) o.RCP_LANE_ID = Lane AndAlso o.RCP_DEPOT_ID = 1).ToList
+            Assert.Equal(8, Rows.Count)
+            Assert.Equal({1S, 3S}, Rows.Select(Function(o) o.RCP_HEIGHT).Distinct.OrderBy(Function(x) x).ToArray)
         End Using
         MaintenanceRulesTests.SoftDelete("TLY_RACK_POSITIONS", "RCP", "RCP_LANE_ID = " & Lane)
         MaintenanceRulesTests.SoftDelete("TLY_LANES", "LAN", "LAN_ID = " & Lane)
