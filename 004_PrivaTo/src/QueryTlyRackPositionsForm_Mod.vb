@@ -2,7 +2,7 @@ Imports FensaLia
 
 ''' <summary>
 ''' Query of the depot's rack positions: create opens the bulk creation, edit the mass edit of the
-''' chosen position, delete soft-deletes a position holding no stock.
+''' chosen positions, delete soft-deletes a position holding no stock.
 ''' </summary>
 Public Class QueryTlyRackPositionsForm_Mod
     Inherits QueryMaintenanceForm(Of VLY_RACK_POSITIONS_VO1)
@@ -13,6 +13,7 @@ Public Class QueryTlyRackPositionsForm_Mod
 
     Public Sub New(ByRef _ctx As SecurityContext)
         MyBase.New(_ctx, "TlyRackPositions", "RCP_ID")
+        CCLDatagridControl1.CCLSeleccionMultiple = True
         TxtCode = AddText("TlyRackPositionsCodeLbl")
         CmbSection = AddCombo("TlySectionsNameLbl", Service.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing), "SEC_DESCRIPTION", "SEC_ID")
         CmbState = AddCombo("TlyRackPositionsStateLbl", Service.TlyLocationStatesGetCList(), "RLS_NAME", "RLS_CODE")
@@ -57,8 +58,6 @@ Public Class QueryTlyRackPositionsForm_Mod
 
     Protected Overrides Function EditForm(Action As Util.ActionForm, Row As DataRow) As Form
         If Action = Util.ActionForm.CREAR Then Return New CreateTlyRackPositionsForm_Mod(ctx)
-        Dim Selected = Row.Table.Clone()
-        Selected.ImportRow(Row)
-        Return New EditTlyRackPositionsForm(ctx, Selected)
+        Return New EditTlyRackPositionsForm(ctx, CCLDatagridControl1.CCLDatosSeleccionados)
     End Function
 End Class

@@ -119,26 +119,28 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
-    ''' <summary>The rack position query's Editar opens the mass edit with the values the chosen
-    ''' position holds (seed position 1: rack type 1, owner 1, one LPN allowed, height 150), and its
-    ''' Guardar saves the changed allowed LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
+    ''' <summary>The rack position query's Editar opens the mass edit of the three chosen positions with
+    ''' the values they share (seed positions 1 to 3: rack type 1, owner 1, one LPN allowed, height 150),
+    ''' and its Guardar saves on all three the changed allowed LPNs and a height typed with the decimal
+    ''' comma through PK_MAINTENANCE.</summary>
     <Fact>
-    Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesIt()
+    Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesItOnAll()
         Dim Shown As String = Nothing
         Using f As New QueryTlyRackPositionsForm_Mod(ctx)
             Dim Member = Function(Name As String) f.GetType.BaseType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
             f.Show() : Pump(1000)
-            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "PA-01-10-1"
+            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "-10-1"
             CType(Member("BtnSearch"), Button).PerformClick() : Pump(1500)
             Dim Grid = CType(Member("CCLDatagridControl1"), TorreVo.CCLDatagridControl)
             Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
             View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            View.SelectAll()
             Dim Opened As New Timer With {.Interval = 100}
             AddHandler Opened.Tick, Sub()
                                         Dim Edit = Application.OpenForms.OfType(Of EditTlyRackPositionsForm).FirstOrDefault
                                         If Edit Is Nothing Then Exit Sub
                                         Opened.Stop() : WaitFor(Function() Ctl(Of CheckBox)(Edit, "ChkOwner").Checked) : Pump(300)
-                                        Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text
+                                        Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text & "|" & Ctl(Of Label)(Edit, "LblRackPositionsSelectValue").Text
                                         Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text = "2"
                                         Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,5"
                                         Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500)
@@ -147,13 +149,11 @@ Public Class MaintenanceFormTests
             Grid.CCLBotonEditar.PerformClick() : Pump(500)
             Opened.Dispose()
         End Using
-        Assert.Equal("1|PROPIETARIO A|1|150,0000", Shown)
+        Assert.Equal("1|PROPIETARIO A|1|150,0000|3", Shown)
         Assert.Equal(Util.GetResxMessage("TlyRackPositionsEditedAlert"), Messages.Last)
         Using c As New ContextMaintenance
-            Dim Position = c.TLY_RACK_POSITIONS.Find(1L)
-            Assert.Equal(2L, Position.RCP_ALLOWED_LPNS)
-            Assert.Equal(2.5D, Position.RCP_HEIGHT_SIZE.Value)
-            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1, RCP_HEIGHT_SIZE = 150 WHERE RCP_ID = 1")
+            Assert.All({1L, 2L, 3L}.Select(Function(Id) c.TLY_RACK_POSITIONS.Find(Id)), Sub(Position) Assert.Equal({2D, 2.5D}, {CDec(Position.RCP_ALLOWED_LPNS), Position.RCP_HEIGHT_SIZE.Value}))
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1, RCP_HEIGHT_SIZE = 150 WHERE RCP_ID IN (1, 2, 3)")
         End Using
     End Sub
 
