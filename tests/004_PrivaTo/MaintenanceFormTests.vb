@@ -94,48 +94,53 @@ Public Class MaintenanceFormTests
             Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section : Pump(200)
             Assert.True(Ctl(Of ComboBox)(f, "CmbLane").Enabled)
             Ctl(Of ComboBox)(f, "CmbLane").SelectedValue = Lane
-            Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedValue = "I"
+            Ctl(Of ComboBox)(f, "CmbPairOdd").SelectedIndex = 0
             Type(Ctl(Of TextBox)(f, "TxtColumnBegin"), "21")
             Type(Ctl(Of TextBox)(f, "TxtColumnEnd"), "24")
             Type(Ctl(Of TextBox)(f, "TxtHeightBegin"), "1")
             Type(Ctl(Of TextBox)(f, "TxtHeightEnd"), "3")
+            Type(Ctl(Of TextBox)(f, "TxtRange"), "2")
             Type(Ctl(Of TextBox)(f, "TxtDepthBegin"), "1")
             Type(Ctl(Of TextBox)(f, "TxtDepthEnd"), "1")
-            ' Odd columns 21 and 23, three heights, one depth.
-            Assert.Equal("6", Ctl(Of Label)(f, "LblTotalRackPositionsValue").Text)
+            ' "Todas": columns 21 to 24, heights 1 and 3 (Rango 2), one depth.
+            Assert.Equal("8", Ctl(Of Label)(f, "LblTotalRackPositionsValue").Text)
             Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "DO"
             Ctl(Of ComboBox)(f, "CmbRackPositionTypes").SelectedValue = "A" : Pump(200)
             Assert.True(Ctl(Of ComboBox)(f, "CmbAreaInput").Visible)
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(1000)
         End Using
         Using c As New ContextMaintenance
-            Assert.Equal(6, c.TLY_RACK_POSITIONS.Count(Function(o) o.RCP_LANE_ID = Lane AndAlso o.RCP_DEPOT_ID = 1))
+            Dim Rows = c.TLY_RACK_POSITIONS.Where(Function(o) o.RCP_LANE_ID = Lane AndAlso o.RCP_DEPOT_ID = 1).ToList
+            Assert.Equal(8, Rows.Count)
+            Assert.Equal({1S, 3S}, Rows.Select(Function(o) o.RCP_HEIGHT).Distinct.OrderBy(Function(x) x).ToArray)
         End Using
         MaintenanceRulesTests.SoftDelete("TLY_RACK_POSITIONS", "RCP", "RCP_LANE_ID = " & Lane)
         MaintenanceRulesTests.SoftDelete("TLY_LANES", "LAN", "LAN_ID = " & Lane)
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
-    ''' <summary>The rack position query's Editar opens the mass edit with the values the chosen
-    ''' position holds (seed position 1: rack type 1, owner 1, one LPN allowed, height 150), and its
-    ''' Guardar saves the changed allowed LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
+    ''' <summary>The rack position query's Editar opens the mass edit of the three chosen positions with
+    ''' the values they share (seed positions 1 to 3: rack type 1, owner 1, one LPN allowed, height 150),
+    ''' and its Guardar saves on all three the changed allowed LPNs and a height typed with the decimal
+    ''' comma through PK_MAINTENANCE.</summary>
     <Fact>
-    Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesIt()
+    Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesItOnAll()
         Dim Shown As String = Nothing
         Using f As New QueryTlyRackPositionsForm_Mod(ctx)
             Dim Member = Function(Name As String) f.GetType.BaseType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
             f.Show() : Pump(1000)
-            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "PA-01-10-1"
+            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "-10-1"
             CType(Member("BtnSearch"), Button).PerformClick() : Pump(1500)
             Dim Grid = CType(Member("CCLDatagridControl1"), TorreVo.CCLDatagridControl)
             Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
             View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            View.SelectAll()
             Dim Opened As New Timer With {.Interval = 100}
             AddHandler Opened.Tick, Sub()
                                         Dim Edit = Application.OpenForms.OfType(Of EditTlyRackPositionsForm).FirstOrDefault
                                         If Edit Is Nothing Then Exit Sub
                                         Opened.Stop() : WaitFor(Function() Ctl(Of CheckBox)(Edit, "ChkOwner").Checked) : Pump(300)
-                                        Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text
+                                        Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text & "|" & Ctl(Of Label)(Edit, "LblRackPositionsSelectValue").Text
                                         Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text = "2"
                                         Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,5"
                                         Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500)
@@ -144,13 +149,11 @@ Public Class MaintenanceFormTests
             Grid.CCLBotonEditar.PerformClick() : Pump(500)
             Opened.Dispose()
         End Using
-        Assert.Equal("1|PROPIETARIO A|1|150,0000", Shown)
+        Assert.Equal("1|PROPIETARIO A|1|150,0000|3", Shown)
         Assert.Equal(Util.GetResxMessage("TlyRackPositionsEditedAlert"), Messages.Last)
         Using c As New ContextMaintenance
-            Dim Position = c.TLY_RACK_POSITIONS.Find(1L)
-            Assert.Equal(2L, Position.RCP_ALLOWED_LPNS)
-            Assert.Equal(2.5D, Position.RCP_HEIGHT_SIZE.Value)
-            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1, RCP_HEIGHT_SIZE = 150 WHERE RCP_ID = 1")
+            Assert.All({1L, 2L, 3L}.Select(Function(Id) c.TLY_RACK_POSITIONS.Find(Id)), Sub(Position) Assert.Equal({2D, 2.5D}, {CDec(Position.RCP_ALLOWED_LPNS), Position.RCP_HEIGHT_SIZE.Value}))
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1, RCP_HEIGHT_SIZE = 150 WHERE RCP_ID IN (1, 2, 3)")
         End Using
     End Sub
 
@@ -459,9 +462,10 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
-    ''' <summary>SecurityFormBasic's owners tab: a user added to the owner's members is saved.</summary>
+    ''' <summary>SecurityFormBasic's owners tab: a user added to the owner's members is saved, and so is
+    ''' its delete when the form is closed right after.</summary>
     <Fact>
-    Public Sub SecurityFormBasicSavesTheOwnersNewMember()
+    Public Sub SecurityFormBasicSavesTheOwnersNewMemberAndItsDelete()
         MaintenanceRulesTests.SoftDelete("TSC_OWNER_MEMBERS", "OWM", "OWM_OWNER_ID = 1 AND OWM_MEMBER_ID = 2")
         Dim Pick As EventHandler = Sub()
                                        Dim p = Application.OpenForms.OfType(Of SeleccionarPropietariosForm).FirstOrDefault(Function(x) x.Visible)
@@ -478,11 +482,16 @@ Public Class MaintenanceFormTests
             Ctl(Of TabControl)(f, "TabMain").SelectedIndex = SecurityFormBasic.Tab.TbOwners : Pump(500)
             Ctl(Of ListView)(f, "LswOwners").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "PROPIETARIO A").Selected = True : Pump(300)
             CType(f.GetType.GetField("_TlsOwnerMembersNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
+            RemoveHandler Answer.Tick, Pick
+            Using c As New ContextMaintenance
+                Assert.Equal(1, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
+            End Using
+            Ctl(Of ListView)(f, "LswOwnersMembers").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "operador").Selected = True : Pump(300)
+            CType(f.GetType.GetField("_TlsOwnerMembersDelete", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
         End Using
-        RemoveHandler Answer.Tick, Pick
         Assert.Empty(Messages)
         Using c As New ContextMaintenance
-            Assert.Equal(1, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
+            Assert.Equal(0, c.TSC_OWNER_MEMBERS.Count(Function(m) m.OWM_OWNER_ID = 1 AndAlso m.OWM_MEMBER_ID = 2 AndAlso m.OWM_DELETED = "N"))
         End Using
     End Sub
 
