@@ -145,4 +145,20 @@ Public Class BookingScreensTests
         Assert.Empty(Service.TobOrderPlanningLinesGetList(Id))
     End Sub
 
+    <Fact>
+    Public Sub PlanTakesTwoProcessesInOnePickAndDeletesBothLinesInOneEliminar()
+        Dim Service As New ServiceOutbound
+        Dim Id = Service.TobOrderPlanningCreate(New TOB_ORDERS_PLANNING With {.OPN_OWNER_ID = 1, .OPN_DEPOT_ID = 1, .OPN_NAME = "PLAN " & Now.Ticks, .OPN_ORDERPLANNING_TYPE_ID = 1}, "admin")
+        Service.TobOrderPlanningLinesCreate(New TOB_ORDERPLANNING_LINES With {.OPL_ORDERPLANNING_ID = Id}, "admin", "1;2")
+        Assert.Equal(2, Service.TobOrderPlanningLinesGetList(Id).Count)
+        Using f As New CreateEditOrdersPlanningForm(ctx, Util.ActionForm.EDITAR, Nothing, Id)
+            f.Show() : GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}) : Pump(800)
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+            Grid.CCLDataGridView.CurrentCell = Grid.CCLDataGridView.Rows(0).Cells(0)
+            Grid.CCLDataGridView.SelectAll()
+            Grid.CCLBotonEliminar.PerformClick() : Pump(500)
+        End Using
+        Assert.Empty(Service.TobOrderPlanningLinesGetList(Id))
+    End Sub
+
 End Class
