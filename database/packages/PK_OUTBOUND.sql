@@ -37,7 +37,8 @@ CREATE OR REPLACE PACKAGE PK_OUTBOUND AS
       p_stage_id IN NUMBER, p_user IN VARCHAR2, p_msg OUT VARCHAR2);
   -- SP_CREATE_PACKING_SLIPS makes a pending packing slip for each listed order (comma-separated) with closed cases no slip
   -- carries yet, and puts those cases on it; p_processed how many slips, p_skipped the orders with nothing to ship,
-  -- p_error the orders not found in the owner's depot.
+  -- p_error the orders not found in the owner's depot. The slips made go on one pending dispatch task (TMT_TASKS of type
+  -- 'OB', TOB_OUTBOUND_TASKS to the platform, TOB_OUTBOUNDTASK_PSLIPS a slip each), certified as the truck is loaded.
   PROCEDURE SP_CREATE_PACKING_SLIPS(p_out_orders IN VARCHAR2, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_platform_id IN NUMBER,
       p_traficcontrol_id IN NUMBER, p_date IN DATE, p_note IN VARCHAR2, p_user IN VARCHAR2, p_processed OUT VARCHAR2,
       p_skipped OUT VARCHAR2, p_error OUT VARCHAR2, p_msg OUT VARCHAR2);
@@ -283,7 +284,7 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
   PROCEDURE SP_CREATE_PACKING_SLIPS(p_out_orders IN VARCHAR2, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_platform_id IN NUMBER,
       p_traficcontrol_id IN NUMBER, p_date IN DATE, p_note IN VARCHAR2, p_user IN VARCHAR2, p_processed OUT VARCHAR2,
       p_skipped OUT VARCHAR2, p_error OUT VARCHAR2, p_msg OUT VARCHAR2) AS
-    v_count NUMBER := 0; v_cases NUMBER; v_tps NUMBER;
+    v_count NUMBER := 0; v_cases NUMBER; v_tps NUMBER; v_tob NUMBER;
   BEGIN
     FOR r IN (SELECT o.OBO_ID, o.OBO_OWNER_ID, o.OBO_DEPOT_ID, t.OBT_CODE, c.CST_NAME FROM TOB_OUTBOUND_ORDERS o
                 LEFT JOIN TMT_OUTBOUND_TYPES t ON t.OBT_ID = o.OBO_OUTBOUNDTYPE_ID
@@ -303,6 +304,18 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
                   p_traficcontrol_id, p_note, 'PE', p_user, r.CST_NAME, p_user, p_user);
           v_tps := LAST_INSERT_ID();
           UPDATE TOB_CASES SET CSE_PACKING_SLIP_ID = v_tps WHERE CSE_ORDER_ID = r.OBO_ID AND CSE_PACKING_SLIP_ID IS NULL AND CSE_DELETED = 'N';
+          IF v_tob IS NULL THEN
+            INSERT INTO TMT_TASKS (TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_STATE, TSK_TOTAL, TSK_PROGRESS, TSK_CREATED_BY)
+            SELECT p_owner_id, p_depot_id, MIN(TTT_ID), 'PE', 0, 0, p_user FROM TMT_TASK_TYPES WHERE TTT_CODE = 'OB';
+            INSERT INTO TOB_OUTBOUND_TASKS (TOB_TASK_ID, TOB_PACKING_SLIP_ID, TOB_PROCESS_ID, TOB_CASES, TOB_QTY, TOB_LOCATIONDST_TYPE, TOB_LOCATIONDST_ID, TOB_LOCATIONDST)
+            VALUES (LAST_INSERT_ID(), v_tps, (SELECT MAX(POL_PROCESS_ID) FROM TOB_PROCESS_ORDERLINES WHERE POL_OUTBOUNDORDER_ID = r.OBO_ID), 0, 0,
+                    'M', p_platform_id, (SELECT MAX(PTF_DESCRIPTION) FROM TLY_PLATFORMS WHERE PTF_ID = p_platform_id));
+            v_tob := LAST_INSERT_ID();
+          END IF;
+          UPDATE TOB_OUTBOUND_TASKS SET TOB_CASES = TOB_CASES + v_cases,
+                 TOB_QTY = TOB_QTY + (SELECT SUM(CSE_QTY) FROM TOB_CASES WHERE CSE_PACKING_SLIP_ID = v_tps) WHERE TOB_ID = v_tob;
+          UPDATE TMT_TASKS SET TSK_TOTAL = TSK_TOTAL + 1 WHERE TSK_ID = (SELECT TOB_TASK_ID FROM TOB_OUTBOUND_TASKS WHERE TOB_ID = v_tob);
+          INSERT INTO TOB_OUTBOUNDTASK_PSLIPS (OTP_OUTBOUNDTASK_ID, OTP_PACKINGSLIP_ID, OTP_CREATED_BY, OTP_MODIFIED_BY) VALUES (v_tob, v_tps, p_user, p_user);
           v_count := v_count + 1;
         END IF;
       END IF;
