@@ -139,14 +139,14 @@ Partial Class CreateEditBookingOrderForm
         '
         Me.LblOrderValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderValue.AutoSize = True
+        Me.LblOrderValue.AutoSize = False
         Me.LblOrderValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblOrderValue.Location = New System.Drawing.Point(478, 2)
         Me.LblOrderValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblOrderValue.Name = "LblOrderValue"
-        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderValue.Size = New System.Drawing.Size(194, 25)
         Me.LblOrderValue.TabIndex = 21
         Me.LblOrderValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -155,7 +155,7 @@ Partial Class CreateEditBookingOrderForm
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblCustomerValue, 2)
@@ -163,7 +163,7 @@ Partial Class CreateEditBookingOrderForm
         Me.LblCustomerValue.Location = New System.Drawing.Point(104, 32)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(228, 25)
         Me.LblCustomerValue.TabIndex = 22
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -172,14 +172,14 @@ Partial Class CreateEditBookingOrderForm
         '
         Me.LblStatusValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblStatusValue.AutoSize = True
+        Me.LblStatusValue.AutoSize = False
         Me.LblStatusValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStatusValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStatusValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStatusValue.Location = New System.Drawing.Point(478, 32)
         Me.LblStatusValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblStatusValue.Name = "LblStatusValue"
-        Me.LblStatusValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStatusValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStatusValue.Size = New System.Drawing.Size(194, 25)
         Me.LblStatusValue.TabIndex = 23
         Me.LblStatusValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -232,14 +232,14 @@ Partial Class CreateEditBookingOrderForm
         '
         Me.LblOrderIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderIdValue.AutoSize = True
+        Me.LblOrderIdValue.AutoSize = False
         Me.LblOrderIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblOrderIdValue.Location = New System.Drawing.Point(104, 2)
         Me.LblOrderIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblOrderIdValue.Name = "LblOrderIdValue"
-        Me.LblOrderIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderIdValue.Size = New System.Drawing.Size(184, 25)
         Me.LblOrderIdValue.TabIndex = 50
         Me.LblOrderIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -538,7 +538,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         'LblIdValue
         '
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -546,7 +546,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         Me.LblIdValue.Location = New System.Drawing.Point(118, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(123, 24)
         Me.LblIdValue.TabIndex = 16
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -947,14 +947,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         Me.LblStore2CityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblStore2CityValue.AutoSize = True
+        Me.LblStore2CityValue.AutoSize = False
         Me.LblStore2CityValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStore2CityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStore2CityValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStore2CityValue.Location = New System.Drawing.Point(117, 30)
         Me.LblStore2CityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblStore2CityValue.Name = "LblStore2CityValue"
-        Me.LblStore2CityValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStore2CityValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStore2CityValue.Size = New System.Drawing.Size(233, 24)
         Me.LblStore2CityValue.TabIndex = 54
         Me.LblStore2CityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1072,14 +1072,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         Me.LblStoreCityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblStoreCityValue.AutoSize = True
+        Me.LblStoreCityValue.AutoSize = False
         Me.LblStoreCityValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStoreCityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStoreCityValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStoreCityValue.Location = New System.Drawing.Point(117, 30)
         Me.LblStoreCityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblStoreCityValue.Name = "LblStoreCityValue"
-        Me.LblStoreCityValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStoreCityValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStoreCityValue.Size = New System.Drawing.Size(208, 24)
         Me.LblStoreCityValue.TabIndex = 51
         Me.LblStoreCityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1173,14 +1173,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCustomerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCustomerValue.Location = New System.Drawing.Point(116, 2)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(233, 25)
         Me.LblCustomerValue.TabIndex = 38
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1237,14 +1237,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         Me.LblNitValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblNitValue.AutoSize = True
+        Me.LblNitValue.AutoSize = False
         Me.LblNitValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblNitValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblNitValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblNitValue.Location = New System.Drawing.Point(524, 2)
         Me.LblNitValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblNitValue.Name = "LblNitValue"
-        Me.LblNitValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblNitValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblNitValue.Size = New System.Drawing.Size(231, 25)
         Me.LblNitValue.TabIndex = 40
         Me.LblNitValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

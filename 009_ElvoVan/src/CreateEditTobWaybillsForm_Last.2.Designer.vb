@@ -895,7 +895,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel4.SetColumnSpan(Me.LblCustomerValue, 3)
@@ -903,7 +903,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         Me.LblCustomerValue.Location = New System.Drawing.Point(105, 2)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(199, 25)
         Me.LblCustomerValue.TabIndex = 18
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1416,13 +1416,13 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblOrderIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderIdValue.AutoSize = True
+        Me.LblOrderIdValue.AutoSize = False
         Me.LblOrderIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderIdValue.Location = New System.Drawing.Point(111, 2)
         Me.LblOrderIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderIdValue.Name = "LblOrderIdValue"
-        Me.LblOrderIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderIdValue.Size = New System.Drawing.Size(243, 24)
         Me.LblOrderIdValue.TabIndex = 47
         Me.LblOrderIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1446,13 +1446,13 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblOrderCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderCustomerValue.AutoSize = True
+        Me.LblOrderCustomerValue.AutoSize = False
         Me.LblOrderCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderCustomerValue.Location = New System.Drawing.Point(111, 58)
         Me.LblOrderCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderCustomerValue.Name = "LblOrderCustomerValue"
-        Me.LblOrderCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderCustomerValue.Size = New System.Drawing.Size(243, 24)
         Me.LblOrderCustomerValue.TabIndex = 49
         Me.LblOrderCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1461,13 +1461,13 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblOrderStoreValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderStoreValue.AutoSize = True
+        Me.LblOrderStoreValue.AutoSize = False
         Me.LblOrderStoreValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderStoreValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderStoreValue.Location = New System.Drawing.Point(111, 86)
         Me.LblOrderStoreValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderStoreValue.Name = "LblOrderStoreValue"
-        Me.LblOrderStoreValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderStoreValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderStoreValue.Size = New System.Drawing.Size(243, 24)
         Me.LblOrderStoreValue.TabIndex = 50
         Me.LblOrderStoreValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1609,13 +1609,13 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblPackingSlipValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPackingSlipValue.AutoSize = True
+        Me.LblPackingSlipValue.AutoSize = False
         Me.LblPackingSlipValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPackingSlipValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPackingSlipValue.Location = New System.Drawing.Point(117, 2)
         Me.LblPackingSlipValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPackingSlipValue.Name = "LblPackingSlipValue"
-        Me.LblPackingSlipValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPackingSlipValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPackingSlipValue.Size = New System.Drawing.Size(236, 24)
         Me.LblPackingSlipValue.TabIndex = 38
         Me.LblPackingSlipValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1624,14 +1624,14 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblPackingSlipDateValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPackingSlipDateValue.AutoSize = True
+        Me.LblPackingSlipDateValue.AutoSize = False
         Me.LblPackingSlipDateValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPackingSlipDateValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel7.SetColumnSpan(Me.LblPackingSlipDateValue, 2)
         Me.LblPackingSlipDateValue.Location = New System.Drawing.Point(117, 30)
         Me.LblPackingSlipDateValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPackingSlipDateValue.Name = "LblPackingSlipDateValue"
-        Me.LblPackingSlipDateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPackingSlipDateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPackingSlipDateValue.Size = New System.Drawing.Size(275, 24)
         Me.LblPackingSlipDateValue.TabIndex = 40
         Me.LblPackingSlipDateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1651,14 +1651,14 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblIssuerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblIssuerValue.AutoSize = True
+        Me.LblIssuerValue.AutoSize = False
         Me.LblIssuerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIssuerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel7.SetColumnSpan(Me.LblIssuerValue, 2)
         Me.LblIssuerValue.Location = New System.Drawing.Point(117, 58)
         Me.LblIssuerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIssuerValue.Name = "LblIssuerValue"
-        Me.LblIssuerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIssuerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIssuerValue.Size = New System.Drawing.Size(275, 24)
         Me.LblIssuerValue.TabIndex = 42
         Me.LblIssuerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -327,13 +327,13 @@ Partial Class CreateManyPackingSlipsForm
         '
         Me.LblPlateValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPlateValue.AutoSize = True
+        Me.LblPlateValue.AutoSize = False
         Me.LblPlateValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPlateValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPlateValue.Location = New System.Drawing.Point(112, 2)
         Me.LblPlateValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPlateValue.Name = "LblPlateValue"
-        Me.LblPlateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPlateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPlateValue.Size = New System.Drawing.Size(178, 24)
         Me.LblPlateValue.TabIndex = 41
         Me.LblPlateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -278,4 +278,25 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    ''' <summary>The grey value boxes of the order editor, the booking header, the packing slip's plate and the waybill editor
+    ''' keep room for their font's line once they hold a value (Mono draws no line that does not fit).</summary>
+    <Fact>
+    Public Sub ValueBoxesKeepRoomForTheirLine()
+        Dim Screens As New Dictionary(Of Form, String()) From {
+            {New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, False), {"LblIdValue", "LblCustomerValue", "LblNitValue", "LblStoreCityValue", "LblStore2CityValue"}},
+            {New CreateEditBookingOrderForm(ctx), {"LblOrderIdValue", "LblOrderValue", "LblCustomerValue", "LblStatusValue"}},
+            {New CreateManyPackingSlipsForm(ctx), {"LblPlateValue"}},
+            {New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing), {"LblPackingSlipValue", "LblPackingSlipDateValue", "LblIssuerValue", "LblOrderIdValue", "LblOrderCustomerValue", "LblOrderStoreValue", "LblCustomerValue"}}}
+        For Each Screen In Screens
+            Using f = Screen.Key
+                f.Show() : Pump(500)
+                For Each Name In Screen.Value
+                    Dim Box = Ctl(Of Label)(f, Name)
+                    Box.Text = "701" : Pump(50)
+                    Assert.True(Box.ClientSize.Height - Box.Padding.Vertical >= Box.Font.Height, $"{f.Name}.{Name}: {Box.ClientSize.Height - Box.Padding.Vertical} px for a {Box.Font.Height} px line")
+                Next
+            End Using
+        Next
+    End Sub
+
 End Class
