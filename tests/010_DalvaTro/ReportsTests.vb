@@ -195,7 +195,7 @@ Public Class ReportsTests
     Public Sub DropDownListsStartWithThePlaceholder()
         Assert.Equal({0L, 1L}, Service.TmtCarriersGetCList(1).Select(Function(o) o.CRR_ID).ToArray)
         Assert.Equal({Nothing, "IN", "IB", "OU", "PU"}, Service.ReasonGetCList().Select(Function(o) o.CODE).ToArray)
-        Assert.Equal({0L, 2L, 1L}, Service.TmtTaskTypesGetCList().Select(Function(o) o.TTT_ID).ToArray)
+        Assert.Equal({0L, 2L, 3L, 1L}, Service.TmtTaskTypesGetCList().Select(Function(o) o.TTT_ID).ToArray)
         Assert.Equal({"PROPIETARIO A"}, Service.TmtOwnersFind(1).Select(Function(o) o.OWN_NAME).ToArray)
     End Sub
 
