@@ -164,7 +164,12 @@ Public Class MainForm
   ''' Closing logs out first, and Logout ends by showing the login dialog modally, so closing waits
   ''' until that dialog is dismissed.
   ''' </summary>
+  Private Exiting As Boolean
+
   Private Sub MDIParent_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    ' Under Mono, Application.Exit raises FormClosing again: only the first one logs out and exits.
+    If Exiting Then Return
+    Exiting = True
     Try
 
       If ctx.IsAuthenticated Then
@@ -176,6 +181,9 @@ Public Class MainForm
     Finally
       ' In Finally, so the application exits even when Logout throws.
       Application.Exit()
+      ' Under Mono, Application.Exit from a modal window (Dalvodex's menu opens this one so) leaves the main
+      ' window's loop running with no window left: the program ends here, as Application.Exit ends it on Windows.
+      If Modal Then Environment.Exit(0)
     End Try
   End Sub
 
