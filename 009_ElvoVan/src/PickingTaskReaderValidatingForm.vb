@@ -288,7 +288,7 @@ Public Class PickingTaskReaderValidatingForm
         Catch ex As Exception
 
             If System.IO.Directory.Exists("C:\log_sw") = False Then
-                System.IO.Directory.CreateDirectory("C:\log_sw")
+                My.Computer.FileSystem.CreateDirectory("C:\log_sw")
             End If
 
             Dim w As IO.StreamWriter =
@@ -297,7 +297,7 @@ Public Class PickingTaskReaderValidatingForm
             ' that failed.
             w.WriteLine("Tarea " + TxtTaskId.Text + " " + ex.Message + " SKU " + TskSkuId + vbCrLf)
             w.Close()
-            System.Diagnostics.Process.Start("notepad.exe", "C:\log_sw\ErroresCert.txt")
+            System.Diagnostics.Process.Start("notepad.exe", """C:\log_sw\ErroresCert.txt""")
             TorreVo.CCLUtilidades.ShowError(ex)
         End Try
     End Sub
