@@ -259,8 +259,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
         LblCreatedByValue.Text = Order.OBO_CREATED_BY
         LblCreatedOnValue.Text = Order.OBO_CREATED_ON
         TxtNote.Text = Order.OBO_NOTE
-        ' This replaces the "3" written to TxtPriority earlier.
-        TxtPriority.Text = Order.OBO_PRIORITY
+        ' For an edited order this replaces the "3" written to TxtPriority earlier.
+        If Action = Util.ActionForm.EDITAR Then TxtPriority.Text = Order.OBO_PRIORITY
 
         '-----------------------------------------------------------------------------
         '------------------TxtStores--------------------

@@ -179,4 +179,65 @@ Public Class MainFormTests
         End Using
     End Sub
 
+    ''' <summary>Closing the Main Form (under Mono, Application.Exit raises its FormClosing again) logs the session out and
+    ''' shows the login dialog once, and Close returns.</summary>
+    <Fact>
+    Public Sub ClosingTheMainFormLogsOutAndShowsTheLoginOnce()
+        Dim Login As New OpenedLogin(ctx)
+        SWMain.AppModule._LoginForm = Login
+        Dim f As New MainForm(ctx)
+        f.Show() : Pump(300)
+        f.Close() : Pump(200)
+        Assert.False(ctx.IsAuthenticated)
+        Assert.Equal(1, Login.Opened)
+    End Sub
+
+    ''' <summary>The login dialog, counting its openings and closing at once with OK.</summary>
+    Private Class OpenedLogin
+        Inherits SWMain.LoginFrm
+        Public Opened As Integer
+        Public Sub New(ctx As SecurityContext)
+            MyBase.New(ctx)
+        End Sub
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            Opened += 1
+            BeginInvoke(Sub() DialogResult = DialogResult.OK)
+        End Sub
+    End Class
+
+    ''' <summary>Picking BRS Validating, task 1101 (SKU-1001, SKU-1002) loaded: a SKU not in the task shows the service's
+    ''' message and writes its log line (C:\log_sw\ErroresCert.txt, which Mono puts under bin/; notepad.exe is
+    ''' stubs/SqlLoader's), and the form stays.</summary>
+    <Fact>
+    Public Sub WrongScanOnPickingValidationShowsTheMessageAndLogsIt()
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine("..", "stubs", "SqlLoader")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim Log = Path.Combine("C:", "log_sw", "ErroresCert.txt")
+        If File.Exists(Log) Then File.Delete(Log)
+        ' The seed's task has no creator, which the form's data set does not allow.
+        Run("UPDATE TOB_PICKING_TASKS SET TPK_CREATED_BY = 'admin', TPK_MODIFIED_BY = 'admin' WHERE TPK_ID = 1101")
+        Using f As New PickingTaskReaderValidatingForm(ctx)
+            f.Show() : Pump(300)
+            Scan(f, "TxtTaskId", "1101") : Pump(1000)
+            Scan(f, "TxtSku", "SKU-9999") : Pump(300)
+            Assert.Single(Messages)
+            Assert.Contains("Tarea 1101 " & Messages(0) & " SKU SKU-9999", File.ReadAllText(Log))
+            Assert.True(f.Visible)
+        End Using
+    End Sub
+
+    ''' <summary>Pedidos de salida › Agregar opens a new order with priority 3; Editar shows the order's own (1001: 1).</summary>
+    <Fact>
+    Public Sub NewOrderOpensWithPriorityThreeAndAnEditedOneWithItsOwn()
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, False)
+            f.Show() : Pump(1500)
+            Assert.Equal("3", Ctl(Of TextBox)(f, "TxtPriority").Text)
+        End Using
+        Dim t As New DataTable
+        For Each c In {"OBO_OWNER_ID", "OBO_DEPOT_ID", "OBO_ID"} : t.Columns.Add(c, GetType(Long)) : Next
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, 1001L))
+            f.Show() : Pump(1500)
+            Assert.Equal("1", Ctl(Of TextBox)(f, "TxtPriority").Text)
+        End Using
+    End Sub
+
 End Class
