@@ -230,7 +230,11 @@ Partial Public Class CreateEditTobWaybillsForm_Last
 
             'Load data Packingslip
             Dim oOWOrder As VOB_OUTBOUND_ORDERS_VO1 = Nothing
+            ' The packing slip the waybill was made from (TOB_WAYBILLS_PACKINGSLIPS), and its serial.
+            If o.WPS_PACKINGSLIP_ID IsNot Nothing Then oPackingSlip = Context.VOB_OUTBOUND_PACKINGSLIP_VO1.Find(CLng(o.WPS_PACKINGSLIP_ID.Split(","c)(0)))
+            TxtSerial.Text = oOWay.WAY_SERIAL
             If oPackingSlip IsNot Nothing Then
+            LblPackingSlipValue.Text = oPackingSlip.TPS_ID
             oOWOrder = TobOutboundOrdersDao.GetVo1ByKey(
                 oPackingSlip.TPS_OWNER_ID,
                 oPackingSlip.TPS_DEPOT_ID,
@@ -280,7 +284,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             ' Save treat as no selection.
             CmbStoreDst.SelectedValue = IIf(oOWay.WAY_STORE2_ID.HasValue, oOWay.WAY_STORE2_ID, 0)
             If oOWay.WAY_STORE2_ID.HasValue Then
-                oCitiesDst = TmtCitiesDao.GetById(oOWay.WAY_DST2_CITY_ID)
+                oCitiesDst = TmtCitiesDao.GetById(oOWay.WAY_DST2_CITY_ID.GetValueOrDefault)
                 If oCitiesDst IsNot Nothing Then
                     LblCityDstValue.Text = oCitiesDst.CIT_NAME
                     ShowCitiesDstBtns(2)

@@ -362,14 +362,11 @@ Partial Public Class CreateEditTobWaybillsForm_Last
 #End Region
 
 
-    Private Sub PackingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PackingToolStripMenuItem.Click
-    End Sub
-
     ''' <summary>
     ''' Adds one line per chosen case. Width, height, depth and volume are copied from the case,
     ''' while quantity and weight start at 0 and are set later in the grid.
     ''' </summary>
-    Private Sub ProcessToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProcessToolStripMenuItem.Click
+    Private Sub ProcessToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProcessToolStripMenuItem.Click, PackingToolStripMenuItem.Click
         Try
             Dim oForm As New TobWaybillsSelectCaseForm(ctx)
             Dim oCase As TMT_CASES = oForm.ShowDialog()
@@ -407,6 +404,8 @@ Partial Public Class CreateEditTobWaybillsForm_Last
                 oWaybillsLinesVo1.WAL_VOLUME = oWaybillsLines.WAL_VOLUME
                 WaybillsLines.Add(oWaybillsLinesVo1)
                 DataGridView1.DataSource = WaybillsLines.ToArray
+                ' Mono binds the columns anew, read-only: arranged again so units and weight can be typed.
+                ApplyCustomStyleDG1()
                 DgvOptions()
             End If
         Catch ex As Exception

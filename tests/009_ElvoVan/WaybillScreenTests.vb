@@ -100,13 +100,19 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of an order given its store) carries
-    ''' that slip, as the waybills screen lists it.</summary>
+    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of an order given its store),
+    ''' with two packages added through Agregar › Packing (cases 1 and 2, their units and weight typed in the grid), carries that slip
+    ''' and its packages, as the waybills screen and the courier's flat file list them, and Editar shows every value saved.</summary>
     <Fact>
-    Public Sub NewWaybillCarriesThePackingSlipChosenInTheEditor()
+    Public Sub NewWaybillCarriesItsPackingSlipAndPackagesAndReopensWithThem()
         Call New ContextOutbound().Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = 1 WHERE OBO_ID = 701")
-        Dim Pick As New Timer With {.Interval = 300}
+        Dim Pick As New Timer With {.Interval = 300}, CaseId As Long
         AddHandler Pick.Tick, Sub()
+                                  Dim c = Application.OpenForms.OfType(Of TobWaybillsSelectCaseForm).FirstOrDefault
+                                  If c IsNot Nothing AndAlso c.Visible AndAlso Ctl(Of ComboBox)(c, "CmbCases").Items.Count > 0 Then
+                                      Ctl(Of ComboBox)(c, "CmbCases").SelectedValue = CaseId
+                                      Ctl(Of Button)(c, "BtnSelect").PerformClick()
+                                  End If
                                   Dim d = Application.OpenForms.OfType(Of FindTinPackingSlipForm).FirstOrDefault
                                   If d Is Nothing OrElse Not d.Visible Then Return
                                   Dim Grid = CType(d.GetType.GetField("_DataGridView1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), DataGridView)
@@ -115,22 +121,45 @@ Public Class WaybillScreenTests
                                       CType(d.GetType.GetField("_BtnSearch", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
                                       Return
                                   End If
-                                  Pick.Stop()
                                   Grid.Rows(0).Selected = True
                                   CType(d.GetType.GetField("_BtnSelect", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
                               End Sub
+        Dim Serial As String
         Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
             f.Show() : Pump(1500)
             Pick.Start()
             Ctl(Of Button)(f, "BtnPackingSlip").PerformClick() : Pump(300)
+            Dim Lines = Ctl(Of DataGridView)(f, "DataGridView1")
+            For Each c In {1L, 2L}
+                CaseId = c
+                Ctl(Of ToolStripMenuItem)(f, "PackingToolStripMenuItem").PerformClick() : Pump(300)
+                For Each Typed In {"WAL_QTY|" & c + 1, "WAL_WEIGHT|" & c * 2.5D}
+                    Lines.CurrentCell = Lines.Rows(Lines.RowCount - 1).Cells(Typed.Split("|"c)(0))
+                    Assert.True(Lines.BeginEdit(True))
+                    Lines.EditingControl.Text = Typed.Split("|"c)(1)
+                    Lines.EndEdit()
+                Next
+            Next
+            Serial = Ctl(Of TextBox)(f, "TxtSerial").Text
+            Ctl(Of TextBox)(f, "TxtNote").Text = "PORTERIA"
             Ctl(Of TextBox)(f, "TxtContent").Text = "ROPA"
             Ctl(Of TextBox)(f, "TxtCost").Text = "1000"
+            Ctl(Of TextBox)(f, "TxtReference").Text = "REF-9"
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
-        Answer.Stop()
+        Pick.Stop() : Answer.Stop()
         Dim Made = New ContextOutbound().VOB_WAYBILLS_VO1.OrderByDescending(Function(w) w.WAY_ID).First
         Assert.True(Made.WAY_ID > 901, String.Join("|", Messages))
         Assert.Equal("801", Made.WPS_PACKINGSLIP_ID)
+        Assert.Equal({"1:2:2.5", "2:3:5.0"}, New ContextOutbound().TOB_WAYBILLS_LINES.Where(Function(l) l.WAL_WAYPACKINGSLIP_ID = Made.WAY_ID).OrderBy(Function(l) l.WAL_CASE_ID).ToList.
+                     Select(Function(l) l.WAL_CASE_ID & ":" & l.WAL_QTY.ToString("0") & ":" & l.WAL_WEIGHT.ToString("0.0", Globalization.CultureInfo.InvariantCulture)))
+        Assert.Equal({"2", "7.5000"}, New ServiceOutbound().TobWayBillsVo3({Made.WAY_ID}).Single.LINE.Split(","c).Skip(7).Take(2))
+        Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.EDITAR, Made)
+            f.Show() : Pump(1500)
+            Assert.Equal({"PORTERIA", "ROPA", "1000,0000", "REF-9", Serial}, {"TxtNote", "TxtContent", "TxtCost", "TxtReference", "TxtSerial"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
+            Assert.Equal("801", Ctl(Of Label)(f, "LblPackingSlipValue").Text)
+            Assert.Equal(2, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
+        End Using
     End Sub
 
 End Class
