@@ -287,9 +287,9 @@ Public Class PickingTaskReaderValidatingForm
 
         Catch ex As Exception
 
-            If System.IO.Directory.Exists("C:\log_sw") = False Then
-                My.Computer.FileSystem.CreateDirectory("C:\log_sw")
-            End If
+            ' Made (when missing) by the VB file calls that open the log below: under Mono, System.IO took
+            ' "C:\log_sw" as one folder's name, and the writer looks for C:/log_sw.
+            My.Computer.FileSystem.CreateDirectory("C:\log_sw")
 
             Dim w As IO.StreamWriter =
        My.Computer.FileSystem.OpenTextFileWriter("C:\log_sw\ErroresCert.txt", True)

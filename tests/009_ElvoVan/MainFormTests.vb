@@ -212,7 +212,7 @@ Public Class MainFormTests
     Public Sub WrongScanOnPickingValidationShowsTheMessageAndLogsIt()
         Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine("..", "stubs", "SqlLoader")) & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim Log = Path.Combine("C:", "log_sw", "ErroresCert.txt")
-        If File.Exists(Log) Then File.Delete(Log)
+        If Directory.Exists("C:") Then Directory.Delete("C:", True)
         ' The seed's task has no creator, which the form's data set does not allow.
         Run("UPDATE TOB_PICKING_TASKS SET TPK_CREATED_BY = 'admin', TPK_MODIFIED_BY = 'admin' WHERE TPK_ID = 1101")
         Using f As New PickingTaskReaderValidatingForm(ctx)

@@ -5,7 +5,7 @@ Imports FensaLia
 ''' <summary>009's waybills screen as the user drives it under Xvfb, against the courier's stand-in;
 ''' message boxes are answered Yes and their texts kept in Messages.</summary>
 Public Class WaybillScreenTests
-    Implements IClassFixture(Of WaybillServiceFixture)
+    Implements IClassFixture(Of WaybillServiceFixture), IDisposable
 
     Private ReadOnly Messages As New List(Of String)
     Private WithEvents Answer As New Timer With {.Interval = 200}
@@ -15,6 +15,10 @@ Public Class WaybillScreenTests
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
         Answer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answer.Stop()
     End Sub
 
     Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles Answer.Tick
