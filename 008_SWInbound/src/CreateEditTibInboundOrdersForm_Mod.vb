@@ -104,16 +104,18 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
             LoadBotonesPersonalizados()
 
-            ' This runs before the worker, so for a new order it loads lines before IBO_ID is
-            ' assigned.
-            LoadDatos(True)
-
-
             StartWorker1()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the lines once the form shows: under Mono a grid filled before its form is shown draws no rows.
+    ''' </summary>
+    Private Sub CreateEditTibInboundOrdersForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Shown
+        LoadDatos(True)
     End Sub
 
 #Region "Worker1"

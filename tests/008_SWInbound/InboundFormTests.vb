@@ -135,4 +135,21 @@ Public Class InboundFormTests
             Assert.Equal("FERRETERIA EL PERNO", Picked(1).PRV_NAME)
         End Using
     End Sub
+
+    ''' <summary>Editar on the seed's REC-0001 (two lines), a dialog as from the query screen: both lines are drawn as it shows.</summary>
+    <Fact>
+    Public Sub EditFormDrawsTheOrderLinesAsItShows()
+        Dim t As New DataTable
+        t.Columns.Add("IBO_OWNER_ID", GetType(Long)) : t.Columns.Add("IBO_DEPOT_ID", GetType(Long)) : t.Columns.Add("IBO_ID", GetType(Long))
+        Dim Drawn As Integer
+        Using f As New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1, 1, 1))
+            AddHandler f.Shown, Sub()
+                                    Pump(2500)
+                                    Drawn = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView.DisplayedRowCount(False)
+                                    f.Close()
+                                End Sub
+            f.ShowDialog()
+        End Using
+        Assert.Equal(2, Drawn)
+    End Sub
 End Class
