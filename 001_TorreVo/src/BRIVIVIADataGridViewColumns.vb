@@ -35,6 +35,9 @@ End Class
 
 Public Class BRIVIVIADataGridViewComboBoxColumn
     Inherits DataGridViewComboBoxColumn
+    Public Sub New()
+        CellTemplate = New BRIVIVIADataGridViewComboBoxCell()
+    End Sub
     Public Property ColumnaPermiteNulos As Boolean = False
     Public Property ColumnaTipoControl As Controls.TipoCampoDataGridView = Controls.TipoCampoDataGridView.ComboBox
     Public Property ColumnaSoloLectura As Boolean = False
@@ -62,6 +65,19 @@ Public Class BRIVIVIADataGridViewComboBoxColumn
         Columna.ColumnaTotalizar = Me.ColumnaTotalizar
         Columna.ColumnaTag = Me.ColumnaTag
         Return Columna
+    End Function
+End Class
+
+''' <summary>Mono parses the text picked in a combo cell as the column's type (a name as a number fails, and the
+''' pick is lost); as on Windows, the cell takes the value of the item shown with that text.</summary>
+Public Class BRIVIVIADataGridViewComboBoxCell
+    Inherits DataGridViewComboBoxCell
+    Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As ComponentModel.TypeConverter, valueTypeConverter As ComponentModel.TypeConverter) As Object
+        ' The grid's combo items are rows of its DetalleColumnas tables.
+        For Each Item As DataRow In Items
+            If Item(DisplayMember).ToString() = CStr(formattedValue) Then Return Item(ValueMember)
+        Next
+        Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
     End Function
 End Class
 

@@ -510,6 +510,9 @@ Partial Public Class CCLDatagridControl
         ' starting so stale rows are not shown.
         If BackgroundWorkerList.IsBusy Then
         Else
+            ' Mono keeps editing a cell of a row the clear takes away, and then fails on that row
+            ' when the reload moves to the first one: the edit is ended first, as Windows does.
+            dtgControl.EndEdit()
             dsDatagridControl.Datos.Clear()
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()

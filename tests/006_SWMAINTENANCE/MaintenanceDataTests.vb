@@ -215,4 +215,46 @@ Public Class MaintenanceDataTests
         Assert.Equal("PA-02-10-1", Service.TmtGetListReplenishLocations(ItemId).Single(Function(r) r.RPL_ID = Id).RCP_CODE)
         Service.TmtMaterialMasterDeleteReplenishLocations(Id, "tester")
     End Sub
+
+    ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): a new line
+    ''' with a task strategy picked in its combo cell, saved with Agregar, is listed with its pick after Guardar (the grid
+    ''' still editing the cell Agregar moved to), with no error box, and Agregar adds a line again.</summary>
+    <Fact>
+    Public Sub OutboundStrategyKeepsTheStrategyPickedInANewLine()
+        Dim Lifo As TMT_STRATEGIES
+        Using Context As New MaintenanceContext
+            Lifo = New TmtStrategiesDao(Context).Create(New TMT_STRATEGIES With {.STR_NAME = NewName("LIFO "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_TASK_TYPE_ID = 1, .STR_STATE = "A"}, "tester")
+            Context.SaveChanges()
+        End Using
+        Dim ctx As New FensaLia.SecurityContext, Messages As New List(Of String), Yes As New Timer With {.Interval = 200}
+        ctx.Login("admin", "admin", Nothing, Nothing, New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "t")
+        AddHandler Yes.Tick, Sub()
+                                 For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                     Messages.Add(m.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
+                                     m.DialogResult = DialogResult.Yes
+                                 Next
+                             End Sub
+        Dim Pump = Sub(ms As Integer)
+                       Dim t = Now.AddMilliseconds(ms)
+                       While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+                   End Sub
+        Yes.Start()
+        Using f As New CreateEditTobStrategiesForm(ctx)
+            f.Show() : Pump(1000)
+            f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
+            CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
+            Dim Grid = CType(f.Controls.Find("CCLDatagridControl", True)(0), TorreVo.CCLDatagridControl), Lines = Grid.CCLDataGridView
+            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+            Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
+            Lines.BeginEdit(True)
+            CType(Lines.EditingControl, ComboBox).SelectedValue = Lifo.STR_ID
+            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+            CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
+            Assert.Equal({Lifo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)))
+            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+            Assert.Equal(2, Grid.CCLDatos.Datos.Rows.Count)
+        End Using
+        Yes.Dispose()
+        Assert.Equal(4, Messages.Count)
+    End Sub
 End Class
