@@ -364,6 +364,9 @@ Partial Public Class CCLDatagridControl
                         ' Windows does.
                         bsDatagridControl.Position = bsDatagridControl.Count - 1
                         dtgControl.FilaAgregada(bsDatagridControl.Position)
+                        ' The move began editing a cell of the new row before it had its defaults (Mono
+                        ' then failed to commit the empty text): the edit takes them.
+                        dtgControl.RefreshEdit()
                         bsDatagridControl.EndEdit()
 
                         Row = BRIVIVIACurrentRow()

@@ -216,11 +216,11 @@ Public Class MaintenanceDataTests
         Service.TmtMaterialMasterDeleteReplenishLocations(Id, "tester")
     End Sub
 
-    ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): a new line
-    ''' with a task strategy picked in its combo cell, saved with Agregar, is listed with its pick after Guardar (the grid
-    ''' still editing the cell Agregar moved to), with no error box, and Agregar adds a line again.</summary>
+    ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): two new
+    ''' lines, each with a task strategy picked in its combo cell and saved with Agregar, are listed with their picks after
+    ''' Guardar (the grid still editing the cell Agregar moved to), with no error box, and Agregar adds a line again.</summary>
     <Fact>
-    Public Sub OutboundStrategyKeepsTheStrategyPickedInANewLine()
+    Public Sub OutboundStrategyKeepsTheStrategiesPickedInItsNewLines()
         Dim Lifo As TMT_STRATEGIES
         Using Context As New MaintenanceContext
             Lifo = New TmtStrategiesDao(Context).Create(New TMT_STRATEGIES With {.STR_NAME = NewName("LIFO "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_TASK_TYPE_ID = 1, .STR_STATE = "A"}, "tester")
@@ -244,15 +244,17 @@ Public Class MaintenanceDataTests
             f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
             CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
             Dim Grid = CType(f.Controls.Find("CCLDatagridControl", True)(0), TorreVo.CCLDatagridControl), Lines = Grid.CCLDataGridView
-            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
-            Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
-            Lines.BeginEdit(True)
-            CType(Lines.EditingControl, ComboBox).SelectedValue = Lifo.STR_ID
-            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+            For Each Pick In {1L, Lifo.STR_ID} ' the seed's FIFO and the new one
+                Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+                Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
+                Lines.BeginEdit(True)
+                CType(Lines.EditingControl, ComboBox).SelectedValue = Pick
+                Grid.CCLBotonAgregar.PerformClick() : Pump(500) ' saves the line and edits its next cell
+            Next
             CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
-            Assert.Equal({Lifo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)))
+            Assert.Equal({1L, Lifo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).OrderBy(Function(x) x))
             Grid.CCLBotonAgregar.PerformClick() : Pump(500)
-            Assert.Equal(2, Grid.CCLDatos.Datos.Rows.Count)
+            Assert.Equal(3, Grid.CCLDatos.Datos.Rows.Count)
         End Using
         Yes.Dispose()
         Assert.Equal(4, Messages.Count)
