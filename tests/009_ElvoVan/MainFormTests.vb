@@ -213,8 +213,6 @@ Public Class MainFormTests
         Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine("..", "stubs", "SqlLoader")) & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim Log = Path.Combine("C:", "log_sw", "ErroresCert.txt")
         If Directory.Exists("C:") Then Directory.Delete("C:", True)
-        ' The seed's task has no creator, which the form's data set does not allow.
-        Run("UPDATE TOB_PICKING_TASKS SET TPK_CREATED_BY = 'admin', TPK_MODIFIED_BY = 'admin' WHERE TPK_ID = 1101")
         Using f As New PickingTaskReaderValidatingForm(ctx)
             f.Show() : Pump(300)
             Scan(f, "TxtTaskId", "1101") : Pump(1000)
