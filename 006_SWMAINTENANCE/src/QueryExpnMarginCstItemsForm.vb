@@ -115,7 +115,7 @@ Public Class QueryExpnMarginCstItemsForm
                                              TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.Ascendente, True, True, 100, TorreVo.Controls.TipoDeLetra.Tahoma)
             CCLDatagridControl1.AgregarColumnas("MAI_DESCRIPTION", Util.GetResxMessage("TmtExpnMarginItemNameLbl"), True, GetType(String),
                                              TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.Descendente, True, True, 100, TorreVo.Controls.TipoDeLetra.Tahoma)
-            CCLDatagridControl1.AgregarColumnas("EMCI_MARGIN_VALUE", Util.GetResxMessage("TmtExpnMarginItemMarginValueLbl"), True, GetType(Long),
+            CCLDatagridControl1.AgregarColumnas("EMCI_MARGIN_VALUE", Util.GetResxMessage("TmtExpnMarginItemMarginValueLbl"), True, GetType(Decimal),
                                              TorreVo.Controls.TipoCampoDataGridView.TextBox, True, True, True, TorreVo.Controls.TipoOrden.Descendente, True, True, 100, TorreVo.Controls.TipoDeLetra.Tahoma)
 
             ' The key columns differ from the three above only in the seventh argument. EMCI_ID

@@ -73,8 +73,8 @@ Public Class QueryExpnMarginItemForm
             CCLDatagridControl1.AgregarColumnas("EMIT_OWNER_ID", "EMIT_OWNER_ID", True, GetType(String), TipoCampoDataGridView.Text, True, False, True, TipoOrden.IDENTIFIER, True, True, 100, TipoDeLetra.NORMAL, 0, False, False, "A", "I", "", False, CCLBoolean.Unknow, "", False, False, Nothing)
             CCLDatagridControl1.AgregarColumnas("MAI_SKU", "MAI_SKU", True, GetType(String), TipoCampoDataGridView.Text, True, True, True, TipoOrden.IDENTIFIER, True, True, 100, TipoDeLetra.NORMAL, 0, False, False, "A", "I", "", False, CCLBoolean.Unknow, "", False, False, Nothing)
             CCLDatagridControl1.AgregarColumnas("MAI_DESCRIPTION", Util.GetResxMessage("AppDescriptionLbl"), True, GetType(String), TipoCampoDataGridView.Text, True, True, True, TipoOrden.IDENTIFIER, True, True, 100, TipoDeLetra.NORMAL, 0, False, False, "A", "I", "", False, CCLBoolean.Unknow, "", False, False, Nothing)
-            ' The margin column is typed Long.
-            CCLDatagridControl1.AgregarColumnas("EMIT_MARGIN_VALUE", Util.GetResxMessage("AppMarginValueLbl"), True, GetType(Long), TipoCampoDataGridView.Text, True, True, True, TipoOrden.IDENTIFIER, True, True, 100, TipoDeLetra.NORMAL, 0, False, False, "A", "I", "", False, CCLBoolean.Unknow, "", False, False, Nothing)
+            ' The margin column is typed Decimal, as the margin is stored.
+            CCLDatagridControl1.AgregarColumnas("EMIT_MARGIN_VALUE", Util.GetResxMessage("AppMarginValueLbl"), True, GetType(Decimal), TipoCampoDataGridView.Text, True, True, True, TipoOrden.IDENTIFIER, True, True, 100, TipoDeLetra.NORMAL, 0, False, False, "A", "I", "", False, CCLBoolean.Unknow, "", False, False, Nothing)
 
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
