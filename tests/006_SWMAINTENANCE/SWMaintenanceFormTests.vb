@@ -186,6 +186,29 @@ Public Class SWMaintenanceFormTests
                      Import("expnmarginitems", Uid, GetType(InterfaceMarginExpirationMDI), GetType(InterfaceMarginExpirationForm4), Sheet("SKU,MARGEN", {Item.MAI_SKU, "1x"}, {Item.MAI_SKU, "15"}, {Item.MAI_SKU, "20"})))
     End Sub
 
+    ''' <summary>Each of the four expiry-margin lists shows a margin of 7.5 as stored, and Editar + Guardar of it keeps 7.5.</summary>
+    <Fact>
+    Public Sub MarginListsShowTheStoredMarginAndEditarKeepsIt()
+        Service.TmtExpnMarginItemTypesCreate(New VMT_EXPN_MARGIN_ITEM_TYPES_VO1 With {.MITT_OWNER_ID = 1, .MITT_DEPOT_ID = 1, .MITT_ITEMTYPE_ID = 2, .MITT_MARGIN_VALUE = 7.5D}, "admin")
+        Service.TmtExpnMarginItemInsert(New VMT_EXPN_MARGIN_ITEMS_VO1 With {.EMIT_OWNER_ID = 1, .EMIT_DEPOT_ID = 1, .EMIT_ITEM_ID = 2, .EMIT_MARGIN_VALUE = 7.5D}, "admin")
+        Service.EmcsMarginCustomerInsert(New VMT_EXPN_MARGIN_CUSTOMER_VO1 With {.EMCS_OWNER_ID = 1, .EMCS_DEPOT_ID = 1, .EMCS_CUSTOMER_ID = 2, .EMCS_MARGIN_VALUE = 7.5D}, "admin")
+        Service.TmtExpnMarginCstItemsCreate(New VMT_EXPN_MARGIN_CST_ITM_VO1 With {.EMCI_OWNER_ID = 1, .EMCI_DEPOT_ID = 1, .EMCI_CUSTOMER_ID = 2, .EMCI_ITEM_ID = 2, .EMCI_MARGIN_VALUE = 7.5D}, "admin")
+        For Each s In {"QueryExpnMarginItemTypesForm MITT TMT_EXPN_MARGIN_ITEM_TYPES", "QueryExpnMarginItemForm EMIT TMT_EXPN_MARGIN_ITEMS",
+                       "QueryMarginCustomerForm EMCS TMT_EXPN_MARGIN_CUSTOMERS", "QueryExpnMarginCstItemsForm EMCI TMT_EXPN_MARGIN_CST_ITEMS"}
+            Dim Name = s.Split(" "c)(0), P = s.Split(" "c)(1), Id As Long
+            Using f = CType(Activator.CreateInstance(GetType(QueryExpnMarginItemForm).Assembly.GetType("SW_MAINTENANCE." & Name, True), ctx), Form)
+                f.Show() : Pump(500)
+                Search(f, P & "_MARGIN_VALUE")
+                Dim Row = Grid(f).CCLDataGridView.Rows.Cast(Of DataGridViewRow).Single(Function(r) 7.5D.Equals(r.Cells(P & "_MARGIN_VALUE").Value))
+                Id = CLng(Row.Cells(P & "_ID").Value)
+                Grid(f).CCLDataGridView.CurrentCell = Row.Cells(P & "_MARGIN_VALUE")
+                Grid(f).CCLBotonEditar.PerformClick() : Pump(500)
+                Ctl(Of Button)(Application.OpenForms.Cast(Of Form).Single(Function(o) o.GetType.Name.StartsWith("CreateEdit")), "BtnSave").PerformClick() : Pump(500)
+            End Using
+            Assert.Equal("2 7.5000", Scalar(Of String)("SELECT CONCAT(" & P & "_VERSION, ' ', " & P & "_MARGIN_VALUE) FROM " & s.Split(" "c)(2) & " WHERE " & P & "_ID = :p0", Id))
+        Next
+    End Sub
+
     <Fact>
     Public Sub InboundWorkImportChecksTheWorkAndTheDates()
         Dim Service As IService = New Service
