@@ -198,7 +198,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
                 valid = False
             Else
                 For Each row As DataGridViewRow In DataGridView1.Rows
-                    ' This is a late-bound comparison. A Nothing value or the "0" string set by
+                    ' This is a late-bound comparison. A Nothing value or the 0 set by
                     ' CellEndEdit also counts as zero.
                     If row.Cells("TTU_WEIGHT").Value = 0 Then
                         message &= rm.GetString("TmtTaskTypesUsersWeightAlert") & row.Cells("TTT_NAME").Value & vbLf
@@ -492,11 +492,11 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
                 ' OverflowException here.
                 If Long.Parse(dc.EditedFormattedValue) < 0 Or Long.Parse(dc.EditedFormattedValue) > 100 Then
                     MessageBox.Show(rm.GetString("TmtTaskTypesUsersWeightNotValidAlert"), rm.GetString("TmtTaskTypesUsersMsgBoxNotValidAlert"), MessageBoxButtons.OK)
-                    DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "0"
+                    DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0D
                 End If
             Else
                 MessageBox.Show(rm.GetString("TmtTaskTypesUsersWeightNotValidAlert"), rm.GetString("TmtTaskTypesUsersMsgBoxNotValidAlert"), MessageBoxButtons.OK)
-                DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "0"
+                DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0D
             End If
         End Using
     End Sub

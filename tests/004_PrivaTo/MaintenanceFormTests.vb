@@ -342,6 +342,30 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TMT_TASKTYPES_USERS", "TTU", "TTU_USER_ID = 2")
     End Sub
 
+    ''' <summary>The task types per user dialog: a weight with decimals (35,5) and one over 100 are each
+    ''' refused with its message alone and reset to 0, which Guardar then refuses too.</summary>
+    <Fact>
+    Public Sub TaskTypesUsersDialogResetsABadWeightToZero()
+        Dim Pick = PickRows("operador", "SEPARACION")
+        Using f As New CreateEditTmtTaskTypesUsersForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : Pump(1000)
+            Ctl(Of Button)(f, "BtnUser").PerformClick() : Pump(300)
+            Ctl(Of Button)(f, "BtnLink").PerformClick() : Pump(300)
+            RemoveHandler Answer.Tick, Pick
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Messages.Clear()
+            For Each Weight In {"35,5", "150"}
+                TypeInCell(Grid, "TTU_WEIGHT", Weight) : Pump(500)
+                Assert.Equal(0D, Grid.Rows(0).Cells("TTU_WEIGHT").Value)
+            Next
+            Assert.Equal({"Datos no válidos", "Datos no válidos"}, Messages)
+            Messages.Clear()
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal({Util.GetResxMessage("TmtTaskTypesUsersWeightAlert") & "SEPARACION" & vbLf}, Messages)
+        MaintenanceRulesTests.SoftDelete("TMT_TASKTYPES_USERS", "TTU", "TTU_USER_ID = 2")
+    End Sub
+
     ''' <summary>The store dialog: customer from its pick list, country, department and city from the
     ''' cascading lists; Guardar creates the store, upper-casing its name.</summary>
     <Fact>
