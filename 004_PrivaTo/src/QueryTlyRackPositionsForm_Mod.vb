@@ -30,8 +30,8 @@ Public Class QueryTlyRackPositionsForm_Mod
         AddColumn("RCP_TYPE", "TlyRackPositionsTypeRackPositionsLbl", GetType(String))
         AddColumn("RLS_NAME", "TlyRackPositionsStateLbl", GetType(String))
         AddColumn("OWN_NAME", "TmtOwnersNameLbl", GetType(String))
-        AddColumn("QUANTITY_LPNS", "TlyRackPositionsAllowedLpnsLbl", GetType(Long))
-        For Each Column As String In {"RCP_RACK_TYPE_ID", "RCP_INPUT_AREA_ID", "RCP_PICKING_AREA_ID", "RCP_SUPPLY_AREA_ID", "RCP_OWNER_ID", "RCP_ITEM_ID", "RCP_ALLOWED_LPNS", "RCP_UOM_ID"}
+        AddColumn("RCP_ALLOWED_LPNS", "TlyRackPositionsAllowedLpnsLbl", GetType(Long))
+        For Each Column As String In {"RCP_RACK_TYPE_ID", "RCP_INPUT_AREA_ID", "RCP_PICKING_AREA_ID", "RCP_SUPPLY_AREA_ID", "RCP_OWNER_ID", "RCP_ITEM_ID", "QUANTITY_LPNS", "RCP_UOM_ID"}
             AddColumn(Column, Nothing, GetType(Long), False)
         Next
         For Each Column As String In {"RCP_HEIGHT_SIZE", "RCP_WIDTH_SIZE", "RCP_DEPTH_SIZE"}

@@ -157,6 +157,27 @@ Public Class MaintenanceFormTests
         End Using
     End Sub
 
+    ''' <summary>The rack position query's "Permitido pallets" column shows the pallets each position allows
+    ''' (seed positions 1 to 3, set to 4), not the LPNs standing in it (none).</summary>
+    <Fact>
+    Public Sub RackPositionQueryShowsTheAllowedPallets()
+        Using c As New ContextMaintenance
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 4 WHERE RCP_ID IN (1, 2, 3)")
+        End Using
+        Using f As New QueryTlyRackPositionsForm_Mod(ctx)
+            Dim Member = Function(Name As String) f.GetType.BaseType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+            f.Show() : Pump(1000)
+            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "-10-1"
+            CType(Member("BtnSearch"), Button).PerformClick() : Pump(1500)
+            Dim View = CType(CType(Member("CCLDatagridControl1"), Control).Controls.Find("dtgControl", True)(0), DataGridView)
+            Dim Column = View.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.Visible AndAlso c.HeaderText = "Permitido pallets")
+            Assert.Equal({"4", "4", "4"}, View.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(Column.Index).FormattedValue)))
+        End Using
+        Using c As New ContextMaintenance
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1 WHERE RCP_ID IN (1, 2, 3)")
+        End Using
+    End Sub
+
     ''' <summary>The import's last step (the Excel reading before it needs OleDb, which Mono lacks)
     ''' saves the allowed rows of the checked table and skips the others.</summary>
     <Fact>
