@@ -157,6 +157,27 @@ Public Class MaintenanceFormTests
         End Using
     End Sub
 
+    ''' <summary>The rack position query's "Permitido pallets" column shows the pallets each position allows
+    ''' (seed positions 1 to 3, set to 4), not the LPNs standing in it (none).</summary>
+    <Fact>
+    Public Sub RackPositionQueryShowsTheAllowedPallets()
+        Using c As New ContextMaintenance
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 4 WHERE RCP_ID IN (1, 2, 3)")
+        End Using
+        Using f As New QueryTlyRackPositionsForm_Mod(ctx)
+            Dim Member = Function(Name As String) f.GetType.BaseType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+            f.Show() : Pump(1000)
+            CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "-10-1"
+            CType(Member("BtnSearch"), Button).PerformClick() : Pump(1500)
+            Dim View = CType(CType(Member("CCLDatagridControl1"), Control).Controls.Find("dtgControl", True)(0), DataGridView)
+            Dim Column = View.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.Visible AndAlso c.HeaderText = "Permitido pallets")
+            Assert.Equal({"4", "4", "4"}, View.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(Column.Index).FormattedValue)))
+        End Using
+        Using c As New ContextMaintenance
+            c.Database.ExecuteSqlCommand("UPDATE TLY_RACK_POSITIONS SET RCP_ALLOWED_LPNS = 1 WHERE RCP_ID IN (1, 2, 3)")
+        End Using
+    End Sub
+
     ''' <summary>The import's last step (the Excel reading before it needs OleDb, which Mono lacks)
     ''' saves the allowed rows of the checked table and skips the others.</summary>
     <Fact>
@@ -339,6 +360,30 @@ Public Class MaintenanceFormTests
             Assert.Equal({1D, 5D}, {CDec(Link.TTU_TASKTYPE_ID), CDec(Link.TTU_WEIGHT)})
         End Using
         Assert.Equal(Util.GetResxMessage("TmtTaskTypesUsersCreatedAlert"), Messages.Last)
+        MaintenanceRulesTests.SoftDelete("TMT_TASKTYPES_USERS", "TTU", "TTU_USER_ID = 2")
+    End Sub
+
+    ''' <summary>The task types per user dialog: a weight with decimals (35,5) and one over 100 are each
+    ''' refused with its message alone and reset to 0, which Guardar then refuses too.</summary>
+    <Fact>
+    Public Sub TaskTypesUsersDialogResetsABadWeightToZero()
+        Dim Pick = PickRows("operador", "SEPARACION")
+        Using f As New CreateEditTmtTaskTypesUsersForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : Pump(1000)
+            Ctl(Of Button)(f, "BtnUser").PerformClick() : Pump(300)
+            Ctl(Of Button)(f, "BtnLink").PerformClick() : Pump(300)
+            RemoveHandler Answer.Tick, Pick
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Messages.Clear()
+            For Each Weight In {"35,5", "150"}
+                TypeInCell(Grid, "TTU_WEIGHT", Weight) : Pump(500)
+                Assert.Equal(0D, Grid.Rows(0).Cells("TTU_WEIGHT").Value)
+            Next
+            Assert.Equal({"Datos no válidos", "Datos no válidos"}, Messages)
+            Messages.Clear()
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal({Util.GetResxMessage("TmtTaskTypesUsersWeightAlert") & "SEPARACION" & vbLf}, Messages)
         MaintenanceRulesTests.SoftDelete("TMT_TASKTYPES_USERS", "TTU", "TTU_USER_ID = 2")
     End Sub
 
