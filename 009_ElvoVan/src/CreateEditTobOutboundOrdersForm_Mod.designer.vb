@@ -298,15 +298,15 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         Me.LblRootValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblRootValue.AutoSize = True
+        Me.LblRootValue.AutoSize = False
         Me.LblRootValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblRootValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblRootValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblRootValue.Location = New System.Drawing.Point(729, 0)
         Me.LblRootValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblRootValue.Name = "LblRootValue"
-        Me.LblRootValue.Padding = New System.Windows.Forms.Padding(5)
-        Me.LblRootValue.Size = New System.Drawing.Size(12, 25)
+        Me.LblRootValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.LblRootValue.Size = New System.Drawing.Size(100, 25)
         Me.LblRootValue.TabIndex = 41
         Me.LblRootValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.LblRootValue.Visible = False
@@ -331,28 +331,28 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         'LblTotal
         '
-        Me.LblTotal.AutoSize = True
+        Me.LblTotal.AutoSize = False
         Me.LblTotal.BackColor = System.Drawing.Color.White
         Me.LblTotal.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotal.Location = New System.Drawing.Point(434, 0)
         Me.LblTotal.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotal.Name = "LblTotal"
-        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotal.Size = New System.Drawing.Size(217, 30)
         Me.LblTotal.TabIndex = 21
         Me.LblTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LblTotalValue
         '
-        Me.LblTotalValue.AutoSize = True
+        Me.LblTotalValue.AutoSize = False
         Me.LblTotalValue.BackColor = System.Drawing.Color.White
         Me.LblTotalValue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotalValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalValue.Location = New System.Drawing.Point(651, 0)
         Me.LblTotalValue.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotalValue.Name = "LblTotalValue"
-        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotalValue.Size = New System.Drawing.Size(217, 30)
         Me.LblTotalValue.TabIndex = 22
         Me.LblTotalValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -582,7 +582,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         'LblIdValue
         '
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -590,7 +590,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         Me.LblIdValue.Location = New System.Drawing.Point(118, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(123, 24)
         Me.LblIdValue.TabIndex = 16
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -732,7 +732,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         'LblCreatedOnValue
         '
-        Me.LblCreatedOnValue.AutoSize = True
+        Me.LblCreatedOnValue.AutoSize = False
         Me.LblCreatedOnValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCreatedOnValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCreatedOnValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -740,7 +740,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         Me.LblCreatedOnValue.Location = New System.Drawing.Point(118, 118)
         Me.LblCreatedOnValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblCreatedOnValue.Name = "LblCreatedOnValue"
-        Me.LblCreatedOnValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCreatedOnValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCreatedOnValue.Size = New System.Drawing.Size(121, 24)
         Me.LblCreatedOnValue.TabIndex = 20
         Me.LblCreatedOnValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -761,7 +761,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         Me.LblCreatedByValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCreatedByValue.AutoSize = True
+        Me.LblCreatedByValue.AutoSize = False
         Me.LblCreatedByValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCreatedByValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel2.SetColumnSpan(Me.LblCreatedByValue, 2)
@@ -769,7 +769,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         Me.LblCreatedByValue.Location = New System.Drawing.Point(400, 118)
         Me.LblCreatedByValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblCreatedByValue.Name = "LblCreatedByValue"
-        Me.LblCreatedByValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCreatedByValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCreatedByValue.Size = New System.Drawing.Size(127, 24)
         Me.LblCreatedByValue.TabIndex = 19
         Me.LblCreatedByValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -815,7 +815,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         Me.LblStateValue.Location = New System.Drawing.Point(649, 118)
         Me.LblStateValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblStateValue.Name = "LblStateValue"
-        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStateValue.Size = New System.Drawing.Size(148, 24)
         Me.LblStateValue.TabIndex = 21
         Me.LblStateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -996,14 +996,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         Me.LblStore2CityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblStore2CityValue.AutoSize = True
+        Me.LblStore2CityValue.AutoSize = False
         Me.LblStore2CityValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStore2CityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStore2CityValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStore2CityValue.Location = New System.Drawing.Point(117, 30)
         Me.LblStore2CityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblStore2CityValue.Name = "LblStore2CityValue"
-        Me.LblStore2CityValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStore2CityValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStore2CityValue.Size = New System.Drawing.Size(233, 24)
         Me.LblStore2CityValue.TabIndex = 54
         Me.LblStore2CityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1121,14 +1121,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         Me.LblStoreCityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblStoreCityValue.AutoSize = True
+        Me.LblStoreCityValue.AutoSize = False
         Me.LblStoreCityValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStoreCityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStoreCityValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStoreCityValue.Location = New System.Drawing.Point(117, 30)
         Me.LblStoreCityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblStoreCityValue.Name = "LblStoreCityValue"
-        Me.LblStoreCityValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStoreCityValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStoreCityValue.Size = New System.Drawing.Size(208, 24)
         Me.LblStoreCityValue.TabIndex = 51
         Me.LblStoreCityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1222,14 +1222,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCustomerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCustomerValue.Location = New System.Drawing.Point(116, 2)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(233, 25)
         Me.LblCustomerValue.TabIndex = 38
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1286,14 +1286,14 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod
         '
         Me.LblNitValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblNitValue.AutoSize = True
+        Me.LblNitValue.AutoSize = False
         Me.LblNitValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblNitValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblNitValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblNitValue.Location = New System.Drawing.Point(524, 2)
         Me.LblNitValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblNitValue.Name = "LblNitValue"
-        Me.LblNitValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblNitValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblNitValue.Size = New System.Drawing.Size(231, 25)
         Me.LblNitValue.TabIndex = 40
         Me.LblNitValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

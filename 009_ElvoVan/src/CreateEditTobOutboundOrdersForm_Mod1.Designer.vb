@@ -317,15 +317,15 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         Me.LblRootValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblRootValue.AutoSize = True
+        Me.LblRootValue.AutoSize = False
         Me.LblRootValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblRootValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblRootValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblRootValue.Location = New System.Drawing.Point(729, 0)
         Me.LblRootValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblRootValue.Name = "LblRootValue"
-        Me.LblRootValue.Padding = New System.Windows.Forms.Padding(5)
-        Me.LblRootValue.Size = New System.Drawing.Size(12, 25)
+        Me.LblRootValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.LblRootValue.Size = New System.Drawing.Size(100, 25)
         Me.LblRootValue.TabIndex = 41
         Me.LblRootValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.LblRootValue.Visible = False
@@ -350,28 +350,28 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         '
         'LblTotal
         '
-        Me.LblTotal.AutoSize = True
+        Me.LblTotal.AutoSize = False
         Me.LblTotal.BackColor = System.Drawing.Color.White
         Me.LblTotal.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotal.Location = New System.Drawing.Point(434, 0)
         Me.LblTotal.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotal.Name = "LblTotal"
-        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotal.Size = New System.Drawing.Size(217, 30)
         Me.LblTotal.TabIndex = 21
         Me.LblTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LblTotalValue
         '
-        Me.LblTotalValue.AutoSize = True
+        Me.LblTotalValue.AutoSize = False
         Me.LblTotalValue.BackColor = System.Drawing.Color.White
         Me.LblTotalValue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotalValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalValue.Location = New System.Drawing.Point(651, 0)
         Me.LblTotalValue.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotalValue.Name = "LblTotalValue"
-        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotalValue.Size = New System.Drawing.Size(217, 30)
         Me.LblTotalValue.TabIndex = 22
         Me.LblTotalValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -735,7 +735,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         Me.LblCreatedByValue.Location = New System.Drawing.Point(649, 118)
         Me.LblCreatedByValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblCreatedByValue.Name = "LblCreatedByValue"
-        Me.LblCreatedByValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCreatedByValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCreatedByValue.Size = New System.Drawing.Size(148, 24)
         Me.LblCreatedByValue.TabIndex = 19
         Me.LblCreatedByValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -762,7 +762,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         Me.LblCreatedOnValue.Location = New System.Drawing.Point(400, 118)
         Me.LblCreatedOnValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblCreatedOnValue.Name = "LblCreatedOnValue"
-        Me.LblCreatedOnValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCreatedOnValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCreatedOnValue.Size = New System.Drawing.Size(127, 24)
         Me.LblCreatedOnValue.TabIndex = 20
         Me.LblCreatedOnValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -798,7 +798,7 @@ Partial Class CreateEditTobOutboundOrdersForm_Mod1
         Me.LblStateValue.Location = New System.Drawing.Point(118, 118)
         Me.LblStateValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblStateValue.Name = "LblStateValue"
-        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStateValue.Size = New System.Drawing.Size(121, 24)
         Me.LblStateValue.TabIndex = 21
         Me.LblStateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -158,14 +158,14 @@ Partial Class CreateEditTobProcessOrdersForm
         '
         Me.LblDepotValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDepotValue.AutoSize = True
+        Me.LblDepotValue.AutoSize = False
         Me.LblDepotValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepotValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepotValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDepotValue.Location = New System.Drawing.Point(488, 2)
         Me.LblDepotValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblDepotValue.Name = "LblDepotValue"
-        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDepotValue.Size = New System.Drawing.Size(287, 24)
         Me.LblDepotValue.TabIndex = 39
         Me.LblDepotValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -174,14 +174,14 @@ Partial Class CreateEditTobProcessOrdersForm
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblOwnerValue.Location = New System.Drawing.Point(103, 2)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(280, 24)
         Me.LblOwnerValue.TabIndex = 40
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -231,14 +231,14 @@ Partial Class CreateEditTobProcessOrdersForm
         '
         Me.LblIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblIdValue.Location = New System.Drawing.Point(103, 30)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(280, 24)
         Me.LblIdValue.TabIndex = 44
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -390,14 +390,14 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblIdValue.Location = New System.Drawing.Point(324, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(153, 25)
         Me.LblIdValue.TabIndex = 18
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -558,7 +558,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel3.SetColumnSpan(Me.LblOwnerValue, 5)
@@ -566,7 +566,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         Me.LblOwnerValue.Location = New System.Drawing.Point(116, 2)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(420, 24)
         Me.LblOwnerValue.TabIndex = 18
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -626,7 +626,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblCitySrcValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCitySrcValue.AutoSize = True
+        Me.LblCitySrcValue.AutoSize = False
         Me.LblCitySrcValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCitySrcValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel3.SetColumnSpan(Me.LblCitySrcValue, 2)
@@ -634,7 +634,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         Me.LblCitySrcValue.Location = New System.Drawing.Point(116, 58)
         Me.LblCitySrcValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCitySrcValue.Name = "LblCitySrcValue"
-        Me.LblCitySrcValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCitySrcValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCitySrcValue.Size = New System.Drawing.Size(159, 24)
         Me.LblCitySrcValue.TabIndex = 51
         Me.LblCitySrcValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -775,14 +775,14 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblCityDstValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCityDstValue.AutoSize = True
+        Me.LblCityDstValue.AutoSize = False
         Me.LblCityDstValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCityDstValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCityDstValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCityDstValue.Location = New System.Drawing.Point(98, 28)
         Me.LblCityDstValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCityDstValue.Name = "LblCityDstValue"
-        Me.LblCityDstValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCityDstValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCityDstValue.Size = New System.Drawing.Size(201, 25)
         Me.LblCityDstValue.TabIndex = 50
         Me.LblCityDstValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1030,14 +1030,14 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblCityDeliveryValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCityDeliveryValue.AutoSize = True
+        Me.LblCityDeliveryValue.AutoSize = False
         Me.LblCityDeliveryValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCityDeliveryValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCityDeliveryValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCityDeliveryValue.Location = New System.Drawing.Point(98, 28)
         Me.LblCityDeliveryValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCityDeliveryValue.Name = "LblCityDeliveryValue"
-        Me.LblCityDeliveryValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCityDeliveryValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCityDeliveryValue.Size = New System.Drawing.Size(201, 25)
         Me.LblCityDeliveryValue.TabIndex = 50
         Me.LblCityDeliveryValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1166,7 +1166,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblPlantValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPlantValue.AutoSize = True
+        Me.LblPlantValue.AutoSize = False
         Me.LblPlantValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPlantValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblPlantValue, 3)
@@ -1174,7 +1174,7 @@ Partial Class CreateEditTobWaybillsForm_Last
         Me.LblPlantValue.Location = New System.Drawing.Point(114, 2)
         Me.LblPlantValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPlantValue.Name = "LblPlantValue"
-        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPlantValue.Size = New System.Drawing.Size(420, 24)
         Me.LblPlantValue.TabIndex = 17
         Me.LblPlantValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1431,13 +1431,13 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblOrderValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderValue.AutoSize = True
+        Me.LblOrderValue.AutoSize = False
         Me.LblOrderValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderValue.Location = New System.Drawing.Point(111, 30)
         Me.LblOrderValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderValue.Name = "LblOrderValue"
-        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderValue.Size = New System.Drawing.Size(243, 24)
         Me.LblOrderValue.TabIndex = 48
         Me.LblOrderValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1476,13 +1476,13 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblOrderNoteValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderNoteValue.AutoSize = True
+        Me.LblOrderNoteValue.AutoSize = False
         Me.LblOrderNoteValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderNoteValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderNoteValue.Location = New System.Drawing.Point(111, 114)
         Me.LblOrderNoteValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderNoteValue.Name = "LblOrderNoteValue"
-        Me.LblOrderNoteValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderNoteValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderNoteValue.Size = New System.Drawing.Size(243, 25)
         Me.LblOrderNoteValue.TabIndex = 51
         Me.LblOrderNoteValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1667,14 +1667,14 @@ Partial Class CreateEditTobWaybillsForm_Last
         '
         Me.LblReceiverValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblReceiverValue.AutoSize = True
+        Me.LblReceiverValue.AutoSize = False
         Me.LblReceiverValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblReceiverValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel7.SetColumnSpan(Me.LblReceiverValue, 2)
         Me.LblReceiverValue.Location = New System.Drawing.Point(117, 86)
         Me.LblReceiverValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblReceiverValue.Name = "LblReceiverValue"
-        Me.LblReceiverValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblReceiverValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblReceiverValue.Size = New System.Drawing.Size(275, 25)
         Me.LblReceiverValue.TabIndex = 44
         Me.LblReceiverValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

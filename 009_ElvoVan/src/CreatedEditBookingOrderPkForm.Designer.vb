@@ -185,14 +185,14 @@ Partial Class CreatedEditBookingOrderPkForm
         '
         Me.LblLinesValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblLinesValue.AutoSize = True
+        Me.LblLinesValue.AutoSize = False
         Me.LblLinesValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblLinesValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblLinesValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblLinesValue.Location = New System.Drawing.Point(478, 2)
         Me.LblLinesValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblLinesValue.Name = "LblLinesValue"
-        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblLinesValue.Size = New System.Drawing.Size(194, 25)
         Me.LblLinesValue.TabIndex = 21
         Me.LblLinesValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -201,14 +201,14 @@ Partial Class CreatedEditBookingOrderPkForm
         '
         Me.LblStatusValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblStatusValue.AutoSize = True
+        Me.LblStatusValue.AutoSize = False
         Me.LblStatusValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStatusValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStatusValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStatusValue.Location = New System.Drawing.Point(478, 32)
         Me.LblStatusValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblStatusValue.Name = "LblStatusValue"
-        Me.LblStatusValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStatusValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStatusValue.Size = New System.Drawing.Size(194, 25)
         Me.LblStatusValue.TabIndex = 23
         Me.LblStatusValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -250,14 +250,14 @@ Partial Class CreatedEditBookingOrderPkForm
         '
         Me.LblProcessIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblProcessIdValue.AutoSize = True
+        Me.LblProcessIdValue.AutoSize = False
         Me.LblProcessIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProcessIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProcessIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblProcessIdValue.Location = New System.Drawing.Point(104, 2)
         Me.LblProcessIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblProcessIdValue.Name = "LblProcessIdValue"
-        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProcessIdValue.Size = New System.Drawing.Size(184, 25)
         Me.LblProcessIdValue.TabIndex = 50
         Me.LblProcessIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -266,14 +266,14 @@ Partial Class CreatedEditBookingOrderPkForm
         '
         Me.LblProcessDescriptionValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblProcessDescriptionValue.AutoSize = True
+        Me.LblProcessDescriptionValue.AutoSize = False
         Me.LblProcessDescriptionValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProcessDescriptionValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProcessDescriptionValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblProcessDescriptionValue.Location = New System.Drawing.Point(104, 32)
         Me.LblProcessDescriptionValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblProcessDescriptionValue.Name = "LblProcessDescriptionValue"
-        Me.LblProcessDescriptionValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProcessDescriptionValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProcessDescriptionValue.Size = New System.Drawing.Size(184, 25)
         Me.LblProcessDescriptionValue.TabIndex = 51
         Me.LblProcessDescriptionValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -321,28 +321,28 @@ Partial Class CreatedEditBookingOrderPkForm
         '
         'LblTotalValue
         '
-        Me.LblTotalValue.AutoSize = True
+        Me.LblTotalValue.AutoSize = False
         Me.LblTotalValue.BackColor = System.Drawing.Color.White
         Me.LblTotalValue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotalValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalValue.Location = New System.Drawing.Point(481, 0)
         Me.LblTotalValue.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotalValue.Name = "LblTotalValue"
-        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotalValue.Size = New System.Drawing.Size(395, 30)
         Me.LblTotalValue.TabIndex = 22
         Me.LblTotalValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'LblTotal
         '
-        Me.LblTotal.AutoSize = True
+        Me.LblTotal.AutoSize = False
         Me.LblTotal.BackColor = System.Drawing.Color.White
         Me.LblTotal.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotal.Location = New System.Drawing.Point(262, 0)
         Me.LblTotal.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotal.Name = "LblTotal"
-        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotal.Size = New System.Drawing.Size(219, 30)
         Me.LblTotal.TabIndex = 21
         Me.LblTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight

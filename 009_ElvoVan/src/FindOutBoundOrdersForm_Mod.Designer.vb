@@ -285,14 +285,14 @@ Partial Class FindOutBoundOrdersForm_Mod
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblCustomerValue, 3)
         Me.LblCustomerValue.Location = New System.Drawing.Point(96, 58)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(257, 24)
         Me.LblCustomerValue.TabIndex = 37
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -463,14 +463,14 @@ Partial Class FindTmtItemsForm
         '
         'LblTotal
         '
-        Me.LblTotal.AutoSize = True
+        Me.LblTotal.AutoSize = False
         Me.LblTotal.BackColor = System.Drawing.Color.White
         Me.LblTotal.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotal.Location = New System.Drawing.Point(204, 0)
         Me.LblTotal.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotal.Name = "LblTotal"
-        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotal.Size = New System.Drawing.Size(272, 24)
         Me.LblTotal.TabIndex = 34
         Me.LblTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -494,14 +494,14 @@ Partial Class FindTmtItemsForm
         '
         'LblTotalValue
         '
-        Me.LblTotalValue.AutoSize = True
+        Me.LblTotalValue.AutoSize = False
         Me.LblTotalValue.BackColor = System.Drawing.Color.White
         Me.LblTotalValue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotalValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalValue.Location = New System.Drawing.Point(476, 0)
         Me.LblTotalValue.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotalValue.Name = "LblTotalValue"
-        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotalValue.Size = New System.Drawing.Size(206, 24)
         Me.LblTotalValue.TabIndex = 35
         Me.LblTotalValue.Text = "0"

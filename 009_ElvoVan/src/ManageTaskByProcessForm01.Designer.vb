@@ -450,7 +450,7 @@ Partial Class ManageTaskByProcessForm01
         '
         Me.LblTaskTypeSelected.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblTaskTypeSelected.AutoSize = True
+        Me.LblTaskTypeSelected.AutoSize = False
         Me.LblTaskTypeSelected.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTaskTypeSelected.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel4.SetColumnSpan(Me.LblTaskTypeSelected, 2)
@@ -458,7 +458,7 @@ Partial Class ManageTaskByProcessForm01
         Me.LblTaskTypeSelected.Location = New System.Drawing.Point(418, 33)
         Me.LblTaskTypeSelected.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblTaskTypeSelected.Name = "LblTaskTypeSelected"
-        Me.LblTaskTypeSelected.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTaskTypeSelected.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTaskTypeSelected.Size = New System.Drawing.Size(354, 25)
         Me.LblTaskTypeSelected.TabIndex = 50
         Me.LblTaskTypeSelected.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -467,14 +467,14 @@ Partial Class ManageTaskByProcessForm01
         '
         Me.LblUserSelected.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblUserSelected.AutoSize = True
+        Me.LblUserSelected.AutoSize = False
         Me.LblUserSelected.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblUserSelected.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblUserSelected.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblUserSelected.Location = New System.Drawing.Point(105, 33)
         Me.LblUserSelected.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblUserSelected.Name = "LblUserSelected"
-        Me.LblUserSelected.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblUserSelected.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblUserSelected.Size = New System.Drawing.Size(182, 25)
         Me.LblUserSelected.TabIndex = 49
         Me.LblUserSelected.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -645,14 +645,14 @@ Partial Class ManageTaskByProcessForm01
         '
         Me.LblDepotValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDepotValue.AutoSize = True
+        Me.LblDepotValue.AutoSize = False
         Me.LblDepotValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepotValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepotValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDepotValue.Location = New System.Drawing.Point(482, 2)
         Me.LblDepotValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblDepotValue.Name = "LblDepotValue"
-        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDepotValue.Size = New System.Drawing.Size(271, 24)
         Me.LblDepotValue.TabIndex = 39
         Me.LblDepotValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -661,14 +661,14 @@ Partial Class ManageTaskByProcessForm01
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblOwnerValue.Location = New System.Drawing.Point(114, 2)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(244, 24)
         Me.LblOwnerValue.TabIndex = 40
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -720,13 +720,13 @@ Partial Class ManageTaskByProcessForm01
         '
         Me.LblProcessIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblProcessIdValue.AutoSize = True
+        Me.LblProcessIdValue.AutoSize = False
         Me.LblProcessIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProcessIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProcessIdValue.Location = New System.Drawing.Point(114, 30)
         Me.LblProcessIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblProcessIdValue.Name = "LblProcessIdValue"
-        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProcessIdValue.Size = New System.Drawing.Size(244, 24)
         Me.LblProcessIdValue.TabIndex = 44
         Me.LblProcessIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -735,13 +735,13 @@ Partial Class ManageTaskByProcessForm01
         '
         Me.LblLinesValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblLinesValue.AutoSize = True
+        Me.LblLinesValue.AutoSize = False
         Me.LblLinesValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblLinesValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblLinesValue.Location = New System.Drawing.Point(114, 58)
         Me.LblLinesValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblLinesValue.Name = "LblLinesValue"
-        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblLinesValue.Size = New System.Drawing.Size(244, 25)
         Me.LblLinesValue.TabIndex = 45
         Me.LblLinesValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

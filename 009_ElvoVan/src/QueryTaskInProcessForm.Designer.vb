@@ -104,14 +104,14 @@ Partial Class QueryTaskInProcessForm
         '
         Me.LblProcessIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblProcessIdValue.AutoSize = True
+        Me.LblProcessIdValue.AutoSize = False
         Me.LblProcessIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProcessIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProcessIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblProcessIdValue.Location = New System.Drawing.Point(91, 2)
         Me.LblProcessIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblProcessIdValue.Name = "LblProcessIdValue"
-        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProcessIdValue.Size = New System.Drawing.Size(252, 24)
         Me.LblProcessIdValue.TabIndex = 51
         Me.LblProcessIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -120,14 +120,14 @@ Partial Class QueryTaskInProcessForm
         '
         Me.Label1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Label1.AutoSize = True
+        Me.Label1.AutoSize = False
         Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.Location = New System.Drawing.Point(91, 30)
         Me.Label1.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.Label1.Name = "Label1"
-        Me.Label1.Padding = New System.Windows.Forms.Padding(5)
+        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label1.Size = New System.Drawing.Size(252, 25)
         Me.Label1.TabIndex = 52
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

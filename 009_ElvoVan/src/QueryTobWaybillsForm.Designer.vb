@@ -506,14 +506,14 @@ Partial Class QueryTobWaybillsForm
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblCustomerValue, 3)
         Me.LblCustomerValue.Location = New System.Drawing.Point(104, 30)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(310, 25)
         Me.LblCustomerValue.TabIndex = 38
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -556,13 +556,13 @@ Partial Class QueryTobWaybillsForm
         '
         Me.LblPackingSlipValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPackingSlipValue.AutoSize = True
+        Me.LblPackingSlipValue.AutoSize = False
         Me.LblPackingSlipValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPackingSlipValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPackingSlipValue.Location = New System.Drawing.Point(314, 2)
         Me.LblPackingSlipValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPackingSlipValue.Name = "LblPackingSlipValue"
-        Me.LblPackingSlipValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPackingSlipValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPackingSlipValue.Size = New System.Drawing.Size(100, 24)
         Me.LblPackingSlipValue.TabIndex = 42
         Me.LblPackingSlipValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -619,13 +619,13 @@ Partial Class QueryTobWaybillsForm
         '
         Me.LblOrderValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOrderValue.AutoSize = True
+        Me.LblOrderValue.AutoSize = False
         Me.LblOrderValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOrderValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOrderValue.Location = New System.Drawing.Point(569, 2)
         Me.LblOrderValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderValue.Name = "LblOrderValue"
-        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderValue.Size = New System.Drawing.Size(111, 24)
         Me.LblOrderValue.TabIndex = 48
         Me.LblOrderValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight

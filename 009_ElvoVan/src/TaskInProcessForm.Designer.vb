@@ -180,14 +180,14 @@ Partial Class TaskInProcessForm
         '
         Me.LblTaskIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblTaskIdValue.AutoSize = True
+        Me.LblTaskIdValue.AutoSize = False
         Me.LblTaskIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTaskIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTaskIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTaskIdValue.Location = New System.Drawing.Point(137, 2)
         Me.LblTaskIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 8, 2)
         Me.LblTaskIdValue.Name = "LblTaskIdValue"
-        Me.LblTaskIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTaskIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTaskIdValue.Size = New System.Drawing.Size(122, 25)
         Me.LblTaskIdValue.TabIndex = 20
         Me.LblTaskIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -196,14 +196,14 @@ Partial Class TaskInProcessForm
         '
         Me.LblUserNameValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblUserNameValue.AutoSize = True
+        Me.LblUserNameValue.AutoSize = False
         Me.LblUserNameValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblUserNameValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblUserNameValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblUserNameValue.Location = New System.Drawing.Point(402, 2)
         Me.LblUserNameValue.Margin = New System.Windows.Forms.Padding(4, 2, 8, 2)
         Me.LblUserNameValue.Name = "LblUserNameValue"
-        Me.LblUserNameValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblUserNameValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblUserNameValue.Size = New System.Drawing.Size(133, 25)
         Me.LblUserNameValue.TabIndex = 21
         Me.LblUserNameValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -338,13 +338,13 @@ Partial Class TaskTobProcessOrdersForm_Mod
         '
         Me.LblProcessIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblProcessIdValue.AutoSize = True
+        Me.LblProcessIdValue.AutoSize = False
         Me.LblProcessIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProcessIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProcessIdValue.Location = New System.Drawing.Point(116, 2)
         Me.LblProcessIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblProcessIdValue.Name = "LblProcessIdValue"
-        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProcessIdValue.Size = New System.Drawing.Size(141, 24)
         Me.LblProcessIdValue.TabIndex = 39
         Me.LblProcessIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -353,13 +353,13 @@ Partial Class TaskTobProcessOrdersForm_Mod
         '
         Me.LblLinesValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblLinesValue.AutoSize = True
+        Me.LblLinesValue.AutoSize = False
         Me.LblLinesValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblLinesValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblLinesValue.Location = New System.Drawing.Point(116, 30)
         Me.LblLinesValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblLinesValue.Name = "LblLinesValue"
-        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblLinesValue.Size = New System.Drawing.Size(141, 25)
         Me.LblLinesValue.TabIndex = 42
         Me.LblLinesValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -379,14 +379,14 @@ Partial Class TaskTobProcessOrdersForm_Mod
         '
         Me.LblDescriptionValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDescriptionValue.AutoSize = True
+        Me.LblDescriptionValue.AutoSize = False
         Me.LblDescriptionValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDescriptionValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblDescriptionValue, 2)
         Me.LblDescriptionValue.Location = New System.Drawing.Point(425, 2)
         Me.LblDescriptionValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblDescriptionValue.Name = "LblDescriptionValue"
-        Me.LblDescriptionValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDescriptionValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDescriptionValue.Size = New System.Drawing.Size(395, 24)
         Me.LblDescriptionValue.TabIndex = 40
         Me.LblDescriptionValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -395,13 +395,13 @@ Partial Class TaskTobProcessOrdersForm_Mod
         '
         Me.LblTotalTaskValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblTotalTaskValue.AutoSize = True
+        Me.LblTotalTaskValue.AutoSize = False
         Me.LblTotalTaskValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalTaskValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalTaskValue.Location = New System.Drawing.Point(425, 30)
         Me.LblTotalTaskValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblTotalTaskValue.Name = "LblTotalTaskValue"
-        Me.LblTotalTaskValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotalTaskValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotalTaskValue.Size = New System.Drawing.Size(150, 25)
         Me.LblTotalTaskValue.TabIndex = 43
         Me.LblTotalTaskValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -135,13 +135,13 @@ Partial Class TobPickingTasksMergeForm
         '
         Me.LblProcessIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblProcessIdValue.AutoSize = True
+        Me.LblProcessIdValue.AutoSize = False
         Me.LblProcessIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProcessIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProcessIdValue.Location = New System.Drawing.Point(139, 2)
         Me.LblProcessIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblProcessIdValue.Name = "LblProcessIdValue"
-        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProcessIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProcessIdValue.Size = New System.Drawing.Size(136, 24)
         Me.LblProcessIdValue.TabIndex = 39
         Me.LblProcessIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -150,13 +150,13 @@ Partial Class TobPickingTasksMergeForm
         '
         Me.LblLinesValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblLinesValue.AutoSize = True
+        Me.LblLinesValue.AutoSize = False
         Me.LblLinesValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblLinesValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblLinesValue.Location = New System.Drawing.Point(139, 30)
         Me.LblLinesValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblLinesValue.Name = "LblLinesValue"
-        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblLinesValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblLinesValue.Size = New System.Drawing.Size(136, 24)
         Me.LblLinesValue.TabIndex = 42
         Me.LblLinesValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -176,14 +176,14 @@ Partial Class TobPickingTasksMergeForm
         '
         Me.LblDescriptionValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDescriptionValue.AutoSize = True
+        Me.LblDescriptionValue.AutoSize = False
         Me.LblDescriptionValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDescriptionValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblDescriptionValue, 2)
         Me.LblDescriptionValue.Location = New System.Drawing.Point(426, 2)
         Me.LblDescriptionValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblDescriptionValue.Name = "LblDescriptionValue"
-        Me.LblDescriptionValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDescriptionValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDescriptionValue.Size = New System.Drawing.Size(321, 24)
         Me.LblDescriptionValue.TabIndex = 40
         Me.LblDescriptionValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -282,28 +282,28 @@ Partial Class TobPickingTasksMergeForm
         '
         'LblTotalValue
         '
-        Me.LblTotalValue.AutoSize = True
+        Me.LblTotalValue.AutoSize = False
         Me.LblTotalValue.BackColor = System.Drawing.Color.White
         Me.LblTotalValue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotalValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalValue.Location = New System.Drawing.Point(434, 0)
         Me.LblTotalValue.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotalValue.Name = "LblTotalValue"
-        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotalValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotalValue.Size = New System.Drawing.Size(356, 30)
         Me.LblTotalValue.TabIndex = 22
         Me.LblTotalValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'LblTotal
         '
-        Me.LblTotal.AutoSize = True
+        Me.LblTotal.AutoSize = False
         Me.LblTotal.BackColor = System.Drawing.Color.White
         Me.LblTotal.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LblTotal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotal.Location = New System.Drawing.Point(237, 0)
         Me.LblTotal.Margin = New System.Windows.Forms.Padding(0)
         Me.LblTotal.Name = "LblTotal"
-        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTotal.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTotal.Size = New System.Drawing.Size(197, 30)
         Me.LblTotal.TabIndex = 21
         Me.LblTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -390,13 +390,13 @@ Partial Class TobPickingTasksMergeForm
         '
         Me.LblTaskSelectedValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblTaskSelectedValue.AutoSize = True
+        Me.LblTaskSelectedValue.AutoSize = False
         Me.LblTaskSelectedValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTaskSelectedValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTaskSelectedValue.Location = New System.Drawing.Point(139, 58)
         Me.LblTaskSelectedValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblTaskSelectedValue.Name = "LblTaskSelectedValue"
-        Me.LblTaskSelectedValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblTaskSelectedValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblTaskSelectedValue.Size = New System.Drawing.Size(136, 24)
         Me.LblTaskSelectedValue.TabIndex = 44
         Me.LblTaskSelectedValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -416,13 +416,13 @@ Partial Class TobPickingTasksMergeForm
         '
         Me.LblMergeTasksValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblMergeTasksValue.AutoSize = True
+        Me.LblMergeTasksValue.AutoSize = False
         Me.LblMergeTasksValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblMergeTasksValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblMergeTasksValue.Location = New System.Drawing.Point(426, 30)
         Me.LblMergeTasksValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblMergeTasksValue.Name = "LblMergeTasksValue"
-        Me.LblMergeTasksValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblMergeTasksValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblMergeTasksValue.Size = New System.Drawing.Size(96, 24)
         Me.LblMergeTasksValue.TabIndex = 47
         Me.LblMergeTasksValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
