@@ -278,7 +278,7 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
-    ''' <summary>The grey value boxes of the order editor, the booking header, the packing slip's plate and the waybill editor
+    ''' <summary>The grey value boxes of the order editor, the booking header, the packing slip's plate, the waybill editor and the picking tasks screen
     ''' keep room for their font's line once they hold a value (Mono draws no line that does not fit).</summary>
     <Fact>
     Public Sub ValueBoxesKeepRoomForTheirLine()
@@ -286,7 +286,8 @@ Public Class OutboundScreensTests
             {New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, False), {"LblIdValue", "LblCustomerValue", "LblNitValue", "LblStoreCityValue", "LblStore2CityValue"}},
             {New CreateEditBookingOrderForm(ctx), {"LblOrderIdValue", "LblOrderValue", "LblCustomerValue", "LblStatusValue"}},
             {New CreateManyPackingSlipsForm(ctx), {"LblPlateValue"}},
-            {New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing), {"LblPackingSlipValue", "LblPackingSlipDateValue", "LblIssuerValue", "LblOrderIdValue", "LblOrderCustomerValue", "LblOrderStoreValue", "LblCustomerValue"}}}
+            {New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing), {"LblPackingSlipValue", "LblPackingSlipDateValue", "LblIssuerValue", "LblOrderIdValue", "LblOrderCustomerValue", "LblOrderStoreValue", "LblCustomerValue"}},
+            {New TaskTobProcessOrdersForm_Mod(ctx, 1, "PK"), {"LblProcessIdValue", "LblLinesValue", "LblDescriptionValue", "LblTotalTaskValue"}}}
         For Each Screen In Screens
             Using f = Screen.Key
                 f.Show() : Pump(500)
