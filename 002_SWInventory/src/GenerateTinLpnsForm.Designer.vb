@@ -180,15 +180,15 @@ Partial Class GenerateTinLpnsForm
         '
         'LblStateValue
         '
-        Me.LblStateValue.AutoSize = True
+        Me.LblStateValue.AutoSize = False
         Me.LblStateValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStateValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStateValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblStateValue.Location = New System.Drawing.Point(124, 58)
         Me.LblStateValue.Margin = New System.Windows.Forms.Padding(4, 2, 12, 2)
         Me.LblStateValue.Name = "LblStateValue"
-        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5)
-        Me.LblStateValue.Size = New System.Drawing.Size(12, 25)
+        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.LblStateValue.Size = New System.Drawing.Size(175, 25)
         Me.LblStateValue.TabIndex = 27
         Me.LblStateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

@@ -267,13 +267,13 @@ Partial Class CreateEditTmtOwnersForm_Mod
         '
         Me.LblCityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCityValue.AutoSize = True
+        Me.LblCityValue.AutoSize = False
         Me.LblCityValue.BackColor = System.Drawing.Color.PaleGoldenrod
         Me.LblCityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCityValue.Location = New System.Drawing.Point(80, 2)
         Me.LblCityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCityValue.Name = "LblCityValue"
-        Me.LblCityValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCityValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCityValue.Size = New System.Drawing.Size(166, 24)
         Me.LblCityValue.TabIndex = 38
         Me.LblCityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -563,13 +563,13 @@ Partial Class CreateEditTmtOwnersForm_Mod
         '
         Me.LblIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Location = New System.Drawing.Point(104, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(127, 24)
         Me.LblIdValue.TabIndex = 23
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -70,13 +70,13 @@ Partial Class CreateEditTmtPrinterUsersForm_Mod
         '
         Me.LblPrinterValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPrinterValue.AutoSize = True
+        Me.LblPrinterValue.AutoSize = False
         Me.LblPrinterValue.BackColor = System.Drawing.Color.PaleGoldenrod
         Me.LblPrinterValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPrinterValue.Location = New System.Drawing.Point(106, 2)
         Me.LblPrinterValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPrinterValue.Name = "LblPrinterValue"
-        Me.LblPrinterValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPrinterValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPrinterValue.Size = New System.Drawing.Size(271, 24)
         Me.LblPrinterValue.TabIndex = 15
         Me.LblPrinterValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -180,13 +180,13 @@ Partial Class CreateEditTmtPrinterUsersForm_Mod
         '
         Me.LblPlantValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPlantValue.AutoSize = True
+        Me.LblPlantValue.AutoSize = False
         Me.LblPlantValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPlantValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPlantValue.Location = New System.Drawing.Point(106, 58)
         Me.LblPlantValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPlantValue.Name = "LblPlantValue"
-        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPlantValue.Size = New System.Drawing.Size(271, 24)
         Me.LblPlantValue.TabIndex = 37
         Me.LblPlantValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -195,13 +195,13 @@ Partial Class CreateEditTmtPrinterUsersForm_Mod
         '
         Me.LblPortValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPortValue.AutoSize = True
+        Me.LblPortValue.AutoSize = False
         Me.LblPortValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPortValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPortValue.Location = New System.Drawing.Point(106, 30)
         Me.LblPortValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPortValue.Name = "LblPortValue"
-        Me.LblPortValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPortValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPortValue.Size = New System.Drawing.Size(271, 24)
         Me.LblPortValue.TabIndex = 39
         Me.LblPortValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -243,14 +243,14 @@ Partial Class CreateEditTmtTaskTypesUsersForm_Mod
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblOwnerValue.Location = New System.Drawing.Point(133, 2)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 13, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(236, 24)
         Me.LblOwnerValue.TabIndex = 16
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -259,14 +259,14 @@ Partial Class CreateEditTmtTaskTypesUsersForm_Mod
         '
         Me.LblDepotValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDepotValue.AutoSize = True
+        Me.LblDepotValue.AutoSize = False
         Me.LblDepotValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepotValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepotValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDepotValue.Location = New System.Drawing.Point(133, 30)
         Me.LblDepotValue.Margin = New System.Windows.Forms.Padding(4, 2, 13, 2)
         Me.LblDepotValue.Name = "LblDepotValue"
-        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDepotValue.Size = New System.Drawing.Size(236, 25)
         Me.LblDepotValue.TabIndex = 15
         Me.LblDepotValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -328,13 +328,13 @@ Partial Class CreateEditTmtTaskTypesUsersForm_Mod
         '
         Me.LblUserValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblUserValue.AutoSize = True
+        Me.LblUserValue.AutoSize = False
         Me.LblUserValue.BackColor = System.Drawing.Color.PaleGoldenrod
         Me.LblUserValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblUserValue.Location = New System.Drawing.Point(127, 2)
         Me.LblUserValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblUserValue.Name = "LblUserValue"
-        Me.LblUserValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblUserValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblUserValue.Size = New System.Drawing.Size(241, 24)
         Me.LblUserValue.TabIndex = 14
         Me.LblUserValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -381,13 +381,13 @@ Partial Class CreateEditTmtTaskTypesUsersForm_Mod
         Me.LblUserDescriptionValue.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblUserDescriptionValue.AutoSize = True
+        Me.LblUserDescriptionValue.AutoSize = False
         Me.LblUserDescriptionValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblUserDescriptionValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblUserDescriptionValue.Location = New System.Drawing.Point(127, 30)
         Me.LblUserDescriptionValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblUserDescriptionValue.Name = "LblUserDescriptionValue"
-        Me.LblUserDescriptionValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblUserDescriptionValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.TableLayoutPanel2.SetRowSpan(Me.LblUserDescriptionValue, 2)
         Me.LblUserDescriptionValue.Size = New System.Drawing.Size(241, 57)
         Me.LblUserDescriptionValue.TabIndex = 37

@@ -308,13 +308,13 @@ Partial Class CreateEditTmtTruckersForm_Mod
         '
         Me.LblCityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCityValue.AutoSize = True
+        Me.LblCityValue.AutoSize = False
         Me.LblCityValue.BackColor = System.Drawing.Color.PaleGoldenrod
         Me.LblCityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCityValue.Location = New System.Drawing.Point(101, 2)
         Me.LblCityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCityValue.Name = "LblCityValue"
-        Me.LblCityValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCityValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCityValue.Size = New System.Drawing.Size(237, 24)
         Me.LblCityValue.TabIndex = 38
         Me.LblCityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

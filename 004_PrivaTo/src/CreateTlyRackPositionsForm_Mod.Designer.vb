@@ -498,7 +498,7 @@ Partial Class CreateTlyRackPositionsForm_Mod
         '
         'LblTotalRackPositionsValue
         '
-        Me.LblTotalRackPositionsValue.AutoSize = True
+        Me.LblTotalRackPositionsValue.AutoSize = False
         Me.LblTotalRackPositionsValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalRackPositionsValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalRackPositionsValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -506,8 +506,8 @@ Partial Class CreateTlyRackPositionsForm_Mod
         Me.LblTotalRackPositionsValue.Location = New System.Drawing.Point(142, 80)
         Me.LblTotalRackPositionsValue.Margin = New System.Windows.Forms.Padding(4, 4, 13, 4)
         Me.LblTotalRackPositionsValue.Name = "LblTotalRackPositionsValue"
-        Me.LblTotalRackPositionsValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblTotalRackPositionsValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblTotalRackPositionsValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblTotalRackPositionsValue.Size = New System.Drawing.Size(75, 21)
         Me.LblTotalRackPositionsValue.TabIndex = 31
         Me.LblTotalRackPositionsValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -523,43 +523,43 @@ Partial Class CreateTlyRackPositionsForm_Mod
         '
         'LblTotalDepthValue
         '
-        Me.LblTotalDepthValue.AutoSize = True
+        Me.LblTotalDepthValue.AutoSize = False
         Me.LblTotalDepthValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalDepthValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalDepthValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalDepthValue.Location = New System.Drawing.Point(142, 55)
         Me.LblTotalDepthValue.Margin = New System.Windows.Forms.Padding(4, 4, 13, 4)
         Me.LblTotalDepthValue.Name = "LblTotalDepthValue"
-        Me.LblTotalDepthValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblTotalDepthValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblTotalDepthValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblTotalDepthValue.Size = New System.Drawing.Size(75, 21)
         Me.LblTotalDepthValue.TabIndex = 29
         Me.LblTotalDepthValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LblTotalHeightValue
         '
-        Me.LblTotalHeightValue.AutoSize = True
+        Me.LblTotalHeightValue.AutoSize = False
         Me.LblTotalHeightValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalHeightValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalHeightValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalHeightValue.Location = New System.Drawing.Point(142, 33)
         Me.LblTotalHeightValue.Margin = New System.Windows.Forms.Padding(4, 4, 13, 4)
         Me.LblTotalHeightValue.Name = "LblTotalHeightValue"
-        Me.LblTotalHeightValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblTotalHeightValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblTotalHeightValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblTotalHeightValue.Size = New System.Drawing.Size(75, 21)
         Me.LblTotalHeightValue.TabIndex = 24
         Me.LblTotalHeightValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LblTotalColumnValue
         '
-        Me.LblTotalColumnValue.AutoSize = True
+        Me.LblTotalColumnValue.AutoSize = False
         Me.LblTotalColumnValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalColumnValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalColumnValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalColumnValue.Location = New System.Drawing.Point(142, 11)
         Me.LblTotalColumnValue.Margin = New System.Windows.Forms.Padding(4, 4, 13, 4)
         Me.LblTotalColumnValue.Name = "LblTotalColumnValue"
-        Me.LblTotalColumnValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblTotalColumnValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblTotalColumnValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblTotalColumnValue.Size = New System.Drawing.Size(75, 21)
         Me.LblTotalColumnValue.TabIndex = 14
         Me.LblTotalColumnValue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -853,14 +853,14 @@ Partial Class CreateTlyRackPositionsForm_Mod
         '
         Me.LblTotalDimensionsValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblTotalDimensionsValue.AutoSize = True
+        Me.LblTotalDimensionsValue.AutoSize = False
         Me.LblTotalDimensionsValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalDimensionsValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalDimensionsValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalDimensionsValue.Location = New System.Drawing.Point(113, 116)
         Me.LblTotalDimensionsValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblTotalDimensionsValue.Name = "LblTotalDimensionsValue"
-        Me.LblTotalDimensionsValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblTotalDimensionsValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblTotalDimensionsValue.Size = New System.Drawing.Size(43, 21)
         Me.LblTotalDimensionsValue.TabIndex = 26
         Me.LblTotalDimensionsValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1180,7 +1180,7 @@ Partial Class CreateTlyRackPositionsForm_Mod
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel2.SetColumnSpan(Me.LblOwnerValue, 2)
@@ -1188,7 +1188,7 @@ Partial Class CreateTlyRackPositionsForm_Mod
         Me.LblOwnerValue.Location = New System.Drawing.Point(119, 124)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(217, 21)
         Me.LblOwnerValue.TabIndex = 31
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1232,7 +1232,7 @@ Partial Class CreateTlyRackPositionsForm_Mod
         '
         Me.LblItemValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblItemValue.AutoSize = True
+        Me.LblItemValue.AutoSize = False
         Me.LblItemValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblItemValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel2.SetColumnSpan(Me.LblItemValue, 2)
@@ -1240,7 +1240,7 @@ Partial Class CreateTlyRackPositionsForm_Mod
         Me.LblItemValue.Location = New System.Drawing.Point(119, 154)
         Me.LblItemValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblItemValue.Name = "LblItemValue"
-        Me.LblItemValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblItemValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblItemValue.Size = New System.Drawing.Size(217, 21)
         Me.LblItemValue.TabIndex = 33
         Me.LblItemValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

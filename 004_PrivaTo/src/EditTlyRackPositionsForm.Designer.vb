@@ -329,14 +329,14 @@ Partial Class EditTlyRackPositionsForm
         '
         Me.LblTotalDimensionsValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblTotalDimensionsValue.AutoSize = True
+        Me.LblTotalDimensionsValue.AutoSize = False
         Me.LblTotalDimensionsValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblTotalDimensionsValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblTotalDimensionsValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblTotalDimensionsValue.Location = New System.Drawing.Point(133, 116)
         Me.LblTotalDimensionsValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblTotalDimensionsValue.Name = "LblTotalDimensionsValue"
-        Me.LblTotalDimensionsValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblTotalDimensionsValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblTotalDimensionsValue.Size = New System.Drawing.Size(43, 21)
         Me.LblTotalDimensionsValue.TabIndex = 26
         Me.LblTotalDimensionsValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -846,7 +846,7 @@ Partial Class EditTlyRackPositionsForm
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel2.SetColumnSpan(Me.LblOwnerValue, 2)
@@ -854,7 +854,7 @@ Partial Class EditTlyRackPositionsForm
         Me.LblOwnerValue.Location = New System.Drawing.Point(139, 128)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(217, 21)
         Me.LblOwnerValue.TabIndex = 31
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -863,7 +863,7 @@ Partial Class EditTlyRackPositionsForm
         '
         Me.LblItemValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblItemValue.AutoSize = True
+        Me.LblItemValue.AutoSize = False
         Me.LblItemValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblItemValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel2.SetColumnSpan(Me.LblItemValue, 2)
@@ -871,7 +871,7 @@ Partial Class EditTlyRackPositionsForm
         Me.LblItemValue.Location = New System.Drawing.Point(139, 158)
         Me.LblItemValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblItemValue.Name = "LblItemValue"
-        Me.LblItemValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblItemValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblItemValue.Size = New System.Drawing.Size(217, 21)
         Me.LblItemValue.TabIndex = 33
         Me.LblItemValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1109,45 +1109,45 @@ Partial Class EditTlyRackPositionsForm
         '
         'LblDepthsValue
         '
-        Me.LblDepthsValue.AutoSize = True
+        Me.LblDepthsValue.AutoSize = False
         Me.LblDepthsValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepthsValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepthsValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDepthsValue.Location = New System.Drawing.Point(729, 4)
         Me.LblDepthsValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblDepthsValue.Name = "LblDepthsValue"
-        Me.LblDepthsValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblDepthsValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblDepthsValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblDepthsValue.Size = New System.Drawing.Size(52, 21)
         Me.LblDepthsValue.TabIndex = 29
         Me.LblDepthsValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.LblDepthsValue.Visible = False
         '
         'LblHeightsValue
         '
-        Me.LblHeightsValue.AutoSize = True
+        Me.LblHeightsValue.AutoSize = False
         Me.LblHeightsValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblHeightsValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblHeightsValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblHeightsValue.Location = New System.Drawing.Point(579, 4)
         Me.LblHeightsValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblHeightsValue.Name = "LblHeightsValue"
-        Me.LblHeightsValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblHeightsValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblHeightsValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblHeightsValue.Size = New System.Drawing.Size(52, 21)
         Me.LblHeightsValue.TabIndex = 28
         Me.LblHeightsValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.LblHeightsValue.Visible = False
         '
         'LblColumsValue
         '
-        Me.LblColumsValue.AutoSize = True
+        Me.LblColumsValue.AutoSize = False
         Me.LblColumsValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblColumsValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblColumsValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblColumsValue.Location = New System.Drawing.Point(429, 4)
         Me.LblColumsValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblColumsValue.Name = "LblColumsValue"
-        Me.LblColumsValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblColumsValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblColumsValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblColumsValue.Size = New System.Drawing.Size(52, 21)
         Me.LblColumsValue.TabIndex = 27
         Me.LblColumsValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.LblColumsValue.Visible = False
@@ -1200,15 +1200,15 @@ Partial Class EditTlyRackPositionsForm
         '
         'LblRackPositionsSelectValue
         '
-        Me.LblRackPositionsSelectValue.AutoSize = True
+        Me.LblRackPositionsSelectValue.AutoSize = False
         Me.LblRackPositionsSelectValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblRackPositionsSelectValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblRackPositionsSelectValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblRackPositionsSelectValue.Location = New System.Drawing.Point(3, 2)
         Me.LblRackPositionsSelectValue.Margin = New System.Windows.Forms.Padding(3, 4, 3, 3)
         Me.LblRackPositionsSelectValue.Name = "LblRackPositionsSelectValue"
-        Me.LblRackPositionsSelectValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.LblRackPositionsSelectValue.Size = New System.Drawing.Size(10, 21)
+        Me.LblRackPositionsSelectValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LblRackPositionsSelectValue.Size = New System.Drawing.Size(60, 21)
         Me.LblRackPositionsSelectValue.TabIndex = 35
         Me.LblRackPositionsSelectValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

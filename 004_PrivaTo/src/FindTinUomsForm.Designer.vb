@@ -122,14 +122,14 @@ Partial Class FindTinUomsForm
         '
         Me.LblDepotValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDepotValue.AutoSize = True
+        Me.LblDepotValue.AutoSize = False
         Me.LblDepotValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepotValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepotValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDepotValue.Location = New System.Drawing.Point(129, 2)
         Me.LblDepotValue.Margin = New System.Windows.Forms.Padding(4, 2, 13, 2)
         Me.LblDepotValue.Name = "LblDepotValue"
-        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDepotValue.Size = New System.Drawing.Size(254, 24)
         Me.LblDepotValue.TabIndex = 18
         Me.LblDepotValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -208,13 +208,13 @@ Partial Class FindTmtDepotsForm
         '
         Me.LblPlantValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPlantValue.AutoSize = True
+        Me.LblPlantValue.AutoSize = False
         Me.LblPlantValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPlantValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblPlantValue.Location = New System.Drawing.Point(100, 2)
         Me.LblPlantValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblPlantValue.Name = "LblPlantValue"
-        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblPlantValue.Size = New System.Drawing.Size(196, 24)
         Me.LblPlantValue.TabIndex = 37
         Me.LblPlantValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

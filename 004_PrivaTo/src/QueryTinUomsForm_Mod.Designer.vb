@@ -163,7 +163,7 @@ Partial Class QueryTinUomsForm_Mod
         '
         Me.LbLOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LbLOwnerValue.AutoSize = True
+        Me.LbLOwnerValue.AutoSize = False
         Me.LbLOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LbLOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LbLOwnerValue, 2)
@@ -171,7 +171,7 @@ Partial Class QueryTinUomsForm_Mod
         Me.LbLOwnerValue.Location = New System.Drawing.Point(121, 4)
         Me.LbLOwnerValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LbLOwnerValue.Name = "LbLOwnerValue"
-        Me.LbLOwnerValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LbLOwnerValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LbLOwnerValue.Size = New System.Drawing.Size(288, 20)
         Me.LbLOwnerValue.TabIndex = 33
         Me.LbLOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

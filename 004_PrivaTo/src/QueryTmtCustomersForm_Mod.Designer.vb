@@ -264,7 +264,7 @@ Partial Class QueryTmtCustomersForm_Mod
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblOwnerValue, 2)
@@ -272,7 +272,7 @@ Partial Class QueryTmtCustomersForm_Mod
         Me.LblOwnerValue.Location = New System.Drawing.Point(116, 2)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(357, 24)
         Me.LblOwnerValue.TabIndex = 27
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -168,7 +168,7 @@ Partial Class QueryTmtPrintersForm_Mod
         '
         Me.LblPlantValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblPlantValue.AutoSize = True
+        Me.LblPlantValue.AutoSize = False
         Me.LblPlantValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPlantValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblPlantValue, 2)
@@ -176,7 +176,7 @@ Partial Class QueryTmtPrintersForm_Mod
         Me.LblPlantValue.Location = New System.Drawing.Point(124, 4)
         Me.LblPlantValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblPlantValue.Name = "LblPlantValue"
-        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblPlantValue.Size = New System.Drawing.Size(252, 20)
         Me.LblPlantValue.TabIndex = 32
         Me.LblPlantValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -140,7 +140,7 @@ Partial Class QueryTmtTerminalsForm_Mod
         'LblPlantValue
         '
         Me.LblPlantValue.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
-        Me.LblPlantValue.AutoSize = True
+        Me.LblPlantValue.AutoSize = False
         Me.LblPlantValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblPlantValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblPlantValue, 2)
@@ -148,7 +148,7 @@ Partial Class QueryTmtTerminalsForm_Mod
         Me.LblPlantValue.Location = New System.Drawing.Point(117, 4)
         Me.LblPlantValue.Margin = New System.Windows.Forms.Padding(4)
         Me.LblPlantValue.Name = "LblPlantValue"
-        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.LblPlantValue.Padding = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblPlantValue.Size = New System.Drawing.Size(243, 21)
         Me.LblPlantValue.TabIndex = 36
         Me.LblPlantValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -212,13 +212,13 @@ Partial Class AddTmtRulesForm
         '
         Me.LblRuleValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblRuleValue.AutoSize = True
+        Me.LblRuleValue.AutoSize = False
         Me.LblRuleValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblRuleValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblRuleValue.Location = New System.Drawing.Point(131, 2)
         Me.LblRuleValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblRuleValue.Name = "LblRuleValue"
-        Me.LblRuleValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblRuleValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblRuleValue.Size = New System.Drawing.Size(165, 24)
         Me.LblRuleValue.TabIndex = 40
         Me.LblRuleValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

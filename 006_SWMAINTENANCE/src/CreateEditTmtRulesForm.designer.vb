@@ -476,14 +476,14 @@ Partial Class CreateEditTmtRulesForm
         '
         Me.LblNumberValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblNumberValue.AutoSize = True
+        Me.LblNumberValue.AutoSize = False
         Me.LblNumberValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblNumberValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblNumberValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblNumberValue.Location = New System.Drawing.Point(552, 2)
         Me.LblNumberValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblNumberValue.Name = "LblNumberValue"
-        Me.LblNumberValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblNumberValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblNumberValue.Size = New System.Drawing.Size(257, 24)
         Me.LblNumberValue.TabIndex = 17
         Me.LblNumberValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -492,14 +492,14 @@ Partial Class CreateEditTmtRulesForm
         '
         Me.LblDepotValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDepotValue.AutoSize = True
+        Me.LblDepotValue.AutoSize = False
         Me.LblDepotValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepotValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepotValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblDepotValue.Location = New System.Drawing.Point(552, 30)
         Me.LblDepotValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblDepotValue.Name = "LblDepotValue"
-        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDepotValue.Size = New System.Drawing.Size(257, 24)
         Me.LblDepotValue.TabIndex = 14
         Me.LblDepotValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -528,14 +528,14 @@ Partial Class CreateEditTmtRulesForm
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblOwnerValue.Location = New System.Drawing.Point(552, 58)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(257, 24)
         Me.LblOwnerValue.TabIndex = 16
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -127,13 +127,13 @@ Partial Class CreateEditTmtStrategiesForm_01
         '
         Me.LblIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Location = New System.Drawing.Point(547, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(248, 24)
         Me.LblIdValue.TabIndex = 38
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -142,13 +142,13 @@ Partial Class CreateEditTmtStrategiesForm_01
         '
         Me.LblOwnerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Location = New System.Drawing.Point(547, 30)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOwnerValue.Size = New System.Drawing.Size(248, 24)
         Me.LblOwnerValue.TabIndex = 13
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -179,13 +179,13 @@ Partial Class CreateEditTmtStrategiesForm_01
         '
         Me.LblDepotValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblDepotValue.AutoSize = True
+        Me.LblDepotValue.AutoSize = False
         Me.LblDepotValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblDepotValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblDepotValue.Location = New System.Drawing.Point(547, 58)
         Me.LblDepotValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblDepotValue.Name = "LblDepotValue"
-        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblDepotValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblDepotValue.Size = New System.Drawing.Size(248, 24)
         Me.LblDepotValue.TabIndex = 39
         Me.LblDepotValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

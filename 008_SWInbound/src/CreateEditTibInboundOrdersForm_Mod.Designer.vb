@@ -294,7 +294,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         '
         'LblNitValue
         '
-        Me.LblNitValue.AutoSize = True
+        Me.LblNitValue.AutoSize = False
         Me.LblNitValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblNitValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblNitValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -302,7 +302,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         Me.LblNitValue.Location = New System.Drawing.Point(4, 2)
         Me.LblNitValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblNitValue.Name = "LblNitValue"
-        Me.LblNitValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblNitValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblNitValue.Size = New System.Drawing.Size(104, 24)
         Me.LblNitValue.TabIndex = 38
         Me.LblNitValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -322,14 +322,14 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         '
         Me.LblIdValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblIdValue.AutoSize = True
+        Me.LblIdValue.AutoSize = False
         Me.LblIdValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblIdValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblIdValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblIdValue.Location = New System.Drawing.Point(134, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(143, 24)
         Me.LblIdValue.TabIndex = 16
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -473,7 +473,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         '
         'LblCreatedOnValue
         '
-        Me.LblCreatedOnValue.AutoSize = True
+        Me.LblCreatedOnValue.AutoSize = False
         Me.LblCreatedOnValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCreatedOnValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCreatedOnValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -481,7 +481,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         Me.LblCreatedOnValue.Location = New System.Drawing.Point(415, 117)
         Me.LblCreatedOnValue.Margin = New System.Windows.Forms.Padding(4, 2, 6, 2)
         Me.LblCreatedOnValue.Name = "LblCreatedOnValue"
-        Me.LblCreatedOnValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCreatedOnValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCreatedOnValue.Size = New System.Drawing.Size(140, 24)
         Me.LblCreatedOnValue.TabIndex = 20
         Me.LblCreatedOnValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -512,7 +512,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         '
         'LblCreatedByValue
         '
-        Me.LblCreatedByValue.AutoSize = True
+        Me.LblCreatedByValue.AutoSize = False
         Me.LblCreatedByValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCreatedByValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCreatedByValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -520,7 +520,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         Me.LblCreatedByValue.Location = New System.Drawing.Point(134, 117)
         Me.LblCreatedByValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCreatedByValue.Name = "LblCreatedByValue"
-        Me.LblCreatedByValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblCreatedByValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblCreatedByValue.Size = New System.Drawing.Size(143, 24)
         Me.LblCreatedByValue.TabIndex = 19
         Me.LblCreatedByValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -540,7 +540,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         '
         'LblStateValue
         '
-        Me.LblStateValue.AutoSize = True
+        Me.LblStateValue.AutoSize = False
         Me.LblStateValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblStateValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblStateValue.Dock = System.Windows.Forms.DockStyle.Fill
@@ -548,7 +548,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         Me.LblStateValue.Location = New System.Drawing.Point(415, 90)
         Me.LblStateValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblStateValue.Name = "LblStateValue"
-        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStateValue.Size = New System.Drawing.Size(142, 23)
         Me.LblStateValue.TabIndex = 21
         Me.LblStateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -589,7 +589,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         '
         'LblProvaiderValue
         '
-        Me.LblProvaiderValue.AutoSize = True
+        Me.LblProvaiderValue.AutoSize = False
         Me.LblProvaiderValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblProvaiderValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblProvaiderValue.Dock = System.Windows.Forms.DockStyle.Top
@@ -597,7 +597,7 @@ Partial Class CreateEditTibInboundOrdersForm_Mod
         Me.LblProvaiderValue.Location = New System.Drawing.Point(695, 58)
         Me.LblProvaiderValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblProvaiderValue.Name = "LblProvaiderValue"
-        Me.LblProvaiderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProvaiderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProvaiderValue.Size = New System.Drawing.Size(142, 25)
         Me.LblProvaiderValue.TabIndex = 41
         Me.LblProvaiderValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
