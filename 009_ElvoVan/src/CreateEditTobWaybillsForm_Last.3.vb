@@ -142,7 +142,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             Dim oWayBillLine As VOB_WAYBILLS_LINES_VO1 = DataGridView1.SelectedRows.Item(0).DataBoundItem
             TobWayBillsLinesDao.Delete(oWayBillLine.WAL_ID, ctx.UserName)
             WaybillsLines.Remove(oWayBillLine)
-            hCaseTypes.Remove(oWayBillLine.LPN_CODE)
+            If oWayBillLine.LPN_CODE IsNot Nothing Then hCaseTypes.Remove(oWayBillLine.LPN_CODE)
             ' The grid holds an array snapshot, so it must be rebound to see the removal.
             DataGridView1.DataSource = WaybillsLines.ToArray
             DgvOptions()
@@ -302,7 +302,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             Dim oWayBillLine As VOB_WAYBILLS_LINES_VO1 = dtgRow.DataBoundItem
             TobWayBillsLinesDao.Delete(oWayBillLine.WAL_ID, ctx.UserName)
             WaybillsLines.Remove(oWayBillLine)
-            hCaseTypes.Remove(oWayBillLine.LPN_CODE)
+            If oWayBillLine.LPN_CODE IsNot Nothing Then hCaseTypes.Remove(oWayBillLine.LPN_CODE)
         Next
         ' The grid is rebound to a new empty list, and hCaseTypes is emptied afterwards.
         DataGridView1.DataSource = New List(Of VOB_WAYBILLS_LINES_VO1)
