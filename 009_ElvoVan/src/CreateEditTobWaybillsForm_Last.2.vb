@@ -253,7 +253,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             oCitiesSrc = TmtCitiesDao.GetById(oOWay.WAY_SRC_CITY_ID)
             LblCitySrcValue.Text = oCitiesSrc.CIT_NAME
             ShowCitiesSrcBtns(2)
-            TxtOwnerPhone.Text = oOWay.WAY_DST_PHONE
+            TxtOwnerPhone.Text = oOWay.WAY_SRC_PHONE
             TxtOwnerAddress.Text = oOWay.WAY_SRC_CITY_ADDRESS
 
             oCustomer = TmtCustomersDao.GetByIdVo1(oOWay.WAY_CUSTOMER_ID)
