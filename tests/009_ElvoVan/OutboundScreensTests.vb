@@ -299,4 +299,27 @@ Public Class OutboundScreensTests
         Next
     End Sub
 
+    ''' <summary>Tareas de salida at its opening size shows its whole filter strip, and Buscar lists the tasks of the state
+    ''' chosen in it (dispatch 1 as warehouse task 3, pending).</summary>
+    <Fact>
+    Public Sub OutboundTaskQueryShowsItsFiltersAndSearchesByState()
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_TASKS SET TOB_TASK_ID = 3 WHERE TOB_ID = 1")
+        End Using
+        Using f As New QueryTobOutboundTaskForm_Mod(ctx)
+            f.Show() : Pump(800)
+            Dim States = Ctl(Of ComboBox)(f, "CmbStates"), Search = Ctl(Of Button)(f, "BtnSearch")
+            For Each Box As Control In {States, Search}
+                Assert.True(Box.Parent.ClientRectangle.Contains(Box.Bounds), $"{Box.Name} at {Box.Bounds} in a strip of {Box.Parent.ClientSize}")
+            Next
+            Dim Tasks = Function() Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("TSK_ID").Value)).ToArray
+            Assert.Contains(3L, Tasks())
+            States.SelectedItem = "AC" : Search.PerformClick() : Pump(500)
+            Assert.DoesNotContain(3L, Tasks())
+            States.SelectedItem = "PE" : Search.PerformClick() : Pump(500)
+            Assert.Contains(3L, Tasks())
+            Assert.Empty(Messages)
+        End Using
+    End Sub
+
 End Class

@@ -33,6 +33,31 @@ Public Class WaybillScreenTests
         While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
     End Sub
 
+    Private CaseId As Long
+
+    ''' <summary>Answers the editor's slip search with slip 801 and its case choice with CaseId.</summary>
+    Private Function SlipAndCasePicker() As Timer
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim c = Application.OpenForms.OfType(Of TobWaybillsSelectCaseForm).FirstOrDefault
+                                  If c IsNot Nothing AndAlso c.Visible AndAlso Ctl(Of ComboBox)(c, "CmbCases").Items.Count > 0 Then
+                                      Ctl(Of ComboBox)(c, "CmbCases").SelectedValue = CaseId
+                                      Ctl(Of Button)(c, "BtnSelect").PerformClick()
+                                  End If
+                                  Dim d = Application.OpenForms.OfType(Of FindTinPackingSlipForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not d.Visible Then Return
+                                  Dim Grid = CType(d.GetType.GetField("_DataGridView1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), DataGridView)
+                                  If Grid.RowCount = 0 Then
+                                      CType(d.GetType.GetField("_TxtPackingSlipId", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), TextBox).Text = "801"
+                                      CType(d.GetType.GetField("_BtnSearch", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
+                                      Return
+                                  End If
+                                  Grid.Rows(0).Selected = True
+                                  CType(d.GetType.GetField("_BtnSelect", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
+                              End Sub
+        Return Pick
+    End Function
+
     Private Shared Function Ctl(Of T)(f As Form, Name As String) As T
         Return CType(f.GetType.GetField("_" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), T)
     End Function
@@ -110,24 +135,7 @@ Public Class WaybillScreenTests
     <Fact>
     Public Sub NewWaybillCarriesItsPackingSlipAndPackagesAndReopensWithThem()
         Call New ContextOutbound().Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = 1 WHERE OBO_ID = 701")
-        Dim Pick As New Timer With {.Interval = 300}, CaseId As Long
-        AddHandler Pick.Tick, Sub()
-                                  Dim c = Application.OpenForms.OfType(Of TobWaybillsSelectCaseForm).FirstOrDefault
-                                  If c IsNot Nothing AndAlso c.Visible AndAlso Ctl(Of ComboBox)(c, "CmbCases").Items.Count > 0 Then
-                                      Ctl(Of ComboBox)(c, "CmbCases").SelectedValue = CaseId
-                                      Ctl(Of Button)(c, "BtnSelect").PerformClick()
-                                  End If
-                                  Dim d = Application.OpenForms.OfType(Of FindTinPackingSlipForm).FirstOrDefault
-                                  If d Is Nothing OrElse Not d.Visible Then Return
-                                  Dim Grid = CType(d.GetType.GetField("_DataGridView1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), DataGridView)
-                                  If Grid.RowCount = 0 Then
-                                      CType(d.GetType.GetField("_TxtPackingSlipId", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), TextBox).Text = "801"
-                                      CType(d.GetType.GetField("_BtnSearch", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
-                                      Return
-                                  End If
-                                  Grid.Rows(0).Selected = True
-                                  CType(d.GetType.GetField("_BtnSelect", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
-                              End Sub
+        Dim Pick = SlipAndCasePicker()
         Dim Serial As String
         Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
             f.Show() : Pump(1500)
@@ -162,7 +170,42 @@ Public Class WaybillScreenTests
             f.Show() : Pump(1500)
             Assert.Equal({"PORTERIA", "ROPA", "1000,0000", "REF-9", Serial}, {"TxtNote", "TxtContent", "TxtCost", "TxtReference", "TxtSerial"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
             Assert.Equal("801", Ctl(Of Label)(f, "LblPackingSlipValue").Text)
+            Assert.Equal({"6015550200", "6015552001"}, {"TxtOwnerPhone", "TxtPhoneDelivery"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
             Assert.Equal(2, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
+        End Using
+    End Sub
+
+    ''' <summary>Two packages added through Agregar › Packing (no LPN) to a new waybill of slip 801: Eliminar drops the first
+    ''' from the grid and, once saved, from TOB_WAYBILLS_LINES while the other stays; the reopened waybill's slip is
+    ''' cleared with its package.</summary>
+    <Fact>
+    Public Sub PackagesWithoutLpnAreDeletedFromTheWaybillAndWithItsSlip()
+        Call New ContextOutbound().Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = 1 WHERE OBO_ID = 701")
+        Dim Pick = SlipAndCasePicker(), WayId As Long
+        Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
+            f.Show() : Pump(1500)
+            Pick.Start()
+            Ctl(Of Button)(f, "BtnPackingSlip").PerformClick() : Pump(300)
+            For Each c In {1L, 2L}
+                CaseId = c
+                Ctl(Of ToolStripMenuItem)(f, "PackingToolStripMenuItem").PerformClick() : Pump(300)
+            Next
+            Dim Lines = Ctl(Of DataGridView)(f, "DataGridView1")
+            Lines.ClearSelection() : Lines.Rows(0).Selected = True
+            Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(300)
+            Assert.Equal({2L}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_WAYBILLS_LINES_VO1).WAL_CASE_ID))
+            WayId = CLng(Ctl(Of Label)(f, "LblIdValue").Text)
+            Ctl(Of TextBox)(f, "TxtContent").Text = "ROPA"
+            Ctl(Of TextBox)(f, "TxtCost").Text = "1000"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Pick.Stop()
+        Assert.Equal({2L}, New ContextOutbound().TOB_WAYBILLS_LINES.Where(Function(l) l.WAL_WAYPACKINGSLIP_ID = WayId).Select(Function(l) l.WAL_CASE_ID).ToArray)
+        Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.EDITAR, New ContextOutbound().VOB_WAYBILLS_VO1.Single(Function(w) w.WAY_ID = WayId))
+            f.Show() : Pump(1500)
+            Assert.Equal(1, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
+            Ctl(Of Button)(f, "BtnPackingSlipSupr").PerformClick() : Pump(300)
+            Assert.Equal(0, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
         End Using
     End Sub
 
