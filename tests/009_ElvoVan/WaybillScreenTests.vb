@@ -175,7 +175,7 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>Two packages added through Agregar › Packing (no LPN) to a new waybill of slip 801: Eliminar drops the first
+    ''' <summary>Two packages added through Agregar › Packing (no LPN) to a new waybill of slip 801: Eliminar drops the first (the grid stays arranged)
     ''' from the grid and, once saved, from TOB_WAYBILLS_LINES while the other stays; the reopened waybill's slip is
     ''' cleared with its package.</summary>
     <Fact>
@@ -194,6 +194,7 @@ Public Class WaybillScreenTests
             Lines.ClearSelection() : Lines.Rows(0).Selected = True
             Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(300)
             Assert.Equal({2L}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_WAYBILLS_LINES_VO1).WAL_CASE_ID))
+            Assert.Equal(8, Lines.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Visible))
             WayId = CLng(Ctl(Of Label)(f, "LblIdValue").Text)
             Ctl(Of TextBox)(f, "TxtContent").Text = "ROPA"
             Ctl(Of TextBox)(f, "TxtCost").Text = "1000"
