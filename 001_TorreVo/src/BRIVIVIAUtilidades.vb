@@ -245,9 +245,62 @@ Public Module CCLUtilidades
         Dgv.Columns(ColumnName).HeaderText = Header
         Dgv.Columns(ColumnName).Width = Width
         Dgv.Columns(ColumnName).DisplayIndex = Index
+        KeepColumnStyles(Dgv, ColumnName, Index)
         Dgv.Columns(ColumnName).ReadOnly = IsReadOnly
         Dgv.Columns(ColumnName).DefaultCellStyle.BackColor = Color
 
+    End Sub
+
+    ' Under Mono a grid drops its generated columns on every DataSource change and makes new ones with
+    ' the default caption, width, order, visibility, read-only flag and cell style; Windows keeps them.
+    ' A grid styled here keeps each bound column it loses, and gives its state to the new column of that
+    ' name when the binding completes. Mono also sorts a DisplayIndex given to one column and the column
+    ' already there by their places in the collection, so the column is put at Index among the others as
+    ' Windows does.
+    Private ReadOnly KeptColumns As New Runtime.CompilerServices.ConditionalWeakTable(Of Windows.Forms.DataGridView, List(Of Windows.Forms.DataGridViewColumn))
+
+    Public Sub KeepColumnStyles(ByVal Dgv As Windows.Forms.DataGridView, ByVal ColumnName As String, ByVal Index As Integer)
+        Dim Order = Dgv.Columns.Cast(Of Windows.Forms.DataGridViewColumn).Where(Function(c) c.Name <> ColumnName).OrderBy(Function(c) c.DisplayIndex).ToList
+        Order.Insert(Math.Min(Index, Order.Count), Dgv.Columns(ColumnName))
+        If Order.Where(Function(c, i) c.DisplayIndex <> i).Any Then PutLast(Dgv, Order)
+
+        Dim Removed As List(Of Windows.Forms.DataGridViewColumn) = Nothing
+        If KeptColumns.TryGetValue(Dgv, Removed) Then Return
+        Removed = KeptColumns.GetValue(Dgv, Function(Grid) New List(Of Windows.Forms.DataGridViewColumn))
+        AddHandler Dgv.ColumnRemoved, Sub(sender As Object, e As Windows.Forms.DataGridViewColumnEventArgs)
+                                          If e.Column.IsDataBound Then Removed.Add(e.Column)
+                                      End Sub
+        AddHandler Dgv.DataBindingComplete,
+            Sub(sender As Object, e As Windows.Forms.DataGridViewBindingCompleteEventArgs)
+                Dim Grid As Windows.Forms.DataGridView = sender
+                ' A removed column's place counts among the columns still there when it went, so the old
+                ' order is built from the last one removed.
+                Dim Kept As New List(Of Windows.Forms.DataGridViewColumn)
+                For Each Column In Enumerable.Reverse(Removed)
+                    Kept.Insert(Math.Min(Math.Max(Column.DisplayIndex, 0), Kept.Count), Column)
+                Next
+                Kept = Kept.Where(Function(c) Grid.Columns.Contains(c.Name)).ToList
+                For Each Column In Kept
+                    With Grid.Columns(Column.Name)
+                        .HeaderText = Column.HeaderText
+                        .Width = Column.Width
+                        .Visible = Column.Visible
+                        .ReadOnly = Column.ReadOnly
+                        .DefaultCellStyle = Column.DefaultCellStyle
+                    End With
+                Next
+                PutLast(Grid, Kept.Select(Function(c) Grid.Columns(c.Name)))
+                Removed.Clear()
+            End Sub
+    End Sub
+
+    ' Each column in turn goes to the last place: a place past the last one under Mono, which would
+    ' put it before the last column if that column comes later in the collection.
+    Private Sub PutLast(ByVal Dgv As Windows.Forms.DataGridView, ByVal Columns As IEnumerable(Of Windows.Forms.DataGridViewColumn))
+        For Each Column In Columns.ToList
+            Column.DisplayIndex = Dgv.Columns.Count - 1
+            If Column.DisplayIndex < Dgv.Columns.Count - 1 Then Column.DisplayIndex = Dgv.Columns.Count
+        Next
     End Sub
 
 #Region "SQL GENERAL"
