@@ -161,4 +161,21 @@ Public Class BookingScreensTests
         Assert.Empty(Service.TobOrderPlanningLinesGetList(Id))
     End Sub
 
+    ''' <summary>Choosing an order binds the booking lines' grid again: its columns keep the captions, widths, order and hidden
+    ''' columns the empty grid was styled with (under Mono the new columns showed OOL_OUTORDER_ID, OOL_QTY, OOL_ID…).</summary>
+    <Fact>
+    Public Sub BookingLinesKeepTheirStyleOnceAnOrderIsChosen()
+        Using f As New CreateEditBookingOrderForm(ctx)
+            f.Show() : Pump(500)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Dim Shown = Function() Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name & "|" & c.HeaderText & "|" & c.Width & "|" & c.ReadOnly).ToArray
+            Dim Styled = Shown()
+            Assert.Equal({"MAI_SKU", "MAI_DESCRIPTION", "OOL_QTY", "TBK_QTY", "IBOUND_QTY", "UOM_DESCRIPTION"}, Styled.Select(Function(c) c.Split("|"c)(0)))
+            Ctl(Of Label)(f, "LblOrderIdValue").Text = "702"
+            Ctl(Of ToolStripButton)(f, "TlsRefresh").PerformClick() : Pump(300)
+            Assert.Equal(1, Grid.RowCount)
+            Assert.Equal(Styled, Shown())
+        End Using
+    End Sub
+
 End Class
