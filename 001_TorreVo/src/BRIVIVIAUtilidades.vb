@@ -262,7 +262,7 @@ Public Module CCLUtilidades
     Public Sub KeepColumnStyles(ByVal Dgv As Windows.Forms.DataGridView, ByVal ColumnName As String, ByVal Index As Integer)
         Dim Order = Dgv.Columns.Cast(Of Windows.Forms.DataGridViewColumn).Where(Function(c) c.Name <> ColumnName).OrderBy(Function(c) c.DisplayIndex).ToList
         Order.Insert(Math.Min(Index, Order.Count), Dgv.Columns(ColumnName))
-        If Order.Where(Function(c, i) c.DisplayIndex <> i).Any Then PutLast(Dgv, Order)
+        PutLast(Dgv, Order.SkipWhile(Function(c, i) c.DisplayIndex = i))
 
         Dim Removed As List(Of Windows.Forms.DataGridViewColumn) = Nothing
         If KeptColumns.TryGetValue(Dgv, Removed) Then Return
