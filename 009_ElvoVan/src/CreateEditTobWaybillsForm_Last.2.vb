@@ -232,7 +232,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             Dim oOWOrder As VOB_OUTBOUND_ORDERS_VO1 = Nothing
             ' The packing slip the waybill was made from (TOB_WAYBILLS_PACKINGSLIPS), and its serial.
             If o.WPS_PACKINGSLIP_ID IsNot Nothing Then oPackingSlip = Context.VOB_OUTBOUND_PACKINGSLIP_VO1.Find(CLng(o.WPS_PACKINGSLIP_ID.Split(","c)(0)))
-            TxtSerial.Text = oOWay.WAY_SERIAL
+            TxtSerial.Text = oOWay.WAY_SERIAL.ToString
             If oPackingSlip IsNot Nothing Then
             LblPackingSlipValue.Text = oPackingSlip.TPS_ID
             oOWOrder = TobOutboundOrdersDao.GetVo1ByKey(
@@ -296,6 +296,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             'Cargas las Lineas
             WaybillsLines = TobWayBillsLinesDao.GetListVO1(o.WAY_ID)
             DataGridView1.DataSource = WaybillsLines.ToArray
+            DgvOptions()
             For Each wl In WaybillsLines 'Support to DeliveryNote Option
                 If wl.LPN_CODE IsNot Nothing Then hCaseTypes.Add(wl.LPN_CODE, wl.LPN_CODE)
             Next

@@ -145,8 +145,6 @@ Partial Public Class CreateEditTobWaybillsForm_Last
             If oWayBillLine.LPN_CODE IsNot Nothing Then hCaseTypes.Remove(oWayBillLine.LPN_CODE)
             ' The grid holds an array snapshot, so it must be rebound to see the removal.
             DataGridView1.DataSource = WaybillsLines.ToArray
-            ' Mono binds the columns anew, read-only: arranged again so units and weight can be typed.
-            ApplyCustomStyleDG1()
             DgvOptions()
         End If
     End Sub
@@ -406,8 +404,6 @@ Partial Public Class CreateEditTobWaybillsForm_Last
                 oWaybillsLinesVo1.WAL_VOLUME = oWaybillsLines.WAL_VOLUME
                 WaybillsLines.Add(oWaybillsLinesVo1)
                 DataGridView1.DataSource = WaybillsLines.ToArray
-                ' Mono binds the columns anew, read-only: arranged again so units and weight can be typed.
-                ApplyCustomStyleDG1()
                 DgvOptions()
             End If
         Catch ex As Exception

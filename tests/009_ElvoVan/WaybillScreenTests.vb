@@ -117,7 +117,8 @@ Public Class WaybillScreenTests
     End Sub
 
     ''' <summary>The waybill editor opened on waybill 1 (two of its three packages carry no LPN) shows the waybill's
-    ''' observations, content, declared value and reference.</summary>
+    ''' observations, content, declared value and reference (it has no serial), and its packages with their captions,
+    ''' units and weight editable and Eliminar enabled.</summary>
     <Fact>
     Public Sub WaybillEditorShowsTheWaybillWhosePackagesHaveNoLpn()
         Dim Waybill = New TobWayBillsDao(New ContextOutbound).GetByFilter(1, 1, 1, 0, 0).Single
@@ -125,7 +126,11 @@ Public Class WaybillScreenTests
             f.Show() : Pump(1500)
             Assert.Equal({"ENTREGAR EN HORARIO DE OFICINA", "PRENDAS DE VESTIR", "250000,0000", "PED-1001"},
                          {"TxtNote", "TxtContent", "TxtCost", "TxtReference"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
-            Assert.Equal(3, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Assert.Equal(3, Grid.Rows.Count)
+            Assert.Equal({False, False}, {Grid.Columns("WAL_WEIGHT").ReadOnly, Grid.Columns("WAL_QTY").ReadOnly})
+            Assert.False(Grid.Columns("WAL_ID").Visible)
+            Assert.True(Ctl(Of ToolStripButton)(f, "TlsDelete").Enabled)
         End Using
     End Sub
 
