@@ -69,9 +69,21 @@ Public Class BRIVIVIADataGridViewComboBoxColumn
 End Class
 
 ''' <summary>Mono parses the text picked in a combo cell as the column's type (a name as a number fails, and the
-''' pick is lost); as on Windows, the cell takes the value of the item shown with that text.</summary>
+''' pick is lost), paints the cell's value itself, and opens the list on its first item; as on Windows, the cell
+''' takes the value of the item shown with that text, shows the text of the item with its value, and opens on it.</summary>
 Public Class BRIVIVIADataGridViewComboBoxCell
     Inherits DataGridViewComboBoxCell
+    Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As ComponentModel.TypeConverter, formattedValueTypeConverter As ComponentModel.TypeConverter, context As DataGridViewDataErrorContexts) As Object
+        For Each Item As DataRow In Items
+            If value IsNot Nothing AndAlso Item(ValueMember).ToString() = value.ToString() Then Return Item(DisplayMember).ToString()
+        Next
+        Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+    End Function
+    Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        Dim Combo As ComboBox = CType(DataGridView.EditingControl, ComboBox)
+        Combo.SelectedIndex = Combo.FindStringExact(CStr(initialFormattedValue))
+    End Sub
     Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As ComponentModel.TypeConverter, valueTypeConverter As ComponentModel.TypeConverter) As Object
         ' The grid's combo items are rows of its DetalleColumnas tables.
         For Each Item As DataRow In Items

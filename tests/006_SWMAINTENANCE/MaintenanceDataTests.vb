@@ -218,7 +218,8 @@ Public Class MaintenanceDataTests
 
     ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): two new
     ''' lines, each with a task strategy picked in its combo cell and saved with Agregar, are listed with their picks after
-    ''' Guardar (the grid still editing the cell Agregar moved to), with no error box, and Agregar adds a line again.</summary>
+    ''' Guardar (the grid still editing the cell Agregar moved to), with no error box, and Agregar adds a line again. The
+    ''' column shows the strategies' names (a new line the list's "-"), and a saved line's opened combo its own.</summary>
     <Fact>
     Public Sub OutboundStrategyKeepsTheStrategiesPickedInItsNewLines()
         Dim Lifo As TMT_STRATEGIES
@@ -253,10 +254,18 @@ Public Class MaintenanceDataTests
             Next
             CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
             Assert.Equal({1L, Lifo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).OrderBy(Function(x) x))
+            Assert.Equal({"FIFO", Lifo.STR_NAME}, Lines.Rows.Cast(Of DataGridViewRow).OrderBy(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).Select(Function(r) CStr(r.Cells("SST_LINE_ID").FormattedValue)))
+            Lines.CurrentCell = Lines.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("SST_LINE_ID").Value) = 1).Cells("SST_LINE_ID") ' not the last pick
+            Grid.CCLBotonEditar.PerformClick() : Pump(500)
+            Lines.BeginEdit(True)
+            Assert.Equal("FIFO", CType(Lines.EditingControl, ComboBox).Text)
+            Lines.CancelEdit()
             Grid.CCLBotonAgregar.PerformClick() : Pump(500)
             Assert.Equal(3, Grid.CCLDatos.Datos.Rows.Count)
+            Assert.Equal("-", CStr(Lines.CurrentRow.Cells("SST_LINE_ID").FormattedValue))
         End Using
         Yes.Dispose()
         Assert.Equal(4, Messages.Count)
     End Sub
+
 End Class
