@@ -592,6 +592,19 @@ Public Class CCLDataGridView : Inherits DataGridView
     End Sub
 
     ''' <summary>
+    ''' Windows validates the current row when the focus leaves the grid (a click on a button of the form), so a
+    ''' new row is saved before that button's click runs; Mono's grid only ends the cell's edit there.
+    ''' </summary>
+    Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+        If CurrentCell IsNot Nothing Then
+            Dim Fila As New DataGridViewCellCancelEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex)
+            OnRowValidating(Fila)
+            e.Cancel = Fila.Cancel
+        End If
+        MyBase.OnValidating(e)
+    End Sub
+
+    ''' <summary>
     ''' Nothing is processed here while loading or for Delete. Those keys skip base ProcessCmdKey
     ''' and return False, so they go on to normal key handling. With AvanzaConEnter, both Enter and
     ''' Tab advance. Without it, only Tab advances. Any exception returns False.

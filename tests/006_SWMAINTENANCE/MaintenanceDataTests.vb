@@ -268,4 +268,37 @@ Public Class MaintenanceDataTests
         Assert.Equal(4, Messages.Count)
     End Sub
 
+    ''' <summary>The outbound strategy screen: a new line whose task strategy is picked, then Guardar clicked at once (the
+    ''' click takes the focus from the grid, whose row validation saves the line, as with Tab), is listed after the
+    ''' reload.</summary>
+    <Fact>
+    Public Sub OutboundStrategyKeepsANewLinePickedJustBeforeGuardar()
+        Dim ctx As New FensaLia.SecurityContext, Yes As New Timer With {.Interval = 200}
+        ctx.Login("admin", "admin", Nothing, Nothing, New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "t")
+        AddHandler Yes.Tick, Sub()
+                                 For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                     m.DialogResult = DialogResult.Yes
+                                 Next
+                             End Sub
+        Dim Pump = Sub(ms As Integer)
+                       Dim t = Now.AddMilliseconds(ms)
+                       While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+                   End Sub
+        Yes.Start()
+        Using f As New CreateEditTobStrategiesForm(ctx)
+            f.Show() : Pump(1000)
+            f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
+            Dim Save = CType(f.Controls.Find("BtnSave", True)(0), Button)
+            Save.PerformClick() : Pump(1500)
+            Dim Grid = CType(f.Controls.Find("CCLDatagridControl", True)(0), TorreVo.CCLDatagridControl), Lines = Grid.CCLDataGridView
+            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+            f.ActiveControl = Lines
+            Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
+            Lines.BeginEdit(True)
+            CType(Lines.EditingControl, ComboBox).SelectedValue = 1L
+            f.ActiveControl = Save : Save.PerformClick() : Pump(1500) ' a click on Guardar takes the focus first
+            Assert.Equal({1L}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)))
+        End Using
+        Yes.Dispose()
+    End Sub
 End Class
