@@ -270,7 +270,7 @@ Public Class MaintenanceDataTests
 
     ''' <summary>The outbound strategy screen: a new line whose task strategy is picked, then Guardar clicked at once (the
     ''' click takes the focus from the grid, whose row validation saves the line, as with Tab), is listed after the
-    ''' reload.</summary>
+    ''' reload; the default box has its caption.</summary>
     <Fact>
     Public Sub OutboundStrategyKeepsANewLinePickedJustBeforeGuardar()
         Dim ctx As New FensaLia.SecurityContext, Yes As New Timer With {.Interval = 200}
@@ -287,6 +287,7 @@ Public Class MaintenanceDataTests
         Yes.Start()
         Using f As New CreateEditTobStrategiesForm(ctx)
             f.Show() : Pump(1000)
+            Assert.Equal("Predeterminado", f.Controls.Find("LblDefault", True)(0).Text)
             f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
             Dim Save = CType(f.Controls.Find("BtnSave", True)(0), Button)
             Save.PerformClick() : Pump(1500)
