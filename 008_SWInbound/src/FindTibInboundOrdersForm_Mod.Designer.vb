@@ -327,14 +327,14 @@ Partial Class FindTibInboundOrdersForm_Mod
         '
         Me.LblProviderValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left)  _
             Or System.Windows.Forms.AnchorStyles.Right),System.Windows.Forms.AnchorStyles)
-        Me.LblProviderValue.AutoSize = true
+        Me.LblProviderValue.AutoSize = false
         Me.LblProviderValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224,Byte),Integer), CType(CType(224,Byte),Integer), CType(CType(224,Byte),Integer))
         Me.LblProviderValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TableLayoutPanel1.SetColumnSpan(Me.LblProviderValue, 3)
         Me.LblProviderValue.Location = New System.Drawing.Point(114, 58)
         Me.LblProviderValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblProviderValue.Name = "LblProviderValue"
-        Me.LblProviderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProviderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProviderValue.Size = New System.Drawing.Size(241, 24)
         Me.LblProviderValue.TabIndex = 18
         Me.LblProviderValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
