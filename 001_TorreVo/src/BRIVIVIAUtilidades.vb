@@ -253,10 +253,11 @@ Public Module CCLUtilidades
 
     ' Under Mono a grid drops its generated columns on every DataSource change and makes new ones with
     ' the default caption, width, order, visibility, read-only flag and cell style; Windows keeps them.
-    ' A grid styled here keeps each bound column it loses, and gives its state to the new column of that
-    ' name when the binding completes. Mono also sorts a DisplayIndex given to one column and the column
-    ' already there by their places in the collection, so the column is put at Index among the others as
-    ' Windows does.
+    ' A grid styled here keeps each bound column it loses and the order of all its columns, and gives
+    ' each new generated column the state of the one of its name it replaces, and every column its old
+    ' place, when the binding completes. Mono also sorts a DisplayIndex given to one column and the
+    ' column already there by their places in the collection, so the column is put at Index among the
+    ' others as Windows does.
     Private ReadOnly KeptColumns As New Runtime.CompilerServices.ConditionalWeakTable(Of Windows.Forms.DataGridView, List(Of Windows.Forms.DataGridViewColumn))
 
     Public Sub KeepColumnStyles(ByVal Dgv As Windows.Forms.DataGridView, ByVal ColumnName As String, ByVal Index As Integer)
@@ -264,33 +265,41 @@ Public Module CCLUtilidades
         Order.Insert(Math.Min(Index, Order.Count), Dgv.Columns(ColumnName))
         PutLast(Dgv, Order.SkipWhile(Function(c, i) c.DisplayIndex = i))
 
-        Dim Removed As List(Of Windows.Forms.DataGridViewColumn) = Nothing
-        If KeptColumns.TryGetValue(Dgv, Removed) Then Return
-        Removed = KeptColumns.GetValue(Dgv, Function(Grid) New List(Of Windows.Forms.DataGridViewColumn))
-        AddHandler Dgv.ColumnRemoved, Sub(sender As Object, e As Windows.Forms.DataGridViewColumnEventArgs)
-                                          If e.Column.IsDataBound Then Removed.Add(e.Column)
-                                      End Sub
+        If KeptColumns.TryGetValue(Dgv, Order) Then Return
+        Order = KeptColumns.GetValue(Dgv, Function(Grid) New List(Of Windows.Forms.DataGridViewColumn))
+        Dim Removed As New List(Of Windows.Forms.DataGridViewColumn), Added As New List(Of Windows.Forms.DataGridViewColumn)
+        AddHandler Dgv.ColumnRemoved,
+            Sub(sender As Object, e As Windows.Forms.DataGridViewColumnEventArgs)
+                If Not e.Column.IsDataBound Then Return
+                ' A removed column's place counts among the columns still there when it went, so the
+                ' order is taken at the first one removed.
+                If Removed.Count = 0 Then
+                    Order.Clear()
+                    Order.AddRange(Dgv.Columns.Cast(Of Windows.Forms.DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex))
+                    Order.Insert(Math.Min(Math.Max(e.Column.DisplayIndex, 0), Order.Count), e.Column)
+                End If
+                Removed.Add(e.Column)
+            End Sub
+        AddHandler Dgv.ColumnAdded, Sub(sender As Object, e As Windows.Forms.DataGridViewColumnEventArgs) If Removed.Count > 0 Then Added.Add(e.Column)
         AddHandler Dgv.DataBindingComplete,
             Sub(sender As Object, e As Windows.Forms.DataGridViewBindingCompleteEventArgs)
-                Dim Grid As Windows.Forms.DataGridView = sender
-                ' A removed column's place counts among the columns still there when it went, so the old
-                ' order is built from the last one removed.
-                Dim Kept As New List(Of Windows.Forms.DataGridViewColumn)
-                For Each Column In Enumerable.Reverse(Removed)
-                    Kept.Insert(Math.Min(Math.Max(Column.DisplayIndex, 0), Kept.Count), Column)
+                If Added.Count = 0 Then Return
+                Dim Columns As New List(Of Windows.Forms.DataGridViewColumn)
+                For Each Column In Order
+                    Dim Now = If(Removed.Contains(Column), Added.FirstOrDefault(Function(c) c.Name = Column.Name), Column)
+                    If Now Is Nothing OrElse Now.DataGridView IsNot Dgv Then Continue For
+                    If Now IsNot Column Then
+                        Now.HeaderText = Column.HeaderText
+                        Now.Width = Column.Width
+                        Now.Visible = Column.Visible
+                        Now.ReadOnly = Column.ReadOnly
+                        Now.DefaultCellStyle = Column.DefaultCellStyle
+                    End If
+                    Columns.Add(Now)
                 Next
-                Kept = Kept.Where(Function(c) Grid.Columns.Contains(c.Name)).ToList
-                For Each Column In Kept
-                    With Grid.Columns(Column.Name)
-                        .HeaderText = Column.HeaderText
-                        .Width = Column.Width
-                        .Visible = Column.Visible
-                        .ReadOnly = Column.ReadOnly
-                        .DefaultCellStyle = Column.DefaultCellStyle
-                    End With
-                Next
-                PutLast(Grid, Kept.Select(Function(c) Grid.Columns(c.Name)))
+                PutLast(Dgv, Columns)
                 Removed.Clear()
+                Added.Clear()
             End Sub
     End Sub
 

@@ -238,7 +238,8 @@ Public Class OutboundScreensTests
     End Sub
 
     ''' <summary>Desktop picking from Dalvodex's menu (a form of its own there): it asks for the process and lists its
-    ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql).</summary>
+    ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql) under its columns once they are bound, the
+    ''' progress column the form adds among them (a bound column of its name stays hidden).</summary>
     <Fact>
     Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
         Dim Choose As New Timer With {.Interval = 300}
@@ -255,6 +256,8 @@ Public Class OutboundScreensTests
             f.Show() : Pump(1500)
             Dim Tasks = Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_PICKING_TASKS_VO1).TPK_ID)
             Assert.Equal({1101L}, Tasks.ToArray)
+            Dim Shown = Ctl(Of DataGridView)(f, "DataGridView1").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
+            Assert.Equal({"TPK_ID", "TPL_QTY", "TPL_QTY_SELECTED", "TPL_TASK_PROGRESS", "TTT_CODE", "USR_NAME"}, Shown.ToArray)
         End Using
     End Sub
 
