@@ -406,15 +406,15 @@ Partial Class CreateEditTmtOwnersForm_Mod
         '
         'LblOwnerValue
         '
-        Me.LblOwnerValue.AutoSize = True
+        Me.LblOwnerValue.AutoSize = False
         Me.LblOwnerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Dock = System.Windows.Forms.DockStyle.Left
         Me.LblOwnerValue.Location = New System.Drawing.Point(82, 0)
         Me.LblOwnerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(3)
-        Me.LblOwnerValue.Size = New System.Drawing.Size(8, 21)
+        Me.LblOwnerValue.Padding = New System.Windows.Forms.Padding(3, 0, 3, 0)
+        Me.LblOwnerValue.Size = New System.Drawing.Size(40, 25)
         Me.LblOwnerValue.TabIndex = 14
         Me.LblOwnerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
