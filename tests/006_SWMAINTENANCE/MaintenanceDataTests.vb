@@ -217,9 +217,10 @@ Public Class MaintenanceDataTests
     End Sub
 
     ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): two new
-    ''' lines, each with a task strategy picked in its combo cell and saved with Agregar, are listed with their picks after
-    ''' Guardar (the grid still editing the cell Agregar moved to), with no error box, and Agregar adds a line again. The
-    ''' column shows the strategies' names (a new line the list's "-"), and a saved line's opened combo its own.</summary>
+    ''' lines, the first with its task strategy picked in its combo cell and saved with Agregar, the second picked and
+    ''' Guardar clicked at once (the click takes the focus from the grid, whose row validation saves the line), are listed
+    ''' with their picks after Guardar, with no error box, and Agregar adds a line again. The column shows the strategies'
+    ''' names (a new line the list's "-"), a saved line's opened combo its own; the default box has its caption.</summary>
     <Fact>
     Public Sub OutboundStrategyKeepsTheStrategiesPickedInItsNewLines()
         Dim Lifo As TMT_STRATEGIES
@@ -242,17 +243,20 @@ Public Class MaintenanceDataTests
         Yes.Start()
         Using f As New CreateEditTobStrategiesForm(ctx)
             f.Show() : Pump(1000)
+            Assert.Equal("Predeterminado", f.Controls.Find("LblDefault", True)(0).Text)
             f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
-            CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
+            Dim Save = CType(f.Controls.Find("BtnSave", True)(0), Button)
+            Save.PerformClick() : Pump(1500)
             Dim Grid = CType(f.Controls.Find("CCLDatagridControl", True)(0), TorreVo.CCLDatagridControl), Lines = Grid.CCLDataGridView
             For Each Pick In {1L, Lifo.STR_ID} ' the seed's FIFO and the new one
                 Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+                f.ActiveControl = Lines
                 Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
                 Lines.BeginEdit(True)
                 CType(Lines.EditingControl, ComboBox).SelectedValue = Pick
-                Grid.CCLBotonAgregar.PerformClick() : Pump(500) ' saves the line and edits its next cell
+                If Pick = 1L Then Grid.CCLBotonAgregar.PerformClick() : Pump(500) ' saves the line and edits its next cell
             Next
-            CType(f.Controls.Find("BtnSave", True)(0), Button).PerformClick() : Pump(1500)
+            f.ActiveControl = Save : Save.PerformClick() : Pump(1500) ' a click on Guardar takes the focus first
             Assert.Equal({1L, Lifo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).OrderBy(Function(x) x))
             Assert.Equal({"FIFO", Lifo.STR_NAME}, Lines.Rows.Cast(Of DataGridViewRow).OrderBy(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).Select(Function(r) CStr(r.Cells("SST_LINE_ID").FormattedValue)))
             Lines.CurrentCell = Lines.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("SST_LINE_ID").Value) = 1).Cells("SST_LINE_ID") ' not the last pick
@@ -266,40 +270,5 @@ Public Class MaintenanceDataTests
         End Using
         Yes.Dispose()
         Assert.Equal(4, Messages.Count)
-    End Sub
-
-    ''' <summary>The outbound strategy screen: a new line whose task strategy is picked, then Guardar clicked at once (the
-    ''' click takes the focus from the grid, whose row validation saves the line, as with Tab), is listed after the
-    ''' reload; the default box has its caption.</summary>
-    <Fact>
-    Public Sub OutboundStrategyKeepsANewLinePickedJustBeforeGuardar()
-        Dim ctx As New FensaLia.SecurityContext, Yes As New Timer With {.Interval = 200}
-        ctx.Login("admin", "admin", Nothing, Nothing, New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "t")
-        AddHandler Yes.Tick, Sub()
-                                 For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
-                                     m.DialogResult = DialogResult.Yes
-                                 Next
-                             End Sub
-        Dim Pump = Sub(ms As Integer)
-                       Dim t = Now.AddMilliseconds(ms)
-                       While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
-                   End Sub
-        Yes.Start()
-        Using f As New CreateEditTobStrategiesForm(ctx)
-            f.Show() : Pump(1000)
-            Assert.Equal("Predeterminado", f.Controls.Find("LblDefault", True)(0).Text)
-            f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
-            Dim Save = CType(f.Controls.Find("BtnSave", True)(0), Button)
-            Save.PerformClick() : Pump(1500)
-            Dim Grid = CType(f.Controls.Find("CCLDatagridControl", True)(0), TorreVo.CCLDatagridControl), Lines = Grid.CCLDataGridView
-            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
-            f.ActiveControl = Lines
-            Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
-            Lines.BeginEdit(True)
-            CType(Lines.EditingControl, ComboBox).SelectedValue = 1L
-            f.ActiveControl = Save : Save.PerformClick() : Pump(1500) ' a click on Guardar takes the focus first
-            Assert.Equal({1L}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)))
-        End Using
-        Yes.Dispose()
     End Sub
 End Class

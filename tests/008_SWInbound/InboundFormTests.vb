@@ -152,27 +152,4 @@ Public Class InboundFormTests
         End Using
         Assert.Equal(2, Drawn)
     End Sub
-
-    ''' <summary>The grey value boxes of 002, 004, 006 and 008 keep room for the line of their value (Mono draws no line
-    ''' that does not fit): Generar Pallets, task types per user, rack positions' totals, owner depots, the order editor.</summary>
-    <Fact>
-    Public Sub ValueBoxesKeepRoomForTheirValue()
-        Dim Screens As New Dictionary(Of Form, String()) From {
-            {New SWInventory.GenerateTinLpnsForm(ctx), {"LblStateValue"}},
-            {New PrivaTo.CreateEditTmtTaskTypesUsersForm_Mod(ctx, PrivaTo.Util.ActionForm.CREAR), {"LblOwnerValue", "LblDepotValue", "LblUserValue"}},
-            {New PrivaTo.CreateTlyRackPositionsForm_Mod(ctx), {"LblOwnerValue", "LblTotalColumnValue", "LblTotalHeightValue", "LblTotalDepthValue", "LblTotalRackPositionsValue"}},
-            {New SW_MAINTENANCE.QueryOwnerDepotsForm(ctx), {"LblOwnerValue", "LblDepotValue"}},
-            {New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.CREAR, False), {"LblIdValue", "LblProvaiderValue", "LblStateValue", "LblCreatedByValue", "LblCreatedOnValue"}}}
-        For Each Screen In Screens
-            Using f = Screen.Key
-                f.Show() : Pump(500)
-                For Each Name In Screen.Value
-                    Dim Box = Ctl(Of Label)(f, Name)
-                    Box.Text = "1701" : Pump(50)
-                    Dim Room = Box.ClientSize - New Size(Box.Padding.Horizontal, Box.Padding.Vertical), Line = TextRenderer.MeasureText(Box.Text, Box.Font)
-                    Assert.True(Room.Height >= Box.Font.Height AndAlso Room.Width >= Line.Width, $"{f.Name}.{Name}: {Room} for a {Line} line")
-                Next
-            End Using
-        Next
-    End Sub
 End Class

@@ -281,8 +281,9 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
-    ''' <summary>The grey value boxes of the order editor, the booking header, the packing slip's plate, the waybill editor and the picking tasks screen
-    ''' keep room for their font's line once they hold a value (Mono draws no line that does not fit).</summary>
+    ''' <summary>The grey value boxes of the order editor, the booking header, the packing slip's plate, the waybill editor and the picking tasks screen,
+    ''' and of 002, 004, 006 and 008 (Generar Pallets, task types per user, rack positions' totals, owner depots, the inbound order editor),
+    ''' keep room for their value's line once they hold one (Mono draws no line that does not fit).</summary>
     <Fact>
     Public Sub ValueBoxesKeepRoomForTheirLine()
         Dim Screens As New Dictionary(Of Form, String()) From {
@@ -290,14 +291,20 @@ Public Class OutboundScreensTests
             {New CreateEditBookingOrderForm(ctx), {"LblOrderIdValue", "LblOrderValue", "LblCustomerValue", "LblStatusValue"}},
             {New CreateManyPackingSlipsForm(ctx), {"LblPlateValue"}},
             {New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing), {"LblPackingSlipValue", "LblPackingSlipDateValue", "LblIssuerValue", "LblOrderIdValue", "LblOrderCustomerValue", "LblOrderStoreValue", "LblCustomerValue"}},
-            {New TaskTobProcessOrdersForm_Mod(ctx, 1, "PK"), {"LblProcessIdValue", "LblLinesValue", "LblDescriptionValue", "LblTotalTaskValue"}}}
+            {New TaskTobProcessOrdersForm_Mod(ctx, 1, "PK"), {"LblProcessIdValue", "LblLinesValue", "LblDescriptionValue", "LblTotalTaskValue"}},
+            {New SWInventory.GenerateTinLpnsForm(ctx), {"LblStateValue"}},
+            {New PrivaTo.CreateEditTmtTaskTypesUsersForm_Mod(ctx, PrivaTo.Util.ActionForm.CREAR), {"LblOwnerValue", "LblDepotValue", "LblUserValue"}},
+            {New PrivaTo.CreateTlyRackPositionsForm_Mod(ctx), {"LblOwnerValue", "LblTotalColumnValue", "LblTotalHeightValue", "LblTotalDepthValue", "LblTotalRackPositionsValue"}},
+            {New SW_MAINTENANCE.QueryOwnerDepotsForm(ctx), {"LblOwnerValue", "LblDepotValue"}},
+            {New SWInbound.CreateEditTibInboundOrdersForm_Mod(ctx, SWInbound.Util.ActionForm.CREAR, False), {"LblIdValue", "LblProvaiderValue", "LblStateValue", "LblCreatedByValue", "LblCreatedOnValue"}}}
         For Each Screen In Screens
             Using f = Screen.Key
                 f.Show() : Pump(500)
                 For Each Name In Screen.Value
                     Dim Box = Ctl(Of Label)(f, Name)
-                    Box.Text = "701" : Pump(50)
-                    Assert.True(Box.ClientSize.Height - Box.Padding.Vertical >= Box.Font.Height, $"{f.Name}.{Name}: {Box.ClientSize.Height - Box.Padding.Vertical} px for a {Box.Font.Height} px line")
+                    Box.Text = "1701" : Pump(50)
+                    Dim Room = Box.ClientSize - New Size(Box.Padding.Horizontal, Box.Padding.Vertical), Line = TextRenderer.MeasureText(Box.Text, Box.Font)
+                    Assert.True(Room.Height >= Box.Font.Height AndAlso Room.Width >= Line.Width, $"{f.Name}.{Name}: {Room} for a {Line} line")
                 Next
             End Using
         Next
