@@ -245,7 +245,7 @@ Public Module CCLUtilidades
         Dgv.Columns(ColumnName).HeaderText = Header
         Dgv.Columns(ColumnName).Width = Width
         Dgv.Columns(ColumnName).DisplayIndex = Index
-        KeepColumnStyles(Dgv, ColumnName, Index)
+        KeepColumnStyles(Dgv)
         Dgv.Columns(ColumnName).ReadOnly = IsReadOnly
         Dgv.Columns(ColumnName).DefaultCellStyle.BackColor = Color
 
@@ -255,16 +255,11 @@ Public Module CCLUtilidades
     ' the default caption, width, order, visibility, read-only flag and cell style; Windows keeps them.
     ' A grid styled here keeps each bound column it loses and the order of all its columns, and gives
     ' each new generated column the state of the one of its name it replaces, and every column its old
-    ' place, when the binding completes. Mono also sorts a DisplayIndex given to one column and the
-    ' column already there by their places in the collection, so the column is put at Index among the
-    ' others as Windows does.
+    ' place, when the binding completes.
     Private ReadOnly KeptColumns As New Runtime.CompilerServices.ConditionalWeakTable(Of Windows.Forms.DataGridView, List(Of Windows.Forms.DataGridViewColumn))
 
-    Public Sub KeepColumnStyles(ByVal Dgv As Windows.Forms.DataGridView, ByVal ColumnName As String, ByVal Index As Integer)
-        Dim Order = Dgv.Columns.Cast(Of Windows.Forms.DataGridViewColumn).Where(Function(c) c.Name <> ColumnName).OrderBy(Function(c) c.DisplayIndex).ToList
-        Order.Insert(Math.Min(Index, Order.Count), Dgv.Columns(ColumnName))
-        PutLast(Dgv, Order.SkipWhile(Function(c, i) c.DisplayIndex = i))
-
+    Public Sub KeepColumnStyles(ByVal Dgv As Windows.Forms.DataGridView)
+        Dim Order As List(Of Windows.Forms.DataGridViewColumn) = Nothing
         If KeptColumns.TryGetValue(Dgv, Order) Then Return
         Order = KeptColumns.GetValue(Dgv, Function(Grid) New List(Of Windows.Forms.DataGridViewColumn))
         Dim Removed As New List(Of Windows.Forms.DataGridViewColumn), Added As New List(Of Windows.Forms.DataGridViewColumn)
@@ -302,6 +297,28 @@ Public Module CCLUtilidades
                 Added.Clear()
             End Sub
     End Sub
+
+    ' Mono sorts a column given the DisplayIndex of another one and that column by their places in the
+    ' collection, and gives the others their new indexes after it; Windows puts the column at the index
+    ' given and moves the others. Under Mono the program's start has the setter do as Windows does.
+    Public Sub PlaceColumnsAsWindowsDoes()
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        Dim Patch As New HarmonyLib.Harmony("TorreVo.DisplayIndex")
+        Patch.Patch(HarmonyLib.AccessTools.PropertySetter(GetType(Windows.Forms.DataGridViewColumn), "DisplayIndex"), New HarmonyLib.HarmonyMethod(GetType(CCLUtilidades), NameOf(PlaceColumn)))
+    End Sub
+
+    Private Placing As Boolean
+
+    Private Function PlaceColumn(ByVal __instance As Windows.Forms.DataGridViewColumn, ByVal value As Integer) As Boolean
+        Dim Dgv = __instance.DataGridView
+        If Placing OrElse Dgv Is Nothing OrElse value >= Dgv.Columns.Count Then Return True
+        Dim Order = Dgv.Columns.Cast(Of Windows.Forms.DataGridViewColumn).Where(Function(c) c IsNot __instance).OrderBy(Function(c) c.DisplayIndex).ToList
+        Order.Insert(value, __instance)
+        Placing = True
+        PutLast(Dgv, Order.SkipWhile(Function(c, i) c.DisplayIndex = i))
+        Placing = False
+        Return False
+    End Function
 
     ' Each column in turn goes to the last place: a place past the last one under Mono, which would
     ' put it before the last column if that column comes later in the collection.

@@ -108,7 +108,7 @@ Public Class Util
         Dgv.Columns.Item(ColumnName).Width = Width
         ' DisplayIndex changes only the on-screen order, not the column's place in the collection.
         Dgv.Columns.Item(ColumnName).DisplayIndex = Index
-        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv, ColumnName, Index)
+        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv)
         Dgv.Columns.Item(ColumnName).ReadOnly = IsReadOnly
 
     End Sub

@@ -60,6 +60,7 @@ Public Module AppModule
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        TorreVo.CCLUtilidades.PlaceColumnsAsWindowsDoes()
         LoadConnection(False)
         ' Mono reads the .config once per process and its RefreshSection does not read it again: a
         ' fresh configuration system sees the connection strings just written.

@@ -92,7 +92,7 @@ Public Class Util
         Dgv.Columns.Item(ColumnName).HeaderText = Header
         Dgv.Columns.Item(ColumnName).Width = Width
         Dgv.Columns.Item(ColumnName).DisplayIndex = Index
-        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv, ColumnName, Index)
+        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv)
         Dgv.Columns.Item(ColumnName).ReadOnly = IsReadOnly
         If Not Color.IsEmpty Then Dgv.Columns.Item(ColumnName).DefaultCellStyle.BackColor = Color
     End Sub

@@ -115,7 +115,7 @@ Public Class Util
         Dgv.Columns(ColumnName).HeaderText = Header
         Dgv.Columns(ColumnName).Width = Width
         Dgv.Columns(ColumnName).DisplayIndex = Index
-        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv, ColumnName, Index)
+        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv)
         Dgv.Columns(ColumnName).ReadOnly = IsReadOnly
         ' The default Color.Empty leaves the back colour inherited.
         Dgv.Columns(ColumnName).DefaultCellStyle.BackColor = Color

@@ -380,7 +380,7 @@ Public Class Util
         Dgv.Columns(ColumnName).HeaderText = Header
         Dgv.Columns(ColumnName).Width = Width
         Dgv.Columns(ColumnName).DisplayIndex = Index
-        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv, ColumnName, Index)
+        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv)
         Dgv.Columns(ColumnName).ReadOnly = IsReadOnly
         ' The default Color is Color.Empty, which clears the cell back color so the column takes
         ' the grid's own default.

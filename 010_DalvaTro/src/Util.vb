@@ -61,7 +61,7 @@ Public Class Util
         Dgv.Columns(ColumnName).HeaderText = Header
         Dgv.Columns(ColumnName).Width = Width
         Dgv.Columns(ColumnName).DisplayIndex = Index
-        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv, ColumnName, Index)
+        TorreVo.CCLUtilidades.KeepColumnStyles(Dgv)
         Dgv.Columns(ColumnName).ReadOnly = IsReadOnly
         ' When no colour is passed, Color.Empty is set, so the cell style inherits its back
         ' colour.

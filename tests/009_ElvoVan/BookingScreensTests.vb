@@ -11,6 +11,10 @@ Public Class BookingScreensTests
     Private ReadOnly Messages As New List(Of String)
     Private WithEvents Answer As New Timer With {.Interval = 200}
 
+    Shared Sub New()
+        TorreVo.CCLUtilidades.PlaceColumnsAsWindowsDoes()
+    End Sub
+
     Public Sub New()
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")

@@ -11,6 +11,10 @@ Public Class OutboundScreensTests
     Private ReadOnly Messages As New List(Of String)
     Private WithEvents Answer As New Timer With {.Interval = 200}
 
+    Shared Sub New()
+        TorreVo.CCLUtilidades.PlaceColumnsAsWindowsDoes()
+    End Sub
+
     Public Sub New()
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         ctx.Login("admin", "admin", Nothing, Nothing, New TMT_DEPOTS With {.DPT_ID = 1, .DPT_PLANT_ID = 1}, New TMT_OWNERS With {.OWN_ID = 1}, "t")
@@ -239,7 +243,8 @@ Public Class OutboundScreensTests
 
     ''' <summary>Desktop picking from Dalvodex's menu (a form of its own there): it asks for the process and lists its
     ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql) under its columns once they are bound, the
-    ''' progress column the form adds among them (a bound column of its name stays hidden).</summary>
+    ''' progress column the form adds among them (a bound column of its name stays hidden); Abrir shows the task's lines
+    ''' with the check box column first and the editable quantity before the selected one, where the form puts them.</summary>
     <Fact>
     Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
         Dim Choose As New Timer With {.Interval = 300}
@@ -258,6 +263,18 @@ Public Class OutboundScreensTests
             Assert.Equal({1101L}, Tasks.ToArray)
             Dim Shown = Ctl(Of DataGridView)(f, "DataGridView1").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
             Assert.Equal({"TPK_ID", "TPL_QTY", "TPL_QTY_SELECTED", "TPL_TASK_PROGRESS", "TTT_CODE", "USR_NAME"}, Shown.ToArray)
+            Dim Lines As String() = Nothing
+            Dim Look As New Timer With {.Interval = 300}
+            AddHandler Look.Tick, Sub()
+                                      Dim t = Application.OpenForms.OfType(Of TaskInProcessForm).FirstOrDefault
+                                      If t Is Nothing OrElse Ctl(Of DataGridView)(t, "DgvPkTaskLines").Rows.Count = 0 Then Return
+                                      Look.Stop()
+                                      Lines = Ctl(Of DataGridView)(t, "DgvPkTaskLines").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name).ToArray
+                                      t.Close()
+                                  End Sub
+            Look.Start()
+            Ctl(Of ToolStripButton)(f, "TlsOpen").PerformClick()
+            Assert.Equal({"Chk", "TPL_SEQUENCE", "MAI_SKU", "MAI_SKU2", "MAI_DESCRIPTION", "TPL_QTY", "QTY_SELECTED", "TPL_QTY_SELECTED", "LPN_CODE", "LPN_LOCATION"}, Lines)
         End Using
     End Sub
 
