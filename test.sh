@@ -9,10 +9,16 @@ runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.
 export MONO_IOMAP=all
 rm -f bin/TestResults-*.xml bin/TestOutput.txt
 export CLASSES="$(grep -rhoP '^Public Class \K\w+Tests\b' tests | sort -u)"
+# Mono can crash while it unloads the test domain, after the tests ran and before the results are
+# written, and then hang in its crash report: the runner itself is timed out, and a class that wrote
+# no results runs once more.
 for class in $CLASSES; do
-    bash database/create.sh >/dev/null
-    LANG=es_CO.UTF-8 timeout 420 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Tests.dll -noshadow -parallel none \
-        -class "Tests.$class" -xml "bin/TestResults-$class.xml" "$@" 2>&1 | tee -a bin/TestOutput.txt
+    for try in 1 2; do
+        bash database/create.sh >/dev/null
+        LANG=es_CO.UTF-8 xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 10 420 mono "$runner" bin/Tests.dll -noshadow -parallel none \
+            -class "Tests.$class" -xml "bin/TestResults-$class.xml" "$@" 2>&1 | tee -a bin/TestOutput.txt
+        [ -f "bin/TestResults-$class.xml" ] && break
+    done
 done
 python3 - <<'PY'
 import os, xml.etree.ElementTree as ET
