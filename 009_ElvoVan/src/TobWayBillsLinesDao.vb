@@ -10,9 +10,10 @@ Public Class TobWayBillsLinesDao
         Me.Context = Context
     End Sub
 
-    ''' <summary>The lines of one waybill, with their case and LPN, in the order they were added.</summary>
+    ''' <summary>The lines of one waybill, with their case and LPN, in the order they were added; read untracked, as
+    ''' the caller writes their edits through TOB_WAYBILLS_LINES (the view's WAL_QTY can't be updated).</summary>
     Function GetListVO1(WaybillId As Long) As List(Of VOB_WAYBILLS_LINES_VO1)
-        Return (From l In Context.VOB_WAYBILLS_LINES_VO1
+        Return (From l In Context.VOB_WAYBILLS_LINES_VO1.AsNoTracking
                 Where l.WAL_WAYPACKINGSLIP_ID = WaybillId AndAlso l.WAL_DELETED = "N"
                 Order By l.WAL_ID
                 Select l).ToList()

@@ -118,9 +118,10 @@ Public Class WaybillScreenTests
 
     ''' <summary>The waybill editor opened on waybill 1 (two of its three packages carry no LPN) shows the waybill's
     ''' observations, content, declared value and reference (it has no serial), and its packages with their captions,
-    ''' units and weight editable and Eliminar enabled.</summary>
+    ''' units and weight editable and Eliminar enabled; units and weight typed on its third package (40 → 30, 18 → 19,5)
+    ''' are saved by Guardar (with a serial typed) and shown again when it is reopened.</summary>
     <Fact>
-    Public Sub WaybillEditorShowsTheWaybillWhosePackagesHaveNoLpn()
+    Public Sub WaybillEditorShowsTheWaybillWhosePackagesHaveNoLpnAndSavesTheirUnits()
         Dim Waybill = New TobWayBillsDao(New ContextOutbound).GetByFilter(1, 1, 1, 0, 0).Single
         Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.EDITAR, Waybill)
             f.Show() : Pump(1500)
@@ -131,6 +132,20 @@ Public Class WaybillScreenTests
             Assert.Equal({False, False}, {Grid.Columns("WAL_WEIGHT").ReadOnly, Grid.Columns("WAL_QTY").ReadOnly})
             Assert.False(Grid.Columns("WAL_ID").Visible)
             Assert.True(Ctl(Of ToolStripButton)(f, "TlsDelete").Enabled)
+            For Each Typed In {"WAL_QTY|30", "WAL_WEIGHT|19,5"}
+                Grid.CurrentCell = Grid.Rows(2).Cells(Typed.Split("|"c)(0))
+                Assert.True(Grid.BeginEdit(True))
+                Grid.EditingControl.Text = Typed.Split("|"c)(1)
+                Grid.EndEdit()
+            Next
+            Ctl(Of TextBox)(f, "TxtSerial").Text = "7700001"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Dim Line = New ContextOutbound().TOB_WAYBILLS_LINES.Find(3L)
+        Assert.True({30D, 19.5D}.SequenceEqual({Line.WAL_QTY, Line.WAL_WEIGHT}), String.Join("|", Messages))
+        Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.EDITAR, New TobWayBillsDao(New ContextOutbound).GetByFilter(1, 1, 1, 0, 0).Single)
+            f.Show() : Pump(1500)
+            Assert.Equal(30L, Ctl(Of DataGridView)(f, "DataGridView1").Rows(2).Cells("WAL_QTY").Value)
         End Using
     End Sub
 
