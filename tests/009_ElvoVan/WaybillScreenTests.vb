@@ -149,12 +149,11 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of an order given its store),
+    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of seed order 701 and its store),
     ''' with two packages added through Agregar › Packing (cases 1 and 2, their units and weight typed in the grid), carries that slip
     ''' and its packages, as the waybills screen and the courier's flat file list them, and Editar shows every value saved.</summary>
     <Fact>
     Public Sub NewWaybillCarriesItsPackingSlipAndPackagesAndReopensWithThem()
-        Call New ContextOutbound().Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = 1 WHERE OBO_ID = 701")
         Dim Pick = SlipAndCasePicker()
         Dim Serial As String
         Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
@@ -200,7 +199,6 @@ Public Class WaybillScreenTests
     ''' cleared with its package.</summary>
     <Fact>
     Public Sub PackagesWithoutLpnAreDeletedFromTheWaybillAndWithItsSlip()
-        Call New ContextOutbound().Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = 1 WHERE OBO_ID = 701")
         Dim Pick = SlipAndCasePicker(), WayId As Long
         Using f As New CreateEditTobWaybillsForm_Last(ctx, Util.ActionForm.CREAR, Nothing)
             f.Show() : Pump(1500)
