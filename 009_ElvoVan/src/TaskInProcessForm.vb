@@ -591,7 +591,7 @@ Public Class TaskInProcessForm
     Private Sub SortDatagridView1(ByRef DGV As DataGridView, sender As Object, e As DataGridViewCellMouseEventArgs)
 
         Try
-            If DGV.Columns(SelectedColumnIndex).Name = "Chk" Or DGV.Columns(SelectedColumnIndex).Name = "TPL_SEQUENCE" Then
+            If DGV.Columns(e.ColumnIndex).Name = "Chk" Or DGV.Columns(e.ColumnIndex).Name = "TPL_SEQUENCE" Then
                 SelectedColumnIndex = DgvPkTaskLines.Columns("TPL_SEQUENCE").Index
             Else
                 SelectedColumnIndex = e.ColumnIndex

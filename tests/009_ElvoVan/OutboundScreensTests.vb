@@ -244,7 +244,8 @@ Public Class OutboundScreensTests
     ''' <summary>Desktop picking from Dalvodex's menu (a form of its own there): it asks for the process and lists its
     ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql) under its columns once they are bound, the
     ''' progress column the form adds among them (a bound column of its name stays hidden); Abrir shows the task's lines
-    ''' with the check box column first and the editable quantity before the selected one, where the form puts them.</summary>
+    ''' with the check box column first and the editable quantity before the selected one, where the form puts them, and a
+    ''' click on the description's header sorts them by description, with the arrow there.</summary>
     <Fact>
     Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
         Dim Choose As New Timer With {.Interval = 300}
@@ -263,19 +264,47 @@ Public Class OutboundScreensTests
             Assert.Equal({1101L}, Tasks.ToArray)
             Dim Shown = Ctl(Of DataGridView)(f, "DataGridView1").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
             Assert.Equal({"TPK_ID", "TPL_QTY", "TPL_QTY_SELECTED", "TPL_TASK_PROGRESS", "TTT_CODE", "USR_NAME"}, Shown.ToArray)
-            Dim Lines As String() = Nothing
+            Dim Lines As String() = Nothing, Sorted As String() = Nothing
             Dim Look As New Timer With {.Interval = 300}
             AddHandler Look.Tick, Sub()
                                       Dim t = Application.OpenForms.OfType(Of TaskInProcessForm).FirstOrDefault
                                       If t Is Nothing OrElse Ctl(Of DataGridView)(t, "DgvPkTaskLines").Rows.Count = 0 Then Return
                                       Look.Stop()
-                                      Lines = Ctl(Of DataGridView)(t, "DgvPkTaskLines").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name).ToArray
+                                      Dim Grid = Ctl(Of DataGridView)(t, "DgvPkTaskLines")
+                                      Lines = Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name).ToArray
+                                      GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid,
+                                          {New DataGridViewCellMouseEventArgs(Grid.Columns("MAI_DESCRIPTION").Index, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+                                      Sorted = Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("MAI_DESCRIPTION").Value)).
+                                          Append(Grid.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.HeaderCell.SortGlyphDirection <> SortOrder.None).Name).ToArray
                                       t.Close()
                                   End Sub
             Look.Start()
             Ctl(Of ToolStripButton)(f, "TlsOpen").PerformClick()
             Assert.Equal({"Chk", "TPL_SEQUENCE", "MAI_SKU", "MAI_SKU2", "MAI_DESCRIPTION", "TPL_QTY", "QTY_SELECTED", "TPL_QTY_SELECTED", "LPN_CODE", "LPN_LOCATION"}, Lines)
+            Assert.Equal({"TORNILLO HEXAGONAL 1/4", "TORNILLO HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "MAI_DESCRIPTION"}, Sorted)
         End Using
+    End Sub
+
+    ''' <summary>The waybills' slip search lists every column of its slips under its caption, the order type's name among
+    ''' them (slip 5001, order type 901); the vehicle search (traffic control 1) has a caption over each column.</summary>
+    <Fact>
+    Public Sub SlipAndVehicleSearchesShowEveryColumnUnderItsCaption()
+        Using f As New FindTinPackingSlipForm(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Dim Shown = Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+            Assert.Equal({"TPS_ID", "TPS_ORDER_ID", "OBT_DESCRIPTION", "TPS_DATE", "TPS_ISSUER", "TPS_RECEIVER", "TPS_STATE", "TPS_CREATED_BY", "TPS_CREATED_ON", "TPS_MODIFIED_BY", "TPS_MODIFIED_ON"}, Shown.Select(Function(c) c.Name))
+            Assert.DoesNotContain(Shown, Function(c) String.IsNullOrEmpty(c.HeaderText))
+            Assert.Equal("VENTA NACIONAL", Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("TPS_ID").Value) = 5001).Cells("OBT_DESCRIPTION").Value)
+        End Using
+        Using f As New FindTmtTrafficControlForm(ctx)
+            f.Show() : Pump(500)
+            Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+            Assert.Equal("TKL482", Grid.Rows(0).Cells("TTC_PLATE").Value)
+            Assert.DoesNotContain(Grid.Columns.Cast(Of DataGridViewColumn), Function(c) String.IsNullOrEmpty(c.HeaderText))
+        End Using
+        Assert.Empty(Messages)
     End Sub
 
     ''' <summary>The outbound task query prints the LPNs its selected dispatch task carries (dispatch 1 with slips 801

@@ -2,6 +2,7 @@
 Partial Public Class VOB_OUTBOUND_PACKINGSLIP_VO1
     Public Property TPS_ID As Long
     Public Property OBO_OUTBOUNDTYPE_ID As Long
+    Public Property OBT_DESCRIPTION As String
     Public Property TPS_DATE As Nullable(Of Date)
     Public Property TPS_DEPOT_ID As Nullable(Of Long)
     Public Property TPS_ISSUER As String
