@@ -225,14 +225,14 @@ Partial Class OutboundTasksForm
         '
         Me.LblCustomerValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCustomerValue.AutoSize = True
+        Me.LblCustomerValue.AutoSize = False
         Me.LblCustomerValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCustomerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCustomerValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCustomerValue.Location = New System.Drawing.Point(377, 2)
         Me.LblCustomerValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCustomerValue.Name = "LblCustomerValue"
-        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(3)
+        Me.LblCustomerValue.Padding = New System.Windows.Forms.Padding(3, 0, 3, 0)
         Me.LblCustomerValue.Size = New System.Drawing.Size(316, 21)
         Me.LblCustomerValue.TabIndex = 54
         Me.LblCustomerValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -252,14 +252,14 @@ Partial Class OutboundTasksForm
         '
         Me.LblCityValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LblCityValue.AutoSize = True
+        Me.LblCityValue.AutoSize = False
         Me.LblCityValue.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.LblCityValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCityValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblCityValue.Location = New System.Drawing.Point(377, 28)
         Me.LblCityValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblCityValue.Name = "LblCityValue"
-        Me.LblCityValue.Padding = New System.Windows.Forms.Padding(3)
+        Me.LblCityValue.Padding = New System.Windows.Forms.Padding(3, 0, 3, 0)
         Me.LblCityValue.Size = New System.Drawing.Size(316, 21)
         Me.LblCityValue.TabIndex = 52
         Me.LblCityValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
