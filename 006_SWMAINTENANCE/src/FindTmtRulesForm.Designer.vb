@@ -170,7 +170,7 @@ Partial Class FindTmtRulesForm
         Me.TableLayoutPanel1.ColumnCount = 2
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 110.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 250.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.LblDepotValue, 2, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.LblDepotValue, 1, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.LblOwnerValue, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.TxtName, 1, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.LblOwner, 0, 0)
