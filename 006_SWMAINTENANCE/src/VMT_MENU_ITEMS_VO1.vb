@@ -4,6 +4,7 @@
 Public Class VMT_MENU_ITEMS_VO1
     Public Property MIT_ID As Long
     Public Property MIT_ROOT_ID As Nullable(Of Long)
+    Public Property MIT_ROOT_NAME As String
     Public Property MIT_TYPE_ID As Nullable(Of Long)
     Public Property MIT_NAME As String
     Public Property MIT_ASSEMBLY_NAME As String

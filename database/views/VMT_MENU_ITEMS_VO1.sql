@@ -1,7 +1,8 @@
--- VMT_MENU_ITEMS_VO1: the menu items not deleted, with the name shown of their assembly. TMT_MENU_ITEMS keeps no number of instances.
+-- VMT_MENU_ITEMS_VO1: the menu items not deleted, with the name shown of their assembly and the name of their root. TMT_MENU_ITEMS keeps no number of instances.
 CREATE OR REPLACE VIEW VMT_MENU_ITEMS_VO1 AS
-SELECT m.MIT_ID, m.MIT_ROOT_ID, m.MIT_TYPE_ID, m.MIT_NAME, m.MIT_ASSEMBLY_NAME, m.MIT_OBJECT_NAME, m.MIT_OBJECT_TYPE, m.MIT_SHOWDIALOG,
+SELECT m.MIT_ID, m.MIT_ROOT_ID, r.MIT_NAME AS MIT_ROOT_NAME, m.MIT_TYPE_ID, m.MIT_NAME, m.MIT_ASSEMBLY_NAME, m.MIT_OBJECT_NAME, m.MIT_OBJECT_TYPE, m.MIT_SHOWDIALOG,
        m.MIT_INSTANCES, m.MIT_SEQUENCE, a.TAS_ALIAS
   FROM TMT_MENU_ITEMS m
   LEFT JOIN TMT_ASSEMBLIES a ON a.TAS_NAME = m.MIT_ASSEMBLY_NAME
+  LEFT JOIN TMT_MENU_ITEMS r ON r.MIT_ID = m.MIT_ROOT_ID
  WHERE m.MIT_DELETED = 'N';

@@ -154,6 +154,17 @@ Partial Public Class SWMaintenanceFormTests
         End Using
     End Sub
 
+    ''' <summary>Opciones de menú › Buscar: an entry under a root shows the root's name (seed: Query Menu Items Form under Consultas).</summary>
+    <Fact>
+    Public Sub MenuItemsQueryShowsTheRootOfAnEntry()
+        Using f As New QueryMenuItemsForm(ctx)
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtName").Text = "Query Menu Items Form"
+            Ctl(Of ComboBox)(f, "CmbAssembly").SelectedValue = "SWMAINTENANCE.dll"
+            Assert.Equal({"Consultas"}, Search(f, "MIT_ROOT_NAME"))
+        End Using
+    End Sub
+
     ''' <summary>The seed link (items, label 1 with two texts and a code) in the label settings, and its
     ''' design: each text of the label paired with a column of the link's query, committed with OK.</summary>
     <Fact>
