@@ -142,11 +142,16 @@ Public Class MainForm
         ' Don't paint background
     End Sub
 
+    Private Exiting As Boolean
+
     ''' <summary>
     ''' Logout runs only for an authenticated session, so its report closing and login prompt are
     ''' skipped otherwise.
     ''' </summary>
     Private Sub MDIParent_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Under Mono, Application.Exit raises FormClosing again: only the first one logs out and exits.
+        If Exiting Then Return
+        Exiting = True
         Try
             If ctx.IsAuthenticated Then
                 Logout()
@@ -156,6 +161,9 @@ Public Class MainForm
         Finally
             ' In Finally so the application exits even when the logout fails.
             Application.Exit()
+            ' Under Mono, Application.Exit from a modal window (Dalvodex's menu opens this one so) leaves the main
+            ' window's loop running with no window left: the program ends here, as Application.Exit ends it on Windows.
+            If Modal Then Environment.Exit(0)
         End Try
     End Sub
 

@@ -248,6 +248,37 @@ Public Class ReportsTests
         Assert.Equal(0L, Cases(#12/2/2026#, Nothing))
     End Sub
 
+    ''' <summary>Closing the reports shell (under Mono, Application.Exit raises its FormClosing again) logs the session out
+    ''' and shows the login dialog once, and Close returns.</summary>
+    <Fact>
+    Public Sub ClosingTheReportsShellLogsOutAndShowsTheLoginOnce()
+        Dim Ctx = Login()
+        Dim Dialog As New LoginAgain(Ctx)
+        SWMain.AppModule._LoginForm = Dialog
+        Dim f As New MainForm(Ctx)
+        f.Show()
+        f.Close()
+        Assert.Equal(1, Dialog.Opened)
+    End Sub
+
+    ''' <summary>The login dialog, counting its openings and closing at once with OK; the first one logs in again, as
+    ''' the user does.</summary>
+    Private Class LoginAgain
+        Inherits SWMain.LoginFrm
+        Public Opened As Integer
+        Private ReadOnly Ctx As FensaLia.SecurityContext
+        Public Sub New(Ctx As FensaLia.SecurityContext)
+            MyBase.New(Ctx)
+            Me.Ctx = Ctx
+        End Sub
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            Opened += 1
+            If Opened = 1 Then Ctx.Login("admin", "admin", New FensaLia.TMT_CITIES With {.CIT_ID = 1}, New FensaLia.TMT_PLANTS With {.PLT_ID = 1},
+                      New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "LOCAL")
+            BeginInvoke(Sub() DialogResult = DialogResult.OK)
+        End Sub
+    End Class
+
     <Theory>
     <InlineData(GetType(SummaryInsurancesForm))>
     <InlineData(GetType(InsurancesForm))>
