@@ -292,8 +292,6 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
                         ' Registers the item so that later picks of the same id hit the duplicate
                         ' branch.
                         hItems.Add(itemVO2.MAI_ID, tmpTobOutboundOrderLineVo)
-                        ' The grid is rebound with the whole list after each added line.
-                        CCLDatagridControl1.DataSource(Of VOB_OUTBOUND_ORDERLINES_VO1)(OolItems, OolItems.Count)
                     Else
                         Using resource = New Resources.ResXResourceSet(My.Resources.langFile)
                             MessageBox.Show(resource.GetString("TobOutboundOrdersRepeatItemAlert"),
@@ -304,6 +302,9 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
 
                     End If
                 Next
+                ' The grid is rebound with the whole list once, after all picked items are added: its
+                ' list worker reads the list while this loop would still be adding to it.
+                CCLDatagridControl1.DataSource(Of VOB_OUTBOUND_ORDERLINES_VO1)(OolItems, OolItems.Count)
                 ' The total is recomputed once, after all picked items are handled.
                 CountQty()
             End If

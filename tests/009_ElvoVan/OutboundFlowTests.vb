@@ -173,4 +173,37 @@ Public Class OutboundFlowTests
         Assert.Equal("CP", New ContextOutbound().VOB_OUTBOUND_TASKS_VO1.Single(Function(t) t.TOB_ID = Dispatch).TSK_STATE)
     End Sub
 
+    ''' <summary>The order editor's lines Agregar: the owner's four general items picked at once in the item search, each with
+    ''' a typed quantity, become four lines with those quantities and no error, and Guardar saves them.</summary>
+    <Fact>
+    Public Sub ItemsPickedAtOnceWithTypedQuantitiesBecomeTheOrdersLines()
+        Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(1001, "admin")
+        Dim t As New DataTable
+        For Each c In {"OBO_OWNER_ID", "OBO_DEPOT_ID", "OBO_ID"} : t.Columns.Add(c, GetType(Long)) : Next
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of FindTmtItemsForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Return
+                                  Pick.Stop()
+                                  Ctl(Of Button)(d, "BtnSearch").PerformClick() : Pump(500)
+                                  Ctl(Of DataGridView)(d, "DataGridView1").SelectAll()
+                                  Ctl(Of Button)(d, "BtnAdd").PerformClick()
+                                  For Each r As DataGridViewRow In Ctl(Of DataGridView)(d, "DgvAddedItem").Rows
+                                      r.Cells("MAI_QTY_AVAILABLE").Value = CDec(r.Cells("MAI_ID").Value) * 10
+                                  Next
+                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
+                              End Sub
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, Copy))
+            f.Show() : Pump(2000)
+            Pick.Start()
+            f.GetType.GetMethod("TlsAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            Pump(1000)
+            Assert.Equal("", String.Join("|", Messages))
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView
+            Assert.Equal({"1:10", "2:20", "4:40", "5:50"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("OOL_ITEM_ID").Value & ":" & CDec(r.Cells("OOL_QTY").Value).ToString("0")).OrderBy(Function(s) s))
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal({"1:10", "2:20", "4:40", "5:50"}, New ContextOutbound().TOB_OUTBOUND_ORDERLINES.Where(Function(l) l.OOL_OUTORDER_ID = Copy).ToList.Select(Function(l) l.OOL_ITEM_ID & ":" & l.OOL_QTY.Value.ToString("0")).OrderBy(Function(s) s))
+    End Sub
+
 End Class
