@@ -598,6 +598,14 @@ Partial Public Class CCLDatagridControl
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Mono's grid adds a row for every ItemAdded of the list, and a line that Agregar starts (AddNew) and
+    ''' commits (EndEdit) gives two: the second row stands for no item of the list (Windows adds one row).
+    ''' </summary>
+    Private Sub bsDatagridControl_ListChanged(sender As Object, e As ListChangedEventArgs) Handles bsDatagridControl.ListChanged
+        If e.ListChangedType = ListChangedType.ItemAdded AndAlso dtgControl.Rows.Count > bsDatagridControl.Count Then dtgControl.Rows.RemoveAt(dtgControl.Rows.Count - 1)
+    End Sub
+
     Public Event BRIVIVIACellEnter As BRIVIVIACellEnterEventHandler
 
     ''' <summary>

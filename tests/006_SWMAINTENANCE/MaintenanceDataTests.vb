@@ -220,7 +220,8 @@ Public Class MaintenanceDataTests
     ''' lines, the first with its task strategy picked in its combo cell and saved with Agregar, the second picked and
     ''' Guardar clicked at once (the click takes the focus from the grid, whose row validation saves the line), are listed
     ''' with their picks after Guardar, with no error box, and Agregar adds a line again. The column shows the strategies'
-    ''' names (a new line the list's "-"), a saved line's opened combo its own; the default box has its caption.</summary>
+    ''' names (a new line the list's "-"), a saved line's opened combo its own; the default box has its caption. The Down
+    ''' arrow on that new line's combo gives no error (Mono showed a second, empty row for it) and Cerrar closes the form.</summary>
     <Fact>
     Public Sub OutboundStrategyKeepsTheStrategiesPickedInItsNewLines()
         Dim Lifo As TMT_STRATEGIES
@@ -267,6 +268,10 @@ Public Class MaintenanceDataTests
             Grid.CCLBotonAgregar.PerformClick() : Pump(500)
             Assert.Equal(3, Grid.CCLDatos.Datos.Rows.Count)
             Assert.Equal("-", CStr(Lines.CurrentRow.Cells("SST_LINE_ID").FormattedValue))
+            Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID") ' the Down arrow on the new line's combo, then Cerrar
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Lines, {New KeyEventArgs(Keys.Down)})
+            CType(f.Controls.Find("BtnClose", True)(0), Button).PerformClick() : Pump(500)
+            Assert.True(f.IsDisposed)
         End Using
         Yes.Dispose()
         Assert.Equal(4, Messages.Count)
