@@ -244,7 +244,7 @@ Partial Public Class SecurityFormAdvanced
     End Sub
     Private Sub TxtUserName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtUserName.Leave
         Try
-            If Not boolLoading And Not TxtUserName.Tag Is Nothing Then
+            If Not boolLoading And Not TxtUserName.Tag Is Nothing And ActiveControl IsNot TxtUserName Then
                 Dim oSelectedItem As MyListViewItem = GetUSelectedItemUser()
                 If Not oSelectedItem Is Nothing Then
                     Dim oUser As TSC_USERS = GetUSelectedUser()

@@ -290,7 +290,7 @@ Public Class SecurityFormBasic
     Private Sub TxtUserName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtUserName.Leave
         Try
 
-            If Not Me.boolCargando And (TxtUserName.Tag IsNot Nothing) Then
+            If Not Me.boolCargando And (TxtUserName.Tag IsNot Nothing) And ActiveControl IsNot TxtUserName Then
                 Dim lswitem As MyListViewItem = GetUSelectedItemUser()
                 If lswitem IsNot Nothing Then
                     Dim selUser As TSC_USERS = GetUSelectedUser()

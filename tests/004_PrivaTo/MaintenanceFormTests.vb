@@ -63,6 +63,38 @@ Public Class MaintenanceFormTests
         Assert.True(failed.Count = 0, String.Join(vbLf, failed))
     End Sub
 
+    ''' <summary>Security Form Basic as the menu opens it, an MDI child: Nuevo, the new user's name typed over
+    ''' with the existing "operador", Tab. After each box the main window is activated again, as the window
+    ''' manager does; that used to raise the name's Leave anew, and "Nombre existe" came back for ever.</summary>
+    <Fact>
+    Public Sub SecurityFormRefusesAnExistingUserNameOnceAndSavesTheCorrectedOne()
+        Dim NewName = "usuario" & Now.Ticks Mod 100000000
+        Using Main As New Form With {.IsMdiContainer = True, .WindowState = FormWindowState.Maximized}
+            Main.Show()
+            Dim f As New SecurityFormBasic(ctx) With {.MdiParent = Main}
+            f.Show() : Pump(1500)
+            CType(f.GetType.GetProperty("TlsUserNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+            Dim Name = Ctl(Of TextBox)(f, "TxtUserName")
+            Dim Settle = Sub(Action As Action)
+                             Dim n = Messages.Count
+                             Action()
+                             For k = 1 To 20
+                                 Pump(100)
+                                 If Messages.Count > n Then n = Messages.Count : Main.Activate()
+                             Next
+                         End Sub
+            Settle(Sub() Name.Text = "operador")
+            Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
+            Assert.Equal({"Nombre existe", "Nombre existe"}, Messages)
+            Assert.Same(Name, f.ActiveControl)
+            Name.Text = NewName
+            Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
+            Assert.Equal(2, Messages.Count)
+            Assert.False(Name.Enabled)
+        End Using
+        Assert.True(New TscUserDao(New ContextMaintenance).ExistsUser(NewName))
+    End Sub
+
     <Fact>
     Public Sub InputAreasQueryListsTheAreasOfTheSection()
         Dim Name = "AREA " & Now.Ticks
