@@ -152,4 +152,27 @@ Public Class InboundFormTests
         End Using
         Assert.Equal(2, Drawn)
     End Sub
+
+    ''' <summary>Agregar, a service date with month 21, then a click into the lines grid: the warning shows once
+    ''' and the date has the focus again (the grid kept it, and typing went nowhere); corrected, Tab goes on.</summary>
+    <Fact>
+    Public Sub RefusedServiceDateWarnsOnceAndKeepsTheFocus()
+        Dim Focused As New List(Of Boolean)
+        Using f As New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.CREAR, False)
+            AddHandler f.Shown, Sub()
+                                    Pump(2500)
+                                    Dim d = Ctl(Of MaskedTextBox)(f, "TxtServiceDate")
+                                    d.Focus() : d.Text = " 2/21/2202"
+                                    Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView.Focus() : Pump(1000)
+                                    Focused.Add(d.Focused)
+                                    d.Text = Today.AddDays(3).ToString("dd/MM/yyyy")
+                                    f.SelectNextControl(d, True, True, True, True) : Pump(1000)
+                                    Focused.Add(d.Focused)
+                                    f.Close()
+                                End Sub
+            f.ShowDialog()
+        End Using
+        Assert.Equal({"Es necesario ingresar una fecha de servicio valida"}, Messages)
+        Assert.Equal({True, False}, Focused)
+    End Sub
 End Class
