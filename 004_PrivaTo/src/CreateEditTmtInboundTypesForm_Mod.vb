@@ -36,12 +36,12 @@ Public Class CreateEditTmtInboundTypesForm_Mod
                 o.IBT_STATE = _Row("IBT_STATE")
                 o.IBT_DEFAULT_QA_STATE_ID = _Row("IBT_DEFAULT_QA_STATE_ID")
                 o.IBT_DESCRIPTION = _Row("IBT_DESCRIPTION")
-                ' Each flag column must convert to Boolean; the entity keeps it as "Y" or "N". A
-                ' DBNull here throws while the dialog is being built.
-                o.IBT_CREATED_DATE = IIf(_Row("IBT_CREATED_DATE"), "Y", "N")
-                o.IBT_EXPIRY_DATE = IIf(_Row("IBT_EXPIRY_DATE"), "Y", "N")
-                o.IBT_LOT = IIf(_Row("IBT_LOT"), "Y", "N")
-                o.IBT_SERIAL = IIf(_Row("IBT_SERIAL"), "Y", "N")
+                ' Each flag column holds "Y" or "N", as the entity keeps it. A DBNull here throws
+                ' while the dialog is being built.
+                o.IBT_CREATED_DATE = _Row("IBT_CREATED_DATE")
+                o.IBT_EXPIRY_DATE = _Row("IBT_EXPIRY_DATE")
+                o.IBT_LOT = _Row("IBT_LOT")
+                o.IBT_SERIAL = _Row("IBT_SERIAL")
 
         End Select
 

@@ -886,7 +886,7 @@ Partial Public Class ServiceMaintenance
     ''' </summary>
     Private Function SortAndPage(Sort As String, DefaultColumn As String, Skip As Long, Take As Long) As String
         Dim s = If(String.IsNullOrWhiteSpace(Sort), DefaultColumn, Sort.Trim)
-        If Not Text.RegularExpressions.Regex.IsMatch(s, "^[A-Za-z_][A-Za-z0-9_]*( (ASC|DESC|asc|desc))?$") Then s = DefaultColumn
+        If Not Text.RegularExpressions.Regex.IsMatch(s, "^[A-Za-z_][A-Za-z0-9_]*( (ASC|DESC|Asc|Desc|asc|desc))?$") Then s = DefaultColumn
         Dim r = " ORDER BY " & s
         If Take > 0 Then r &= " LIMIT " & Take & " OFFSET " & Skip
         Return r

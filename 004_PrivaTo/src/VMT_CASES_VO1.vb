@@ -4,10 +4,10 @@
 Public Class VMT_CASES_VO1
     Public Property CSE_CODE As String
     Public Property CSE_DESCRIPTION As String
-    Public Property CSE_WIDTH As Long
-    Public Property CSE_HEIGHT As Long
-    Public Property CSE_DEPTH As Long
-    Public Property CSE_VOLUME As Long
+    Public Property CSE_WIDTH As Decimal
+    Public Property CSE_HEIGHT As Decimal
+    Public Property CSE_DEPTH As Decimal
+    Public Property CSE_VOLUME As Decimal
     Public Property UOM_DESCRIPTION As String
     Public Property CSE_SEQUENCE As Long
     Public Property CSE_STATE As String

@@ -583,4 +583,111 @@ Public Class MaintenanceFormTests
         Assert.All(Containers, Sub(x) Assert.EndsWith("|Y", x))
     End Sub
 
+    ''' <summary>The customers query sorted from a header ("Nombre" › "Ordenar de Z a A") lists its rows by name, Z to A.</summary>
+    <Fact>
+    Public Sub CustomersListFollowsTheHeaderSort()
+        Dim Sort As EventHandler = Sub()
+                                       Dim d = Application.OpenForms.OfType(Of TorreVo.BRIVIVIADatagridControlFiltrosEnColumnasDialog).FirstOrDefault
+                                       If d IsNot Nothing Then CType(d.GetType.GetProperty("btnDescendente", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), Button).PerformClick()
+                                   End Sub
+        AddHandler Answer.Tick, Sort
+        Dim Names As String()
+        Using f As New QueryTmtCustomersForm_Mod(ctx)
+            f.Show() : Pump(1500)
+            CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
+            Dim View = CType(Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").Controls.Find("dtgControl", True)(0), DataGridView)
+            Dim Args As New DataGridViewCellMouseEventArgs(View.Columns("CST_NAME").Index, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(View, {Args}) : Pump(500)
+            Names = View.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CST_NAME").Value)).ToArray
+        End Using
+        RemoveHandler Answer.Tick, Sort
+        Assert.True(Names.Length > 1)
+        Assert.Equal(Names.OrderByDescending(Function(n) n, StringComparer.Ordinal).ToArray, Names)
+    End Sub
+
+    ''' <summary>The inbound types query's Editar opens the dialog with the type's flags as stored, and a
+    ''' flag ticked there is saved.</summary>
+    <Fact>
+    Public Sub InboundTypeEditShowsItsFlagsAndSavesAChangedOne()
+        Dim Code = "E" & Now.Ticks Mod 10000
+        Dim Created = New ServiceMaintenance().TmtInboundTypesCreate(New PrivaTo.TMT_INBOUND_TYPES With {.IBT_OWNER_ID = 1, .IBT_DEPOT_ID = 1, .IBT_CODE = Code, .IBT_DESCRIPTION = "EDITAR " & Code, .IBT_STATE = "A",
+                                                                     .IBT_LOT = "Y", .IBT_EXPIRY_DATE = "N", .IBT_CREATED_DATE = "N", .IBT_SERIAL = "N"}, "tester")
+        Dim Shown As String = Nothing
+        Dim Edit As EventHandler = Sub()
+                                       Dim d = Application.OpenForms.OfType(Of CreateEditTmtInboundTypesForm_Mod).FirstOrDefault
+                                       If Shown IsNot Nothing OrElse d Is Nothing OrElse Ctl(Of ComboBox)(d, "CmbQaState").DataSource Is Nothing Then Exit Sub
+                                       Pump(200)
+                                       Shown = String.Join("", {"chkIBT_CREATED_DATE", "chkIBT_EXPIRY_DATE", "chkIBT_LOT", "chkIBT_SERIAL"}.Select(Function(n) If(Ctl(Of CheckBox)(d, n).Checked, "Y", "N")))
+                                       Ctl(Of CheckBox)(d, "chkIBT_SERIAL").Checked = True
+                                       d.BeginInvoke(New Action(AddressOf Ctl(Of Button)(d, "BtnSave").PerformClick))
+                                   End Sub
+        AddHandler Answer.Tick, Edit
+        Using f As New QueryTmtInboundTypesForm_Mod(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TextBox)(f, "TxtDescription").Text = "EDITAR " & Code
+            CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+            Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+            View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Grid.CCLBotonEditar.PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Edit
+        Assert.Equal("NNYN", Shown)
+        Using c As New ContextMaintenance
+            Dim Saved = c.TMT_INBOUND_TYPES.Find(Created.IBT_ID)
+            Assert.Equal({"Y", "Y"}, {Saved.IBT_LOT, Saved.IBT_SERIAL})
+        End Using
+        MaintenanceRulesTests.SoftDelete("TMT_INBOUND_TYPES", "IBT", "IBT_ID = " & Created.IBT_ID)
+    End Sub
+
+    ''' <summary>The inbound types query shows each type's default quality state by name.</summary>
+    <Fact>
+    Public Sub InboundTypesListShowsTheDefaultQualityState()
+        Dim Code = "Q" & Now.Ticks Mod 10000
+        Dim Created = New ServiceMaintenance().TmtInboundTypesCreate(New PrivaTo.TMT_INBOUND_TYPES With {.IBT_OWNER_ID = 1, .IBT_DEPOT_ID = 1, .IBT_CODE = Code, .IBT_DESCRIPTION = "CALIDAD " & Code, .IBT_STATE = "A",
+                                                                     .IBT_LOT = "N", .IBT_EXPIRY_DATE = "N", .IBT_CREATED_DATE = "N", .IBT_SERIAL = "N", .IBT_DEFAULT_QA_STATE_ID = 2}, "tester")
+        Using f As New QueryTmtInboundTypesForm_Mod(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TextBox)(f, "TxtDescription").Text = "CALIDAD " & Code
+            CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
+            Dim View = CType(Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").Controls.Find("dtgControl", True)(0), DataGridView)
+            Assert.Equal("CUARENTENA", View.Rows(0).Cells("QST_NAME").Value)
+        End Using
+        MaintenanceRulesTests.SoftDelete("TMT_INBOUND_TYPES", "IBT", "IBT_ID = " & Created.IBT_ID)
+    End Sub
+
+    ''' <summary>A case of depth 25,5 is listed with its depth, and Editar + Guardar of its state alone keeps its sizes.</summary>
+    <Fact>
+    Public Sub CaseWithDecimalSizesIsListedAndEditedAsStored()
+        Dim Code = "D" & Now.Ticks Mod 100000
+        Dim Created = New ServiceMaintenance().TmtCasesCreate(New PrivaTo.TMT_CASES With {.CSE_CODE = Code, .CSE_DESCRIPTION = "CAJA DECIMAL", .CSE_WIDTH = 40, .CSE_HEIGHT = 30, .CSE_DEPTH = 25.5D, .CSE_VOLUME = 30600, .CSE_STATE = "A", .CSE_OWNER_ID = 1, .CSE_DEPOT_ID = 1}, "tester")
+        Dim Edited As Boolean
+        Dim Edit As EventHandler = Sub()
+                                       Dim d = Application.OpenForms.OfType(Of CreateEditTmtCasesForm_Mod).FirstOrDefault
+                                       If Edited OrElse d Is Nothing OrElse Not d.Visible Then Exit Sub
+                                       Edited = True
+                                       Ctl(Of ComboBox)(d, "CSE_STATE").SelectedValue = "I"
+                                       d.BeginInvoke(New Action(AddressOf Ctl(Of Button)(d, "BtnSave").PerformClick))
+                                   End Sub
+        AddHandler Answer.Tick, Edit
+        Dim Listed As Decimal
+        Using f As New QueryTmtCasesTypesForm_Mod(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TextBox)(f, "TxtCode").Text = Code
+            CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+            Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+            Listed = CDec(View.Rows(0).Cells("CSE_DEPTH").Value)
+            View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Grid.CCLBotonEditar.PerformClick() : Pump(500)
+        End Using
+        RemoveHandler Answer.Tick, Edit
+        Assert.Equal(25.5D, Listed)
+        Using c As New ContextMaintenance
+            Dim Saved = c.TMT_CASES.Find(Created.CSE_ID)
+            Assert.Equal(("I", 25.5D, 30600D), (Saved.CSE_STATE, Saved.CSE_DEPTH, Saved.CSE_VOLUME))
+        End Using
+        MaintenanceRulesTests.SoftDelete("TMT_CASES", "CSE", "CSE_ID = " & Created.CSE_ID)
+    End Sub
+
 End Class
