@@ -637,13 +637,13 @@ Public Class MaintenanceFormTests
         Assert.Equal(Names.OrderByDescending(Function(n) n, StringComparer.Ordinal).ToArray, Names)
     End Sub
 
-    ''' <summary>The inbound types query's Editar opens the dialog with the type's flags as stored, and a
-    ''' flag ticked there is saved.</summary>
+    ''' <summary>The inbound types query shows a type's default quality state by name, and its Editar opens the
+    ''' dialog with the type's flags as stored; a flag ticked there is saved.</summary>
     <Fact>
-    Public Sub InboundTypeEditShowsItsFlagsAndSavesAChangedOne()
+    Public Sub InboundTypesListShowsTheQualityStateAndEditShowsItsFlagsAndSavesAChangedOne()
         Dim Code = "E" & Now.Ticks Mod 10000
         Dim Created = New ServiceMaintenance().TmtInboundTypesCreate(New PrivaTo.TMT_INBOUND_TYPES With {.IBT_OWNER_ID = 1, .IBT_DEPOT_ID = 1, .IBT_CODE = Code, .IBT_DESCRIPTION = "EDITAR " & Code, .IBT_STATE = "A",
-                                                                     .IBT_LOT = "Y", .IBT_EXPIRY_DATE = "N", .IBT_CREATED_DATE = "N", .IBT_SERIAL = "N"}, "tester")
+                                                                     .IBT_LOT = "Y", .IBT_EXPIRY_DATE = "N", .IBT_CREATED_DATE = "N", .IBT_SERIAL = "N", .IBT_DEFAULT_QA_STATE_ID = 2}, "tester")
         Dim Shown As String = Nothing
         Dim Edit As EventHandler = Sub()
                                        Dim d = Application.OpenForms.OfType(Of CreateEditTmtInboundTypesForm_Mod).FirstOrDefault
@@ -660,6 +660,7 @@ Public Class MaintenanceFormTests
             CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
             Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
             Dim View = CType(Grid.Controls.Find("dtgControl", True)(0), DataGridView)
+            Assert.Equal("CUARENTENA", View.Rows(0).Cells("QST_NAME").Value)
             View.CurrentCell = View.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
             Grid.CCLBotonEditar.PerformClick() : Pump(500)
         End Using
@@ -668,22 +669,6 @@ Public Class MaintenanceFormTests
         Using c As New ContextMaintenance
             Dim Saved = c.TMT_INBOUND_TYPES.Find(Created.IBT_ID)
             Assert.Equal({"Y", "Y"}, {Saved.IBT_LOT, Saved.IBT_SERIAL})
-        End Using
-        MaintenanceRulesTests.SoftDelete("TMT_INBOUND_TYPES", "IBT", "IBT_ID = " & Created.IBT_ID)
-    End Sub
-
-    ''' <summary>The inbound types query shows each type's default quality state by name.</summary>
-    <Fact>
-    Public Sub InboundTypesListShowsTheDefaultQualityState()
-        Dim Code = "Q" & Now.Ticks Mod 10000
-        Dim Created = New ServiceMaintenance().TmtInboundTypesCreate(New PrivaTo.TMT_INBOUND_TYPES With {.IBT_OWNER_ID = 1, .IBT_DEPOT_ID = 1, .IBT_CODE = Code, .IBT_DESCRIPTION = "CALIDAD " & Code, .IBT_STATE = "A",
-                                                                     .IBT_LOT = "N", .IBT_EXPIRY_DATE = "N", .IBT_CREATED_DATE = "N", .IBT_SERIAL = "N", .IBT_DEFAULT_QA_STATE_ID = 2}, "tester")
-        Using f As New QueryTmtInboundTypesForm_Mod(ctx)
-            f.Show() : Pump(1500)
-            Ctl(Of TextBox)(f, "TxtDescription").Text = "CALIDAD " & Code
-            CType(f, TorreVo.CCLIDatagridControl).LoadDatos(True) : Pump(500)
-            Dim View = CType(Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").Controls.Find("dtgControl", True)(0), DataGridView)
-            Assert.Equal("CUARENTENA", View.Rows(0).Cells("QST_NAME").Value)
         End Using
         MaintenanceRulesTests.SoftDelete("TMT_INBOUND_TYPES", "IBT", "IBT_ID = " & Created.IBT_ID)
     End Sub
