@@ -144,7 +144,7 @@ Public Class MainFormTests
             Assert.Equal("PE", New ServiceOutbound().TinPackingSlipGetById(801).TPS_STATE)
             Scan(f, "TxtSku", "sku-1002")
             Assert.Equal(5, Messages.Count)
-            Assert.Contains("no está pendiente", Messages(0))
+            Assert.Contains("Todos los Packing List deben tener asignado un estado", Messages(0))
             Assert.Contains("SKU-9999", Messages(1))
             Assert.Contains("pendiente: 20", Messages(2))
             Assert.Equal({"CL", "DS"}, {New ServiceOutbound().TinPackingSlipGetById(801).TPS_STATE, New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(701L).OBO_STATE})
