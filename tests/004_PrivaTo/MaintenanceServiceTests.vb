@@ -133,6 +133,21 @@ Public Class MaintenanceRulesTests
         SoftDelete("TMT_TRUCKERS", "TRK", "TRK_ID = " & Trucker.TRK_ID)
     End Sub
 
+    ''' <summary>The owners list (and the owner picker) gives each owner once, also a second owner of
+    ''' PROPIETARIO A's city (BOGOTA).</summary>
+    <Fact>
+    Public Sub OwnersListGivesEachOwnerOfACityOnce()
+        Dim Owner As FensaLia.TMT_OWNERS
+        Using c As New ContextMaintenance
+            Owner = New TmtOwnersDao(c).Create(New FensaLia.TMT_OWNERS With {.OWN_UID = CStr(Now.Ticks Mod 100000000), .OWN_NAME = "PROPIETARIO BOGOTA", .OWN_CITY_ID = 1, .OWN_STATE = "A"}, "tester")
+            c.SaveChanges()
+        End Using
+        Dim Ids = Service.TmtOwnersGetByFilter(0, 50, Nothing).Select(Function(o) o.OWN_ID).ToArray
+        SoftDelete("TMT_OWNERS", "OWN", "OWN_ID = " & Owner.OWN_ID)
+        Assert.Equal(1, Ids.Count(Function(i) i = 1))
+        Assert.Equal(1, Ids.Count(Function(i) i = Owner.OWN_ID))
+    End Sub
+
     ''' <summary>The terminals query names each terminal's own type (seed terminal 1: TERMINAL RF).</summary>
     <Fact>
     Public Sub TerminalsQueryNamesTheTerminalsType()
