@@ -71,7 +71,6 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
         Try
             Dim Line = OolItems.First(Function(l) l.OOL_ID = CLng(Row("OOL_ID")))
             TobOutboundOrderLinesDao.Delete(Line.OOL_ID, Ctx.UserName)
-            Context.SaveChanges()
             OolItems.Remove(Line)
             hItems.Remove(Line.OOL_ITEM_ID)
             CCLDatagridControl1.DataSource(OolItems, OolItems.Count)
