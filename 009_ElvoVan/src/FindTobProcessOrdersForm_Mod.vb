@@ -9,6 +9,8 @@ Public Class FindTobProcessOrdersForm_Mod
     Private ServiceOutbound As IServiceOutbound = New ServiceOutbound
     Friend WithEvents TxtId As New TextBox With {.Dock = DockStyle.Left, .Width = 90}
     Friend WithEvents TxtDescription As New TextBox With {.Dock = DockStyle.Fill}
+    Friend WithEvents LblId As New Label With {.Dock = DockStyle.Left, .Width = 110, .TextAlign = ContentAlignment.MiddleLeft}
+    Friend WithEvents LblDescription As New Label With {.Dock = DockStyle.Left, .Width = 150, .TextAlign = ContentAlignment.MiddleLeft}
     Friend WithEvents BtnSearch As New Button With {.Dock = DockStyle.Right, .Width = 90}
     Friend WithEvents DataGridView1 As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
         .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoGenerateColumns = False}
@@ -18,7 +20,7 @@ Public Class FindTobProcessOrdersForm_Mod
     Public Sub New(ByRef _ctx As FensaLia.SecurityContext)
         ctx = _ctx
         Dim PnlFilter As New Panel With {.Dock = DockStyle.Top, .Height = 30, .Padding = New Padding(4)}
-        PnlFilter.Controls.AddRange({TxtDescription, TxtId, BtnSearch})
+        PnlFilter.Controls.AddRange({TxtDescription, LblDescription, TxtId, LblId, BtnSearch})
         Dim PnlButtons As New Panel With {.Dock = DockStyle.Bottom, .Height = 32, .Padding = New Padding(4)}
         PnlButtons.Controls.AddRange({BtnSelect, BtnClose})
         Controls.AddRange({DataGridView1, PnlFilter, PnlButtons})
@@ -26,6 +28,8 @@ Public Class FindTobProcessOrdersForm_Mod
         StartPosition = FormStartPosition.CenterParent
         Using r As New Resources.ResXResourceSet(My.Resources.langFile)
             Text = r.GetString("FindTobProcessOrdersFrmLbl")
+            LblId.Text = r.GetString("TobProcessOrdersIdLbl")
+            LblDescription.Text = r.GetString("OrderPickingDescriptionLbl")
             BtnSearch.Text = r.GetString("AppSearchBtn")
             BtnSelect.Text = r.GetString("AppSelectBtn")
             BtnClose.Text = r.GetString("AppCloseBtn")

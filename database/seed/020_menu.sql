@@ -147,8 +147,8 @@ INSERT INTO TMT_MENU_ITEMS (MIT_ID, MIT_ROOT_ID, MIT_NAME, MIT_TYPE_ID, MIT_SEQU
 -- 009 ElvoVan's other forms with a New(SecurityContext) constructor, under Despacho, and their resources.
 INSERT INTO TMT_MENU_ITEMS (MIT_ID, MIT_ROOT_ID, MIT_NAME, MIT_TYPE_ID, MIT_SEQUENCE, MIT_ASSEMBLY_NAME, MIT_OBJECT_NAME, MIT_OBJECT_TYPE, MIT_SHOWDIALOG, MIT_CREATED_BY, MIT_DELETED) VALUES
 (9001, 107, 'Query Tob Outbound Orders Form Mod', 1, 107110, 'ElvoVan.dll', 'QueryTobOutboundOrdersForm_Mod', 'WF', 'N', 'admin', 'N'),
-(9002, 107, 'Find Tmt Traffic Control Form', 1, 107111, 'ElvoVan.dll', 'FindTmtTrafficControlForm', 'WF', 'N', 'admin', 'N'),
-(9003, 107, 'Find Tob Process Orders Form Mod', 1, 107112, 'ElvoVan.dll', 'FindTobProcessOrdersForm_Mod', 'WF', 'N', 'admin', 'N'),
+(9002, 107, 'Find Tmt Traffic Control Form', 1, 107111, 'ElvoVan.dll', 'FindTmtTrafficControlForm', 'WF', 'Y', 'admin', 'N'),
+(9003, 107, 'Find Tob Process Orders Form Mod', 1, 107112, 'ElvoVan.dll', 'FindTobProcessOrdersForm_Mod', 'WF', 'Y', 'admin', 'N'),
 (9004, 107, 'Tmt Customers Find Form', 1, 107113, 'ElvoVan.dll', 'TmtCustomersFindForm', 'WF', 'N', 'admin', 'N'),
 (9005, 107, 'Query Tob Process Orders Form Mod', 1, 107114, 'ElvoVan.dll', 'QueryTobProcessOrdersForm_Mod', 'WF', 'N', 'admin', 'N'),
 (9006, 107, 'Query Tob Packing Slip Form Mod', 1, 107115, 'ElvoVan.dll', 'QueryTobPackingSlipForm_Mod', 'WF', 'N', 'admin', 'N'),
