@@ -209,7 +209,7 @@ Public Class OutboundFlowTests
     ''' <summary>The order editor on 702 (Editar): an item added and the order's own line Eliminar'd leave the grid with the added
     ''' item alone, and Cerrar without Guardar leaves the order lines in the database as they were.</summary>
     <Fact>
-    Public Sub LinesAddedAndDeletedInTheEditorReachTheDatabaseOnlyOnGuardar()
+    Public Sub LinesAddedAndDeletedInTheEditorStayOutOfTheDatabaseUntilGuardar()
         Dim Lines = Function() New ContextOutbound().TOB_OUTBOUND_ORDERLINES.ToList.Select(Function(l) l.OOL_ID & ":" & l.OOL_OUTORDER_ID & ":" & l.OOL_DELETED).ToArray
         Dim Before = Lines()
         Dim t As New DataTable
@@ -230,7 +230,7 @@ Public Class OutboundFlowTests
             Pump(1000)
             Dim Lines702 = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
             Lines702.CCLDataGridView.CurrentCell = Lines702.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("OOL_ITEM_ID").Value) = 3).Cells("MAI_SKU")
-            CType(GetType(TorreVo.CCLDatagridControl).GetField("_btnEliminar", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Lines702), ToolStripButton).PerformClick() : Pump(1000)
+            Lines702.CCLBotonEliminar.PerformClick() : Pump(1000)
             Assert.NotEqual(3L, CLng(Lines702.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Single.Cells("OOL_ITEM_ID").Value))
             Ctl(Of Button)(f, "BtnClose").PerformClick() : Pump(500)
         End Using
