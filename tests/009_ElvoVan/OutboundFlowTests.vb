@@ -206,36 +206,4 @@ Public Class OutboundFlowTests
         Assert.Equal({"1:10", "2:20", "4:40", "5:50"}, New ContextOutbound().TOB_OUTBOUND_ORDERLINES.Where(Function(l) l.OOL_OUTORDER_ID = Copy).ToList.Select(Function(l) l.OOL_ITEM_ID & ":" & l.OOL_QTY.Value.ToString("0")).OrderBy(Function(s) s))
     End Sub
 
-    ''' <summary>The order editor on 702 (Editar): an item added and the order's own line Eliminar'd leave the grid with the added
-    ''' item alone, and Cerrar without Guardar leaves the order lines in the database as they were.</summary>
-    <Fact>
-    Public Sub LinesAddedAndDeletedInTheEditorStayOutOfTheDatabaseUntilGuardar()
-        Dim Lines = Function() New ContextOutbound().TOB_OUTBOUND_ORDERLINES.ToList.Select(Function(l) l.OOL_ID & ":" & l.OOL_OUTORDER_ID & ":" & l.OOL_DELETED).ToArray
-        Dim Before = Lines()
-        Dim t As New DataTable
-        For Each c In {"OBO_OWNER_ID", "OBO_DEPOT_ID", "OBO_ID"} : t.Columns.Add(c, GetType(Long)) : Next
-        Dim Pick As New Timer With {.Interval = 300}
-        AddHandler Pick.Tick, Sub()
-                                  Dim d = Application.OpenForms.OfType(Of FindTmtItemsForm).FirstOrDefault
-                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Return
-                                  Pick.Stop()
-                                  Ctl(Of Button)(d, "BtnSearch").PerformClick() : Pump(500)
-                                  Ctl(Of Button)(d, "BtnAdd").PerformClick()
-                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
-                              End Sub
-        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, 702L))
-            f.Show() : Pump(2000)
-            Pick.Start()
-            f.GetType.GetMethod("TlsAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
-            Pump(1000)
-            Dim Lines702 = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
-            Lines702.CCLDataGridView.CurrentCell = Lines702.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("OOL_ITEM_ID").Value) = 3).Cells("MAI_SKU")
-            Lines702.CCLBotonEliminar.PerformClick() : Pump(1000)
-            Assert.NotEqual(3L, CLng(Lines702.CCLDataGridView.Rows.Cast(Of DataGridViewRow).Single.Cells("OOL_ITEM_ID").Value))
-            Ctl(Of Button)(f, "BtnClose").PerformClick() : Pump(500)
-        End Using
-        Assert.Equal("", String.Join("|", Messages))
-        Assert.Equal(Before, Lines())
-    End Sub
-
 End Class

@@ -198,8 +198,8 @@ Public Class OutboundScreensTests
     End Function
 
     ''' <summary>A copy of order 1001 (pending, with its store and date) opened from the order query's Editar shows its
-    ''' header; an item added through the item search and deleted again in the same session is deleted in the
-    ''' database, not only in the grid.</summary>
+    ''' header; an item added through the item search and deleted again in the same session reaches the database
+    ''' only with Guardar, and then as deleted.</summary>
     <Fact>
     Public Sub EditorShowsTheOrderAndDeletesALineAddedInTheSameSession()
         Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(1001, "admin")
@@ -224,6 +224,10 @@ Public Class OutboundScreensTests
             Assert.Equal("SKU-1002", Added.Cells("MAI_SKU").Value)
             Grid.CCLDataGridView.CurrentCell = Added.Cells("MAI_SKU")
             Grid.CCLBotonEliminar.PerformClick() : Pump(500)
+            Using c As New ContextOutbound
+                Assert.False(c.TOB_OUTBOUND_ORDERLINES.Any(Function(l) l.OOL_OUTORDER_ID = Copy AndAlso l.OOL_ITEM_ID = 2))
+            End Using
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
         Using c As New ContextOutbound
             Assert.Equal("Y", c.TOB_OUTBOUND_ORDERLINES.Single(Function(l) l.OOL_OUTORDER_ID = Copy AndAlso l.OOL_ITEM_ID = 2).OOL_DELETED)
