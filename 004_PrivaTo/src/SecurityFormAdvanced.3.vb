@@ -266,7 +266,7 @@ Partial Public Class SecurityFormAdvanced
                                 TorreVo.CCLUtilidades.ShowError(oResources.GetString("TscUserNameExists"))
                             End Using
 
-                            TxtUserName.Focus()
+                            BeginInvoke(New MethodInvoker(AddressOf TxtUserName.Select))
                         Finally
                             boolLoading = False
                         End Try

@@ -309,7 +309,7 @@ Public Class SecurityFormBasic
                             Using resources As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
                                 CCLUtilidades.ShowError(resources.GetString("TscUserNameExists"))
                             End Using
-                            TxtUserName.Focus()
+                            BeginInvoke(New MethodInvoker(AddressOf TxtUserName.Select))
                         Finally
                             Me.boolCargando = False
                         End Try
