@@ -64,8 +64,9 @@ Public Class MaintenanceFormTests
     End Sub
 
     ''' <summary>Security Form Basic as the menu opens it, an MDI child: Nuevo, the new user's name typed over
-    ''' with the existing "operador", Tab. After each box the main window is activated again, as the window
-    ''' manager does; that used to raise the name's Leave anew, and "Nombre existe" came back for ever.</summary>
+    ''' with the existing "operador", Tab, then a click on the description box. After each box the main window is
+    ''' activated again, as the window manager does; that used to raise the name's Leave anew, and "Nombre existe"
+    ''' came back for ever. Under Mono a click on a TextBox moves the focus twice; the box showed twice.</summary>
     <Fact>
     Public Sub SecurityFormRefusesAnExistingUserNameOnceAndSavesTheCorrectedOne()
         Dim NewName = "usuario" & Now.Ticks Mod 100000000
@@ -87,9 +88,18 @@ Public Class MaintenanceFormTests
             Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
             Assert.Equal({"Nombre existe", "Nombre existe"}, Messages)
             Assert.Same(Name, f.ActiveControl)
+            ' A click on the description box, as Mono delivers it to the TextBox: button down, then up.
+            Dim Description = Ctl(Of TextBox)(f, "TxtUserDescription")
+            Dim WndProc = GetType(TextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Settle(Sub()
+                       WndProc.Invoke(Description, {Message.Create(Description.Handle, &H201, New IntPtr(1), IntPtr.Zero)})
+                       WndProc.Invoke(Description, {Message.Create(Description.Handle, &H202, IntPtr.Zero, IntPtr.Zero)})
+                   End Sub)
+            Assert.Equal(3, Messages.Count)
+            Assert.Same(Name, f.ActiveControl)
             Name.Text = NewName
             Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
-            Assert.Equal(2, Messages.Count)
+            Assert.Equal(3, Messages.Count)
             Assert.False(Name.Enabled)
         End Using
         Assert.True(New TscUserDao(New ContextMaintenance).ExistsUser(NewName))
