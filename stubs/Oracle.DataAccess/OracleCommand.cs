@@ -11,6 +11,7 @@
 //   set the call returns (so the procedure declares no argument for it).
 // - Oracle stores and compares an empty string as NULL: parameters send "" as NULL.
 // - TRUNC(a) - TRUNC(b), the days between two dates in Oracle, runs as DATEDIFF(a, b).
+// - CURRENT_DATE, in Oracle a DATE with the time of day (MariaDB's is the day alone), runs as NOW().
 // - TABLE(fn(...)): MariaDB has no table functions, so such a function returns a JSON array (of values,
 //   read as COLUMN_VALUE, or of objects whose keys are the columns) and the stand-in reads it through
 //   JSON_TABLE; the columns are taken from the array's first element, so an empty array gives only
@@ -244,8 +245,11 @@ namespace Oracle.DataAccess.Client
                 }
                 else text.Append(c);
             }
-            cmd.CommandText = Tables(cmd, DayDifference.Replace(text.ToString(), "DATEDIFF($1, $2)"));
+            cmd.CommandText = Tables(cmd, CurrentDate.Replace(DayDifference.Replace(text.ToString(), "DATEDIFF($1, $2)"), "NOW()"));
         }
+
+        /// <summary>Oracle's CURRENT_DATE carries the time of day; DATEDIFF still counts whole days from it.</summary>
+        private static readonly Regex CurrentDate = new Regex(@"\bCURRENT_DATE\b", RegexOptions.IgnoreCase);
 
         /// <summary>Oracle subtracts two dates as the days between them; MariaDB subtracts their digits.</summary>
         private static readonly Regex DayDifference = new Regex(@"TRUNC\s*\(([^()]*(?:\([^()]*\))?[^()]*)\)\s*-\s*TRUNC\s*\(([^()]*(?:\([^()]*\))?[^()]*)\)", RegexOptions.IgnoreCase);

@@ -30,8 +30,11 @@ Public Class InboundServiceTests
 
     <Fact>
     Public Sub CreateOrderWithLinesIsListedWithItsTotals()
+        Dim Before = Now.AddSeconds(-1)
         Dim Id = NewOrder(Tag, 1, 10, 5)
         Dim Row = Find(Tag)
+        ' Util.GetCurrentDate gives the database's date with its time of day, as Oracle's CURRENT_DATE does.
+        Assert.InRange(Row.IBO_CREATED_ON, Before, Now.AddSeconds(1))
         Assert.Equal({Id, 2L, 15D}, {Row.IBO_ID, Row.IBO_LINES.Value, Row.IBO_QTY.Value})
         Assert.Equal({"LACTEOS DEL CAMPO", "PENDIENTE", "admin", "N"}, {Row.PRV_NAME, Row.IOS_DESCRIPTION, Row.IBO_CREATED_BY, Row.IBO_INTERFACE})
         Assert.Equal({"SKU-1001", "SKU-1002"}, Service.TibInboundOrderLinesGetListVO1(Id, 0, 0, Nothing).Select(Function(l) l.MAI_SKU).ToArray)
