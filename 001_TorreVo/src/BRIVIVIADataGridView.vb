@@ -591,6 +591,17 @@ Public Class CCLDataGridView : Inherits DataGridView
         If Not Cargando Then MyBase.OnRowValidating(e)
     End Sub
 
+    ''' <summary>Windows validates the row the user leaves by a click on another row, so a new row is saved
+    ''' before the move; Mono's grid raises no row validation.</summary>
+    Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+        If throughMouseClick AndAlso CurrentCell IsNot Nothing AndAlso rowIndex <> CurrentCell.RowIndex Then
+            Dim Fila As New DataGridViewCellCancelEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex)
+            OnRowValidating(Fila)
+            If Fila.Cancel Then Return False
+        End If
+        Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+    End Function
+
     ''' <summary>
     ''' Windows validates the current row when the focus leaves the grid (a click on a button of the form), so a
     ''' new row is saved before that button's click runs; Mono's grid only ends the cell's edit there.

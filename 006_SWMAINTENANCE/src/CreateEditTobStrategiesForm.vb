@@ -176,10 +176,10 @@ Public Class CreateEditTobStrategiesForm
 
                     If MessageBox.Show(Util.GetResxMessage("TobStrategiesUpdateConfirm"), Util.GetResxMessage("AppMessageConfirm"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         service.TobStrategiesUpdate(o, ctx.UserName)
-                        MessageBox.Show(Util.GetResxMessage("TobStrategiesUpdateMessage"), Util.GetResxMessage("AppMessage"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                         ' Saves the line edits that were made on the context's tracked entities
                         ' through the grid.
                         context.SaveChanges()
+                        MessageBox.Show(Util.GetResxMessage("TobStrategiesUpdateMessage"), Util.GetResxMessage("AppMessage"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                         LoadDatos(False)
                     End If
                 End If
