@@ -224,16 +224,19 @@ Public Class MaintenanceDataTests
     ''' arrow on that new line's combo gives no error (Mono showed a second, empty row for it) and Cerrar closes the form.</summary>
     <Fact>
     Public Sub OutboundStrategyKeepsTheStrategiesPickedInItsNewLines()
-        Dim Lifo As TMT_STRATEGIES
+        Dim Lifo, Fefo As TMT_STRATEGIES
         Using Context As New MaintenanceContext
             Lifo = New TmtStrategiesDao(Context).Create(New TMT_STRATEGIES With {.STR_NAME = NewName("LIFO "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_TASK_TYPE_ID = 1, .STR_STATE = "A"}, "tester")
+            Fefo = New TmtStrategiesDao(Context).Create(New TMT_STRATEGIES With {.STR_NAME = NewName("FEFO "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_TASK_TYPE_ID = 1, .STR_STATE = "A"}, "tester")
             Context.SaveChanges()
         End Using
         Dim ctx As New FensaLia.SecurityContext, Messages As New List(Of String), Yes As New Timer With {.Interval = 200}
+        Dim Name = NewName("EST "), Written As New List(Of Integer) ' the strategy's lines in the database at each message
         ctx.Login("admin", "admin", Nothing, Nothing, New FensaLia.TMT_DEPOTS With {.DPT_ID = 1}, New FensaLia.TMT_OWNERS With {.OWN_ID = 1}, "t")
         AddHandler Yes.Tick, Sub()
                                  For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
                                      Messages.Add(m.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
+                                     Written.Add(Service.TobStrategyLinesGetListCount(Service.TobStrategiesGetList(1, 1, 0, Name, Nothing, Nothing, Nothing, 0, 0, Nothing).Select(Function(o) o.STR_ID).FirstOrDefault))
                                      m.DialogResult = DialogResult.Yes
                                  Next
                              End Sub
@@ -245,28 +248,36 @@ Public Class MaintenanceDataTests
         Using f As New CreateEditTobStrategiesForm(ctx)
             f.Show() : Pump(1000)
             Assert.Equal("Predeterminado", f.Controls.Find("LblDefault", True)(0).Text)
-            f.Controls.Find("TxtName", True)(0).Text = NewName("EST ")
+            f.Controls.Find("TxtName", True)(0).Text = Name
             Dim Save = CType(f.Controls.Find("BtnSave", True)(0), Button)
             Save.PerformClick() : Pump(1500)
             Dim Grid = CType(f.Controls.Find("CCLDatagridControl", True)(0), TorreVo.CCLDatagridControl), Lines = Grid.CCLDataGridView
-            For Each Pick In {1L, Lifo.STR_ID} ' the seed's FIFO and the new one
+            For Each Pick In {1L, Lifo.STR_ID, Fefo.STR_ID} ' the seed's FIFO and the new ones
                 Grid.CCLBotonAgregar.PerformClick() : Pump(500)
                 f.ActiveControl = Lines
                 Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID")
                 Lines.BeginEdit(True)
                 CType(Lines.EditingControl, ComboBox).SelectedValue = Pick
                 If Pick = 1L Then Grid.CCLBotonAgregar.PerformClick() : Pump(500) ' saves the line and edits its next cell
+                If Pick = Lifo.STR_ID Then ' a click on the FIFO line leaves it
+                    Dim Cell = Lines.GetCellDisplayRectangle(Lines.Columns("SST_LINE_ID").Index, 0, False)
+                    For Each Mouse In {"OnMouseDown", "OnMouseUp"}
+                        GetType(Control).GetMethod(Mouse, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Lines, {New MouseEventArgs(MouseButtons.Left, 1, Cell.X + 5, Cell.Y + 5, 0)})
+                    Next
+                    Pump(500)
+                End If
             Next
             f.ActiveControl = Save : Save.PerformClick() : Pump(1500) ' a click on Guardar takes the focus first
-            Assert.Equal({1L, Lifo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).OrderBy(Function(x) x))
-            Assert.Equal({"FIFO", Lifo.STR_NAME}, Lines.Rows.Cast(Of DataGridViewRow).OrderBy(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).Select(Function(r) CStr(r.Cells("SST_LINE_ID").FormattedValue)))
+            Assert.Equal(3, Written.Last) ' before "actualizada correctamente"
+            Assert.Equal({1L, Lifo.STR_ID, Fefo.STR_ID}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).OrderBy(Function(x) x))
+            Assert.Equal({"FIFO", Lifo.STR_NAME, Fefo.STR_NAME}, Lines.Rows.Cast(Of DataGridViewRow).OrderBy(Function(r) CLng(r.Cells("SST_LINE_ID").Value)).Select(Function(r) CStr(r.Cells("SST_LINE_ID").FormattedValue)))
             Lines.CurrentCell = Lines.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("SST_LINE_ID").Value) = 1).Cells("SST_LINE_ID") ' not the last pick
             Grid.CCLBotonEditar.PerformClick() : Pump(500)
             Lines.BeginEdit(True)
             Assert.Equal("FIFO", CType(Lines.EditingControl, ComboBox).Text)
             Lines.CancelEdit()
             Grid.CCLBotonAgregar.PerformClick() : Pump(500)
-            Assert.Equal(3, Grid.CCLDatos.Datos.Rows.Count)
+            Assert.Equal(4, Grid.CCLDatos.Datos.Rows.Count)
             Assert.Equal("-", CStr(Lines.CurrentRow.Cells("SST_LINE_ID").FormattedValue))
             Lines.CurrentCell = Lines.CurrentRow.Cells("SST_LINE_ID") ' the Down arrow on the new line's combo, then Cerrar
             GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Lines, {New KeyEventArgs(Keys.Down)})
