@@ -216,10 +216,11 @@ Public Class MaintenanceDataTests
         Service.TmtMaterialMasterDeleteReplenishLocations(Id, "tester")
     End Sub
 
-    ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): two new
-    ''' lines, the first with its task strategy picked in its combo cell and saved with Agregar, the second picked and
-    ''' Guardar clicked at once (the click takes the focus from the grid, whose row validation saves the line), are listed
-    ''' with their picks after Guardar, with no error box, and Agregar adds a line again. The column shows the strategies'
+    ''' <summary>The outbound strategy screen from its menu row (006's CreateEditTobStrategiesForm on 001's grid): three new
+    ''' lines, the first with its task strategy picked in its combo cell and saved with Agregar, the second picked and left
+    ''' by a click on the first (Mono's grid validates no row on a click), the third picked and Guardar clicked at once (the
+    ''' click takes the focus from the grid, whose row validation saves the line), are in the database when Guardar's
+    ''' message shows and listed with their picks after it, with no error box, and Agregar adds a line again. The column shows the strategies'
     ''' names (a new line the list's "-"), a saved line's opened combo its own; the default box has its caption. The Down
     ''' arrow on that new line's combo gives no error (Mono showed a second, empty row for it) and Cerrar closes the form.</summary>
     <Fact>
