@@ -1215,7 +1215,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                             boolValidandoFechas = True
                             If Not Util.ValidarFecha(numDia, numMes, numAnio) Then
                                 MessageBox.Show("Es necesario ingresar una fecha de pedido valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-                                BeginInvoke(New MethodInvoker(AddressOf TxtOrderDate.Select))
+                                BeginInvoke(New MethodInvoker(AddressOf TxtOrderDate.Focus))
                                 Exit Sub
                             End If
                         Catch ex As Exception
@@ -1229,7 +1229,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
         Catch ex As Exception
             MessageBox.Show("Es necesario ingresar una fecha de pedido valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-            BeginInvoke(New MethodInvoker(AddressOf TxtOrderDate.Select))
+            BeginInvoke(New MethodInvoker(AddressOf TxtOrderDate.Focus))
             Exit Sub
 
         End Try
@@ -1331,7 +1331,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                             boolValidandoFechas = True
                             If Not Util.ValidarFecha(numDia, numMes, numAnio) Then
                                 MessageBox.Show("Es necesario ingresar una fecha de servicio valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-                                BeginInvoke(New MethodInvoker(AddressOf TxtServiceDate.Select))
+                                BeginInvoke(New MethodInvoker(AddressOf TxtServiceDate.Focus))
                                 Exit Sub
                             End If
                         Catch ex As Exception
@@ -1345,7 +1345,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
         Catch ex As Exception
             MessageBox.Show("Es necesario ingresar una fecha de servicio valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-            BeginInvoke(New MethodInvoker(AddressOf TxtServiceDate.Select))
+            BeginInvoke(New MethodInvoker(AddressOf TxtServiceDate.Focus))
             Exit Sub
 
         End Try
