@@ -1215,6 +1215,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                             boolValidandoFechas = True
                             If Not Util.ValidarFecha(numDia, numMes, numAnio) Then
                                 MessageBox.Show("Es necesario ingresar una fecha de pedido valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                                BeginInvoke(New MethodInvoker(Sub() ActiveControl.Capture = False))
                                 BeginInvoke(New MethodInvoker(AddressOf TxtOrderDate.Focus))
                                 Exit Sub
                             End If
@@ -1229,6 +1230,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
         Catch ex As Exception
             MessageBox.Show("Es necesario ingresar una fecha de pedido valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+            BeginInvoke(New MethodInvoker(Sub() ActiveControl.Capture = False))
             BeginInvoke(New MethodInvoker(AddressOf TxtOrderDate.Focus))
             Exit Sub
 
@@ -1331,6 +1333,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                             boolValidandoFechas = True
                             If Not Util.ValidarFecha(numDia, numMes, numAnio) Then
                                 MessageBox.Show("Es necesario ingresar una fecha de servicio valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                                BeginInvoke(New MethodInvoker(Sub() ActiveControl.Capture = False))
                                 BeginInvoke(New MethodInvoker(AddressOf TxtServiceDate.Focus))
                                 Exit Sub
                             End If
@@ -1345,6 +1348,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
         Catch ex As Exception
             MessageBox.Show("Es necesario ingresar una fecha de servicio valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+            BeginInvoke(New MethodInvoker(Sub() ActiveControl.Capture = False))
             BeginInvoke(New MethodInvoker(AddressOf TxtServiceDate.Focus))
             Exit Sub
 

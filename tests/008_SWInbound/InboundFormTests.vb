@@ -154,7 +154,9 @@ Public Class InboundFormTests
     End Sub
 
     ''' <summary>Agregar, a service date with month 21, then a click into the lines grid: the warning shows once
-    ''' and the date has the focus again (the grid kept it, and typing went nowhere); corrected, Tab goes on.</summary>
+    ''' and the date has the focus again (the grid kept it, and typing went nowhere); a click on Orden 2 warns again
+    ''' and leaves Orden 2 without the mouse (it kept it, and the next click and typing went to Orden 2); corrected,
+    ''' Tab goes on.</summary>
     <Fact>
     Public Sub RefusedServiceDateWarnsOnceAndKeepsTheFocus()
         Dim Focused As New List(Of Boolean)
@@ -165,6 +167,10 @@ Public Class InboundFormTests
                                     d.Focus() : d.Text = " 2/21/2202"
                                     Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView.Focus() : Pump(1000)
                                     Focused.Add(d.Focused)
+                                    ' A click on Orden 2 as Mono gives it: button down, its button up taken by the warning.
+                                    Dim Order2 = Ctl(Of TextBox)(f, "TxtOrder2")
+                                    GetType(TextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Order2, {Message.Create(Order2.Handle, &H201, New IntPtr(1), IntPtr.Zero)}) : Pump(1000)
+                                    Focused.Add(Order2.Capture)
                                     d.Text = Today.AddDays(3).ToString("dd/MM/yyyy")
                                     f.SelectNextControl(d, True, True, True, True) : Pump(1000)
                                     Focused.Add(d.Focused)
@@ -172,7 +178,7 @@ Public Class InboundFormTests
                                 End Sub
             f.ShowDialog()
         End Using
-        Assert.Equal({"Es necesario ingresar una fecha de servicio valida"}, Messages)
-        Assert.Equal({True, False}, Focused)
+        Assert.Equal({"Es necesario ingresar una fecha de servicio valida", "Es necesario ingresar una fecha de servicio valida"}, Messages)
+        Assert.Equal({True, False, False}, Focused)
     End Sub
 End Class
