@@ -2,7 +2,7 @@
 -- (TMT_TASKTYPES_USERS) and how many open tasks (PE, AC, PS) of that type they hold there (009 ManageTaskByProcessForm,
 -- 001's user menus).
 CREATE OR REPLACE VIEW VRP_TMCONNECTED_USERS_VO2 AS
-SELECT v.USR_ID, v.USR_NAME, t.TTT_NAME, t.TTT_CODE,
+SELECT a.TTU_ID, v.USR_ID, v.USR_NAME, t.TTT_NAME, t.TTT_CODE,
        CAST((SELECT COUNT(*) FROM TMT_TASKS k WHERE k.TSK_USER_ID = v.USR_ID AND k.TSK_OWNER_ID = a.TTU_OWNER_ID
                 AND k.TSK_DEPOT_ID = a.TTU_DEPOT_ID AND k.TSK_TYPE_ID = a.TTU_TASKTYPE_ID AND k.TSK_STATE IN ('PE', 'AC', 'PS')
                 AND k.TSK_DELETED = 'N') AS SIGNED) AS QTY_TASKS,

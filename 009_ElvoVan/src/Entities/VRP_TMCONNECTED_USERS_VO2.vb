@@ -1,5 +1,6 @@
 ''' <summary>View VRP_TMCONNECTED_USERS_VO2 of ContextOutbound; columns as in 001_TorreVo/src/BRIVIVIAContextMenuAsignUserControl.vb.</summary>
 Partial Public Class VRP_TMCONNECTED_USERS_VO2
+    Public Property TTU_ID As Long
     Public Property USR_ID As Long
     Public Property USR_NAME As String
     Public Property TTT_NAME As String
