@@ -144,33 +144,33 @@ Public Class OutboundFlowTests
         End Using
     End Sub
 
-    ''' <summary>The packing slip made for a picked order on dock 1 for the seeded truck goes on a dispatch task: the outbound task
-    ''' query lists it with its slip, and the dispatch certification completes it once that slip is certified.</summary>
+    ''' <summary>The packing slips made for two picked orders on dock 1 for the seeded truck go on one dispatch task: the outbound
+    ''' task query finds it by its second slip, with both orders, and the dispatch certification completes it once both slips
+    ''' are certified.</summary>
     <Fact>
-    Public Sub PackingSlipGoesOnADispatchTaskThatIsListedCertifiedAndCompleted()
-        Dim Id = NewProcess({4, 5}, False)
-        Dim OrderId = New ContextOutbound().TOB_PROCESS_ORDERLINES.First(Function(l) l.POL_PROCESS_ID = Id).POL_OUTBOUNDORDER_ID
+    Public Sub PackingSlipsGoOnADispatchTaskThatIsListedCertifiedAndCompleted()
+        Dim Orders = {NewProcess({4, 5}, False), NewProcess({4, 5}, False)}.Select(Function(Id) New ContextOutbound().TOB_PROCESS_ORDERLINES.First(Function(l) l.POL_PROCESS_ID = Id).POL_OUTBOUNDORDER_ID).ToArray
         Using c As New ContextOutbound
-            c.Database.ExecuteSqlCommand("INSERT INTO TOB_CASES (CSE_LPN_ID, CSE_ORDER_ID, CSE_ITEM_ID, CSE_QTY) VALUES (3, " & OrderId & ", 4, 5)")
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_CASES (CSE_LPN_ID, CSE_ORDER_ID, CSE_ITEM_ID, CSE_QTY) VALUES (3, " & Orders(0) & ", 4, 5), (3, " & Orders(1) & ", 4, 5)")
         End Using
-        Assert.Equal("1", New ServiceOutbound().SpCreatePackingSlip(OrderId.ToString, 1, 1, 1, 1, Today, Nothing, "admin")(0))
-        Dim Slip = New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = OrderId).TPS_ID, Dispatch As Long
+        Assert.Equal("2", New ServiceOutbound().SpCreatePackingSlip(String.Join(",", Orders), 1, 1, 1, 1, Today, Nothing, "admin")(0))
+        Dim Slips = Orders.Select(Function(o) New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = o).TPS_ID).ToArray, Dispatch As Long
         Using f As New QueryTobOutboundTaskForm_Mod(ctx)
             f.Show() : Pump(800)
-            Ctl(Of TextBox)(f, "TxtOrder").Text = OrderId.ToString
+            Ctl(Of TextBox)(f, "TxtPackingSlip").Text = Slips(1).ToString
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
             Dim Row = Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Single
-            Assert.Equal({Slip.ToString, "PE"}, {Row.Cells("TPS_ID").Value.ToString, Row.Cells("TSK_STATE").Value.ToString})
+            Assert.Equal({Slips(1).ToString, "PED-FLUJO,PED-FLUJO", "PE"}, {Row.Cells("TPS_ID").Value.ToString, Row.Cells("TPS_ORDERS").Value.ToString, Row.Cells("TSK_STATE").Value.ToString})
             Dispatch = CLng(Row.Cells("TOB_ID").Value)
         End Using
         Using f As New OutboundDispatchValidatingForm(ctx)
             f.Show() : Pump(300)
-            For Each Scan In {({"TxtTask", Dispatch}), ({"TxtPackingSlip", Slip})}
+            For Each Scan In {({"TxtTask", Dispatch}), ({"TxtPackingSlip", Slips(0)}), ({"TxtPackingSlip", Slips(1)})}
                 Ctl(Of TextBox)(f, CStr(Scan(0))).Text = Scan(1).ToString
                 GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of TextBox)(f, CStr(Scan(0))), {New KeyPressEventArgs(ChrW(13))}) : Pump(300)
             Next
         End Using
-        Assert.Equal("CP", New ContextOutbound().VOB_OUTBOUND_TASKS_VO1.Single(Function(t) t.TOB_ID = Dispatch).TSK_STATE)
+        Assert.Equal("CP", New ContextOutbound().VOB_OUTBOUND_TASKS_VO1.First(Function(t) t.TOB_ID = Dispatch).TSK_STATE)
     End Sub
 
     ''' <summary>The order editor's lines Agregar: the owner's four general items picked at once in the item search, each with

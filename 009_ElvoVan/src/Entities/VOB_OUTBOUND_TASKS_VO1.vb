@@ -26,6 +26,6 @@ Partial Public Class VOB_OUTBOUND_TASKS_VO1
     Public Property TOB_LOCATIONDST_ID As Long?
     Public Property TOB_LOCATIONDST As String
     Public Property OBO_TRACKING_NUMBER As String
-    Public Property TPS_ID As Nullable(Of Long)
+    Public Property TPS_ID As Long
     Public Property OBO_ID As Nullable(Of Long)
 End Class
