@@ -321,7 +321,7 @@ Public Class OutboundScreensTests
         Using f As New QueryTobOutboundTaskForm_Mod(ctx)
             f.Show() : Pump(800)
             Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
-            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("TSK_ID").Value) = 3).Cells("TSK_ID")
+            Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells("TSK_ID").Value) = 3).Cells("TSK_ID")
             Ctl(Of ToolStripButton)(f, "TlsLpnAssociates").PerformClick() : Pump(800)
             Dim Print = Application.OpenForms.OfType(Of PrintLpnAssociatesForm).Single
             Dim Lpns = CType(Ctl(Of Microsoft.Reporting.WinForms.ReportViewer)(Print, "ReportViewer1").LocalReport.DataSources("DataSet1").Value, List(Of VOB_OUTBOUND_TASKS_VO4))
