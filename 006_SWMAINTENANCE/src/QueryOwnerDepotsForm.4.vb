@@ -167,6 +167,12 @@ Partial Public Class QueryOwnerDepotsForm
                 ' current entries.
                 Me.hTaskTypes.Clear()
                 Me.Cursor = Cursors.WaitCursor
+                ' A new context reads the quantities the dialog saved; the form's context keeps the ones it read first.
+                Dim ttsOdp As List(Of VMT_TASKTYPES_CONFIG_VO1) = New TmtTaskTypesConfigDao(New MaintenanceContext).GetTaskTypesByOwnerAndDepot(o.ODP_OWNER_ID, o.ODP_DEPOT_ID)
+                DataGridView1.DataSource = ttsOdp.ToArray
+                For Each tt As VMT_TASKTYPES_CONFIG_VO1 In ttsOdp
+                    hTaskTypes.Add(tt.TTC_TASKTYPE_ID, tt)
+                Next
             End If
 
         Catch ex As Exception

@@ -134,16 +134,28 @@ Partial Public Class SWMaintenanceFormTests
         End Using
     End Sub
 
+    ''' <summary>A task type linked with quantity 0 gets 5 under Tarea › Editar; back on the form Guardar saves the
+    ''' parameters, which reopening shows and saves again.</summary>
     <Fact>
     Public Sub OwnerDepotParametersSavedAreShownOnReopeningAndKeptByTheNextSave()
         Using c As New MaintenanceContext
             c.Database.ExecuteSqlCommand("INSERT INTO TMT_STRATEGIES (STR_ID, STR_NAME, STR_OWNER_ID, STR_DEPOT_ID, STR_TASK_TYPE_ID, STR_STATE, STR_DELETED) VALUES (9331, 'ZONA', 1, 1, 2, 'A', 'N')")
             c.Database.ExecuteSqlCommand("INSERT INTO TOB_STRATEGIES (STR_ID, STR_NAME, STR_OWNER_ID, STR_DEPOT_ID, STR_STATE, STR_DELETED) VALUES (9331, 'RUTA', 1, 1, 'A', 'N')")
-            c.Database.ExecuteSqlCommand("INSERT INTO TMT_TASKTYPES_CONFIG (TTC_ID, TTC_TASKTYPE_ID, TTC_OWNER_ID, TTC_DEPOT_ID, TTC_TASKS_QTY, TTC_DELETED) VALUES (9331, 1, 1, 1, 5, 'N')")
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_TASKTYPES_CONFIG (TTC_ID, TTC_TASKTYPE_ID, TTC_OWNER_ID, TTC_DEPOT_ID, TTC_TASKS_QTY, TTC_DELETED) VALUES (9331, 1, 1, 1, 0, 'N')")
         End Using
         Dim Boxes = {"TxtValidity", "TxtWaitMinutes", "TxtPtwInterval"}, Lists = {"CmbPtwStrategy", "CmbPckStrategy", "CmbProcessorder_type"}
+        Dim Edit As New Timer With {.Interval = 300}
+        AddHandler Edit.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of CreateEditTmtTaskTypesConfigForm).FirstOrDefault, Grid = If(d Is Nothing, Nothing, Ctl(Of DataGridView)(d, "DataGridView1"))
+                                  If Grid Is Nothing OrElse Grid.RowCount = 0 Then Exit Sub
+                                  Edit.Stop()
+                                  Grid.Rows(0).Cells("TTC_TASKS_QTY").Value = 5L
+                                  Ctl(Of Button)(d, "BtnSave").PerformClick()
+                              End Sub
         Using f As New QueryOwnerDepotsForm(ctx)
             f.Show() : Pump(800)
+            Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "TabTask") : Edit.Start()
+            Ctl(Of Button)(f, "BtnEdit").PerformClick() : Pump(300)
             For i = 0 To 2
                 Ctl(Of TextBox)(f, Boxes(i)).Text = {"30", "15", "60"}(i)
                 Ctl(Of ComboBox)(f, Lists(i)).SelectedValue = {9331L, 9331L, 1L}(i)
