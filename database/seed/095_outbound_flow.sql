@@ -14,12 +14,12 @@ INSERT INTO TMT_TRAFFIC_CONTROL (TTC_ID, TTC_CARRIER_ID, TTC_TRUCKER_ID, TTC_PLA
 VALUES (1, 1, 1, 1, 1, 'TKL482', '2026-12-15 07:00:00', '2026-12-15 07:10:00', 'A', 'admin');
 -- Dock 1 stands in dock area 1, which the packing slip screen lists its docks by.
 UPDATE TLY_PLATFORMS SET PTF_PTFAREA_ID = 1 WHERE PTF_ID = 1;
--- The scanner picking screen types the second SKU as a whole number (Int64): the items' second SKUs are numeric codes.
+-- The items' second SKUs are numeric codes (the scanner picking screen picks by the second SKU).
 UPDATE TMT_ITEMS SET MAI_SKU2 = CONCAT('77010', MAI_ID) WHERE MAI_OWNER_ID = 1;
 -- The seeded processes stage at the traffic area and their picking tasks end there, as the scanner screen expects of a task.
 UPDATE TOB_PROCESS_ORDERS SET PRO_STAGE_TYPE = 'Z', PRO_STAGE_ID = 1 WHERE PRO_STAGE_TYPE IS NULL;
 UPDATE TOB_PICKING_TASKS SET TPK_LOCATIONDST_TYPE = 'Z', TPK_LOCATIONDST_ID = 1, TPK_LOCATIONDST = 'ZONA DE ALISTAMIENTO 1' WHERE TPK_LOCATIONDST_ID IS NULL;
--- Two items whose codes are numbers, as the scanner picking screen reads both SKUs (Int64), with their stock at the
+-- Two items whose codes are numbers, with their stock at the
 -- staging area: LPN0003 holds 60 of 7702001 and 36 of 7702002.
 INSERT INTO TMT_ITEMS (MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_SKU2, MAI_DESCRIPTION, MAI_ITEMTYPE_ID, MAI_PRICE,
                        MAI_UOM_HANDLING_ID, MAI_UOM_PACKING_ID, MAI_PACKAGING, MAI_UOM_TRACKING, MAI_UOM_INPUTS, MAI_UOM_OUTPUTS,

@@ -89,7 +89,7 @@ Public Class OutboundFlowTests
 
     <Fact>
     Public Sub ScannerPicksATaskOfTheProcessByTheItemsSecondSkuToItsDestination()
-        Dim Id = NewProcess({4, 5}, True)
+        Dim Id = NewProcess({4, 3}, True)
         Dim svc As New ServiceOutbound
         svc.SpProcessOrders(Id, 1, 1, Nothing, "admin")
         Dim Task = svc.TobPickingTasksVo3GetList(Id, 0, 0, Nothing).Single
@@ -102,7 +102,7 @@ Public Class OutboundFlowTests
             Ctl(Of TextBox)(f, "TxtTaskId").Text = Task.TSK_ID.ToString
             Enter("TxtTaskId")
             Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView
-            Assert.Equal({770104L, 770105L}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("MAI_SKU2").Value)).OrderBy(Function(s) s).ToArray)
+            Assert.Equal({"7702001", "SKU-2001"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("MAI_SKU").Value)).OrderBy(Function(s) s).ToArray)
             Ctl(Of TextBox)(f, "TxtCantidad").Text = "3"
             Ctl(Of TextBox)(f, "TxtSku").Text = "770104"
             Enter("TxtSku")
