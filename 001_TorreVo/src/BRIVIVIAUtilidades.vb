@@ -305,6 +305,21 @@ Public Module CCLUtilidades
         If Type.GetType("Mono.Runtime") Is Nothing Then Return
         Dim Patch As New HarmonyLib.Harmony("TorreVo.DisplayIndex")
         Patch.Patch(HarmonyLib.AccessTools.PropertySetter(GetType(Windows.Forms.DataGridViewColumn), "DisplayIndex"), New HarmonyLib.HarmonyMethod(GetType(CCLUtilidades), NameOf(PlaceColumn)))
+        Patch.Patch(HarmonyLib.AccessTools.Method(GetType(Windows.Forms.DataGridView), "OnHScrollBarScroll"), New HarmonyLib.HarmonyMethod(GetType(CCLUtilidades), NameOf(ScrollShownColumns)))
+    End Sub
+
+    ' Mono's grid takes the first column to show from the widths of all its columns, hidden ones too, while
+    ' its scroll bar spans the shown ones only, and shows the column that the bar's value falls in, so the
+    ' last columns could not be scrolled into view: the grid gets the place of the first shown column that
+    ' starts at the bar's value or after it, counted with the hidden columns before it.
+    Private Sub ScrollShownColumns(ByVal __instance As Windows.Forms.DataGridView, ByRef e As Windows.Forms.ScrollEventArgs)
+        Dim Offset = e.NewValue, NewValue = 0
+        For Each Column As Windows.Forms.DataGridViewColumn In __instance.Columns
+            If Column.Visible AndAlso Offset <= 0 Then Exit For
+            If Column.Visible Then Offset -= Column.Width
+            NewValue += Column.Width
+        Next
+        e = New Windows.Forms.ScrollEventArgs(e.Type, e.OldValue, NewValue, e.ScrollOrientation)
     End Sub
 
     Private Placing As Boolean
