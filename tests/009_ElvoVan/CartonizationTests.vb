@@ -62,7 +62,7 @@ Public Class CartonizationTests
             SelectInTheGroupedList(Grid)
             Grid.CCLMenu.Items("btnImprimirEtiquetasDespacho").PerformClick() : Pump(800)
         End Using
-        Assert.Contains("¿Desea imprimir las etiquetas de despacho?", Messages)
+        Assert.Contains("¿Desea imprimir las etiquetas?", Messages)
         Dim t = Now.AddSeconds(20)
         While Not (File.Exists(Printed) AndAlso File.ReadAllText(Printed).Contains("PED-1102")) AndAlso Now < t : Threading.Thread.Sleep(200) : End While
         Assert.Contains("DESPACHO PEDIDO PED-1102  PROCESO 11", File.ReadAllText(Printed))
