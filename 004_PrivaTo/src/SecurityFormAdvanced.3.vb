@@ -266,6 +266,7 @@ Partial Public Class SecurityFormAdvanced
                                 TorreVo.CCLUtilidades.ShowError(oResources.GetString("TscUserNameExists"))
                             End Using
 
+                            BeginInvoke(New MethodInvoker(Sub() ActiveControl.Capture = False))
                             BeginInvoke(New MethodInvoker(AddressOf TxtUserName.Select))
                         Finally
                             boolLoading = False

@@ -309,6 +309,7 @@ Public Class SecurityFormBasic
                             Using resources As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
                                 CCLUtilidades.ShowError(resources.GetString("TscUserNameExists"))
                             End Using
+                            BeginInvoke(New MethodInvoker(Sub() ActiveControl.Capture = False))
                             BeginInvoke(New MethodInvoker(AddressOf TxtUserName.Select))
                         Finally
                             Me.boolCargando = False

@@ -66,7 +66,8 @@ Public Class MaintenanceFormTests
     ''' <summary>Security Form Basic as the menu opens it, an MDI child: Nuevo, the new user's name typed over
     ''' with the existing "operador", Tab, then a click on the description box. After each box the main window is
     ''' activated again, as the window manager does; that used to raise the name's Leave anew, and "Nombre existe"
-    ''' came back for ever. Under Mono a click on a TextBox moves the focus twice; the box showed twice.</summary>
+    ''' came back for ever. Under Mono a click on a TextBox moves the focus twice; the box showed twice. The clicked
+    ''' description box is left without the mouse (it kept it, and the next click and typing went to it).</summary>
     <Fact>
     Public Sub SecurityFormRefusesAnExistingUserNameOnceAndSavesTheCorrectedOne()
         Dim NewName = "usuario" & Now.Ticks Mod 100000000
@@ -88,15 +89,12 @@ Public Class MaintenanceFormTests
             Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
             Assert.Equal({"Nombre existe", "Nombre existe"}, Messages)
             Assert.Same(Name, f.ActiveControl)
-            ' A click on the description box, as Mono delivers it to the TextBox: button down, then up.
+            ' A click on the description box as Mono gives it: button down, its button up taken by the box.
             Dim Description = Ctl(Of TextBox)(f, "TxtUserDescription")
-            Dim WndProc = GetType(TextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Settle(Sub()
-                       WndProc.Invoke(Description, {Message.Create(Description.Handle, &H201, New IntPtr(1), IntPtr.Zero)})
-                       WndProc.Invoke(Description, {Message.Create(Description.Handle, &H202, IntPtr.Zero, IntPtr.Zero)})
-                   End Sub)
+            Settle(Sub() GetType(TextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Description, {Message.Create(Description.Handle, &H201, New IntPtr(1), IntPtr.Zero)}))
             Assert.Equal(3, Messages.Count)
             Assert.Same(Name, f.ActiveControl)
+            Assert.False(Description.Capture)
             Name.Text = NewName
             Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
             Assert.Equal(3, Messages.Count)
