@@ -69,6 +69,10 @@ Partial Public Class CCLDatagridControl
         If Not e.ColumnIndex = -1 Then
             If Not e.Exception Is Nothing And dtgControl.Columns(dtgControl.CurrentCell.ColumnIndex).CellType IsNot GetType(DataGridViewComboBoxCell) Then
                 MessageBox.Show(e.Exception.Message, "Error en el campo " & dtgControl(e.ColumnIndex).HeaderText, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' The edit is given up, as Escape does, and the grid keeps the focus: under Mono the window, activated
+                ' again when the box closes, ends the edit anew, and the same value would fail and show the box for ever.
+                dtgControl.CancelEdit()
+                dtgControl.Focus()
                 e.Cancel = True
             End If
         End If

@@ -136,21 +136,36 @@ Public Class InboundFormTests
         End Using
     End Sub
 
-    ''' <summary>Editar on the seed's REC-0001 (two lines), a dialog as from the query screen: both lines are drawn as it shows.</summary>
+    ''' <summary>Editar on the seed's REC-0001 (two lines), a dialog as from the query screen: both lines are drawn as it shows.
+    ''' The first line's Cantidad emptied, then a click on the second line: "Error en el campo Cantidad" once, though the
+    ''' window is activated again after it as the window manager does (that ended the edit anew, and the box came back
+    ''' for ever); the grid keeps the focus, so the user can type the quantity again.</summary>
     <Fact>
-    Public Sub EditFormDrawsTheOrderLinesAsItShows()
+    Public Sub EditFormDrawsTheOrderLinesAndWarnsOnceOfAnEmptiedQuantity()
         Dim t As New DataTable
         t.Columns.Add("IBO_OWNER_ID", GetType(Long)) : t.Columns.Add("IBO_DEPOT_ID", GetType(Long)) : t.Columns.Add("IBO_ID", GetType(Long))
-        Dim Drawn As Integer
+        Dim Drawn As Integer, Focused As Boolean
         Using f As New CreateEditTibInboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1, 1, 1))
             AddHandler f.Shown, Sub()
                                     Pump(2500)
-                                    Drawn = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView.DisplayedRowCount(False)
+                                    Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1").CCLDataGridView
+                                    Drawn = Grid.DisplayedRowCount(False)
+                                    Grid.Focus() : Grid.CurrentCell = Grid.Rows(0).Cells("IOL_QTY") : Grid.BeginEdit(True)
+                                    Grid.EditingControl.Text = ""
+                                    Grid.CurrentCell = Grid.Rows(1).Cells("IOL_QTY")
+                                    Dim n = 0
+                                    For k = 1 To 30
+                                        Pump(100)
+                                        If Messages.Count > n Then n = Messages.Count : GetType(Form).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Message.Create(f.Handle, 6, New IntPtr(1), IntPtr.Zero)})
+                                    Next
+                                    Focused = Grid.Focused
                                     f.Close()
                                 End Sub
             f.ShowDialog()
         End Using
         Assert.Equal(2, Drawn)
+        Assert.Equal({" is not a valid value for Decimal." & vbLf & "Parameter name: value"}, Messages)
+        Assert.True(Focused)
     End Sub
 
     ''' <summary>Agregar, a service date with month 21, then a click into the lines grid: the warning shows once
