@@ -469,6 +469,7 @@ Public Class QueryTobWaybillsForm
                             Dim i As Integer = 1
                             For Each oBillLines In WayBillsLines
                                 Call ImprimirEtiquetaFT02(oBillLines, i, WayBillsLines.Count, pdt)
+                                i += 1
                             Next
 
                             Me.Cursor = Cursors.Default

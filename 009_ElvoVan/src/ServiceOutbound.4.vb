@@ -508,6 +508,8 @@ Partial Public Class ServiceOutbound
             Dim r = dt.Rows(0)
             Return New ProcessPickingLine With {.qty_validated = CDec(r("QTY_VALIDATED")), .processqty_validated = CDec(r("PROCESSQTY_VALIDATED")),
                                                 .qty_validaded_pck = CDec(r("QTY_VALIDATED_PCK")), .processqty_validaded_pck = CDec(r("PROCESSQTY_VALIDATED_PCK")),
+                                                .qty_collected = CDec(r("QTY_COLLECTED")), .processqty_collected = CDec(r("PROCESSQTY_COLLECTED")),
+                                                .qty_collected_pck = CDec(r("QTY_COLLECTED_PCK")), .processqty_collected_pck = CDec(r("PROCESSQTY_COLLECTED_PCK")),
                                                 .Sku = Convert.ToString(r("MAI_SKU")), .Complete = Convert.ToString(r("COMPLETE"))}
         End Using
     End Function

@@ -8,8 +8,8 @@ SET sql_mode=ORACLE;
 -- SP_QRY_PROCESS_TASKS_VO1 / SP_QRY_PROCESS_TASKLINES_VO1: the tasks, and the lines of the listed tasks summed by
 -- item (to pick, picked and audited, in units and cases; ORDEN_LECTURA 3 once audited in full, else 2).
 -- SP_AUDIT_PICKING_TASKS: adds p_qty audited units of the item read (SKU or SKU2) to the listed tasks' lines, line
--- after line, never past what each picked; the row tells this read's units and cases, the tasks' audited totals and
--- COMPLETE 'Y' once every picked unit is audited.
+-- after line, never past what each picked; the row tells this read's units and cases (audited, and so as many of the
+-- picked), the tasks' audited and picked totals and COMPLETE 'Y' once every picked unit is audited.
 DELIMITER //
 CREATE OR REPLACE PACKAGE PK_PICKING_AUDIT AS
   PROCEDURE SP_PROCESS_RQF_VO1(p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_process_id IN NUMBER);
@@ -99,9 +99,13 @@ CREATE OR REPLACE PACKAGE BODY PK_PICKING_AUDIT AS
        WHERE INSTR(',' || REPLACE(p_tpk_ids, ' ', '') || ',', ',' || p.TPK_ID || ',') > 0;
       p_msg := 'EXIT_SUCCESS';
       SELECT p_qty AS QTY_VALIDATED, v_done AS PROCESSQTY_VALIDATED, p_qty / v_pack AS QTY_VALIDATED_PCK,
+             p_qty AS QTY_COLLECTED, v_picked AS PROCESSQTY_COLLECTED, p_qty / v_pack AS QTY_COLLECTED_PCK,
              (SELECT SUM(NVL(l.TPL_COUNTER, 0) / CASE WHEN NVL(i.MAI_PACKAGING, 0) > 0 THEN i.MAI_PACKAGING ELSE 1 END)
                 FROM TOB_PICKING_TASKLINES l JOIN TOB_PICKING_TASKS p ON p.TPK_TASK_ID = l.TPL_TASK_ID JOIN TMT_ITEMS i ON i.MAI_ID = l.TPL_ITEM_ID
                WHERE INSTR(',' || REPLACE(p_tpk_ids, ' ', '') || ',', ',' || p.TPK_ID || ',') > 0) AS PROCESSQTY_VALIDATED_PCK,
+             (SELECT SUM(l.TPL_QTY_SELECTED / CASE WHEN NVL(i.MAI_PACKAGING, 0) > 0 THEN i.MAI_PACKAGING ELSE 1 END)
+                FROM TOB_PICKING_TASKLINES l JOIN TOB_PICKING_TASKS p ON p.TPK_TASK_ID = l.TPL_TASK_ID JOIN TMT_ITEMS i ON i.MAI_ID = l.TPL_ITEM_ID
+               WHERE INSTR(',' || REPLACE(p_tpk_ids, ' ', '') || ',', ',' || p.TPK_ID || ',') > 0) AS PROCESSQTY_COLLECTED_PCK,
              v_sku AS MAI_SKU, CASE WHEN v_done >= v_picked THEN 'Y' ELSE 'N' END AS COMPLETE
         FROM DUAL;
   END;

@@ -156,6 +156,39 @@ Public Class PickingTaskTests
         Assert.Equal({"0", "0"}, svc.sp_qry_process_tasklines_vo1(1, 1, "901", Count, "", 0, 0).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("TPL_QTY_VALIDATED")).ToString("0")))
     End Sub
 
+    ''' <summary>The scanner's audit screen on process 1 (its tasks hold 4 picked of the first item and 9 of the second): after a
+    ''' read the footer keeps the 13 picked units, and the read that audits the last of them ends the task.</summary>
+    <Fact>
+    Public Sub AuditScreenKeepsThePickedTotalAndEndsTheTaskOnTheLastRead()
+        Run("UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = TPL_QTY WHERE TPL_ID IN (9901, 9902)")
+        Dim Messages As New List(Of String)
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                        Messages.Add(m.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m))
+                                        m.DialogResult = DialogResult.OK
+                                    Next
+                                End Sub
+        Answer.Start()
+        Using f As New PickingTaskReaderValidatingCasesForm(Login())
+            f.Show() : Pump(800)
+            Dim Enter = Sub(Box As String, Method As String)
+                            f.GetType.GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Ctl(Of TextBox)(f, Box), New KeyPressEventArgs(ChrW(13))})
+                            Pump(1500)
+                        End Sub
+            Ctl(Of TextBox)(f, "TxtProcessId").Text = "1"
+            Enter("TxtProcessId", "TxtTaskId_KeyPress")
+            For Each Read In {"SKU-1001:4", "SKU-1002:9"}
+                Ctl(Of TextBox)(f, "TxtCantidad").Text = Read.Split(":"c)(1)
+                Ctl(Of TextBox)(f, "TxtSku").Text = Read.Split(":"c)(0)
+                Enter("TxtSku", "TxtSku_KeyPress")
+                If Messages.Count = 0 Then Assert.Equal({4D, 13D}, Ctl(Of Label)(f, "lblTotalCantidad").Text.Split("/"c).Take(2).Select(Function(v) CDec(v)))
+            Next
+        End Using
+        Answer.Stop()
+        Assert.Equal({"Tarea Finalizada"}, Messages)
+    End Sub
+
     <Fact>
     Public Sub DesktopPickingFillsAnOpenedLpnWithTheChosenLines()
         Dim svc As IServiceOutbound = New ServiceOutbound

@@ -85,13 +85,14 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>Dispatch labels of waybill 1 (three packages) go to the printer the user picks (queue ETIQUETAS, a
+    ''' <summary>Dispatch labels of waybill 1 (three packages: boxes 1 to 3 de 3) go to the printer the user picks (queue ETIQUETAS, a
     ''' file, tests/002_SWInventory/cups-queue.sh), sent from worker threads that the program outlives.</summary>
     <Fact>
     Public Sub DispatchLabelsOfAWaybillGoToThePickedPrinter()
         Process.Start("bash", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "tests", "002_SWInventory", "cups-queue.sh")).WaitForExit(60000)
         Dim Printed = "/var/tmp/ETIQUETAS.prn"
         If File.Exists(Printed) Then File.Delete(Printed)
+        Dim Since = Now.AddSeconds(-1)
         Dim Pick As New Timer With {.Interval = 300}
         AddHandler Pick.Tick, Sub()
                                   Dim d = Application.OpenForms.OfType(Of FindTmtPrintersForm).FirstOrDefault
@@ -114,6 +115,8 @@ Public Class WaybillScreenTests
         End Using
         Assert.True(File.Exists(Printed), String.Join("|", Messages))
         Assert.Contains(" GUIA ", File.ReadAllText(Printed))
+        Dim Labels = Directory.GetFiles(Path.Combine(Directory.GetCurrentDirectory, "Temp"), "LabelVS1*.prn").Where(Function(l) File.GetLastWriteTime(l) >= Since)
+        Assert.Equal({"1 de 3", "2 de 3", "3 de 3"}, Labels.Select(Function(l) File.ReadAllText(l).Split({"Caja No. "}, StringSplitOptions.None)(1).Split(ChrW(13), ChrW(10))(0)).OrderBy(Function(b) b))
     End Sub
 
     ''' <summary>The waybill editor opened on waybill 1 (two of its three packages carry no LPN) shows the waybill's
