@@ -918,6 +918,12 @@ Public Class TransfersLpnForm_Mod
                                                         False, False, "A", "I", "",
                                                         Nothing, TorreVo.Controls.CCLBoolean.CCLNulo, "",
                                                         Nothing, Nothing, Nothing)
+
+        ' The item and quality state ids come with the rows too; nothing here reads them, so they are not shown.
+        For Each Hidden In {"MAI_ID", "QST_ID"}
+            DatagridControlCCLLpnOrigen.AgregarColumnas(Hidden, Hidden, True, GetType(System.Int64), TorreVo.Controls.TipoCampoDataGridView.DataGridViewTextBoxColumn, True, False)
+            CclDatagridControlDestino.AgregarColumnas(Hidden, Hidden, True, GetType(System.Int64), TorreVo.Controls.TipoCampoDataGridView.DataGridViewTextBoxColumn, True, False)
+        Next
     End Sub
 
     ''' <summary>

@@ -202,6 +202,11 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
             Add("OBO_PRIORITY", r.GetString("TobOutboundOrdersPriorityLbl"), GetType(Long), 70, True)
             Add("OBO_ORDER_DATE", r.GetString("TobOutboundOrdersOrderDateLbl"), GetType(Date), 110, True)
             Add("OBO_SERVICE_DATE", r.GetString("TobOutboundOrdersServiceDateLbl"), GetType(Date), 110, True)
+            Add("OBO_LINES", r.GetString("TobPkTasksLinesCount"), GetType(Long), 60, True)
+            Add("OBO_QTY", r.GetString("TobOutboundOrderLinesQtyLbl"), GetType(Decimal), 80, True)
+            Add("OBO_QTY_CS", r.GetString("TobOutboundOrderLinesQtyCsLbl"), GetType(Decimal), 70, True)
+            Add("OBO_QTY_DELIVERY", r.GetString("TobOutboundOrderLinesDeliveryQtyLbl"), GetType(Decimal), 130, True)
+            Add("OBO_QTY_DELIVERY_CS", r.GetString("AppQtyDeliveryCsLbl"), GetType(Decimal), 120, True)
             Add("OBO_INTERFACE", r.GetString("TobOutboundOrdersSendLbl"), GetType(String), 70, True)
             Add("OBO_TRACKING_NUMBER", r.GetString("TobOutboundOrdersTrackingNumber"), GetType(String), 110, True)
             Add("OBO_NOTE", r.GetString("TobOutboundOrdersNoteLbl"), GetType(String), 150, True)
@@ -211,6 +216,10 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
             Add("OBO_STATE", "OBO_STATE", GetType(String), 0, False)
             Add("OBO_OWNER_ID", "OBO_OWNER_ID", GetType(Long), 0, False)
             Add("OBO_DEPOT_ID", "OBO_DEPOT_ID", GetType(Long), 0, False)
+            ' The order's other fields stay in the rows the menu and the editor read, not shown.
+            For Each P In GetType(VOB_OUTBOUND_ORDERS_VO1).GetProperties()
+                If CCLUtilidades.TipoDeDato(P.PropertyType) <> 0 Then Add(P.Name, P.Name, CCLUtilidades.GetTypeFiled(P.PropertyType), 0, False)
+            Next
         End Using
     End Sub
 

@@ -20,6 +20,8 @@ Public Class QueryTobPackingSlipForm_Mod
         .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoGenerateColumns = False}
     Friend WithEvents LblCount As New Label With {.Dock = DockStyle.Left, .AutoSize = True}
     Friend WithEvents BtnClose As New Button With {.Dock = DockStyle.Right, .Width = 90}
+    ' The states' names (TIN_PACKINGSLIP_ST), as the packing slip search offers them.
+    Private States As Dictionary(Of String, String)
 
     Public Sub New(ByRef _ctx As FensaLia.SecurityContext)
         ctx = _ctx
@@ -53,6 +55,7 @@ Public Class QueryTobPackingSlipForm_Mod
         Try
             Dim Id As Long = If(TxtId.Text.Trim = "", 0, Long.Parse(TxtId.Text.Trim))
             Dim Document = If(TxtDocument.Text.Trim = "", Nothing, TxtDocument.Text.Trim), Purchase = If(TxtPurchaseOrder.Text.Trim = "", Nothing, TxtPurchaseOrder.Text.Trim)
+            States = ServiceOutbound.TmtGetStatesPackingSlip().ToDictionary(Function(s) s.CODE, Function(s) s.DESCRIPTION)
             DataGridView1.DataSource = ServiceOutbound.VinPackingSlipGetListVo1(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Id, 0, 0, Date.MinValue, Nothing, 0, 500, "", Purchase, Document, 0)
             Using r As New ResXResourceSet(My.Resources.langFile)
                 LblCount.Text = r.GetString("AppRowCountLbl") & ServiceOutbound.VinPackingSlipCountGetListVo1(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Id, 0, 0, Date.MinValue, Nothing, Purchase, Document, 0)
@@ -64,6 +67,10 @@ Public Class QueryTobPackingSlipForm_Mod
 
     Private Sub Filter_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtId.KeyUp, TxtDocument.KeyUp, TxtPurchaseOrder.KeyUp
         If e.KeyCode = Keys.Enter Then Search()
+    End Sub
+
+    Private Sub DataGridView1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
+        If DataGridView1.Columns(e.ColumnIndex).Name = "TPS_STATE" AndAlso States.ContainsKey(e.Value & "") Then e.Value = States(e.Value & "")
     End Sub
 
     Private Sub TxtId_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtId.KeyPress
