@@ -65,7 +65,7 @@ Public Class MaintenanceFormTests
 
     ''' <summary>Security Form Basic as the menu opens it, an MDI child: Nuevo, the new user's name typed over
     ''' with the existing "operador", Tab, then a click on the description box. After each box the main window is
-    ''' activated again, as the window manager does; that used to raise the name's Leave anew, and "Nombre existe"
+    ''' activated again, as the window manager does; that used to raise the name's Leave anew, and "El nombre ya existe."
     ''' came back for ever. Under Mono a click on a TextBox moves the focus twice; the box showed twice. The clicked
     ''' description box is left without the mouse (it kept it, and the next click and typing went to it).</summary>
     <Fact>
@@ -87,7 +87,7 @@ Public Class MaintenanceFormTests
                          End Sub
             Settle(Sub() Name.Text = "operador")
             Settle(Sub() f.SelectNextControl(Name, True, True, True, True))
-            Assert.Equal({"Nombre existe", "Nombre existe"}, Messages)
+            Assert.Equal({"El nombre ya existe.", "El nombre ya existe."}, Messages)
             Assert.Same(Name, f.ActiveControl)
             ' A click on the description box as Mono gives it: button down, its button up taken by the box.
             Dim Description = Ctl(Of TextBox)(f, "TxtUserDescription")
