@@ -544,4 +544,36 @@ Public Class CCLDatagridControlTests
         End Try
     End Sub
 
+    ''' <summary>The grid on a window inside the main window, as Transfers Lpn Form Mod is shown: Cantidad (edited in the
+    ''' grid as its Unidades) emptied, a move
+    ''' to the next line, the error box answered, and the main window activated again as Mono does when the box closes:
+    ''' the grid has the focus, so typing goes into the cell (it went to the control's hidden Button1, a tab stop).</summary>
+    <Fact>
+    Public Sub EnUnaVentanaDentroDeLaPrincipalLaGrillaConservaElFocoTrasElError()
+        Using Principal As New Form With {.IsMdiContainer = True, .Size = New Drawing.Size(1000, 600)}
+            Principal.Show()
+            Dim Avisos As Integer
+            Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                    x.MdiParent = Principal
+                                                    x.Grilla.AgregarColumnas("Cantidad", "Cantidad", False, GetType(Decimal))
+                                                End Sub)
+                Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+                ConDialogo(Function(d)
+                               If d.GetType().Name <> "MessageBoxForm" Then Return False
+                               Avisos += 1
+                               d.DialogResult = DialogResult.OK
+                               Return True
+                           End Function, Sub()
+                                             Grilla.Focus() : Grilla.CurrentCell = Grilla.Rows(0).Cells("Cantidad") : Grilla.BeginEdit(True)
+                                             Grilla.EditingControl.Text = ""
+                                             Grilla.CurrentCell = Grilla.Rows(1).Cells("Cantidad")
+                                         End Sub)
+                GetType(Form).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Principal, New Object() {Message.Create(Principal.Handle, 6, New IntPtr(1), IntPtr.Zero)})
+                Application.DoEvents()
+                Assert.Equal(1, Avisos)
+                Assert.True(Grilla.Focused)
+            End Using
+        End Using
+    End Sub
+
 End Class
