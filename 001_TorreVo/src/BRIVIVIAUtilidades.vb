@@ -308,16 +308,18 @@ Public Module CCLUtilidades
         Patch.Patch(HarmonyLib.AccessTools.Method(GetType(Windows.Forms.DataGridView), "OnHScrollBarScroll"), New HarmonyLib.HarmonyMethod(GetType(CCLUtilidades), NameOf(ScrollShownColumns)))
     End Sub
 
-    ' Mono's grid takes the first column to show from the widths of all its columns, hidden ones too, while
-    ' its scroll bar spans the shown ones only, and shows the column that the bar's value falls in, so the
-    ' last columns could not be scrolled into view: the grid gets the place of the first shown column that
-    ' starts at the bar's value or after it, counted with the hidden columns before it.
+    ' Mono's grid finds the place of the first column to show by the widths of all its columns, hidden ones
+    ' too, in the collection's order, and shows the columns from that place in display order, while its
+    ' scroll bar (whose value its resize hands on too) spans the shown ones only: the grid gets the place in
+    ' display order of the first shown column that starts at the bar's value or after it, as the widths of
+    ' as many columns of the collection.
     Private Sub ScrollShownColumns(ByVal __instance As Windows.Forms.DataGridView, ByRef e As Windows.Forms.ScrollEventArgs)
-        Dim Offset = e.NewValue, NewValue = 0
-        For Each Column As Windows.Forms.DataGridViewColumn In __instance.Columns
+        Dim Offset = e.NewValue, NewValue = 0, Place = 0
+        For Each Column In __instance.Columns.Cast(Of Windows.Forms.DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex)
             If Column.Visible AndAlso Offset <= 0 Then Exit For
             If Column.Visible Then Offset -= Column.Width
-            NewValue += Column.Width
+            NewValue += __instance.Columns(Place).Width
+            Place += 1
         Next
         e = New Windows.Forms.ScrollEventArgs(e.Type, e.OldValue, NewValue, e.ScrollOrientation)
     End Sub

@@ -502,6 +502,36 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    Shared Sub New()
+        CCLUtilidades.PlaceColumnsAsWindowsDoes()
+    End Sub
+
+    ''' <summary>With the start's patches applied, a grid whose shown columns are placed by DisplayIndex before
+    ''' its hidden ones (as the owner/depot task grid is) shows its first shown column after a resize, and its
+    ''' scroll bar reaches the last shown column and comes back to the first.</summary>
+    <Fact>
+    Public Sub ColumnasVisiblesAntesDeLasOcultasSeMuestranYSeDesplazan()
+        Using f As GrillaPruebaForm = Abrir()
+            Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+            Grilla.Columns("Id").Visible = False
+            Grilla.Columns("Nombre").Visible = False
+            CCLUtilidades.ApplyCustomStyleDColumn(Grilla, "Grupo", "Grupo", 500, 0)
+            CCLUtilidades.ApplyCustomStyleDColumn(Grilla, "Cantidad", "Cantidad", 500, 1)
+            f.Width -= 50
+            Dim Barra = CType(GetType(DataGridView).GetField("horizontalScrollBar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Grilla), ScrollBar)
+            Dim Izquierda = Function() Grilla.HitTest(Grilla.RowHeadersWidth + 5, Grilla.ColumnHeadersHeight + 5).ColumnIndex
+            Dim Desplazar = Sub(Valor As Integer)
+                                Barra.Value = Valor
+                                GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Barra, New Object() {New ScrollEventArgs(ScrollEventType.ThumbPosition, Valor)})
+                            End Sub
+            Assert.Equal(Grilla.Columns("Grupo").Index, Izquierda())
+            Desplazar(Barra.Maximum - Barra.LargeChange + 1)
+            Assert.Equal(Grilla.Columns("Cantidad").Index, Izquierda())
+            Desplazar(0)
+            Assert.Equal(Grilla.Columns("Grupo").Index, Izquierda())
+        End Using
+    End Sub
+
     ''' <summary>User reassignment on the database: the context menu lists the users of task type WC
     ''' (VSC_USERS_TASKS_VO1) and the assignment form hands the task to the user chosen (SP_USER_TASK_CHANGE).</summary>
     <Fact>
