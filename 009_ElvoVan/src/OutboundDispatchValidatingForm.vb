@@ -71,7 +71,7 @@ Public Class OutboundDispatchValidatingForm
         End If
     End Sub
 
-    ''' <summary>Certifies a packing slip of the dispatch; when none is left, completes the dispatch.</summary>
+    ''' <summary>Certifies a packing slip of the dispatch, raising its task's progress; when none is left, completes the dispatch.</summary>
     Private Sub Certify(PackingSlipId As Long)
         Using c As New ContextOutbound
             Dim Slip = c.TOB_OUTBOUNDTASK_PSLIPS.FirstOrDefault(Function(p) p.OTP_OUTBOUNDTASK_ID = TaskId AndAlso p.OTP_PACKINGSLIP_ID = PackingSlipId AndAlso p.OTP_DELETED = "N")
@@ -86,6 +86,8 @@ Public Class OutboundDispatchValidatingForm
             Slip.OTP_MODIFIED_BY = ctx.UserName
             Slip.OTP_MODIFIED_ON = Util.GetCurrentDate(c)
             Slip.OTP_VERSION += 1
+            Dim Task = c.TMT_TASKS.Find(c.VOB_OUTBOUND_TASKS_VO1.First(Function(t) t.TOB_ID = TaskId).TSK_ID)
+            Task.TSK_PROGRESS = If(Task.TSK_PROGRESS, 0) + 1
             c.SaveChanges()
         End Using
         ShowPackingSlips()

@@ -19,7 +19,8 @@ CREATE OR REPLACE PACKAGE PK_OUTBOUND AS
   PROCEDURE SP_PROCESS_PKTASK_INC(p_process_order_id IN NUMBER, p_picking_task_id IN NUMBER, p_owner_id IN NUMBER,
                                   p_depot_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
   -- SP_CLOSE_PACKINGSLIP_VLD allows closing a packing slip that is pending; SP_CLOSE_PACKINGSLIP closes it (CL) and, with
-  -- p_close_order 'Y', marks its order dispatched (DS) (009 OutboundReaderPackingSlipValidatingForm, once every unit is read).
+  -- p_close_order 'Y', marks its order dispatched (DS) (009 OutboundReaderPackingSlipValidatingForm, once every unit is read);
+  -- the order lines' OOL_QTY_DELIVERY are then their item's units on the order's closed slips.
   PROCEDURE SP_CLOSE_PACKINGSLIP_VLD(p_psl_id IN NUMBER, p_close_order IN VARCHAR2, p_msg OUT VARCHAR2);
   PROCEDURE SP_CLOSE_PACKINGSLIP(p_psl_id IN NUMBER, p_close_order IN VARCHAR2, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
   -- COPY_OUTORDER copies an order and its lines as a new pending order (its root the copied one); p_msg is the new id.
@@ -36,9 +37,11 @@ CREATE OR REPLACE PACKAGE PK_OUTBOUND AS
       p_count_orders IN NUMBER, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_description IN VARCHAR2, p_stage_type IN VARCHAR2,
       p_stage_id IN NUMBER, p_user IN VARCHAR2, p_msg OUT VARCHAR2);
   -- SP_CREATE_PACKING_SLIPS makes a pending packing slip for each listed order (comma-separated) with closed cases no slip
-  -- carries yet, and puts those cases on it; p_processed how many slips, p_skipped the orders with nothing to ship,
+  -- carries yet, and puts those cases on it (the order lines' OOL_QTY_PACKED: their item's units on slips); p_processed
+  -- how many slips, p_skipped the orders with nothing to ship,
   -- p_error the orders not found in the owner's depot. The slips made go on one pending dispatch task (TMT_TASKS of type
-  -- 'OB', TOB_OUTBOUND_TASKS to the platform, TOB_OUTBOUNDTASK_PSLIPS a slip each), certified as the truck is loaded.
+  -- 'OB', TOB_OUTBOUND_TASKS to the platform, TOB_OUTBOUNDTASK_PSLIPS a slip each), certified as the truck is loaded
+  -- (each slip certified raises the task's TSK_PROGRESS, of TSK_TOTAL slips).
   PROCEDURE SP_CREATE_PACKING_SLIPS(p_out_orders IN VARCHAR2, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_platform_id IN NUMBER,
       p_traficcontrol_id IN NUMBER, p_date IN DATE, p_note IN VARCHAR2, p_user IN VARCHAR2, p_processed OUT VARCHAR2,
       p_skipped OUT VARCHAR2, p_error OUT VARCHAR2, p_msg OUT VARCHAR2);
@@ -48,7 +51,8 @@ CREATE OR REPLACE PACKAGE PK_OUTBOUND AS
       p_enable_tasks IN VARCHAR2, p_user_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
   -- Desktop picking (009 TaskInProcessForm): SP_OPENLPN_PICKINGTASK opens an LPN of the task's owner and depot as the
   -- container the task picks into (in process, WI, at the task's destination); SP_PRO_PICKING_MANYLINES picks into that
-  -- LPN the task's lines p_linesandqty lists ('TPL_ID:QTY;...'), never past what each line asks for.
+  -- LPN the task's lines p_linesandqty lists ('TPL_ID:QTY;...'), never past what each line asks for; the order lines of
+  -- those items carry what their tasks picked (OOL_QTY_PICKED).
   PROCEDURE SP_OPENLPN_PICKINGTASK(p_tpk_id IN NUMBER, p_lpn_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
   PROCEDURE SP_PRO_PICKING_MANYLINES(p_tpkid IN NUMBER, p_lpndstid IN NUMBER, p_linesandqty IN VARCHAR2, p_user IN VARCHAR2, p_msg OUT VARCHAR2);
 END;
@@ -177,6 +181,9 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
       RETURN;
     END IF;
     UPDATE TIN_PACKING_SLIP SET TPS_STATE = 'CL', TPS_MODIFIED_BY = p_uname, TPS_MODIFIED_ON = SYSDATE, TPS_VERSION = TPS_VERSION + 1 WHERE TPS_ID = p_psl_id;
+    UPDATE TOB_OUTBOUND_ORDERLINES o SET o.OOL_QTY_DELIVERY = (SELECT NVL(SUM(c.CSE_QTY), 0) FROM TOB_CASES c JOIN TIN_PACKING_SLIP s ON s.TPS_ID = c.CSE_PACKING_SLIP_ID
+           WHERE s.TPS_STATE = 'CL' AND c.CSE_ORDER_ID = o.OOL_ORDER_ID AND c.CSE_ITEM_ID = o.OOL_ITEM_ID AND c.CSE_DELETED = 'N')
+     WHERE o.OOL_ORDER_ID = (SELECT TPS_ORDER_ID FROM TIN_PACKING_SLIP WHERE TPS_ID = p_psl_id);
     IF p_close_order = 'Y' THEN
       UPDATE TOB_OUTBOUND_ORDERS SET OBO_STATE = 'DS', OBO_MODIFIED_BY = p_uname, OBO_MODIFIED_ON = SYSDATE, OBO_VERSION = OBO_VERSION + 1
        WHERE OBO_ID = (SELECT TPS_ORDER_ID FROM TIN_PACKING_SLIP WHERE TPS_ID = p_psl_id);
@@ -304,6 +311,9 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
                   p_traficcontrol_id, p_note, 'PE', p_user, r.CST_NAME, p_user, p_user);
           v_tps := LAST_INSERT_ID();
           UPDATE TOB_CASES SET CSE_PACKING_SLIP_ID = v_tps WHERE CSE_ORDER_ID = r.OBO_ID AND CSE_PACKING_SLIP_ID IS NULL AND CSE_DELETED = 'N';
+          UPDATE TOB_OUTBOUND_ORDERLINES o SET o.OOL_QTY_PACKED = (SELECT NVL(SUM(c.CSE_QTY), 0) FROM TOB_CASES c
+                 WHERE c.CSE_ORDER_ID = o.OOL_ORDER_ID AND c.CSE_ITEM_ID = o.OOL_ITEM_ID AND c.CSE_PACKING_SLIP_ID IS NOT NULL AND c.CSE_DELETED = 'N')
+           WHERE o.OOL_ORDER_ID = r.OBO_ID;
           IF v_tob IS NULL THEN
             INSERT INTO TMT_TASKS (TSK_OWNER_ID, TSK_DEPOT_ID, TSK_TYPE_ID, TSK_STATE, TSK_TOTAL, TSK_PROGRESS, TSK_CREATED_BY)
             SELECT p_owner_id, p_depot_id, MIN(TTT_ID), 'PE', 0, 0, p_user FROM TMT_TASK_TYPES WHERE TTT_CODE = 'OB';
@@ -378,6 +388,8 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
       END IF;
       UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = TPL_QTY_SELECTED + v_qty, TPL_LPN_DST = v_lpn WHERE TPL_ID = v_line;
     END LOOP;
+    UPDATE TOB_OUTBOUND_ORDERLINES o SET o.OOL_QTY_PICKED = (SELECT SUM(l.TPL_QTY_SELECTED) FROM TOB_PICKING_TASKLINES l WHERE l.TPL_ORDER_ID = o.OOL_ORDER_ID AND l.TPL_ITEM_ID = o.OOL_ITEM_ID)
+     WHERE (o.OOL_ORDER_ID, o.OOL_ITEM_ID) IN (SELECT TPL_ORDER_ID, TPL_ITEM_ID FROM TOB_PICKING_TASKLINES WHERE TPL_TASK_ID = v_task);
     UPDATE TMT_TASKS SET TSK_STATE = 'AC', TSK_ENABLED_DATE = NVL(TSK_ENABLED_DATE, SYSDATE) WHERE TSK_ID = v_task AND TSK_STATE = 'PE';
     COMMIT;
     p_msg := 'EXIT_SUCCESS';

@@ -27,7 +27,7 @@ CREATE OR REPLACE PACKAGE PK_OUTB_MAIN AS
   -- can't be taken is logged (TMT_ITEMS_LOADER_LOG) with why; p_inserted_rows: lines created, p_rows_read: rows read.
   PROCEDURE SP_OUTBOUNDORDERS_IMPORT_WZRD(p_process_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2, p_inserted_rows OUT VARCHAR2, p_rows_read OUT VARCHAR2);
   -- SP_OUTBOUND_COMPLETE: ends a dispatch (TOB_OUTBOUND_TASKS.TOB_ID) of the owner's depot once every packing slip it
-  -- carries (TOB_OUTBOUNDTASK_PSLIPS) is certified: its warehouse task is completed.
+  -- carries (TOB_OUTBOUNDTASK_PSLIPS) is certified: its warehouse task is completed, its progress at its total.
   PROCEDURE SP_OUTBOUND_COMPLETE(p_tob_id IN NUMBER, p_owner_id IN NUMBER, p_depot_id IN NUMBER, p_username IN VARCHAR2, p_msg OUT VARCHAR2);
 END;
 //
@@ -244,7 +244,7 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTB_MAIN AS
       p_msg := 'El despacho ' || p_tob_id || ' tiene ' || v_open || ' remisiones sin certificar.';
       RETURN;
     END IF;
-    UPDATE TMT_TASKS SET TSK_STATE = 'CP', TSK_END_DATE = SYSDATE WHERE TSK_ID = v_task;
+    UPDATE TMT_TASKS SET TSK_STATE = 'CP', TSK_END_DATE = SYSDATE, TSK_PROGRESS = TSK_TOTAL WHERE TSK_ID = v_task;
     COMMIT;
     p_msg := 'EXIT_SUCCESS';
   END;

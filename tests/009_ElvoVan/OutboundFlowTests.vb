@@ -136,17 +136,22 @@ Public Class OutboundFlowTests
         Dim Task = svc.TobPickingTasksVo3GetList(Id, 0, 0, Nothing).Single
         svc.sp_process_picking_line2(1, 1, Task.TPK_ID, "770104", 5, "admin")
         svc.sp_process_picking_line2(1, 1, Task.TPK_ID, "770105", 3, "admin")
-        svc.sp_closelpn_pickingtask2(Task.TPK_ID, Task.TPK_LOCATIONDST_TYPE, Task.TPK_LOCATIONDST_ID, "admin")
         Dim OrderId = New ContextOutbound().TOB_PROCESS_ORDERLINES.First(Function(l) l.POL_PROCESS_ID = Id).POL_OUTBOUNDORDER_ID
+        Dim Lines = Function() New ContextOutbound().TOB_OUTBOUND_ORDERLINES.Where(Function(l) l.OOL_OUTORDER_ID = OrderId).ToList.Select(Function(l) String.Format("{0}:{1:0}/{2:0}/{3:0}", l.OOL_ITEM_ID, l.OOL_QTY_PICKED, l.OOL_QTY_PACKED, l.OOL_QTY_DELIVERY)).OrderBy(Function(s) s)
+        Assert.Equal({"4:5//", "5:3//"}, Lines())
+        svc.sp_closelpn_pickingtask2(Task.TPK_ID, Task.TPK_LOCATIONDST_TYPE, Task.TPK_LOCATIONDST_ID, "admin")
         Assert.Equal("1", svc.SpCreatePackingSlip(OrderId.ToString, 1, 1, 0, 1, Today, Nothing, "admin")(0))
         Using c As New ContextOutbound
             Assert.Equal({"7702001:5", "7702002:3"}, New TinPackingSlipLinesDao(c).GetListByOrderId(OrderId).Select(Function(l) l.PSL_ITEM_SKU & ":" & l.PSL_QTY_PR.ToString("0")).OrderBy(Function(s) s))
         End Using
+        Assert.Equal({"4:5/5/", "5:3/3/"}, Lines())
+        svc.SpClosePackingSlip(New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = OrderId).TPS_ID, "Y", "admin")
+        Assert.Equal({"4:5/5/5", "5:3/3/3"}, Lines())
     End Sub
 
     ''' <summary>The packing slips made for two picked orders on dock 1 for the seeded truck go on one dispatch task: the outbound
     ''' task query finds it by its second slip, with both orders, and the dispatch certification completes it once both slips
-    ''' are certified.</summary>
+    ''' are certified, its progress following the certified slips up to 100 %.</summary>
     <Fact>
     Public Sub PackingSlipsGoOnADispatchTaskThatIsListedCertifiedAndCompleted()
         Dim Orders = {NewProcess({4, 5}, False), NewProcess({4, 5}, False)}.Select(Function(Id) New ContextOutbound().TOB_PROCESS_ORDERLINES.First(Function(l) l.POL_PROCESS_ID = Id).POL_OUTBOUNDORDER_ID).ToArray
@@ -155,6 +160,7 @@ Public Class OutboundFlowTests
         End Using
         Assert.Equal("2", New ServiceOutbound().SpCreatePackingSlip(String.Join(",", Orders), 1, 1, 1, 1, Today, Nothing, "admin")(0))
         Dim Slips = Orders.Select(Function(o) New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = o).TPS_ID).ToArray, Dispatch As Long
+        Dim Progress As New List(Of String)
         Using f As New QueryTobOutboundTaskForm_Mod(ctx)
             f.Show() : Pump(800)
             Ctl(Of TextBox)(f, "TxtPackingSlip").Text = Slips(1).ToString
@@ -168,9 +174,11 @@ Public Class OutboundFlowTests
             For Each Scan In {({"TxtTask", Dispatch}), ({"TxtPackingSlip", Slips(0)}), ({"TxtPackingSlip", Slips(1)})}
                 Ctl(Of TextBox)(f, CStr(Scan(0))).Text = Scan(1).ToString
                 GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of TextBox)(f, CStr(Scan(0))), {New KeyPressEventArgs(ChrW(13))}) : Pump(300)
+                Progress.Add(New ContextOutbound().VOB_OUTBOUND_TASKS_VO1.First(Function(t) t.TOB_ID = Dispatch).TSK_PERCENT.Value.ToString("0.00"))
             Next
         End Using
         Assert.Equal("CP", New ContextOutbound().VOB_OUTBOUND_TASKS_VO1.First(Function(t) t.TOB_ID = Dispatch).TSK_STATE)
+        Assert.Equal({0D, 0.5D, 1D}.Select(Function(p) p.ToString("0.00")), Progress)
     End Sub
 
     ''' <summary>The order editor's lines Agregar: the owner's four general items picked at once in the item search, each with
