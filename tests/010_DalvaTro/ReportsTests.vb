@@ -206,7 +206,8 @@ Public Class ReportsTests
         Assert.Equal(50D, Delivered(0).OOL_QTY_DELIVERY.Value)
         Assert.Empty(Service.VobDeliveryOrdersVo1GetCList(1, 1, FilterDate:=True, StartDate:=#12/3/2026#, EndDate:=#12/4/2026#))
         ' Empty text boxes are no filter: Oracle takes "" as NULL.
-        Assert.Equal({801L}, Service.VobDeliveryOrdersVo1GetCList(1, 1, 0, "", "", 0, 0, False, Nothing, Nothing).Select(Function(o) o.TPS_ID).ToArray)
+        ' Slip 5001 goes on waybill 1 through TOB_WAYBILLS_PACKINGSLIPS only, as the waybill editor links them.
+        Assert.Equal({5001L, 801L}, Service.VobDeliveryOrdersVo1GetCList(1, 1, 0, "", "", 0, 0, False, Nothing, Nothing).Select(Function(o) o.TPS_ID).ToArray)
         Assert.Equal({"SKU-1002"}, Service.VobIncompleteShipmentsVo1GetByFilter(1, 1, 701).Select(Function(o) o.MAI_SKU).ToArray)
     End Sub
 
