@@ -124,11 +124,12 @@ Public Class CartonizationTests
 
     <Fact>
     Public Sub RowsSelectedInTheGroupedListReachTheBoxLabels()
-        Dim Orders As New List(Of String)
+        ' A dialog closed by one tick may still be open at the next one under load: each is read once.
+        Dim Orders As New Dictionary(Of Form, String)
         Using Catcher As New Timer With {.Interval = 200}
             AddHandler Catcher.Tick, Sub()
                                          For Each d In Application.OpenForms.OfType(Of CartonizacionCxsCajasForm).ToList
-                                             Orders.Add(d.GetType.GetField("_p_orders", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)) : d.Close()
+                                             Orders(d) = d.GetType.GetField("_p_orders", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d) : d.Close()
                                          Next
                                      End Sub
             Catcher.Start()
@@ -140,6 +141,6 @@ Public Class CartonizationTests
             End Using
         End Using
         Assert.Empty(Messages)
-        Assert.Equal({"1101,1102"}, Orders)
+        Assert.Equal({"1101,1102"}, Orders.Values)
     End Sub
 End Class
