@@ -197,7 +197,7 @@ Public Class MaintenanceFormTests
         End Using
     End Sub
 
-    ''' <summary>The rack position query's "Permitido pallets" column shows the pallets each position allows
+    ''' <summary>The rack position query's "Pallets permitidos" column shows the pallets each position allows
     ''' (seed positions 1 to 3, set to 4), not the LPNs standing in it (none).</summary>
     <Fact>
     Public Sub RackPositionQueryShowsTheAllowedPallets()
@@ -210,7 +210,7 @@ Public Class MaintenanceFormTests
             CType(f.GetType.GetField("TxtCode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), TextBox).Text = "-10-1"
             CType(Member("BtnSearch"), Button).PerformClick() : Pump(1500)
             Dim View = CType(CType(Member("CCLDatagridControl1"), Control).Controls.Find("dtgControl", True)(0), DataGridView)
-            Dim Column = View.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.Visible AndAlso c.HeaderText = "Permitido pallets")
+            Dim Column = View.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.Visible AndAlso c.HeaderText = "Pallets permitidos")
             Assert.Equal({"4", "4", "4"}, View.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(Column.Index).FormattedValue)))
         End Using
         Using c As New ContextMaintenance
