@@ -86,8 +86,8 @@ Public Class OutboundDispatchValidatingForm
             Slip.OTP_MODIFIED_BY = ctx.UserName
             Slip.OTP_MODIFIED_ON = Util.GetCurrentDate(c)
             Slip.OTP_VERSION += 1
-            Dim Task = c.TMT_TASKS.Find(c.VOB_OUTBOUND_TASKS_VO1.First(Function(t) t.TOB_ID = TaskId).TSK_ID)
-            Task.TSK_PROGRESS = If(Task.TSK_PROGRESS, 0) + 1
+            Dim Task = c.TMT_TASKS.Find(c.VOB_OUTBOUND_TASKS_VO1.Where(Function(t) t.TOB_ID = TaskId).Select(Function(t) t.TSK_ID).FirstOrDefault())
+            If Task IsNot Nothing Then Task.TSK_PROGRESS = If(Task.TSK_PROGRESS, 0) + 1
             c.SaveChanges()
         End Using
         ShowPackingSlips()

@@ -179,6 +179,17 @@ Public Class MainFormTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DispatchWithoutAWarehouseTaskCertifiesItsPackingSlip()
+        Using f As New OutboundDispatchValidatingForm(ctx)
+            f.Show() : Pump(300)
+            Scan(f, "TxtTask", "1")
+            Scan(f, "TxtPackingSlip", "801")
+            Assert.Empty(Messages)
+            Assert.Equal("1 / 2", Ctl(Of Label)(f, "LblTotal").Text)
+        End Using
+    End Sub
+
     ''' <summary>Closing the Main Form (under Mono, Application.Exit raises its FormClosing again) logs the session out and
     ''' shows the login dialog once, and Close returns.</summary>
     <Fact>
