@@ -7,6 +7,8 @@ Public Class OutboundDispatchValidatingForm
     Private ctx As FensaLia.SecurityContext
     Private service As IServiceOutbound = New ServiceOutbound
     Private TaskId As Long
+    ' The states' names (TIN_PACKINGSLIP_ST), as the packing slip list shows them, and Certificada as Sí / No.
+    Private States, YesNo As Dictionary(Of String, String)
 
     Public Sub New(ByRef ctx As FensaLia.SecurityContext)
         InitializeComponent()
@@ -20,6 +22,7 @@ Public Class OutboundDispatchValidatingForm
         LblTitle.Text = Text
         LblTask.Text = Util.GetResxMessage("OutboundDispatchValidatingTaskLbl")
         LblPackingSlip.Text = Util.GetResxMessage("TinPackingSlipIdLbl")
+        YesNo = {"Y", "N"}.ToDictionary(Function(c) c, Function(c) Util.GetResxMessage("OutboundDispatchValidatingConfirmed" & c & "Lbl"))
     End Sub
 
     Private Sub Initialize()
@@ -48,6 +51,7 @@ Public Class OutboundDispatchValidatingForm
 
     Private Sub ShowPackingSlips()
         Dim Slips = PackingSlips()
+        States = service.TmtGetStatesPackingSlip().ToDictionary(Function(s) s.CODE, Function(s) s.DESCRIPTION)
         DataGridView1.DataSource = Slips
         DataGridView1.Columns("TPS_ID").HeaderText = Util.GetResxMessage("TinPackingSlipIdLbl")
         DataGridView1.Columns("OBO_ORDER").HeaderText = Util.GetResxMessage("AppOrderLbl")
@@ -56,6 +60,11 @@ Public Class OutboundDispatchValidatingForm
         Dim Confirmed = Slips.Select("OTP_CONFIRMED = 'Y'").Length
         LblTotal.Text = Confirmed & " / " & Slips.Rows.Count
         ProgressBar1.Value = If(Slips.Rows.Count = 0, 0, Confirmed * 100 \ Slips.Rows.Count)
+    End Sub
+
+    Private Sub DataGridView1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
+        If DataGridView1.Columns(e.ColumnIndex).Name = "TPS_STATE" AndAlso States.ContainsKey(e.Value & "") Then e.Value = States(e.Value & "")
+        If DataGridView1.Columns(e.ColumnIndex).Name = "OTP_CONFIRMED" AndAlso YesNo.ContainsKey(e.Value & "") Then e.Value = YesNo(e.Value & "")
     End Sub
 
     Private Sub LoadTask(Id As Long)
