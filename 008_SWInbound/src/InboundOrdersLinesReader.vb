@@ -11,12 +11,13 @@ Public Class InboundOrdersLinesReader
     Private Context As New ContextInbound
     Private TibInboundOrderLinesDao As New TibInboundOrderLinesDao(Context)
     Private Lines As New List(Of TIB_INBOUND_ORDERLINES)
+    Private Skus As New Dictionary(Of Long, String)
     Friend LblSku As New Label With {.Location = New Point(12, 15), .AutoSize = True}
     Friend WithEvents TxtSku As New TextBox With {.Location = New Point(110, 12), .Width = 220}
     Friend LblQty As New Label With {.Location = New Point(345, 15), .AutoSize = True}
     Friend NudQty As New NumericUpDown With {.Location = New Point(420, 12), .Minimum = 1, .Maximum = 1000000, .Value = 1, .DecimalPlaces = 2}
     Friend LblMessage As New Label With {.Location = New Point(12, 42), .AutoSize = True, .ForeColor = Color.DarkRed}
-    Friend DataGridView1 As New DataGridView With {.Location = New Point(12, 65), .Size = New Size(560, 260), .ReadOnly = True, .AllowUserToAddRows = False, .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
+    Friend WithEvents DataGridView1 As New DataGridView With {.Location = New Point(12, 65), .Size = New Size(560, 260), .ReadOnly = True, .AllowUserToAddRows = False, .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
     Friend WithEvents BtnSave As New Button With {.Location = New Point(386, 335), .Width = 90, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
     Friend WithEvents BtnClose As New Button With {.Location = New Point(482, 335), .Width = 90, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
 
@@ -34,12 +35,22 @@ Public Class InboundOrdersLinesReader
             BtnClose.Text = rs.GetString("AppCloseBtn")
         End Using
         Lines.AddRange(From l In Context.TIB_INBOUND_ORDERLINES Where l.IOL_INORDER_ID = OrderId AndAlso l.IOL_DELETED = "N")
+        For Each v In Context.VIB_INBOUND_ORDERLINES_VO1.Where(Function(l) l.IOL_INORDER_ID = OrderId) : Skus(v.IOL_ITEM_ID) = v.MAI_SKU : Next
         ShowLines()
     End Sub
 
     Private Sub ShowLines()
         DataGridView1.DataSource = Nothing
-        DataGridView1.DataSource = (From l In Lines Select l.IOL_ID, l.IOL_ITEM_ID, l.IOL_QTY, l.IOL_QTY_CS, l.IOL_PACKAGING).ToList
+        DataGridView1.DataSource = (From l In Lines Select MAI_SKU = Skus(l.IOL_ITEM_ID), l.IOL_QTY, l.IOL_QTY_CS, l.IOL_PACKAGING).ToList
+    End Sub
+
+    Private Sub DataGridView1_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DataGridView1.DataBindingComplete
+        Using rs As New Resources.ResXResourceSet(My.Resources.langFile)
+            DataGridView1.Columns("MAI_SKU").HeaderText = rs.GetString("TmtItemsSkuLbl")
+            DataGridView1.Columns("IOL_QTY").HeaderText = rs.GetString("AppQtyLbl")
+            DataGridView1.Columns("IOL_QTY_CS").HeaderText = rs.GetString("AppQtyCsLbl")
+            DataGridView1.Columns("IOL_PACKAGING").HeaderText = rs.GetString("AppPackaginLbl")
+        End Using
     End Sub
 
     ''' <summary>
@@ -55,6 +66,7 @@ Public Class InboundOrdersLinesReader
             LblMessage.Text = String.Format(Util.GetResxMessage("TibInboundOrdersReaderSkuAlert"), Sku)
             Return False
         End If
+        Skus(Item.MAI_ID) = Item.MAI_SKU
         Dim Line = Lines.FirstOrDefault(Function(l) l.IOL_ITEM_ID = Item.MAI_ID)
         If Line Is Nothing Then
             Line = New TIB_INBOUND_ORDERLINES With {.IOL_INORDER_ID = OrderId, .IOL_ITEM_ID = Item.MAI_ID, .IOL_UOM_ID = Item.MAI_UOM_HANDLING_ID,
