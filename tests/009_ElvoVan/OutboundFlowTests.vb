@@ -87,6 +87,19 @@ Public Class OutboundFlowTests
         Assert.Throws(Of Exception)(Sub() svc.SpProcessOrdersVld(Id, 1, 1, Nothing))
     End Sub
 
+    ''' <summary>A process holding two orders of two customers: each picking task names its own order's customer and store.</summary>
+    <Fact>
+    Public Sub EachPickingTaskNamesTheCustomerAndStoreOfItsOwnOrder()
+        Dim Ids = {NewProcess({4, 5}, True), NewProcess({4, 5}, True)}
+        Dim Orders = Ids.Select(Function(Id) New ContextOutbound().TOB_PROCESS_ORDERLINES.First(Function(l) l.POL_PROCESS_ID = Id).POL_OUTBOUNDORDER_ID).ToArray
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("UPDATE TOB_OUTBOUND_ORDERS SET OBO_STORE_ID = IF(OBO_ID = :p0, 2, 3), OBO_CUSTOMER_ID = IF(OBO_ID = :p1, 1, 2) WHERE OBO_ID IN (:p2, :p3)", Orders(0), Orders(0), Orders(0), Orders(1))
+            Call New TobProcessOrdersDao(c).SpProOrdersAndLines("EDITAR", Ids(0), String.Join(",", Orders), 2, 1, 1, "OLA FLUJO", "admin", "Z", 1, 1)
+        End Using
+        ProcessFromScreen(Ids(0))
+        Assert.Equal({"ALMACENES LA ECONOMIA/ECONOMIA SUBA", "DISTRIBUIDORA EL SOL/EL SOL CENTRO"}, New ServiceOutbound().TobPickingTasksVo3GetList(Ids(0), 0, 0, Nothing).OrderBy(Function(t) t.TPK_ID).Select(Function(t) t.CST_NAME & "/" & t.STR_NAME))
+    End Sub
+
     <Fact>
     Public Sub ScannerPicksATaskOfTheProcessByTheItemsSecondSkuToItsDestination()
         Dim Id = NewProcess({4, 3}, True)
