@@ -1,6 +1,6 @@
 -- TOB_WAYBILLS: the courier waybills (guias) of ContextOutbound (009 waybills screen): sender, addressee,
 -- payment and content types, declared value and WAY_SERIAL, the remission code the courier returned.
--- WAY_CARRIER_ID, WAY_QTY and WAY_WEIGHT are read by 010's delivered-orders report.
+-- WAY_CARRIER_ID is read by 010's delivered-orders report.
 -- Oracle NUMBER as bigint/decimal, VARCHAR2 as varchar, DATE as datetime.
 CREATE TABLE TOB_WAYBILLS (
     WAY_ID bigint NOT NULL AUTO_INCREMENT,

@@ -1,5 +1,6 @@
 -- VOB_DELIVERY_ORDERS_VO1: the delivered orders: per order, packing slip and waybill, the customer,
--- delivery city, ordered and delivered quantities and value, and the carrier (010 DeliveryOrderForm). The waybill
+-- delivery city, ordered and delivered quantities and value, the waybill's units and weight (the sums of its
+-- packages in TOB_WAYBILLS_LINES) and the carrier (010 DeliveryOrderForm). The waybill
 -- carries its slips in TOB_WAYBILLS_PACKINGSLIPS, as the waybill editor writes them; the carrier is the waybill's,
 -- else the order's (0 when neither has one).
 CREATE OR REPLACE VIEW VOB_DELIVERY_ORDERS_VO1 AS
@@ -11,7 +12,8 @@ SELECT o.OBO_ID, o.OBO_ORDER, o.OBO_OWNER_ID, w.OWN_NAME, o.OBO_DEPOT_ID, d.DPT_
        (SELECT SUM(l.OOL_PRICE * l.OOL_QTY_DELIVERY) FROM TOB_OUTBOUND_ORDERLINES l WHERE l.OOL_ORDER_ID = o.OBO_ID AND l.OOL_DELETED = 'N') AS OOL_PRICE,
        (SELECT SUM(l.OOL_TAXES * l.OOL_QTY_DELIVERY) FROM TOB_OUTBOUND_ORDERLINES l WHERE l.OOL_ORDER_ID = o.OBO_ID AND l.OOL_DELETED = 'N') AS OOL_TAXES,
        (SELECT SUM(l.OOL_PRICETAX * l.OOL_QTY_DELIVERY) FROM TOB_OUTBOUND_ORDERLINES l WHERE l.OOL_ORDER_ID = o.OBO_ID AND l.OOL_DELETED = 'N') AS OOL_PRICETAX,
-       y.WAY_ID, y.WAY_QTY AS WAL_QTY, y.WAY_WEIGHT AS WAL_WEIGHT, y.WAY_COST, COALESCE(r.CRR_ID, 0) AS CRR_ID, r.CRR_UID, r.CRR_NAME, s.TPS_ID, s.TPS_DATE
+       y.WAY_ID, (SELECT SUM(l.WAL_QTY) FROM TOB_WAYBILLS_LINES l WHERE l.WAL_WAYPACKINGSLIP_ID = y.WAY_ID AND l.WAL_DELETED = 'N') AS WAL_QTY,
+       (SELECT SUM(l.WAL_WEIGHT) FROM TOB_WAYBILLS_LINES l WHERE l.WAL_WAYPACKINGSLIP_ID = y.WAY_ID AND l.WAL_DELETED = 'N') AS WAL_WEIGHT, y.WAY_COST, COALESCE(r.CRR_ID, 0) AS CRR_ID, r.CRR_UID, r.CRR_NAME, s.TPS_ID, s.TPS_DATE
   FROM TOB_OUTBOUND_ORDERS o
   JOIN TIN_PACKING_SLIP s ON s.TPS_ORDER_ID = o.OBO_ID AND s.TPS_DELETED = 'N'
   JOIN TOB_WAYBILLS_PACKINGSLIPS p ON p.WPS_PACKINGSLIP_ID = s.TPS_ID AND p.WPS_DELETED = 'N'

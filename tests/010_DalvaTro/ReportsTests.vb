@@ -207,7 +207,10 @@ Public Class ReportsTests
         Assert.Empty(Service.VobDeliveryOrdersVo1GetCList(1, 1, FilterDate:=True, StartDate:=#12/3/2026#, EndDate:=#12/4/2026#))
         ' Empty text boxes are no filter: Oracle takes "" as NULL.
         ' Slip 5001 goes on waybill 1 through TOB_WAYBILLS_PACKINGSLIPS only, as the waybill editor links them.
-        Assert.Equal({5001L, 801L}, Service.VobDeliveryOrdersVo1GetCList(1, 1, 0, "", "", 0, 0, False, Nothing, Nothing).Select(Function(o) o.TPS_ID).ToArray)
+        Dim All = Service.VobDeliveryOrdersVo1GetCList(1, 1, 0, "", "", 0, 0, False, Nothing, Nothing)
+        Assert.Equal({5001L, 801L}, All.Select(Function(o) o.TPS_ID).ToArray)
+        ' Waybill 1's units and weight are the sums of its three packages (TOB_WAYBILLS_LINES), as the waybill editor writes them.
+        Assert.Equal({67D, 27.5D}, {All(0).WAL_QTY.Value, All(0).WAL_WEIGHT.Value})
         Assert.Equal({"SKU-1002"}, Service.VobIncompleteShipmentsVo1GetByFilter(1, 1, 701).Select(Function(o) o.MAI_SKU).ToArray)
     End Sub
 
