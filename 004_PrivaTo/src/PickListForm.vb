@@ -64,7 +64,7 @@ Public Class PickListForm
                 If DataGridView1.Columns.Contains(Columns(i)) Then Util.ApplyCustomStyleDColumn(DataGridView1, Columns(i), Util.GetResxMessage(Columns(i + 1)), 200, i \ 2 + 1)
             Next
             If MultiSelect Then
-                Dim chk As New DataGridViewCheckBoxColumn With {.Name = "Chk", .Width = 40, .DisplayIndex = 0}
+                Dim chk As New DataGridViewCheckBoxColumn With {.Name = "Chk", .HeaderText = Util.GetResxMessage("TmtUsersCheckLbl"), .Width = 40, .DisplayIndex = 0}
                 DataGridView1.Columns.Add(chk)
             End If
         Catch ex As Exception
