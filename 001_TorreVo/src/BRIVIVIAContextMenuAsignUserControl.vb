@@ -99,7 +99,7 @@ Public Class BRIVIVIAContextMenuAsignUserControl
             _TaskType = val
         End Set
     End Property
-    Private dtDatosSeleccionados As DatagridControlDataSet.DatosDataTable
+    Private dtDatosSeleccionados As DataTable
     Public Property DatosSeleccionados() As DataTable
         Get
             Return dtDatosSeleccionados
