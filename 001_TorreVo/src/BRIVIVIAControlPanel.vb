@@ -240,9 +240,11 @@ Public Class BRIVIVIAControlPanel
     Public Sub CerrarFormularioContenido()
         Try
             ' Index 0 is the front of the z-order, so this closes the screen currently shown and
-            ' then brings the next one forward. On an empty panel RemoveAt throws, and the message
+            ' then brings the next one forward. On an empty panel the lookup throws, and the message
             ' goes to ShowError.
+            Dim ctlCerrar As Control = BRIVIVIAPanelContenido.Controls(0)
             BRIVIVIAPanelContenido.Controls.RemoveAt(0)
+            ctlCerrar.Dispose()
             If BRIVIVIAPanelContenido.Controls.Count > 0 Then BRIVIVIAPanelContenido.Controls(0).BringToFront()
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
@@ -253,7 +255,12 @@ Public Class BRIVIVIAControlPanel
     Public Sub CerrarFormularios()
         Try
 
+            Dim ctlsCerrar(BRIVIVIAPanelContenido.Controls.Count - 1) As Control
+            BRIVIVIAPanelContenido.Controls.CopyTo(ctlsCerrar, 0)
             BRIVIVIAPanelContenido.Controls.Clear()
+            For Each ctl As Control In ctlsCerrar
+                ctl.Dispose()
+            Next
 
         Catch ex As Exception
             CCLUtilidades.ShowError(ex.Message)
