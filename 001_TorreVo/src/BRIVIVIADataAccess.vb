@@ -54,6 +54,7 @@ Public Class BRIVIVIADataAccess
 #Region "Metodos"
     Public Sub Fill(Sql As String, CommandType As CommandType, ByRef DataTable As DataTable, Optional Parameters As OracleParameterCollection = Nothing)
         Try
+            ReleaseCommand()
             _Command = New OracleCommand
             OpenConnection()
             Command.CommandText = Sql
@@ -62,14 +63,16 @@ Public Class BRIVIVIADataAccess
             ' Parameters are attached only for stored procedures. Text commands must carry their
             ' values inline.
             If Command.CommandType = System.Data.CommandType.StoredProcedure Then
-                If Parameters.Count > 0 Then
+                If Parameters IsNot Nothing AndAlso Parameters.Count > 0 Then
                     For Each Parameter As OracleParameter In Parameters
                         Command.Parameters.Add(Parameter)
                     Next
                 End If
             End If
 
-            Command.ExecuteNonQuery()
+            If _DataAdapter IsNot Nothing Then
+                _DataAdapter.Dispose()
+            End If
             _DataAdapter = New OracleDataAdapter(Command)
             DataAdapter.Fill(DataTable)
         Catch ex As Exception
@@ -86,6 +89,7 @@ Public Class BRIVIVIADataAccess
     ''' </summary>
     Public Sub ExecuteNonQuery(Sql As String, CommandType As CommandType, Optional ByRef Parameters As OracleParameter() = Nothing)
         Try
+            ReleaseCommand()
             _Command = New OracleCommand
             OpenConnection()
             Command.CommandText = Sql
@@ -106,6 +110,12 @@ Public Class BRIVIVIADataAccess
         Finally
             CloseConnection()
         End Try
+    End Sub
+    Private Sub ReleaseCommand()
+        ' The constructor's command is kept, since ParameterCollection belongs to it.
+        If _Command IsNot Nothing AndAlso _Command.Parameters IsNot _ParameterCollection Then
+            _Command.Dispose()
+        End If
     End Sub
     Public Sub OpenConnection()
         Try
