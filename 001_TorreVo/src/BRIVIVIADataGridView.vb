@@ -247,37 +247,40 @@ Public Class CCLDataGridView : Inherits DataGridView
         Try
             If Not _boolCargando Then
                 _boolCargando = True
-                For Each Columna As DataGridViewColumn In Me.Columns
-                    ' Every column must resolve through GetColumna. A column of any other type
-                    ' yields Nothing here.
-                    Select Case CType(Me(Columna), BRIVIVIADataGridViewColumn).ColumnaTipoControl
-                        Case Global.TorreVo.Controls.TipoCampoDataGridView.ComboBox
+                For intFila As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+                    For Each Columna As DataGridViewColumn In Me.Columns
+                        ' Every column must resolve through GetColumna. A column of any other type
+                        ' yields Nothing here.
+                        Select Case CType(Me(Columna), BRIVIVIADataGridViewColumn).ColumnaTipoControl
+                            Case Global.TorreVo.Controls.TipoCampoDataGridView.ComboBox
 
-                            If CType(Me(Columna.Name, e.RowIndex), DataGridViewComboBoxCell).Items.Count > 0 Then
-                                Me(Columna.Name, e.RowIndex).Value = CType(CType(Me(Columna.Name, e.RowIndex), DataGridViewComboBoxCell).Items(0), DatagridControlDataSet.DetalleColumnasRow).valor
-                            End If
+                                If CType(Me(Columna.Name, intFila), DataGridViewComboBoxCell).Items.Count > 0 Then
+                                    Me(Columna.Name, intFila).Value = CType(CType(Me(Columna.Name, intFila), DataGridViewComboBoxCell).Items(0), DatagridControlDataSet.DetalleColumnasRow).valor
+                                End If
 
-                        Case Global.TorreVo.Controls.TipoCampoDataGridView.TextBox
-                            If ColumnIsNumeric(Columna.Index) Then
-                                Me(Columna.Name, e.RowIndex).Value = 0
-                            Else
-                                If Me(Columna.Name, e.RowIndex).Value Is DBNull.Value Then
-                                    If Me(Columna).ColummnaFechaDelSistema Then
-                                        Me(Columna.Name, e.RowIndex).Value = System.DateTime.Now
-                                    Else
-                                        Me(Columna.Name, e.RowIndex).Value = ""
+                            Case Global.TorreVo.Controls.TipoCampoDataGridView.TextBox
+                                If ColumnIsNumeric(Columna.Index) Then
+                                    Me(Columna.Name, intFila).Value = 0
+                                Else
+                                    If Me(Columna.Name, intFila).Value Is DBNull.Value Then
+                                        If Me(Columna).ColummnaFechaDelSistema Then
+                                            Me(Columna.Name, intFila).Value = System.DateTime.Now
+                                        Else
+                                            Me(Columna.Name, intFila).Value = ""
+                                        End If
                                     End If
                                 End If
-                            End If
-                        Case Global.TorreVo.Controls.TipoCampoDataGridView.CheckBox
-                            Me(Columna.Name, e.RowIndex).Value = False
+                            Case Global.TorreVo.Controls.TipoCampoDataGridView.CheckBox
+                                Me(Columna.Name, intFila).Value = False
 
-                    End Select
+                        End Select
+                    Next
                 Next
                 _boolCargando = False
             End If
 
         Catch ex As Exception
+            _boolCargando = False
             Throw ex
         End Try
         If Not Cargando Then
@@ -430,6 +433,7 @@ Public Class CCLDataGridView : Inherits DataGridView
                     Dim txtNumero As TextBox = Nothing
                     txtNumero = CType(e.Control, TextBox)
                     If _CeldaActual Is Nothing Then _CeldaActual = New CeldaBRIVIVIA
+                    RemoveHandler txtNumero.KeyPress, AddressOf Validar_Keypress
                     AddHandler txtNumero.KeyPress, AddressOf Validar_Keypress
 
                 End If
@@ -633,7 +637,7 @@ Public Class CCLDataGridView : Inherits DataGridView
                             If keyData = Keys.Tab Then
                                 Return True
                             Else
-                                MyBase.ProcessCmdKey(msg, keyData)
+                                Return MyBase.ProcessCmdKey(msg, keyData)
                             End If
                         End If
                     Else
