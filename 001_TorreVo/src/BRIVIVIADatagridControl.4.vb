@@ -18,7 +18,9 @@ Partial Public Class CCLDatagridControl
         ' The loop always removes the current last control, so every control in the panel goes,
         ' including the previous list view. With an empty panel the bound is -1 and nothing runs.
         For i As Integer = 0 To NumeroOriginalControlesEnPanel Step 1
+            Dim ctlAnterior As Control = pnlAgrupamiento.Controls(NumeroOriginalControlesEnPanel)
             pnlAgrupamiento.Controls.RemoveAt(NumeroOriginalControlesEnPanel)
+            If ctlAnterior Is ListView1 AndAlso ctlAnterior IsNot ListViewOriginal Then ctlAnterior.Dispose()
             NumeroOriginalControlesEnPanel = NumeroOriginalControlesEnPanel - 1
         Next
 
@@ -87,6 +89,7 @@ Partial Public Class CCLDatagridControl
                         Next
                     Else
                         For Each row As DataRow In dsDatagridControl.Datos
+                            If row.RowState = DataRowState.Deleted Then Continue For
                             Dim item1 As System.Windows.Forms.ListViewItem
                             item1 = New System.Windows.Forms.ListViewItem(row(ListView2.Columns(0).Name.ToString()).ToString())
                             item1.Tag = row
