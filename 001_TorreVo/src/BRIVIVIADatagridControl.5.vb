@@ -10,16 +10,17 @@ Partial Public Class CCLDatagridControl
 
             ' The dialog receives the column dataset and this control to build the sort
             ' choices.
-            Dim f As New BRIVIVIADatagridControlOrdenamientoDialog(dsDatagridControl, Me)
-            If f.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                ' The sort expression and the text shown to the user are kept separately. Only
-                ' the shown text goes to the label.
-                _strOrdenamiento = f.Ordenamiento
-                _strOrdenamientoMostrar = f.OrdenamientoMostrar
-                lblOrdenamiento.Text = _strOrdenamientoMostrar
-                ' The host is asked to requery so the new order takes effect.
-                _ConsultarDatos(Me)
-            End If
+            Using f As New BRIVIVIADatagridControlOrdenamientoDialog(dsDatagridControl, Me)
+                If f.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                    ' The sort expression and the text shown to the user are kept separately. Only
+                    ' the shown text goes to the label.
+                    _strOrdenamiento = f.Ordenamiento
+                    _strOrdenamientoMostrar = f.OrdenamientoMostrar
+                    lblOrdenamiento.Text = _strOrdenamientoMostrar
+                    ' The host is asked to requery so the new order takes effect.
+                    _ConsultarDatos(Me)
+                End If
+            End Using
 
         Catch ex As Exception
             Throw ex
