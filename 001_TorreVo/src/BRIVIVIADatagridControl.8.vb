@@ -46,14 +46,15 @@ Partial Public Class CCLDatagridControl
     End Sub
 
     ''' <summary>
-    ''' Runs on the worker thread. Errors only go to the debug output, so RunWorkerCompleted still
-    ''' runs and e.Error stays Nothing.
+    ''' Runs on the worker thread. Errors are written to the debug output and rethrown, so
+    ''' RunWorkerCompleted receives them in e.Error.
     ''' </summary>
     Private Sub BackgroundWorkerDataTable_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorkerDataTable.DoWork
         Try
             LoadDatos(e.Argument)
         Catch ex As Exception
             Debug.Write(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -69,11 +70,15 @@ Partial Public Class CCLDatagridControl
             ' Clear first so rows from the previous load do not remain. Merge drops source columns
             ' that Datos does not define. AcceptChanges marks the merged rows Unchanged rather
             ' than Added.
-            dsDatagridControl.Datos.Clear()
-            Application.DoEvents()
-            dsDatagridControl.Datos.Merge(_DataTable, True, MissingSchemaAction.Ignore)
-            Application.DoEvents()
-            dsDatagridControl.Datos.AcceptChanges()
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error.Message)
+            Else
+                dsDatagridControl.Datos.Clear()
+                Application.DoEvents()
+                dsDatagridControl.Datos.Merge(_DataTable, True, MissingSchemaAction.Ignore)
+                Application.DoEvents()
+                dsDatagridControl.Datos.AcceptChanges()
+            End If
             Application.DoEvents()
             DataGridSoloLectura(True, False)
 
@@ -152,7 +157,7 @@ Partial Public Class CCLDatagridControl
             Application.DoEvents()
 
 
-            SetGroups(e.Argument)
+            Invoke(New Action(Of Integer)(AddressOf SetGroups), CInt(e.Argument))
 
             Application.DoEvents()
         Catch ex As Exception
@@ -229,6 +234,7 @@ Partial Public Class CCLDatagridControl
             Throw ex
         Finally
             ListView2.EndUpdate()
+            ListView2.ResumeLayout()
         End Try
 
     End Sub
@@ -365,7 +371,8 @@ Partial Public Class CCLDatagridControl
 
     Private Sub ListView1_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs) Handles ListView1.DrawColumnHeader
 
-        e.DrawDefault = True
+        e.DrawDefault = False
+        e.DrawBackground()
 
         If ListView1.Columns(e.ColumnIndex).Tag = TorreVo.Controls.BRIVIVIATipoEventoEnColumna.Filtro Then
             e.Graphics.DrawImage(My.Resources.Filter2, 34, 2, 16, 16)
@@ -385,8 +392,6 @@ Partial Public Class CCLDatagridControl
                 Case HorizontalAlignment.Right
                     sf.Alignment = StringAlignment.Far
             End Select
-
-            e.DrawBackground()
 
             Using f As Font = New Font("Helvetica", 10, FontStyle.Bold)
                 e.Graphics.DrawString(e.Header.Text, f, Brushes.Black, e.Bounds, sf)
@@ -567,7 +572,6 @@ Partial Public Class CCLDatagridControl
 
                     My.Computer.Clipboard.SetData("specialFormat", filanueva)
                     My.Computer.Clipboard.SetData("specialFormat", filanueva)
-                    My.Computer.Clipboard.SetText("Pruebas", TextDataFormat.Rtf)
 
                     ' The copy is added to Datos after the clipboard is set, so it also appears in
                     ' the grid.
