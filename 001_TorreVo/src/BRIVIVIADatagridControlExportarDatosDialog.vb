@@ -810,7 +810,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
             Dim loFs As FileStream
             Dim strTexto As String = strNombreArchivo
 
-            loFs = New FileStream(strTexto, FileMode.OpenOrCreate)
+            loFs = New FileStream(strTexto, FileMode.Create)
             Dim loSwr As New StreamWriter(loFs, System.Text.Encoding.UTF8)
 
             Dim lineatexto As String = String.Empty
@@ -1072,7 +1072,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                     fin = fin + lTotalRecords
                 End If
 
-                If inicio >= _dtDatos.Rows.Count - 1 Then
+                If inicio > _dtDatos.Rows.Count - 1 Then
                     Exit For
                 End If
 
