@@ -535,7 +535,7 @@ Optional ByVal Tag As Object = Nothing)
                         ' Any other text, including the false value, becomes False. With the
                         ' defaults, " A" gives True and "X" gives False.
                         If drs(0).Item("checkboxvalorhomologado") Then
-                            If prop.GetValue(item).ToString.Trim = drs(0).Item("CheckBoxValorHomologadoVerdadero").ToString.Trim Then
+                            If Convert.ToString(prop.GetValue(item)).Trim = drs(0).Item("CheckBoxValorHomologadoVerdadero").ToString.Trim Then
                                 row(prop.Name) = True
                             Else
                                 row(prop.Name) = False
