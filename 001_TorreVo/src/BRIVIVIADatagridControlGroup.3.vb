@@ -57,7 +57,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 						'Realizar operacions como suma de columnas 
 						For Each rowSql As DatagridControlDataSet.DatosRow In dsDatagridControl.Datos
 							' Nulls get a neutral value so columns can be summed: 0, empty text,
-							' 01/01/0001, or True for booleans. Values of any other TipoDato stay
+							' 01/01/0001, or False for booleans. Values of any other TipoDato stay
 							' null.
 							If rowSql.IsNull(colValue.nombre) Then
 								Select Case TipoDeDato(System.Type.GetType(dsDatagridControl.Columnas.Select("nombre = '" & colValue.nombre & "'")(0).Item("tipodato")))
@@ -68,7 +68,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
 									Case TipoDato.Fecha
 										rowSql.Item(colValue.nombre) = "01/01/0001"
 									Case TipoDato.Booleano
-										rowSql.Item(colValue.nombre) = True
+										rowSql.Item(colValue.nombre) = False
 								End Select
 							End If
 						Next
