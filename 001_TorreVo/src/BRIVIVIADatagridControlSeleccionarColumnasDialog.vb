@@ -72,15 +72,15 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasDialog
             Me.dsDatagridControl.columnas_visibles_disponibles.Clear()
             Me.dsDatagridControl.columnas_visibles_seleccionadas.Clear()
 
+            ' When columnasordenamiento has no rows, Compute yields DBNull and the counter
+            ' runs on from -1, numbering the columns 0, 1, 2 and so on.
+            If Not String.IsNullOrEmpty(Me.dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString) Then
+
+                numConsecutivo = CInt(Me.dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString)
+
+            End If
+
             For Each col In _Columns
-
-                ' When columnasordenamiento has no rows, Compute yields DBNull and the counter
-                ' runs on from -1, numbering the columns 0, 1, 2 and so on.
-                If Not String.IsNullOrEmpty(Me.dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString) Then
-
-                    numConsecutivo = CInt(Me.dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString)
-
-                End If
 
                 numConsecutivo += 1
 
