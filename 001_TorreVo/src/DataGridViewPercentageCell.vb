@@ -40,7 +40,7 @@ Public Class DataGridViewPercentageCell
             rc.Y = cellBounds.Y + 5
             ' The bar length scales with the fraction. For example, a 110 px cell at 0.5 gives
             ' (110 - 10) * 0.5 = 50 px.
-            rc.Width = CInt((cellBounds.Width - 10) * dValue)
+            rc.Width = CInt((cellBounds.Width - 10) * Math.Min(dValue, 1))
             rc.Height = cellBounds.Height - 10
             ' Tiny fractions round to zero width. A gradient brush cannot be built on an empty
             ' rectangle.
