@@ -13,7 +13,7 @@ Public Class GeneralInventoryDao
 
     ''' <summary>
     ''' Returns one page of inventories for an owner and depot. Skip and Take both 0 return every
-    ''' row; any exception is caught and the result is then Nothing.
+    ''' row; any exception is passed on to the caller.
     ''' </summary>
     Public Function GetCList(OwnerId As Long, DepotId As Long, Skip As Long, Take As Long, SortExpression As String, Optional ByVal Name As String = Nothing, Optional StateFiltert As String = Nothing, Optional Deleted As String = "N") As List(Of VIN_INVENTORIES_VO1)
         GetCList = Nothing
@@ -39,6 +39,7 @@ Public Class GeneralInventoryDao
             End If
 
         Catch ex As Exception
+            Throw
 
         Finally
 
@@ -46,8 +47,8 @@ Public Class GeneralInventoryDao
     End Function
 
     ''' <summary>
-    ''' Keep the filter identical to GetCList so the count matches the list; a caught exception
-    ''' leaves 0.
+    ''' Keep the filter identical to GetCList so the count matches the list; an exception is
+    ''' passed on to the caller.
     ''' </summary>
     Public Function GetCountList(OwnerId As Long, DepotId As Long, Optional ByVal Name As String = Nothing, Optional StateFiltert As String = Nothing, Optional Deleted As String = "N") As Long
         GetCountList = Nothing
@@ -62,6 +63,7 @@ Public Class GeneralInventoryDao
             GetCountList = iQ1.Count
 
         Catch ex As Exception
+            Throw
 
         Finally
 
@@ -91,10 +93,10 @@ Public Class GeneralInventoryDao
                                       "    ) " & _
                                       ") where row_num between :p_from and :p_to "
 
-            Using cn As IDisposable = Me.Context.Database.Connection
+            Try
 
-                ' Open is unconditional, so the connection must be closed on entry; the Using then
-                ' disposes the context's own connection.
+                ' Open is unconditional, so the connection must be closed on entry; the Finally then
+                ' closes the context's own connection again.
                 Me.Context.Database.Connection.Open()
                 Dim command As Oracle.DataAccess.Client.OracleCommand = New Oracle.DataAccess.Client.OracleCommand(sql, Me.Context.Database.Connection)
                 command.CommandType = CommandType.Text
@@ -115,7 +117,9 @@ Public Class GeneralInventoryDao
 
                 Return LocationList
 
-            End Using
+            Finally
+                Me.Context.Database.Connection.Close()
+            End Try
 
         Catch ex As Exception
             Throw
@@ -131,7 +135,7 @@ Public Class GeneralInventoryDao
 
             sql = "SELECT COUNT(*) QTY_REGISTERS FROM TABLE(PK_INVT_INVENTORIES.getLocations2(:p_expression, :p_depot_id)) "
 
-            Using cn As IDisposable = Me.Context.Database.Connection
+            Try
 
                 Me.Context.Database.Connection.Open()
                 Dim command As Oracle.DataAccess.Client.OracleCommand = New Oracle.DataAccess.Client.OracleCommand(sql, Me.Context.Database.Connection)
@@ -151,7 +155,9 @@ Public Class GeneralInventoryDao
 
                 Return Qty
 
-            End Using
+            Finally
+                Me.Context.Database.Connection.Close()
+            End Try
 
         Catch ex As Exception
             Throw
