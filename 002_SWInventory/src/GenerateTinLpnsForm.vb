@@ -47,11 +47,15 @@ Public Class GenerateTinLpnsForm
             LpnState = ServiceInventory.TmtLpnsStatesGettByKey(TinLpnsStates.Pregenerado)
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MsgBox(e.Error.Message)
+            End If
             ' If DoWork failed, LpnTypes or LpnState may be Nothing and these lines throw. An
             ' empty list makes SelectedIndex = 0 throw. Either way the combo stays empty,
             ' ValidateForm then blocks saving, and Finally still restores the cursor.
@@ -141,7 +145,11 @@ Public Class GenerateTinLpnsForm
                     sw.Write(Keyrow)
                     sw.Close()
                 End Using
-                SWInventory.RawPrinterHelper.SendFileToPrinter(printer.PRT_NAME, fileName)
+                Try
+                    SWInventory.RawPrinterHelper.SendFileToPrinter(printer.PRT_NAME, fileName)
+                Finally
+                    IO.File.Delete(fileName)
+                End Try
             Next
         Catch ex As Exception
             Throw ex
