@@ -74,10 +74,11 @@ Public Class QueryTinInventories
     End Sub
     Private Sub TlsNewTask_Click(sender As Object, e As EventArgs) Handles TlsNewTask.Click
         Try
-            Dim DialogForm As New EditTinInventories(ctx, Util.ActionForm.CREAR, Nothing)
-            If DialogForm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                Search(True)
-            End If
+            Using DialogForm As New EditTinInventories(ctx, Util.ActionForm.CREAR, Nothing)
+                If DialogForm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                    Search(True)
+                End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(" " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
