@@ -109,7 +109,7 @@ Public Class SelectPositionForm
             ' lanes.
             FlatLoad = True
         Catch ex As Exception
-
+            MessageBox.Show("Error, " & If(e.Error IsNot Nothing, e.Error.Message, ex.Message), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             ' Runs even when binding fails, so the search button and the cursor set in Load are
             ' always restored.
@@ -173,8 +173,8 @@ Public Class SelectPositionForm
             End If
 
             If TxtColumn.Text.Trim <> "" Then
-                ' Non-numeric text makes Long.Parse throw. The empty Catch below then ends the
-                ' search, and the grid keeps its previous rows.
+                ' Non-numeric text makes Long.Parse throw. The Catch below then reports the error
+                ' and ends the search, and the grid keeps its previous rows.
                 Column = Long.Parse(TxtColumn.Text)
             End If
             If TxtHeigth.Text.Trim <> "" Then
@@ -226,7 +226,7 @@ Public Class SelectPositionForm
             End Using
 
         Catch ex As Exception
-
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             BtnSearch.Enabled = True
