@@ -171,23 +171,28 @@ Public Class TinLpnsDao
     Public Function GetLabels(ByVal OwnerId As Long, ByVal Keys As String) As List(Of String)
         Try
             Dim sql As String = "SELECT COLUMN_VALUE FROM TABLE(PK_PRINT_DPL.FN_GET_LPN_LABELS(:P_OWNER_ID, :P_KEYS))"
-            Using Conn = Context.Database.Connection
+            Dim Conn = Context.Database.Connection
+            Try
                 Context.Database.Connection.Open()
-                Dim cmd As Oracle.DataAccess.Client.OracleCommand = New Oracle.DataAccess.Client.OracleCommand(sql, Context.Database.Connection)
-                cmd.CommandType = CommandType.Text
-                ' ODP.NET binds by position by default. This makes :P_OWNER_ID and :P_KEYS bind by
-                ' name instead.
-                cmd.BindByName = True
-                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("P_OWNER_ID", OwnerId))
-                ' A Nothing Keys is sent as DBNull so the function receives a SQL NULL.
-                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("P_KEYS", If(CObj(Keys), CObj(DBNull.Value))))
-                Dim Labels As New List(Of String)
-                Dim dr As Oracle.DataAccess.Client.OracleDataReader = cmd.ExecuteReader()
-                While dr.Read()
-                    Labels.Add(dr("COLUMN_VALUE").ToString())
-                End While
-                Return Labels
-            End Using
+                Using cmd As Oracle.DataAccess.Client.OracleCommand = New Oracle.DataAccess.Client.OracleCommand(sql, Context.Database.Connection)
+                    cmd.CommandType = CommandType.Text
+                    ' ODP.NET binds by position by default. This makes :P_OWNER_ID and :P_KEYS bind by
+                    ' name instead.
+                    cmd.BindByName = True
+                    cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("P_OWNER_ID", OwnerId))
+                    ' A Nothing Keys is sent as DBNull so the function receives a SQL NULL.
+                    cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("P_KEYS", If(CObj(Keys), CObj(DBNull.Value))))
+                    Dim Labels As New List(Of String)
+                    Using dr As Oracle.DataAccess.Client.OracleDataReader = cmd.ExecuteReader()
+                        While dr.Read()
+                            Labels.Add(dr("COLUMN_VALUE").ToString())
+                        End While
+                    End Using
+                    Return Labels
+                End Using
+            Finally
+                Conn.Close()
+            End Try
         Catch ex As Exception
             Throw
         End Try
