@@ -15,10 +15,10 @@ Public Class TlyTrafficAreasDao
         Try
             Dim Ret As TLY_TRAFFIC_AREAS
             ' Depot is reached only through the section, so areas without a matching section never
-            ' match. Code matches anywhere, ignoring case.
+            ' match. Code must match whole, ignoring case.
             Dim lstSpService = From o In Context.TLY_TRAFFIC_AREAS
                                Join sec In Context.TLY_SECTIONS On sec.SEC_ID Equals o.TRA_SECTION_ID
-                                Where o.TRA_CODE.ToUpper().Contains(Code.ToUpper()) And o.TRA_DELETED = "N" And sec.SEC_DEPOT_ID = DepotId
+                                Where o.TRA_CODE.ToUpper() = Code.ToUpper() And o.TRA_DELETED = "N" And sec.SEC_DEPOT_ID = DepotId
                                 Select o
 
             ' With several matches and no Order By, which comes back is not fixed. Nothing when
