@@ -64,7 +64,8 @@ Public Class TmtItemsDao
                             (o.MAI_SKU2.ToLower.Contains(Sku2.ToLower) Or Sku2 Is Nothing) AndAlso
                             (o.MAI_DESCRIPTION.ToLower.Contains(Description.ToLower) Or Description Is Nothing) AndAlso
                             (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = Nothing) AndAlso
-                            (o.MAI_PRICE = Price Or Price = Nothing)
+                            (o.MAI_PRICE = Price Or Price = Nothing) AndAlso
+                            (o.GTIN_13 = Ean13 Or Ean13 Is Nothing)
                         Order By o.MAI_SKU.ToLower, o.MAI_DESCRIPTION.ToLower Select o
 
             ' Util.OrderBy is applied on top of the default SKU-then-description ordering.
@@ -104,7 +105,8 @@ Public Class TmtItemsDao
                             (o.MAI_SKU2.ToLower.Contains(Sku2.ToLower) Or Sku2 Is Nothing) AndAlso
                             (o.MAI_DESCRIPTION.ToLower.Contains(Description.ToLower) Or Description Is Nothing) AndAlso
                             (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = Nothing) AndAlso
-                            (o.MAI_PRICE = Price Or Price = Nothing)
+                            (o.MAI_PRICE = Price Or Price = Nothing) AndAlso
+                            (o.GTIN_13 = Ean13 Or Ean13 Is Nothing)
                         Order By o.MAI_SKU.ToLower, o.MAI_DESCRIPTION.ToLower Select o
 
             Return query.Count
