@@ -12,7 +12,9 @@ Public Class TmtOwnersDao
         Try
             ' Only owners not marked deleted are returned. Passing Nothing for State returns every
             ' state, sorted by name ignoring case.
-            Dim ListResult = (From o In Context.TMT_OWNERS Where o.OWN_DELETED = "N" AndAlso (o.OWN_STATE = State Or State = Nothing) Order By o.OWN_NAME.ToLower Select o).ToList
+            Dim ListResult = (From o In Context.TMT_OWNERS Where o.OWN_DELETED = "N" AndAlso (o.OWN_STATE = State Or State = Nothing) AndAlso
+                              (DepotId = Nothing Or Context.TMT_OWNER_DEPOTS.Any(Function(odp) odp.ODP_OWNER_ID = o.OWN_ID AndAlso odp.ODP_DEPOT_ID = DepotId))
+                              Order By o.OWN_NAME.ToLower Select o).ToList
             Return ListResult
 
         Catch ex As Exception
