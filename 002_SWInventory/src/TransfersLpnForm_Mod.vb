@@ -368,8 +368,8 @@ Public Class TransfersLpnForm_Mod
                     mensaje += rs.GetString("VinTransfersSourceAlert") & "" & vbLf
                     esValido = False
                 Else
-                    ' FilaActual is the grid's current row; the quantity checks below read only
-                    ' this row.
+                    ' FilaActual is the grid's current row; the quantity checks below read this
+                    ' row and every selected row.
                     If DatagridControlCCLLpnOrigen.FilaActual Is Nothing Then
                         mensaje += "Es necesario seleccionar un Lpn de origen" & vbLf
                         esValido = False
@@ -379,11 +379,21 @@ Public Class TransfersLpnForm_Mod
                         If DatagridControlCCLLpnOrigen.FilaActual.IsNull("LPI_EACH_QTY") Then
                             mensaje += rs.GetString("VinTransfersQuantityAlert") & vbLf
                             esValido = False
-                        End If
-                        If DatagridControlCCLLpnOrigen.FilaActual.Item("LPI_EACH_QTY") = 0 Then
+                        ElseIf DatagridControlCCLLpnOrigen.FilaActual.Item("LPI_EACH_QTY") = 0 Then
                             mensaje += rs.GetString("VinTransfersQuantityAlert") & vbLf
                             esValido = False
                         End If
+                        If DatagridControlCCLLpnOrigen.CCLDatosSeleccionados.Rows.Count = 0 Then
+                            mensaje += "Es necesario seleccionar un Lpn de origen" & vbLf
+                            esValido = False
+                        End If
+                        For Each selectedRow As DataRow In DatagridControlCCLLpnOrigen.CCLDatosSeleccionados.Rows
+                            If selectedRow.IsNull("LPI_EACH_QTY") OrElse selectedRow("LPI_EACH_QTY") = 0 Then
+                                mensaje += rs.GetString("VinTransfersQuantityAlert") & vbLf
+                                esValido = False
+                                Exit For
+                            End If
+                        Next
                     End If
                 End If
 
