@@ -40,9 +40,10 @@ Public Class Util
         End If
         ' For example, "SEQ_LPN" gives "SELECT SEQ_LPN.NEXTVAL FROM DUAL".
         Dim sql = String.Format("SELECT {0}.NEXTVAL FROM DUAL", Name)
-        Dim items = Context.Database.SqlQuery(Of Long)(sql).GetEnumerator()
-        items.MoveNext()
-        Return items.Current
+        Using items = Context.Database.SqlQuery(Of Long)(sql).GetEnumerator()
+            items.MoveNext()
+            Return items.Current
+        End Using
     End Function
 
     ''' <summary>
@@ -50,9 +51,10 @@ Public Class Util
     ''' </summary>
     Public Shared Function GetCurrentDate(ByRef Context As ContextInventory) As Date
         Dim sql = "SELECT CURRENT_DATE FROM DUAL"
-        Dim items = Context.Database.SqlQuery(Of Date)(sql).GetEnumerator()
-        items.MoveNext()
-        Return items.Current
+        Using items = Context.Database.SqlQuery(Of Date)(sql).GetEnumerator()
+            items.MoveNext()
+            Return items.Current
+        End Using
     End Function
     ''' <summary>
     ''' True means the key is rejected: it is not a digit, not a control key and not the given
@@ -219,6 +221,7 @@ Public Class Util
     Public Shared Sub ShowLpn(ListView1 As ListView, Lpn As VIN_LPNS_VO6)
 
         ListView1.Items.Clear()
+        ListView1.Groups.Clear()
 
         Using mRes = New ResXResourceSet(My.Resources.langFile)
 
