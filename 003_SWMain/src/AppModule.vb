@@ -114,6 +114,7 @@ Public Module AppModule
             ConfigurationManager.RefreshSection(configFile.ConnectionStrings.SectionInformation.Name)
         Catch e As ConfigurationErrorsException
             Console.WriteLine("Error writing app settings")
+            Throw
         End Try
     End Sub
 
@@ -249,12 +250,13 @@ Public Module AppModule
                     If File.Exists(Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo) Then
                         File.Delete(Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo)
                     End If
-                    Dim fs = New FileStream(Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
+                    Using fs = New FileStream(Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
                     Do While (rb > 0)
                         fs.Write(b, 0, rb)
                         rb = stream.Read(b, 0, b.Length)
                     Loop
                     fs.Close()
+                    End Using
                 End Using
             End Using
         Catch ex As Exception
@@ -322,21 +324,21 @@ Public Module AppModule
                         swWrite.WriteLine("<configuration>")
                         swWrite.WriteLine("<appSettings>")
                         .WriteLine("<add key=" & ChrW(iKey) & "AppSettingsKeyValidated" & ChrW(iKey) & " value=" & ChrW(iKey) & AppSettingsKeyValidated & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodesFile" & ChrW(iKey) & " value=" & ChrW(iKey) & ConfigurationManager.AppSettings("NodesFile").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "MetadataEntityFile" & ChrW(iKey) & " value=" & ChrW(iKey) & ConfigurationManager.AppSettings("MetadataEntityFile").Trim() & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodesFile" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodesFile").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "MetadataEntityFile" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("MetadataEntityFile").Trim()) & ChrW(iKey) & "/>")
 
                         If Not (ConfigurationManager.AppSettings("NodeCode") Is Nothing) Then
-                            .WriteLine("<add key=" & ChrW(iKey) & "NodeCode" & ChrW(iKey) & " value=" & ChrW(iKey) & ConfigurationManager.AppSettings("NodeCode").Trim() & ChrW(iKey) & "/>")
+                            .WriteLine("<add key=" & ChrW(iKey) & "NodeCode" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeCode").Trim()) & ChrW(iKey) & "/>")
                         End If
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeName" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeName").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeProtocol" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeProtocol").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeHost" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeHost").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodePort" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodePort").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeServer" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeServer").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeServiceName" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeServiceName").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeSid" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeSid").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodeUserName" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodeUserName").Trim() & ChrW(iKey) & "/>")
-                        .WriteLine("<add key=" & ChrW(iKey) & "NodePassword" & ChrW(iKey) & " value=" & ChrW(iKey) & dtNodes.Rows(0)("NodePassword").Trim() & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeName" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeName").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeProtocol" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeProtocol").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeHost" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeHost").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodePort" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodePort").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeServer" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeServer").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeServiceName" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeServiceName").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeSid" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeSid").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodeUserName" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodeUserName").Trim()) & ChrW(iKey) & "/>")
+                        .WriteLine("<add key=" & ChrW(iKey) & "NodePassword" & ChrW(iKey) & " value=" & ChrW(iKey) & System.Security.SecurityElement.Escape(dtNodes.Rows(0)("NodePassword").Trim()) & ChrW(iKey) & "/>")
                         swWrite.WriteLine("</appSettings>")
                         swWrite.WriteLine("</configuration>")
                     End With
@@ -369,12 +371,13 @@ Public Module AppModule
                     If File.Exists(Directory.GetCurrentDirectory() & "\" & NodesInfo) Then
                         File.Delete(Directory.GetCurrentDirectory() & "\" & NodesInfo)
                     End If
-                    Dim fs = New FileStream(Directory.GetCurrentDirectory() & "\" & NodesInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
+                    Using fs = New FileStream(Directory.GetCurrentDirectory() & "\" & NodesInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
                     Do While (rb > 0)
                         fs.Write(b, 0, rb)
                         rb = stream.Read(b, 0, b.Length)
                     Loop
                     fs.Close()
+                    End Using
                 End Using
             End Using
         Catch ex As UnauthorizedAccessException
@@ -476,6 +479,7 @@ Public Module AppModule
                 fiFileToRemove.Delete()
                 MsgBox("This file cannot be encrypted.", _
                 MsgBoxStyle.Exclamation, "Invalid File")
+                Throw ex
             End If
         End Try
 
