@@ -175,7 +175,7 @@ Public Class LoginFrm
                         If response = MsgBoxResult.Yes Then
                             Dim user As TSC_USERS
                             user = ServiceMain.GetUser(UsernameTextBox.Text)
-                            Dim changePasswordFrm As ChangePasswordFrm = New ChangePasswordFrm(user.USR_ID, UsernameTextBox.Text)
+                            Using changePasswordFrm As ChangePasswordFrm = New ChangePasswordFrm(user.USR_ID, UsernameTextBox.Text)
                             If changePasswordFrm.ShowDialog() = DialogResult.OK Then
                                 PasswordTextBox.Text = String.Empty
                             Else
@@ -183,6 +183,7 @@ Public Class LoginFrm
                                 ' registra la sesion explicita en la tabla sesiones
                                 ServiceMain.TrpConnectionLogsCreate(log, UsernameTextBox.Text)
                             End If
+                            End Using
                         End If
                     Else
                         MessageBox.Show(ex.Message, Util.GetResxMessage("AppUnauthorizedActionAlert"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
@@ -198,6 +199,8 @@ Public Class LoginFrm
             End If
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show("Error; " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles BtnLogin.Click
@@ -255,10 +258,16 @@ Public Class LoginFrm
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Error; " + e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Application.Exit()
+                Return
+            End If
             TxtId.Text = Id
             CmbCities.DataSource = Cities
             CmbCities.DisplayMember = "CIT_NAME"
