@@ -71,6 +71,7 @@ Public Class TrpVersionControlDao
                 ' Each checked node gets its own connection, built from that row's host, port,
                 ' service name and credentials.
                 connection = New OracleConnection("Data Source=(DESCRIPTION=(ADDRESS_LIST=(ADDRESS=(PROTOCOL=TCP)(HOST=" & Host & ")(PORT=" & Port & ")))(CONNECT_DATA=(SERVER=DEDICATED)(SERVICE_NAME=" & Db & ")));User Id=" & User & ";Password=" & Pwd & ";")
+                Try
                 connection.Open()
 
                 '' Actualiza la url en versiones nuevas 
@@ -84,6 +85,7 @@ Public Class TrpVersionControlDao
                     ' NodeUrl must end with one.
                     command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrl").ToString.Trim + fy.Item("NodeDirectory").ToString.Trim + "/" + VersionDesktop + "/"))
                     command.ExecuteNonQuery()
+                    command.Dispose()
 
 
                     'ACTUALIZA LAS VERSIONES NUEVAS DESDE LA BANDERA 
@@ -96,6 +98,7 @@ Public Class TrpVersionControlDao
                         command.Parameters.Add(New OracleParameter("p_version", VersionDesktop))
                         command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrl").ToString.Trim + fy.Item("NodeDirectory").ToString.Trim + "/" + VersionDesktop + "/"))
                         command.ExecuteNonQuery()
+                        command.Dispose()
                     End If
 
                 End If
@@ -108,6 +111,7 @@ Public Class TrpVersionControlDao
                     command = New OracleCommand(stm, connection)
                     command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrlMobile").ToString.Trim + fy.Item("NodeDirectoryMobile").ToString.Trim + "/" + VersionRF + "/"))
                     command.ExecuteNonQuery()
+                    command.Dispose()
                     'ACTUALIZA LAS VERSIONES NUEVAS DESDE LA BANDERA 
                     If NewVersionRF Then
 
@@ -117,10 +121,15 @@ Public Class TrpVersionControlDao
                         command.Parameters.Add(New OracleParameter("p_version", VersionRF))
                         command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrlMobile").ToString.Trim + fy.Item("NodeDirectoryMobile").ToString.Trim + "/" + VersionRF + "/"))
                         command.ExecuteNonQuery()
+                        command.Dispose()
                     End If
                 End If
 
 
+                Finally
+                    If command IsNot Nothing Then command.Dispose()
+                    connection.Dispose()
+                End Try
             Next
         Catch ex As Exception
             Throw ex
