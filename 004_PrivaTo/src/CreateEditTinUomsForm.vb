@@ -54,7 +54,8 @@ Public Class CreateEditTinUomsForm
             StateTypes = Me.ServiceMaintenance.TlyStateTypes
             UomTypes = Me.ServiceMaintenance.TmtUomTypesGetCList
         Catch ex As Exception
-            ''OCULTAR PARA EVITAR EL BUG
+            ''SE PROPAGA PARA QUE LLEGUE EN e.Error
+            Throw
         End Try
     End Sub
 
@@ -64,6 +65,10 @@ Public Class CreateEditTinUomsForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End If
             Me.CmbState.DataSource = StateTypes.ToArray()
             Me.CmbState.DisplayMember = "DESCRIPTION"
             Me.CmbState.ValueMember = "CODE"
@@ -92,7 +97,7 @@ Public Class CreateEditTinUomsForm
         ' accept the record's own code.
         Me.o.UOM_ID = Me.oVinUoms.UOM_ID
 
-        Me.LblOwnerValue.Text = ctx.Owner.OWN_ID
+        Me.LblOwnerValue.Text = ctx.Owner.OWN_NAME
 
         Me.TxtDescription.Text = oVinUoms.UOM_DESCRIPTION
         Me.TxtCode.Text = oVinUoms.UOM_CODE
@@ -163,6 +168,7 @@ Public Class CreateEditTinUomsForm
 
             If Me.CmbState.SelectedValue = "" Then
                 msg = msg + res.GetString("TinUomsStateAlert") + ControlChars.Lf
+                r = False
 
             End If
 
