@@ -29,7 +29,7 @@ Public Class CreateEditTinUomsForm_Mod
         ' Runs after InitializeComponent because it writes to the controls created there.
         SetResources()
 
-        ' Starts empty; for an edit its UOM_ID is only filled in by LoadData.
+        ' Starts empty; for an edit its UOM_ID is filled in below from Row.
         Me.o = New TIN_UOMS()
 
         Select Case Action
@@ -38,6 +38,7 @@ Public Class CreateEditTinUomsForm_Mod
             Case Util.ActionForm.EDITAR
                 Me.oVinUoms = New VIN_UOMS_VO1()
                 Me.oVinUoms.UOM_ID = _Row("UOM_ID")
+                Me.o.UOM_ID = Me.oVinUoms.UOM_ID
                 Me.oVinUoms.UOM_CODE = _Row("UOM_CODE")
                 Me.oVinUoms.UOM_DESCRIPTION = _Row("UOM_DESCRIPTION")
                 Me.oVinUoms.UOM_OWNER_ID = _Row("UOM_OWNER_ID")
@@ -77,7 +78,8 @@ Public Class CreateEditTinUomsForm_Mod
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
             UomTypes = ServiceMaintenance.TmtUomTypesGetCList()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -88,6 +90,10 @@ Public Class CreateEditTinUomsForm_Mod
 
         ' Each list needs at least one item, since SelectedIndex = 0 on an empty combo throws.
         Try
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
+
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -120,7 +126,7 @@ Public Class CreateEditTinUomsForm_Mod
         ' update which record to change.
         Me.o.UOM_ID = Me.oVinUoms.UOM_ID
 
-        LblOwnerValue.Text = ctx.Owner.OWN_ID
+        LblOwnerValue.Text = ctx.Owner.OWN_NAME
         TxtDescription.Text = Me.oVinUoms.UOM_DESCRIPTION
         TxtCode.Text = Me.oVinUoms.UOM_CODE
         CmbUomType.SelectedValue = Me.oVinUoms.UOM_TYPE_ID
@@ -184,6 +190,7 @@ Public Class CreateEditTinUomsForm_Mod
 
             If CmbState.SelectedValue = "" Then
                 alerta &= rm.GetString("TinUomsStateAlert") & vbLf
+                valido = False
             End If
 
             If valido = False Then
