@@ -53,12 +53,16 @@ Public Class CreateEditTlyInputAreasForm
             StateTypes = ServiceMaintenance.TlyStateTypes()
             Sections = ServiceMaintenance.TlySectionsGetCList(DepotId, Util.StateMaintenance.I.ToString())
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
