@@ -61,8 +61,8 @@ Public Class CreateEditTlyInputAreasForm_Mod
     Private Sections As List(Of TLY_SECTIONS_VL)
 
     ''' <summary>
-    ''' Runs off the UI thread and only fills the two lists. Any error is swallowed, so the lists
-    ''' stay Nothing.
+    ''' Runs off the UI thread and only fills the two lists. Any error reaches RunWorkerCompleted
+    ''' through e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -72,6 +72,7 @@ Public Class CreateEditTlyInputAreasForm_Mod
             Sections = ServiceMaintenance.TlySectionsGetCList(DepoID, StateMaintenance.I.ToString)
         Catch ex As Exception
             'Forzar error intencional para atrapar la excepcion si no hay conexión a la db
+            Throw
         End Try
     End Sub
 
@@ -80,8 +81,12 @@ Public Class CreateEditTlyInputAreasForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            ' If DoWork failed, Sections is Nothing and this throws; the exception is rethrown,
-            ' but Finally still focuses the name box.
+            ' If DoWork failed, the error is shown and the combos stay unbound, but Finally still
+            ' focuses the name box.
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End If
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
