@@ -55,7 +55,8 @@ Public Class CreateEditTlyLanesForm
             LaneTypes = ServiceMaintenance.TlyLaneTypesGetCList()
             StateTypes = ServiceMaintenance.TlyStateTypes()
             Sections = ServiceMaintenance.TlySectionsGetCList(depotId, Util.StateMaintenance.I.ToString)
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -66,6 +67,7 @@ Public Class CreateEditTlyLanesForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
@@ -209,7 +211,7 @@ Public Class CreateEditTlyLanesForm
                 msg += ElRm.GetString("TlyLanesSectionAlert") + vbLf
                 validate = False
             End If
-            If TxtCode.Text = "" Then
+            If TxtCode.Text.Trim = "" Then
                 msg += ElRm.GetString("TlyLanesCodeAlert") + vbLf
                 validate = False
             Else
@@ -243,6 +245,13 @@ Public Class CreateEditTlyLanesForm
             If (TxtOrder.Text.Trim = "") Then
                 msg += ElRm.GetString("TlyLanesOrderAlert") + vbLf
                 validate = False
+            Else
+                Try
+                    Dim OrderValue As Short = CShort(TxtOrder.Text)
+                Catch ex As Exception
+                    msg += ElRm.GetString("TlyLanesOrderAlert") + vbLf
+                    validate = False
+                End Try
             End If
 
             If CmbState.SelectedValue = "" Then
