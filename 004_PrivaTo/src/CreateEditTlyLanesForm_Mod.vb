@@ -73,7 +73,7 @@ Public Class CreateEditTlyLanesForm_Mod
 
     ''' <summary>
     ''' Runs off the UI thread, so the lists are only bound in RunWorkerCompleted. Any exception is
-    ''' dropped here, and the lists keep whatever they held before.
+    ''' passed on to RunWorkerCompleted through e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -81,7 +81,8 @@ Public Class CreateEditTlyLanesForm_Mod
             LaneTypes = ServiceMaintenance.TlyLaneTypesGetCList()
             StateTypes = ServiceMaintenance.TlyStateTypes()
             Sections = ServiceMaintenance.TlySectionsGetCList(DepotId, Util.StateMaintenance.I.ToString)
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -89,6 +90,10 @@ Public Class CreateEditTlyLanesForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
 
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
@@ -156,7 +161,7 @@ Public Class CreateEditTlyLanesForm_Mod
     Private Sub SetResources()
         Using _ResXResource As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
             ' This sets the control name, not the caption. The caption is set in LoadValuesForms.
-            Me.Name = _ResXResource.GetString("TlyLanesNameFrm")
+            Me.Text = _ResXResource.GetString("TlyLanesNameFrm")
             BtnSave.Text = _ResXResource.GetString("AppSaveBtn")
             BtnClose.Text = _ResXResource.GetString("AppCloseBtn")
             LblDescription.Text = _ResXResource.GetString("TlySectionsDescriptionLbl")
@@ -225,7 +230,7 @@ Public Class CreateEditTlyLanesForm_Mod
                 ValidateForm = False
             End If
             '
-            If TxtCode.Text = "" Then
+            If TxtCode.Text.Trim = "" Then
                 msg &= _ResXResource.GetString("TlyLanesCodeAlert") & vbLf
                 ValidateForm = False
             Else
@@ -233,7 +238,7 @@ Public Class CreateEditTlyLanesForm_Mod
                 If TxtCode.Text.Trim = "" OrElse CmbSection.SelectedValue Is Nothing Then
                 Else
                     ' The lookup uses the trimmed code within the selected section. A code made
-                    ' only of spaces passes the empty check above but skips this lookup.
+                    ' only of spaces is already rejected by the empty check above.
                     Dim _L As TLY_LANES = ServiceMaintenance.TlyLanesGetByCodeAndSection(CmbSection.SelectedValue, TxtCode.Text.Trim)
                     If Not _L Is Nothing Then
                         If Action = ActionForm.CREAR Then
@@ -261,6 +266,13 @@ Public Class CreateEditTlyLanesForm_Mod
             If TxtOrder.Text.Trim = "" Then
                 msg &= _ResXResource.GetString("TlyLanesOrderAlert") & vbLf
                 ValidateForm = False
+            Else
+                Try
+                    Dim OrderValue As Short = CShort(TxtOrder.Text)
+                Catch ex As Exception
+                    msg &= _ResXResource.GetString("TlyLanesOrderAlert") & vbLf
+                    ValidateForm = False
+                End Try
             End If
             '
             If CmbState.SelectedValue = "" Then
