@@ -65,13 +65,16 @@ Public Class CreateEditTlyPickingAreasForm
             ' Sections are limited to the depot of the current context and to the
             ' StateMaintenance.I state.
             Sections = ServiceMaintenance.TlySectionsGetCList(DEPOT_ID, Util.StateMaintenance.I.ToString)
-        Catch
-
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Throw New InvalidOperationException(e.Error.Message, e.Error)
+            End If
 
             ' DataSource must be bound before LoadData sets SelectedValue, which is why LoadData
             ' runs here and not in the constructor. Index 0 is a default that LoadData overwrites
