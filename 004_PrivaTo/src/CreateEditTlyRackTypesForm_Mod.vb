@@ -58,11 +58,15 @@ Public Class CreateEditTlyRackTypesForm_Mod
             Dim dpt_id = ctx.Depot.DPT_ID
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Error).Throw()
+            End If
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -152,7 +156,7 @@ Public Class CreateEditTlyRackTypesForm_Mod
                 msgError += res.GetString("TlRackTypeCodeAlert") + vbLf
                 verify = False
             Else
-                Dim Codes = ServiceMaintenance.TlyRackTypesGetByCode(TxtCode.Text)
+                Dim Codes = ServiceMaintenance.TlyRackTypesGetByCode(TxtCode.Text.Trim)
                 If Codes.Count > 0 Then
                     If Action = ActionForm.CREAR Then
                         msgError += res.GetString("TlyRackTypesCodeDuplicatedAlert") + vbLf
