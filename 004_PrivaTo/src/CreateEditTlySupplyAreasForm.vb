@@ -56,8 +56,8 @@ Public Class CreateEditTlySupplyAreasForm
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
-        ' Any exception here is discarded, so e.Error stays empty. RunWorkerCompleted then reads
-        ' StateTypes and Sections directly and expects both to be set.
+        ' Any exception here is passed on through e.Error, which RunWorkerCompleted checks before
+        ' reading StateTypes and Sections.
         Try
             Dim depotId As Int64 = ctx.Depot.DPT_ID
 
@@ -66,7 +66,8 @@ Public Class CreateEditTlySupplyAreasForm
             ' an inactive parent, so this filter decides which sections can be picked.
             Sections = ServiceMaintenance.TlySectionsGetCList(depotId, Util.StateMaintenance.I.ToString())
 
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -74,6 +75,9 @@ Public Class CreateEditTlySupplyAreasForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then
+                Throw New InvalidOperationException(e.Error.Message, e.Error)
+            End If
 
             CmbSection.DataSource = Sections.ToArray()
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
