@@ -57,14 +57,15 @@ Public Class CreateEditTmtInboundTypesForm_Mod
     End Sub
 
     ''' <summary>
-    ''' Both lists load off the UI thread. A failure is dropped here, so StateTypes stays Nothing
-    ''' and the ToArray call in RunWorkerCompleted throws instead.
+    ''' Both lists load off the UI thread. A failure is rethrown here and reaches
+    ''' RunWorkerCompleted through e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
             QualityStatesList = ServiceMaintenance.TmtQualityStatesGetQaState(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -72,6 +73,9 @@ Public Class CreateEditTmtInboundTypesForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Throw New InvalidOperationException(e.Error.Message, e.Error)
+            End If
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
