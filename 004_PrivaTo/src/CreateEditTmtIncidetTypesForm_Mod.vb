@@ -50,7 +50,9 @@ Public Class CreateEditTmtIncidetTypesForm_Mod
                 o.TTT_CODE = _Row("TTT_CODE")
                 o.TTT_STATE = _Row("TTT_STATE")
                 o.DPT_NAME = _Row("DPT_NAME")
+                o.DPT_STATE = _Row("DPT_STATE")
                 o.OWN_NAME = _Row("OWN_NAME")
+                o.OWN_STATE = _Row("OWN_STATE")
         End Select
     End Sub
 
@@ -69,18 +71,23 @@ Public Class CreateEditTmtIncidetTypesForm_Mod
 
     ''' <summary>
     ''' Runs off the UI thread, so it only fills the lists and touches no controls. Any load failure
-    ''' is swallowed here.
+    ''' is passed on to the completion handler.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
             TaskTypes = ServiceMaintenance.TmtTaskTypesGetByCList()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Throw New Exception(e.Error.Message, e.Error)
+            End If
+
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
