@@ -52,16 +52,17 @@ Public Class CreateEditTmtItemTypesForm_Mod
     End Sub
 
     ''' <summary>
-    ''' Runs on a worker thread, so it touches no controls. Any error is swallowed and StateTypes
-    ''' keeps whatever value it had.
+    ''' Runs on a worker thread, so it touches no controls. Any error is passed on to
+    ''' RunWorkerCompleted through e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         Try
 
             Me.StateTypes = ServiceMaintenance.TlyStateTypes
-        Catch
-            'No hacemos NADA
+        Catch ex As Exception
+            'El error llega a RunWorkerCompleted en e.Error
+            Throw
         End Try
 
 
@@ -73,6 +74,10 @@ Public Class CreateEditTmtItemTypesForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End If
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
