@@ -59,11 +59,13 @@ Public Class CreateEditTmtOutboundTypesForm_Mod
             'Busco data del ComboBox
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             'Cargo ComboBox
             CmbState.DataSource = StateTypes.ToArray()
