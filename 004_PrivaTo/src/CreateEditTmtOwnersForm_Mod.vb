@@ -209,7 +209,8 @@ Public Class CreateEditTmtOwnersForm_Mod
             StateTypes = TmtStatesDao.GetTlyStateTypes
             Plants = ServiceMaintenance.TmtPlantsGetByCList(0, Nothing)
 
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -218,6 +219,11 @@ Public Class CreateEditTmtOwnersForm_Mod
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             Me.Cursor = Cursors.WaitCursor
+
+            If e.Error IsNot Nothing Then
+                ShowError(e.Error)
+                Exit Sub
+            End If
 
             '//Combobox States
             CmbState.DataSource = StateTypes.ToArray
@@ -305,7 +311,7 @@ Public Class CreateEditTmtOwnersForm_Mod
             DataGridView1.DataSource = Depots.ToArray
 
         Catch ex As Exception
-
+            ShowError(ex)
         End Try
     End Sub
 
@@ -541,7 +547,12 @@ Public Class CreateEditTmtOwnersForm_Mod
 
                 If MessageBox.Show(strAlert, res.GetString("TmtOwnersMsgBoxConfirmAlert"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
 
-                    Save()
+                    Try
+                        Save()
+                    Catch ex As Exception
+                        ShowError(ex)
+                        Exit Sub
+                    End Try
 
                     Select Case Action
                         Case Util.ActionForm.CREAR '//Crear
@@ -599,12 +610,11 @@ Public Class CreateEditTmtOwnersForm_Mod
 
             ' The current city id is passed so the search opens on it.
             Dim Form As New FindTmtCitiesForm(ctx, Util.ActionForm.EDITAR, oCities.CIT_ID)
-            oCities = Form.ShowDialog
-            If oCities IsNot Nothing AndAlso Form.DialogResult = Windows.Forms.DialogResult.OK Then
+            Dim oCity As TMT_CITIES = Form.ShowDialog
+            If oCity IsNot Nothing AndAlso Form.DialogResult = Windows.Forms.DialogResult.OK Then
+                oCities = oCity
                 LblCityValue.Text = oCities.CIT_NAME
                 ShowCharBtns(2)
-            Else
-                ShowCharBtns(1)
             End If
         Catch ex As Exception
             ShowError(ex)
@@ -707,8 +717,8 @@ Public Class CreateEditTmtOwnersForm_Mod
 
             Dim Form As New FindTmtDepotsCEForm(ctx)
 
-            ' The DialogResult becomes a Boolean, and any non-zero result reloads the grid. Cancel
-            ' is 2, so it reloads too. Only None (0) skips.
+            ' This ShowDialog returns True only when the dialog saved, so a Cancel leaves the grid
+            ' as it is.
             If Form.ShowDialog Then
                 ShowDepots()
             End If
