@@ -66,27 +66,26 @@ Public Class CreateEditTmtStoresForm_Mod
             Case Util.ActionForm.EDITAR
                 o = New VMT_STORES_VO1
                 With o
-                    ' Every column read here must hold a value. A DBNull in a String or Long
-                    ' column makes the cast throw, so the constructor fails before the form is
-                    ' shown.
+                    ' Required columns must hold a value. The optional strategy, phone2, code2
+                    ' and email columns may be empty and are then left as Nothing.
                     .STR_ID = CType(_Row.Item("STR_ID"), Long)
                     .STR_NAME = CType(_Row.Item("STR_NAME"), String)
                     .STR_CODE = CType(_Row.Item("STR_CODE"), String)
-                    .STR_CODE2 = CType(_Row.Item("STR_CODE2"), String)
+                    .STR_CODE2 = If(_Row.IsNull("STR_CODE2"), Nothing, CType(_Row.Item("STR_CODE2"), String))
                     .STR_ADDRESS = CType(_Row.Item("STR_ADDRESS"), String)
                     .STR_CITY_ID = CType(_Row.Item("STR_CITY_ID"), Long)
                     .STR_CONTACT = CType(_Row.Item("STR_CONTACT"), String)
                     .STR_CUSTOMER_ID = CType(_Row.Item("STR_CUSTOMER_ID"), Long)
                     .STR_EAN13 = CType(_Row.Item("STR_EAN13"), String)
-                    .STR_EMAIL = CType(_Row.Item("STR_EMAIL"), String)
+                    .STR_EMAIL = If(_Row.IsNull("STR_EMAIL"), Nothing, CType(_Row.Item("STR_EMAIL"), String))
                     .STR_PHONE1 = CType(_Row.Item("STR_PHONE1"), String)
-                    .STR_PHONE2 = CType(_Row.Item("STR_PHONE2"), String)
-                    .STR_STRATEGY_ID = CType(_Row.Item("STR_STRATEGY_ID"), Decimal)
+                    .STR_PHONE2 = If(_Row.IsNull("STR_PHONE2"), Nothing, CType(_Row.Item("STR_PHONE2"), String))
+                    If Not _Row.IsNull("STR_STRATEGY_ID") Then .STR_STRATEGY_ID = CType(_Row.Item("STR_STRATEGY_ID"), Decimal)
                     .CIT_NAME = CType(_Row.Item("CIT_NAME"), String)
                     .CST_NAME = CType(_Row.Item("CST_NAME"), String)
                     .CST_OWNER_ID = CType(_Row.Item("CST_OWNER_ID"), Long?)
-                    .STRATEGIES_ID = CType(_Row.Item("STRATEGIES_ID"), Long?)
-                    .STRATEGIES_NAME = CType(_Row.Item("STRATEGIES_NAME"), String)
+                    .STRATEGIES_ID = If(_Row.IsNull("STRATEGIES_ID"), Nothing, CType(_Row.Item("STRATEGIES_ID"), Long?))
+                    .STRATEGIES_NAME = If(_Row.IsNull("STRATEGIES_NAME"), Nothing, CType(_Row.Item("STRATEGIES_NAME"), String))
                 End With
                 StateCity = Nothing
 
@@ -127,13 +126,18 @@ Public Class CreateEditTmtStoresForm_Mod
             Countries = ServiceMaintenance.TmtCountriesGetCList(Nothing)
 
         Catch ex As Exception
-            ShowError(ex)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             Cursor = Cursors.WaitCursor
+
+            If e.Error IsNot Nothing Then
+                ShowError(e.Error)
+                Exit Sub
+            End If
 
             'Se carga el combo de país
             CmbCountry.DataSource = Countries.ToArray()
@@ -550,7 +554,7 @@ Public Class CreateEditTmtStoresForm_Mod
     Private Sub BtnCustomers_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCustomers.Click
 
         Try
-            Dim Dialog As New TmtCustomersFindForm(ctx)
+            Using Dialog As New TmtCustomersFindForm(ctx)
 
             oCustomer = Dialog.ShowDialog
 
@@ -560,6 +564,7 @@ Public Class CreateEditTmtStoresForm_Mod
             Else
                 ShowCharBtns(1)
             End If
+            End Using
 
         Catch ex As Exception
             ShowError(ex)
