@@ -52,12 +52,17 @@ Public Class CreateEditTmtTerminalsForm
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             TerminalTypes = ServiceMaintenance.TmtTerminalTypesGetByCList(Util.StateMaintenance.I.ToString)
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             CmbTerminalType.DataSource = TerminalTypes.ToArray
             CmbTerminalType.DisplayMember = "TTT_NAME"
             CmbTerminalType.ValueMember = "TTT_ID"
@@ -112,7 +117,7 @@ Public Class CreateEditTmtTerminalsForm
                     msjconf = msjconf + lang.GetString("TmtTerminalTypesStateInactiveAlert") + " [" + o.TTT_NAME + "]." & vbLf
                     ban = False
                 End If
-                If o.PLT_STATE = Util.StateMaintenance.I.ToString AndAlso (o.PLT_STATE <> Util.StateMaintenance.I.ToString) Then
+                If o.PLT_STATE = Util.StateMaintenance.I.ToString Then
                     msjconf = msjconf + lang.GetString("TmtPlantsStateInactiveAlert") + "[" & o.PLT_NAME & "]." & vbLf
                     ban = False
                 End If
