@@ -82,6 +82,7 @@ Public Class CreateEditTmtTerminalsForm_Mod
         Try
             TerminalTypes = ServiceMaintenance.TmtTerminalTypesGetByCList(StateMaintenance.I.ToString)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -91,6 +92,10 @@ Public Class CreateEditTmtTerminalsForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             CmbTerminalType.DataSource = TerminalTypes.ToArray()
             CmbTerminalType.DisplayMember = "TTT_NAME"
             CmbTerminalType.ValueMember = "TTT_ID"
