@@ -78,9 +78,10 @@ Public Class CreateEditTmtTruckersForm_Mod
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' A failure here is swallowed and StateTypes stays Nothing.
+            ' A failure here is passed on to the completion handler through e.Error.
             StateTypes = ServiceMaintenance.TlyStateTypes
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -93,6 +94,10 @@ Public Class CreateEditTmtTruckersForm_Mod
 
         Try
             Me.Cursor = Cursors.WaitCursor
+            If e.Error IsNot Nothing OrElse StateTypes Is Nothing Then
+                If e.Error IsNot Nothing Then ShowError(e.Error)
+                Exit Sub
+            End If
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -401,6 +406,8 @@ Public Class CreateEditTmtTruckersForm_Mod
                 LblCityValue.Text = oCities.CIT_NAME
                 ShowCharBtns(2)
             Else
+                oCities = Nothing
+                LblCityValue.Text = ""
                 ShowCharBtns(1)
             End If
 
