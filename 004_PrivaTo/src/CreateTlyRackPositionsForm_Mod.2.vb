@@ -43,13 +43,17 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
 			RackTypes = ServiceMaintenance.TlyRackTypesGetCList(StateMaintenance.I.ToString)
 			LocationStates = ServiceMaintenance.TlyLocationStatesGetCList()
 			Uoms = ServiceMaintenance.TinUomsGetCList(ctx.Owner.OWN_ID, StateMaintenance.I.ToString)
-		Catch
+		Catch ex As Exception
+			Throw
 		End Try
 	End Sub
 
 	Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 		Try
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+
+			' A load failure in DoWork is reported here instead of binding empty lists.
+			If e.Error IsNot Nothing Then Throw e.Error
 
 			' Each list must contain at least one entry, since SelectedIndex = 0 throws on an
 			' empty list.
@@ -101,7 +105,7 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
 		Using Resource As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
 
 			'Title
-			Me.Name = Resource.GetString("TlyRackPositionsNameFrm")
+			Me.Text = Resource.GetString("TlyRackPositionsNameFrm")
 			LblTitle.Text = Resource.GetString("TlyRackPositionsTitleCreateLbl")
 			BtnSave.Text = Resource.GetString("AppSaveBtn")
 			BtnClose.Text = Resource.GetString("AppCloseBtn")
