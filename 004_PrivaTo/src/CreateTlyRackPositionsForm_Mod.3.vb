@@ -40,14 +40,14 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
         ' The item was picked through a search given the previous owner, so it is cleared along
         ' with it.
         oOwner = New TMT_OWNERS
-        oItem = New VMT_ITEMS_VO1
+        oItem = Nothing
         LblOwnerValue.Text = ""
         LblItemValue.Text = ""
         ShowCharBtns(2)
     End Sub
 
     Private Sub BtnItemsSupr_Click(sender As Object, e As EventArgs) Handles BtnItemsSupr.Click
-        oItem = New VMT_ITEMS_VO1
+        oItem = Nothing
         LblItemValue.Text = ""
         ShowCharBtns(1)
     End Sub
