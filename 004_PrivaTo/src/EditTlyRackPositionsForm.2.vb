@@ -31,7 +31,7 @@ Partial Public Class EditTlyRackPositionsForm
     Private Sub SetResources()
         'Set form title
         Using resManager As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = resManager.GetString("TlyRackPositionsNameFrm")
+            Me.Text = resManager.GetString("TlyRackPositionsNameFrm")
             LblTitle.Text = resManager.GetString("TlyRackPositionsTitleEditLbl")
             BtnSave.Text = resManager.GetString("AppSaveBtn")
             BtnClose.Text = resManager.GetString("AppCloseBtn")
@@ -88,7 +88,7 @@ Partial Public Class EditTlyRackPositionsForm
     End Sub
     ''' <summary>
     ''' The lists load one after another, so a failing call leaves that list and every later one
-    ''' unassigned. The exception is swallowed here, so RunWorkerCompleted sees no error in e.Error.
+    ''' unassigned. The exception is passed on, so RunWorkerCompleted receives it in e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -100,6 +100,7 @@ Partial Public Class EditTlyRackPositionsForm
             ' set before the worker starts. The constructor does this.
             Uoms = ServiceMaintenance.TinUomsGetCList(ctx.Owner.OWN_ID, Util.StateMaintenance.I.ToString)
         Catch
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -109,6 +110,9 @@ Partial Public Class EditTlyRackPositionsForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             Me.Cursor = Cursors.WaitCursor
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
 
             ' ToArray binds a snapshot of the list. Adding to or removing from the list later does
             ' not change the combo's items.
