@@ -44,27 +44,27 @@ Partial Public Class EditTlyRackPositionsForm
             Dim oState As String = dtSelect(0)("RCP_STATE")
             Dim oType As String = dtSelect(0)("RCP_TYPE")
             Dim oInputAreaId As Long
-            If dtSelect(0)("RCP_INPUT_AREA_ID") IsNot Nothing Then oInputAreaId = dtSelect(0)("RCP_INPUT_AREA_ID")
+            If Not IsDBNull(dtSelect(0)("RCP_INPUT_AREA_ID")) Then oInputAreaId = dtSelect(0)("RCP_INPUT_AREA_ID")
             Dim oPickingAreaId As Long
-            If dtSelect(0)("RCP_PICKING_AREA_ID") IsNot Nothing Then oPickingAreaId = dtSelect(0)("RCP_PICKING_AREA_ID")
+            If Not IsDBNull(dtSelect(0)("RCP_PICKING_AREA_ID")) Then oPickingAreaId = dtSelect(0)("RCP_PICKING_AREA_ID")
             Dim oSupplyAreaId As Long = 0
-            If dtSelect(0)("RCP_SUPPLY_AREA_ID") IsNot Nothing Then oSupplyAreaId = dtSelect(0)("RCP_SUPPLY_AREA_ID")
+            If Not IsDBNull(dtSelect(0)("RCP_SUPPLY_AREA_ID")) Then oSupplyAreaId = dtSelect(0)("RCP_SUPPLY_AREA_ID")
             Dim oOwnerId As Long = 0
-            If dtSelect(0)("RCP_OWNER_ID") IsNot Nothing Then oOwnerId = dtSelect(0)("RCP_OWNER_ID")
+            If Not IsDBNull(dtSelect(0)("RCP_OWNER_ID")) Then oOwnerId = dtSelect(0)("RCP_OWNER_ID")
             Dim oItemId As Long = 0
-            If dtSelect(0)("RCP_ITEM_ID") IsNot Nothing Then oItemId = dtSelect(0)("RCP_ITEM_ID")
+            If Not IsDBNull(dtSelect(0)("RCP_ITEM_ID")) Then oItemId = dtSelect(0)("RCP_ITEM_ID")
             Dim oPia As String = ""
-            If dtSelect(0)("RCP_PIA") IsNot Nothing Then oPia = dtSelect(0)("RCP_PIA")
+            If Not IsDBNull(dtSelect(0)("RCP_PIA")) Then oPia = dtSelect(0)("RCP_PIA")
             Dim oAllowedLpns As Long = 0
-            If dtSelect(0)("RCP_ALLOWED_LPNS") IsNot Nothing Then oAllowedLpns = dtSelect(0)("RCP_ALLOWED_LPNS")
+            If Not IsDBNull(dtSelect(0)("RCP_ALLOWED_LPNS")) Then oAllowedLpns = dtSelect(0)("RCP_ALLOWED_LPNS")
             Dim oUomId As Long = 0
-            If dtSelect(0)("RCP_UOM_ID") IsNot Nothing Then oUomId = dtSelect(0)("RCP_UOM_ID")
+            If Not IsDBNull(dtSelect(0)("RCP_UOM_ID")) Then oUomId = dtSelect(0)("RCP_UOM_ID")
             Dim oHeightSize As Decimal
-            If dtSelect(0)("RCP_HEIGHT_SIZE") IsNot Nothing Then oHeightSize = dtSelect(0)("RCP_HEIGHT_SIZE")
+            If Not IsDBNull(dtSelect(0)("RCP_HEIGHT_SIZE")) Then oHeightSize = dtSelect(0)("RCP_HEIGHT_SIZE")
             Dim oWidthSize As Decimal
-            If dtSelect(0)("RCP_WIDTH_SIZE") IsNot Nothing Then oWidthSize = dtSelect(0)("RCP_WIDTH_SIZE")
+            If Not IsDBNull(dtSelect(0)("RCP_WIDTH_SIZE")) Then oWidthSize = dtSelect(0)("RCP_WIDTH_SIZE")
             Dim oDepthSize As Decimal
-            If dtSelect(0)("RCP_DEPTH_SIZE") IsNot Nothing Then oDepthSize = dtSelect(0)("RCP_DEPTH_SIZE")
+            If Not IsDBNull(dtSelect(0)("RCP_DEPTH_SIZE")) Then oDepthSize = dtSelect(0)("RCP_DEPTH_SIZE")
 
 
             ' The loop includes row 0 itself, which always matches. Each flag can only go from
@@ -182,6 +182,7 @@ Partial Public Class EditTlyRackPositionsForm
             TotalDimension()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
             Cursor = Cursors.Default
@@ -289,9 +290,9 @@ Partial Public Class EditTlyRackPositionsForm
                     sMessage = sMessage & ResourceLang.GetString("TlyRackPositionsAllowedLpnAlert") & vbLf
                     fIsValid = False
                 Else
-                    ' A non-numeric entry makes Long.Parse throw. The Catch then ends the function
-                    ' without a Return, so it yields False and no message box is shown.
-                    If Long.Parse(TxtAllowedLpns.Text) <= 0 Then
+                    ' A non-numeric entry gives the same message as a value of zero or less.
+                    Dim lAllowedLpns As Long
+                    If Not Long.TryParse(TxtAllowedLpns.Text, lAllowedLpns) OrElse lAllowedLpns <= 0 Then
                         sMessage = sMessage & ResourceLang.GetString("TlyRackPositionsAllowedLpnAlert") & vbLf
                         fIsValid = False
                     End If
