@@ -21,7 +21,7 @@ Public Class FindTinUomsForm
 
     Private Sub SetResources()
         Using resSet As New System.Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = resSet.GetString("TinUomsNameFrm")
+            Me.Text = resSet.GetString("TinUomsNameFrm")
             LblTitle.Text = resSet.GetString("TinUomsFindLbl")
             BtnCreate.Text = resSet.GetString("AppCreateBtn")
             BtnEdit.Text = resSet.GetString("AppEditBtn")
@@ -64,11 +64,16 @@ Public Class FindTinUomsForm
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
 
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Return
+            End If
 
             ' Runs on the UI thread after DoWork finishes, so the state list is bound here rather
             ' than in DoWork.
@@ -123,15 +128,17 @@ Public Class FindTinUomsForm
 
     Private Sub BtnCreate_Click(sender As Object, e As EventArgs) Handles BtnCreate.Click
         Try
-            Dim form As New CreateEditTinUomsForm(ctx, Util.ActionForm.CREAR, Nothing)
-            If form.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' Result is set before the new search, so a confirmed change is still reported if
-                ' the search fails.
-                Me.Result = True
-                Search()
-            End If
+            Using form As New CreateEditTinUomsForm(ctx, Util.ActionForm.CREAR, Nothing)
+                If form.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    ' Result is set before the new search, so a confirmed change is still reported if
+                    ' the search fails.
+                    Me.Result = True
+                    Search()
+                End If
+            End Using
         Catch ex As Exception
             Debug.WriteLine("" & ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -139,11 +146,12 @@ Public Class FindTinUomsForm
         If Me.DataGridView1.SelectedRows.Count > 0 Then
             ' MultiSelect is off, so at most one row is selected.
             Dim ent As VIN_UOMS_VO1 = CType(DataGridView1.SelectedRows(0).DataBoundItem, VIN_UOMS_VO1)
-            Dim form As New CreateEditTinUomsForm(ctx, Util.ActionForm.EDITAR, ent)
-            If form.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Me.Result = True
-                Search()
-            End If
+            Using form As New CreateEditTinUomsForm(ctx, Util.ActionForm.EDITAR, ent)
+                If form.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Me.Result = True
+                    Search()
+                End If
+            End Using
         End If
     End Sub
 
