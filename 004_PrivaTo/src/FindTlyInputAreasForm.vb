@@ -28,7 +28,7 @@ Public Class FindTlyInputAreasForm
     Private Sub SetResources()
 
         Using rm As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = rm.GetString("TlyInputAreasNameFrm")
+            Me.Text = rm.GetString("TlyInputAreasNameFrm")
             LblTitle.Text = rm.GetString("TlyInputAreasFindLbl")
             BtnCreate.Text = RM.GetString("AppCreateBtn")
             BtnEdit.Text = RM.GetString("AppEditBtn")
@@ -109,11 +109,16 @@ Public Class FindTlyInputAreasForm
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
 
+            If Sections Is Nothing OrElse StateTypes Is Nothing Then
+                BtnSearch.Enabled = False
+                Return
+            End If
+
             ' The first entry becomes the initial filter value.
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
-            CmbSection.SelectedIndex = 0
+            If CmbSection.Items.Count > 0 Then CmbSection.SelectedIndex = 0
 
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
