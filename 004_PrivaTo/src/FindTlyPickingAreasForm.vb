@@ -22,7 +22,7 @@ Public Class FindTlyPickingAreasForm
 #Region "Methods"
     Private Sub SetResources()
         Using o As New System.Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = o.GetString("TlyPickingAreasNameFrm")
+            Me.Text = o.GetString("TlyPickingAreasNameFrm")
             Me.LblTitle.Text = o.GetString("TlyPickingAreasFindLbl")
             Me.BtnCreate.Text = o.GetString("AppCreateBtn")
             Me.BtnEdit.Text = o.GetString("AppEditBtn")
@@ -85,6 +85,7 @@ Public Class FindTlyPickingAreasForm
             Me.Sections = Me.ServiceMaintenance.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing)
             Me.StateTypes = Me.ServiceMaintenance.TlyStateTypes
         Catch
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -97,15 +98,23 @@ Public Class FindTlyPickingAreasForm
     Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Return
+            End If
             Me.CmbSection.DataSource = Me.Sections.ToArray
             Me.CmbSection.DisplayMember = "SEC_DESCRIPTION"
             Me.CmbSection.ValueMember = "SEC_ID"
-            Me.CmbSection.SelectedIndex = 0
+            If Me.Sections.Count > 0 Then
+                Me.CmbSection.SelectedIndex = 0
+            End If
 
             Me.CmbState.DataSource = Me.StateTypes.ToArray
             Me.CmbState.DisplayMember = "DESCRIPTION"
             Me.CmbState.ValueMember = "CODE"
-            Me.CmbState.SelectedIndex = 0
+            If Me.StateTypes.Count > 0 Then
+                Me.CmbState.SelectedIndex = 0
+            End If
 
             ' An empty list of the row type lets the grid generate its columns before they are
             ' styled, so nothing waits on the first search.
@@ -174,6 +183,7 @@ Public Class FindTlyPickingAreasForm
             End If
         Catch ex As Exception
             Debug.WriteLine("" + ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub BtnEdit_Click(sender As Object, e As EventArgs) Handles BtnEdit.Click
