@@ -26,7 +26,7 @@ Public Class FindTlySupplyAreasForm
 #Region "Set Resources"
     Private Sub SetResources()
         Using resFile As New ResXResourceSet(My.Resources.langFile)
-            Me.Name = resFile.GetString("TlySupplyAreasNameFrm")
+            Me.Text = resFile.GetString("TlySupplyAreasNameFrm")
             LblTitle.Text = resFile.GetString("TlySupplyAreasFindLbl")
 
             BtnCreate.Text = resFile.GetString("AppCreateBtn")
@@ -94,18 +94,22 @@ Public Class FindTlySupplyAreasForm
             Sections = ServiceMaintenance.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing)
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         'code for actions to run after background worker ends
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Exit Sub
+            End If
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
-            ' Index 0 needs at least one section in the list; on an empty list this line throws.
-            CmbSection.SelectedIndex = 0
+            ' Index 0 needs at least one section in the list, so it is only set when one exists.
+            If Sections.Count > 0 Then CmbSection.SelectedIndex = 0
 
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
@@ -143,6 +147,7 @@ Public Class FindTlySupplyAreasForm
 
             DataGridView1.DataSource = ServiceMaintenance.TlySupplyAreasGetByFilter(ctx.Depot.DPT_ID, CmbSection.SelectedValue, _
                                                                                     TxtName.Text, CmbState.SelectedValue, 0, 0, Nothing)
+            ApplyCustomStyleDG1()
             Using resfile As New ResXResourceSet(My.Resources.langFile)
                 ' The row count is appended to the localized label, e.g. 12 rows gives the label
                 ' text followed by 12.
@@ -170,6 +175,7 @@ Public Class FindTlySupplyAreasForm
             End If
         Catch ex As Exception
             Debug.WriteLine("" & ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
