@@ -24,7 +24,7 @@ Public Class FindTmtDepotsOthersForm
 
     Private Sub SetResources()
         Using mResx = New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = mResx.GetString("TmtDepotsNameFrm")
+            Me.Text = mResx.GetString("TmtDepotsNameFrm")
             Me.LblTitle.Text = mResx.GetString("TmtDepotsFindLbl")
             Me.BtnSearch.Text = mResx.GetString("AppSearchBtn")
             Me.BtnSelect.Text = mResx.GetString("AppSelectBtn")
