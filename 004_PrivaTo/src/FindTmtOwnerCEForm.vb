@@ -19,7 +19,7 @@ Public Class FindTmtOwnerCEForm
 
     Private Sub SetResources()
         Using rm As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = rm.GetString("TmtOwnersNameFrm")
+            Me.Text = rm.GetString("TmtOwnersNameFrm")
             LblTitle.Text = rm.GetString("TmtOwnersFindLbl")
             LblDepotName.Text = "(" + ctx.Depot.DPT_NAME + ")"
             BtnCreate.Text = rm.GetString("AppCreateBtn")
@@ -139,6 +139,7 @@ Public Class FindTmtOwnerCEForm
             ' the call fails, StateTypes stays Nothing.
             StateTypes = Me.ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         Finally
         End Try
 
@@ -148,6 +149,10 @@ Public Class FindTmtOwnerCEForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
 
             ' RunWorkerCompleted runs on the UI thread, so the controls can be bound here.
             CmbState.DataSource = StateTypes.ToArray
@@ -239,6 +244,7 @@ Public Class FindTmtOwnerCEForm
             End If
         Catch ex As Exception
             Debug.WriteLine("" & ex.Message)
+            ShowError(ex)
         End Try
     End Sub
 
@@ -339,7 +345,7 @@ Public Class FindTmtOwnerCEForm
     ''' This is shared by the three filter controls. Enter starts a new search from the first page.
     ''' </summary>
     Private Sub TxtUid_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtName.KeyUp, TxtUid.KeyUp, CmbState.KeyUp
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub
