@@ -22,7 +22,7 @@ Public Class InterfaceCustomersForm1
 
 	Private Sub SetResources()
 		Using langFile As New Resources.ResXResourceSet(My.Resources.langFile)
-			Me.Name = langFile.GetString("TmtCustomersInterfaceNameFrm")
+			Me.Text = langFile.GetString("TmtCustomersInterfaceNameFrm")
 			BtnReview.Text = langFile.GetString("AppReviewBtn")
 			GrpSelectFile.Text = langFile.GetString("TmtInterfaceGrpSelectFileLbl")
 			GrpSelectSheet.Text = langFile.GetString("TmtInterfaceGrpSelectSheetLbl")
@@ -66,7 +66,7 @@ Public Class InterfaceCustomersForm1
 				' Only an extension equal to "xlsx" uses the ACE provider; every other value,
 				' including "xls" or a name with no dot, goes to Jet.
 				If sFileExt = "xlsx" Then
-					contringExcel = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes" 'Connection String For Office Excel 2007 Workbooks (*.xlsx)
+					contringExcel = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes""" 'Connection String For Office Excel 2007 Workbooks (*.xlsx)
 				Else
 					contringExcel = "provider=Microsoft.Jet.OLEDB.4.0; data source=" + sFileName + "; Extended Properties=Excel 8.0;"
 				End If
@@ -118,7 +118,7 @@ Public Class InterfaceCustomersForm1
 				retorno = False
 			End If
 
-			If Me.CmbSheet.Text = "TemplateItems" Then
+			If Me.CmbSheet.Text = "" Then
 				msg = langFile.GetString("TmtInterfaceSheetAlertBtn")
 				retorno = False
 			End If
