@@ -62,7 +62,7 @@ Public Class InterfaceCustomersForm2
 
     Private Sub SetResources()
         Using rsx As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = rsx.GetString("TmtCustomersInterfaceNameFrm")
+            Me.Text = rsx.GetString("TmtCustomersInterfaceNameFrm")
             ChkSkip.Text = rsx.GetString("TmtInterfaceChkSkipLbl")
         End Using
     End Sub
@@ -86,8 +86,8 @@ Public Class InterfaceCustomersForm2
                 If sFileExt = "xlsx" Then
                     cnStr = "Provider=Microsoft.ACE.OLEDB.12.0; " & _
                                 "Data Source=" & sFileName & "; " & _
-                                "Extended Properties=Excel 12.0 xml;" & _
-                                "Excel 12.0 Xml; HDR=Yes"
+                                "Extended Properties=""Excel 12.0 Xml;" & _
+                                "HDR=Yes"";"
                 Else
                     cnStr = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; " & _
                                 "Extended Properties=Excel 8.0;"
@@ -110,6 +110,7 @@ Public Class InterfaceCustomersForm2
                 End Using
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
