@@ -22,7 +22,7 @@ Public Class InterfaceCustomersForm3
 
     Private Sub SetResources()
         Using _Res As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = _Res.GetString("TmtCustomersInterfaceNameFrm")
+            Me.Text = _Res.GetString("TmtCustomersInterfaceNameFrm")
 
             BtnCancelProcess.Text = _Res.GetString("AppCancelBtn")
 
@@ -169,6 +169,8 @@ Public Class InterfaceCustomersForm3
                     ' the log.
                     rwErrors += 1
                     log += Now.ToShortTimeString + ": " + ex.Message + vbLf + vbLf
+                    Context = New ContextMaintenance
+                    TmtCustomersDao = New TmtCustomersDao(Context)
                 End Try
                 ' The percentage uses rprocess before it is incremented. For 4 rows it reports 0,
                 ' 25, 50, 75, so 100 is never reported from here. An empty table never enters the
@@ -177,9 +179,10 @@ Public Class InterfaceCustomersForm3
                 rprocess += 1
             Next
         Catch ex As Exception
-            ' Failures before the loop, such as the date or sequence lookup, go only to the log.
-            ' rwErrors stays 0, so the error panel is not shown. e.Error stays Nothing.
+            ' Failures before the loop, such as the date or sequence lookup, are logged and
+            ' rethrown. rwErrors stays 0, so the error panel is not shown. e.Error is set.
             log += Now.ToShortTimeString + ": " + ex.Message + vbLf + vbLf
+            Throw
         End Try
     End Sub
 
