@@ -20,7 +20,7 @@ Public Class InterfaceStoresForm1
 
     Private Sub SetResources()
         Using l As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = l.GetString("TmtCustomersInterfaceNameFrm")
+            Me.Text = l.GetString("TmtStoresInterfaceNameFrm")
             BtnReview.Text = l.GetString("AppReviewBtn")
             GrpSelectFile.Text = l.GetString("TmtInterfaceGrpSelectFileLbl")
             GrpSelectSheet.Text = l.GetString("TmtInterfaceGrpSelectSheetLbl")
@@ -123,7 +123,7 @@ Public Class InterfaceStoresForm1
                 mensaje = l.GetString("TmtInterfaceFileNoExitsAlertBtn")
                 valido = False
             End If
-            If CmbSheet.Text = "TemplateItems" Then
+            If CmbSheet.Text = "" Then
                 mensaje = l.GetString("TmtInterfaceSheetAlertBtn")
                 valido = False
             End If
