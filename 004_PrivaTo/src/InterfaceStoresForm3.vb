@@ -22,7 +22,7 @@ Public Class InterfaceStoresForm3
     Private Sub SetResources()
         'I18N
         Using Store As New Resources.ResXResourceSet(My.Resources.langFile)
-            Name = Store.GetString("TmtStoresInterfaceNameFrm")
+            Text = Store.GetString("TmtStoresInterfaceNameFrm")
             BtnCancelProcess.Text = Store.GetString("AppCancelBtn")
             GrpInfoProcess.Text = Store.GetString("TmtInterfaceInfoProcessGrp")
             LblTSelect.Text = Store.GetString("TmtInterfaceLblTSelectLbl")
@@ -157,6 +157,8 @@ Public Class InterfaceStoresForm3
                     ' goes on with the next row.
                     rwErrors += 1
                     log &= Now.ToShortTimeString & ": " & ex.Message & vbNewLine & vbNewLine
+                    Context = New ContextMaintenance
+                    TmtStoresDao = New TmtStoresDao(Context)
                 End Try
                 ' Uses rprocess before it is incremented, so the last report is (n-1)*100/n, e.g.
                 ' 4 rows give 0, 25, 50, 75. An empty table never reaches this line.
@@ -165,6 +167,7 @@ Public Class InterfaceStoresForm3
             Next
         Catch ex As Exception
             log &= Now.ToShortTimeString & ": " & ex.Message & vbNewLine & vbNewLine
+            Throw
         End Try
     End Sub
 
