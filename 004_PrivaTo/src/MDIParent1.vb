@@ -331,14 +331,16 @@ Public Class MDIParent1
     Private Sub InterfazClientesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InterfazClientesToolStripMenuItem.Click
         ' This dialog is modal and sits outside the MDI area, so the main window is blocked until
         ' it closes.
-        Dim customer As New InterfaceCustomersMDI(ctx)
-        customer.ShowDialog()
+        Using customer As New InterfaceCustomersMDI(ctx)
+            customer.ShowDialog()
+        End Using
     End Sub
 
 
     Private Sub InterfazTiendasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InterfazTiendasToolStripMenuItem.Click
-        Dim stores As New InterfaceStoresMDI(ctx)
-        stores.ShowDialog()
+        Using stores As New InterfaceStoresMDI(ctx)
+            stores.ShowDialog()
+        End Using
     End Sub
     Private Sub TiendasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TiendasToolStripMenuItem.Click
 
@@ -404,13 +406,15 @@ Public Class MDIParent1
     Private Sub UsuariosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsuariosToolStripMenuItem.Click
 
         ' Modal like the interface dialogs, and not an MDI child.
-        Dim securityUsers As New SecurityFormBasic(ctx)
-        securityUsers.ShowDialog()
+        Using securityUsers As New SecurityFormBasic(ctx)
+            securityUsers.ShowDialog()
+        End Using
     End Sub
 
     Private Sub UsuariosRolesYRecursosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsuariosRolesYRecursosToolStripMenuItem.Click
-        Dim security As New SecurityFormAdvanced(ctx)
-        security.ShowDialog()
+        Using security As New SecurityFormAdvanced(ctx)
+            security.ShowDialog()
+        End Using
     End Sub
     Private Sub UsuariosTiposTareasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsuariosTiposTareasToolStripMenuItem.Click
 
