@@ -35,13 +35,14 @@ Public Class QueryTinUomsForm_Mod
 
     ''' <summary>
     ''' Runs off the UI thread and only fetches the two lists, touching no controls. A failure here
-    ''' is swallowed and leaves either list Nothing.
+    ''' is passed on to RunWorkerCompleted through e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
             UomTypes = ServiceMaintenance.TmtUomTypesGetCList()
         Catch
+            Throw
         End Try
     End Sub
 
@@ -51,6 +52,10 @@ Public Class QueryTinUomsForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Exit Sub
+            End If
 
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
@@ -64,8 +69,8 @@ Public Class QueryTinUomsForm_Mod
 
         Catch
         Finally
-            ' Done in Finally so search is re-enabled even when the lists failed to load.
-            BtnSearch.Enabled = True
+            ' Done in Finally; search is re-enabled only when the service calls did not fail.
+            BtnSearch.Enabled = e.Error Is Nothing
             Cursor = Cursors.Default
             TxtDescription.Focus()
         End Try
