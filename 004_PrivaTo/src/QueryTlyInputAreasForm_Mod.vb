@@ -42,11 +42,12 @@ Public Class QueryTlyInputAreasForm_Mod
 
         Try
             ' This runs off the UI thread, so it only fills the fields and does not touch the
-            ' controls. If either call fails, the error is swallowed and the list stays Nothing.
+            ' controls. If either call fails, the error is passed on to the completed handler.
             Sections = ServiceMaintenance.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing)
             StateTypes = ServiceMaintenance.TlyStateTypes()
 
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -57,25 +58,27 @@ Public Class QueryTlyInputAreasForm_Mod
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
 
-            ' If the background load failed, Sections is Nothing and this line throws. The Catch
-            ' below swallows it and the combos stay unbound.
+            ' If the background load failed, its error is raised here and shown by the Catch
+            ' below, and the combos stay unbound.
+            If e.Error IsNot Nothing Then Throw e.Error
             Me.CmbSection.DataSource = Sections.ToArray
             Me.CmbSection.DisplayMember = "SEC_DESCRIPTION"
             Me.CmbSection.ValueMember = "SEC_ID"
-            ' This throws on an empty section list, which also skips the state binding below. The
-            ' Finally block still runs.
-            Me.CmbSection.SelectedIndex = 0
+            ' On an empty section list no section is selected, and the state combo is still bound.
+            If Me.CmbSection.Items.Count > 0 Then Me.CmbSection.SelectedIndex = 0
 
             Me.CmbState.DataSource = StateTypes.ToArray
             Me.CmbState.DisplayMember = "DESCRIPTION"
             Me.CmbState.ValueMember = "CODE"
             Me.CmbState.SelectedIndex = 0
 
-        Catch
-        Finally
-            ' This re-enables the search that Load disabled, whether or not the lists were bound,
+            ' This re-enables the search that Load disabled only once both lists are bound,
             ' so searching can't start before the combos are filled.
             Me.BtnSearch.Enabled = True
+
+        Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(ex)
+        Finally
             Me.Cursor = Cursors.Default
             TxtName.Focus()
         End Try
@@ -230,11 +233,12 @@ Public Class QueryTlyInputAreasForm_Mod
         Try
 
             ' Create mode passes no row. The grid reloads only when the dialog returns OK.
-            Dim FormEdicion As CreateEditTlyInputAreasForm_Mod = New CreateEditTlyInputAreasForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
+            Using FormEdicion As CreateEditTlyInputAreasForm_Mod = New CreateEditTlyInputAreasForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
 
-            If FormEdicion.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                LoadDatos(True)
-            End If
+                If FormEdicion.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    LoadDatos(True)
+                End If
+            End Using
 
         Catch ex As Exception
 
@@ -245,11 +249,12 @@ Public Class QueryTlyInputAreasForm_Mod
         Try
 
             ' The selected row is handed to the edit form, and a reload follows only on OK.
-            Dim FormEdicion As CreateEditTlyInputAreasForm_Mod = New CreateEditTlyInputAreasForm_Mod(ctx, Util.ActionForm.EDITAR, Row)
+            Using FormEdicion As CreateEditTlyInputAreasForm_Mod = New CreateEditTlyInputAreasForm_Mod(ctx, Util.ActionForm.EDITAR, Row)
 
-            If FormEdicion.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                LoadDatos(True)
-            End If
+                If FormEdicion.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    LoadDatos(True)
+                End If
+            End Using
 
         Catch ex As Exception
 
@@ -307,7 +312,7 @@ Public Class QueryTlyInputAreasForm_Mod
     ''' Enter in any of the three filter fields runs a new search from the start.
     ''' </summary>
     Private Sub Search_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbState.KeyUp, CmbSection.KeyUp, TxtName.KeyUp
-        If e.KeyCode.Equals(Keys.Enter) Then
+        If e.KeyCode.Equals(Keys.Enter) AndAlso Me.BtnSearch.Enabled Then
             LoadDatos(True)
         End If
     End Sub
