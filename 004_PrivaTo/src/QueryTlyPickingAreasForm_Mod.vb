@@ -50,11 +50,12 @@ Public Class QueryTlyPickingAreasForm_Mod
             ' Every query on this form is filtered by ctx.Depot.DPT_ID, so ctx and its Depot must
             ' be set before Load.
             Sections = ServiceMaintenance.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing)
-            ' A failure here is swallowed, and both lists can stay Nothing. ToArray then throws
-            ' into the empty Catch below, so the combos stay empty, but Finally still re-enables
+            ' A failure here reaches RunWorkerCompleted through e.Error, and both lists can stay
+            ' Nothing. The combos then stay empty, but Finally still re-enables
             ' search.
             StateTypes = ServiceMaintenance.TlyStateTypes()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -62,17 +63,19 @@ Public Class QueryTlyPickingAreasForm_Mod
         Try
             ' Binding happens here and not in DoWork because RunWorkerCompleted is raised on the
             ' UI thread that started the worker.
-            CmbSection.DataSource = Sections.ToArray
+            If e.Error IsNot Nothing Then ShowError(e.Error)
+            If Sections IsNot Nothing Then CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
-            ' On an empty section list this throws, and the state combo below is never bound.
-            CmbSection.SelectedIndex = 0
+            ' On an empty section list no section is selected, and the state combo is still bound.
+            If CmbSection.Items.Count > 0 Then CmbSection.SelectedIndex = 0
 
-            CmbState.DataSource = StateTypes.ToArray
+            If StateTypes IsNot Nothing Then CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
-            CmbState.SelectedIndex = 0
-        Catch
+            If CmbState.Items.Count > 0 Then CmbState.SelectedIndex = 0
+        Catch ex As Exception
+            ShowError(ex)
         Finally
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
