@@ -37,10 +37,10 @@ Public Class QueryTlyPlatformsAreasForm_Mod
         Try
 
             ' This runs off the UI thread, so it only fills the field and leaves the controls
-            ' alone. Any error is dropped here, and StateTypes then stays Nothing.
+            ' alone. Any error is passed on to RunWorkerCompleted, and StateTypes then stays Nothing.
             StateTypes = ServiceMaintenance.TlyStateTypes()
-        Catch
-
+        Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -51,6 +51,7 @@ Public Class QueryTlyPlatformsAreasForm_Mod
             ' RunWorkerCompleted runs back on the UI thread, so the combo can be bound here. If
             ' StateTypes is Nothing or empty, the binding or SelectedIndex = 0 throws and the
             ' combo stays unfilled.
+            If e.Error IsNot Nothing Then TorreVo.CCLUtilidades.ShowError(e.Error)
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -243,7 +244,7 @@ Public Class QueryTlyPlatformsAreasForm_Mod
                         LoadDatos(False)
 
                     Else
-                        System.Windows.Forms.MessageBox.Show(rm.GetString("TlyPlatformsAreasMsgBoxSuccessDeletedAlert"), rm.GetString("TlyPlatformsAreasMsgBoxNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        System.Windows.Forms.MessageBox.Show(rm.GetString("TlyPlatformsAreasMsgBoxDeletedAlert"), rm.GetString("TlyPlatformsAreasMsgBoxNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             End Using
