@@ -32,22 +32,25 @@ Public Class QueryTlyRackTypesForm_Mod
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' If the fetch throws, StateTypes keeps its previous value (Nothing on first load),
-            ' and the completion handler then fails quietly.
+            ' and the error is passed on to the completion handler, which reports it.
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' This runs back on the UI thread, so the combo can be bound here. Any failure, including
-        ' an empty list rejecting SelectedIndex = 0, is swallowed, and Finally still re-enables
+        ' an empty list rejecting SelectedIndex = 0, is shown to the user, and Finally still re-enables
         ' search.
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
             CmbState.SelectedIndex = 0
-        Catch
+        Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
@@ -57,7 +60,7 @@ Public Class QueryTlyRackTypesForm_Mod
 
     Private Sub SetResources()
         Using Irs As New System.Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = Irs.GetString("TlyRackTypesNameFrm")
+            Me.Text = Irs.GetString("TlyRackTypesNameFrm")
 
             'Labels
             LblTitle.Text = Irs.GetString("TlyRackTypesTitleQueryLbl")
@@ -196,6 +199,8 @@ Public Class QueryTlyRackTypesForm_Mod
             End Using
         Catch ex As Exception
             MessageBox.Show(Util.GetInnerExceptionMessage2(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
