@@ -46,12 +46,11 @@ Public Class QueryTlySupplyAreasForm_Mod
 Handles BackgroundWorker1.DoWork
         Try
             ' Runs on the worker thread, so results go into fields and no control is touched here.
-            ' If a call fails, the exception is swallowed and the field keeps its previous value,
-            ' which is Nothing on first load.
+            ' If a call fails, the exception is passed on to RunWorkerCompleted through e.Error.
             Sections = ServiceMaintenance.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing)
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
-
+            Throw
         End Try
 
 
@@ -61,26 +60,27 @@ Handles BackgroundWorker1.DoWork
     ByVal sender As Object, _
     ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) _
 Handles BackgroundWorker1.RunWorkerCompleted
-        ' Runs on the UI thread, so binding the combos is allowed here. A Nothing list or an empty
-        ' list makes ToArray or SelectedIndex throw, and the steps after it are skipped.
+        ' Runs on the UI thread, so binding the combos is allowed here. A failed load is shown
+        ' to the user and the binding steps are skipped.
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbSection.DataSource = Sections.ToArray()
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
-            ' Selects the first section; an empty list throws here and leaves the state combo
-            ' unbound.
-            CmbSection.SelectedIndex = 0
+            ' Selects the first section when there is one.
+            If Sections.Count > 0 Then CmbSection.SelectedIndex = 0
 
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
             CmbState.SelectedIndex = 0
 
-        Catch
-
+        Catch ex As Exception
+            CCLUtilidades.ShowError(ex)
         Finally
-            ' In Finally so the search button and cursor come back even when binding failed.
-            BtnSearch.Enabled = True
+            ' In Finally so the cursor comes back even when binding failed; search stays off
+            ' when the lists could not be loaded.
+            BtnSearch.Enabled = (e.Error Is Nothing)
             Me.Cursor = Cursors.Default
             TxtName.Focus()
         End Try
