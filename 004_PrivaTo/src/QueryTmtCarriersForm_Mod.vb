@@ -63,11 +63,13 @@ Public Class QueryTmtCarriersForm_Mod
 
             ' Binds a copy of the list, so later changes to StateTypes do not show up in the
             ' combo.
-            CmbState.DataSource = StateTypes.ToArray
-            CmbState.DisplayMember = "DESCRIPTION"
-            CmbState.ValueMember = "CODE"
-            ' The first state becomes the default filter; an empty list makes this line throw.
-            CmbState.SelectedIndex = 0
+            If StateTypes IsNot Nothing Then
+                CmbState.DataSource = StateTypes.ToArray
+                CmbState.DisplayMember = "DESCRIPTION"
+                CmbState.ValueMember = "CODE"
+                ' The first state becomes the default filter; an empty list makes this line throw.
+                CmbState.SelectedIndex = 0
+            End If
 
         Catch ex As Exception
             Throw
@@ -238,11 +240,12 @@ Public Class QueryTmtCarriersForm_Mod
         Try
             ' Nothing is passed as the row for a new carrier; the grid reloads from the first
             ' record only when the dialog returns OK.
-            Dim formularioEditar As New CreateEditTmtCarriersForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
+            Using formularioEditar As New CreateEditTmtCarriersForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
 
-            If formularioEditar.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                LoadDatos(True)
-            End If
+                If formularioEditar.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                    LoadDatos(True)
+                End If
+            End Using
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
         End Try
@@ -253,11 +256,12 @@ Public Class QueryTmtCarriersForm_Mod
         Try
             ' The selected grid row is handed to the edit form; a dialog closed without OK leaves
             ' the grid unchanged.
-            Dim formularioEditar As New CreateEditTmtCarriersForm_Mod(ctx, Util.ActionForm.EDITAR, Row)
+            Using formularioEditar As New CreateEditTmtCarriersForm_Mod(ctx, Util.ActionForm.EDITAR, Row)
 
-            If formularioEditar.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                LoadDatos(True)
-            End If
+                If formularioEditar.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                    LoadDatos(True)
+                End If
+            End Using
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
         End Try
@@ -314,7 +318,7 @@ Public Class QueryTmtCarriersForm_Mod
     ''' record.
     ''' </summary>
     Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, TxtUid.KeyUp, TxtContact.KeyUp, CmbState.KeyUp
-        If e.KeyCode.Equals(Keys.Enter) Then
+        If e.KeyCode.Equals(Keys.Enter) AndAlso BtnSearch.Enabled Then
             LoadDatos(True)
         End If
     End Sub
