@@ -25,7 +25,7 @@ Public Class QueryTmtCasesTypesForm_Mod
 
     Private Sub SetResources()
         Using resxSet As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = resxSet.GetString("TmtCasesNameFrm")
+            Me.Text = resxSet.GetString("TmtCasesNameFrm")
             LblTitle.Text = resxSet.GetString("TmtCasesTitleQueryLbl")
             BtnSearch.Text = resxSet.GetString("AppSearchBtn")
             GrpSearch.Text = resxSet.GetString("AppSearchBtn")
@@ -59,11 +59,15 @@ Public Class QueryTmtCasesTypesForm_Mod
             ' RunWorkerCompleted, on the UI thread.
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+            End If
             ' Index 0 is selected, so once binding succeeds the state filter always carries a CODE
             ' value.
             CmbState.DataSource = StateTypes.ToArray
@@ -241,6 +245,8 @@ Public Class QueryTmtCasesTypesForm_Mod
         Catch ex As Exception
             ' Shows the text from Util.GetInnerExceptionMessage2 rather than ex.Message.
             MessageBox.Show(Util.GetInnerExceptionMessage2(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
