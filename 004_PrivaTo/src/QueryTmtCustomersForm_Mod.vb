@@ -47,7 +47,7 @@ Public Class QueryTmtCustomersForm_Mod
             ListRange = ServiceMaintenance.TmtGetResults
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -55,6 +55,7 @@ Public Class QueryTmtCustomersForm_Mod
 
 
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             ' The state list exists only after the worker finishes, and search stays disabled
             ' until then, so LoadDatos never reads CmbState.SelectedValue before it is bound.
@@ -65,7 +66,7 @@ Public Class QueryTmtCustomersForm_Mod
             CmbState.SelectedIndex = 0
 
         Catch ex As Exception
-            Throw
+            TorreVo.CCLUtilidades.ShowError(ex)
 
         Finally
             ' Search is re-enabled even if binding the state list throws.
@@ -324,7 +325,7 @@ Public Class QueryTmtCustomersForm_Mod
     ''' </summary>
     Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles _
             TxtName.KeyUp, TxtContact.KeyUp, TxtUid.KeyUp, CmbState.KeyUp, TxtCode.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso BtnSearch.Enabled Then
             LoadDatos(True)
         End If
     End Sub
