@@ -31,15 +31,19 @@ Public Class QueryTmtInboundTypesForm_Mod
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' This runs off the UI thread. A failed fetch is swallowed and leaves StateTypes as
-            ' Nothing, so RunWorkerCompleted then throws, although its Finally still re-enables
-            ' search.
+            ' This runs off the UI thread. A failed fetch is passed on to RunWorkerCompleted as
+            ' e.Error, which reports it, and its Finally still re-enables search.
             StateTypes = Me.ServiceMaintenance.TlyStateTypes
         Catch
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+                Exit Sub
+            End If
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -58,7 +62,7 @@ Public Class QueryTmtInboundTypesForm_Mod
     End Sub
     Private Sub SetResources()
         Using myResourceSet = New ResXResourceSet(My.Resources.langFile)
-            Me.Name = myResourceSet.GetString("TmtInboundTypesNameFrm")
+            Me.Text = myResourceSet.GetString("TmtInboundTypesNameFrm")
             LblTitle.Text = myResourceSet.GetString("TmtInboundTypesTitleQueryLbl")
 
             Me.BtnSearch.Text = myResourceSet.GetString("AppSearchBtn")
@@ -161,22 +165,24 @@ Public Class QueryTmtInboundTypesForm_Mod
     End Sub
     Private Sub CCLDatagridControl1_CCLAbrirFormularioDeAdicion() Handles CCLDatagridControl1.CCLAbrirFormularioDeAdicion
         Try
-            Dim Formulario As New CreateEditTmtInboundTypesForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
-            If Formulario.ShowDialog() = DialogResult.OK Then
-                ' The grid reloads from the start only when the dialog returns OK. A cancelled
-                ' dialog leaves the current page as it was.
-                LoadDatos(True)
-            End If
+            Using Formulario As New CreateEditTmtInboundTypesForm_Mod(ctx, Util.ActionForm.CREAR, Nothing)
+                If Formulario.ShowDialog() = DialogResult.OK Then
+                    ' The grid reloads from the start only when the dialog returns OK. A cancelled
+                    ' dialog leaves the current page as it was.
+                    LoadDatos(True)
+                End If
+            End Using
         Catch ex As Exception
             CCLUtilidades.ShowError(ex)
         End Try
     End Sub
     Private Sub CCLDatagridControl1_CCLAbrirFormularioDeEdicion(ByVal Row As DataRow, ByVal CurrentCell As System.Windows.Forms.DataGridViewCell) Handles CCLDatagridControl1.CCLAbrirFormularioDeEdicion
         Try
-            Dim Formulario As New CreateEditTmtInboundTypesForm_Mod(ctx, Util.ActionForm.EDITAR, Row)
-            If Formulario.ShowDialog() = DialogResult.OK Then
-                LoadDatos(True)
-            End If
+            Using Formulario As New CreateEditTmtInboundTypesForm_Mod(ctx, Util.ActionForm.EDITAR, Row)
+                If Formulario.ShowDialog() = DialogResult.OK Then
+                    LoadDatos(True)
+                End If
+            End Using
         Catch ex As Exception
             CCLUtilidades.ShowError(ex)
         End Try
