@@ -44,11 +44,16 @@ Public Class QueryTmtItemTypesForm_Mod
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             'Fill combobox State
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
@@ -58,7 +63,7 @@ Public Class QueryTmtItemTypesForm_Mod
             CmbState.SelectedIndex = 0
 
         Catch ex As Exception
-            Throw
+            CCLUtilidades.ShowError(ex)
         Finally
 
             ' Search stays disabled from Load until the states arrive, because LoadDatos reads
@@ -75,7 +80,7 @@ Public Class QueryTmtItemTypesForm_Mod
 #Region "GET & SET Resources"
     Private Sub SetResources()
         Using resSet As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
-            Me.Name = resSet.GetString("TmtItemTypesNameFrm")
+            Me.Text = resSet.GetString("TmtItemTypesNameFrm")
             LblTitle.Text = resSet.GetString("TmtItemTypesTitleQueryLbl")
 
             BtnSearch.Text = resSet.GetString("AppSearchBtn")
