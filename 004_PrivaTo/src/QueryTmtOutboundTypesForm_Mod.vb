@@ -48,6 +48,7 @@ Public Class QueryTmtOutboundTypesForm_Mod
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
@@ -58,14 +59,20 @@ Public Class QueryTmtOutboundTypesForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
-            ' Selects the first state so the first search always sends a state code.
-            CmbState.SelectedIndex = 0
+            ' Selects the first state, when there is one, so the first search sends a state code.
+            If StateTypes.Count > 0 Then
+                CmbState.SelectedIndex = 0
+            End If
 
         Catch ex As Exception
-            Throw
+            CCLUtilidades.ShowError(ex)
         Finally
             BtnSearch.Enabled = True
             Cursor = Cursors.Default
@@ -79,7 +86,7 @@ Public Class QueryTmtOutboundTypesForm_Mod
 
     Private Sub SetResources()
         Using resx As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = resx.GetString("TmtOutboundTypesNameFrm")
+            Me.Text = resx.GetString("TmtOutboundTypesNameFrm")
             LblTitle.Text = resx.GetString("TmtOutboundTypesTitleQueryLbl")
             BtnSearch.Text = resx.GetString("AppSearchBtn")
             GrpSearch.Text = resx.GetString("AppSearchBtn")
@@ -238,6 +245,8 @@ Public Class QueryTmtOutboundTypesForm_Mod
             ' Failures from the check or the delete are shown here with their inner exception
             ' message.
             MessageBox.Show(Util.GetInnerExceptionMessage2(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
