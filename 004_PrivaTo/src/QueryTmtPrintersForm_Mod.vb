@@ -248,6 +248,8 @@ Public Class QueryTmtPrintersForm_Mod
             ' Errors here show the inner exception message rather than going through
             ' CCLUtilidades.ShowError.
             MessageBox.Show(Util.GetInnerExceptionMessage2(ex), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            Cursor = System.Windows.Forms.Cursors.Default
         End Try
     End Sub
 
