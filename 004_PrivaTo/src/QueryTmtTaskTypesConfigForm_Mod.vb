@@ -63,10 +63,11 @@ Public Class QueryTmtTaskTypesConfigForm_Mod
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' Any exception is swallowed, so after a failed call TaskTypes stays Nothing and
-            ' RunWorkerCompleted finds no list to bind.
+            ' Any exception is passed on, so after a failed call TaskTypes stays Nothing and
+            ' RunWorkerCompleted receives the error in e.Error.
             TaskTypes = ServiceMaintenance.TmtTaskTypesGetByCList()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
 
 
@@ -75,8 +76,10 @@ Public Class QueryTmtTaskTypesConfigForm_Mod
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            ' With TaskTypes Nothing, ToArray throws. The empty Catch then leaves the combo
-            ' unbound while Finally still re-enables the screen.
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Exit Sub
+            End If
             CmbTaskType.DataSource = TaskTypes.ToArray
             CmbTaskType.DisplayMember = "TTT_NAME"
             CmbTaskType.ValueMember = "TTT_ID"
