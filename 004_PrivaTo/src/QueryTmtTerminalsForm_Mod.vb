@@ -54,9 +54,10 @@ Public Class QueryTmtTerminalsForm_Mod
                                          Handles BackgroundWorker1.DoWork
         Try
             ' This runs on a worker thread, so it only fills the list and touches no controls. A
-            ' failed call leaves TerminalTypes as Nothing.
+            ' failed call is passed to the completion handler through e.Error.
             TerminalTypes = ServiceMaintenance.TmtTerminalTypesGetByCList(Nothing)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -65,6 +66,10 @@ Public Class QueryTmtTerminalsForm_Mod
         ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) _
         Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             ' RunWorkerCompleted runs back on the UI thread when the worker was started from it,
             ' so the combo can be bound here.
             CmbTerminalType.DataSource = TerminalTypes.ToArray
