@@ -124,6 +124,7 @@ Partial Public Class SecurityForm
             DialogResult = DialogResult.OK
             Close()
         Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -142,7 +143,7 @@ Partial Public Class SecurityForm
         ' caption has been assigned.
         Using resx As New Resources.ResXResourceSet(My.Resources.langFile)
 
-            Me.Name = resx.GetString("TscRolesNameFrm")
+            Me.Text = resx.GetString("TscRolesNameFrm")
 
             BtnSave.Text = resx.GetString("AppSaveBtn")
             BtnClose.Text = resx.GetString("AppCloseBtn")
