@@ -20,7 +20,7 @@ Partial Public Class SecurityForm
                 LswUsers.Items.Add(LstVwUser)
             Next
         Catch ex As Exception
-            Debug.WriteLine(ex.Message)
+            CCLUtilidades.ShowError(ex)
         Finally
             ActionsTabUsers()
             Me.Cursor = Cursors.Default
@@ -364,10 +364,11 @@ Partial Public Class SecurityForm
         GetAvailableGroupName = ""
         Dim Entro As Boolean
         Dim Contador As Integer = 1
+        ' Every group counts, not only those the name filter shows; Local adds the new ones not yet saved.
+        Dim Groups = TscGroupDao.GetListByName("", True).Union(Context.TSC_GROUPS.Local).ToList
         While GetAvailableGroupName = ""
             Entro = False
-            For Each ItmGrp As MyListViewItem In LswGroups.Items
-                Dim Group As TSC_GROUPS = ItmGrp.ValueItem
+            For Each Group As TSC_GROUPS In Groups
                 If Group.GRP_NAME = "Grupo" & Contador.ToString Then
                     Entro = True
                     Exit For
