@@ -290,6 +290,7 @@ Partial Public Class SecurityForm
                 End If
             End If
         Catch ex As Exception
+            CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -306,7 +307,7 @@ Partial Public Class SecurityForm
             LswResources.Invalidate()
             If TxtResourcesDescription.Tag = True Then
                 UpdateCurrentResource(oResource)
-                TxtUserDescription.Tag = False
+                TxtResourcesDescription.Tag = False
             End If
         End If
     End Sub
