@@ -209,7 +209,7 @@ Partial Public Class SecurityForm
                 ActionsTabResources()
             Case Tab.TbDepots
                 LswDepots.Items.Clear()
-                LswDepotMembers.ShowItemToolTips = True
+                LswDepots.ShowItemToolTips = True
                 For Each xDepot As TMT_DEPOTS In Me.TmtDepotsDao.GetList()
                     Dim iItem As New MyListViewItem
                     iItem.ValueItem = xDepot
@@ -229,6 +229,7 @@ Partial Public Class SecurityForm
                     iItem.SubItems.Add(xowner.OWN_NAME)
                     LswOwners.Items.Add(iItem)
                 Next
+                ActionsTabOwners()
 
         End Select
     End Sub
@@ -242,6 +243,7 @@ Partial Public Class SecurityForm
             ConfigTabSelected(CType(TabMain.SelectedIndex, SecurityForm.Tab))
 
         Catch ex As Exception
+            CCLUtilidades.ShowError(ex)
         Finally
             Me.Cursor = Cursors.Default
         End Try
