@@ -58,6 +58,7 @@ Partial Public Class SecurityFormAdvanced
             Next
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            CCLUtilidades.ShowError(ex)
         Finally
             ActionsTabUsers()
             Cursor = Cursors.Default
@@ -251,11 +252,11 @@ Partial Public Class SecurityFormAdvanced
                     If TxtUserName.Text.Trim = "" Then
                         TxtUserName.Text = oUser.USR_NAME.Trim
                     End If
-                    oUser.USR_NAME = TxtUserName.Text.Trim
-                    oSelectedItem.Text = oUser.USR_NAME
-                    oSelectedItem.SubItems(0).Text = oUser.USR_NAME
 
                     If TxtUserName.Tag = True Then
+                        oUser.USR_NAME = TxtUserName.Text.Trim
+                        oSelectedItem.Text = oUser.USR_NAME
+                        oSelectedItem.SubItems(0).Text = oUser.USR_NAME
                         UpdateCurrentUser(oUser)
                         Context.SaveChanges()
                         TxtUserName.Enabled = False
@@ -276,7 +277,7 @@ Partial Public Class SecurityFormAdvanced
             End If
         Catch ex As Exception
             Cursor = Cursors.Default
-
+            CCLUtilidades.ShowError(ex)
         Finally
             boolLoading = False
         End Try
@@ -310,6 +311,7 @@ Partial Public Class SecurityFormAdvanced
                 End If
             End If
         Catch ex As Exception
+            CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -514,8 +516,7 @@ Partial Public Class SecurityFormAdvanced
                 Exit For
             End If
             boolExists = False
-            For Each oItem As MyListViewItem In LswGroups.Items
-                Dim oGroup As TSC_GROUPS = DirectCast(oItem.ValueItem, TSC_GROUPS)
+            For Each oGroup As TSC_GROUPS In TscGroupDao.GetListByName("", True)
                 If oGroup.GRP_NAME = "Grupo" & i.ToString Then
                     boolExists = True
                     Exit For
@@ -656,6 +657,7 @@ Partial Public Class SecurityFormAdvanced
                 End If
             End If
         Catch ex As Exception
+            CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
