@@ -330,7 +330,8 @@ Partial Public Class SecurityFormAdvanced
                 End If
             End If
         Catch ex As Exception
-            ' Errors in this handler are not shown. Only the cursor is restored.
+            ' Errors in this handler are shown, and the cursor is restored.
+            CCLUtilidades.ShowError(ex)
             Cursor = Cursors.Default
         Finally
             Cursor = Cursors.Default
