@@ -198,7 +198,7 @@ Partial Public Class SecurityFormAdvanced
 
             Case Tab.TbDepots
                 LswDepots.Items.Clear()
-                LswDepotMembers.ShowItemToolTips = True
+                LswDepots.ShowItemToolTips = True
                 For Each mod1 As TMT_DEPOTS In Me.TmtDepotsDao.GetList
                     Dim Item As New MyListViewItem
                     Item.ValueItem = mod1
@@ -218,6 +218,7 @@ Partial Public Class SecurityFormAdvanced
                     Item.SubItems.Add(mod1.OWN_NAME)
                     LswOwners.Items.Add(Item)
                 Next
+                ActionsTabOwners()
 
         End Select
     End Sub
@@ -231,7 +232,7 @@ Partial Public Class SecurityFormAdvanced
             Cursor = Cursors.WaitCursor
             ConfigTabSelected(TabMain.SelectedIndex)
         Catch ex As Exception
-
+            CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -331,6 +332,7 @@ Partial Public Class SecurityFormAdvanced
 
         Catch ex As Exception
             Cursor = Cursors.Default
+            CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
