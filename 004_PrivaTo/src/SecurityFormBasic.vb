@@ -77,7 +77,7 @@ Public Class SecurityFormBasic
 
     Private Sub SetResources()
         Using resources As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
-            Name = resources.GetString("TscSecuityFormBasicNameFrm")
+            Text = resources.GetString("TscSecuityFormBasicNameFrm")
             BtnClose.Text = resources.GetString("AppCloseBtn")
             LblTitle.Text = resources.GetString("TscSecuityFormBasicNameFrm")
             TabPageUsers.Text = resources.GetString("TscUserNameTls")
@@ -297,10 +297,10 @@ Public Class SecurityFormBasic
                     If TxtUserName.Text.Trim() = "" Then
                         TxtUserName.Text = selUser.USR_NAME.Trim()
                     End If
-                    selUser.USR_NAME = TxtUserName.Text.Trim()
-                    lswitem.Text = selUser.USR_NAME
-                    lswitem.SubItems(0).Text = selUser.USR_NAME
                     If (TxtUserName.Tag = True) Then
+                        selUser.USR_NAME = TxtUserName.Text.Trim()
+                        lswitem.Text = selUser.USR_NAME
+                        lswitem.SubItems(0).Text = selUser.USR_NAME
                         UpdateCurrentUser(selUser)
                         TxtUserName.Enabled = False
                     Else
@@ -320,6 +320,7 @@ Public Class SecurityFormBasic
             End If
         Catch ex As Exception
             Cursor = Cursors.Default
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             Me.boolCargando = False
         End Try
@@ -363,6 +364,7 @@ Public Class SecurityFormBasic
         Catch ex As Exception
             TxtUserPassword.Focus()
             Cursor = Cursors.Default
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -816,7 +818,7 @@ Public Class SecurityFormBasic
             Case SecurityFormBasic.Tab.TbDepots
 
                 LswDepots.Items.Clear()
-                LswDepotMembers.ShowItemToolTips = True
+                LswDepots.ShowItemToolTips = True
                 For Each ditm As TMT_DEPOTS In TmtDepotsDao.GetList
                     Dim lswitem As New MyListViewItem()
                     lswitem.ValueItem = ditm
@@ -837,6 +839,7 @@ Public Class SecurityFormBasic
                     lswitem.SubItems.Add(ditm.OWN_NAME)
                     LswOwners.Items.Add(lswitem)
                 Next
+                ActionsTabOwners()
         End Select
     End Sub
 
@@ -845,7 +848,7 @@ Public Class SecurityFormBasic
             Cursor = Cursors.WaitCursor
             ConfigTabSelected(TabMain.SelectedIndex)
         Catch ex As Exception
-
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             Me.Cursor = Cursors.Default
         End Try
