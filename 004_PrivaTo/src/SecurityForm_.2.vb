@@ -24,7 +24,7 @@ Partial Public Class SecurityForm_
         Using FormResources As New ResXResourceSet(My.Resources.langFile)
 
             'Title
-            Me.Name = FormResources.GetString("TscUsersAndGroupsPathMenuLbl")
+            Me.Text = FormResources.GetString("TscUsersAndGroupsPathMenuLbl")
 
             'Down buttons text
             Me.BtnSave.Text = FormResources.GetString("AppSaveBtn")
