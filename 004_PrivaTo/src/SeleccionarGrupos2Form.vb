@@ -30,6 +30,7 @@ Public Class SeleccionarGrupos2Form
         If BackgroundWorker1.IsBusy = True Then
             Return
         Else
+            BtnSearch.Enabled = False
             Me.BackgroundWorker1.RunWorkerAsync()
         End If
     End Sub
@@ -41,19 +42,24 @@ Public Class SeleccionarGrupos2Form
 
         Catch ex As Exception
             Debug.WriteLine("Error, " & ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' Runs on the UI thread after DoWork; if the load threw, Grupos stays Nothing and the grid
         ' is empty.
+        BtnSearch.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Error, " & e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End If
         DataGridView1.DataSource = Grupos
         ApplyCustomStyleDataGridView()
     End Sub
 
     Private Sub SetResources()
         Using resx As Resources.ResXResourceSet = New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = resx.GetString("TmtSelectGroupFrm")
+            Me.Text = resx.GetString("TmtSelectGroupFrm")
             LblTitle.Text = resx.GetString("TmtGroupFindLbl")
             BtnSearch.Text = resx.GetString("AppSearchBtn")
             BtnAccept.Text = resx.GetString("AppAcceptBtn")
