@@ -44,22 +44,28 @@ Public Class SeleccionarGruposForm
         ' RunWorkerAsync throws if the worker is still running, so a repeated call does nothing.
         If (BackgroundWorker1.IsBusy) Then
         Else
+            BtnSearch.Enabled = False
             BackgroundWorker1.RunWorkerAsync()
         End If
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' This runs off the UI thread. On error Grupos keeps its previous value (Nothing on first
-        ' load) and the grid shows no rows.
+        ' load), the grid shows no rows and the error is reported when the worker completes.
         Try
             'Obtener los grupos a los que pertenece o es responsable el Usuario
             Grupos = (Me.TscGroupDao.GetListWo(User.USR_ID, GrpAdmin, Nothing))
         Catch ex As Exception
             Debug.WriteLine("Error, " + ex.Message)
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' RunWorkerCompleted runs back on the UI thread, so the grid can be bound here.
+        BtnSearch.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Error, " + e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         DataGridView1.DataSource = Grupos
         ApplyCustomStyleDataGridView()
     End Sub
@@ -69,7 +75,7 @@ Public Class SeleccionarGruposForm
 
     Private Sub SetResources()
         Using langFile As Resources.ResXResourceSet = New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = langFile.GetString("TmtSelectGroupFrm")
+            Me.Text = langFile.GetString("TmtSelectGroupFrm")
             LblTitle.Text = langFile.GetString("TmtGroupFindLbl")
             BtnSearch.Text = langFile.GetString("AppSearchBtn")
             BtnAccept.Text = langFile.GetString("AppAcceptBtn")
@@ -148,6 +154,7 @@ Public Class SeleccionarGruposForm
             DataGridView1.DataSource = (Me.TscGroupDao.GetListWo(User.USR_ID, GrpAdmin, TxtGName.Text.ToLower()))
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            MessageBox.Show("Error, " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
