@@ -30,6 +30,7 @@ Public Class SeleccionarPropietariosForm
         If BackgroundWorker1.IsBusy Then
 
         Else
+            BtnSearch.Enabled = False
             BackgroundWorker1.RunWorkerAsync()
         End If
     End Sub
@@ -43,10 +44,15 @@ Public Class SeleccionarPropietariosForm
 
         Catch ex As Exception
             Debug.WriteLine("Error, " & ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        BtnSearch.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         DataGridView1.DataSource = users
         ApplyCustomStyleDataGridView()
     End Sub
@@ -54,7 +60,7 @@ Public Class SeleccionarPropietariosForm
 
     Private Sub SetResources()
         Using res As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = res.GetString("TmtSelectUserFrm")
+            Me.Text = res.GetString("TmtSelectUserFrm")
             'Defining labels
             LblTitle.Text = res.GetString("TmtUserFindLbl")
             BtnSearch.Text = res.GetString("AppSearchBtn")
@@ -132,6 +138,7 @@ Public Class SeleccionarPropietariosForm
             Me.DataGridView1.DataSource = TscUserDao.GetListWoOwner(Owner.OWN_ID, Me.TxtPName.Text)
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
