@@ -122,7 +122,7 @@ Public Class TlyInputAreasDao
       o.INA_DELETED = "N"
       Context.TLY_INPUT_AREAS.Add(o)
     Catch ex As Exception
-
+      Throw
     End Try
   End Function
 
@@ -143,7 +143,7 @@ Public Class TlyInputAreasDao
       oData.INA_VERSION += 1
       Return oData
     Catch ex As Exception
-
+      Throw
     End Try
   End Function
 
