@@ -48,6 +48,7 @@ Public Class TmtInboundTypesDao
         Return query.Skip(Skip).Take(Take).ToList
       End If
     Catch ex As Exception
+      Throw
     End Try
   End Function
 
@@ -60,6 +61,7 @@ Public Class TmtInboundTypesDao
 
       Return query.Count
     Catch ex As Exception
+      Throw
     End Try
   End Function
 
@@ -72,6 +74,7 @@ Public Class TmtInboundTypesDao
 
       Return query.FirstOrDefault
     Catch ex As Exception
+      Throw
     End Try
   End Function
 
