@@ -54,7 +54,7 @@ Module ApplicationModule
             v_Info.Arguments = CommandLine
             Process.Start(v_Info)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Module ApplicationModule
 
         If (NodeRoot.HasChildNodes) Then
             For Each xNode As XmlNode In NodeRoot.ChildNodes
-                If (xNode.Attributes.Count > 0) Then
+                If (xNode.Attributes IsNot Nothing AndAlso xNode.Attributes.Count > 0) Then
                     Dim xVersion As Object = xNode.Attributes.GetNamedItem("name").Value
                     Dim xTargetVersion As Object = xNode.Attributes.GetNamedItem("version").Value
                     Dim xLastWriteTime As String = xNode.Attributes.GetNamedItem("lastmodified").Value
@@ -205,7 +205,7 @@ Module ApplicationModule
     End Function
 
     Private Function GetVersion(Version As String) As String
-        Dim snv() As String = Split(Version.Replace(",", "."), ".")
+        Dim snv() As String = Split(Version.Replace(",", ".") & ".0.0.0", ".")
         Return String.Format("{0:00000}{1:00000}{2:00000}{3:00000}",
                              Int(snv(0)), Int(snv(1)), Int(snv(2)), Int(snv(3)))
     End Function
