@@ -200,7 +200,7 @@ Public Class AddTmtRulesForm
 
     Private Sub BtnRules_Click(sender As Object, e As EventArgs) Handles BtnRules.Click
         Try
-            Dim TmtRulesForm As FindTmtRulesForm = New FindTmtRulesForm(Me.ctx, Me.TaskTypeId)
+            Using TmtRulesForm As FindTmtRulesForm = New FindTmtRulesForm(Me.ctx, Me.TaskTypeId)
             oRule = TmtRulesForm.ShowDialog()
             ' After a pick only the clear button is shown, so a rule has to be cleared before
             ' another can be chosen.
@@ -210,6 +210,7 @@ Public Class AddTmtRulesForm
             Else
                 ShowCharBtns(1)
             End If
+            End Using
         Catch ex As Exception
 
         End Try
@@ -219,7 +220,7 @@ Public Class AddTmtRulesForm
     ''' Returns the filled object after Save, or Nothing after Close, which clears o.
     ''' </summary>
     Public Overloads Function ShowDialog() As VMT_STRATEGY_RULES_VO1
-        Call MyBase.ShowDialog()
+        If MyBase.ShowDialog() <> Windows.Forms.DialogResult.OK Then Return Nothing
         Return o
     End Function
 
