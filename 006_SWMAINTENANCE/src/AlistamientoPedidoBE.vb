@@ -7,7 +7,7 @@ Public Class AlistamientoPedidoBE
     Private _IdPropietario As Integer
     Private _IdAlmacen As Integer
     Private _TipoAlistamiento As String
-    Private _TipoLocalizacionDestino As Integer
+    Private _TipoLocalizacionDestino As String
     Private _IdLocalizacionDestino As Integer
     Private _Estado As String
     ''' <summary>
