@@ -27,6 +27,7 @@ Public Class AppConfiguration
 		Dim appSettingsNodes As XmlNodeList
         Dim configFile = New XmlDocument()
 
+        Try
         configFile.Load(AppConfigFile)
 
         appSettingsNodes = configFile.GetElementsByTagName("appSettings")
@@ -34,13 +35,17 @@ Public Class AppConfiguration
 
         For Each appSettingNode As XmlNode In appSettingsNodes
             For Each element As XmlNode In appSettingNode.ChildNodes
-                ' Each child of appSettings needs key and value attributes; a repeated key keeps
+                ' Each element of appSettings (comments are skipped) needs key and value attributes; a repeated key keeps
                 ' both values, which are read back joined by a comma.
-                Settings.Add(element.Attributes("key").Value, element.Attributes("value").Value)
+                If element.NodeType = XmlNodeType.Element Then
+                    Settings.Add(element.Attributes("key").Value, element.Attributes("value").Value)
+                End If
             Next
         Next
 
+        Finally
         Call EncryptFile(AppConfigFile, AppConfigFileOut)
+        End Try
 
     End Sub
 
