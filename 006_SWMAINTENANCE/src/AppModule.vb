@@ -68,6 +68,7 @@ Module AppModule
             RefreshSection(configFile.AppSettings.SectionInformation.Name)
         Catch e As ConfigurationErrorsException
             Console.WriteLine("Error writing app settings")
+            Throw
         End Try
     End Sub
 
@@ -195,7 +196,7 @@ Module AppModule
                         IO.File.Delete(IO.Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo)
                     End If
 
-                    Dim fs As New IO.FileStream(IO.Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    Using fs As New IO.FileStream(IO.Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
 
                     Do While (bytesRead > 0)
                         '// Write File 
@@ -204,6 +205,7 @@ Module AppModule
 
                     Loop
                     fs.Close()
+                    End Using
 
                 End Using
             End Using
@@ -274,17 +276,17 @@ Module AppModule
                     file.WriteLine("<?xml version=" & ChrW(charSign) & "1.0" & ChrW(charSign) & " encoding=" & ChrW(charSign) & "utf-8" & ChrW(charSign) & " ?>")
                     file.WriteLine("<configuration>")
                     file.WriteLine("<appSettings>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodesFile" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodesFile").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "MetadataEntityFile" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("MetadataEntityFile").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeName" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeName").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeProtocol" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeProtocol").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeHost" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeHost").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodePort" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodePort").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeServer" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeServer").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeServiceName" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeServiceName").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeSid" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeSid").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeUserName" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodeUserName").Trim & ChrW(charSign) & "/>")
-                    file.WriteLine("<add key=" & ChrW(charSign) & "NodePassword" & ChrW(charSign) & " value=" & ChrW(charSign) & ConfigurationManager.AppSettings("NodePassword").Trim & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodesFile" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodesFile").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "MetadataEntityFile" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("MetadataEntityFile").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeName" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeName").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeProtocol" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeProtocol").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeHost" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeHost").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodePort" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodePort").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeServer" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeServer").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeServiceName" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeServiceName").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeSid" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeSid").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodeUserName" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodeUserName").Trim) & ChrW(charSign) & "/>")
+                    file.WriteLine("<add key=" & ChrW(charSign) & "NodePassword" & ChrW(charSign) & " value=" & ChrW(charSign) & System.Security.SecurityElement.Escape(ConfigurationManager.AppSettings("NodePassword").Trim) & ChrW(charSign) & "/>")
                     file.WriteLine("</appSettings>")
                     file.WriteLine("</configuration>")
                 End Using
@@ -314,7 +316,7 @@ Module AppModule
                         IO.File.Delete(IO.Directory.GetCurrentDirectory() & "\" & NodesInfo)
                     End If
 
-                    Dim fs As New IO.FileStream(IO.Directory.GetCurrentDirectory() & "\" & NodesInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    Using fs As New IO.FileStream(IO.Directory.GetCurrentDirectory() & "\" & NodesInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
 
                     Do While (bytesRead > 0)
                         '// Write File 
@@ -323,6 +325,7 @@ Module AppModule
 
                     Loop
                     fs.Close()
+                    End Using
 
                 End Using
             End Using
@@ -513,6 +516,7 @@ Module AppModule
             End If
             MsgBox("This file cannot be encrypted.", _
             MsgBoxStyle.Exclamation, "Invalid File")
+            Throw
         End Try
 
     End Sub
