@@ -36,6 +36,7 @@ AND tmt_label_links.LLB_OWNER_ID = :ID_PROPIETARIO "
 
 			Dim result As New List(Of SW_MAINTENANCE.AsociacionEtiquetaBE)
 			Dim dr As OracleDataReader = Cmd.ExecuteReader()
+			Try
 			While dr.Read()
 				' The code column is not selected here, so Nothing is passed in its place.
 				Dim o As New SW_MAINTENANCE.AsociacionEtiquetaBE(
@@ -51,7 +52,10 @@ AND tmt_label_links.LLB_OWNER_ID = :ID_PROPIETARIO "
 				o.Etiqueta = New EtiquetaBE(dr("ID_ETIQUETA"), Nothing, dr("DENOMINACION1"), dr("ANCHO"), dr("ALTO"))
 				result.Add(o)
 			End While
-			dr.Close()
+			Finally
+				dr.Close()
+				Cmd.Dispose()
+			End Try
 			Return result
 		Catch e As Exception
 			Debug.WriteLine("Excepcion en 'AsociacionEtiquetaDAO.GetList'" & vbLf & e.Message)
