@@ -35,7 +35,7 @@ AND tmt_label_codes.LBC_LABEL_ID = :ID_ETIQUETA "
 			End If
 
 			Dim result As New List(Of SW_MAINTENANCE.CodigoEtiquetaBE)
-			Dim dr As Oracle.DataAccess.Client.OracleDataReader = Cmd.ExecuteReader()
+			Using dr As Oracle.DataAccess.Client.OracleDataReader = Cmd.ExecuteReader()
 			While dr.Read()
 				Dim o As New SW_MAINTENANCE.CodigoEtiquetaBE(
 						dr("ID"),
@@ -53,6 +53,7 @@ AND tmt_label_codes.LBC_LABEL_ID = :ID_ETIQUETA "
 				result.Add(o)
 			End While
 			dr.Close()
+			End Using
 			Return result
 		Catch ex As Exception
 			Debug.WriteLine("Excepcion en 'CodigoEtiquetaDAO.GetListBy'" & vbLf & ex.Message)
