@@ -210,6 +210,7 @@ Public Class CreateEditEanStructureForm
     End Sub
 
     Private Sub BtnEdit_Click(sender As Object, e As EventArgs) Handles BtnEdit.Click
+        If DataGridView1.CurrentRow Is Nothing Then Return
         ' This cast holds only if TmtEanStructureLinesGetList returns VMT_EAN_STRUCTURE_LINES_VO1
         ' items.
         Dim frm As New CreateEanStructureLinesForm(ctx, Util.ActionForm.EDIT, CType(DataGridView1.CurrentRow.DataBoundItem, VMT_EAN_STRUCTURE_LINES_VO1))
@@ -222,6 +223,7 @@ Public Class CreateEditEanStructureForm
     End Sub
 
     Private Sub BtnDelete_Click(sender As Object, e As EventArgs) Handles BtnDelete.Click
+        If DataGridView1.CurrentRow Is Nothing Then Return
         Dim Result As Boolean = MessageBox.Show(Util.GetResxMessage("TmtEanStructureDeleteConfirm"), _
          Util.GetResxMessage("AppMessageConfirm"), MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1) = DialogResult.Yes
 
