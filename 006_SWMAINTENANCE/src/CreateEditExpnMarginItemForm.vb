@@ -66,8 +66,9 @@ Public Class CreateEditExpnMarginItemForm
             End If
 
         Catch ex As Exception
-            ' If Load fails, o may be Nothing or partly filled, and Save and Search still run
-            ' against it.
+            ' If Load fails before the record's ids are read, Save is disabled. A later failure (a
+            ' null margin or description) leaves the ids in o, and the margin is typed again.
+            If o Is Nothing OrElse o.EMIT_ID = 0 Then BtnSave.Enabled = False
             MessageBox.Show(ex.Message, GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
@@ -93,6 +94,10 @@ Public Class CreateEditExpnMarginItemForm
 
     Private Function ValidateFields()
         Try
+            If action = ActionForm.CREATE AndAlso String.IsNullOrEmpty(o.MAI_SKU) Then
+                MessageBox.Show(GetResxMessage("TmtExpnMarginItemValidateProduct"), GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
 
             If TxtMarginValue.Text = String.Empty Then
                 MessageBox.Show(GetResxMessage("TmtExpnMarginItemValidateMarginValue"), GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -155,6 +160,7 @@ Public Class CreateEditExpnMarginItemForm
             Dim frm As New FindTmtItemsForm(ctx, OwnerTmp)
             Dim client As SWInventory.VMT_ITEMS_VO1
             client = frm.ShowDialog()
+            frm.Dispose()
             ' A Nothing result leaves the current product and text boxes unchanged.
             If Not client Is Nothing Then
                 ' In edit mode this changes the product of the existing record.
