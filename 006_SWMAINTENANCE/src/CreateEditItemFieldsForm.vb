@@ -50,12 +50,12 @@ Public Class CreateEditItemFieldsForm
         LblMandatory.Text = Util.GetResxMessage("TmtItemFieldsMandatoryLbl")
         LblDefaultValue.Text = Util.GetResxMessage("TmtItemListValuesNameLbl")
 
-        ' Setting index 0 throws when the owner has no item types. The constructor does not catch
-        ' it, so the form cannot be created.
+        ' Index 0 is only selected when the owner has item types, so an empty list leaves no
+        ' selection.
         CmbType.DataSource = Me.service.TmtItemTypesGetCmbList(ctx.Owner.OWN_ID)
         CmbType.DisplayMember = "ITT_DESCRIPTION"
         CmbType.ValueMember = "ITT_ID"
-        CmbType.SelectedIndex = 0
+        If CmbType.Items.Count > 0 Then CmbType.SelectedIndex = 0
         Me.cmbItemTypes = False
 
         CmbList.DataSource = Me.service.TmtItemListsGetCmbList(ctx.Owner.OWN_ID)
@@ -63,7 +63,7 @@ Public Class CreateEditItemFieldsForm
         CmbList.ValueMember = "ILS_ID"
         ' Selecting the first list fills CmbListValues through CmbList_SelectedIndexChanged, so
         ' default values exist before Load.
-        CmbList.SelectedIndex = 0
+        If CmbList.Items.Count > 0 Then CmbList.SelectedIndex = 0
         Me.cmbItemLists = False
 
         BtnSave.Visible = True
@@ -121,17 +121,21 @@ Public Class CreateEditItemFieldsForm
 
     Private Sub CmbList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbList.SelectedIndexChanged
         Try
-            If Me.CmbList.SelectedValue <> Nothing Then
-                ' Errors here, such as an empty value list, are only written to debug output.
-                ' CmbListValues then keeps the previous list.
+            ' Binding CmbList fires this before ValueMember is set, when SelectedValue is the whole
+            ' item; that call is skipped.
+            If Me.CmbList.ValueMember <> String.Empty AndAlso Me.CmbList.SelectedValue <> Nothing Then
+                ' Errors here are reported and CmbListValues is cleared, so no value from the
+                ' previous list remains.
                 CmbListValues.DataSource = Me.service.TmtItemListValuesGetCmbList(ctx.Owner.OWN_ID, CmbList.SelectedValue)
                 CmbListValues.DisplayMember = "ILV_DESCRIPTION"
                 CmbListValues.ValueMember = "ILV_ID"
-                CmbListValues.SelectedIndex = 0
+                If CmbListValues.Items.Count > 0 Then CmbListValues.SelectedIndex = 0
                 Me.cmbItemListValues = False
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            CmbListValues.DataSource = Nothing
+            MessageBox.Show(ex.Message, Util.GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
