@@ -300,12 +300,13 @@ Public Class CreateEditMenuItemsForm
 
     ''' <summary>
     ''' Each click reloads the list from the service and resets the selection to "0", or to the
-    ''' edited row's root, so any earlier pick is lost.
+    ''' edited row's root; on a user click the pick made before the reload is then restored.
     ''' </summary>
     Private Sub CmbRoot_Click(sender As Object, e As EventArgs) Handles CmbRoot.Click
 
         Dim zones As List(Of VMT_MENU_ITEMS_VO1)
         Try
+            Dim previous As Object = CmbRoot.CCLSelectedValue
 
             zones = service.TmtMenuItemsRootGetCmbList()
             CmbRoot.NodesClear()
@@ -322,6 +323,7 @@ Public Class CreateEditMenuItemsForm
             CmbRoot.CCLSelectedValue = "0"
             ' In edit mode this replaces the "0" default with the row's stored parent.
             If Not _Row Is Nothing Then CmbRoot.CCLSelectedValue = _Row("MIT_ROOT_ID").ToString()
+            If sender IsNot Nothing AndAlso previous IsNot Nothing Then CmbRoot.CCLSelectedValue = previous
             CmbRoot.BringToFront()
 
         Catch ex As Exception
