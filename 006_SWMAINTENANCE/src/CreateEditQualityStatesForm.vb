@@ -144,6 +144,7 @@ Public Class CreateEditQualityStatesForm
     Private Sub Clean()
         TxtName.Text = String.Empty
         Me.CmbType.SelectedIndex = 0
+        Me.TxtCode.Text = String.Empty
         Me.ChkState.Checked = False
     End Sub
 
