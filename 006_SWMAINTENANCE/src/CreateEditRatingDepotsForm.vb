@@ -45,6 +45,8 @@ Public Class CreateEditRatingDepotsForm
             If action = Util.ActionForm.CREATE Then
                 CreateObject()
             Else
+                ' The ID is read first, so Save still updates this record if a later column fails.
+                o.RDPT_ID = _Row("RDPT_ID")
                 TxtMinValueScore.Text = _Row("RDPT_MIN_VALUE_SCORE")
                 TxtMaxValueScore.Text = _Row("RDPT_MAX_VALUE_SCORE")
                 ' DateTimePicker.Value throws if the stored date falls outside the picker's
@@ -52,7 +54,6 @@ Public Class CreateEditRatingDepotsForm
                 DtpDateFrom.Value = _Row("RDPT_DATE_FROM")
                 DtpDateTo.Value = _Row("RDPT_DATE_TO")
                 CmbScale.SelectedValue = _Row("RDPT_RATING_TYPE_ID")
-                o.RDPT_ID = _Row("RDPT_ID")
             End If
 
         Catch ex As Exception
@@ -124,6 +125,21 @@ Public Class CreateEditRatingDepotsForm
             If TxtMaxValueScore.Text = Nothing Then
                 MessageBox.Show(Util.GetResxMessage("TmtRatingDepotsValidateMaxValueScore"),
                                 Util.GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
+
+            ' Index 0 is the "-" placeholder with ID 0.
+            If CmbScale.SelectedIndex <= 0 Then
+                MessageBox.Show(LblScale.Text,
+                                Util.GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                CmbScale.Focus()
+                Return False
+            End If
+
+            If DtpDateTo.Value.Date < DtpDateFrom.Value.Date Then
+                MessageBox.Show(LblDateTo.Text,
+                                Util.GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                DtpDateTo.Focus()
                 Return False
             End If
 
