@@ -41,7 +41,10 @@ Public Class CreateEditRatingTaskForm
             Else
                 ' The row values are converted implicitly. A DBNull or an unconvertible value
                 ' throws, the catch below shows the message, and any fields after it stay
-                ' unfilled.
+                ' unfilled. The ID is read first, so Save still updates this record. In edit mode
+                ' CreateObject is never called, so o carries only RTSK_ID from the row plus
+                ' whatever BtnSave copies from the form.
+                o.RTSK_ID = _Row("RTSK_ID")
                 TxtEachQty.Text = _Row("RTSK_EACH_QTY")
                 TxtMinValue.Text = _Row("RTSK_MIN_VALUE")
                 TxtMinValueScore.Text = _Row("RTSK_MIN_VALUE_SCORE")
@@ -51,9 +54,6 @@ Public Class CreateEditRatingTaskForm
                 DtpDateFrom.Value = _Row("RTSK_DATE_FROM")
                 DtpDateTo.Value = _Row("RTSK_DATE_TO")
                 CmbScale.SelectedValue = _Row("RTSK_RATING_TYPE_ID")
-                ' In edit mode CreateObject is never called, so o carries only RTSK_ID from the
-                ' row plus whatever BtnSave copies from the form.
-                o.RTSK_ID = _Row("RTSK_ID")
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -90,7 +90,7 @@ Public Class CreateEditRatingTaskForm
         listTemp1 = New List(Of VMT_TASK_TYPE_VO1)
         tempO1 = New VMT_TASK_TYPE_VO1
         ' This is a placeholder at index 0 with ID 0. Clean and the Load path for CREATE rely on
-        ' index 0 being this entry. ValidateFields checks only the text boxes, so ID 0 can reach
+        ' index 0 being this entry. ValidateFields does not check the task type, so ID 0 can reach
         ' the service.
         tempO1.TTT_NAME = "-"
         tempO1.TTT_ID = 0
@@ -142,6 +142,19 @@ Public Class CreateEditRatingTaskForm
 
             If TxtMaxValueScore.Text = Nothing Then
                 MessageBox.Show(GetResxMessage("TmtRatingTaskValidateMaxValueScore"), GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
+
+            ' Index 0 is the "-" placeholder with ID 0.
+            If CmbScale.SelectedIndex <= 0 Then
+                MessageBox.Show(LblScale.Text, GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                CmbScale.Focus()
+                Return False
+            End If
+
+            If DtpDateTo.Value.Date < DtpDateFrom.Value.Date Then
+                MessageBox.Show(LblDateTo.Text, GetResxMessage("AppError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                DtpDateTo.Focus()
                 Return False
             End If
 
