@@ -22,8 +22,8 @@ Public Class CreateEditTmtRestAttributesForm_Mod
     ''' </summary>
     Private FlatLoad As Boolean
     ''' <summary>
-    ''' FlatTaskType is True only after the object list has been filled from a task-type change.
-    ''' Until then, object changes clear the column names instead of loading them.
+    ''' FlatTaskType is True only after the object list has been filled, by a task-type change or
+    ''' by LoadData. Until then, object changes clear the column names instead of loading them.
     ''' </summary>
     Private FlatTaskType As Boolean
     Private WithEvents BackgroundWorker1 As New BackgroundWorker
@@ -94,6 +94,7 @@ Public Class CreateEditTmtRestAttributesForm_Mod
             StateTypes = Service.TlyStateTypes()
             TaskTypes = Service.TmtTaskTypesGetByCList()
         Catch
+            Throw
         End Try
 
     End Sub
@@ -103,6 +104,7 @@ Public Class CreateEditTmtRestAttributesForm_Mod
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message) : Return
             CmbDataType.DataSource = DataTypes.ToArray
             CmbDataType.DisplayMember = "RDT_ALIAS"
             CmbDataType.ValueMember = "RDT_ID"
@@ -125,6 +127,7 @@ Public Class CreateEditTmtRestAttributesForm_Mod
         Finally
             ' From here on, task-type changes reload the object list.
             FlatLoad = True
+            If Action = ActionForm.Create Then CmbTypeTask_SelectedIndexChanged(CmbTypeTask, EventArgs.Empty)
             CmbTypeTask.Focus()
             Me.Cursor = Cursors.Default
         End Try
@@ -157,6 +160,7 @@ Public Class CreateEditTmtRestAttributesForm_Mod
         CmbName.ValueMember = "Value"
         ' The column list must be bound before the stored name can be selected.
         CmbName.SelectedValue = o.RSA_NAME
+        FlatTaskType = True
 
         CmbDataType.SelectedValue = o.RSA_DATA_TYPE_ID
 
@@ -252,7 +256,7 @@ Public Class CreateEditTmtRestAttributesForm_Mod
         Catch ex As Exception
             Throw
         Finally
-            Me.Cursor = Cursors.Default
+            If Not BackgroundWorker1.IsBusy Then Me.Cursor = Cursors.Default
         End Try
 
     End Sub
@@ -406,6 +410,8 @@ Public Class CreateEditTmtRestAttributesForm_Mod
                 CleanList(2)
             End If
         Catch ex As Exception
+            CleanList(2)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub NameChkQuery()
@@ -435,15 +441,17 @@ Public Class CreateEditTmtRestAttributesForm_Mod
                 CmbObject.DataSource = Objects.ToArray
                 CmbObject.DisplayMember = "RSO_ALIAS"
                 CmbObject.ValueMember = "RSO_ID"
-                CmbObject.SelectedIndex = 0
+                If Objects.Count > 0 Then CmbObject.SelectedIndex = 0
 
                 FlatTaskType = True
+                CmbObject_SelectedIndexChanged(CmbObject, EventArgs.Empty)
             Else
                 CleanList(1)
                 FlatTaskType = False
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
