@@ -52,16 +52,21 @@ Public Class CreateEditTmtRestConjuctionsForm
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' This runs off the UI thread and only fetches data. A failure is swallowed and leaves
-            ' StateTypes as it was, which is Nothing on the first load.
+            ' This runs off the UI thread and only fetches data. A failure is passed on to
+            ' RunWorkerCompleted through e.Error.
             StateTypes = Service.TlyStateTypes()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             ' This runs on the UI thread, so binding controls here is allowed.
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "Display"
@@ -140,7 +145,7 @@ Public Class CreateEditTmtRestConjuctionsForm
         Catch ex As Exception
             Throw
         Finally
-            Me.Cursor = Cursors.Default
+            If Not BackgroundWorker1.IsBusy Then Me.Cursor = Cursors.Default
         End Try
     End Sub
 
