@@ -66,6 +66,7 @@ Public Class CreateEditTmtRestOperandTypesForm
             DataTypes = Service.TmtRestDataTypesGetCList()
             StateTypes = Service.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
@@ -73,6 +74,7 @@ Public Class CreateEditTmtRestOperandTypesForm
     e As System.ComponentModel.RunWorkerCompletedEventArgs) _
     Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw New System.Exception(e.Error.Message, e.Error)
             ' Controls are bound here rather than in DoWork, because this handler runs on the UI
             ' thread that started the worker.
             Me.CmbDataType.DataSource = Me.DataTypes.ToArray
@@ -308,14 +310,14 @@ Public Class CreateEditTmtRestOperandTypesForm
         Try
             Me.Cursor = Cursors.WaitCursor
             Call LoadValuesForms()
-            ' The worker runs asynchronously, so the Finally below restores the cursor before the
-            ' lists arrive; RunWorkerCompleted restores it again.
+            ' The worker runs asynchronously, so the cursor stays until RunWorkerCompleted restores
+            ' it when the lists arrive.
             Call StartWorker1()
 
         Catch ex As System.Exception
             Throw
         Finally
-            Me.Cursor = Cursors.Default
+            If Not BackgroundWorker1.IsBusy Then Me.Cursor = Cursors.Default
         End Try
 
     End Sub
