@@ -61,8 +61,8 @@ Public Class CreateEditTmtRestOperandsForm
             OperandTypes = Service.TmtRestOperandTypesGetCList
             StateTypes = Service.TlyStateTypes
 
-        Catch
-
+        Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -74,6 +74,9 @@ Public Class CreateEditTmtRestOperandsForm
        ' Runs on the UI thread because the worker is started from Load, so binding controls here
        ' is allowed.
        Try
+            If e.Error IsNot Nothing Then
+                Throw New InvalidOperationException(e.Error.Message, e.Error)
+            End If
 
             CmbOperandType.DataSource = OperandTypes.ToArray
             CmbOperandType.DisplayMember = "RAT_ALIAS"
@@ -194,7 +197,9 @@ Public Class CreateEditTmtRestOperandsForm
         Catch ex As Exception
             Throw
         Finally
-            Cursor = Cursors.Default
+            If Not BackgroundWorker1.IsBusy Then
+                Cursor = Cursors.Default
+            End If
         End Try
     End Sub
 
