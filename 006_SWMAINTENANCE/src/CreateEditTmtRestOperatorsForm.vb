@@ -58,7 +58,8 @@ Public Class CreateEditTmtRestOperatorsForm
         Try
             'TLY_STATE_TYPES
             StateTypes = Service.TlyStateTypes()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -68,6 +69,9 @@ Public Class CreateEditTmtRestOperatorsForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then
+                System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Error).Throw()
+            End If
 
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "Display"
@@ -141,13 +145,13 @@ Public Class CreateEditTmtRestOperatorsForm
         Try
             Cursor = Cursors.WaitCursor
             LoadValuesForms()
-            ' The worker runs asynchronously, so this Finally runs before the states arrive;
-            ' RunWorkerCompleted resets the cursor again when loading ends.
+            ' The worker runs asynchronously, so the cursor stays until RunWorkerCompleted resets it
+            ' when loading ends.
             StartWorker1()
         Catch ex As Exception
             Throw
         Finally
-            Cursor = Cursors.Default
+            If Not BackgroundWorker1.IsBusy Then Cursor = Cursors.Default
         End Try
     End Sub
 
