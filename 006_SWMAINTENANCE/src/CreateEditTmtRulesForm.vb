@@ -198,7 +198,7 @@ Public Class CreateEditTmtRulesForm
 
     ''' <summary>
     ''' Runs on a worker thread, so it only fills fields; controls are bound in RunWorkerCompleted
-    ''' on the UI thread. Exceptions are swallowed, leaving the remaining fields unassigned.
+    ''' on the UI thread. Exceptions reach RunWorkerCompleted through e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -218,12 +218,16 @@ Public Class CreateEditTmtRulesForm
             RestrictionOperandTypes = Me.TmtRestrictionOperandTypesDao.GetCList(0)
             RestrictionOperands = Me.TmtRestrictionOperandsDao.GetCList(0)
             SortCriteriasOrder = Me.TmtRestrictionSortCriteriaDao.GetSorting
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Throw New Exception(e.Error.Message, e.Error)
+            End If
             'Load View
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
@@ -763,7 +767,7 @@ Public Class CreateEditTmtRulesForm
 
                     CType(DataGridView1(Column_AttributeID, Row_Index), DataGridViewComboBoxCell).DataSource = Attributes.ToArray
                     CType(DataGridView1(Column_AttributeID, Row_Index), DataGridViewComboBoxCell).ReadOnly = False
-                    CType(DataGridView1(Column_AttributeID, Row_Index), DataGridViewComboBoxCell).Selected = "0"
+                    CType(DataGridView1(Column_AttributeID, Row_Index), DataGridViewComboBoxCell).Value = 0
 
 
                     Dim OperandTypes As New List(Of TMT_RESTRICTION_OPERANDTYPES)
@@ -773,7 +777,7 @@ Public Class CreateEditTmtRulesForm
                     CType(DataGridView1(Column_OperandID, Row_Index), DataGridViewComboBoxCell).DataSource = Operands.ToArray
 
                     CType(DataGridView1(Column_OperatorID, Row_Index), DataGridViewComboBoxCell).DataSource = RestrictionOperators.ToArray
-                    CType(DataGridView1(Column_OperatorID, Row_Index), DataGridViewComboBoxCell).Selected = "0"
+                    CType(DataGridView1(Column_OperatorID, Row_Index), DataGridViewComboBoxCell).Value = 0
 
                     DataGridView1.Rows(Row_Index).Cells("RES_VALUE").Value = ""
 
@@ -900,7 +904,7 @@ Public Class CreateEditTmtRulesForm
                     If r.Cells("RES_SEQUENCE").Value = Nothing Or r.Cells("RES_SEQUENCE").Value = 0 Then
                         msg += Util.GetResxMessage("TmtRulesDgvSequenceAlert") + "(" + CType(r.Index + 1, String) + ")" + vbLf
                         isValid = False
-                    ElseIf r.Cells("RES_SEQUENCE").Value = 1 AndAlso r.Cells("RES_CONJUCTION_ID").Value <> "" Then
+                    ElseIf r.Cells("RES_SEQUENCE").Value = 1 AndAlso (r.Cells("RES_CONJUCTION_ID").Value IsNot Nothing AndAlso r.Cells("RES_CONJUCTION_ID").Value <> 0) Then
                         msg += Util.GetResxMessage("TmtRulesDgvConjuctionAlert") + "(" + CType(r.Index + 1, String) + ")" + vbLf
                         isValid = False
                     End If
@@ -937,6 +941,8 @@ Public Class CreateEditTmtRulesForm
                 MessageBox.Show(msg, Util.GetResxMessage("TmtRulesMsgBoxNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             End If
         Catch ex As Exception
+            isValid = False
+            MessageBox.Show(ex.Message, Util.GetResxMessage("TmtRulesMsgBoxNotValidAlert"), MessageBoxButtons.OK)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -1111,9 +1117,6 @@ Public Class CreateEditTmtRulesForm
                     oRestSortCriteriaVO.RSA_ALIAS = oObject.RSA_ALIAS
                     oRestSortCriteriaVO.RSA_STATE = oObject.RSA_STATE
                     oRestSortCriteriaVO.RSC_ORDEN = oRestSortCriteria.RSC_ORDEN
-                    SortCriterias.Add(oRestSortCriteriaVO)
-                    hSortCriteria.Add(oRestSortCriteriaVO.RSC_ATTRIBUTE_ID, oRestSortCriteriaVO)
-
                     ' Sort criteria are handed to the DAO as soon as they are added, moved or
                     ' deleted, not in Save(). In Create mode they rely on the RUL_ID obtained in
                     ' DoWork.
@@ -1122,12 +1125,17 @@ Public Class CreateEditTmtRulesForm
                     Else
                         TmtRestrictionSortCriteriaDao.Update(oRestSortCriteria, ctx.UserName)
                     End If
+                    SortCriterias.Add(oRestSortCriteriaVO)
+                    hSortCriteria.Add(oRestSortCriteriaVO.RSC_ATTRIBUTE_ID, oRestSortCriteriaVO)
+                    SortCriterias.Sort(Function(a, b) System.Collections.Comparer.Default.Compare(a.RSC_ORDEN, b.RSC_ORDEN))
                     DataGridView2.DataSource = SortCriterias.ToArray
                     ShowUpDownBtns()
                 End If
 
             End If
+            FindTmtRestSortCriteriaForm.Dispose()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -1168,6 +1176,7 @@ Public Class CreateEditTmtRulesForm
                 TmtRestrictionSortCriteriaDao.Update(oRestSortCriteria, ctx.UserName)
             Next
 
+            SortCriterias.Sort(Function(a, b) System.Collections.Comparer.Default.Compare(a.RSC_ORDEN, b.RSC_ORDEN))
             DataGridView2.DataSource = SortCriterias.ToArray
             DataGridView2.Refresh()
 
