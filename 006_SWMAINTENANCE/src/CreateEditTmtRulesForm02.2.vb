@@ -209,8 +209,8 @@ Partial Public Class CreateEditTmtRulesForm02
 
     ''' <summary>
     ''' Runs on the worker thread, so it only fills lists and never touches controls; binding waits
-    ''' for RunWorkerCompleted. Every exception is caught here, so RunWorkerCompleted never sees
-    ''' e.Error, and a list left unfilled only shows up there when it is bound.
+    ''' for RunWorkerCompleted. Every exception is passed on, so RunWorkerCompleted sees it in
+    ''' e.Error and shows it before binding.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -234,6 +234,7 @@ Partial Public Class CreateEditTmtRulesForm02
             RestrictionConjuctions = TmtRestrictionConjuctionsDao.GetCList()
             RestrictionOperators = TmtRestrictionOperatorsDao.GetCList()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -244,6 +245,9 @@ Partial Public Class CreateEditTmtRulesForm02
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "Display"
             CmbState.ValueMember = "Value"
