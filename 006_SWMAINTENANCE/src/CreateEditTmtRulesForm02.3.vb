@@ -7,6 +7,8 @@ Partial Public Class CreateEditTmtRulesForm02
     Inherits System.Windows.Forms.Form
     Implements CCLIDatagridControl
 
+    Private mSaveSucceeded As Boolean = False
+
     Private Function ValidateForm() As Boolean
 
         Dim mesagues As String = ""
@@ -109,6 +111,7 @@ Partial Public Class CreateEditTmtRulesForm02
             End If
 
         Catch ex As Exception
+            strResult = False
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK,
                           MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
@@ -127,6 +130,7 @@ Partial Public Class CreateEditTmtRulesForm02
                         MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
 
                 Save()
+                If Not mSaveSucceeded Then Exit Sub
 
                 Select Case Action
                     Case ActionForm.CREATE
@@ -149,6 +153,7 @@ Partial Public Class CreateEditTmtRulesForm02
 
     Private Sub Save()
         Try
+            mSaveSucceeded = False
             Me.Cursor = Cursors.WaitCursor
 
             oRule.RUL_TASK_TYPE_ID = CmbTaskTypes.SelectedValue
@@ -238,6 +243,7 @@ Partial Public Class CreateEditTmtRulesForm02
             ' The rule and all restriction rows go to the database in this single SaveChanges
             ' call.
             Context.SaveChanges()
+            mSaveSucceeded = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK,
