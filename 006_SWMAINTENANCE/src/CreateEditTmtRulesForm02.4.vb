@@ -506,7 +506,9 @@ Partial Public Class CreateEditTmtRulesForm02
             Dim id As Int64
             Dim add As Boolean
             obj = findForm.ShowDialog()
-            If findForm.DialogResult = DialogResult.OK Then
+            Dim dialogOk As Boolean = (findForm.DialogResult = DialogResult.OK)
+            findForm.Dispose()
+            If dialogOk Then
                 Cursor = Cursors.WaitCursor
                 ' An attribute already listed is ignored without a message.
                 If Not hSortCriteria.Contains(obj.RSA_ID) Then
@@ -592,21 +594,27 @@ Partial Public Class CreateEditTmtRulesForm02
 
             SortCriterias.Remove(sc)
 
-            ' The entity is looked up again through the context by the same RSC_ID. Its order is
-            ' lowered by one and sent to Update as a new object copied from its fields.
-            Dim RuleSort As TMT_RESTRICTION_SORTCRITERIA = Me.Context.TMT_RESTRICTION_SORTCRITERIA.Find(
-                                DataGridView2.SelectedRows(0).Cells("RSC_ID").Value)
+            ' Each remaining criterion placed after the deleted one is looked up through the
+            ' context by its RSC_ID. Its order is lowered by one and sent to Update as a new
+            ' object copied from its fields.
+            For Each crit As VMT_REST_SORTCRITERIA_VO1 In SortCriterias
+                If crit.RSC_ORDEN > sc.RSC_ORDEN Then
+                    crit.RSC_ORDEN = crit.RSC_ORDEN - 1
+                    Dim RuleSort As TMT_RESTRICTION_SORTCRITERIA = Me.Context.TMT_RESTRICTION_SORTCRITERIA.Find(
+                                        crit.RSC_ID)
 
-            RuleSort.RSC_ORDEN = RuleSort.RSC_ORDEN - 1
-            Dim ruleSort2 As TMT_RESTRICTION_SORTCRITERIA = New TMT_RESTRICTION_SORTCRITERIA
-            ruleSort2.RSC_ID = RuleSort.RSC_ID
-            ruleSort2.RSC_RULE_ID = RuleSort.RSC_RULE_ID
-            ruleSort2.RSC_ATTRIBUTE_ID = RuleSort.RSC_ATTRIBUTE_ID
-            ruleSort2.RSC_ORDEN = RuleSort.RSC_ORDEN
-            ruleSort2.RSC_DELETED = RuleSort.RSC_DELETED
-            ruleSort2.RSC_SORT_TYPE = RuleSort.RSC_SORT_TYPE
+                    RuleSort.RSC_ORDEN = crit.RSC_ORDEN
+                    Dim ruleSort2 As TMT_RESTRICTION_SORTCRITERIA = New TMT_RESTRICTION_SORTCRITERIA
+                    ruleSort2.RSC_ID = RuleSort.RSC_ID
+                    ruleSort2.RSC_RULE_ID = RuleSort.RSC_RULE_ID
+                    ruleSort2.RSC_ATTRIBUTE_ID = RuleSort.RSC_ATTRIBUTE_ID
+                    ruleSort2.RSC_ORDEN = RuleSort.RSC_ORDEN
+                    ruleSort2.RSC_DELETED = RuleSort.RSC_DELETED
+                    ruleSort2.RSC_SORT_TYPE = RuleSort.RSC_SORT_TYPE
 
-            TmtRestrictionSortCriteriaDao.Update(ruleSort2, Me.ctx.UserName)
+                    TmtRestrictionSortCriteriaDao.Update(ruleSort2, Me.ctx.UserName)
+                End If
+            Next
 
             DataGridView2.DataSource = SortCriterias.ToArray()
             DataGridView2.Refresh()
