@@ -327,8 +327,10 @@ Partial Public Class CreateEditTmtRulesForm02
       Dim id As Long
       Dim insertTmtRuleSortCriteria As Boolean
       vo = form.ShowDialog
+      Dim dialogOk As Boolean = (form.DialogResult = DialogResult.OK)
+      form.Dispose()
 
-      If form.DialogResult = DialogResult.OK Then
+      If dialogOk Then
         ' The wait cursor is set only after OK. Finally always restores the default cursor.
         Me.Cursor = Cursors.WaitCursor
 
@@ -467,26 +469,29 @@ Partial Public Class CreateEditTmtRulesForm02
 
           RuleSortCriterias.Remove(mivo)
 
-          ' If the entity for the deleted id can still be found in Context, its RLS_ORDEN is
-          ' lowered by one and saved.
-          Dim mirlsc As TMT_RULE_SORTCRITERIA = Context.TMT_RULE_SORTCRITERIA.Find(Row("RLS_ID"))
+          ' Every remaining criterion placed after the deleted one has its RLS_ORDEN lowered by
+          ' one and saved. Its sort type is taken from the stored entity, since a sort type
+          ' changed in the grid is saved there and not in RuleSortCriterias.
+          Dim deletedOrden As Long = Row("RLS_ORDEN")
 
-          If Not mirlsc Is Nothing Then
-            mirlsc.RLS_ORDEN = mirlsc.RLS_ORDEN - 1
+          For Each mirlsc As VMT_RULE_SORTCRITERIA_VO1 In RuleSortCriterias
+            If mirlsc.RLS_ORDEN > deletedOrden Then
+              mirlsc.RLS_ORDEN = mirlsc.RLS_ORDEN - 1
 
-            Dim rlsc As New TMT_RULE_SORTCRITERIA
+              Dim rlsc As New TMT_RULE_SORTCRITERIA
 
-            With rlsc
-              .RLS_ID = mirlsc.RLS_ID
-              .RLS_RULE_ID = mirlsc.RLS_RULE_ID
-              .RLS_ATTRIBUTE_ID = mirlsc.RLS_ATTRIBUTE_ID
-              .RLS_ORDEN = mirlsc.RLS_ORDEN
-              .RLS_DELETED = mirlsc.RLS_DELETED
-              .RLS_SORT_TYPE = mirlsc.RLS_SORT_TYPE
-            End With
+              With rlsc
+                .RLS_ID = mirlsc.RLS_ID
+                .RLS_RULE_ID = mirlsc.RLS_RULE_ID
+                .RLS_ATTRIBUTE_ID = mirlsc.RLS_ATTRIBUTE_ID
+                .RLS_ORDEN = mirlsc.RLS_ORDEN
+                .RLS_DELETED = "N"
+                .RLS_SORT_TYPE = Context.TMT_RULE_SORTCRITERIA.Find(mirlsc.RLS_ID).RLS_SORT_TYPE
+              End With
 
-            TmtRuleSortCriteriaDao.Update(rlsc, ctx.UserName)
-          End If
+              TmtRuleSortCriteriaDao.Update(rlsc, ctx.UserName)
+            End If
+          Next
 
           LoadDatos(True)
 
