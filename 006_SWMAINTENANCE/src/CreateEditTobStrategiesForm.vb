@@ -94,7 +94,7 @@ Public Class CreateEditTobStrategiesForm
                 ' exception is caught and shown, and the fields stay empty.
                 o.STR_ID = _Row("STR_ID")
                 o.STR_NAME = _Row("STR_NAME")
-                o.STR_DESCRIPTION = _Row("STR_DESCRIPTION")
+                o.STR_DESCRIPTION = If(IsDBNull(_Row("STR_DESCRIPTION")), Nothing, _Row("STR_DESCRIPTION"))
                 o.STR_STATE = _Row("STR_STATE")
                 o.STR_DEFAULT = _Row("STR_DEFAULT")
 
@@ -442,7 +442,8 @@ Public Class CreateEditTobStrategiesForm
                 ' Only the edited cell is copied onto the tracked entity. These changes reach the
                 ' database only when context.SaveChanges runs, which in this form happens in the
                 ' update branch of BtnSave_Click.
-                Dim ValorNuevo As String = CCLDatagridControl.CCLDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+                Dim ValorNuevo As Object = CCLDatagridControl.CCLDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+                If IsDBNull(ValorNuevo) Then ValorNuevo = Nothing
                 Dim NombreColumna As String = CCLDatagridControl.CCLDataGridView.Columns(e.ColumnIndex).Name.ToUpper()
                 If NombreColumna = "SST_STRATEGY_ID" Then
                     row2.SST_STRATEGY_ID = ValorNuevo
@@ -478,8 +479,8 @@ Public Class CreateEditTobStrategiesForm
             LinesCreate.SST_STRATEGY_ID = o.STR_ID
             LinesCreate.SST_LINE_ID = Row("SST_LINE_ID")
             LinesCreate.SST_SEQUENCE = Row("SST_SEQUENCE")
-            LinesCreate.SST_FROM = Row("SST_FROM")
-            LinesCreate.SST_TO = Row("SST_TO")
+            LinesCreate.SST_FROM = If(IsDBNull(Row("SST_FROM")), Nothing, Row("SST_FROM"))
+            LinesCreate.SST_TO = If(IsDBNull(Row("SST_TO")), Nothing, Row("SST_TO"))
 
             Me.TobStrategyLinesDao.Create(LinesCreate, ctx.UserName)
             ''''''''Solo para actualizar los controles edit que se bloquean durante el evento onrow change
