@@ -177,6 +177,8 @@ Partial Public Class CreateMaterialMasterForm_Mod
             Try
                 newUoms = New VMT_ITEM_UOMS_VO1
                 newUoms.ITU_ITEM_ID = _Row("MAI_ID")
+                newUoms.ITU_NUMERATOR_VALUE = Row("ITU_NUMERATOR_VALUE")
+                newUoms.ITU_DENOMINATOR_VALUE = Row("ITU_DENOMINATOR_VALUE")
                 newUoms.ITU_EACH_VALUE = Row("ITU_EACH_VALUE")
                 newUoms.ITU_HEIGHT_VALUE = Row("ITU_HEIGHT_VALUE")
                 newUoms.ITU_LENGTH_VALUE = Row("ITU_LENGTH_VALUE")
