@@ -102,7 +102,7 @@ Partial Class CreateProcessInterfaceSapForm
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(79, 23)
         Me.Label1.TabIndex = 42
-        Me.Label1.Text = "Fecha Inicial:"
+        Me.Label1.Text = "Fecha Final:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpDateStart
