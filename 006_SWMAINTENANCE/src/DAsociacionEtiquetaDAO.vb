@@ -38,6 +38,7 @@ Public Class DAsociacionEtiquetaDAO
             Dim Reader As Oracle.DataAccess.Client.OracleDataReader
 
             Reader = Command.ExecuteReader
+            Try
             While Reader.Read
                 ' Values are passed on as read, so a NULL column reaches the constructor as
                 ' DBNull.Value.
@@ -50,7 +51,9 @@ Public Class DAsociacionEtiquetaDAO
                 o = New DAsociacionEtiquetaBE(idValue, idAsociacionValue, columnaValue, tipoObjetoValue, nombreObjetoValue)
                 ListaEscalas.Add(o)
             End While
-            Reader.Close()
+            Finally
+                Reader.Close()
+            End Try
             Return ListaEscalas
         Catch ex As Exception
             ' Debug.WriteLine is compiled only into DEBUG builds. The exception is always rethrown
@@ -85,6 +88,7 @@ Public Class DAsociacionEtiquetaDAO
             Dim Reader As Oracle.DataAccess.Client.OracleDataReader
 
             Reader = Command.ExecuteReader
+            Try
             While Reader.Read
                 Dim idValue As Object = Reader.Item("LLD_ID")
                 Dim idAsociacionValue As Object = Reader.Item("LLD_LABEL_LINK_ID")
@@ -95,7 +99,9 @@ Public Class DAsociacionEtiquetaDAO
                 o = New DAsociacionEtiquetaBE(idValue, idAsociacionValue, columnaValue, tipoObjetoValue, nombreObjetoValue)
                 ListaEscalas.Add(o)
             End While
-            Reader.Close()
+            Finally
+                Reader.Close()
+            End Try
             Return ListaEscalas
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'DAsociacionEtiquetaDAO.GetListByTableName'" & vbNewLine & ex.Message)
