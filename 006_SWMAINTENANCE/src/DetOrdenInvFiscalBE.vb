@@ -27,6 +27,12 @@ Public Class DetOrdenInvFiscalBE
         If IdUbicacion IsNot Nothing Then
             If Not IdUbicacion Is DBNull.Value Then _IdUbicacion = IdUbicacion
         End If
+        If IdPaleta IsNot Nothing Then
+            If Not IdPaleta Is DBNull.Value Then _IdPaleta = IdPaleta
+        End If
+        If TipoEtiqueta IsNot Nothing Then
+            If Not TipoEtiqueta Is DBNull.Value Then _TipoEtiqueta = TipoEtiqueta
+        End If
     End Sub
     ''' <summary>
     ''' Orders by aisle code only, using the current culture. Two lines in the same aisle therefore
@@ -287,7 +293,7 @@ Public Class DetOrdenInvFiscalBE
             Return ""
         End Get
         Set(value As String)
-            _IdUbicacion = value
+            If _Ubicacion IsNot Nothing Then _Ubicacion.Columna = value
         End Set
     End Property
 
@@ -300,7 +306,7 @@ Public Class DetOrdenInvFiscalBE
             Return ""
         End Get
         Set(value As String)
-            _IdUbicacion = value
+            If _Ubicacion IsNot Nothing Then _Ubicacion.Altura = value
         End Set
     End Property
 
