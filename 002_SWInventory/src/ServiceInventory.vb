@@ -757,6 +757,7 @@ Friend Class ServiceInventory
                 Return oDao.GetCList(OwnerId, DepotId, Skip, Take, SortExpression, Name, StateFiltert, Deleted)
             End Using
         Catch
+            Throw
         End Try
     End Function
 
@@ -771,6 +772,7 @@ Friend Class ServiceInventory
                 Return oDao.GetCountList(OwnerId, DepotId, Name, StateFilter, Deleted)
             End Using
         Catch
+            Throw
         End Try
     End Function
 
