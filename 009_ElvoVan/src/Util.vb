@@ -573,6 +573,7 @@ Public Class Util
     Public Shared Sub ShowLpn(ListView1 As ListView, Lpn As VIN_LPNS_VO3)
         'Limpiar el control por completo
         ListView1.Items.Clear()
+        ListView1.Groups.Clear()
         Using ResXrs As New ResXResourceSet(My.Resources.Resources.langFile)
             'Crear y Agregar los Items a la Vista
             ListView1.Items.Add(CreateListItem("LPN_CODE", ResXrs.GetString("VinLpnsVo1CodeLbl"), Lpn.LPN_CODE))
