@@ -16,7 +16,8 @@ Public Class TmtOwnersDao
             Dim q As IQueryable(Of TMT_OWNERS)
 
             q = Context.TMT_OWNERS.Where(Function(o) o.OWN_DELETED = "N" _
-                                        AndAlso (o.OWN_STATE = State Or State = Nothing))
+                                        AndAlso (o.OWN_STATE = State Or State = Nothing) _
+                                        AndAlso (DepotId = Nothing Or Context.TMT_OWNER_DEPOTS.Any(Function(odp) odp.ODP_OWNER_ID = o.OWN_ID AndAlso odp.ODP_DEPOT_ID = DepotId)))
 
             q = q.OrderBy(Function(o) o.OWN_NAME.ToLower)
 
