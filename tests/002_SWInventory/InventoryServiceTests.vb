@@ -26,6 +26,12 @@ Public Class InventoryServiceTests
     End Sub
 
     <Fact>
+    Public Sub InventoryQueryPassesOnAFailureInsteadOfAnEmptyList()
+        ' A page without an order cannot be taken: the caller hears of it, as it does of any failed query.
+        Assert.ThrowsAny(Of Exception)(Function() Service.GeneralInventoryGetList(1, 1, 1, 1, Nothing, "", Nothing))
+    End Sub
+
+    <Fact>
     Public Sub GenerateCreatesPregeneratedLpnsOfTheType()
         Dim Keys = Service.TinLpnsGenerate(1, 1, "CJ", 3, "admin").Split(","c)
         Assert.Equal(3, Keys.Length)
