@@ -15,8 +15,11 @@ Public Class AutoUpdateTests
         Dim exe = GetType(AutoUpdate.FormUpdate).Assembly.Location
         File.Copy(exe, Path.Combine(install, "AutoUpdate.exe"))
         prepare(install, repo)
+        ' The program started after the update: a script that ends at once (a missing one is reported in a message box).
+        File.WriteAllText(Path.Combine(install, "Done.exe"), "#!/bin/sh" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(install, "Done.exe") & """").WaitForExit()
         File.WriteAllText(Path.Combine(repo, "ServerManifest.xml"), "<INSTALLDIR>" & manifestBody & "</INSTALLDIR>")
-        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(install, "AutoUpdate.exe") & """ ""Missing.exe|file://" & repo & "/|ServerManifest.xml|tester""")
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(install, "AutoUpdate.exe") & """ ""Done.exe|file://" & repo & "/|ServerManifest.xml|tester""")
         info.UseShellExecute = False
         info.EnvironmentVariables("MONO_IOMAP") = "all"
         Using p = Process.Start(info)
@@ -60,6 +63,18 @@ Public Class AutoUpdateTests
         Assert.Equal("local Older.txt", File.ReadAllText(Path.Combine(install, "Older.txt")))
         Assert.Equal(File.ReadAllBytes(dll), File.ReadAllBytes(Path.Combine(install, "Same.dll")))
         Assert.False(File.Exists(Path.Combine(install, "ServerManifest.xml")))
+    End Sub
+
+    <Fact>
+    Public Sub SkipsACommentAndTakesAShortVersion()
+        Dim dll = GetType(AutoUpdate.FormUpdate).Assembly.Location
+        Dim body = $"<!-- desktop files --><FileInfo name=""Lib.dll"" version=""9.0"" lastmodified=""{Stamp(New Date(2000, 1, 1))}""/>"
+        Dim install = RunUpdate(body,
+            Sub(inst, repo)
+                File.WriteAllText(Path.Combine(repo, "Lib.dll"), "remote Lib.dll")
+                File.Copy(dll, Path.Combine(inst, "Lib.dll"))
+            End Sub)
+        Assert.Equal("remote Lib.dll", File.ReadAllText(Path.Combine(install, "Lib.dll")))
     End Sub
 
     <Fact>
