@@ -518,6 +518,22 @@ Public Class MaintenanceFormTests
         Call New ServiceMaintenance().TmtCountriesDelete(Country.COU_ID, "tester")
     End Sub
 
+    ''' <summary>The unit of measure dialog opens on the state's first entry (none chosen): saving without
+    ''' choosing one asks for the state and stores nothing.</summary>
+    <Fact>
+    Public Sub UomDialogAsksForTheStateAndSavesNothingWithoutIt()
+        Dim Code = "U" & Now.Ticks Mod 100000
+        Using f As New CreateEditTinUomsForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbUomType").DataSource IsNot Nothing) : Pump(200)
+            Ctl(Of TextBox)(f, "TxtDescription").Text = "UNIDAD SIN ESTADO"
+            Ctl(Of TextBox)(f, "TxtCode").Text = Code
+            Ctl(Of ComboBox)(f, "CmbUomType").SelectedValue = 1L
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Contains(Util.GetResxMessage("TinUomsStateAlert"), Messages.First)
+        Assert.Null(New ServiceMaintenance().TinUomsGetByCode(1, Code))
+    End Sub
+
     ''' <summary>The lanes query's Editar shows the chosen lane's type, order and state.</summary>
     <Fact>
     Public Sub LaneEditShowsTheLanesTypeOrderAndState()
@@ -544,6 +560,31 @@ Public Class MaintenanceFormTests
         RemoveHandler Answer.Tick, Read
         Assert.Equal("P|7|I", Shown)
         MaintenanceRulesTests.SoftDelete("TLY_LANES", "LAN", "LAN_ID = " & Lane.LAN_ID)
+        MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
+    End Sub
+
+    ''' <summary>The lane dialog refuses a code of only spaces and an order past 32767 with their alerts
+    ''' and saves no lane.</summary>
+    <Fact>
+    Public Sub LaneDialogRefusesACodeOfSpacesAndAnOrderTooLarge()
+        Dim Section = MaintenanceRulesTests.NewSection(1)
+        For Each Entry In {({"   ", "3"}, "TlyLanesCodeAlert"), ({"L" & Now.Ticks Mod 100000, "40000"}, "TlyLanesOrderAlert")}
+            Messages.Clear()
+            Using f As New CreateEditTlyLanesForm_Mod(ctx, Util.ActionForm.CREAR)
+                f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbState").DataSource IsNot Nothing) : Pump(200)
+                Ctl(Of TextBox)(f, "TxtDescription").Text = "PASILLO NUEVO"
+                Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section
+                Ctl(Of TextBox)(f, "TxtCode").Text = Entry.Item1(0)
+                Ctl(Of ComboBox)(f, "CmbType").SelectedValue = "P"
+                Ctl(Of TextBox)(f, "TxtOrder").Text = Entry.Item1(1)
+                Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "A"
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+            Assert.Equal(Util.GetResxMessage(Entry.Item2) & vbLf, Messages.Single)
+        Next
+        Using c As New ContextMaintenance
+            Assert.Empty(c.TLY_LANES.Where(Function(o) o.LAN_SECTION_ID = Section).ToList)
+        End Using
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
