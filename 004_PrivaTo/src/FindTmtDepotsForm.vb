@@ -32,7 +32,7 @@ Public Class FindTmtDepotsForm
     End Sub
     Private Sub SetResources()
         Using rs As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = rs.GetString("TmtDepotsNameFrm")
+            Me.Text = rs.GetString("TmtDepotsNameFrm")
             LblTitle.Text = rs.GetString("TmtDepotsFindLbl")
             BtnSearch.Text = rs.GetString("AppSearchBtn")
             BtnSelect.Text = rs.GetString("AppSelectBtn")
