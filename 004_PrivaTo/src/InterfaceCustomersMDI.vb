@@ -111,7 +111,7 @@ Public Class InterfaceCustomersMDI
 
     Private Sub SetResources()
         Using st As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = st.GetString("LorvafenCustomersInterfaceNameFrm")
+            Me.Text = st.GetString("LorvafenCustomersInterfaceNameFrm")
             LblTitle.Text = st.GetString("LorvafenCustomersInterfaceLbl")
             BtnBack.Text = st.GetString("AppBackBtn")
             BtnNext.Text = st.GetString("AppNextBtn")
