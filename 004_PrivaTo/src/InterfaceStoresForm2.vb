@@ -26,7 +26,7 @@ Public Class InterfaceStoresForm2
         ctx = _ctx
         parametros = _parametros
         Using rsx As New Resources.ResXResourceSet(My.Resources.langFile)
-            Name = rsx.GetString("TmtStoresInterfaceNameFrm")
+            MyBase.Text = rsx.GetString("TmtStoresInterfaceNameFrm")
             ChkSkip.Text = rsx.GetString("TmtInterfaceChkSkipLbl")
         End Using
         t = New DataTable
