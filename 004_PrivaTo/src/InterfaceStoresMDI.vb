@@ -116,7 +116,7 @@ Public Class InterfaceStoresMDI
 
     Private Sub SetResources()
         Using res As Resources.ResXResourceSet = New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = res.GetString("TmtStoresInterfaceNameFrm")
+            Me.Text = res.GetString("TmtStoresInterfaceNameFrm")
             LblTitle.Text = res.GetString("TmtStoresInterfaceLbl")
             BtnBack.Text = res.GetString("AppBackBtn")
             BtnNext.Text = res.GetString("AppNextBtn")
