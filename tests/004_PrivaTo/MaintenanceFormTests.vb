@@ -239,6 +239,26 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TMT_CUSTOMERS", "CST", "CST_UID LIKE '" & Uid & "%'")
     End Sub
 
+    ''' <summary>A row that fails to save (an EAN-13 of 14 digits) does not make the rows after it fail.</summary>
+    <Fact>
+    Public Sub CustomerImportSavesTheRowsAfterAFailedOne()
+        Dim Uid = "IMF" & Now.Ticks Mod 10000000
+        Dim t As New DataTable
+        For Each c In {"NIT", "NOMBRE", "CONTACTO", "DIRECCION", "TELEFONO_1", "TELEFONO_2", "CORREO_ELECTRONICO", "ESTADO", "CODIGO", "EAN_13", "PERMITIDO"}
+            t.Columns.Add(c, GetType(String))
+        Next
+        t.Columns.Add("CITY_ID", GetType(Long))
+        t.Rows.Add(Uid & "A", "CLIENTE A", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, "A", DBNull.Value, "77012345678901", Util.GetResxMessage("TmtItemsInterfaceAllowedAlert"), 1L)
+        t.Rows.Add(Uid & "B", "CLIENTE B", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, "A", DBNull.Value, DBNull.Value, Util.GetResxMessage("TmtItemsInterfaceAllowedAlert"), 1L)
+        Using f As New InterfaceCustomersForm3(ctx)
+            f.Initialize(ctx, New Hashtable From {{"table", t}})
+            f.Show() : Pump(3000)
+        End Using
+        Dim Saved = New ServiceMaintenance().TmtCustomersGetByFilter(1, 0, 0, Nothing, Nothing, Nothing, Uid)
+        Assert.Equal({Uid & "B"}, Saved.Select(Function(o) o.CST_UID).ToArray)
+        MaintenanceRulesTests.SoftDelete("TMT_CUSTOMERS", "CST", "CST_UID LIKE '" & Uid & "%'")
+    End Sub
+
     ''' <summary>The store import's check step marks a row of an unknown city not allowed (so the import
     ''' waits for the skip choice), and the last step saves the other row for the customer of its NIT.</summary>
     <Fact>
