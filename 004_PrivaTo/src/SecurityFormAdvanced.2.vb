@@ -130,7 +130,7 @@ Partial Public Class SecurityFormAdvanced
     ''' </summary>
     Private Sub SetResources()
         Using _context As New System.Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = _context.GetString("TscSecuityFormAdvancedNameFrm")
+            Me.Text = _context.GetString("TscSecuityFormAdvancedNameFrm")
             Me.BtnClose.Text = _context.GetString("AppCloseBtn")
             LblTitle.Text = _context.GetString("TscSecuityFormAdvancedNameFrm")
             TabPageUsers.Text = _context.GetString("TscUserNameTls")
