@@ -47,6 +47,7 @@ Public Class SeleccionarUsuariosForm
         If BackgroundWorker1.IsBusy Then
         Else
             ' Calling RunWorkerAsync while the worker is busy throws, hence the check.
+            BtnSearch.Enabled = False
             BackgroundWorker1.RunWorkerAsync()
         End If
 
@@ -62,6 +63,7 @@ Public Class SeleccionarUsuariosForm
 
         Catch ex As Exception
             Debug.WriteLine("Error, " + ex.Message)
+            Throw
         End Try
 
     End Sub
@@ -69,6 +71,10 @@ Public Class SeleccionarUsuariosForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         ' Set only after the worker ends, because controls must be changed on the UI thread.
+        BtnSearch.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         DataGridView1.DataSource = Users
         ApplyCustomStyleDataGridView()
 
@@ -78,7 +84,7 @@ Public Class SeleccionarUsuariosForm
 
         Using resxSet As New ResXResourceSet(My.Resources.langFile)
 
-            Name = resxSet.GetString("TmtSelectUserFrm")
+            Text = resxSet.GetString("TmtSelectUserFrm")
             LblTitle.Text = resxSet.GetString("TmtUserFindLbl")
 
             BtnSearch.Text = resxSet.GetString("AppSearchBtn")
@@ -181,6 +187,7 @@ Public Class SeleccionarUsuariosForm
         Catch ex As Exception
 
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
