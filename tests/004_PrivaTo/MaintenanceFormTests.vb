@@ -103,6 +103,25 @@ Public Class MaintenanceFormTests
         Assert.True(New TscUserDao(New ContextMaintenance).ExistsUser(NewName))
     End Sub
 
+    ''' <summary>Security Form Basic: a new user's name typed over with the existing "operador" is refused, and
+    ''' closing the form then leaves "operador" to its one user.</summary>
+    <Fact>
+    Public Sub SecurityFormBasicKeepsARefusedUserNameUnsaved()
+        Dim Last = New ContextMaintenance().TSC_USERS.Max(Function(u) u.USR_ID)
+        Using f As New SecurityFormBasic(ctx)
+            f.Show() : Pump(1500)
+            CType(f.GetType.GetField("_TlsUserNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
+            Dim Name = Ctl(Of TextBox)(f, "TxtUserName")
+            Name.Text = "operador" : Pump(300)
+            f.SelectNextControl(Name, True, True, True, True) : Pump(500)
+        End Using
+        Assert.Contains("El nombre ya existe.", Messages)
+        Using c As New ContextMaintenance
+            Assert.Equal(1, c.TSC_USERS.Count(Function(u) u.USR_NAME = "operador" AndAlso u.USR_DELETED = "N"))
+        End Using
+        MaintenanceRulesTests.SoftDelete("TSC_USERS", "USR", "USR_ID > " & Last)
+    End Sub
+
     <Fact>
     Public Sub InputAreasQueryListsTheAreasOfTheSection()
         Dim Name = "AREA " & Now.Ticks
@@ -324,6 +343,27 @@ Public Class MaintenanceFormTests
             Assert.Equal("Y", c.TSC_GROUPS.Single(Function(g) g.GRP_NAME = Name).GRP_DELETED)
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>SecurityFormAdvanced's groups tab: a group made while the name filter hides the one made before
+    ''' gets a name of its own.</summary>
+    <Fact>
+    Public Sub SecurityFormAdvancedNamesANewGroupApartFromTheFilteredOnes()
+        Dim Last = New ContextMaintenance().TSC_GROUPS.Max(Function(g) g.GRP_ID)
+        Using f As New SecurityFormAdvanced(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TabControl)(f, "TabMain").SelectedIndex = 1 : Pump(500)
+            Dim Click = Sub() CType(f.GetType.GetField("_TlsGroupsNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick()
+            Click() : Pump(300)
+            Ctl(Of TextBox)(f, "TxtGroupNameFilter").Text = "ADMIN" : Pump(300)
+            Click() : Pump(300)
+        End Using
+        Using c As New ContextMaintenance
+            Dim Made = c.TSC_GROUPS.Where(Function(g) g.GRP_ID > Last).ToList
+            Assert.Equal(2, Made.Count)
+            Assert.NotEqual(Made(0).GRP_NAME, Made(1).GRP_NAME)
+        End Using
+        MaintenanceRulesTests.SoftDelete("TSC_GROUPS", "GRP", "GRP_ID > " & Last)
     End Sub
 
     ''' <summary>SecurityForm (administrators' groups left out): choosing a user shows it, a new group
