@@ -56,6 +56,23 @@ Partial Public Class SWMaintenanceFormTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>Edit on a structure without lines opens no line.</summary>
+    <Fact>
+    Public Sub EanStructureWithoutLinesOpensNoLineOnEdit()
+        Dim Name = "ESTR " & Now.Ticks
+        Service.TmtEanStructureInsert(New VMT_EAN_STRUCTURE_VO1 With {.ESTR_OWNER_ID = 1, .ESTR_DEPOT_ID = 1, .ESTR_EAN_ID = 1, .ESTR_EAN_LENGTH = 13, .ESTR_DESCRIPTION = Name}, "admin")
+        Using q As New QueryEanStructureForm_Mod(ctx)
+            q.Show() : Pump(500)
+            Ctl(Of TextBox)(q, "TxtDescription").Text = Name
+            Assert.Equal({Name}, Search(q, "ESTR_DESCRIPTION"))
+            Using f As New CreateEditEanStructureForm(ctx, Util.ActionForm.EDIT, CType(Grid(q).CCLDataGridView.Rows(0).DataBoundItem, DataRowView).Row)
+                f.Show() : Pump(500)
+                Ctl(Of Button)(f, "BtnEdit").PerformClick() : Pump(300)
+            End Using
+        End Using
+        Assert.Empty(Application.OpenForms.OfType(Of CreateEanStructureLinesForm))
+    End Sub
+
     <Fact>
     Public Sub QualityStateCreatedFromItsFormIsListed()
         Dim Code = "Q" & Now.Ticks.ToString.Substring(10)
@@ -81,6 +98,18 @@ Partial Public Class SWMaintenanceFormTests
             Assert.NotEqual("", Ctl(Of TextBox)(f, "TxtSku").Text)
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>Save without a picked item stores no margin.</summary>
+    <Fact>
+    Public Sub MarginItemIsNotSavedWithoutAPickedItem()
+        Dim Count = Scalar(Of Long)("SELECT COUNT(*) FROM TMT_EXPN_MARGIN_ITEMS")
+        Using f As New CreateEditExpnMarginItemForm(ctx, Util.ActionForm.CREATE, Nothing)
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtMarginValue").Text = "5"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(Count, Scalar(Of Long)("SELECT COUNT(*) FROM TMT_EXPN_MARGIN_ITEMS"))
     End Sub
 
     <Fact>
@@ -117,6 +146,28 @@ Partial Public Class SWMaintenanceFormTests
             Assert.Contains(Name, Search(f, "RTYP_NAME"))
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>A rating of a task without end date, edited from its query, stores the new quantity.</summary>
+    <Fact>
+    Public Sub RatingTaskWithoutEndDateIsUpdatedWhenEdited()
+        Dim Name = NewRatings()
+        Dim Id = Scalar(Of Long)("SELECT MAX(RTSK_ID) FROM TMT_RATING_TASKS")
+        Using c As New MaintenanceContext
+            c.Database.ExecuteSqlCommand("UPDATE TMT_RATING_TASKS SET RTSK_DATE_TO = NULL WHERE RTSK_ID = :p0", Id)
+        End Using
+        Using q As New QueryRatingTaskForm_Mod(ctx)
+            q.Show() : Pump(500)
+            Search(q, "RTYP_NAME")
+            Dim Row = Grid(q).CCLDataGridView.Rows.Cast(Of DataGridViewRow).Single(Function(r) Convert.ToString(r.Cells("RTYP_NAME").Value) = Name)
+            Using f As New CreateEditRatingTaskForm(ctx, Util.ActionForm.EDIT, CType(Row.DataBoundItem, DataRowView).Row)
+                f.Show() : Pump(500)
+                Ctl(Of ComboBox)(f, "CmbScale").SelectedIndex = Ctl(Of ComboBox)(f, "CmbScale").FindStringExact(Name)
+                Ctl(Of TextBox)(f, "TxtEachQty").Text = "5"
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+        End Using
+        Assert.Equal(5D, Scalar(Of Decimal)("SELECT RTSK_EACH_QTY FROM TMT_RATING_TASKS WHERE RTSK_ID = :p0", Id))
     End Sub
 
     <Fact>
