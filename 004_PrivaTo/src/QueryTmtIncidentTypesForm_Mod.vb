@@ -74,7 +74,7 @@ Public Class QueryTmtIncidentTypesForm_Mod
     Private Sub SetResources()
 
         Using res As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = res.GetString("TmtIncidentTypesNameFrm")
+            Me.Text = res.GetString("TmtIncidentTypesNameFrm")
             LblTitle.Text = res.GetString("TmtIncidentTypesTitleQueryLbl")
             BtnSearch.Text = res.GetString("AppSearchBtn")
             GrpSearch.Text = res.GetString("AppSearchBtn")
