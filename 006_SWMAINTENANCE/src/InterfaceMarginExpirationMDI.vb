@@ -118,7 +118,7 @@ Public Class InterfaceMarginExpirationMDI
 
     'Algoritmo que escribe el nombre de cada control de acuerdo al nombre asignado en el proyecto de recursos
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         LblTitle.Text = Util.GetResxMessage("TmtMarginExpInterfaceNameFrm")
         BtnBack.Text = Util.GetResxMessage("TmtItemsInterfaceBackBtn")
         BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
