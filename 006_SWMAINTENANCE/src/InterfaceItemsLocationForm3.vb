@@ -19,7 +19,7 @@ Public Class InterfaceItemsLocationForm3
     End Sub
 
     Private Sub SetResources()
-        Me.Name = GetResxMessage("VinLpnRelocateInterfaceNameFrm")
+        Me.Text = GetResxMessage("VinLpnRelocateInterfaceNameFrm")
         BtnViewBadFile.Text = GetResxMessage("TmtInterface3ShowBadBtn")
         GrpInfoProcess.Text = GetResxMessage("TmtInterface3Step3Grb")
     End Sub
