@@ -29,7 +29,7 @@ Public Class InterfaceMarginExpirationForm1
 #End Region
 #Region "PRIVATE METHODS"
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtInvoiceInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtInvoiceInterfaceNameFrm")
         Me.BtnReview.Text = Util.GetResxMessage("AppReviewBtn")
         Me.GrpSelectFile.Text = Util.GetResxMessage("TmtMarginExpInterfaceGrpSelectFileLbl")
 
