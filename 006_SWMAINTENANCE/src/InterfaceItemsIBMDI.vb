@@ -126,7 +126,7 @@ Public Class InterfaceItemsIBMDI
         LblStep.Text = (_index + 1).ToString + Util.GetResxMessage("TmtItemsInterfaceOfLbl") & _forms.Count
     End Sub
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         LblTitle.Text = Util.GetResxMessage("TmtItemsInterfaceLbl")
         BtnBack.Text = Util.GetResxMessage("TmtItemsInterfaceBackBtn")
         BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
