@@ -54,7 +54,7 @@ Public Class QueryTmtRestDataTypesForm
 
         Using ResourceSet As New Resources.ResXResourceSet(My.Resources.langFile)
             With ResourceSet
-                Me.Name = .GetString("TmtRestDataTypesNameFrm")
+                Me.Text = .GetString("TmtRestDataTypesNameFrm")
                 Me.LblTitle.Text = .GetString("TmtRestDataTypesTitleQueryLbl")
                 Me.BtnSearch.Text = .GetString("AppSearchBtn")
 
