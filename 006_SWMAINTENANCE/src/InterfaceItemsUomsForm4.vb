@@ -20,7 +20,7 @@ Public Class InterfaceItemsUomsForm4
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         GpvEventLog.Text = Util.GetResxMessage("TmtItemsInterface4EventLogGpb")
         LblProccessedRegister.Text = Util.GetResxMessage("TmtItemsInterface4ProccessedRegisterLbl")
         LblRightRegister.Text = Util.GetResxMessage("TmtItemsInterface4RightRegisterLbl")
