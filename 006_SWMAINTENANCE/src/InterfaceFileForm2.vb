@@ -30,7 +30,7 @@ Public Class InterfaceFileForm2
         Me.Parameters = Parameters
         Me.FileName = FileName
         Me.ColumnCount = ColumnCount
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
     End Sub
 
     Private Sub InitializeComponent()
