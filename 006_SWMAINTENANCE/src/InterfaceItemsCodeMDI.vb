@@ -124,7 +124,7 @@ Public Class InterfaceItemsCodeMDI
     End Sub
 
     Private Sub SetResources()
-        Me.Name = GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = GetResxMessage("TmtItemsInterfaceNameFrm")
         LblTitle.Text = GetResxMessage("TmtItemsInterfaceLbl")
         BtnBack.Text = GetResxMessage("TmtItemsInterfaceBackBtn")
         BtnNext.Text = GetResxMessage("TmtItemsInterfaceNextBtn")
