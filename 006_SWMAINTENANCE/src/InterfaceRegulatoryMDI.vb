@@ -144,7 +144,7 @@ Public Class InterfaceRegulatoryMDI
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtRegulatoryInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtRegulatoryInterfaceNameFrm")
 
         LblTitle.Text = Util.GetResxMessage("TmtRegulatoryInterfaceNameFrm")
         BtnBack.Text = Util.GetResxMessage("TmtItemsInterfaceBackBtn")
