@@ -151,7 +151,7 @@ Public Class InterfaceItemsMDI
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         LblTitle.Text = Util.GetResxMessage("TmtItemsInterfaceLbl")
         BtnBack.Text = Util.GetResxMessage("TmtItemsInterfaceBackBtn")
 
