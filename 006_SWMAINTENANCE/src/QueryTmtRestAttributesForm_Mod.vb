@@ -26,7 +26,7 @@ Public Class QueryTmtRestAttributesForm_Mod
         ' placeholders.
         Using resxSet As Resources.ResXResourceSet = New Resources.ResXResourceSet(My.Resources.langFile)
             ' This sets Name, not Text, so the window caption keeps its designer value.
-            Me.Name = resxSet.GetString("TmtRestAttributesNameFrm")
+            Me.Text = resxSet.GetString("TmtRestAttributesNameFrm")
             LblTitle.Text = resxSet.GetString("TmtRestAttributesTitleQueryLbl")
             BtnSearch.Text = resxSet.GetString("AppSearchBtn")
             ' The group box reuses the search button's text.
