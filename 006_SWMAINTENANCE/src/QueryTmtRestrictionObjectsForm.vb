@@ -29,7 +29,7 @@ Public Class QueryTmtRestrictionObjectsForm
 
         Using SWResources As New ResXResourceSet(My.Resources.langFile)
 
-            Me.Name = SWResources.GetString("TmtRestrictionObjectsNameFrm")
+            Me.Text = SWResources.GetString("TmtRestrictionObjectsNameFrm")
             LblTitle.Text = SWResources.GetString("TmtRestrictionObjectsTitleQueryLbl")
 
 
