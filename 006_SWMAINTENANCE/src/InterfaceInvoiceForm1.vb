@@ -22,7 +22,7 @@ Public Class InterfaceInvoiceForm1
 
     Private Sub SetResources()
 
-        Me.Name = GetResxMessage("TmtInvoiceInterfaceNameFrm")
+        Me.Text = GetResxMessage("TmtInvoiceInterfaceNameFrm")
 
         Me.BtnReview.Text = GetResxMessage("AppReviewBtn")
 
