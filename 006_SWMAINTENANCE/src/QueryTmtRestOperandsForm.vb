@@ -25,7 +25,7 @@ Public Class QueryTmtRestOperandsForm
     Private Sub SetResources()
 
         Using res As New ResXResourceSet(My.Resources.langFile)
-            Me.Name = res.GetString("TmtRestOperandsNameFrm")
+            Me.Text = res.GetString("TmtRestOperandsNameFrm")
             LblTitle.Text = res.GetString("TmtRestOperandsTitleQueryLbl")
             BtnSearch.Text = res.GetString("AppSearchBtn")
             LblName.Text = res.GetString("TmtRestOperandsNameLbl")
