@@ -126,7 +126,7 @@ Public Class InterfaceItemsUomMDI
 
     End Sub
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
 
         LblTitle.Text = Util.GetResxMessage("TmtItemsInterfaceLbl")
         BtnBack.Text = Util.GetResxMessage("TmtItemsInterfaceBackBtn")
