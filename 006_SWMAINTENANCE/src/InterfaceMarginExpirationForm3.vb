@@ -38,7 +38,7 @@ Public Class InterfaceMarginExpirationForm3
     ''' </summary>
     Private Sub SetResources()
 
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         Me.BtnViewBadFile.Text = Util.GetResxMessage("TmtInterface3ShowBadBtn")
         Me.GrpInfoProcess.Text = Util.GetResxMessage("TmtInterface3Step3Grb")
 
