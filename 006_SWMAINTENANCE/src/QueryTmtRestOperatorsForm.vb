@@ -37,7 +37,7 @@ Public Class QueryTmtRestOperatorsForm
 
         Using resourceSet = New System.Resources.ResXResourceSet(My.Resources.Resources.langFile)
             ' This sets the form's Name from resources, not its caption.
-            Me.Name = resourceSet.GetString("TmtRestOperatorsFrm")
+            Me.Text = resourceSet.GetString("TmtRestOperatorsFrm")
             Me.LblTitle.Text = resourceSet.GetString("TmtRestOperatorsTitleQueryLbl")
             Me.BtnSearch.Text = resourceSet.GetString("AppSearchBtn")
 
