@@ -17,7 +17,7 @@ Public Class InterfaceRegulatoryForm1
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtInvoiceInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtInvoiceInterfaceNameFrm")
         BtnReview.Text = Util.GetResxMessage("AppReviewBtn")
         GrpSelectFile.Text = Util.GetResxMessage("TmtMarginExpInterfaceGrpSelectFileLbl")
         LblInfoFiles.Text = Util.GetResxMessage("TmtItemsInterfaceInfoFilesLbl")
