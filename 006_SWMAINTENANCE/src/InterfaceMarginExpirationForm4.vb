@@ -23,7 +23,7 @@ Public Class InterfaceMarginExpirationForm4
     End Sub
     Private Sub SetResources()
         ' Traducir controles del Formulario.
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         GpvEventLog.Text = Util.GetResxMessage("TmtItemsInterface4EventLogGpb")
         LblProccessedRegister.Text = Util.GetResxMessage("TmtItemsInterface4ProccessedRegisterLbl")
         LblRightRegister.Text = Util.GetResxMessage("TmtItemsInterface4RightRegisterLbl")
