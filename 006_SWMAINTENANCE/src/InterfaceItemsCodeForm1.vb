@@ -22,7 +22,7 @@ Public Class InterfaceItemsCodeForm1
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         Me.BtnReview.Text = Util.GetResxMessage("AppReviewBtn")
         Me.GrpSelectFile.Text = Util.GetResxMessage("TmtItemsInterfaceGrpSelectFileLbl")
         Me.LblInfoFiles.Text = Util.GetResxMessage("TmtItemsInterfaceInfoFilesLbl")
