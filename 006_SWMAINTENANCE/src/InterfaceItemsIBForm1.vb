@@ -14,7 +14,7 @@ Public Class InterfaceItemsIBForm1
         SetResources()
     End Sub
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         BtnReview.Text = Util.GetResxMessage("AppReviewBtn")
         GrpSelectFile.Text = Util.GetResxMessage("TmtItemsInterfaceGrpSelectFileLbl")
         LblInfoFiles.Text = Util.GetResxMessage("TmtItemsInterfaceInfoFilesLbl")
