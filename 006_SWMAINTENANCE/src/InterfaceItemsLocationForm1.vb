@@ -15,7 +15,7 @@ Public Class InterfaceItemsLocationForm1
         SetResources()
     End Sub
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("VinLpnRelocateInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("VinLpnRelocateInterfaceNameFrm")
         BtnReview.Text = Util.GetResxMessage("AppReviewBtn")
         GrpSelectFile.Text = Util.GetResxMessage("VinReplenishLabelsInterfaceGrpSelectFileLbl")
         LblInfoFiles.Text = Util.GetResxMessage("VinLpnRelocateInterfaceInfoFilesLbl")
