@@ -37,7 +37,7 @@ Public Class QueryTmtRestOperandTypesForm
 
     Private Sub SetResources()
         Using res As New System.Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = res.GetString("TmtRestOperandTypesNameFrm")
+            Me.Text = res.GetString("TmtRestOperandTypesNameFrm")
 
             Me.LblTitle.Text = res.GetString("TmtRestOperandTypesTitleQueryLbl")
 
