@@ -127,7 +127,7 @@ Public Class InterfaceInvoiceMDI
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         LblTitle.Text = Util.GetResxMessage("TmtInvoiceInterfaceNameFrm")
         BtnBack.Text = Util.GetResxMessage("TmtItemsInterfaceBackBtn")
         BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
