@@ -20,7 +20,7 @@ Public Class InterfaceItemsIBForm3
 #End Region
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         BtnViewBadFile.Text = Util.GetResxMessage("TmtInterface3ShowBadBtn")
         GrpInfoProcess.Text = Util.GetResxMessage("TmtInterface3Step3Grb")
     End Sub
