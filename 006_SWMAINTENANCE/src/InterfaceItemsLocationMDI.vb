@@ -136,7 +136,7 @@ Public Class InterfaceItemsLocationMDI
 
 #Region "UI"
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("VinLpnSettingsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("VinLpnSettingsInterfaceNameFrm")
         LblTitle.Text = Util.GetResxMessage("VinReplenishLabelsInterfaceNameFrm")
         BtnBack.Text = Util.GetResxMessage("VinLpnRelocateInterfaceBackBtn")
         BtnNext.Text = Util.GetResxMessage("VinLpnRelocateInterfaceNextBtn")
