@@ -20,7 +20,7 @@ Public Class InterfaceItemsForm1
         SetResources()
     End Sub
     Private Sub SetResources()
-        Me.Name = GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = GetResxMessage("TmtItemsInterfaceNameFrm")
         BtnReview.Text = GetResxMessage("AppReviewBtn")
         GrpSelectFile.Text = GetResxMessage("TmtItemsInterfaceGrpSelectFileLbl")
         LblInfoFiles.Text = GetResxMessage("TmtItemsInterfaceInfoFilesLbl")
