@@ -21,7 +21,7 @@ Public Class InterfaceItemsUomsForm1
     End Sub
 
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("LorvafenItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("LorvafenItemsInterfaceNameFrm")
         BtnReview.Text = GetResxMessage("AppReviewBtn")
         GrpSelectFile.Text = GetResxMessage("LorvafenItemsInterfaceGrpSelectFileLbl")
         LblInfoFiles.Text = GetResxMessage("LorvafenItemsInterfaceInfoFilesLbl")
