@@ -175,7 +175,7 @@ Public Class CreateEditTmtStrategiesForm_01
     End Sub
 
     Private Sub SetResources()
-        Me.Name = GetResxMessage("TmtStrategiesNameFrm")
+        Me.Text = GetResxMessage("TmtStrategiesNameFrm")
 
         BtnSave.Text = GetResxMessage("AppSaveBtn")
         BtnClose.Text = GetResxMessage("AppCloseBtn")
