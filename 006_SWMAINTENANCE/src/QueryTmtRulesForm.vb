@@ -64,7 +64,7 @@ Public Class QueryTmtRulesForm
     End Sub
 
     Private Sub SetResources()
-        Me.Name = GetResxMessage("TmtRulesNameFrm")
+        Me.Text = GetResxMessage("TmtRulesNameFrm")
 
         LblTitle.Text = GetResxMessage("TmtRulesTitleQueryLbl")
 
