@@ -28,7 +28,7 @@ Public Class FindTmtRulesForm
 
     Private Sub SetResources()
 
-        Me.Name = GetResxMessage("TmtRulesNameFrm")
+        Me.Text = GetResxMessage("TmtRulesNameFrm")
 
         LblTitle.Text = GetResxMessage("TmtRulesFindLbl")
         BtnSearch.Text = GetResxMessage("AppSearchBtn")
