@@ -29,7 +29,7 @@ Public Class InterfaceRegulatoryForm4
         StartWorker1()
     End Sub
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         Me.GpvEventLog.Text = Util.GetResxMessage("TmtItemsInterface4EventLogGpb")
         Me.LblProccessedRegister.Text = Util.GetResxMessage("TmtItemsInterface4ProccessedRegisterLbl")
         Me.LblRightRegister.Text = Util.GetResxMessage("TmtItemsInterface4RightRegisterLbl")
