@@ -32,7 +32,7 @@ Public Class InterfaceItemsUomsForm3
 
     End Sub
     Private Sub SetResources()
-        Me.Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         BtnViewBadFile.Text = Util.GetResxMessage("TmtInterface3ShowBadBtn")
         GrpInfoProcess.Text = Util.GetResxMessage("TmtInterface3Step3Grb")
     End Sub
