@@ -28,7 +28,7 @@ Public Class InterfaceInvoiceForm4
     ''' Carga las literales traducibles del formulario
     ''' </summary>
     Private Sub SetResources()
-        Me.Name = GetResxMessage("TmtItemsInterfaceNameFrm")
+        Me.Text = GetResxMessage("TmtItemsInterfaceNameFrm")
         GpvEventLog.Text = GetResxMessage("TmtItemsInterface4EventLogGpb")
         LblProccessedRegister.Text = GetResxMessage("TmtItemsInterface4ProccessedRegisterLbl")
         LblRightRegister.Text = GetResxMessage("TmtItemsInterface4RightRegisterLbl")
