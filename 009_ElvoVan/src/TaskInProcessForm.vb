@@ -100,7 +100,7 @@ Public Class TaskInProcessForm
     Private Sub SetResources()
         Using resx As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
 
-            Me.Name = resx.GetString("TobProcessOrdersNameFrm")
+            Me.Text = resx.GetString("TobProcessOrdersNameFrm")
 
             ' The title and the confirmation text use the PZ label for PZ tasks and the PK label
             ' for every other type.
