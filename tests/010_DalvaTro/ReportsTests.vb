@@ -259,6 +259,7 @@ Public Class ReportsTests
         Dim Ctx = Login()
         Dim Dialog As New LoginAgain(Ctx)
         SWMain.AppModule._LoginForm = Dialog
+        SWMain.AppModule._HashTables = New Collections.Hashtable ' the lists the start caches for the login window
         Dim f As New MainForm(Ctx)
         f.Show()
         f.Close()
