@@ -131,6 +131,29 @@ Public Class SWMaintenanceFormTests
         Assert.Equal({"Editado " & Sku, "N", "6.000000"}, {Item.MAI_DESCRIPTION, Item.MAI_LOT, Item.MAI_PACKAGING.Value.ToString(Globalization.CultureInfo.InvariantCulture)})
         Assert.Equal({"¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
     End Sub
+    ''' <summary>Unidades de medida of an item: a new line with numerator 12 and denominator 1, saved by Agregar, is stored
+    ''' with them.</summary>
+    <Fact>
+    Public Sub ItemMasterNewUnitIsSavedWithItsNumeratorAndDenominator()
+        Dim Rows As New DataTable
+        Rows.Columns.Add("MAI_ID", GetType(Long)) : Rows.Columns.Add("MAI_CATEGORY_ID")
+        Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(1L, DBNull.Value))
+            f.Show() : Pump(800)
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1 : Pump(800)
+            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlUnidadMedida"), Lines = Grid.CCLDataGridView
+            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+            Lines.CurrentCell = Lines.CurrentRow.Cells("ITU_UOM_ID")
+            Lines.BeginEdit(True)
+            CType(Lines.EditingControl, ComboBox).SelectedValue = 2L
+            For Each Cell In {"ITU_NUMERATOR_VALUE", "ITU_DENOMINATOR_VALUE"}
+                Lines.CurrentCell = Lines.CurrentRow.Cells(Cell)
+                Lines.BeginEdit(True)
+                Lines.EditingControl.Text = If(Cell = "ITU_NUMERATOR_VALUE", "12", "1")
+            Next
+            Grid.CCLBotonAgregar.PerformClick() : Pump(500)
+        End Using
+        Assert.Equal({12D, 1D}, New Service().TmtGetListItemUoms(1).Where(Function(u) u.ITU_UOM_ID = 2).Select(Function(u) {u.ITU_NUMERATOR_VALUE, u.ITU_DENOMINATOR_VALUE}).Single)
+    End Sub
     ''' <summary>A wizard's load and import steps on a sheet: the data file as step 2 writes it, the SQL*Loader stand-in with
     ''' the wizard's control file, then step 4 in the wizard window; returns step 4's processed, right and wrong counts and its log.</summary>
     Private Function Import(Name As String, Uid As String, Wizard As Type, Step4 As Type, Sheet As DataTable) As String()
