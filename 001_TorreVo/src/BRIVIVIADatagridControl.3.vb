@@ -374,19 +374,19 @@ Partial Public Class CCLDatagridControl
                     ' Only the trimmed true value becomes True. Any other value, including the
                     ' false value, becomes False.
                     If Columna.checkboxvalorhomologado Then
-                        If FilaNueva(Columna.nombre) = Columna.CheckBoxValorHomologadoVerdadero.ToString.Trim Then
+                        If Convert.ToString(FilaNueva(Columna.nombre)) = Columna.CheckBoxValorHomologadoVerdadero.ToString.Trim Then
                             FilaNueva(Columna.nombre) = True
                         Else
                             FilaNueva(Columna.nombre) = False
                         End If
                     Else
-                        ' Null cells get defaults: 0 for numbers, "" for text and True for
+                        ' Null cells get defaults: 0 for numbers, "" for text and False for
                         ' booleans. Dates stay null.
                         If FilaNueva.IsNull(Columna.nombre) Then
                             Select Case CCLUtilidades.TipoDeDato(Type.GetType(Columna.tipodato))
                                 Case CCLUtilidades.TipoDato.Numerico : FilaNueva(Columna.nombre) = 0
                                 Case CCLUtilidades.TipoDato.Texto : FilaNueva(Columna.nombre) = ""
-                                Case CCLUtilidades.TipoDato.FalsoVerdadero : FilaNueva(Columna.nombre) = True
+                                Case CCLUtilidades.TipoDato.FalsoVerdadero : FilaNueva(Columna.nombre) = False
                             End Select
                         End If
                     End If
@@ -505,7 +505,7 @@ Partial Public Class CCLDatagridControl
                                 Select Case TipoDeDato
                                     Case CCLUtilidades.TipoDato.Numerico : Fila(columna.nombre) = 0
                                     Case CCLUtilidades.TipoDato.Texto : Fila(columna.nombre) = ""
-                                    Case CCLUtilidades.TipoDato.FalsoVerdadero : Fila(columna.nombre) = True
+                                    Case CCLUtilidades.TipoDato.FalsoVerdadero : Fila(columna.nombre) = False
                                 End Select
                             End If
                         End If
