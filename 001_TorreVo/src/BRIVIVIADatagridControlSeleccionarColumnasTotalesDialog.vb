@@ -64,10 +64,10 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasTotalesDialog
             dsDatagridControl.columnasdisponiblesagrupamiento.Clear()
             dsDatagridControl.columnasagrupamiento.Clear()
             'Consultar las columnas visibles
+            If Not String.IsNullOrEmpty(dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString()) Then
+                numConsecutivo = CType(dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString(), Integer)
+            End If
             For Each dtgColumn As DataGridViewColumn In _Columns
-                If Not String.IsNullOrEmpty(dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString()) Then
-                    numConsecutivo = CType(dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString(), Integer)
-                End If
                 numConsecutivo += 1
                 If dtgColumn.Visible Then
 
