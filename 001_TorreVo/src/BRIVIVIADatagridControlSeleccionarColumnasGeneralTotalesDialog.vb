@@ -69,14 +69,12 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
             dsDatagridControl.columnastotalesdisponibles.Clear()
             dsDatagridControl.columnastotales.Clear()
 
+            ' Numbering goes on from the largest sort number: with max 4 the rows get 5, 6, 7, and so
+            ' on. When the table is empty the rows get 0, 1, 2, and so on.
+            If Not String.IsNullOrEmpty(dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString()) Then
+                numConsecutivo = dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString()
+            End If
             For Each Columna In _Columns
-                If Not String.IsNullOrEmpty(dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString()) Then
-                    ' The max is re-read on every pass and the loop never changes
-                    ' columnasordenamiento, so every visible column gets the same number: with max
-                    ' 4 each row gets 5. When the table is empty the value is not reset, and the
-                    ' rows get 0, 1, 2, and so on.
-                    numConsecutivo = dsDatagridControl.columnasordenamiento.Compute("max(consecutivo)", "").ToString()
-                End If
                 numConsecutivo += 1
                 If Columna.Visible Then
                     dsDatagridControl.columnastotales.AddcolumnastotalesRow(Columna.Name, Columna.HeaderText, numConsecutivo)
