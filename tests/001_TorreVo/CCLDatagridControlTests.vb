@@ -232,6 +232,18 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>A list whose item leaves the property of a homologated check box column empty (as 006's
+    ''' process order types with no POT_SPLIT) loads, and that box is unchecked.</summary>
+    <Fact>
+    Public Sub CargaDeUnaListaConLaCasillaHomologadaVacia()
+        Using Grilla As New CCLDatagridControl
+            Grilla.AgregarColumnas("Id", "Id", True, GetType(Long))
+            Grilla.AgregarColumnas("Grupo", "Grupo", True, GetType(String), TorreVo.Controls.TipoCampoDataGridView.Checkbox, CheckBoxConValoresHomologados:=True, CheckBoxValorHomologadoVerdadero:="G1", CheckBoxValorHomologadoFalso:="G0")
+            Dim Tabla As DataTable = Grilla.ToDataTable(New List(Of GrillaPruebaForm.Articulo) From {New GrillaPruebaForm.Articulo With {.Id = 1}, New GrillaPruebaForm.Articulo With {.Id = 2, .Grupo = "G1"}})
+            Assert.Equal({"False", "True"}, {Tabla.Rows(0)("Grupo").ToString, Tabla.Rows(1)("Grupo").ToString})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrdenaDesdeElEncabezadoDeLaColumna()
         Using f As GrillaPruebaForm = Abrir()
@@ -280,6 +292,20 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>A line deleted in the grid (not yet saved) is left out of the list view built again when
+    ''' the filters are cleared.</summary>
+    <Fact>
+    Public Sub TrasEliminarUnaFilaLaListaSeVuelveAArmar()
+        Using f As GrillaPruebaForm = Abrir()
+            f.Grilla.BindingSource.Position = 2
+            f.Grilla.EliminarRegistroActual()
+            f.Grilla.BorrarFiltros()
+            Dim Filas As List(Of ListViewItem) = Buscar(Of ListView)(f.Grilla).Items.Cast(Of ListViewItem).Where(Function(i) i.Tag IsNot Nothing).ToList()
+            Assert.Equal(49, Filas.Count)
+            Assert.DoesNotContain(Filas, Function(i) i.Text = "3")
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AgrupaPorColumnaConTotalesPorGrupo()
         Using f As GrillaPruebaForm = Abrir(Sub(x) x.Grilla.CCLLayoutType = New DatagridControlCCLLayoutType(TorreVo.Controls.CCLLayoutType.ListView, "Grupo", {"Cantidad"}))
@@ -300,13 +326,19 @@ Public Class CCLDatagridControlTests
 
     ''' <summary>Clicks Exportar and answers its save dialog with the file and the type (0 xlsx, 2 csv).</summary>
     Private Shared Sub Exportar(f As GrillaPruebaForm, Archivo As String, Tipo As Integer)
+        Dim Guardado As Boolean
         ConDialogo(Function(d)
-                       If d.Text = "Save As" OrElse d.Text = "Guardar como" Then
+                       ' Replacing a file that exists is accepted.
+                       If d.GetType().Name = "MessageBoxForm" AndAlso Not CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)).Contains("generado") Then d.DialogResult = DialogResult.OK : Return True
+                       If Not Guardado AndAlso (d.Text = "Save As" OrElse d.Text = "Guardar como") Then
                            Dim Combos As List(Of ComboBox) = d.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
-                           Dim Tipos As ComboBox = Combos.Single(Function(c) c.Items.Count = 3)
+                           ' The file types' box (the file name's box lists the names chosen before).
+                           Dim Tipos As ComboBox = Combos.Single(Function(c) c.Items.Count = 3 AndAlso c.Items(2).ToString().Contains("*.csv"))
                            Tipos.SelectedIndex = Tipo
                            Combos.Single(Function(c) c IsNot Tipos).Text = Archivo
-                           d.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save" OrElse b.Text = "Guardar").PerformClick()
+                           ' Clicked after this tick, so that the tick can answer a box the click opens.
+                           d.BeginInvoke(New MethodInvoker(AddressOf d.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save" OrElse b.Text = "Guardar").PerformClick))
+                           Guardado = True
                            Return True
                        End If
                        ' The export's notice comes from its worker thread: it is closed on that thread.
@@ -329,6 +361,20 @@ Public Class CCLDatagridControlTests
         Assert.Equal(51, Lineas.Length)
         Assert.Equal("Id|Nombre|Grupo|Cantidad", Lineas(0))
         Assert.Equal("1|Nombre 1|G1|1,5", Lineas(1))
+    End Sub
+
+    ''' <summary>Exporting to CSV over a larger file, which the user agrees to replace, leaves only the new lines.</summary>
+    <Fact>
+    Public Sub ExportaACsvSobreUnArchivoMasLargo()
+        Dim Archivo As String = Path.Combine(Path.GetTempPath(), "grilla_" & Guid.NewGuid().ToString("N") & ".csv")
+        File.WriteAllLines(Archivo, Enumerable.Repeat("linea anterior", 200))
+        Using f As GrillaPruebaForm = Abrir()
+            Exportar(f, Archivo, 2)
+        End Using
+        Dim Lineas As String() = File.ReadAllLines(Archivo)
+        File.Delete(Archivo)
+        Assert.Equal(51, Lineas.Length)
+        Assert.Equal("50|Nombre 50|G2|75,0", Lineas(50))
     End Sub
 
     <Fact>
