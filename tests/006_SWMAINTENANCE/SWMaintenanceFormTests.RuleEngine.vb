@@ -171,15 +171,15 @@ Partial Public Class SWMaintenanceFormTests
         Next
     End Sub
 
-    ''' <summary>The rule's sort criteria tab: Agregar picks an attribute in the search dialog; two criteria are
-    ''' listed with orders 1 and 2, and Guardar saves them with the first one's order type changed in the grid's combo.</summary>
-    <Fact>
-    Public Sub RuleSortCriteriaAreAddedInOrderAndTheirSortTypeIsSaved()
+    ''' <summary>Rule RuleId with two attributes of TMT_ITEMS, opened for editing on the tab TabName: Add is pressed
+    ''' once for each attribute, which the search dialog picks, then Body works on the form and Guardar saves it.
+    ''' Returns the attributes' ids.</summary>
+    Private Function EditRuleAddingTwoSortCriteria(RuleId As Long, TabName As String, Add As Action(Of Form), Body As Action(Of Form)) As Long()
         Dim Service As IService = New Service
         Dim Obj = Service.TmtRestrictionObjectsCreate(New TMT_RESTRICTION_OBJECTS With {.RSO_NAME = "TMT_ITEMS", .RSO_ALIAS = "Material", .RSO_TASK_TYPE_ID = 1, .RSO_STATE = "A"}, "test")
         Dim Atts = {"MAI_SKU", "MAI_DESCRIPTION"}.Select(Function(n) Service.TmtRestAttributesCreate(New TMT_RESTRICTION_ATTRIBUTES With {.RSA_NAME = n, .RSA_ALIAS = n, .RSA_OBJECT_ID = Obj.RSO_ID, .RSA_DATA_TYPE_ID = 2, .RSA_STATE = "A", .RSA_QUERYABLE = "Y"}, "test").RSA_ID).ToArray
         Using c As New MaintenanceContext
-            c.Database.ExecuteSqlCommand("INSERT INTO TMT_RULES (RUL_ID, RUL_NAME, RUL_DESCRIPTION, RUL_TASK_TYPE_ID, RUL_OWNER_ID, RUL_DEPOT_ID, RUL_STATE, RUL_DELETED) VALUES (9441, 'ORDEN', 'Por material', 1, 1, 1, 'A', 'N')")
+            c.Database.ExecuteSqlCommand("INSERT INTO TMT_RULES (RUL_ID, RUL_NAME, RUL_DESCRIPTION, RUL_TASK_TYPE_ID, RUL_OWNER_ID, RUL_DEPOT_ID, RUL_STATE, RUL_DELETED) VALUES (" & RuleId & ", 'ORDEN', 'Por material', 1, 1, 1, 'A', 'N')")
         End Using
         Dim Pick As Long
         Dim Find As New Timer With {.Interval = 100}
@@ -192,21 +192,33 @@ Partial Public Class SWMaintenanceFormTests
                                   Ctl(Of Button)(d, "BtnSelect").PerformClick()
                               End Sub
         Find.Start()
-        Using f As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.EDIT, Service.TmtRulesGetById(9441))
+        Using f As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.EDIT, Service.TmtRulesGetById(RuleId))
             f.Show() : Pump(1500)
-            Ctl(Of TabControl)(f, "Tabs").SelectedTab = Ctl(Of TabPage)(f, "TabRuleSortCriteria") : Pump(500)
-            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlRulesSortCriteria"), Lines = Grid.CCLDataGridView
+            Ctl(Of TabControl)(f, "Tabs").SelectedTab = Ctl(Of TabPage)(f, TabName) : Pump(500)
             For Each Pick In Atts
-                Grid.CCLBotonAgregar.PerformClick() : Pump(800)
+                Add(f) : Pump(800)
             Next
-            Assert.Equal({1L, 2L}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("RLS_ORDEN").Value)))
-            Lines.CurrentCell = Lines.Rows(0).Cells("RLS_SORT_TYPE")
-            Lines.BeginEdit(True)
-            CType(Lines.EditingControl, ComboBox).SelectedValue = "D"
-            Lines.EndEdit() : Pump(500)
+            Body(f)
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
         End Using
         Find.Dispose()
+        Return Atts
+    End Function
+
+    ''' <summary>The rule's sort criteria tab: Agregar picks an attribute in the search dialog; two criteria are
+    ''' listed with orders 1 and 2, and Guardar saves them with the first one's order type changed in the grid's combo.</summary>
+    <Fact>
+    Public Sub RuleSortCriteriaAreAddedInOrderAndTheirSortTypeIsSaved()
+        Dim Atts = EditRuleAddingTwoSortCriteria(9441, "TabRuleSortCriteria",
+            Sub(f) Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlRulesSortCriteria").CCLBotonAgregar.PerformClick(),
+            Sub(f)
+                Dim Lines = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlRulesSortCriteria").CCLDataGridView
+                Assert.Equal({1L, 2L}, Lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("RLS_ORDEN").Value)))
+                Lines.CurrentCell = Lines.Rows(0).Cells("RLS_SORT_TYPE")
+                Lines.BeginEdit(True)
+                CType(Lines.EditingControl, ComboBox).SelectedValue = "D"
+                Lines.EndEdit() : Pump(500)
+            End Sub)
         Assert.Equal(2, Messages.Count)
         Using c As New MaintenanceContext
             Assert.Equal({"1 " & Atts(0) & " D", "2 " & Atts(1) & " A"}, c.Database.SqlQuery(Of String)("SELECT CONCAT(RLS_ORDEN, ' ', RLS_ATTRIBUTE_ID, ' ', RLS_SORT_TYPE) FROM TMT_RULE_SORTCRITERIA WHERE RLS_RULE_ID = 9441 ORDER BY RLS_ORDEN").ToArray)
@@ -217,39 +229,17 @@ Partial Public Class SWMaintenanceFormTests
     ''' is saved as order 1 and keeps its D.</summary>
     <Fact>
     Public Sub DeletingTheFirstRuleSortCriterionMovesTheNextOneUpWithItsSortType()
-        Dim Service As IService = New Service
-        Dim Obj = Service.TmtRestrictionObjectsCreate(New TMT_RESTRICTION_OBJECTS With {.RSO_NAME = "TMT_ITEMS", .RSO_ALIAS = "Material", .RSO_TASK_TYPE_ID = 1, .RSO_STATE = "A"}, "test")
-        Dim Atts = {"MAI_SKU", "MAI_DESCRIPTION"}.Select(Function(n) Service.TmtRestAttributesCreate(New TMT_RESTRICTION_ATTRIBUTES With {.RSA_NAME = n, .RSA_ALIAS = n, .RSA_OBJECT_ID = Obj.RSO_ID, .RSA_DATA_TYPE_ID = 2, .RSA_STATE = "A", .RSA_QUERYABLE = "Y"}, "test").RSA_ID).ToArray
-        Using c As New MaintenanceContext
-            c.Database.ExecuteSqlCommand("INSERT INTO TMT_RULES (RUL_ID, RUL_NAME, RUL_DESCRIPTION, RUL_TASK_TYPE_ID, RUL_OWNER_ID, RUL_DEPOT_ID, RUL_STATE, RUL_DELETED) VALUES (9442, 'ORDEN', 'Por material', 1, 1, 1, 'A', 'N')")
-        End Using
-        Dim Pick As Long
-        Dim Find As New Timer With {.Interval = 100}
-        AddHandler Find.Tick, Sub()
-                                  Dim d = Application.OpenForms.OfType(Of FindTmtRestrictionSortCriteriaForm).FirstOrDefault
-                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Exit Sub
-                                  Ctl(Of Button)(d, "BtnSearch").PerformClick()
-                                  Dim Rows = Ctl(Of DataGridView)(d, "DataGridView1")
-                                  Rows.CurrentCell = Rows.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, VMT_RESTRICTION_OBJECTS_VO1).RSA_ID = Pick).Cells.Cast(Of DataGridViewCell).First(Function(x) x.Visible)
-                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
-                              End Sub
-        Find.Start()
-        Using f As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.EDIT, Service.TmtRulesGetById(9442))
-            f.Show() : Pump(1500)
-            Ctl(Of TabControl)(f, "Tabs").SelectedTab = Ctl(Of TabPage)(f, "TabRuleSortCriteria") : Pump(500)
-            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlRulesSortCriteria"), Lines = Grid.CCLDataGridView
-            For Each Pick In Atts
-                Grid.CCLBotonAgregar.PerformClick() : Pump(800)
-            Next
-            Lines.CurrentCell = Lines.Rows(1).Cells("RLS_SORT_TYPE")
-            Lines.BeginEdit(True)
-            CType(Lines.EditingControl, ComboBox).SelectedValue = "D"
-            Lines.EndEdit() : Pump(500)
-            Lines.CurrentCell = Lines.Rows(0).Cells("RLS_SORT_TYPE")
-            Grid.CCLBotonEliminar.PerformClick() : Pump(800)
-            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
-        End Using
-        Find.Dispose()
+        Dim Atts = EditRuleAddingTwoSortCriteria(9442, "TabRuleSortCriteria",
+            Sub(f) Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlRulesSortCriteria").CCLBotonAgregar.PerformClick(),
+            Sub(f)
+                Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlRulesSortCriteria"), Lines = Grid.CCLDataGridView
+                Lines.CurrentCell = Lines.Rows(1).Cells("RLS_SORT_TYPE")
+                Lines.BeginEdit(True)
+                CType(Lines.EditingControl, ComboBox).SelectedValue = "D"
+                Lines.EndEdit() : Pump(500)
+                Lines.CurrentCell = Lines.Rows(0).Cells("RLS_SORT_TYPE")
+                Grid.CCLBotonEliminar.PerformClick() : Pump(800)
+            End Sub)
         Using c As New MaintenanceContext
             Assert.Equal({"1 " & Atts(1) & " D"}, c.Database.SqlQuery(Of String)("SELECT CONCAT(RLS_ORDEN, ' ', RLS_ATTRIBUTE_ID, ' ', RLS_SORT_TYPE) FROM TMT_RULE_SORTCRITERIA WHERE RLS_RULE_ID = 9442 AND RLS_DELETED = 'N' ORDER BY RLS_ORDEN").ToArray)
         End Using
@@ -259,35 +249,13 @@ Partial Public Class SWMaintenanceFormTests
     ''' order 1.</summary>
     <Fact>
     Public Sub DeletingTheFirstRestrictionSortCriterionMovesTheNextOneUp()
-        Dim Service As IService = New Service
-        Dim Obj = Service.TmtRestrictionObjectsCreate(New TMT_RESTRICTION_OBJECTS With {.RSO_NAME = "TMT_ITEMS", .RSO_ALIAS = "Material", .RSO_TASK_TYPE_ID = 1, .RSO_STATE = "A"}, "test")
-        Dim Atts = {"MAI_SKU", "MAI_DESCRIPTION"}.Select(Function(n) Service.TmtRestAttributesCreate(New TMT_RESTRICTION_ATTRIBUTES With {.RSA_NAME = n, .RSA_ALIAS = n, .RSA_OBJECT_ID = Obj.RSO_ID, .RSA_DATA_TYPE_ID = 2, .RSA_STATE = "A", .RSA_QUERYABLE = "Y"}, "test").RSA_ID).ToArray
-        Using c As New MaintenanceContext
-            c.Database.ExecuteSqlCommand("INSERT INTO TMT_RULES (RUL_ID, RUL_NAME, RUL_DESCRIPTION, RUL_TASK_TYPE_ID, RUL_OWNER_ID, RUL_DEPOT_ID, RUL_STATE, RUL_DELETED) VALUES (9443, 'ORDEN', 'Por material', 1, 1, 1, 'A', 'N')")
-        End Using
-        Dim Pick As Long
-        Dim Find As New Timer With {.Interval = 100}
-        AddHandler Find.Tick, Sub()
-                                  Dim d = Application.OpenForms.OfType(Of FindTmtRestrictionSortCriteriaForm).FirstOrDefault
-                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Exit Sub
-                                  Ctl(Of Button)(d, "BtnSearch").PerformClick()
-                                  Dim Rows = Ctl(Of DataGridView)(d, "DataGridView1")
-                                  Rows.CurrentCell = Rows.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, VMT_RESTRICTION_OBJECTS_VO1).RSA_ID = Pick).Cells.Cast(Of DataGridViewCell).First(Function(x) x.Visible)
-                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
-                              End Sub
-        Find.Start()
-        Using f As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.EDIT, Service.TmtRulesGetById(9443))
-            f.Show() : Pump(1500)
-            Ctl(Of TabControl)(f, "Tabs").SelectedTab = Ctl(Of TabPage)(f, "TabSortCriteria") : Pump(500)
-            For Each Pick In Atts
-                Ctl(Of Button)(f, "BtnAddCriteria").PerformClick() : Pump(800)
-            Next
-            Dim Lines = Ctl(Of DataGridView)(f, "DataGridView2")
-            Lines.ClearSelection() : Lines.Rows(0).Selected = True
-            Ctl(Of Button)(f, "BtnDelCriteria").PerformClick() : Pump(500)
-            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
-        End Using
-        Find.Dispose()
+        Dim Atts = EditRuleAddingTwoSortCriteria(9443, "TabSortCriteria",
+            Sub(f) Ctl(Of Button)(f, "BtnAddCriteria").PerformClick(),
+            Sub(f)
+                Dim Lines = Ctl(Of DataGridView)(f, "DataGridView2")
+                Lines.ClearSelection() : Lines.Rows(0).Selected = True
+                Ctl(Of Button)(f, "BtnDelCriteria").PerformClick() : Pump(500)
+            End Sub)
         Using c As New MaintenanceContext
             Assert.Equal({"1 " & Atts(1)}, c.Database.SqlQuery(Of String)("SELECT CONCAT(RSC_ORDEN, ' ', RSC_ATTRIBUTE_ID) FROM TMT_RESTRICTION_SORTCRITERIA WHERE RSC_RULE_ID = 9443 AND RSC_DELETED = 'N'").ToArray)
         End Using
