@@ -103,6 +103,25 @@ Public Class MaintenanceFormTests
         Assert.True(New TscUserDao(New ContextMaintenance).ExistsUser(NewName))
     End Sub
 
+    ''' <summary>Security Form Basic: a new user's name typed over with the existing "operador" is refused, and
+    ''' closing the form then leaves "operador" to its one user.</summary>
+    <Fact>
+    Public Sub SecurityFormBasicKeepsARefusedUserNameUnsaved()
+        Dim Last = New ContextMaintenance().TSC_USERS.Max(Function(u) u.USR_ID)
+        Using f As New SecurityFormBasic(ctx)
+            f.Show() : Pump(1500)
+            CType(f.GetType.GetField("_TlsUserNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick() : Pump(500)
+            Dim Name = Ctl(Of TextBox)(f, "TxtUserName")
+            Name.Text = "operador" : Pump(300)
+            f.SelectNextControl(Name, True, True, True, True) : Pump(500)
+        End Using
+        Assert.Contains("El nombre ya existe.", Messages)
+        Using c As New ContextMaintenance
+            Assert.Equal(1, c.TSC_USERS.Count(Function(u) u.USR_NAME = "operador" AndAlso u.USR_DELETED = "N"))
+        End Using
+        MaintenanceRulesTests.SoftDelete("TSC_USERS", "USR", "USR_ID > " & Last)
+    End Sub
+
     <Fact>
     Public Sub InputAreasQueryListsTheAreasOfTheSection()
         Dim Name = "AREA " & Now.Ticks
@@ -239,6 +258,26 @@ Public Class MaintenanceFormTests
         MaintenanceRulesTests.SoftDelete("TMT_CUSTOMERS", "CST", "CST_UID LIKE '" & Uid & "%'")
     End Sub
 
+    ''' <summary>A row that fails to save (an EAN-13 of 14 digits) does not make the rows after it fail.</summary>
+    <Fact>
+    Public Sub CustomerImportSavesTheRowsAfterAFailedOne()
+        Dim Uid = "IMF" & Now.Ticks Mod 10000000
+        Dim t As New DataTable
+        For Each c In {"NIT", "NOMBRE", "CONTACTO", "DIRECCION", "TELEFONO_1", "TELEFONO_2", "CORREO_ELECTRONICO", "ESTADO", "CODIGO", "EAN_13", "PERMITIDO"}
+            t.Columns.Add(c, GetType(String))
+        Next
+        t.Columns.Add("CITY_ID", GetType(Long))
+        t.Rows.Add(Uid & "A", "CLIENTE A", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, "A", DBNull.Value, "77012345678901", Util.GetResxMessage("TmtItemsInterfaceAllowedAlert"), 1L)
+        t.Rows.Add(Uid & "B", "CLIENTE B", DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, "A", DBNull.Value, DBNull.Value, Util.GetResxMessage("TmtItemsInterfaceAllowedAlert"), 1L)
+        Using f As New InterfaceCustomersForm3(ctx)
+            f.Initialize(ctx, New Hashtable From {{"table", t}})
+            f.Show() : Pump(3000)
+        End Using
+        Dim Saved = New ServiceMaintenance().TmtCustomersGetByFilter(1, 0, 0, Nothing, Nothing, Nothing, Uid)
+        Assert.Equal({Uid & "B"}, Saved.Select(Function(o) o.CST_UID).ToArray)
+        MaintenanceRulesTests.SoftDelete("TMT_CUSTOMERS", "CST", "CST_UID LIKE '" & Uid & "%'")
+    End Sub
+
     ''' <summary>The store import's check step marks a row of an unknown city not allowed (so the import
     ''' waits for the skip choice), and the last step saves the other row for the customer of its NIT.</summary>
     <Fact>
@@ -304,6 +343,27 @@ Public Class MaintenanceFormTests
             Assert.Equal("Y", c.TSC_GROUPS.Single(Function(g) g.GRP_NAME = Name).GRP_DELETED)
         End Using
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>SecurityFormAdvanced's groups tab: a group made while the name filter hides the one made before
+    ''' gets a name of its own.</summary>
+    <Fact>
+    Public Sub SecurityFormAdvancedNamesANewGroupApartFromTheFilteredOnes()
+        Dim Last = New ContextMaintenance().TSC_GROUPS.Max(Function(g) g.GRP_ID)
+        Using f As New SecurityFormAdvanced(ctx)
+            f.Show() : Pump(1500)
+            Ctl(Of TabControl)(f, "TabMain").SelectedIndex = 1 : Pump(500)
+            Dim Click = Sub() CType(f.GetType.GetField("_TlsGroupsNew", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripButton).PerformClick()
+            Click() : Pump(300)
+            Ctl(Of TextBox)(f, "TxtGroupNameFilter").Text = "ADMIN" : Pump(300)
+            Click() : Pump(300)
+        End Using
+        Using c As New ContextMaintenance
+            Dim Made = c.TSC_GROUPS.Where(Function(g) g.GRP_ID > Last).ToList
+            Assert.Equal(2, Made.Count)
+            Assert.NotEqual(Made(0).GRP_NAME, Made(1).GRP_NAME)
+        End Using
+        MaintenanceRulesTests.SoftDelete("TSC_GROUPS", "GRP", "GRP_ID > " & Last)
     End Sub
 
     ''' <summary>SecurityForm (administrators' groups left out): choosing a user shows it, a new group
@@ -518,6 +578,22 @@ Public Class MaintenanceFormTests
         Call New ServiceMaintenance().TmtCountriesDelete(Country.COU_ID, "tester")
     End Sub
 
+    ''' <summary>The unit of measure dialog opens on the state's first entry (none chosen): saving without
+    ''' choosing one asks for the state and stores nothing.</summary>
+    <Fact>
+    Public Sub UomDialogAsksForTheStateAndSavesNothingWithoutIt()
+        Dim Code = "U" & Now.Ticks Mod 100000
+        Using f As New CreateEditTinUomsForm_Mod(ctx, Util.ActionForm.CREAR)
+            f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbUomType").DataSource IsNot Nothing) : Pump(200)
+            Ctl(Of TextBox)(f, "TxtDescription").Text = "UNIDAD SIN ESTADO"
+            Ctl(Of TextBox)(f, "TxtCode").Text = Code
+            Ctl(Of ComboBox)(f, "CmbUomType").SelectedValue = 1L
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Contains(Util.GetResxMessage("TinUomsStateAlert"), Messages.First)
+        Assert.Null(New ServiceMaintenance().TinUomsGetByCode(1, Code))
+    End Sub
+
     ''' <summary>The lanes query's Editar shows the chosen lane's type, order and state.</summary>
     <Fact>
     Public Sub LaneEditShowsTheLanesTypeOrderAndState()
@@ -544,6 +620,31 @@ Public Class MaintenanceFormTests
         RemoveHandler Answer.Tick, Read
         Assert.Equal("P|7|I", Shown)
         MaintenanceRulesTests.SoftDelete("TLY_LANES", "LAN", "LAN_ID = " & Lane.LAN_ID)
+        MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
+    End Sub
+
+    ''' <summary>The lane dialog refuses a code of only spaces and an order past 32767 with their alerts
+    ''' and saves no lane.</summary>
+    <Fact>
+    Public Sub LaneDialogRefusesACodeOfSpacesAndAnOrderTooLarge()
+        Dim Section = MaintenanceRulesTests.NewSection(1)
+        For Each Entry In {({"   ", "3"}, "TlyLanesCodeAlert"), ({"L" & Now.Ticks Mod 100000, "40000"}, "TlyLanesOrderAlert")}
+            Messages.Clear()
+            Using f As New CreateEditTlyLanesForm_Mod(ctx, Util.ActionForm.CREAR)
+                f.Show() : WaitFor(Function() Ctl(Of ComboBox)(f, "CmbState").DataSource IsNot Nothing) : Pump(200)
+                Ctl(Of TextBox)(f, "TxtDescription").Text = "PASILLO NUEVO"
+                Ctl(Of ComboBox)(f, "CmbSection").SelectedValue = Section
+                Ctl(Of TextBox)(f, "TxtCode").Text = Entry.Item1(0)
+                Ctl(Of ComboBox)(f, "CmbType").SelectedValue = "P"
+                Ctl(Of TextBox)(f, "TxtOrder").Text = Entry.Item1(1)
+                Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "A"
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+            Assert.Equal(Util.GetResxMessage(Entry.Item2) & vbLf, Messages.Single)
+        Next
+        Using c As New ContextMaintenance
+            Assert.Empty(c.TLY_LANES.Where(Function(o) o.LAN_SECTION_ID = Section).ToList)
+        End Using
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
