@@ -251,11 +251,11 @@ Public Module AppModule
                         File.Delete(Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo)
                     End If
                     Using fs = New FileStream(Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
-                    Do While (rb > 0)
-                        fs.Write(b, 0, rb)
-                        rb = stream.Read(b, 0, b.Length)
-                    Loop
-                    fs.Close()
+                        Do While (rb > 0)
+                            fs.Write(b, 0, rb)
+                            rb = stream.Read(b, 0, b.Length)
+                        Loop
+                        fs.Close()
                     End Using
                 End Using
             End Using
@@ -372,11 +372,11 @@ Public Module AppModule
                         File.Delete(Directory.GetCurrentDirectory() & "\" & NodesInfo)
                     End If
                     Using fs = New FileStream(Directory.GetCurrentDirectory() & "\" & NodesInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
-                    Do While (rb > 0)
-                        fs.Write(b, 0, rb)
-                        rb = stream.Read(b, 0, b.Length)
-                    Loop
-                    fs.Close()
+                        Do While (rb > 0)
+                            fs.Write(b, 0, rb)
+                            rb = stream.Read(b, 0, b.Length)
+                        Loop
+                        fs.Close()
                     End Using
                 End Using
             End Using

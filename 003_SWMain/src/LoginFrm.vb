@@ -176,13 +176,13 @@ Public Class LoginFrm
                             Dim user As TSC_USERS
                             user = ServiceMain.GetUser(UsernameTextBox.Text)
                             Using changePasswordFrm As ChangePasswordFrm = New ChangePasswordFrm(user.USR_ID, UsernameTextBox.Text)
-                            If changePasswordFrm.ShowDialog() = DialogResult.OK Then
-                                PasswordTextBox.Text = String.Empty
-                            Else
-                                log.LOG_LOG_TYPE = "U"
-                                ' registra la sesion explicita en la tabla sesiones
-                                ServiceMain.TrpConnectionLogsCreate(log, UsernameTextBox.Text)
-                            End If
+                                If changePasswordFrm.ShowDialog() = DialogResult.OK Then
+                                    PasswordTextBox.Text = String.Empty
+                                Else
+                                    log.LOG_LOG_TYPE = "U"
+                                    ' registra la sesion explicita en la tabla sesiones
+                                    ServiceMain.TrpConnectionLogsCreate(log, UsernameTextBox.Text)
+                                End If
                             End Using
                         End If
                     Else

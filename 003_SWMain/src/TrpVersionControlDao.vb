@@ -72,58 +72,58 @@ Public Class TrpVersionControlDao
                 ' service name and credentials.
                 connection = New OracleConnection("Data Source=(DESCRIPTION=(ADDRESS_LIST=(ADDRESS=(PROTOCOL=TCP)(HOST=" & Host & ")(PORT=" & Port & ")))(CONNECT_DATA=(SERVER=DEDICATED)(SERVICE_NAME=" & Db & ")));User Id=" & User & ";Password=" & Pwd & ";")
                 Try
-                connection.Open()
+                    connection.Open()
 
-                '' Actualiza la url en versiones nuevas 
-                If chkDesktop Then
-                    ' There is no version filter, so every UI row on the node gets the new URL,
-                    ' older versions included.
-                    stm = "UPDATE TRP_VERSION_CONTROL SET VCT_REPOSITORY_URL = :p_url WHERE VCT_TYPE = 'UI' "
-                    command = New OracleCommand(stm, connection)
-                    ' For example, NodeUrl "srv/", NodeDirectory "apps" and version "2.1.0" give
-                    ' "srv/apps/2.1.0/". No separator is added between url and directory, so
-                    ' NodeUrl must end with one.
-                    command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrl").ToString.Trim + fy.Item("NodeDirectory").ToString.Trim + "/" + VersionDesktop + "/"))
-                    command.ExecuteNonQuery()
-                    command.Dispose()
-
-
-                    'ACTUALIZA LAS VERSIONES NUEVAS DESDE LA BANDERA 
-                    If NewVersionDesktop Then
-                        ' The new row takes the next id after the current maximum and is created
-                        ' enabled, not deleted, with VCT_VERSION 1.
-                        stm = "INSERT INTO TRP_VERSION_CONTROL (VCT_ID,VCT_TYPE,VCT_APP_VERSION,VCT_ENABLED,VCT_REPOSITORY_URL,VCT_CREATED_BY,VCT_CREATED_ON,VCT_MODIED_BY,VCT_MODIFIED_ON,VCT_DELETED,VCT_VERSION) " +
-                     "VALUES ((SELECT MAX(VCT_ID)+1 FROM TRP_VERSION_CONTROL),'UI',:p_version,'Y',:p_url,'admin',(SELECT sysdate FROM dual),'admin',(SELECT sysdate FROM dual),'N',1 )"
+                    '' Actualiza la url en versiones nuevas 
+                    If chkDesktop Then
+                        ' There is no version filter, so every UI row on the node gets the new URL,
+                        ' older versions included.
+                        stm = "UPDATE TRP_VERSION_CONTROL SET VCT_REPOSITORY_URL = :p_url WHERE VCT_TYPE = 'UI' "
                         command = New OracleCommand(stm, connection)
-                        command.Parameters.Add(New OracleParameter("p_version", VersionDesktop))
+                        ' For example, NodeUrl "srv/", NodeDirectory "apps" and version "2.1.0" give
+                        ' "srv/apps/2.1.0/". No separator is added between url and directory, so
+                        ' NodeUrl must end with one.
                         command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrl").ToString.Trim + fy.Item("NodeDirectory").ToString.Trim + "/" + VersionDesktop + "/"))
                         command.ExecuteNonQuery()
                         command.Dispose()
+
+
+                        'ACTUALIZA LAS VERSIONES NUEVAS DESDE LA BANDERA 
+                        If NewVersionDesktop Then
+                            ' The new row takes the next id after the current maximum and is created
+                            ' enabled, not deleted, with VCT_VERSION 1.
+                            stm = "INSERT INTO TRP_VERSION_CONTROL (VCT_ID,VCT_TYPE,VCT_APP_VERSION,VCT_ENABLED,VCT_REPOSITORY_URL,VCT_CREATED_BY,VCT_CREATED_ON,VCT_MODIED_BY,VCT_MODIFIED_ON,VCT_DELETED,VCT_VERSION) " +
+                         "VALUES ((SELECT MAX(VCT_ID)+1 FROM TRP_VERSION_CONTROL),'UI',:p_version,'Y',:p_url,'admin',(SELECT sysdate FROM dual),'admin',(SELECT sysdate FROM dual),'N',1 )"
+                            command = New OracleCommand(stm, connection)
+                            command.Parameters.Add(New OracleParameter("p_version", VersionDesktop))
+                            command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrl").ToString.Trim + fy.Item("NodeDirectory").ToString.Trim + "/" + VersionDesktop + "/"))
+                            command.ExecuteNonQuery()
+                            command.Dispose()
+                        End If
+
                     End If
 
-                End If
 
-
-                ' Handheld (RF) rows use the mobile url and directory columns instead of the
-                ' desktop ones.
-                If chkRf Then
-                    stm = "UPDATE TRP_VERSION_CONTROL SET VCT_REPOSITORY_URL = :p_url WHERE VCT_TYPE = 'RF' "
-                    command = New OracleCommand(stm, connection)
-                    command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrlMobile").ToString.Trim + fy.Item("NodeDirectoryMobile").ToString.Trim + "/" + VersionRF + "/"))
-                    command.ExecuteNonQuery()
-                    command.Dispose()
-                    'ACTUALIZA LAS VERSIONES NUEVAS DESDE LA BANDERA 
-                    If NewVersionRF Then
-
-                        stm = "INSERT INTO TRP_VERSION_CONTROL (VCT_ID,VCT_TYPE,VCT_APP_VERSION,VCT_ENABLED,VCT_REPOSITORY_URL,VCT_CREATED_BY,VCT_CREATED_ON,VCT_MODIED_BY,VCT_MODIFIED_ON,VCT_DELETED,VCT_VERSION) " +
-                         "VALUES ((SELECT MAX(VCT_ID)+1 FROM TRP_VERSION_CONTROL),'RF',:p_version,'Y',:p_url,'admin',(SELECT sysdate FROM dual),'admin',(SELECT sysdate FROM dual),'N',1 )"
+                    ' Handheld (RF) rows use the mobile url and directory columns instead of the
+                    ' desktop ones.
+                    If chkRf Then
+                        stm = "UPDATE TRP_VERSION_CONTROL SET VCT_REPOSITORY_URL = :p_url WHERE VCT_TYPE = 'RF' "
                         command = New OracleCommand(stm, connection)
-                        command.Parameters.Add(New OracleParameter("p_version", VersionRF))
                         command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrlMobile").ToString.Trim + fy.Item("NodeDirectoryMobile").ToString.Trim + "/" + VersionRF + "/"))
                         command.ExecuteNonQuery()
                         command.Dispose()
+                        'ACTUALIZA LAS VERSIONES NUEVAS DESDE LA BANDERA 
+                        If NewVersionRF Then
+
+                            stm = "INSERT INTO TRP_VERSION_CONTROL (VCT_ID,VCT_TYPE,VCT_APP_VERSION,VCT_ENABLED,VCT_REPOSITORY_URL,VCT_CREATED_BY,VCT_CREATED_ON,VCT_MODIED_BY,VCT_MODIFIED_ON,VCT_DELETED,VCT_VERSION) " +
+                             "VALUES ((SELECT MAX(VCT_ID)+1 FROM TRP_VERSION_CONTROL),'RF',:p_version,'Y',:p_url,'admin',(SELECT sysdate FROM dual),'admin',(SELECT sysdate FROM dual),'N',1 )"
+                            command = New OracleCommand(stm, connection)
+                            command.Parameters.Add(New OracleParameter("p_version", VersionRF))
+                            command.Parameters.Add(New OracleParameter("p_url", fy.Item("NodeUrlMobile").ToString.Trim + fy.Item("NodeDirectoryMobile").ToString.Trim + "/" + VersionRF + "/"))
+                            command.ExecuteNonQuery()
+                            command.Dispose()
+                        End If
                     End If
-                End If
 
 
                 Finally

@@ -556,14 +556,14 @@ Public Class CreateEditTmtStoresForm_Mod
         Try
             Using Dialog As New TmtCustomersFindForm(ctx)
 
-            oCustomer = Dialog.ShowDialog
+                oCustomer = Dialog.ShowDialog
 
-            If oCustomer IsNot Nothing AndAlso Dialog.DialogResult = Windows.Forms.DialogResult.OK Then
-                LblCustomerValue.Text = oCustomer.CST_NAME
-                ShowCharBtns(2)
-            Else
-                ShowCharBtns(1)
-            End If
+                If oCustomer IsNot Nothing AndAlso Dialog.DialogResult = Windows.Forms.DialogResult.OK Then
+                    LblCustomerValue.Text = oCustomer.CST_NAME
+                    ShowCharBtns(2)
+                Else
+                    ShowCharBtns(1)
+                End If
             End Using
 
         Catch ex As Exception

@@ -201,15 +201,15 @@ Public Class AddTmtRulesForm
     Private Sub BtnRules_Click(sender As Object, e As EventArgs) Handles BtnRules.Click
         Try
             Using TmtRulesForm As FindTmtRulesForm = New FindTmtRulesForm(Me.ctx, Me.TaskTypeId)
-            oRule = TmtRulesForm.ShowDialog()
-            ' After a pick only the clear button is shown, so a rule has to be cleared before
-            ' another can be chosen.
-            If oRule IsNot Nothing AndAlso TmtRulesForm.DialogResult = DialogResult.OK Then
-                LblRuleValue.Text = oRule.RUL_NAME
-                ShowCharBtns(2)
-            Else
-                ShowCharBtns(1)
-            End If
+                oRule = TmtRulesForm.ShowDialog()
+                ' After a pick only the clear button is shown, so a rule has to be cleared before
+                ' another can be chosen.
+                If oRule IsNot Nothing AndAlso TmtRulesForm.DialogResult = DialogResult.OK Then
+                    LblRuleValue.Text = oRule.RUL_NAME
+                    ShowCharBtns(2)
+                Else
+                    ShowCharBtns(1)
+                End If
             End Using
         Catch ex As Exception
 

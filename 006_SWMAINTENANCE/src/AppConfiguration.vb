@@ -28,20 +28,20 @@ Public Class AppConfiguration
         Dim configFile = New XmlDocument()
 
         Try
-        configFile.Load(AppConfigFile)
+            configFile.Load(AppConfigFile)
 
-        appSettingsNodes = configFile.GetElementsByTagName("appSettings")
-        Settings = New NameValueCollection()
+            appSettingsNodes = configFile.GetElementsByTagName("appSettings")
+            Settings = New NameValueCollection()
 
-        For Each appSettingNode As XmlNode In appSettingsNodes
-            For Each element As XmlNode In appSettingNode.ChildNodes
-                ' Each element of appSettings (comments are skipped) needs key and value attributes; a repeated key keeps
-                ' both values, which are read back joined by a comma.
-                If element.NodeType = XmlNodeType.Element Then
-                    Settings.Add(element.Attributes("key").Value, element.Attributes("value").Value)
-                End If
+            For Each appSettingNode As XmlNode In appSettingsNodes
+                For Each element As XmlNode In appSettingNode.ChildNodes
+                    ' Each element of appSettings (comments are skipped) needs key and value attributes;
+                    ' a repeated key keeps both values, which are read back joined by a comma.
+                    If element.NodeType = XmlNodeType.Element Then
+                        Settings.Add(element.Attributes("key").Value, element.Attributes("value").Value)
+                    End If
+                Next
             Next
-        Next
 
         Finally
         Call EncryptFile(AppConfigFile, AppConfigFileOut)

@@ -198,13 +198,13 @@ Module AppModule
 
                     Using fs As New IO.FileStream(IO.Directory.GetCurrentDirectory() & "\" & MetadataEntityInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
 
-                    Do While (bytesRead > 0)
-                        '// Write File 
-                        fs.Write(buffer, 0, bytesRead)
-                        bytesRead = sr.Read(buffer, 0, buffer.Length)
+                        Do While (bytesRead > 0)
+                            '// Write File 
+                            fs.Write(buffer, 0, bytesRead)
+                            bytesRead = sr.Read(buffer, 0, buffer.Length)
 
-                    Loop
-                    fs.Close()
+                        Loop
+                        fs.Close()
                     End Using
 
                 End Using
@@ -318,13 +318,13 @@ Module AppModule
 
                     Using fs As New IO.FileStream(IO.Directory.GetCurrentDirectory() & "\" & NodesInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
 
-                    Do While (bytesRead > 0)
-                        '// Write File 
-                        fs.Write(buffer, 0, bytesRead)
-                        bytesRead = sr.Read(buffer, 0, buffer.Length)
+                        Do While (bytesRead > 0)
+                            '// Write File 
+                            fs.Write(buffer, 0, bytesRead)
+                            bytesRead = sr.Read(buffer, 0, buffer.Length)
 
-                    Loop
-                    fs.Close()
+                        Loop
+                        fs.Close()
                     End Using
 
                 End Using

@@ -37,21 +37,21 @@ AND tmt_label_links.LLB_OWNER_ID = :ID_PROPIETARIO "
 			Dim result As New List(Of SW_MAINTENANCE.AsociacionEtiquetaBE)
 			Dim dr As OracleDataReader = Cmd.ExecuteReader()
 			Try
-			While dr.Read()
-				' The code column is not selected here, so Nothing is passed in its place.
-				Dim o As New SW_MAINTENANCE.AsociacionEtiquetaBE(
-					dr("ID_ASOCIACION"),
-					Nothing,
-					dr("DENOMINACION"),
-					dr("NOMBRE_TABLA"),
-					dr("ID_ETIQUETA"),
-					dr("ID_PROPIETARIO"),
-					dr("QUERY"),
-					dr("COLUMNA_PK")
-				)
-				o.Etiqueta = New EtiquetaBE(dr("ID_ETIQUETA"), Nothing, dr("DENOMINACION1"), dr("ANCHO"), dr("ALTO"))
-				result.Add(o)
-			End While
+				While dr.Read()
+					' The code column is not selected here, so Nothing is passed in its place.
+					Dim o As New SW_MAINTENANCE.AsociacionEtiquetaBE(
+						dr("ID_ASOCIACION"),
+						Nothing,
+						dr("DENOMINACION"),
+						dr("NOMBRE_TABLA"),
+						dr("ID_ETIQUETA"),
+						dr("ID_PROPIETARIO"),
+						dr("QUERY"),
+						dr("COLUMNA_PK")
+					)
+					o.Etiqueta = New EtiquetaBE(dr("ID_ETIQUETA"), Nothing, dr("DENOMINACION1"), dr("ANCHO"), dr("ALTO"))
+					result.Add(o)
+				End While
 			Finally
 				dr.Close()
 				Cmd.Dispose()

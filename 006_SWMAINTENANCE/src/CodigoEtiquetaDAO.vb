@@ -36,23 +36,23 @@ AND tmt_label_codes.LBC_LABEL_ID = :ID_ETIQUETA "
 
 			Dim result As New List(Of SW_MAINTENANCE.CodigoEtiquetaBE)
 			Using dr As Oracle.DataAccess.Client.OracleDataReader = Cmd.ExecuteReader()
-			While dr.Read()
-				Dim o As New SW_MAINTENANCE.CodigoEtiquetaBE(
-						dr("ID"),
-						dr("ID_ETIQUETA"),
-						dr("CODIGO"),
-						dr("NOMBRE"),
-						dr("X"),
-						dr("Y"),
-						dr("TIPO_ETIQUETA"),
-						dr("ALTO"),
-						dr("ROTACION"),
-						dr("BARRA_ESTRECHA"),
-						dr("BARRA_ANCHA")
-						)
-				result.Add(o)
-			End While
-			dr.Close()
+				While dr.Read()
+					Dim o As New SW_MAINTENANCE.CodigoEtiquetaBE(
+							dr("ID"),
+							dr("ID_ETIQUETA"),
+							dr("CODIGO"),
+							dr("NOMBRE"),
+							dr("X"),
+							dr("Y"),
+							dr("TIPO_ETIQUETA"),
+							dr("ALTO"),
+							dr("ROTACION"),
+							dr("BARRA_ESTRECHA"),
+							dr("BARRA_ANCHA")
+							)
+					result.Add(o)
+				End While
+				dr.Close()
 			End Using
 			Return result
 		Catch ex As Exception

@@ -39,18 +39,18 @@ Public Class DAsociacionEtiquetaDAO
 
             Reader = Command.ExecuteReader
             Try
-            While Reader.Read
-                ' Values are passed on as read, so a NULL column reaches the constructor as
-                ' DBNull.Value.
-                Dim idValue As Object = Reader.Item("LLD_ID")
-                Dim idAsociacionValue As Object = Reader.Item("LLD_LABEL_LINK_ID")
-                Dim columnaValue As Object = Reader.Item("LLD_COLUMN")
-                Dim tipoObjetoValue As Object = Reader.Item("LLD_OBJECT_TYPE")
-                Dim nombreObjetoValue As Object = Reader.Item("LLD_OBJECT_NAME")
+                While Reader.Read
+                    ' Values are passed on as read, so a NULL column reaches the constructor as
+                    ' DBNull.Value.
+                    Dim idValue As Object = Reader.Item("LLD_ID")
+                    Dim idAsociacionValue As Object = Reader.Item("LLD_LABEL_LINK_ID")
+                    Dim columnaValue As Object = Reader.Item("LLD_COLUMN")
+                    Dim tipoObjetoValue As Object = Reader.Item("LLD_OBJECT_TYPE")
+                    Dim nombreObjetoValue As Object = Reader.Item("LLD_OBJECT_NAME")
 
-                o = New DAsociacionEtiquetaBE(idValue, idAsociacionValue, columnaValue, tipoObjetoValue, nombreObjetoValue)
-                ListaEscalas.Add(o)
-            End While
+                    o = New DAsociacionEtiquetaBE(idValue, idAsociacionValue, columnaValue, tipoObjetoValue, nombreObjetoValue)
+                    ListaEscalas.Add(o)
+                End While
             Finally
                 Reader.Close()
             End Try
@@ -89,16 +89,16 @@ Public Class DAsociacionEtiquetaDAO
 
             Reader = Command.ExecuteReader
             Try
-            While Reader.Read
-                Dim idValue As Object = Reader.Item("LLD_ID")
-                Dim idAsociacionValue As Object = Reader.Item("LLD_LABEL_LINK_ID")
-                Dim columnaValue As Object = Reader.Item("LLD_COLUMN")
-                Dim tipoObjetoValue As Object = Reader.Item("LLD_OBJECT_TYPE")
-                Dim nombreObjetoValue As Object = Reader.Item("LLD_OBJECT_NAME")
+                While Reader.Read
+                    Dim idValue As Object = Reader.Item("LLD_ID")
+                    Dim idAsociacionValue As Object = Reader.Item("LLD_LABEL_LINK_ID")
+                    Dim columnaValue As Object = Reader.Item("LLD_COLUMN")
+                    Dim tipoObjetoValue As Object = Reader.Item("LLD_OBJECT_TYPE")
+                    Dim nombreObjetoValue As Object = Reader.Item("LLD_OBJECT_NAME")
 
-                o = New DAsociacionEtiquetaBE(idValue, idAsociacionValue, columnaValue, tipoObjetoValue, nombreObjetoValue)
-                ListaEscalas.Add(o)
-            End While
+                    o = New DAsociacionEtiquetaBE(idValue, idAsociacionValue, columnaValue, tipoObjetoValue, nombreObjetoValue)
+                    ListaEscalas.Add(o)
+                End While
             Finally
                 Reader.Close()
             End Try
