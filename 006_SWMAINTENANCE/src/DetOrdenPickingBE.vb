@@ -117,23 +117,23 @@ Public Class DetOrdenPickingBE
 
     ''' <summary>
     ''' Compares two lines by location, using the same key order as HashCodeUbicacion: aisle order,
-    ''' then column, then height, then depth. CInt of a Boolean gives -1 for True and 0 for False.
-    ''' The result is therefore -1 when x lies before y on the first key that differs, and 0 in
-    ''' every other case; it is never positive. Both lines need Ubicacion and its Pasillo set.
+    ''' then column, then height, then depth. The result is -1 when x lies before y on the first
+    ''' key that differs, 1 when x lies after y, and 0 when all keys are equal. Both lines need
+    ''' Ubicacion and its Pasillo set.
     ''' </summary>
     Public Shared Function CompareToRef(ByVal x As DetOrdenPickingBE, ByVal y As DetOrdenPickingBE) As Integer
         If (x.Ubicacion.Pasillo.Orden <> y.Ubicacion.Pasillo.Orden) Then
-            Return CInt(x.Ubicacion.Pasillo.Orden < y.Ubicacion.Pasillo.Orden)
+            Return If(x.Ubicacion.Pasillo.Orden < y.Ubicacion.Pasillo.Orden, -1, 1)
         Else
             If (x.Ubicacion.Columna <> y.Ubicacion.Columna) Then
-                Return CInt(x.Ubicacion.Columna < y.Ubicacion.Columna)
+                Return If(x.Ubicacion.Columna < y.Ubicacion.Columna, -1, 1)
             Else
                 If (x.Ubicacion.Altura <> y.Ubicacion.Altura) Then
-                    Return CInt(x.Ubicacion.Altura < y.Ubicacion.Altura)
+                    Return If(x.Ubicacion.Altura < y.Ubicacion.Altura, -1, 1)
                 Else
                     ' This is reached only when aisle, column and height are all equal. Equal
                     ' depth also gives 0.
-                    Return CInt(x.Ubicacion.Profundidad < y.Ubicacion.Profundidad)
+                    Return If(x.Ubicacion.Profundidad < y.Ubicacion.Profundidad, -1, If(x.Ubicacion.Profundidad > y.Ubicacion.Profundidad, 1, 0))
                 End If
             End If
         End If
