@@ -60,6 +60,7 @@ Public Class EditLabelSettingsForm
             ' If this fails, Etiquetas stays Nothing and the combo is bound to no items.
             Etiquetas = serviceMantenimiento.ConsultarEtiquetas(ctx.Owner.OWN_ID)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -67,6 +68,9 @@ Public Class EditLabelSettingsForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             Try
+                If e.Error IsNot Nothing Then
+                    MessageBox.Show("Error, " + e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
                 CmbEtiquetas.DisplayMember = "Descriptor"
                 CmbEtiquetas.ValueMember = "IdEtiqueta"
                 ' Binding the source raises SelectedIndexChanged; BackgroundWorker1Busy is still
@@ -124,26 +128,29 @@ Public Class EditLabelSettingsForm
 
 
     Private WithEvents BackgroundWorker2 As New BackgroundWorker
+    Private PendingEtiqueta As Integer? = Nothing
     Sub StartWorker2(ByVal idEtiqueta As Integer)
-        ' A request made while the worker is busy is dropped, not queued.
-        If BackgroundWorker2.IsBusy Then Exit Sub
+        ' A request made while the worker is busy is kept and run once the worker completes.
+        If BackgroundWorker2.IsBusy Then
+            PendingEtiqueta = idEtiqueta
+            Exit Sub
+        End If
 
         BackgroundWorker2.RunWorkerAsync(idEtiqueta)
     End Sub
 
     ''' <summary>
-    ''' This runs off the UI thread but writes to assoc, which the UI thread also reads.
+    ''' This runs off the UI thread and only fetches the label; assoc is updated when it completes.
     ''' </summary>
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Try
             Dim idEt As Integer = e.Argument
             Dim objEtiqueta As EtiquetaBE = serviceMantenimiento.ConsultarEtiqueta(idEt)
 
-            assoc.IdEtiqueta = objEtiqueta.IdEtiqueta
-            assoc.Etiqueta = objEtiqueta
-            asociacionEtiquetaDAO.Update(assoc, connection)
+            e.Result = objEtiqueta
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -154,15 +161,28 @@ Public Class EditLabelSettingsForm
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
         Try
             ListControls.Items.Clear()
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Error, " + e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Try
+            End If
+            Dim objEtiqueta As EtiquetaBE = e.Result
+            assoc.IdEtiqueta = objEtiqueta.IdEtiqueta
+            assoc.Etiqueta = objEtiqueta
             For Each textEtiqueta As TextoEtiquetaBE In assoc.Etiqueta.Textos
                 ListControls.Items.Add(textEtiqueta)
             Next
             For Each cEtiqueta As CodigoEtiquetaBE In assoc.Etiqueta.Codigos
                 ListControls.Items.Add(cEtiqueta)
             Next
+            asociacionEtiquetaDAO.Update(assoc, connection)
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
         End Try
+        If PendingEtiqueta.HasValue Then
+            Dim idPendiente As Integer = PendingEtiqueta.Value
+            PendingEtiqueta = Nothing
+            StartWorker2(idPendiente)
+        End If
     End Sub
 
     ''' <summary>
@@ -186,13 +206,18 @@ Public Class EditLabelSettingsForm
             Next
         Catch ex As Exception
             Debug.WriteLine("Error, " + ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OK_Button.Click
-        transaction.Commit()
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
+        Try
+            transaction.Commit()
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.Close()
+        Catch ex As Exception
+            MessageBox.Show("Error, " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel_Button.Click
@@ -208,10 +233,16 @@ Public Class EditLabelSettingsForm
         End Try
     End Sub
 
+    Private Sub EditLabelSettingsForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If transaction IsNot Nothing Then transaction.Dispose()
+        If connection IsNot Nothing Then connection.Dispose()
+    End Sub
+
     Private Sub BtnQuery_Click(sender As Object, e As EventArgs) Handles BtnQuery.Click
         Try
             Dim dialog = New QueryBuilderDialog(assoc.Query)
             Dim result = dialog.ShowDialog
+            dialog.Dispose()
             If result <> Nothing Then
                 assoc.Query = result
                 asociacionEtiquetaDAO.Update(assoc, connection)
@@ -221,12 +252,11 @@ Public Class EditLabelSettingsForm
                     ListAtributos.Items.Add(nombreAtributo)
                 Next
 
-                ' Two pairings with the same column make Add throw, and the handler below reports
-                ' it after the query update above has already run.
+                ' Each pairing is keyed by itself, since one column may feed several controls.
                 Dim config As New Hashtable()
                 For Each myItem As MyListViewItem In ListDetalle.Items
                     Dim itemDetalle As DAsociacionEtiquetaBE = myItem.ValueItem
-                    config.Add(itemDetalle.Columna, itemDetalle)
+                    config.Add(itemDetalle, itemDetalle)
                 Next
                 ' Pairings whose column still exists in the new query are kept; only those left in
                 ' config are deleted.
@@ -234,8 +264,7 @@ Public Class EditLabelSettingsForm
                     For Each myItem As MyListViewItem In ListDetalle.Items
                         Dim itemDetalle As DAsociacionEtiquetaBE = myItem.ValueItem
                         If itemDetalle.Columna = attr Then
-                            config.Remove(itemDetalle.Columna)
-                            Exit For
+                            config.Remove(itemDetalle)
                         End If
                     Next
                 Next
@@ -288,6 +317,7 @@ Public Class EditLabelSettingsForm
                 nombreControl = codigo.Nombre
                 tipoControl = "C"
             End If
+            If tipoControl = "" Then Exit Sub
 
             Dim itemDetalle As New DAsociacionEtiquetaBE(Nothing, assoc.IdAsociacion, nombreAtributo, tipoControl,
                                                    nombreControl)
