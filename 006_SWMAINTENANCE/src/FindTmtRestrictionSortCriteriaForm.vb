@@ -95,12 +95,13 @@ Public Class FindTmtRestrictionSortCriteriaForm
         Try
             Objects = Service.TmtRestrictionObjectsGetCList(TaskTypeId)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub 'BackgroundWorker1_DoWork
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then Throw New Exception(e.Error.Message, e.Error)
             CmbObject.DataSource = Objects.ToArray()
             CmbObject.DisplayMember = "RSO_ALIAS"
             CmbObject.ValueMember = "RSO_ID"
