@@ -31,7 +31,7 @@ Public Class InterfaceInvoiceForm3
     End Sub
 
     Private Sub SetResources()
-        Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         BtnViewBadFile.Text = Util.GetResxMessage("TmtInterface3ShowBadBtn")
         GrpInfoProcess.Text = Util.GetResxMessage("TmtInterface3Step3Grb")
     End Sub
@@ -78,6 +78,9 @@ Public Class InterfaceInvoiceForm3
             ' gives DATA tob_invoices_42.csv, LOG tob_invoices_42.log and BAD tob_invoices_42.bad,
             ' all under Temp.
             codigoUbicacion = String.Format(command, Control, files)
+            If File.Exists(files & ".log") Then File.Delete(files & ".log")
+            If File.Exists(files & ".bad") Then File.Delete(files & ".bad")
+            bad = False
             ExecCommand(codigoUbicacion, QuantityLines, Directory.GetCurrentDirectory() + "\Temp\")
             Dim stWatch As Stopwatch
             stWatch = Stopwatch.StartNew()
@@ -117,7 +120,7 @@ Public Class InterfaceInvoiceForm3
                 textoErrorLog = Util.GetResxMessage("TmtOwnersTplNotLogLbl")
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
         End Try
     End Sub
 
@@ -155,7 +158,9 @@ Public Class InterfaceInvoiceForm3
             processInfo.StartInfo.UseShellExecute = False
             processInfo.StartInfo.WorkingDirectory = Path
             processInfo.Start()
-            processInfo.WaitForExit(CInt(totalByPass))
+            processInfo.BeginErrorReadLine()
+            processInfo.StandardOutput.ReadToEnd()
+            processInfo.WaitForExit()
             processInfo.Close()
             Dim stWatch As Stopwatch
             stWatch = Stopwatch.StartNew()
@@ -183,6 +188,7 @@ Public Class InterfaceInvoiceForm3
         LoadingCircle1.RotationSpeed = 10
         LoadingCircle1.Visible = True
         LoadingCircle1.Active = True
+        textoErrorLog = String.Empty
         BackgroundWorker1.RunWorkerAsync()
 
         ' The form must be hosted in an InterfaceInvoiceMDI, or DirectCast throws. Navigation
