@@ -83,7 +83,7 @@ Public Class InterfaceItemsCodeForm1
             If System.IO.File.Exists(sFileName) = True Then
                 Dim strConn As String = ""
                 If IsEnableFile(sFileExt) Then
-                    If sFileExt = "xlsx" Then
+                    If sFileExt.ToLower = "xlsx" Then
                         ' HDR=Yes makes the first row column headers.
                         strConn = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml; HDR=Yes"""
                     Else
