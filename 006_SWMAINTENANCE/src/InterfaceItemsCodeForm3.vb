@@ -11,7 +11,7 @@ Public Class InterfaceItemsCodeForm3
         SetResources()
     End Sub
     Private Sub SetResources()
-        Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         BtnViewBadFile.Text = Util.GetResxMessage("TmtInterface3ShowBadBtn")
         GrpInfoProcess.Text = Util.GetResxMessage("TmtInterface3Step3Grb")
     End Sub
@@ -44,6 +44,8 @@ Public Class InterfaceItemsCodeForm3
             ' {1} is the shared base path, so the log, bad and data files differ only by
             ' extension.
             Dim Command = String.Format(AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim() & " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlFilePath, files)
+            If File.Exists(files + ".log") Then File.Delete(files + ".log")
+            If File.Exists(files + ".bad") Then File.Delete(files + ".bad")
             ExecCommand(Command, lngQtylines, System.IO.Directory.GetCurrentDirectory & "\Temp\")
             Dim sw As Stopwatch = Stopwatch.StartNew()
             Threading.Thread.Sleep(0)
@@ -77,7 +79,7 @@ Public Class InterfaceItemsCodeForm3
                 textoErrorLog = Util.GetResxMessage("TmtOwnersTplNotLogLbl")
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
 
         End Try
     End Sub
@@ -98,8 +100,8 @@ Public Class InterfaceItemsCodeForm3
     Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String)
         Using cmdPs As New Process
             Dim cmd As String = "SQLLDR"
-            ' The wait is 70 ms per line, so 1,000 lines allow 70,000 ms. A count of 0 gives a
-            ' zero wait, and above about 30.6 million lines CInt overflows.
+            ' The wait is 70 ms per line, so 1,000 lines allow 70,000 ms. A count of 0 waits
+            ' until the loader exits, and above about 30.6 million lines CInt overflows.
             Dim timeOut As Long = 70 * QtyLines
             cmdPs.StartInfo = New ProcessStartInfo(cmd)
             cmdPs.StartInfo.Arguments = Command
@@ -110,7 +112,13 @@ Public Class InterfaceItemsCodeForm3
             cmdPs.StartInfo.UseShellExecute = False
             cmdPs.StartInfo.WorkingDirectory = Path
             cmdPs.Start()
-            cmdPs.WaitForExit(CInt(timeOut))
+            cmdPs.BeginOutputReadLine()
+            cmdPs.BeginErrorReadLine()
+            If timeOut <= 0 Then
+                cmdPs.WaitForExit()
+            Else
+                cmdPs.WaitForExit(CInt(timeOut))
+            End If
             cmdPs.Close()
 
             Dim sw As Stopwatch = Stopwatch.StartNew()
@@ -140,6 +148,7 @@ Public Class InterfaceItemsCodeForm3
         LoadingCircle1.Active = True
 
 
+        textoErrorLog = String.Empty
         BackgroundWorker1.RunWorkerAsync()
 
         ' ParentForm must be an InterfaceItemsCodeMDI, or the cast throws. Back and Next stay
