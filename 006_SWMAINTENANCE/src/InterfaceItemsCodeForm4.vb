@@ -69,6 +69,7 @@ Public Class InterfaceItemsCodeForm4
         Try
             ' Nothing else in this class sets InsertRows and ReadRows, so the counts shown on
             ' completion come from this call.
+            TextoLog = String.Empty
             service.InterfaceExecuteImporItemEans(Uid, ctx.UserName, InsertRows, ReadRows)
 
             For Each rowLog As VMT_LOADER_LOG_VO1 In service.InterfaceGetLogImportItems(Uid, ctx.UserName)
@@ -78,7 +79,7 @@ Public Class InterfaceItemsCodeForm4
             Next
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Throw
         End Try
 
     End Sub
@@ -90,6 +91,10 @@ Public Class InterfaceItemsCodeForm4
         Try
             LoadingCircle1.Visible = False
             LoadingCircle1.Active = False
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             LblProccessedRegister.Visible = True
             LblRightRegister.Visible = True
             LblWrongRegister.Visible = True
