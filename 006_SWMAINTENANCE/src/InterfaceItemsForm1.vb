@@ -88,7 +88,7 @@ Public Class InterfaceItemsForm1
                     If sFileExt.ToLower = "xlsx" Then
                         ' The ACE provider reads .xlsx and .xls goes to Jet. Jet 4.0 exists only
                         ' for 32-bit processes, so an .xls file fails to open in a 64-bit process.
-                        connectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                        connectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                     Else
                         connectionString = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
                     End If
