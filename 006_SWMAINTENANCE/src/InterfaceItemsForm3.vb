@@ -49,6 +49,8 @@ Public Class InterfaceItemsForm3
             AppModule.InitializeAppConfiguration()
             Dim command As String = String.Format("SQLLDR " + AppConfiguration.Settings("NodeUserName").Trim() + "/" + AppConfiguration.Settings("NodePassword").Trim() + "@//" + AppConfiguration.Settings("NodeHost").Trim() + ":" + AppConfiguration.Settings("NodePort").Trim + "/" + AppConfiguration.Settings("NodeServiceName").Trim() + " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", pathFile, files)
 
+            If File.Exists(files + ".log") Then File.Delete(files + ".log")
+            If File.Exists(files + ".bad") Then File.Delete(files + ".bad")
             ExecCommand(command, fileData, Directory.GetCurrentDirectory + "\Temp\")
 
             Dim sw As Stopwatch = Stopwatch.StartNew()
@@ -86,7 +88,7 @@ Public Class InterfaceItemsForm3
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
 
         End Try
     End Sub
@@ -112,7 +114,7 @@ Public Class InterfaceItemsForm3
 
             Dim filename As String = "CMD.EXE"
             ' Allows 70 ms per data line, so 1,000 lines give a 70,000 ms wait. With zero lines
-            ' the wait returns at once.
+            ' it waits until the loader exits.
             Dim maxTime As Long = 70 * QtyLines
 
 
@@ -126,7 +128,13 @@ Public Class InterfaceItemsForm3
             processCommand.StartInfo.WorkingDirectory = Path
 
             processCommand.Start()
-            processCommand.WaitForExit(maxTime)
+            processCommand.BeginOutputReadLine()
+            processCommand.BeginErrorReadLine()
+            If maxTime > 0 Then
+                processCommand.WaitForExit(maxTime)
+            Else
+                processCommand.WaitForExit()
+            End If
             processCommand.Close()
             Dim sw As Stopwatch = Stopwatch.StartNew()
             System.Threading.Thread.Sleep(1000)
@@ -152,6 +160,7 @@ Public Class InterfaceItemsForm3
 
             LoadingCircle1.Visible = True
             LoadingCircle1.Active = True
+            textoErrorLog = String.Empty
             BackgroundWorker1.RunWorkerAsync()
             ' ParentForm must be an InterfaceItemsMDI, or DirectCast throws. Back and Next stay
             ' disabled until the worker completes.
@@ -163,7 +172,7 @@ Public Class InterfaceItemsForm3
     End Sub
 
     ''' <summary>
-    ''' ExecuteSqlLoader shows its own error message, so nothing is reported here.
+    ''' ExecuteSqlLoader puts its own error into textoErrorLog, so nothing is reported here.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
