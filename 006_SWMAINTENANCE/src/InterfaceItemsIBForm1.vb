@@ -85,8 +85,8 @@ Public Class InterfaceItemsIBForm1
 
                 Dim ConnectionString As String = ""
                 If IsEnableFile(sFileExt) Then
-                    If sFileExt = "xlsx" Then
-                        ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                    If sFileExt.ToLower() = "xlsx" Then
+                        ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                     Else
                         ConnectionString = "provider=Microsoft.Jet.OLEDB.4.0; data source=" + sFileName + "; Extended Properties=Excel 8.0;"
                     End If
