@@ -47,6 +47,9 @@ Public Class InterfaceItemsIBForm3
             ' files.
             Dim myCommand As String = String.Format(mySqlldr, dirFile, files)
 
+            If File.Exists(files & ".log") Then File.Delete(files & ".log")
+            If File.Exists(files & ".bad") Then File.Delete(files & ".bad")
+            bad = False
             ExecCommand(myCommand, qtyLines, Directory.GetCurrentDirectory & "\Temp\")
             Dim sw = System.Diagnostics.Stopwatch.StartNew
             Thread.Sleep(CInt(0))
@@ -84,7 +87,7 @@ Public Class InterfaceItemsIBForm3
 
         Catch ex As Exception
             ' Errors end here, so RunWorkerCompleted still runs and re-enables the wizard buttons.
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
         End Try
 
     End Sub
@@ -104,8 +107,8 @@ Public Class InterfaceItemsIBForm3
     Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Int64, Path As String)
         Using extProcess = New Process
             Dim file = "CMD.EXE"
-            ' TimeOut is 70 ms per input line. The caller passes 0 lines, so WaitForExit returns
-            ' at once and the log polling in ExecuteSqlLoader does the waiting.
+            ' TimeOut is 70 ms per input line. WaitForExit waits for the loader to end, so the
+            ' log is complete when ExecuteSqlLoader reads it.
             Dim TimeOut As Int64 = 70 * QtyLines
             extProcess.StartInfo = New ProcessStartInfo(file)
             ' /c makes cmd run the loader and then exit.
@@ -117,7 +120,9 @@ Public Class InterfaceItemsIBForm3
             extProcess.StartInfo.UseShellExecute = False
             extProcess.StartInfo.WorkingDirectory = Path
             extProcess.Start()
-            extProcess.WaitForExit(TimeOut)
+            extProcess.BeginOutputReadLine()
+            extProcess.BeginErrorReadLine()
+            extProcess.WaitForExit()
             extProcess.Close()
             Dim sw = System.Diagnostics.Stopwatch.StartNew
             Thread.Sleep(CInt(1000))
@@ -148,6 +153,7 @@ Public Class InterfaceItemsIBForm3
         Me.LoadingCircle1.Visible = True
         Me.LoadingCircle1.Active = True
         'Se inicializa el proceso
+        textoErrorLog = String.Empty
         Me.BackgroundWorker1.RunWorkerAsync()
         ' Requires this form to be hosted in an InterfaceItemsIBMDI, or DirectCast throws.
         Dim myForm = DirectCast(Me.ParentForm, InterfaceItemsIBMDI)
@@ -178,6 +184,7 @@ Public Class InterfaceItemsIBForm3
             myForm.BtnNext.Enabled = True
             ' The button is shown only when the loader produced a .bad file.
             BtnViewBadFile.Visible = bad
+            BtnViewBadFile.Enabled = bad
         Catch ex As Exception
             Throw
         End Try
