@@ -77,7 +77,7 @@ Public Class InterfaceItemsLocationForm1
                 Dim sConexion As String = ""
                 If IsEnableFile(sFileExt) Then
                     If sFileExt.ToLower = "xlsx" Then
-                        sConexion = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                        sConexion = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                     Else
                         sConexion = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
                     End If
