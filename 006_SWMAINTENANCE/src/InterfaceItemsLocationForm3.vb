@@ -46,6 +46,9 @@ Public Class InterfaceItemsLocationForm3
             ' The log, bad and data files share one base path ending in Uid, so each user's files
             ' stay apart.
             Command = String.Format("SQLLDR " + AppConfiguration.Settings("NodeUserName").Trim() + "/" + AppConfiguration.Settings("NodePassword").Trim() + "@//" + AppConfiguration.Settings("NodeHost").Trim() + ":" + AppConfiguration.Settings("NodePort").Trim() + "/" + AppConfiguration.Settings("NodeServiceName").Trim() + " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", Control, files)
+            If System.IO.File.Exists(files + ".log") Then System.IO.File.Delete(files + ".log")
+            If System.IO.File.Exists(files + ".bad") Then System.IO.File.Delete(files + ".bad")
+            bad = False
             ExecCommand(Command, QtyLines, Directory.GetCurrentDirectory() + "\Temp\")
 
             Dim timer As Stopwatch = Stopwatch.StartNew()
@@ -96,7 +99,7 @@ Public Class InterfaceItemsLocationForm3
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
         End Try
     End Sub
 
@@ -126,10 +129,16 @@ Public Class InterfaceItemsLocationForm3
             proc.StartInfo.UseShellExecute = False
             proc.StartInfo.WorkingDirectory = Path
             proc.Start()
-            ' With QtyLines passed as 0, the timeout is 0 ms and this call does not wait for the
-            ' loader. With 1000 lines it would wait up to 70000 ms. The log polling in
-            ' ExecuteSqlLoader does the real waiting.
-            proc.WaitForExit(CInt(Timeout))
+            proc.BeginOutputReadLine()
+            proc.BeginErrorReadLine()
+            ' With QtyLines passed as 0, this call waits until the loader exits. With 1000 lines
+            ' it would wait up to 70000 ms. The log polling in ExecuteSqlLoader waits for the log
+            ' to be released.
+            If Timeout > 0 Then
+                proc.WaitForExit(CInt(Timeout))
+            Else
+                proc.WaitForExit()
+            End If
             proc.Close()
             Dim timer As Stopwatch = Stopwatch.StartNew()
             System.Threading.Thread.Sleep(1000)
@@ -157,6 +166,7 @@ Public Class InterfaceItemsLocationForm3
         LoadingCircle1.RotationSpeed = 10
         LoadingCircle1.Visible = True
         LoadingCircle1.Active = True
+        textoErrorLog = String.Empty
         BackgroundWorker1.RunWorkerAsync()
         ' The parent must be InterfaceItemsLocationMDI, or the cast throws. Back and Next stay
         ' disabled until RunWorkerCompleted.
@@ -189,6 +199,7 @@ Public Class InterfaceItemsLocationForm3
             ' bad is set only when the log was read, so the button stays hidden when there is no
             ' log.
             BtnViewBadFile.Visible = Me.bad
+            BtnViewBadFile.Enabled = Me.bad
         Catch ex As Exception
             Throw
         End Try
