@@ -63,16 +63,18 @@ Public Class InterfaceItemsMDI
                         BtnBack.Enabled = True
                         BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
 
-                        _index += 1
 
                         ' El segundo formulario está inicializado recien para que lleve los parametros recibidos desde el form1 (MDI) 
-                        _forms(_index) = New InterfaceItemsForm2(ctx, Uid, _frmTmp.GetParameters)
+                        _forms(_index + 1).Close()
+                        _forms(_index + 1).Dispose()
+                        _forms(_index + 1) = New InterfaceItemsForm2(ctx, Uid, _frmTmp.GetParameters)
 
-                        Dim _fr As InterfaceItemsForm2 = _forms(_index)
+                        Dim _fr As InterfaceItemsForm2 = _forms(_index + 1)
                         _fr.MdiParent = Me
                         _fr.StartWorker1()
                         _fr.Show()
                         _fr.BringToFront()
+                        _index += 1
                     End If
 
                 Case 1
