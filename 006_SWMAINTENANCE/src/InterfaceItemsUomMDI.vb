@@ -32,12 +32,12 @@ Public Class InterfaceItemsUomMDI
 
                     BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
 
-                    _index = _index + 1
                     ' Replaces the placeholder created at load with a Form2 that carries Uid and
                     ' the parameters validated in Form1.
-                    _forms(_index) = New InterfaceItemsUomsForm2(ctx, Uid, Form1.GetParameters)
+                    _forms(_index + 1).Dispose()
+                    _forms(_index + 1) = New InterfaceItemsUomsForm2(ctx, Uid, Form1.GetParameters)
 
-                    Dim Form2 As InterfaceItemsUomsForm2 = CType(_forms(_index), InterfaceItemsUomsForm2)
+                    Dim Form2 As InterfaceItemsUomsForm2 = CType(_forms(_index + 1), InterfaceItemsUomsForm2)
 
                     Form2.MdiParent = Me
 
@@ -46,6 +46,8 @@ Public Class InterfaceItemsUomMDI
 
                     Form2.Show()
                     Form2.BringToFront()
+
+                    _index = _index + 1
 
                 Case 1
                     Dim Form2 As InterfaceItemsUomsForm2 = CType(_forms(_index), InterfaceItemsUomsForm2)
