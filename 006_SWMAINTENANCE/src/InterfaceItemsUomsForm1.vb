@@ -87,7 +87,7 @@ Public Class InterfaceItemsUomsForm1
             If IO.File.Exists(sFileName) Then
                 Dim sFileConn As String = ""
                 If IsEnableFile(sFileExt) Then
-                    If sFileExt = "xlsx" Then
+                    If sFileExt.ToLower = "xlsx" Then
                         ' HDR=Yes makes the provider treat the first row as column names.
                         sFileConn = "Provider=Microsoft.ACE.OLEDB.12.0; " &
                         "Data Source=" & sFileName & "; " &
