@@ -50,14 +50,15 @@ Public Class InterfaceItemsUomsForm3
             ' Base path without an extension; for example, Uid "42" gives Temp\mntce_item_uoms_42,
             ' plus .csv, .log and .bad.
             files = System.IO.Directory.GetCurrentDirectory() & "\Temp\" & "mntce_item_uoms_" & Uid
-            ' This is passed as QtyLines, so the wait in ExecCommand is 70 * 0 = 0 ms and does not
-            ' wait for the loader to finish.
+            ' This is passed as QtyLines; ExecCommand waits for the loader to finish.
             Dim vars As Long = 0
 
             AppModule.InitializeAppConfiguration()
             ' {0} is the control file and {1} is the base path shared by the log, bad and data
             ' files.
             Dim command As String = String.Format("SQLLDR " & AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim() & " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlFile, files)
+            If System.IO.File.Exists(files & ".log") Then System.IO.File.Delete(files & ".log")
+            If System.IO.File.Exists(files & ".bad") Then System.IO.File.Delete(files & ".bad")
             ExecCommand(command, vars, System.IO.Directory.GetCurrentDirectory() & "\Temp\")
 
 
@@ -101,7 +102,7 @@ Public Class InterfaceItemsUomsForm3
 
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
         End Try
     End Sub
 
@@ -143,8 +144,11 @@ Public Class InterfaceItemsUomsForm3
             'Iniciamos el proceso
             oProcess.StartInfo = oStartInfo
             oProcess.Start()
-            ' The wait time is in milliseconds: 70 per line of data.
-            oProcess.WaitForExit(CInt(fileProcess))
+            ' Read the redirected output so the loader never blocks on a full pipe.
+            oProcess.BeginOutputReadLine()
+            oProcess.BeginErrorReadLine()
+            ' Waits until the loader has finished and closed its log.
+            oProcess.WaitForExit()
             oProcess.Close()
 
 
@@ -180,6 +184,7 @@ Public Class InterfaceItemsUomsForm3
         'Start the animation and start the asychron
         'calculation
         LoadingCircle1.Active = True
+        textoErrorLog = String.Empty
         BackgroundWorker1.RunWorkerAsync()
         ' ParentForm must be an InterfaceItemsUomMDI, or DirectCast throws.
         Dim _parent As InterfaceItemsUomMDI = DirectCast(Me.ParentForm, InterfaceItemsUomMDI)
@@ -191,8 +196,8 @@ Public Class InterfaceItemsUomsForm3
 ByVal e As System.ComponentModel.DoWorkEventArgs) _
 Handles BackgroundWorker1.DoWork
         Try
-            ' ExecuteSqlLoader shows its own errors; anything else is dropped so the completion
-            ' handler still re-enables navigation.
+            ' ExecuteSqlLoader puts its own errors into textoErrorLog; anything else is dropped so
+            ' the completion handler still re-enables navigation.
             ExecuteSqlLoader()
         Catch
 
