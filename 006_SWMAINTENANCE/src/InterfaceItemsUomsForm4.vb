@@ -63,11 +63,12 @@ Public Class InterfaceItemsUomsForm4
 
     ''' <summary>
     ''' This runs on the worker thread, so it touches no controls. Results pass through InsertRows,
-    ''' ReadRows and TextoLog, which RunWorkerCompleted displays. Exceptions are caught here, so the
-    ''' completed handler still runs and shows whatever counts the fields hold.
+    ''' ReadRows and TextoLog, which RunWorkerCompleted displays. An exception reaches the completed
+    ''' handler as e.Error, which then shows it instead of the counts.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
+            TextoLog = String.Empty
             service.InterfaceExecuteImporItemUoms(Uid, ctx.UserName, InsertRows, ReadRows)
 
 
@@ -76,7 +77,7 @@ Public Class InterfaceItemsUomsForm4
                 TextoLog = TextoLog & "Linea <" & VMT_LOADER_LOG_VO1.ILDRG_LINE.ToString & ">: " & VMT_LOADER_LOG_VO1.ILDRG_ERROR_MESSAGE & vbNewLine
             Next
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
+            Throw
         End Try
     End Sub
 
@@ -92,6 +93,10 @@ Public Class InterfaceItemsUomsForm4
 
             LoadingCircle1.Visible = False
             LoadingCircle1.Active = False
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             LblProccessedRegister.Visible = True
             LblRightRegister.Visible = True
             LblWrongRegister.Visible = True
