@@ -79,13 +79,17 @@ Public Class InterfaceMarginExpirationForm3
             Dim cont As Long = 0
 
             Call AppModule.InitializeAppConfiguration()
-            ' Connect string is user/password@//host:port/service. The settings values become part
-            ' of the format string itself, so a brace in any of them makes String.Format throw.
-            Command = String.Format(AppConfiguration.Settings("NodeUserName").Trim & "/" & AppConfiguration.Settings("NodePassword").Trim _
+            ' Connect string is user/password@//host:port/service. The settings values are
+            ' concatenated outside the format string, so braces in them are kept as they are.
+            Command = AppConfiguration.Settings("NodeUserName").Trim & "/" & AppConfiguration.Settings("NodePassword").Trim _
             & "@//" & AppConfiguration.Settings("NodeHost").Trim _
             & ":" & AppConfiguration.Settings("NodePort").Trim _
             & "/" & AppConfiguration.Settings("NodeServiceName").Trim _
-            & " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", control, files)
+            & String.Format(" CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", control, files)
+
+            If File.Exists(files & ".log") Then File.Delete(files & ".log")
+            If File.Exists(files & ".bad") Then File.Delete(files & ".bad")
+            bad = False
 
             Call ExecCommand(Command, cont, Directory.GetCurrentDirectory & "\Temp\")
 
@@ -132,7 +136,7 @@ Public Class InterfaceMarginExpirationForm3
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
 
         End Try
 
@@ -174,7 +178,13 @@ Public Class InterfaceMarginExpirationForm3
             sqlLdr.StartInfo.UseShellExecute = False
             sqlLdr.StartInfo.WorkingDirectory = Path
             sqlLdr.Start()
-            sqlLdr.WaitForExit(timeout)
+            sqlLdr.BeginOutputReadLine()
+            sqlLdr.BeginErrorReadLine()
+            If timeout > 0 Then
+                sqlLdr.WaitForExit(timeout)
+            Else
+                sqlLdr.WaitForExit()
+            End If
             sqlLdr.Close()
 
             Dim watch As Stopwatch
@@ -219,6 +229,7 @@ Public Class InterfaceMarginExpirationForm3
 
         ' The load runs on the worker thread. The texto, bad and textoErrorLog fields are read
         ' only in RunWorkerCompleted.
+        textoErrorLog = String.Empty
         Me.BackgroundWorker1.RunWorkerAsync()
 
 
@@ -259,6 +270,7 @@ Public Class InterfaceMarginExpirationForm3
 
             ' The button is shown only when a .bad file existed after the load.
             Me.BtnViewBadFile.Visible = bad
+            Me.BtnViewBadFile.Enabled = bad
         Catch ex As Exception
             Throw
         End Try
