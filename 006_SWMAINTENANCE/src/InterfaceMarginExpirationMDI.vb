@@ -45,17 +45,18 @@ Public Class InterfaceMarginExpirationMDI
                     If Not InterfaceItemsIBForm1.ValidateConstrains() Then Exit Sub
                     BtnBack.Enabled = True
                     BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
-                    _index += 1
 
                     ' This replaces the placeholder built in Load with a form carrying Uid and the
                     ' step 1 parameters. Each Next from step 1 builds a new one and starts its
                     ' worker again.
-                    _forms(_index) = New InterfaceMarginExpirationForm2(ctx, Uid, InterfaceItemsIBForm1.GetParameters())
-                    Dim form2 As InterfaceMarginExpirationForm2 = CType(_forms(_index), InterfaceMarginExpirationForm2)
+                    _forms(_index + 1).Dispose()
+                    _forms(_index + 1) = New InterfaceMarginExpirationForm2(ctx, Uid, InterfaceItemsIBForm1.GetParameters())
+                    Dim form2 As InterfaceMarginExpirationForm2 = CType(_forms(_index + 1), InterfaceMarginExpirationForm2)
                     form2.MdiParent = Me
                     form2.StartWorker1()
                     form2.Show()
                     form2.BringToFront()
+                    _index += 1
                 Case 1
                     Dim InterfaceAlternatePartCodeForm2 As InterfaceMarginExpirationForm2 = CType(_forms(_index), InterfaceMarginExpirationForm2)
                     Dim form3 As InterfaceMarginExpirationForm3 = CType(_forms(_index + 1), InterfaceMarginExpirationForm3)
