@@ -78,7 +78,7 @@ Public Class InterfaceRegulatoryForm1
                     ' Compared in lower case, so "XLSX" also selects ACE; every other allowed
                     ' extension goes to Jet 4.0.
                     If sFileExt.ToLower() = "xlsx" Then
-                        lsConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                        lsConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                     Else
                         lsConnectionString = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
                     End If
