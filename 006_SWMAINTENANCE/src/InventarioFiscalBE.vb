@@ -332,7 +332,8 @@ Public Class InventarioFiscalBE
             Return c2
         End Get
         Set(value As List(Of OrdenInvFiscalBE))
-            _Ordenes = value
+            _Ordenes.RemoveAll(Function(o) o.Conteo = conteo)
+            _Ordenes.AddRange(value)
         End Set
     End Property
 
