@@ -30,17 +30,21 @@ Public Class LabelSettingsForm
     ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' This runs off the UI thread and only fills the field; the grid is bound later in
-            ' RunWorkerCompleted. Any exception is dropped here, leaving asociaciones unchanged
-            ' (Nothing on first load).
+            ' RunWorkerCompleted. Any exception is rethrown so RunWorkerCompleted receives it
+            ' in e.Error.
             asociaciones = serviceMantenimiento.ConsultarAsociacionesEtiquetas(ctx.Owner.OWN_ID)
 
         Catch
-
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object,
        ByVal e As ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Error; " & e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             DataGridView1.DataSource = asociaciones
             ApplyCustomStyleDataGridView()
         Catch ex As Exception
@@ -81,8 +85,9 @@ Public Class LabelSettingsForm
         If DataGridView1.SelectedRows.Count > 0 Then
             ' Rows are bound to AsociacionEtiquetaBE items, so DataBoundItem is one of them.
             Dim cur_row As AsociacionEtiquetaBE = DataGridView1.SelectedRows(0).DataBoundItem
-            Dim formEdit As EditLabelSettingsForm = New EditLabelSettingsForm(ctx, cur_row)
-            formEdit.ShowDialog()
+            Using formEdit As EditLabelSettingsForm = New EditLabelSettingsForm(ctx, cur_row)
+                formEdit.ShowDialog()
+            End Using
             ' Reloads synchronously on the UI thread after the dialog closes, whatever its result.
             ActualizarAsociaciones()
         End If
