@@ -203,7 +203,7 @@ Public Class OrdenPaletaCompletaBE
             If _Paleta IsNot Nothing Then
                 Return _Paleta.Stock
             Else
-                Return String.Empty
+                Return 0
             End If
         End Get
     End Property
@@ -241,7 +241,7 @@ Public Class OrdenPaletaCompletaBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.FechaCreacion
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
@@ -264,7 +264,7 @@ Public Class OrdenPaletaCompletaBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.HoraInicio
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
@@ -274,7 +274,7 @@ Public Class OrdenPaletaCompletaBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.HoraFinal
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
