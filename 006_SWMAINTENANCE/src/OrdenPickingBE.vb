@@ -98,7 +98,7 @@ Public Class OrdenPickingBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.FechaCreacion
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
@@ -121,7 +121,7 @@ Public Class OrdenPickingBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.HoraInicio
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
@@ -131,7 +131,7 @@ Public Class OrdenPickingBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.HoraFinal
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
