@@ -88,7 +88,7 @@ Public Class OrdenSalidaBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.FechaCreacion
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
@@ -111,7 +111,7 @@ Public Class OrdenSalidaBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.HoraInicio
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
@@ -121,7 +121,7 @@ Public Class OrdenSalidaBE
             If _Tarea IsNot Nothing Then
                 Return _Tarea.HoraFinal
             Else
-                Return String.Empty
+                Return Date.MinValue
             End If
         End Get
     End Property
