@@ -86,7 +86,7 @@ Public Class OrdenesEntradaBE
     Public ReadOnly Property FechaCreacion As Date
         Get
             If _Tarea IsNot Nothing Then Return _Tarea.FechaCreacion
-            Return String.Empty
+            Return Date.MinValue
         End Get
     End Property
 
@@ -103,14 +103,14 @@ Public Class OrdenesEntradaBE
     Public ReadOnly Property HoraInicio As Date
         Get
             If _Tarea IsNot Nothing Then Return _Tarea.HoraInicio
-            Return String.Empty
+            Return Date.MinValue
         End Get
     End Property
 
     Public ReadOnly Property HoraFinal As Date
         Get
             If _Tarea IsNot Nothing Then Return _Tarea.HoraFinal
-            Return String.Empty
+            Return Date.MinValue
         End Get
     End Property
 
