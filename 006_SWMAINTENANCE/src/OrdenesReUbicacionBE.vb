@@ -279,7 +279,7 @@ Public Class OrdenesReUbicacionBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.FechaCreacion
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
     End Property
@@ -289,7 +289,7 @@ Public Class OrdenesReUbicacionBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.HoraInicio
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
     End Property
@@ -299,7 +299,7 @@ Public Class OrdenesReUbicacionBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.HoraFinal
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
     End Property
