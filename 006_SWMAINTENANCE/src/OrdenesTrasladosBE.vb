@@ -127,7 +127,7 @@ Public Class OrdenesTrasladosBE
         End Set
     End Property
 
-    Private _Cantidad As Integer
+    Private _Cantidad As Double
     Public Property Cantidad() As Double
         Get
             Return _Cantidad
@@ -233,7 +233,7 @@ Public Class OrdenesTrasladosBE
                     Return _PaletaOrigen.Producto.IdUmManejo
                 End If
             End If
-            Return String.Empty
+            Return 0
         End Get
     End Property
 
@@ -244,7 +244,7 @@ Public Class OrdenesTrasladosBE
                     Return _PaletaDestino.Producto.IdUmManejo
                 End If
             End If
-            Return String.Empty
+            Return 0
         End Get
     End Property
 
@@ -266,7 +266,7 @@ Public Class OrdenesTrasladosBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.FechaCreacion
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
 
@@ -277,7 +277,7 @@ Public Class OrdenesTrasladosBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.HoraInicio
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
 
@@ -287,7 +287,7 @@ Public Class OrdenesTrasladosBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.HoraFinal
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
 
