@@ -262,7 +262,7 @@ Public Class OrdenesUbicacionBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.FechaCreacion
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
 
@@ -273,7 +273,7 @@ Public Class OrdenesUbicacionBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.HoraInicio
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
 
@@ -283,7 +283,7 @@ Public Class OrdenesUbicacionBE
             If Not _Tarea Is Nothing Then
                 Return _Tarea.HoraFinal
             Else
-                Return String.Empty
+                Return Nothing
             End If
         End Get
 
