@@ -32,7 +32,7 @@ Public Class TmtRuleSortCriteriaDao
 
             Return results.ToList
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Public Function GetByRuleAndAttribute(RuleId As Long, AttributeId As Long)
@@ -44,7 +44,7 @@ Public Class TmtRuleSortCriteriaDao
             result = From o In query Select o
             Return result.FirstOrDefault
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -87,6 +87,7 @@ Public Class TmtRuleSortCriteriaDao
 
             ' Only adds to the context; the row is written when the caller saves it.
             Context.TMT_RULE_SORTCRITERIA.Add(o)
+            Return o
         Catch ex As Exception
             Throw
         End Try
