@@ -391,9 +391,9 @@ Public Class CreateEditTobStrategiesForm
                 If row1 Is Nothing Then
                     CCLDatagridControl.EliminarRegistroActual()
                 Else
-                    ' The line is deleted through the service, and the entity tracked by this
-                    ' form's context is marked as removed as well.
-                    service.TobStrategyLinesDelete(Row("SST_ID"), ctx.UserName)
+                    ' A stored line is deleted through the service; a line added since the last
+                    ' save is only in this form's context. Either way the context drops the entity.
+                    If context.Entry(row1).State <> Data.Entity.EntityState.Added Then service.TobStrategyLinesDelete(Row("SST_ID"), ctx.UserName)
                     context.TOB_STRATEGY_LINES.Remove(row1)
                     CCLDatagridControl.EliminarRegistroActual()
                     ' Reloads the current page so the grid and the total count match the database

@@ -101,6 +101,7 @@ Public Class TobStrategyLinesDao
                 Throw New Exception(pMsg.Value)
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
