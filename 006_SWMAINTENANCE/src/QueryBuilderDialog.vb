@@ -27,11 +27,13 @@ Public Class QueryBuilderDialog
 
 
     ''' <summary>
-    ''' Returns the text whatever the result; after Cancel it is empty.
+    ''' Returns the text after OK; after Cancel or any other close it is empty.
     ''' </summary>
     Public Shadows Function ShowDialog() As String
 
-        MyBase.ShowDialog()
+        If MyBase.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Return String.Empty
+        End If
         Return Me.TxtSQL.Text
     End Function
 
