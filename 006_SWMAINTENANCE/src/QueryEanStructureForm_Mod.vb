@@ -73,11 +73,11 @@ Public Class QueryEanStructureForm_Mod
             BtnSearch.Enabled = False
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-            ' The count call receives its own fixed arguments, not the combo or description
-            ' filters, so the total passed to the grid does not follow the filter values used for
-            ' the list. "ESTR_ID Desc" is handed to CCLOrdenamiento as the ordering argument.
+            ' The count call receives the same combo and description filters as the list, so the
+            ' total passed to the grid follows the filter values used for the list. "ESTR_ID Desc"
+            ' is handed to CCLOrdenamiento as the ordering argument.
             CCLDatagridControl1.DataSource(Of VMT_EAN_STRUCTURE_VO1) _
-                                 (service.TmtEanStructureGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CmbCode.SelectedValue, Nothing, Nothing, TxtDescription.Text, Me.CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), Me.CCLDatagridControl1.CCLPaginacionCantidadRegistros, Me.CCLDatagridControl1.CCLOrdenamiento("ESTR_ID Desc")), service.TmtEanStructureGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, 0, Nothing, 0, Nothing))
+                                 (service.TmtEanStructureGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CmbCode.SelectedValue, Nothing, Nothing, TxtDescription.Text, Me.CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), Me.CCLDatagridControl1.CCLPaginacionCantidadRegistros, Me.CCLDatagridControl1.CCLOrdenamiento("ESTR_ID Desc")), service.TmtEanStructureGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CmbCode.SelectedValue, Nothing, 0, TxtDescription.Text))
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
