@@ -71,8 +71,10 @@ Public Class QueryExpnMarginCstItemsForm
         Dim s As New SW_MTCE_OBJECTS.TmtCustomersFindForm(ctx)
         ' The finder dialog returns the chosen customer or Nothing. The read-only boxes are only
         ' updated when a customer comes back.
-        customer = s.ShowDialog()
-        If customer IsNot Nothing Then
+        Dim pickedCustomer As SW_MTCE_OBJECTS.VMT_CUSTOMERS_VO1 = s.ShowDialog()
+        s.Dispose()
+        If pickedCustomer IsNot Nothing Then
+            customer = pickedCustomer
 
             TxtId.Text = customer.CST_ID
             TxtCustomer.Text = customer.CST_NAME
@@ -88,8 +90,10 @@ Public Class QueryExpnMarginCstItemsForm
         Dim s As New FindTmtItemsForm(ctx, cnl)
         ' The item finder returns the chosen item or Nothing. The SKU and product boxes only
         ' change when an item comes back.
-        Item = s.ShowDialog()
-        If Item IsNot Nothing Then
+        Dim pickedItem As SWInventory.VMT_ITEMS_VO1 = s.ShowDialog()
+        s.Dispose()
+        If pickedItem IsNot Nothing Then
+            Item = pickedItem
             TxtProduct.Text = Item.MAI_DESCRIPTION
             TxtSku.Text = Item.MAI_SKU
         End If
@@ -149,7 +153,7 @@ Public Class QueryExpnMarginCstItemsForm
             ' this one. The Finally block re-enables it even when the query fails.
             BtnSearch.Enabled = False
             Cursor.Current = Cursors.WaitCursor
-            ' Only the list call gets the customer and item filters. The paging start comes from
+            ' The list and count calls get the customer and item filters. The paging start comes from
             ' CCLPaginacionRegistroInicial(Initialize), and the page size and sort order are read
             ' from the grid.
             CCLDatagridControl1.DataSource(Of VMT_EXPN_MARGIN_CST_ITM_VO1)(service.TmtExpnMarginCstItemsGetList(ctx.Owner.OWN_ID,
@@ -163,7 +167,7 @@ Public Class QueryExpnMarginCstItemsForm
                                                                                                                 Nothing,
                                                                                                                 CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize),
                                                                                                                 CCLDatagridControl1.CCLPaginacionCantidadRegistros,
-                                                                                                                CCLDatagridControl1.CCLOrdenamiento), service.TmtExpnMarginCstItemsGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+                                                                                                                CCLDatagridControl1.CCLOrdenamiento), service.TmtExpnMarginCstItemsGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Nothing, customer.CST_UID, customer.CST_NAME, Nothing, Item.MAI_SKU, Item.MAI_DESCRIPTION, Nothing)
                                                                                 )
         Catch ex As Exception
             MessageBox.Show(ex.Message)
