@@ -102,7 +102,7 @@ Public Class QueryExpnMarginItemForm
                 CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), _
                 CCLDatagridControl1.CCLPaginacionCantidadRegistros, _
                 CCLDatagridControl1.CCLOrdenamiento),
-            CLng(service.TmtExpnMarginItemsGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, 0, Nothing, Nothing, 0)))
+            CLng(service.TmtExpnMarginItemsGetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, 0, TxtSku.Text, Nothing, 0)))
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -176,6 +176,7 @@ Public Class QueryExpnMarginItemForm
 
         Dim findItemsForm As New FindTmtItemsForm(ctx, ownerToSearch)
         Item = findItemsForm.ShowDialog
+        findItemsForm.Dispose()
 
         ' Nothing means no product was chosen, and both boxes keep their previous text.
         If Item IsNot Nothing Then
