@@ -16,6 +16,7 @@ Public Class QueryInterfaceFieldsForm
     Dim o As VMT_INTERFACE_PROCESS_VO1
 
     Dim _Row As DataRow = Nothing
+    Dim _ErrorShown As Boolean = False
 
     Public Sub New(ByRef ctx As SecurityContext, Optional Row As DataRow = Nothing)
         InitializeComponent()
@@ -35,6 +36,11 @@ Public Class QueryInterfaceFieldsForm
     End Sub
 
     Private Sub CreateEditLpnSettingsForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' Closing the load error box reactivates the form, so that one activation does not reload.
+        If _ErrorShown Then
+            _ErrorShown = False
+            Exit Sub
+        End If
         Try
             ' Runs each time the form is activated, so the grid reloads from the first page. The
             ' constructor has already set o.
@@ -68,7 +74,7 @@ Public Class QueryInterfaceFieldsForm
     End Sub
 
     Private Sub SetResources()
-        Me.Text = Util.GetResxMessage("TmtInterfaceLogisTitleFrm")
+        Me.Text = Util.GetResxMessage("TmtInterfaceFieldsTitleFrm")
         LblTitle.Text = Util.GetResxMessage("TmtInterfaceFieldsTitleFrm")
         BtnSave.Text = Util.GetResxMessage("AppSaveBtn")
         BtnClose.Text = Util.GetResxMessage("AppCloseBtn")
@@ -114,6 +120,7 @@ Public Class QueryInterfaceFieldsForm
 
                 Me.CCLDatagridControl1.DataSource(DT, Cuantos)
             Catch ex As Exception
+                _ErrorShown = True
                 MessageBox.Show(ex.Message)
                 ' The outer Finally still runs on this exit, so the cursor is always restored.
                 Exit Sub
