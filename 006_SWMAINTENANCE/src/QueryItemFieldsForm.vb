@@ -150,7 +150,7 @@ Public Class QueryItemFieldsForm
             Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
             '--------Muestra datos en la grilla
-            CCLDatagridControl1.DataSource(Of VMT_ITEM_FIELDS_VO1)(service.TmtItemFieldsGetList(ctx.Owner.OWN_ID, IIf(CmbType.SelectedValue <> Nothing, CmbType.SelectedValue, Nothing), IIf(CmbList.SelectedValue <> Nothing, CmbList.SelectedValue, Nothing), Nothing, 0L, Nothing, Nothing, Nothing, CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), CCLDatagridControl1.CCLPaginacionCantidadRegistros, CCLDatagridControl1.CCLOrdenamiento), service.TmtItemFieldsGetListCount(ctx.Owner.OWN_ID, 0L, 0L, Nothing, 0L, Nothing, Nothing, Nothing))
+            CCLDatagridControl1.DataSource(Of VMT_ITEM_FIELDS_VO1)(service.TmtItemFieldsGetList(ctx.Owner.OWN_ID, IIf(CmbType.SelectedValue <> Nothing, CmbType.SelectedValue, Nothing), IIf(CmbList.SelectedValue <> Nothing, CmbList.SelectedValue, Nothing), Nothing, 0L, Nothing, Nothing, Nothing, CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), CCLDatagridControl1.CCLPaginacionCantidadRegistros, CCLDatagridControl1.CCLOrdenamiento), service.TmtItemFieldsGetListCount(ctx.Owner.OWN_ID, IIf(CmbType.SelectedValue <> Nothing, CmbType.SelectedValue, Nothing), IIf(CmbList.SelectedValue <> Nothing, CmbList.SelectedValue, Nothing), Nothing, 0L, Nothing, Nothing, Nothing))
 
 
         Catch ex As Exception
