@@ -178,6 +178,7 @@ Partial Public Class QueryOwnerDepotsForm
         Catch ex As Exception
             CCLUtilidades.ShowError(ex)
         Finally
+            If oOwnerDepot IsNot Nothing Then oOwnerDepot.Dispose()
             Me.Cursor = Cursors.Default
         End Try
     End Sub
