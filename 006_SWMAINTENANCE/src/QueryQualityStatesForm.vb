@@ -139,9 +139,9 @@ Public Class QueryQualityStatesForm
                     ctx.OWNER.OWN_ID(),
                     ctx.DEPOT.DPT_ID(),
                      IIf(String.IsNullOrEmpty(TxtName.Text) = True, Nothing, TxtName.Text),
-                    IIf(chkChange = True, CmbType.SelectedValue, Nothing),
+                    IIf(CmbType.SelectedValue <> Nothing, CmbType.SelectedValue, Nothing),
                     IIf(String.IsNullOrEmpty(TxtCode.Text) = True, Nothing, TxtCode.Text),
-                    IIf(chkChange = True, Nothing, Nothing),
+                    IIf(CmbEstado.SelectedValue <> Nothing, CmbEstado.SelectedValue, Nothing),
                     Nothing
                     )
                 ))
