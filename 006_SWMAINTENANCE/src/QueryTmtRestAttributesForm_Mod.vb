@@ -68,8 +68,8 @@ Public Class QueryTmtRestAttributesForm_Mod
             DataTypes = Service.TmtRestDataTypesGetCList()
             StateTypes = Service.TlyStateTypes()
             TaskTypes = Service.TmtTaskTypesGetByCList()
-        Catch
-
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -96,7 +96,8 @@ Public Class QueryTmtRestAttributesForm_Mod
             CmbTypeTask.ValueMember = "TTT_ID"
             CmbTypeTask.SelectedIndex = 0
 
-        Catch
+        Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(If(e.Error IsNot Nothing, e.Error.Message, ex.Message))
         Finally
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
@@ -235,6 +236,7 @@ Public Class QueryTmtRestAttributesForm_Mod
 
             ' The list is reloaded from the first page only when the dialog returns OK.
             If FRM.ShowDialog = DialogResult.OK Then LoadDatos(True)
+            FRM.Dispose()
 
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex.Message)
@@ -248,6 +250,7 @@ Public Class QueryTmtRestAttributesForm_Mod
             Dim FRM As New CreateEditTmtRestAttributesForm_Mod(ctx, Util.ActionForm.Edit, Row)
 
             If FRM.ShowDialog = DialogResult.OK Then LoadDatos(True)
+            FRM.Dispose()
 
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex.Message)
@@ -313,8 +316,8 @@ Public Class QueryTmtRestAttributesForm_Mod
                 CmbObject.DataSource = Objects.ToArray()
                 CmbObject.DisplayMember = "RSO_ALIAS"
                 CmbObject.ValueMember = "RSO_ID"
-                ' Throws on an empty object list, which is rethrown below.
-                CmbObject.SelectedIndex = 0
+                ' An empty object list is left with no selection.
+                If Objects.Count > 0 Then CmbObject.SelectedIndex = 0
             Else
                 CleanList(1)
             End If
