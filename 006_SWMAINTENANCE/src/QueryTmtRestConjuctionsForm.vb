@@ -59,10 +59,11 @@ Public Class QueryTmtRestConjuctionsForm
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' If this call fails, StateTypes stays Nothing. The completed handler then fails
-            ' inside its empty Catch, and its Finally still re-enables search.
+            ' If this call fails, the error reaches the completed handler through e.Error,
+            ' which reports it and leaves search disabled.
             StateTypes = Service.TlyStateTypes
         Catch ex As Exception
+            Throw
         End Try
         Exit Sub
     End Sub
@@ -72,6 +73,7 @@ Public Class QueryTmtRestConjuctionsForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             Me.CmbState.DataSource = StateTypes.ToArray
             Me.CmbState.DisplayMember = "Display"
             Me.CmbState.ValueMember = "Value"
@@ -80,9 +82,14 @@ Public Class QueryTmtRestConjuctionsForm
             ' ApplyCustomStyleDG1 and Search both index those columns.
             Me.DataGridView1.DataSource = New List(Of TMT_RESTRICTION_CONJUCTIONS)
             Me.ApplyCustomStyleDG1()
-        Catch ex As Exception
-        Finally
             Me.BtnSearch.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message,
+                            "",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error,
+                            MessageBoxDefaultButton.Button1)
+        Finally
             Me.Cursor = Cursors.Default
             TxtName.Focus()
         End Try
@@ -180,8 +187,13 @@ Public Class QueryTmtRestConjuctionsForm
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.Search(True)
             End If
+            frm.Dispose()
         Catch ex As Exception
-            Debug.WriteLine("" & ex.Message)
+            MessageBox.Show(ex.Message,
+                            "",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error,
+                            MessageBoxDefaultButton.Button1)
         End Try
         Exit Sub
     End Sub
@@ -197,6 +209,7 @@ Public Class QueryTmtRestConjuctionsForm
                 If (frm.ShowDialog = Windows.Forms.DialogResult.OK) Then
                     Me.Search(True)
                 End If
+                frm.Dispose()
             End If
         Catch ex As Exception
             Throw
@@ -238,6 +251,11 @@ Public Class QueryTmtRestConjuctionsForm
 
             End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message,
+                            "",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error,
+                            MessageBoxDefaultButton.Button1)
         Finally
             Me.Cursor = Cursors.Default
         End Try
