@@ -261,10 +261,12 @@ Public Class QueryTmtRestDataTypesForm
             If Frm.ShowDialog = DialogResult.OK Then
                 Search(True)
             End If
+            Frm.Dispose()
 
         Catch ex As Exception
 
-            System.Diagnostics.Debug.WriteLine("" & ex.Message)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error,
+                                        MessageBoxDefaultButton.Button1)
 
         End Try
     End Sub
@@ -279,6 +281,7 @@ Public Class QueryTmtRestDataTypesForm
                 If Frm.ShowDialog = DialogResult.OK Then
                     Search(True)
                 End If
+                Frm.Dispose()
 
             End If
 
@@ -323,6 +326,8 @@ Public Class QueryTmtRestDataTypesForm
             End Using
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error,
+                                        MessageBoxDefaultButton.Button1)
 
         Finally
             Me.Cursor = Cursors.Default
