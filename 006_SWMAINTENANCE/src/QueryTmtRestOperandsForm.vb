@@ -78,8 +78,8 @@ Public Class QueryTmtRestOperandsForm
     Dim StateTypes As List(Of ComboItemDto)
     Dim OperandTypes As List(Of TMT_RESTRICTION_OPERANDTYPES)
     ''' <summary>
-    ''' This runs off the UI thread, so it only fetches the lists. If either call fails, that list
-    ''' stays Nothing, and the completed handler stops at its first ToArray.
+    ''' This runs off the UI thread, so it only fetches the lists. If either call fails, the error
+    ''' is rethrown so the completed handler receives it in e.Error and reports it.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
@@ -87,6 +87,7 @@ Public Class QueryTmtRestOperandsForm
             OperandTypes = Service.TmtRestOperandTypesGetCList()
             StateTypes = Service.TlyStateTypes()
         Catch
+            Throw
         End Try
 
     End Sub
@@ -96,10 +97,11 @@ Public Class QueryTmtRestOperandsForm
 
         Try
 
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbOperandType.DataSource = OperandTypes.ToArray
             CmbOperandType.DisplayMember = "RAT_ALIAS"
             CmbOperandType.ValueMember = "RAT_ID"
-            ' Setting SelectedIndex to 0 throws on an empty list. The Catch below swallows it, and
+            ' Setting SelectedIndex to 0 throws on an empty list. The Catch below reports it, and
             ' the Finally still re-enables Search.
             CmbOperandType.SelectedIndex = 0
             CmbState.DataSource = StateTypes.ToArray
@@ -111,7 +113,9 @@ Public Class QueryTmtRestOperandsForm
             ' they can be styled by name before any search.
             DataGridView1.DataSource = New List(Of VMT_REST_OPERANDS_VO1)
             ApplyCustomStyleDG1()
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error,
+                            MessageBoxDefaultButton.Button1)
         Finally
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
@@ -227,8 +231,10 @@ Public Class QueryTmtRestOperandsForm
             If F.ShowDialog = DialogResult.OK Then
                 Search(True)
             End If
+            F.Dispose()
         Catch ex As Exception
-            Debug.WriteLine("" & ex.Message)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error,
+                            MessageBoxDefaultButton.Button1)
         End Try
 
 
@@ -244,6 +250,7 @@ Public Class QueryTmtRestOperandsForm
                 If F.ShowDialog = DialogResult.OK Then
                     Search(True)
                 End If
+                F.Dispose()
             End If
         Catch ex As Exception
             Throw
@@ -280,6 +287,8 @@ Public Class QueryTmtRestOperandsForm
             End Using
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error,
+                            MessageBoxDefaultButton.Button1)
         Finally
             Me.Cursor = Cursors.Default
         End Try
