@@ -124,6 +124,8 @@ Public Class QueryTmtRestrictionObjectsForm
 
         Catch
 
+            Throw
+
         End Try
 
     End Sub
@@ -132,6 +134,10 @@ Public Class QueryTmtRestrictionObjectsForm
     ''' Aqui se debe rellenar los controles de la interface con los recursos obtenidos
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End If
 
         Try
 
@@ -311,10 +317,11 @@ Public Class QueryTmtRestrictionObjectsForm
             If F.ShowDialog() = DialogResult.OK Then
                 Search(True)
             End If
+            F.Dispose()
 
         Catch ex As Exception
 
-            Debug.WriteLine("" + ex.Message)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 
@@ -335,6 +342,7 @@ Public Class QueryTmtRestrictionObjectsForm
                 If F.ShowDialog = DialogResult.OK Then
                     Search(True)
                 End If
+                F.Dispose()
 
             End If
 
@@ -382,6 +390,8 @@ Public Class QueryTmtRestrictionObjectsForm
             End Using
 
         Catch ex As Exception
+
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         Finally
 
