@@ -34,7 +34,7 @@ Public Class QueryTmtStrategiesForm
 
     ''' <summary>
     ''' Runs on a worker thread, so it only fills the two lists and touches no controls. An error
-    ''' here is swallowed, and the lists stay as they were.
+    ''' here is passed on to the completion handler, and the lists stay as they were.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         'fetch data for cmb
@@ -42,6 +42,7 @@ Public Class QueryTmtStrategiesForm
             TaskTypes = ServiceMaintenance.TmtTaskTypesGetByCList()
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
@@ -50,6 +51,10 @@ Public Class QueryTmtStrategiesForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             'fill CmbTaskType
             CmbTaskType.DataSource = TaskTypes.ToArray()
             CmbTaskType.DisplayMember = "TTT_NAME"
@@ -178,8 +183,10 @@ Public Class QueryTmtStrategiesForm
             If form.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Search()
             End If
+            form.Dispose()
         Catch ex As Exception
             Debug.WriteLine("" + ex.Message)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1)
         Finally
         End Try
     End Sub
@@ -193,6 +200,7 @@ Public Class QueryTmtStrategiesForm
             If form.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Search()
             End If
+            form.Dispose()
         End If
     End Sub
 
@@ -212,6 +220,7 @@ Public Class QueryTmtStrategiesForm
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1)
         Finally
             Cursor = Cursors.Default
         End Try
