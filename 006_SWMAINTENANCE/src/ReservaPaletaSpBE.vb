@@ -102,7 +102,7 @@ Public Class ReservaPaletaSpBE
             If _Paleta IsNot Nothing Then
                 Return _Paleta.FechaCaducidad
             Else
-                Return ""
+                Return Nothing
             End If
         End Get
     End Property
@@ -123,7 +123,7 @@ Public Class ReservaPaletaSpBE
             If _Paleta IsNot Nothing Then
                 Return _Paleta.StockDisponible
             Else
-                Return ""
+                Return 0
             End If
         End Get
     End Property
