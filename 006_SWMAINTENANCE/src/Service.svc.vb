@@ -1052,6 +1052,7 @@ Public Class Service
                 it.ExecuteImportItems(Uid, UName, InsertedRows, ReadRows)
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 #End Region
@@ -1470,7 +1471,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, Name, ObjAlias, Description, TaskTypeId, State)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1566,7 +1567,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, Name, DataTypeAlias, Quote)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1656,7 +1657,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, Name, AttAlias, ObjectId, DataTypeId, State, Description, Queryable)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1750,7 +1751,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, Name, CnjAlias, State)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1844,7 +1845,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, DataTypeId, IsConstant, OpdAlias, State)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1938,7 +1939,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, Name, OprAlias, HasOperand, State)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -2032,7 +2033,7 @@ Public Class Service
                 Return t.GetByFilter(Skip, Take, SortExpression, Name, OpdAlias, OperandTypeId, Description, State)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -2127,7 +2128,7 @@ Public Class Service
                 Return t.GetByRuleAndAttribute(RuleId, AttributeId)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 #End Region
@@ -2221,7 +2222,7 @@ Public Class Service
                 Return t.GetUID()
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
