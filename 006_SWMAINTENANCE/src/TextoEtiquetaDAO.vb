@@ -30,7 +30,7 @@ Public Class TextoEtiquetaDAO
                     "       tmt_label_texts.LBT_Y Y, " &
                     "       tmt_label_texts.LBT_FONT_FAMILY FUENTE, " &
                     "       tmt_label_texts.LBT_FONT_SIZE TAMANIO, " &
-                    "       tmt_label_texts.LBT_FONT_SIZE ALTO, " &
+                    "       tmt_label_texts.LBT_HEIGHT ALTO, " &
                     "       tmt_label_texts.LBT_ROTATION ROTACION, " &
                     "       tmt_label_texts.LBT_STYLE ESTILO" &
                 " FROM " &
