@@ -49,7 +49,7 @@ Public Class TmtLabelSettingsDao
                           "WHERE tmt_labels.LBL_DELETED = 'N' " &
                           "AND tmt_labels.LBL_OWNER_ID = :ID_PROPIETARIO"
 
-            Dim conn As New OracleConnection(Context.Database.Connection.ConnectionString)
+            Using conn As New OracleConnection(Context.Database.Connection.ConnectionString)
             conn.Open()
 
             Dim command As New OracleCommand(sqlSentence, conn)
@@ -83,6 +83,7 @@ Public Class TmtLabelSettingsDao
             reader.Close()
 
             Return lista
+            End Using
 
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'EtiquetaDAO.GetListBy'" & vbLf & ex.Message)
