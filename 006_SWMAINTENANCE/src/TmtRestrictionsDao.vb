@@ -89,6 +89,7 @@ Public Class TmtRestrictionsDao
 			o.RES_DELETED = "N"
 			' Only adds the row to the context; nothing is written until the caller saves.
 			Context.TMT_RESTRICTIONS.Add(o)
+			Return o
 		Catch ex As Exception
 			Throw
 		End Try
@@ -113,6 +114,7 @@ Public Class TmtRestrictionsDao
 			' The version counts up from the stored row, not the caller's copy; created fields and
 			' the deleted flag are never taken from o.
 			oDb.RES_VERSION += 1
+			Return oDb
 		Catch ex As Exception
 			Throw
 		End Try
