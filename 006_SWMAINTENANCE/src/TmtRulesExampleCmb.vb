@@ -34,7 +34,7 @@ Public Class TmtRulesExampleCmb
             Me.Cursor = Cursors.WaitCursor
             Search()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             ' Restored in Finally, so the wait cursor is cleared even when the search throws.
             Me.Cursor = Cursors.Default
@@ -99,6 +99,7 @@ Public Class TmtRulesExampleCmb
         Try
             RestrictionObjects = TmtRestrictionObjectsDao.GetCList(3)
         Catch
+            Throw
         End Try
     End Sub
 
@@ -107,10 +108,14 @@ Public Class TmtRulesExampleCmb
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            CmbBox.DataSource = RestrictionObjects.ToArray
-            CmbBox.DisplayMember = "RSO_ALIAS"
-            CmbBox.ValueMember = "RSO_ID"
-            CmbBox.SelectedIndex = 0
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+            Else
+                CmbBox.DataSource = RestrictionObjects.ToArray
+                CmbBox.DisplayMember = "RSO_ALIAS"
+                CmbBox.ValueMember = "RSO_ID"
+                CmbBox.SelectedIndex = 0
+            End If
 
             ' Empty typed lists make the grids generate their columns from the entity properties,
             ' so the styling below can hide and relabel them before any rows exist.
@@ -136,7 +141,7 @@ Public Class TmtRulesExampleCmb
                 CmbBox.Location = DataGridView1.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False).Location
                 CmbBox.Visible = True
                 If DataGridView1.CurrentCell.Value IsNot Nothing Then
-                    CmbBox.SelectedText = CStr(DataGridView1.CurrentCell.Value)
+                    CmbBox.SelectedIndex = CmbBox.FindStringExact(CStr(DataGridView1.CurrentCell.Value))
                 Else
                     CmbBox.SelectedValue = "0"
                 End If
@@ -152,11 +157,11 @@ Public Class TmtRulesExampleCmb
 
     Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
         Try
-            If FlatLoad AndAlso DataGridView1.Focused AndAlso DataGridView1.CurrentCell.ColumnIndex = 4 Then
-                Dim selectedItem = CType(CmbBox.SelectedItem, ComboBoxItem)
+            If FlatLoad AndAlso DataGridView1.Focused AndAlso DataGridView1.CurrentCell.OwningColumn.Name = "RSO_NAME" Then
+                Dim selectedItem = CType(CmbBox.SelectedItem, TMT_RESTRICTION_OBJECTS)
                 If selectedItem IsNot Nothing Then
-                    DataGridView1.CurrentCell.Value = selectedItem.DisplayMember
-                    DataGridView1.Rows(e.RowIndex).Cells("RES_OBJECT_ID").Value = selectedItem.ValueMember
+                    DataGridView1.CurrentCell.Value = selectedItem.RSO_ALIAS
+                    DataGridView1.Rows(e.RowIndex).Cells("RES_OBJECT_ID").Value = selectedItem.RSO_ID
                 End If
             End If
         Catch ex As Exception
