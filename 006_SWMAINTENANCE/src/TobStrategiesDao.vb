@@ -63,6 +63,7 @@ Public Class TobStrategiesDao
                 Throw New Exception(PMsg.Value)
             End If
         Catch e As Exception
+            Throw
         End Try
     End Sub
     Public Sub Update(ByVal o As VOB_STRATEGIES_VO1, UName As String)
