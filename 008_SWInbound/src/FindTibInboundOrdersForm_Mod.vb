@@ -144,6 +144,7 @@ Public Class FindTibInboundOrdersForm_Mod
                 LblProviderValue.Text = oProvider.PRV_NAME
                 ShowCharBtns(Util.GetValueMode.MultipleSenseWithData)
             Else
+                oProvider = Nothing
                 ShowCharBtns(Util.GetValueMode.MultipleSenseWithoutData)
             End If
 
@@ -232,7 +233,7 @@ Public Class FindTibInboundOrdersForm_Mod
     ''' Enter in either the id box or the order box starts a new search from the first page.
     ''' </summary>
     Private Sub TxtId_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtDocument.KeyUp, TxtId.KeyUp
-        If e.KeyValue = Keys.Enter Then
+        If e.KeyValue = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub
