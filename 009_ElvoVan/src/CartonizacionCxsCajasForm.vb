@@ -299,6 +299,7 @@ Partial Public Class CartonizacionCxsCajasForm
 
                     ' Now print the RAW file
                     RawPrinterHelper.SendFileToPrinter(printer.PRT_NAME, fName)
+                    File.Delete(fName)
                 Next
                 ' Reloads with Initialize False after printing so the grid shows the rows' current
                 ' printed state.
