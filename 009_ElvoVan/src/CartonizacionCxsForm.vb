@@ -416,7 +416,11 @@ Public Class CartonizacionCxsForm
                     SW.Write(value)
                     SW.Close()
                 End Using
-                RawPrinterHelper.SendFileToPrinter(printer.PRT_NAME, pack)
+                Try
+                    RawPrinterHelper.SendFileToPrinter(printer.PRT_NAME, pack)
+                Finally
+                    IO.File.Delete(pack)
+                End Try
             Next
 
         Catch ex As Exception
