@@ -273,7 +273,11 @@ Public Class CartonizacionCxsSaldosForm
 
                     ' The Using block has already closed the file, so its full contents are
                     ' written before the printer helper reads it.
-                    RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, path)
+                    Try
+                        RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, path)
+                    Finally
+                        File.Delete(path)
+                    End Try
                 Next
                 ' The grid reloads only when the user confirmed. It passes False, the same value
                 ' the grid's own query event uses.
