@@ -70,7 +70,7 @@ Public Class CreateEditBookingOrderForm
     Private Sub Search()
         Try
             ' Loads the order whose id is in LblOrderIdValue. If the label is empty, CLng throws,
-            ' the empty Catch at the end swallows it, and the header, grid and toolbar stay as
+            ' the Catch at the end passes it to the caller, and the header, grid and toolbar stay as
             ' they were.
             OutboundOrderVo1 = ServiceOutbound.TobOutboundOrdersVo1GetByKey(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CLng(LblOrderIdValue.Text))
 
@@ -171,7 +171,7 @@ Public Class CreateEditBookingOrderForm
 
             DgvOptions()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -222,7 +222,7 @@ Public Class CreateEditBookingOrderForm
 
             Dim OutboundOrderLineVo2Instance As VOB_OUTBOUND_ORDERLINES_VO2
             ' Search loads lines for a single order, so the first row supplies the order id. An
-            ' empty grid makes Rows(0) throw, and the Catch only writes to Debug.
+            ' empty grid makes Rows(0) throw, and the Catch shows the error message.
             OutboundOrderLineVo2Instance = CType(DataGridView1.Rows(0).DataBoundItem, VOB_OUTBOUND_ORDERLINES_VO2)
 
             Using rs As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
@@ -252,7 +252,7 @@ Public Class CreateEditBookingOrderForm
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -292,14 +292,18 @@ Public Class CreateEditBookingOrderForm
             End Using
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
 
     Private Sub TlsRefresh_Click(sender As Object, e As EventArgs) Handles TlsRefresh.Click
-        Search()
+        Try
+            Search()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub TxtId_KeyPress(sender As Object, e As KeyPressEventArgs)
@@ -403,7 +407,7 @@ Public Class CreateEditBookingOrderForm
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try
