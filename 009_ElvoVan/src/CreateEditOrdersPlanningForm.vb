@@ -15,6 +15,7 @@ Public Class CreateEditOrdersPlanningForm
     Dim Action As Util.ActionForm
     Dim Key As Long = 0
     Dim OrderPlanningType As List(Of DropDownListItem)
+    Dim Loaded As Boolean = False
 #End Region
 
 
@@ -45,13 +46,17 @@ Public Class CreateEditOrdersPlanningForm
 
     Private Sub CreateEditOrdersPlanningForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Try
+            If Loaded Then
+                Return
+            End If
+            Loaded = True
 
             LoadColumnas()
             LoadDetalleColumnasTipoComboBox()
             LoadBotonesPersonalizados()
-            ' Activated fires every time the form regains focus, so the columns, the type list
-            ' and, in edit mode, the grid data reload each time. On each pass the worker rebinds
-            ' the combo and rebuilds o.
+            ' Activated fires every time the form regains focus, so Loaded limits the columns,
+            ' the type list and, in edit mode, the grid data to the first pass. On that pass the
+            ' worker binds the combo and builds o.
             StartWorker1()
             If Action = Util.ActionForm.CREAR Then
                 Me.CCLDatagridControl1.CCLBotonAgregar.Enabled = False 'se esta aplazando la accion de crear ordenes por planificacion
@@ -92,16 +97,20 @@ Public Class CreateEditOrdersPlanningForm
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' This runs off the UI thread, so it only fills the field and the controls are bound
-            ' in RunWorkerCompleted. A failure goes only to debug output, and the combo then binds
-            ' whatever the field already holds.
+            ' in RunWorkerCompleted. A failure goes to debug output and is shown there, and the
+            ' combo then binds whatever the field already holds.
             OrderPlanningType = ServiceOutbound.TobOrderPlanningTypeGetDropDownList()
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+            End If
 
             'Cargar combo
             Me.CmbOrderPlanningType.DataSource = OrderPlanningType
@@ -116,7 +125,7 @@ Public Class CreateEditOrdersPlanningForm
             Else
                 o = New TOB_ORDERS_PLANNING
                 ' In edit mode _Row must be set and hold these four columns. A DBNull or missing
-                ' column throws here, is only written to debug output, and leaves the fields
+                ' column throws here, is written to debug output and shown, and leaves the fields
                 ' blank.
                 o.OPN_ID = _Row.Item("OPN_ID")
                 o.OPN_NAME = _Row.Item("OPN_NAME")
@@ -132,6 +141,7 @@ Public Class CreateEditOrdersPlanningForm
 
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             ' The cursor is reset even when loading the row fails.
             Me.Cursor = Cursors.Default
