@@ -86,22 +86,22 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             ' Only types for the current owner and depot are listed.
             OutboundTypes = TmtOutboundTypesDao.GetCList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID)
         Catch ex As Exception
-            ' Errors go only to debug output. RunWorkerCompleted still runs with whatever fields
-            ' were set before the failure.
+            ' Errors go to debug output and are passed on to RunWorkerCompleted in e.Error.
             Debug.Write(ex.Message)
+            Throw
         End Try
 
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' ToArray binds a copy, so later changes to OutboundTypes do not show in the list.
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray
             CmbOutboundTypes.DisplayMember = "OBT_DESCRIPTION"
             CmbOutboundTypes.ValueMember = "OBT_ID"
-            ' This needs at least one type. With none it throws, and the grid fill and LoadData
-            ' below are skipped.
-            CmbOutboundTypes.SelectedIndex = 0
+            ' With no types the list is left with no selection.
+            If CmbOutboundTypes.Items.Count > 0 Then CmbOutboundTypes.SelectedIndex = 0
             ' The grid shows a copy of OolItems, so later changes to the list need a new
             ' DataSource.
             DataGridView1.DataSource = OolItems.ToArray
@@ -111,6 +111,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             FlatLoad = True
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             TxtOrder.Focus()
             Cursor = Cursors.Default
