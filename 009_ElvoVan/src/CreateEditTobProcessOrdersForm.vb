@@ -78,7 +78,8 @@ Public Class CreateEditTobProcessOrdersForm
                 oProcessOrders.PRO_ID = o.PRO_ID
             End If
         Catch
-            ' Se omite cualquier error durante el rellenado ya que hay validaciones más adelante
+            ' El error pasa a RunWorkerCompleted por medio de e.Error
+            Throw
         End Try
     End Sub
 
@@ -89,6 +90,9 @@ Public Class CreateEditTobProcessOrdersForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+            End If
             'Poblate datagrida
             DgvOrders.DataSource = New List(Of VOB_PROCESS_ORDERLINES_VO1)
             'Personaliza el Grid
@@ -110,7 +114,7 @@ Public Class CreateEditTobProcessOrdersForm
             Throw
         Finally
             TxtDescription.Focus()
-            BtnSave.Enabled = True
+            BtnSave.Enabled = (e.Error Is Nothing)
             Cursor = Cursors.Default
         End Try
     End Sub
@@ -131,7 +135,7 @@ Public Class CreateEditTobProcessOrdersForm
         If Not String.IsNullOrEmpty(_Row("PRO_STAGE_TYPE")) Then
             LoadLocationType()
             cmbLocationType.SelectedValue = _Row("PRO_STAGE_TYPE")
-            If _Row("PRO_STAGE_ID") IsNot Nothing Then
+            If _Row("PRO_STAGE_ID") IsNot Nothing AndAlso Not IsDBNull(_Row("PRO_STAGE_ID")) Then
                 cmbLocation.SelectedValue = Convert.ToInt64(_Row("PRO_STAGE_ID"))
             End If
         End If
@@ -557,12 +561,25 @@ Public Class CreateEditTobProcessOrdersForm
             ' Only data-bound columns sort, because the column name is sent as the sort field.
             If DgvOrders.Columns(e.ColumnIndex).IsDataBound Then
                 SelectedColumnName = DgvOrders.Columns(e.ColumnIndex).Name
-                ' Ascending becomes Descending and any other glyph becomes Ascending. LoadData
-                ' then fetches the lines again in that order.
+                ' Ascending becomes Descending and any other glyph becomes Ascending. In edit mode
+                ' LoadData then fetches the lines again in that order.
                 DGV.Columns.Item(SelectedColumnName).HeaderCell.SortGlyphDirection = CInt(IIf(DGV.Columns.Item(SelectedColumnName).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending))
 
 
-                LoadData()
+                If _Row Is Nothing Then
+                    ' In create mode the lines exist only in memory, so they are sorted here.
+                    Dim Direction As SortOrder = DGV.Columns.Item(SelectedColumnName).HeaderCell.SortGlyphDirection
+                    Dim Prop As System.Reflection.PropertyInfo = GetType(VOB_PROCESS_ORDERLINES_VO1).GetProperty(DGV.Columns.Item(SelectedColumnName).DataPropertyName)
+                    If Direction = SortOrder.Ascending Then
+                        OrderLines = OrderLines.OrderBy(Function(l) Prop.GetValue(l, Nothing)).ToList
+                    Else
+                        OrderLines = OrderLines.OrderByDescending(Function(l) Prop.GetValue(l, Nothing)).ToList
+                    End If
+                    DGV.DataSource = OrderLines.ToArray
+                    DGV.Columns.Item(SelectedColumnName).HeaderCell.SortGlyphDirection = Direction
+                Else
+                    LoadData()
+                End If
 
             End If
         Catch ex As Exception
