@@ -21,6 +21,8 @@ Public Class CreateManyPackingSlipsForm
 
     Private oTrafficControl As VMT_TRAFFIC_CONTROL_VO1
 
+    Private Saved As Boolean 'True cuando el último Save creó los albaranes
+
     Private Flat As Boolean 'Se usa para controlar la carga
 
     ' Usado para de carga de datos de combos en segundo plano
@@ -107,18 +109,19 @@ Public Class CreateManyPackingSlipsForm
 
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            ' If DoWork failed, PlatformAreas is Nothing and this throws. The exception is only
-            ' logged, and the combo stays empty.
+            ' If DoWork failed, its error is raised here and shown, and the combo stays empty.
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbPlatformArea.DataSource = PlatformAreas.ToArray
             CmbPlatformArea.DisplayMember = "PTA_DESCRIPTION"
             CmbPlatformArea.ValueMember = "PTA_ID"
-            ' This throws if no areas were returned, since index 0 must exist.
-            CmbPlatformArea.SelectedIndex = 0
+            ' With no areas the list is left with no selection.
+            If CmbPlatformArea.Items.Count > 0 Then CmbPlatformArea.SelectedIndex = 0
 
             ' Binding an empty typed list creates the grid columns, so ApplyCustomStyleDG1 has
             ' columns to hide and show.
@@ -129,7 +132,7 @@ Public Class CreateManyPackingSlipsForm
             ' leaves it False, and platforms are then never loaded on area change.
             Flat = True
         Catch ex As Exception
-            Debug.WriteLine(ex.Message)
+            TorreVo.CCLUtilidades.ShowError(ex)
 
         Finally
             Cursor = Cursors.Default
@@ -270,6 +273,7 @@ Public Class CreateManyPackingSlipsForm
 
     Private Sub Save()
 
+        Saved = False
         Try
 
 
@@ -279,6 +283,7 @@ Public Class CreateManyPackingSlipsForm
                                                                         CmbPlatform.SelectedValue, oTrafficControl.TTC_ID, _
                                                                                       CDate(Util.CTypeDateString(TxtPackingSlipDate.Text, Nothing)), _
                                                                                       TxtNote.Text, ctx.UserName) 'Ejecuta el SP
+            Saved = True
 
             Dim message As String = ""
 
@@ -313,10 +318,12 @@ Public Class CreateManyPackingSlipsForm
                 'Generamos la orden
                 If MessageBox.Show(RM.GetString("TinPackingSlipMsgBoxConfirm1Alert"), RM.GetString("TinPackingSlipMsgBoxConfirmAlert"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     ' Save reports its own errors and returns normally, so the form closes with OK
-                    ' after it either way.
+                    ' only when it succeeded.
                     Save()
-                    DialogResult = Windows.Forms.DialogResult.OK
-                    Me.Close()
+                    If Saved Then
+                        DialogResult = Windows.Forms.DialogResult.OK
+                        Me.Close()
+                    End If
                 End If
 
             End Using
@@ -379,18 +386,19 @@ Public Class CreateManyPackingSlipsForm
 
         Try
 
-            Dim FindTrafficControl As New FindTmtTrafficControlForm(ctx)
-            oTrafficControl = FindTrafficControl.ShowDialog
+            Using FindTrafficControl As New FindTmtTrafficControlForm(ctx)
+                oTrafficControl = FindTrafficControl.ShowDialog
 
-            ' The picked record is used only when the dialog closed with OK. Otherwise the plate
-            ' button is shown again.
-            If Not oTrafficControl Is Nothing AndAlso FindTrafficControl.DialogResult = System.Windows.Forms.DialogResult.OK Then
-                LblPlateValue.Text = oTrafficControl.TTC_PLATE + " (" + oTrafficControl.TRK_NAME + ")"
+                ' The picked record is used only when the dialog closed with OK. Otherwise the plate
+                ' button is shown again.
+                If Not oTrafficControl Is Nothing AndAlso FindTrafficControl.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                    LblPlateValue.Text = oTrafficControl.TTC_PLATE + " (" + oTrafficControl.TRK_NAME + ")"
 
-                ShowCharPlateBtns(2)
-            Else
-                ShowCharPlateBtns(1)
-            End If
+                    ShowCharPlateBtns(2)
+                Else
+                    ShowCharPlateBtns(1)
+                End If
+            End Using
 
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
@@ -406,28 +414,29 @@ Public Class CreateManyPackingSlipsForm
     Private Sub BtnOutboundOrders_Click(sender As Object, e As EventArgs) Handles TlsAdd.Click
 
         Try
-            Dim Find As New FindOutBoundOrdersForm_Mod(ctx, Util.StateOutboundOrder.PE.ToString, False, False)
-            Dim oListRes As List(Of VOB_OUTBOUND_ORDERS_VO1) = Find.ShowDialog
+            Using Find As New FindOutBoundOrdersForm_Mod(ctx, Util.StateOutboundOrder.PE.ToString, False, False)
+                Dim oListRes As List(Of VOB_OUTBOUND_ORDERS_VO1) = Find.ShowDialog
 
-            If Not oListRes Is Nothing AndAlso oListRes.Count > 0 AndAlso Find.DialogResult = System.Windows.Forms.DialogResult.OK Then
-                For Each obor As VOB_OUTBOUND_ORDERS_VO1 In oListRes
+                If Not oListRes Is Nothing AndAlso oListRes.Count > 0 AndAlso Find.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                    For Each obor As VOB_OUTBOUND_ORDERS_VO1 In oListRes
 
-                    'Comprueba si ya hay un obo con el mismo id
-                    If Not htOutboundOrders.Contains(obor.OBO_ID) Then
-                        ListOutboundOrders.Add(obor)
-                        htOutboundOrders.Add(obor.OBO_ID, obor)
-                    End If
-                Next
+                        'Comprueba si ya hay un obo con el mismo id
+                        If Not htOutboundOrders.Contains(obor.OBO_ID) Then
+                            ListOutboundOrders.Add(obor)
+                            htOutboundOrders.Add(obor.OBO_ID, obor)
+                        End If
+                    Next
 
-                ' ToArray binds a snapshot, so the grid only reflects the list after it is rebound
-                ' like this.
-                DataGridView1.DataSource = ListOutboundOrders.ToArray()
+                    ' ToArray binds a snapshot, so the grid only reflects the list after it is rebound
+                    ' like this.
+                    DataGridView1.DataSource = ListOutboundOrders.ToArray()
 
-                Using RM As New System.Resources.ResXResourceSet(My.Resources.langFile)
-                    TlsDgvCount.Text = RM.GetString("AppRowCountLbl") & DataGridView1.RowCount
-                End Using
+                    Using RM As New System.Resources.ResXResourceSet(My.Resources.langFile)
+                        TlsDgvCount.Text = RM.GetString("AppRowCountLbl") & DataGridView1.RowCount
+                    End Using
 
-            End If
+                End If
+            End Using
 
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
