@@ -96,6 +96,7 @@ Public Class CreatedEditBookingOrderPkForm
             ' lines.
             DgvOptions()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -160,6 +161,7 @@ Public Class CreatedEditBookingOrderPkForm
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' The cursor is reset here on every path, including when the user declines.
             Me.Cursor = Cursors.Default
@@ -190,6 +192,7 @@ Public Class CreatedEditBookingOrderPkForm
             LoadValues()
             Search()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
