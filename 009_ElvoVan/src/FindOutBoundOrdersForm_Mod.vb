@@ -38,7 +38,7 @@ Public Class FindOutBoundOrdersForm_Mod
         Me.State = State
         Me.MultiSelect = MultiSelect
         Me.TmtAdittionalInformationDao = New TmtAdittionalInformationDao(Context)
-        Me.ViewSuggestOrders = False
+        Me.ViewSuggestOrders = ViewSuggestOrders
     End Sub
     ''' <summary>
     ''' All visible texts come from the langFile resource set. The same keys are reused as grid
@@ -90,7 +90,7 @@ Public Class FindOutBoundOrdersForm_Mod
 
     ''' <summary>
     ''' Runs off the UI thread, so it only fills fields and touches no controls. A failure is
-    ''' written to debug output and leaves the remaining lists Nothing.
+    ''' written to debug output and passed on to RunWorkerCompleted, which shows it.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -99,17 +99,23 @@ Public Class FindOutBoundOrdersForm_Mod
             Cities = ServiceOutbound.TmtCitiesGetCList(0, "I")
         Catch ex As Exception
             Debug.Write(ex.Message)
+            Throw
         End Try
     End Sub
 
 
     ''' <summary>
     ''' Runs on the thread that started the worker, here the UI thread, so the combos are bound here
-    ''' rather than in DoWork. A single Try means the first failure, such as ToArray on a Nothing
-    ''' list, leaves every later combo unbound.
+    ''' rather than in DoWork. A failure of the worker is shown and binds no combo. A single Try
+    ''' means the first failure here, such as SelectedIndex 0 on an empty list, is only logged and
+    ''' leaves every later combo unbound; an owner with no carrier types is such a case.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             ' Setting SelectedIndex to 0 needs at least one entry. An empty list throws and skips
             ' the combos after it.
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray()
@@ -427,9 +433,6 @@ Public Class FindOutBoundOrdersForm_Mod
     Private Sub OrderSelect()
 
         Try
-            ' Setting DialogResult on a modal form closes it once the click handler returns, so
-            ' the list below is filled before the caller's ShowDialog resumes.
-            DialogResult = DialogResult.OK
             l = New List(Of VOB_OUTBOUND_ORDERS_VO1)
 
             Dim o As VOB_OUTBOUND_ORDERS_VO1 = Nothing
@@ -469,7 +472,12 @@ Public Class FindOutBoundOrdersForm_Mod
 
             Next
 
+            ' Setting DialogResult on a modal form closes it once the click handler returns, so
+            ' the list above is filled before the caller's ShowDialog resumes.
+            DialogResult = DialogResult.OK
+
         Catch ex As Exception
+            l = Nothing
             Throw
         End Try
 
