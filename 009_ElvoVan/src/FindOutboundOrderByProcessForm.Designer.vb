@@ -435,7 +435,7 @@ Partial Class FindOutboundOrderByProcessForm
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 88.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 92.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 86.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.CmbCarrierType, 0, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.CmbCarrierType, 1, 6)
         Me.TableLayoutPanel1.Controls.Add(Me.LblProcess, 4, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.LblStore, 0, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.TxtTrackingNumber, 4, 6)
