@@ -211,13 +211,17 @@ Public Class FindSubstituteItemsForm
         Try
             'Do Backgroud
             ItemTypes = ServiceOutbound.TmtItemTypesGetCList(ctx.Owner.OWN_ID) ' SE CARGA EL COMBO DE TIPOS DE ITEMS
-        Catch
-
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             CmbTypeItem.DataSource = ItemTypes.ToArray
             CmbTypeItem.DisplayMember = "ITT_DESCRIPTION"
             CmbTypeItem.ValueMember = "ITT_ID"
@@ -287,9 +291,11 @@ Public Class FindSubstituteItemsForm
 
             Using res As New ResXResourceSet(My.Resources.langFile)
 
-                ' The quantities are compared as label text, so the total and the base quantity
-                ' must format identically; for example, 10 and 10.00 do not match.
-                If LblTotalValue.Text <> LblBaseQtyValue.Text Then
+                ' The quantities are compared as decimal values parsed from the label text, so
+                ' 10 and 10.00 match.
+                Dim TotalQty As Decimal
+                Dim BaseQty As Decimal
+                If Not (Decimal.TryParse(LblTotalValue.Text, TotalQty) AndAlso Decimal.TryParse(LblBaseQtyValue.Text, BaseQty) AndAlso TotalQty = BaseQty) Then
                     Message = res.GetString("FindSubstituteItemsQtyNotValidAlert")
                     DataValid = False
                 End If
