@@ -117,17 +117,20 @@ Public Class FindTinPackingSlipForm
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' This runs on the worker thread, so no control is touched here. If the call fails,
-            ' StateTypes stays Nothing, ToArray then throws in RunWorkerCompleted, and the combo
-            ' and grid are left unset.
+            ' the error is passed on to RunWorkerCompleted through e.Error.
             StateTypes = ServiceOutbound.TmtGetStatesPackingSlip()
 
         Catch
-
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                ShowError(e.Error)
+                StateTypes = New List(Of TMT_STATE_TYPES_VL)
+            End If
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -155,12 +158,12 @@ Public Class FindTinPackingSlipForm
 
     Private Sub ckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim i As Integer
+        ' Commits a pending cell edit first so it does not overwrite the new value afterwards.
+        DataGridView1.EndEdit()
         ' Only the rows of the page currently loaded are ticked.
         For i = 0 To DataGridView1.RowCount - 1
             DataGridView1.Rows(i).Cells("Chk").Value = ckBox.Checked
         Next
-        ' Commits a pending cell edit so the cell being edited also shows the new value.
-        DataGridView1.EndEdit()
     End Sub
 
     ''' <summary>
