@@ -87,7 +87,7 @@ Public Class FindTmtItemsForm
 			Else
 				SortExpression &= " " & SortOrder.Descending.ToString
 			End If
-			DataGridView1.DataSource = ServiceOutbound.TmtItemsGetFilter(ctx.Owner.OWN_ID, CurrentIndex, Range, SortExpression, TxtSku.Text, TxtDescription.Text, ItemType, Nothing, Nothing, "N", TxtSku2.Text)
+			DataGridView1.DataSource = ServiceOutbound.TmtItemsGetFilter(ctx.Owner.OWN_ID, CurrentIndex, Range, SortExpression, TxtSku.Text, TxtDescription.Text, ItemType, Nothing, Nothing, "N", TxtSku2.Text.Trim)
 			EstimatedRowCount = ServiceOutbound.TmtItemsGetCountByFilter(ctx.Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, ItemType, Nothing, Nothing, "N", TxtSku2.Text.Trim)
 
 			Using rm As New System.Resources.ResXResourceSet(My.Resources.langFile)
@@ -116,7 +116,7 @@ Public Class FindTmtItemsForm
 
 		Using rm As New System.Resources.ResXResourceSet(My.Resources.langFile)
 			ApplyCustomStyleDColumn(DataGridView1, "MAI_SKU", rm.GetString("TmtItemsSkuLbl"), 70, 1, True, Color.Empty)
-			ApplyCustomStyleDColumn(DataGridView1, "MAI_SKU2", rm.GetString("TmtItemsSkuLbl"), 70, 2, True, Color.Empty)
+			ApplyCustomStyleDColumn(DataGridView1, "MAI_SKU2", rm.GetString("TmtItemsSku2Lbl"), 70, 2, True, Color.Empty)
 			ApplyCustomStyleDColumn(DataGridView1, "MAI_DESCRIPTION", rm.GetString("TmtItemsDescriptionLbl"), 200, 3, True, Color.Empty)
 			ApplyCustomStyleDColumn(DataGridView1, "MAI_QTY", rm.GetString("VinLpnsVo1QtyLbl"), 80, 4, True, Color.Empty)
 			ApplyCustomStyleDColumn(DataGridView1, "MAI_QTY_BOOKING", rm.GetString("VinLpnsVo1QtyBookingLbl"), 110, 5, True, Color.Empty)
@@ -162,6 +162,7 @@ Public Class FindTmtItemsForm
 		Try
 			ItemTypes = ServiceOutbound.TmtItemTypesGetCList(ctx.Owner.OWN_ID)
 		Catch
+			Throw
 		End Try
 	End Sub
 	''' <summary>
@@ -171,6 +172,7 @@ Public Class FindTmtItemsForm
 	''' </summary>
 	Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 		Try
+			If e.Error IsNot Nothing Then Throw e.Error
 			CmbTypeItem.DataSource = ItemTypes.ToArray
 			CmbTypeItem.DisplayMember = "ITT_DESCRIPTION"
 			CmbTypeItem.ValueMember = "ITT_ID"
@@ -212,14 +214,16 @@ Public Class FindTmtItemsForm
 
 	End Sub
 	Private Sub BtnSelect_Click(sender As Object, e As EventArgs) Handles BtnSelect.Click
-		DialogResult = Windows.Forms.DialogResult.OK
-		If DgvAddedItem.RowCount > 0 Then Me.Close()
+		If DgvAddedItem.RowCount > 0 Then
+			DialogResult = Windows.Forms.DialogResult.OK
+			Me.Close()
+		End If
 	End Sub
 	''' <summary>
 	''' KeyValue 13 is Enter, which starts a new search from the first page.
 	''' </summary>
 	Private Sub TxtSku_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtSku.KeyUp, TxtDescription.KeyUp, CmbTypeItem.KeyUp
-		If e.KeyValue = 13 Then Search(True)
+		If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then Search(True)
 	End Sub
 	Private Sub DataGridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.DoubleClick
 		AddItemToList()
