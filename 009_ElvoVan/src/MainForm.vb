@@ -103,6 +103,7 @@ Public Class MainForm
       _LoginForm.ShowDialog()
     Catch ex As Exception
       Debug.WriteLine(ex.Message)
+      InitializeSecurityContext()
     Finally
       Me.Cursor = Cursors.Default
     End Try
@@ -148,6 +149,7 @@ Public Class MainForm
       Environment.Exit(1)
     Catch ex As Exception
       Debug.WriteLine(ex.Message)
+      InitializeSecurityContext()
     Finally
       Me.Cursor = Cursors.Default
     End Try
