@@ -495,15 +495,15 @@ Public Class ManageTaskByProcessForm
     ''' <summary>
     ''' A header click flips that grid's glyph: Ascending becomes Descending, and None or Descending
     ''' becomes Ascending. Then only that grid is searched again. A click on the status icon column
-    ''' moves the sort state to the hidden LOG_LOG_TYPE column, whose index is read through the
-    ''' first row.
+    ''' moves the sort state to the hidden LOG_LOG_TYPE column, whose index is read from the
+    ''' grid's columns.
     ''' </summary>
     Private Sub SortDatagridView1(ByRef DGV As DataGridView, ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
         Try
             If DGV.Name = "DgvByTaskType" Then
                 SelectedColumnIndex = e.ColumnIndex
                 If DGV.Columns(SelectedColumnIndex).Name = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndex = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndex = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -514,7 +514,7 @@ Public Class ManageTaskByProcessForm
             If DGV.Name = "DgvOnlyTerminal" Then
                 SelectedColumnIndexOnlyTerminal = e.ColumnIndex
                 If DGV.Columns(SelectedColumnIndexOnlyTerminal).Name = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndexOnlyTerminal = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexOnlyTerminal = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection =
                     IIf(DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection =
                         SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -529,7 +529,7 @@ Public Class ManageTaskByProcessForm
             If DGV.Name = "DgvAllUsersConnected" Then
                 SelectedColumnIndexConnected = e.ColumnIndex
                 If DGV.Columns(SelectedColumnIndexConnected).Name = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndexConnected = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexConnected = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection =
                     IIf(DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection =
                         SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -570,19 +570,27 @@ Public Class ManageTaskByProcessForm
     ''' Filter boxes reload only the task type grid, and only after loading finished.
     ''' </summary>
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
-        If LoadFlag Then SearchDgvByTask()
+        If LoadFlag Then SearchDgvByTaskShowingError()
+    End Sub
+
+    Private Sub SearchDgvByTaskShowingError()
+        Try
+            SearchDgvByTask()
+        Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(ex)
+        End Try
     End Sub
 
     Private Sub ChkPicking_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPicking.CheckedChanged
-        If LoadFlag Then SearchDgvByTask()
+        If LoadFlag Then SearchDgvByTaskShowingError()
     End Sub
 
     Private Sub ChkPalletComplete_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPalletComplete.CheckedChanged
-        If LoadFlag Then SearchDgvByTask()
+        If LoadFlag Then SearchDgvByTaskShowingError()
     End Sub
 
     Private Sub ChkPickingZone_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPickingZone.CheckedChanged
-        If LoadFlag Then SearchDgvByTask()
+        If LoadFlag Then SearchDgvByTaskShowingError()
     End Sub
 
     ''' <summary>
