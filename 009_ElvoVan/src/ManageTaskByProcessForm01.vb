@@ -520,10 +520,10 @@ Public Class ManageTaskByProcessForm01
                 SelectedColumnIndex = e.ColumnIndex
 
                 ' A click on the status image column is redirected to the hidden LOG_LOG_TYPE
-                ' column, so the glyph and the sort both use that field. The index is read through
-                ' the first row, so this branch needs a row to exist.
+                ' column, so the glyph and the sort both use that field. The index is read from
+                ' the column collection, so this branch works with no rows.
                 If DGV.Columns(SelectedColumnIndex).Name() = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndex = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndex = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     ' The toggle turns Ascending into Descending and anything else into Ascending,
@@ -539,7 +539,7 @@ Public Class ManageTaskByProcessForm01
                 SelectedColumnIndexOnlyTerminal = e.ColumnIndex
 
                 If DGV.Columns(SelectedColumnIndexOnlyTerminal).Name() = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndexOnlyTerminal = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexOnlyTerminal = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -553,7 +553,7 @@ Public Class ManageTaskByProcessForm01
                 SelectedColumnIndexConnected = e.ColumnIndex
 
                 If DGV.Columns(SelectedColumnIndexConnected).Name() = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndexConnected = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexConnected = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -598,25 +598,41 @@ Public Class ManageTaskByProcessForm01
         ' The designer checks ChkAll inside InitializeComponent, which already raises this event.
         ' The flag stops a search before any columns exist.
         If LoadFlag Then
-            Call SearchDgvByTask()
+            Try
+                Call SearchDgvByTask()
+            Catch ex As Exception
+                TorreVo.CCLUtilidades.ShowError(ex)
+            End Try
         End If
     End Sub
 
     Private Sub ChkPicking_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPicking.CheckedChanged
         If LoadFlag Then
-            Call SearchDgvByTask()
+            Try
+                Call SearchDgvByTask()
+            Catch ex As Exception
+                TorreVo.CCLUtilidades.ShowError(ex)
+            End Try
         End If
     End Sub
 
     Private Sub ChkPalletComplete_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPalletComplete.CheckedChanged
         If LoadFlag Then
-            Call SearchDgvByTask()
+            Try
+                Call SearchDgvByTask()
+            Catch ex As Exception
+                TorreVo.CCLUtilidades.ShowError(ex)
+            End Try
         End If
     End Sub
 
     Private Sub ChkPickingZone_CheckedChanged(sender As Object, e As EventArgs) Handles ChkPickingZone.CheckedChanged
         If LoadFlag Then
-            Call SearchDgvByTask()
+            Try
+                Call SearchDgvByTask()
+            Catch ex As Exception
+                TorreVo.CCLUtilidades.ShowError(ex)
+            End Try
         End If
     End Sub
 
