@@ -447,9 +447,9 @@ Public Class ManageTaskManyByProcessForm
 
                 If DGV.Columns(SelectedColumnIndex).Name = "LOG_LOG_TYPE_IMG" Then
                     ' The sort is moved from the image column to the LOG_LOG_TYPE column. Its
-                    ' index is read from the first row, so this branch relies on the grid having
-                    ' at least one row.
-                    SelectedColumnIndex = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    ' index is read from the grid's columns, so this branch also works when the
+                    ' grid has no rows.
+                    SelectedColumnIndex = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     ' The toggle sends Ascending to Descending and anything else to Ascending, so
@@ -462,7 +462,7 @@ Public Class ManageTaskManyByProcessForm
                 SelectedColumnIndexOnlyTerminal = e.ColumnIndex
 
                 If DGV.Columns(SelectedColumnIndexOnlyTerminal).Name = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndexOnlyTerminal = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexOnlyTerminal = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -473,7 +473,7 @@ Public Class ManageTaskManyByProcessForm
             If DGV.Name = "DgvAllUsersConnected" Then
                 SelectedColumnIndexConnected = e.ColumnIndex
                 If DGV.Columns(SelectedColumnIndexConnected).Name = "LOG_LOG_TYPE_IMG" Then
-                    SelectedColumnIndexConnected = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexConnected = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -519,7 +519,13 @@ Public Class ManageTaskManyByProcessForm
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         ' This re-queries only the by-task grid. It does nothing until loading has finished.
-        If LoadFlag Then SearchDgvByTask()
+        If LoadFlag Then
+            Try
+                SearchDgvByTask()
+            Catch ex As Exception
+                TorreVo.CCLUtilidades.ShowError(ex)
+            End Try
+        End If
     End Sub
 
     Private Sub ChkPicking_CheckedChanged(sender As Object, e As EventArgs)
