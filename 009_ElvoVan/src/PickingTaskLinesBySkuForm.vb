@@ -91,6 +91,8 @@ Public Class PickingTaskLinesBySkuForm
             pb.Image = bc.Encode(TYPE.CODE128, CStr(_TskId), Color.Black, Color.White, 200, 70)
             ' The file must be written before the report renders. Each refresh overwrites it.
             pb.Image.Save(Me.PathImagen, ImageFormat.Jpeg)
+            pb.Image.Dispose()
+            pb.Dispose()
 
             Using res As New System.Resources.ResXResourceSet(My.Resources.langFile)
 
