@@ -34,7 +34,7 @@ Public Class PickingTaskLinesForm
         PickingTask.TPK_ID = _Row("TPK_ID")
         PickingTask.TPK_LOCATIONDST = _Row("TPK_LOCATIONDST")
         PickingTask.TPK_LOCATIONDST_ID = _Row("TPK_LOCATIONDST_ID")
-        PickingTask.TPK_LOCATIONDST_TYPE = _Row("TPK_LOCATIONDST_ID")
+        PickingTask.TPK_LOCATIONDST_TYPE = _Row("TPK_LOCATIONDST_TYPE")
         PickingTask.TPK_MODIFIED_BY = _Row("TPK_MODIFIED_BY")
         PickingTask.TPK_MODIFIED_ON = _Row("TPK_MODIFIED_ON")
         PickingTask.TPK_PROCESS_ORDER_ID = _Row("TPK_PROCESS_ORDER_ID")
@@ -117,6 +117,8 @@ Public Class PickingTaskLinesForm
             ' on the left.
             pi.Image = bcEncoder.Encode(BarcodeLib.TYPE.CODE128, _Row("TSK_ID").ToString, Drawing.Color.Black, Drawing.Color.White, 200, 70)
             pi.Image.Save(PathImagen, System.Drawing.Imaging.ImageFormat.Jpeg)
+            pi.Image.Dispose()
+            pi.Dispose()
 
             Dim VOB_PICKING_TASKLINES_VO1 As List(Of VOB_PICKING_TASKLINES_VO1)
 
