@@ -64,6 +64,7 @@ Public Class PickingTaskReaderForm_Original_OnLine
             ' its state.
             btnFinalizarTarea.Enabled = Resources.Contains(PickingTaskCompleteAction)
         Catch ex As Exception
+            Resources = New List(Of String)
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -397,7 +398,9 @@ Public Class PickingTaskReaderForm_Original_OnLine
     End Sub
     Private Sub TxtCantidad_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtCantidad.KeyPress
         Try
-            SetIgual()
+            If CStr(e.KeyChar) = vbCr Then
+                SetIgual()
+            End If
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
         End Try
