@@ -78,15 +78,19 @@ Public Class PickingTaskReaderValidatingCasesForm
             ' user's resource list.
             btnFinalizarTarea.Enabled = Resources.Contains(PickingTaskCompleteAction)
         Catch ex As Exception
+            Resources = New List(Of String)
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Every key release on the form returns focus to TxtSku, so scanner input lands there.
+    ''' Key releases on the form return focus to TxtSku, so scanner input lands there, except while
+    ''' the process number is being typed.
     ''' </summary>
     Private Sub PickingTaskReaderValidatingCasesForm_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
-        TxtSku.Focus()
+        If Not TxtProcessId.Focused Then
+            TxtSku.Focus()
+        End If
     End Sub
 
     Private Sub PickingTaskReaderForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -392,7 +396,7 @@ Public Class PickingTaskReaderValidatingCasesForm
                 intReg = dtTaskLines.Rows.Count
                 CCLDatagridControl1.DataSource(dtTaskLines, intReg)
                 pnlTeclado.Enabled = True
-                btnFinalizarTarea.Enabled = Resources.Contains(PickingTaskCompleteAction) Or numTotalTplQtyCollected = numTotalQtyValidated
+                btnFinalizarTarea.Enabled = Resources.Contains(PickingTaskCompleteAction)
                 TxtSku.ReadOnly = False
                 TxtSku.Focus()
                 ' The label sits over TxtProcessId at the same place and size. It hides the entry
@@ -450,10 +454,12 @@ Public Class PickingTaskReaderValidatingCasesForm
 
                 numTotalTplQty = CCLDatagridControl1.CCLDatos.Datos.Compute("sum(TPL_QTY)", "")
                 numTotalTplQtyPck = CCLDatagridControl1.CCLDatos.Datos.Compute("sum(TPL_QTYCS)", "")
+                numTotalTplQtyCollected = numTotalProcessQtyCollected
+                numTotalQtyValidated = numTotalProcessQtyValidated
             Else
-                numTotalTplQtyCollected = oProcessPickingLine.qty_collected
+                numTotalTplQtyCollected = oProcessPickingLine.processqty_collected
                 numTotalTplQtyCollectedPck = oProcessPickingLine.qty_collected_pck
-                numTotalQtyValidated = oProcessPickingLine.qty_validated
+                numTotalQtyValidated = oProcessPickingLine.processqty_validated
                 numTotalQtyValidatedPck = oProcessPickingLine.qty_validaded_pck
                 numTotalProcessQtyCollected = oProcessPickingLine.processqty_collected
                 numTotalProcessQtyCollectedPck = oProcessPickingLine.processqty_collected_pck
@@ -645,11 +651,13 @@ Public Class PickingTaskReaderValidatingCasesForm
         End Try
     End Sub
     ''' <summary>
-    ''' This evaluates the current text on any key press, before the pressed character is applied.
+    ''' Enter evaluates the current text.
     ''' </summary>
     Private Sub TxtCantidad_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtCantidad.KeyPress
         Try
-            SetIgual()
+            If e.KeyChar = Chr(13) Then
+                SetIgual()
+            End If
         Catch ex As Exception
             CCLUtilidades.ShowError(ex)
         End Try
@@ -716,7 +724,7 @@ Public Class PickingTaskReaderValidatingCasesForm
         Try
             ' The flag skips a tick while an earlier send is still running. The interval is 36000
             ' ms.
-            If Not boolSendQtyValidated Then
+            If Not boolSendQtyValidated AndAlso dsPicking IsNot Nothing Then
                 boolSendQtyValidated = True
                 SendQtyvalidated()
             End If
