@@ -59,6 +59,7 @@ Public Class PickingTaskReaderValidatingForm
             ' complete action name.
             btnFinalizarTarea.Enabled = Resources.Contains(PickingTaskCompleteAction)
         Catch ex As Exception
+            Resources = New List(Of String)
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
@@ -236,9 +237,9 @@ Public Class PickingTaskReaderValidatingForm
                     pnlTeclado.Enabled = False
                     TxtSku.ReadOnly = True
                     pnlTeclado.Enabled = True
-                    ' Finishing is allowed for users holding the complete action, or for anyone
-                    ' once validated equals selected.
-                    btnFinalizarTarea.Enabled = Me.Resources.Contains(Me.PickingTaskCompleteAction) Or numTotalTplQtySelected = numTotalQtyValidated
+                    ' Finishing is allowed here for users holding the complete action. InitProgressBarr
+                    ' also allows anyone once the loaded grid shows validated equal to selected.
+                    btnFinalizarTarea.Enabled = Me.Resources.Contains(Me.PickingTaskCompleteAction)
                     TxtSku.ReadOnly = False
                     TxtSku.Focus()
                     ' lblTskId sits exactly over TxtTaskId. Bringing it to front freezes the
@@ -418,13 +419,13 @@ Public Class PickingTaskReaderValidatingForm
             End If
             ' DataTable.Compute evaluates the keypad text as an arithmetic expression, for example
             ' "2*6+1" gives 13. A trailing operator such as "5+" makes Compute throw, and the
-            ' Catch below reports it.
+            ' Catch below passes it to the caller.
             Dim results As Double = New DataTable().Compute(TxtCantidad.Text, 0)
             TxtCantidad.Text = results
 
             Me.TxtSku.Focus()
         Catch ex As Exception
-            TorreVo.CCLUtilidades.ShowError(ex)
+            Throw
         End Try
     End Sub
 
@@ -496,9 +497,9 @@ Public Class PickingTaskReaderValidatingForm
 
     Private Sub TxtCantidad_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtCantidad.KeyPress
         Try
-            ' KeyPress fires before the character is inserted, so this evaluates the text as it
-            ' stood before the key.
-            SetIgual()
+            If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+                SetIgual()
+            End If
         Catch ex As Exception
             CCLUtilidades.ShowError(ex)
         End Try
