@@ -295,6 +295,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
                         Me.Cursor = Cursors.Default
                         Search(False)
                     End If
+                    PriorityForm.Dispose()
 
                 Case "Copiar"
                     Copiar(Row)
@@ -335,6 +336,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
                         Else
                             ShowAlert("No hay información para las facturas seleccionadas")
                         End If
+                        Me.Cursor = Cursors.Default
                     End If
                 ' Same flow as ImpresionFacturas, but the invoices come from
                 ' GetProcessOrders_SP_Invoice.
@@ -366,6 +368,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
 
                             ShowAlert("No hay información para las facturas seleccionadas")
                         End If
+                        Me.Cursor = Cursors.Default
 
                     End If
                 Case "VolumetryType4"
