@@ -283,7 +283,11 @@ Public Class QueryTobPickingTaskLinesForm
                 sw.Write(str_packing_list)
                 sw.Close()
             End Using
-            RawPrinterHelper.SendFileToPrinter(_tmtprinted.PRT_NAME, filename)
+            Try
+                RawPrinterHelper.SendFileToPrinter(_tmtprinted.PRT_NAME, filename)
+            Finally
+                IO.File.Delete(filename)
+            End Try
             TorreVo.CCLUtilidades.ShowAlert("Impresion generada con exito")
         End If
     End Sub
