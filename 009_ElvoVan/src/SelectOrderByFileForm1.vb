@@ -134,9 +134,9 @@ Public Class SelectOrderByFileForm1
                     ' For .xlsx the ACE provider is used with HDR=Yes, so the first sheet row
                     ' supplies the column names N_PEDIDO and N_ORDER. Every other accepted
                     ' extension goes to Jet.
-                    If sFileExt = "xlsx" Then
+                    If sFileExt.ToLower = "xlsx" Then
                         'Microsoft.ACE.OLEDB.12.0 = For .xlsx
-                        ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                        ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                     Else
                         'Microsoft.Jet.OLEDB.4.0 for .xls
                         ConnectionString = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
@@ -252,7 +252,7 @@ Public Class SelectOrderByFileForm1
             '2. Cargar los datos a la tabla de datos 
             t = New DataTable
 
-            If (parameters.Item("tipoArchivo") = "xls" Or parameters.Item("tipoArchivo") = "xlsx") Then
+            If (CStr(parameters.Item("tipoArchivo")).ToLower = "xls" Or CStr(parameters.Item("tipoArchivo")).ToLower = "xlsx") Then
                 'Carga los datos desde un archivo XLS en una tabla desde la hoja seleccionada
                 loadRangeFromXls(parameters.Item("archivo"), parameters.Item("hoja"), parameters.Item("tipoArchivo"))
             End If
@@ -297,9 +297,9 @@ Public Class SelectOrderByFileForm1
                 Dim sqlCmd As String
                 Dim conString As String
                 conString = ""
-                If sFileExt = "xlsx" Then
+                If sFileExt.ToLower = "xlsx" Then
                     'Microsoft.ACE.OLEDB.12.0 = For .xlsx
-                    conString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                    conString = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                 Else
                     'Microsoft.Jet.OLEDB.4.0 for .xls
                     conString = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
@@ -330,6 +330,9 @@ Public Class SelectOrderByFileForm1
                 End Using
             End If
         Catch ex As Exception
+            Using langRsx As New System.Resources.ResXResourceSet(My.Resources.langFile)
+                MessageBox.Show(langRsx.GetString("TmtInterfaceReadAlert") + ex.Message, langRsx.GetString("TmtInterfaceNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            End Using
         End Try
     End Sub
 
@@ -520,9 +523,8 @@ Public Class SelectOrderByFileForm1
 
         Try
             Cursor = Cursors.WaitCursor
-            ' Setting DialogResult on a modal form closes it once this handler returns, even if
-            ' the lines below throw. In that case l keeps its previous value.
-            DialogResult = Windows.Forms.DialogResult.OK
+            ' DialogResult is set only after the orders are fetched, so if the lines below throw
+            ' the dialog stays open and l keeps its previous value.
 
             Dim OrderArray() As String = ListOrderIds.Split(",")
 
@@ -539,6 +541,7 @@ Public Class SelectOrderByFileForm1
             ' set before Select is pressed.
             l = ServiceOutbound.VobOutboundOrderGetListIds(ctx.Owner.OWN_ID, OrderNumbers)
 
+            DialogResult = Windows.Forms.DialogResult.OK
             Close()
         Catch ex As Exception
             TorreVo.CCLUtilidades.ShowError(ex)
