@@ -33,9 +33,9 @@ Public Class SelectOrderByFileForm2
         ctx = _ctx
         parametros = _parametros
         ' The columns below are added to t, and t is only created by a successful load here. Any
-        ' other tipoArchivo, a missing file or a failed read leaves t unset, and the first
-        ' Columns.Add then fails.
-        If parametros("tipoArchivo") = "xls" Or parametros("tipoArchivo") = "xlsx" Then
+        ' other tipoArchivo or a missing file leaves t unset, and the first Columns.Add then
+        ' fails. A failed read throws from loadRangeFromXls.
+        If LCase(parametros("tipoArchivo")) = "xls" Or LCase(parametros("tipoArchivo")) = "xlsx" Then
             loadRangeFromXls(parametros("archivo"), parametros("hoja"), parametros("tipoArchivo"))
         End If
 
@@ -123,9 +123,9 @@ Public Class SelectOrderByFileForm2
                 Dim ConnectionString As String = ""
                 ' .xlsx files are read through the ACE provider and anything else through Jet.
                 ' With HDR=Yes the first sheet row gives the column names the grid code looks up.
-                If sFileExt = "xlsx" Then
+                If sFileExt.ToLower = "xlsx" Then
                     ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0; " & _
-                                        "Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                                        "Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                 Else
                     ConnectionString = "provider=Microsoft.Jet.OLEDB.4.0; " & _
                                         "data source=" & sFileName & "; " & _
@@ -159,6 +159,7 @@ Public Class SelectOrderByFileForm2
                 End Using
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -297,7 +298,7 @@ Public Class SelectOrderByFileForm2
         Dim ItemIsValid As Boolean = True
 
         ' recuperamos las variables a Evaluar
-        Dim n_pedido As String = "" : If Me.DataGridView1.Rows(i).Cells("N_PEDIDO").Value IsNot DBNull.Value Then n_pedido = Me.DataGridView1.Rows(i).Cells("N_PEDIDO").Value
+        Dim n_pedido As String = "" : If Me.DataGridView1.Columns.Contains("N_PEDIDO") AndAlso Me.DataGridView1.Rows(i).Cells("N_PEDIDO").Value IsNot DBNull.Value Then n_pedido = Me.DataGridView1.Rows(i).Cells("N_PEDIDO").Value
         ' Empty cells arrive as DBNull and are read as "". Non-text cells are converted to their
         ' string form.
         Dim n_order As String = "" : If Me.DataGridView1.Rows(i).Cells("N_ORDER").Value IsNot DBNull.Value Then n_order = Me.DataGridView1.Rows(i).Cells("N_ORDER").Value
