@@ -88,10 +88,10 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
             End Using
 
         Catch ex As Exception
-            ' Errors are written only to debug output. The list is not reloaded and no completion
+            ' Errors are shown to the user. The list is not reloaded and no completion
             ' message is shown.
             Cursor = Cursors.Default
-            Debug.WriteLine(ex.Message)
+            ShowError(ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -119,7 +119,8 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
             End Using
         Catch ex As Exception
             Cursor = Cursors.Default
-            Debug.WriteLine(ex.Message)
+            ShowError(ex)
+            Search(False)
         Finally
             Cursor = Cursors.Default
         End Try
