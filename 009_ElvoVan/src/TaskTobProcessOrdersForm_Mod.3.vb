@@ -193,7 +193,11 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 									sw.Write(dplprint)
 									sw.Close()
 								End Using
-								RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, fileName)
+								Try
+									RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, fileName)
+								Finally
+									File.Delete(fileName)
+								End Try
 								TorreVo.CCLUtilidades.ShowAlert("Impresion generada con exito")
 							End If
 						End If
@@ -212,7 +216,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 						Exit Sub
 					End If
 					For i = 0 To DatosSeleccionados.Rows.Count - 1
-						add = IIf(String.IsNullOrEmpty(DatosSeleccionados.Rows(i)("TSK_USER_ID")), False, True)
+						add = IIf(String.IsNullOrEmpty(DatosSeleccionados.Rows(i)("TSK_USER_ID").ToString), False, True)
 						Dim id As Int64 = DatosSeleccionados.Rows(i)("TSK_ID")
 						If add Then
 							' A task that already has a user may be reassigned only in state PE,
@@ -239,6 +243,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 				Search()
 			End If
 		Catch ex As Exception
+			Me.Cursor = Cursors.Default
 			ShowError(ex)
 		End Try
 	End Sub
