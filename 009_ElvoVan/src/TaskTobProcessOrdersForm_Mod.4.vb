@@ -131,6 +131,8 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
                     ' report cannot find the image.
                     MyPictureBox.Image = image.Encode(BarcodeLib.TYPE.CODE128, DgvPickingTasks.CCLDataGridView.SelectedRows(i).Cells("TSK_ID").Value.ToString(), Color.Black, Color.White, 150, 70)
                     MyPictureBox.Image.Save(rutaImagen, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    MyPictureBox.Image.Dispose()
+                    MyPictureBox.Dispose()
 
                     ' Two selected rows with the same TSK_ID share one file, so the path is
                     ' recorded only once.
@@ -251,6 +253,8 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 
                 ReportViewer1.LocalReport.EnableExternalImages = True
 
+                htImages = New Hashtable
+
                 m_streams = New List(Of Stream)
 
                 For i As Integer = 0 To DgvPickingTasks.CCLDataGridView.SelectedRows.Count - 1
@@ -267,8 +271,10 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 
                     MyPictureBox.Image = image.Encode(BarcodeLib.TYPE.CODE128, DgvPickingTasks.CCLDataGridView.SelectedRows(i).Cells("TSK_ID").Value.ToString(), Color.Black, Color.White, 150, 70)
                     MyPictureBox.Image.Save(rutaImagen, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    MyPictureBox.Image.Dispose()
+                    MyPictureBox.Dispose()
 
-                    ' htImages is not rebuilt here, so its keys carry over from an earlier run.
+                    ' htImages is rebuilt above on each run, so its keys start fresh each time.
                     If Not htImages.ContainsValue(rutaImagen) Then
                         htImages.Add(i, rutaImagen)
                     End If
@@ -397,6 +403,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
         ' Dibujar una página y mostrar la página
         ev.Graphics.FillRectangle(Brushes.White, adjustedRect)
         ev.Graphics.DrawImage(pageImage, adjustedRect)
+        pageImage.Dispose()
 
         m_currentPageIndex += 1
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)
@@ -414,6 +421,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
 
         Dim printDoc As New PrintDocument()
         printDoc.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+        printDoc.PrinterSettings.Copies = PrintDialog1.PrinterSettings.Copies
 
         ' IsValid is false when the chosen printer name does not match an installed printer.
         ' Nothing is printed in that case.
