@@ -15,6 +15,7 @@ Public Class TobOrdersPlanningDao
 
   Public Function GetList(OwnerId As Long, DepotId As Long, Name As String, OrderPlanningType As Long, Optional Skip As Long = 0, Optional Take As Long = 0, Optional SortExpression As String = Nothing) As List(Of VOB_ORDERS_PLANNING_VO1)
     Dim exp As IQueryable(Of VOB_ORDERS_PLANNING_VO1)
+    If Name Is Nothing Then Name = ""
     Try
       With Context
         ' An empty or missing Name matches every name, and an OrderPlanningType of 0 matches every
@@ -26,6 +27,8 @@ Public Class TobOrdersPlanningDao
         ' Sorting runs before Skip and Take, so each page is cut from the sorted sequence.
         If SortExpression IsNot Nothing Then
           exp = Util.OrderBy(exp, SortExpression)
+        Else
+          exp = exp.OrderBy(Function(o) o.OPN_NAME)
         End If
         ' Both Skip and Take at 0 returns every match; otherwise the result is paged.
         If Take = Nothing AndAlso Skip = Nothing Then
@@ -40,6 +43,7 @@ Public Class TobOrdersPlanningDao
   End Function
 
   Function GetListCount(OwnerId As Long, DepotId As Long, Name As String, OrderPlanningType As Long) As Long
+    If Name Is Nothing Then Name = ""
     Try
       With Context
         ' These filters mirror GetList so the count agrees with the pages it returns.
@@ -50,7 +54,7 @@ Public Class TobOrdersPlanningDao
         Return exp.Count
       End With
     Catch ex As Exception
-
+      Throw
     End Try
   End Function
 
