@@ -172,6 +172,7 @@ Partial Public Class TobOutboundOrdersDao
 
             Return List.ToList
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
@@ -205,6 +206,7 @@ Partial Public Class TobOutboundOrdersDao
 
             Return CLng(Msg.Value)
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
