@@ -177,6 +177,9 @@ Public Class TobPickingTasksSplitForm
             IdPickingLink = CLng(DgvPickingTaskLines.Rows(i).Cells("TPL_ID").Value)
             If ckBox.Checked = True Then
                 If Not LineSelected.Contains(IdPickingLink) Then
+                    If DgvPickingTaskLines.Rows(i).Cells("TPL_QTY").Value Is Nothing Then
+                        DgvPickingTaskLines.Rows(i).Cells("TPL_QTY").Value = DgvPickingTaskLines.Rows(i).Cells("LPI_QTY_AVAILABLE").Value
+                    End If
                     TotalChk += Decimal.Parse(DgvPickingTaskLines.Rows(i).Cells("TPL_QTY").Value)
                     LineSelected.Add(IdPickingLink, DgvPickingTaskLines.Rows(i))
                 End If
