@@ -95,7 +95,7 @@ Public Class TobWaybillsSelectCaseForm
             Cases = ServiceOutbound.TmtCasesGetCList()
 
         Catch
-
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -106,13 +106,18 @@ Public Class TobWaybillsSelectCaseForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
 
-            ' If the load failed, Cases is still Nothing, and this line throws into the handler's
-            ' catch.
+            ' If the load failed, the error is reported and the list is left unfilled.
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             Me.CmbCases.DataSource = Cases.ToArray()
             Me.CmbCases.DisplayMember = "CSE_DESCRIPTION"
             Me.CmbCases.ValueMember = "CSE_ID"
-            ' An empty list makes index 0 out of range and throws.
-            Me.CmbCases.SelectedIndex = 0
+            ' An empty list has no index 0, so nothing is selected then.
+            If Cases.Count > 0 Then
+                Me.CmbCases.SelectedIndex = 0
+            End If
 
         Catch ex As Exception
             Throw ex
@@ -165,8 +170,8 @@ Public Class TobWaybillsSelectCaseForm
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub BtnSelect_Click(sender As Object, e As EventArgs) Handles BtnSelect.Click
-        Me.DialogResult = DialogResult.OK
         If Me.CmbCases.SelectedValue <> "0" Then
+            Me.DialogResult = DialogResult.OK
             ' Only a selected value other than "0" replaces the record. The value comes from
             ' CSE_ID, set as ValueMember when the list is filled.
             o = ServiceOutbound.TmtCasesGetById(CLng(Me.CmbCases.SelectedValue))
