@@ -287,9 +287,10 @@ Public Class Util
         End If
         Dim strQuery As String = String.Format("SELECT {0}.NEXTVAL FROM DUAL", Name)
         ' SELECT from DUAL yields exactly one row, so one MoveNext is enough to reach the value.
-        Dim iEnumerator = Context.Database.SqlQuery(Of Long)(strQuery).GetEnumerator()
-        iEnumerator.MoveNext()
-        Return iEnumerator.Current
+        Using iEnumerator = Context.Database.SqlQuery(Of Long)(strQuery).GetEnumerator()
+            iEnumerator.MoveNext()
+            Return iEnumerator.Current
+        End Using
     End Function
 
     Public Shared Function SP_SEQUENCE_NEXTVAL(p_SEQUENCE_NAME As String, P_INCREMENT As Decimal, ByRef Context As ContextOutbound) As Decimal
@@ -319,9 +320,10 @@ Public Class Util
         ' CURRENT_DATE is taken from the database session, not the client clock, so every
         ' workstation gets the same reference date.
         Dim strQuery As String = "SELECT CURRENT_DATE FROM DUAL"
-        Dim iEnumerator = Context.Database.SqlQuery(Of Date)(strQuery).GetEnumerator()
-        iEnumerator.MoveNext()
-        Return iEnumerator.Current
+        Using iEnumerator = Context.Database.SqlQuery(Of Date)(strQuery).GetEnumerator()
+            iEnumerator.MoveNext()
+            Return iEnumerator.Current
+        End Using
     End Function
 
 #End Region
@@ -679,7 +681,7 @@ Public Class Util
             ' catch turns that into False. For February of a leap year MaxDay is 29, so Dia 29
             ' passes and 30 fails.
             Dim MaxDay = Date.DaysInMonth(Anio, Mes)
-            If Dia <= MaxDay Then
+            If Dia >= 1 AndAlso Dia <= MaxDay Then
                 valida = True
             Else
                 valida = False
