@@ -9,6 +9,7 @@ Public Class VolumetryTypeForm
     Private TobOutboundOrderLinesDao As TobOutboundOrderLinesDao
     Private TPSLinesDao As TinPackingSlipLinesDao
     Private _type As String
+    Private _refreshing As Boolean = False
 
     ''' <summary>
     ''' Type "4", "5" or "6" picks the standard, alternative or subcontracted layout. The row must
@@ -150,7 +151,12 @@ Public Class VolumetryTypeForm
             End If
 
             ReportViewer1.LocalReport.Refresh()
-            ReportViewer1.RefreshReport()
+            _refreshing = True
+            Try
+                ReportViewer1.RefreshReport()
+            Finally
+                _refreshing = False
+            End Try
         Catch ex As Exception
             ' Errors are shown instead of rethrown, so the form stays open with whatever the
             ' viewer already had.
@@ -159,11 +165,11 @@ Public Class VolumetryTypeForm
     End Sub
 
     ''' <summary>
-    ''' Every viewer refresh rebuilds parameters and data sources from the stored row, so the report
+    ''' Every viewer refresh not started inside RefreshReport rebuilds parameters and data sources from the stored row, so the report
     ''' always reflects the current database state.
     ''' </summary>
     Private Sub ReportViewer1_ReportRefresh(ByVal sender As Object, ByVal e As CancelEventArgs) Handles ReportViewer1.ReportRefresh
-        RefreshReport()
+        If Not _refreshing Then RefreshReport()
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnClose.Click
