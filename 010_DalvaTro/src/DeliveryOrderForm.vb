@@ -65,10 +65,12 @@ Public Class DeliveryOrderForm
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         '-- Code for Do work in a Background Thread
         Try
-            ' Runs on the worker thread and touches no control; any error is swallowed and
-            ' Carriers keeps its previous value.
+            ' Runs on the worker thread and touches no control; on error Carriers is left empty
+            ' and the error is passed on to RunWorkerCompleted.
             Carriers = ServiceReports.TmtCarriersGetCList(ctx.Owner.OWN_ID)
         Catch
+            Carriers = New List(Of TMT_CARRIERS_VL)
+            Throw
         End Try
 
     End Sub
@@ -79,13 +81,18 @@ Public Class DeliveryOrderForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' cargar combo de Sources
         Try
-            ' If the load failed, Carriers is Nothing, ToArray throws and the error is rethrown;
+            ' If the load failed, the error is shown and the combo is bound to the empty list;
             ' focus still moves in Finally.
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Error, " & e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            End If
             CmbCarrier.DataSource = Carriers.ToArray
             CmbCarrier.DisplayMember = "CRR_NAME"
             CmbCarrier.ValueMember = "CRR_ID"
-            ' Requires at least one carrier in the list.
-            CmbCarrier.SelectedIndex = 0
+            ' The first carrier is selected only when the list has one.
+            If CmbCarrier.Items.Count > 0 Then
+                CmbCarrier.SelectedIndex = 0
+            End If
         Catch ex As Exception
             Throw
         Finally
