@@ -18,7 +18,7 @@ Public Class FindTmtCitiesForm
     End Sub
     Private Sub SetResources()
         Using rs As New ResXResourceSet(My.Resources.langFile)
-            Name = rs.GetString("TmtCitiesNameFrm")
+            Text = rs.GetString("TmtCitiesNameFrm")
             LblTitle.Text = rs.GetString("TmtCitiesFindLbl")
             BtnSearch.Text = rs.GetString("AppSearchBtn")
             BtnSelect.Text = rs.GetString("AppSelectBtn")
@@ -55,10 +55,15 @@ Public Class FindTmtCitiesForm
         Try
             Countries = ServiceReports.TmtCountriesGetCList(State)
         Catch ex As Exception
-            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            Cursor = Cursors.Default
+            MessageBox.Show("Error, " & e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
         Try
             Cursor = Cursors.WaitCursor
             ' Countries is filled on the worker thread and is read here only after DoWork has
@@ -228,6 +233,9 @@ Public Class FindTmtCitiesForm
                 End If
             End Using
         End If
+        If Not r Then
+            MessageBox.Show(myStr, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
         Return r
     End Function
 
@@ -322,7 +330,7 @@ Public Class FindTmtCitiesForm
     End Sub
 
     Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub
