@@ -55,7 +55,7 @@ Public Class IncompleteShipmentsForm
 
     Private Sub SetResources()
         Using _resx = New ResXResourceSet(My.Resources.langFile)
-            Me.Name = _resx.GetString("VobIncompleteShipmentsNameFrm")
+            Me.Text = _resx.GetString("VobIncompleteShipmentsNameFrm")
             LblTitle.Text = _resx.GetString("VobIncompleteShipmentsTitleQueryLbl")
 
             BtnSearch.Text = _resx.GetString("AppSearchBtn")
