@@ -41,7 +41,7 @@ Public Class InventorySkuForm
         End If
     End Sub
     ''' <summary>
-    ''' Errors are swallowed here and show up in the completed handler.
+    ''' Errors are passed on and show up in the completed handler.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, _
                                         ByVal e As System.ComponentModel.DoWorkEventArgs) _
@@ -50,6 +50,7 @@ Public Class InventorySkuForm
         Try
             ListRange = ServiceReports.TmtGetResults()
         Catch
+            Throw
         End Try
 
     End Sub
@@ -61,8 +62,14 @@ Public Class InventorySkuForm
             Handles BackgroundWorker1.RunWorkerCompleted
         Try
 
-            ' If the load failed, ListRange is Nothing and this throws. The error only goes to
-            ' debug output, the combo stays empty and Range keeps its default of 50.
+            ' If the load failed, the error is shown, the combo stays empty and Range keeps its
+            ' default of 50.
+            If e.Error IsNot Nothing Then
+                DataGridView1.DataSource = New List(Of VIN_INVENTORY_ITEMS_VO1)
+                ApplyCustomStyleDG1()
+                MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
             CmbFilterResults.DataSource = ListRange.ToArray
             CmbFilterResults.DisplayMember = "DESCRIPTION"
             CmbFilterResults.ValueMember = "CODE"
