@@ -91,12 +91,12 @@ Public Class InventoryTotalM3FormBySKU
             Dim endDateValue As DateTime = New DateTime(Me.DtpEndDate.Value.Year,
                                                             Me.DtpEndDate.Value.Month, Me.DtpEndDate.Value.Day)
             ' Inclusive day count, e.g. 1st to 10th gives 9 + 1 = 10 days. It uses the raw picker
-            ' values, not the date-only copies above.
-            Dim cantidadDias As Integer = CInt(DateDiff(DateInterval.Day, Me.DtpStartDate.Value, Me.DtpEndDate.Value) + 1)
+            ' values with the time of day dropped.
+            Dim cantidadDias As Integer = CInt(DateDiff(DateInterval.Day, startDateValue, endDateValue) + 1)
             Dim dateResult = DateTime.Now - endDateValue
             ' When the end date is today, the current day is still incomplete, so it is left out
             ' of the divisor. For 1st to 10th viewed on the 10th, 10 becomes 9.
-            If dateResult.Days = 0 Then cantidadDias = cantidadDias - 1
+            If dateResult.Days = 0 AndAlso cantidadDias > 1 Then cantidadDias = cantidadDias - 1
 
             parameters = New List(Of Microsoft.Reporting.WinForms.ReportParameter)
             parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("TitleLbl", "Reporte Detallado Metro Cúbico (M3)"))
@@ -213,27 +213,29 @@ Public Class InventoryTotalM3FormBySKU
 
         Dim warnings() As Microsoft.Reporting.WinForms.Warning
 
-        ' Renders whatever report was last loaded, in the Excel format that produces an .xls file.
-        Dim bytes As Byte() = Me.ReportViewer1.LocalReport.Render("Excel", Nothing, extension, encoding, mimetype, Nothing, warnings)
+        Try
+            ' Renders whatever report was last loaded, in the Excel format that produces an .xls file.
+            Dim bytes As Byte() = Me.ReportViewer1.LocalReport.Render("Excel", Nothing, extension, encoding, mimetype, Nothing, warnings)
 
-        Dim saveFileDialog1 As New SaveFileDialog
+            Dim saveFileDialog1 As New SaveFileDialog
 
-        saveFileDialog1.Filter = "Excel (*.xls)|*.xls"
+            saveFileDialog1.Filter = "Excel (*.xls)|*.xls"
 
-        If saveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            If saveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            ' FileMode.Create overwrites an existing file.
-            Dim fs As New FileStream(saveFileDialog1.FileName, FileMode.Create)
+                ' FileMode.Create overwrites an existing file.
+                Using fs As New FileStream(saveFileDialog1.FileName, FileMode.Create)
 
-            fs.Write(bytes, 0, bytes.Length)
+                    fs.Write(bytes, 0, bytes.Length)
 
-            fs.Close()
+                End Using
 
-            fs.Dispose()
+                TorreVo.CCLUtilidades.ShowAlert("Archivo exportado con exito")
 
-            TorreVo.CCLUtilidades.ShowAlert("Archivo exportado con exito")
-
-        End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
 
     End Sub
     ''' <summary>
