@@ -67,15 +67,14 @@ Public Class KardexForm
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' This runs off the UI thread, so it only fills the fields and touches no controls. A
-        ' failure here is swallowed and leaves the lists as Nothing, which makes the binding in
-        ' RunWorkerCompleted throw.
+        ' failure here is rethrown so that RunWorkerCompleted receives it in e.Error.
         Try
             Classification = ServiceReports.TmtItemsSlottingClassification()
             Reason = ServiceReports.ReasonGetCList()
 
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -86,6 +85,11 @@ Public Class KardexForm
 
         Try
             Cursor = Cursors.WaitCursor
+
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Error, " + e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
 
             CmbClassification.DataSource = Classification.ToArray
             CmbClassification.DisplayMember = "DESCRIPTION"
