@@ -44,7 +44,8 @@ Public Class LpnBookingForm
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             TypeReference = ServiceReports.TmtTypeReferenceGetCList()
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -55,6 +56,10 @@ Public Class LpnBookingForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Error, " + e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             CmbTypeBooking.DataSource = TypeReference.ToArray()
             CmbTypeBooking.DisplayMember = "DESCRIPTION"
             CmbTypeBooking.ValueMember = "CODE"
@@ -155,10 +160,10 @@ Public Class LpnBookingForm
             ' The pickers always supply dates, and this flag tells the service whether to use
             ' them.
             Dim usedates As Boolean = ChkDates.Checked
-            ' For days D to E, begin is D at 00:05 and end is E at 23:00. The call adds one day to
-            ' end, giving E+1 at 23:00.
-            Dim tmpDateBegin = New DateTime(DtpDateBegin.Value.Year, DtpDateBegin.Value.Month, DtpDateBegin.Value.Day, 0, 5, 0)
-            Dim tmpDateEnd = New DateTime(DtpDateEnd.Value.Year, DtpDateEnd.Value.Month, DtpDateEnd.Value.Day, 23, 0, 0)
+            ' For days D to E, begin is D at 00:00 and end is E at 00:00. The call adds one day to
+            ' end, giving E+1 at 00:00.
+            Dim tmpDateBegin = New DateTime(DtpDateBegin.Value.Year, DtpDateBegin.Value.Month, DtpDateBegin.Value.Day, 0, 0, 0)
+            Dim tmpDateEnd = New DateTime(DtpDateEnd.Value.Year, DtpDateEnd.Value.Month, DtpDateEnd.Value.Day, 0, 0, 0)
 
 
             Dim EgList As List(Of VIN_LPN_BOOKINGS_VO3) = ServiceReports.VinLpnBookingGetByFilter(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtLpn.Text, TxtSku.Text, TypeBooking, Reference, tmpDateBegin, tmpDateEnd.AddDays(1), If(TxtOrderId.Text.Trim() = "", New Long?(), CLng(TxtOrderId.Text)), TxtTrackingNum.Text, usedates)
