@@ -51,6 +51,7 @@ Public Class OutboundOrdersBookingForm
             ' RunWorkerCompleted, which runs on the UI thread.
             Uoms = ServiceReports.TinUomsGetCList(ctx.Owner.OWN_ID, Nothing)
         Catch
+            Throw
         End Try
     End Sub
 
@@ -58,17 +59,18 @@ Public Class OutboundOrdersBookingForm
                                                 ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) _
 Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             'Load Uoms
             CmbUoms.DataSource = Uoms.ToArray()
             CmbUoms.DisplayMember = "UOM_DESCRIPTION"
             CmbUoms.ValueMember = "UOM_ID"
             ' This needs at least one unit in the list, or setting the index throws.
-            CmbUoms.SelectedIndex = 0
+            If CmbUoms.Items.Count > 0 Then CmbUoms.SelectedIndex = 0
             ' FlatLoad is set only after the units are bound.
             FlatLoad = True
 
         Catch ex As Exception
-            Throw
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             BtnSearch.Enabled = True
             Cursor = Cursors.Default
@@ -83,7 +85,7 @@ Handles BackgroundWorker1.RunWorkerCompleted
 
     Private Sub SetResources()
         Using resx As ResXResourceSet = New ResXResourceSet(My.Resources.langFile)
-            Me.Name = resx.GetString("TinOutboundOrdersBookingNameFrm")
+            Me.Text = resx.GetString("TinOutboundOrdersBookingNameFrm")
             LblTitle.Text = resx.GetString("TinOutboundOrdersBookingTitleQueryLbl")
             BtnSearch.Text = resx.GetString("AppSearchBtn")
 
