@@ -62,8 +62,8 @@ Public Class OutboundTasksForm
 
     Private Sub SetResources()
         Using rsxr As New ResXResourceSet(My.Resources.langFile)
-            ' Me.Name is replaced with the localized form name.
-            Me.Name = rsxr.GetString("TinOutboundTaksNameFrm")
+            ' Me.Text is replaced with the localized form name.
+            Me.Text = rsxr.GetString("TinOutboundTaksNameFrm")
             LblTitle.Text = rsxr.GetString("TinOutboundTaksTitleQueryLbl")
             BtnSearch.Text = rsxr.GetString("AppSearchBtn")
             LblTask.Text = rsxr.GetString("TinOutboundTaksTaskLbl")
