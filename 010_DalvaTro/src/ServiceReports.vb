@@ -313,6 +313,7 @@ Public Class ServiceReports
                 Return dao.GetByFilter(OwnerId, DepotId, OrderId, UomId, Sku, Description, FilterDate, DateBegin, DateEnd)
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Function
     Public Function TlySectionsGetCList(DepotId As Long, Optional State As String = Nothing) As List(Of TLY_SECTIONS_VL) Implements IServiceReports.TlySectionsGetCList
@@ -435,6 +436,7 @@ Public Class ServiceReports
                 Return dao.GetByCList(CountryId, State)
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Function
     Public Function TmtCountriesGetCList(Optional State As String = Nothing) As List(Of TMT_COUNTRIES_VL) Implements IServiceReports.TmtCountriesGetCList
