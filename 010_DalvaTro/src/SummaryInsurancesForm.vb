@@ -122,17 +122,20 @@ Public Class SummaryInsurancesForm
         Dim extension As String = ""
         Dim streams() As String
         Dim warnings() As Warning
-        bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streams, warnings)
-        Dim dialog As New System.Windows.Forms.SaveFileDialog
-        dialog.Filter = "Excel PDF (*.PDF)|*.PDF"
-        If dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            ' FileMode.Create replaces an existing file of the same name.
-            Dim fs As New System.IO.FileStream(dialog.FileName, IO.FileMode.Create)
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
-            fs.Dispose()
-            CCLUtilidades.ShowAlert("Archivo exportado con exito")
-        End If
+        Try
+            bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streams, warnings)
+            Dim dialog As New System.Windows.Forms.SaveFileDialog
+            dialog.Filter = "Excel PDF (*.PDF)|*.PDF"
+            If dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                ' FileMode.Create replaces an existing file of the same name.
+                Using fs As New System.IO.FileStream(dialog.FileName, IO.FileMode.Create)
+                    fs.Write(bytes, 0, bytes.Length)
+                End Using
+                CCLUtilidades.ShowAlert("Archivo exportado con exito")
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
     End Sub
 
 #End Region
