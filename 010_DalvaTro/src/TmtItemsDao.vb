@@ -136,7 +136,7 @@ Public Class TmtItemsDao
 
             GetByIdVo1 = query.FirstOrDefault
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
