@@ -76,12 +76,11 @@ Public Class VinLpnMaterialTransactionDao
                 Parametros.Add(New OracleParameter("pSku", Sku))
             End If
 
-            ' TransferOutput is neither tested nor matched here, so setting it alone adds no
-            ' reason filter.
+            ' Any reason flag set to True opens a group of reason matches.
             If Inbound = True Or InitialBalance = True Or InputSettings = True Or MoveOrder = True Or
                Outbound = True Or OutputSettings = True Or PricingInbound = True Or PricingOutbound = True Or
                Putway = True Or Relocate = True Or Replenish = True Or TransferInput = True Or
-               Transit = True Or Unsuscribe = True Then
+               TransferOutput = True Or Transit = True Or Unsuscribe = True Then
                 ' Starting the group with 1 = 0 lets every chosen flag add its own OR without
                 ' caring which one comes first. The parentheses keep those ORs from escaping the
                 ' AND chain around them.
@@ -98,6 +97,7 @@ Public Class VinLpnMaterialTransactionDao
                 If Relocate = True Then ConsultaSql += " OR RSN_NAME = 'Relocate'"
                 If Replenish = True Then ConsultaSql += " OR RSN_NAME = 'Replenish'"
                 If TransferInput = True Then ConsultaSql += " OR RSN_NAME = 'Transfer Input'"
+                If TransferOutput = True Then ConsultaSql += " OR RSN_NAME = 'Transfer Output'"
                 If Transit = True Then ConsultaSql += " OR RSN_NAME = 'Transit'"
                 If Unsuscribe = True Then ConsultaSql += " OR RSN_NAME = 'Unsuscribe'"
                 ConsultaSql += ") "
@@ -107,7 +107,7 @@ Public Class VinLpnMaterialTransactionDao
             ' given.
             If Not String.IsNullOrEmpty(Reason) Then
                 ConsultaSql += " AND RSN_NAME = :pReason"
-                Parametros.Add(New OracleParameter("pReason", Reason.ToLower))
+                Parametros.Add(New OracleParameter("pReason", Reason))
             End If
 
             If Not String.IsNullOrEmpty(Document) Then
@@ -120,7 +120,7 @@ Public Class VinLpnMaterialTransactionDao
             ' The range applies only when both bounds are given; with just one, no date filter is
             ' added at all.
             Dim EnableBetween As Boolean = False
-            If Not Nothing Is StartDate And Not Nothing Is EndDate Then
+            If Not String.IsNullOrEmpty(StartDate) And Not String.IsNullOrEmpty(EndDate) Then
                 EnableBetween = True
                 ''Si muestra en el query con TO_DATE Entonces las fechas están en el formato español DD/MM/YYYY
                 ConsultaSql = ConsultaSql & " AND (TRUNC(TRL_DATE_TRACKING) >= TRUNC(TO_DATE(:pStartDate,'DD/MM/YYYY')) AND TRUNC(TRL_DATE_TRACKING) <= TRUNC(TO_DATE(:pEndDate,'DD/MM/YYYY')))"
@@ -131,15 +131,17 @@ Public Class VinLpnMaterialTransactionDao
             ' be invalid SQL.
             ConsultaSql &= " ORDER BY TRL_DATE_TRACKING DESC "
 
-            Dim comm As OracleCommand = New OracleCommand(ConsultaSql, Context.Database.Connection)
-            ' Parameters are matched by their :name rather than by position, so each name in the
-            ' text must equal its OracleParameter name.
-            comm.BindByName = True
-            comm.Parameters.AddRange(Parametros.ToArray())
-            comm.ExecuteNonQuery()
-            Dim da As OracleDataAdapter = New OracleDataAdapter(comm)
             Dim dt As DataTable = New DataTable()
-            da.Fill(dt)
+            Using comm As OracleCommand = New OracleCommand(ConsultaSql, Context.Database.Connection)
+                ' Parameters are matched by their :name rather than by position, so each name in the
+                ' text must equal its OracleParameter name.
+                comm.BindByName = True
+                comm.Parameters.AddRange(Parametros.ToArray())
+                comm.ExecuteNonQuery()
+                Using da As OracleDataAdapter = New OracleDataAdapter(comm)
+                    da.Fill(dt)
+                End Using
+            End Using
 
             Dim ListaDetalles As New List(Of VIN_LPN_MATERIAL_TRANSACT_VO2)
 
@@ -179,6 +181,8 @@ Public Class VinLpnMaterialTransactionDao
             Return ListaDetalles
         Catch ex As Exception
             Throw ex
+        Finally
+            Context.Database.Connection.Close()
         End Try
     End Function
 End Class
