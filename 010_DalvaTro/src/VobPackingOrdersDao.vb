@@ -46,8 +46,8 @@ Public Class VobPackingOrdersDao
             ' TRUNC drops the time of day, so both bounds include the whole day.
             If (FilterDateInterace) Then
                 str &= "   AND (TRUNC(OBO_INTERFACE_DATE) >= TO_DATE(':INT_DATE1', 'DD-MM-YYYY') AND TRUNC(OBO_INTERFACE_DATE)<=TO_DATE(':INT_DATE2', 'DD-MM-YYYY')) "
-                str = str.Replace(":INT_DATE1", BeginInterfaceDate)
-                str = str.Replace(":INT_DATE2", EndInterfaceDate)
+                str = str.Replace(":INT_DATE1", BeginInterfaceDate.ToString("dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture))
+                str = str.Replace(":INT_DATE2", EndInterfaceDate.ToString("dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture))
             End If
 
             If OutboundOrderId <> 0 Then
@@ -84,8 +84,8 @@ Public Class VobPackingOrdersDao
 
             If (FilterDate) Then
                 str &= "   AND (TRUNC(LPN_CLOSING_DATE) >= TO_DATE(':LPN_DATE1', 'DD-MM-YYYY') AND TRUNC(LPN_CLOSING_DATE)<=TO_DATE(':LPN_DATE2', 'DD-MM-YYYY')) "
-                str = str.Replace(":LPN_DATE1", DateCloseBegin)
-                str = str.Replace(":LPN_DATE2", DateCloseEnd)
+                str = str.Replace(":LPN_DATE1", DateCloseBegin.ToString("dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture))
+                str = str.Replace(":LPN_DATE2", DateCloseEnd.ToString("dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture))
             End If
 
             ' Grouping by LPN_CODE collapses a case's many lines into one row, so three lines in
@@ -93,9 +93,10 @@ Public Class VobPackingOrdersDao
             str = str & "GROUP BY LPN_CODE)"
 
             ' The query yields exactly one row holding the count, so one MoveNext reaches it.
-            Dim query = Context.Database.SqlQuery(Of Long)(str, parameters.ToArray()).GetEnumerator()
-            query.MoveNext()
-            Return query.Current
+            Using query = Context.Database.SqlQuery(Of Long)(str, parameters.ToArray()).GetEnumerator()
+                query.MoveNext()
+                Return query.Current
+            End Using
 
         Catch ex As Exception
             Throw ex
