@@ -200,6 +200,7 @@ Public Class QueryTibInboundOrdersForm_Mod
                 LblProviderValue.Text = oProvider.PRV_NAME
                 ShowCharBtns(2)
             Else
+                oProvider = Nothing
                 ShowCharBtns(1)
             End If
 
@@ -251,7 +252,7 @@ Public Class QueryTibInboundOrdersForm_Mod
         TxtNote.KeyUp, _
         TxtDocument.KeyUp, _
         TxtServiceDate.KeyUp
-        If e.KeyValue = Keys.Enter Then
+        If e.KeyValue = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub
