@@ -106,6 +106,7 @@ Public Class TmtRatingTypesDao
             End If
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Sub Update(ByVal o As VMT_RATING_TYPES_VO1, ByVal UName As String)
