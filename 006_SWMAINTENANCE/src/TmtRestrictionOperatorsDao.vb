@@ -73,6 +73,7 @@ Public Class TmtRestrictionOperatorsDao
                 GetByFilter = qry.Skip(Skip).Take(Take).ToList
             End If
         Catch Ex As Exception
+            Throw
         End Try
 
     End Function
