@@ -153,6 +153,13 @@ Public Class MaintenanceDataTests
     End Sub
 
     <Fact>
+    Public Sub DeletingAStrategyThatIsAlreadyDeletedFails()
+        Dim Id = Service.TobStrategiesCreate(New VOB_STRATEGIES_VO1 With {.STR_NAME = NewName("EST "), .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_STATE = "A", .STR_DEFAULT = "N"}, "tester")
+        Service.TobStrategiesDelete(CInt(Id), "tester")
+        Assert.Contains("no existe", Assert.ThrowsAny(Of Exception)(Sub() Service.TobStrategiesDelete(CInt(Id), "tester")).Message)
+    End Sub
+
+    <Fact>
     Public Sub ProcessOrderTypeAndMenuItemKeepWhatIsSaved()
         Dim Name = NewName("POT ")
         Service.TobProcessOrderTypesCreate(New VOB_PROCESS_ORDER_TYPES_VO1 With {.POT_OWNER_ID = 1, .POT_DEPOT_ID = 1, .POT_NAME = Name, .POT_SPLIT = "Y", .POT_PACKING = "N", .POT_STAGE_ALLOCATION = "N"}, "tester")
