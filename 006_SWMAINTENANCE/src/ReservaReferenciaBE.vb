@@ -90,7 +90,7 @@ Public Class ReservaReferenciaBE
             If _Producto IsNot Nothing Then
                 Return _Producto.Descriptor
             Else
-                Return ""
+                Return 0
             End If
         End Get
     End Property
