@@ -239,6 +239,26 @@ Partial Public Class SWMaintenanceFormTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>The seed label's texts are read with their heights (20 and 16), not their font sizes.</summary>
+    <Fact>
+    Public Sub LabelTextsAreReadWithTheirHeights()
+        Assert.Equal({20.0, 16.0}, New Service().ConsultarEtiqueta(1).Textos.OrderBy(Function(t) t.Id).Select(Function(t) t.Alto))
+    End Sub
+
+    ''' <summary>The seed link's design closed with the window's close box leaves the link free to edit.</summary>
+    <Fact>
+    Public Sub LabelDesignClosedWithTheCloseBoxLeavesTheLinkFree()
+        Using d As New EditLabelSettingsForm(ctx, New Service().ConsultarAsociacionesEtiquetas(1).Single(Function(a) a.IdAsociacion = 1))
+            d.Show() : Pump(2000)
+            d.Close() : Pump(300)
+        End Using
+        Using c As New MaintenanceContext
+            c.Database.Connection.Open()
+            c.Database.ExecuteSqlCommand("SET SESSION innodb_lock_wait_timeout = 2")
+            c.Database.ExecuteSqlCommand("UPDATE TMT_LABEL_LINKS SET LLB_NAME = 'Materiales' WHERE LLB_ID = 1")
+        End Using
+    End Sub
+
     ''' <summary>An inbound billing run of today's orders, then its Logs and Campos screens as child windows
     ''' of the main window, as Query Interfaces Process opens them: each lists the run's rows.</summary>
     <Fact>
