@@ -259,6 +259,35 @@ Partial Public Class SWMaintenanceFormTests
         End Using
     End Sub
 
+    Private NewQuery As String
+
+    Private Sub AnswerQueryBuilder(sender As Object, e As EventArgs) Handles Answer.Tick
+        For Each f In Application.OpenForms.OfType(Of QueryBuilderDialog).ToList
+            Ctl(Of TextBox)(f, "TxtSQL").Text = NewQuery
+            Ctl(Of Button)(f, "OK_Button").PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>The seed link's MAI_SKU paired with TxtSku and CodSku, then a query without MAI_SKU: both pairings go.</summary>
+    <Fact>
+    Public Sub LabelQueryWithoutAColumnPairedTwiceDropsBothPairings()
+        Using d As New EditLabelSettingsForm(ctx, New Service().ConsultarAsociacionesEtiquetas(1).Single(Function(a) a.IdAsociacion = 1))
+            d.Show() : Pump(2000)
+            Dim Texts = Ctl(Of ListBox)(d, "ListControls")
+            For Each Name In {"TxtSku", "CodSku"}
+                Ctl(Of ListBox)(d, "ListAtributos").SelectedItem = "MAI_SKU"
+                Texts.SelectedItem = Texts.Items.Cast(Of Object).Single(Function(o) CallByName(o, "Nombre", CallType.Get) = Name)
+                Ctl(Of Button)(d, "BtnAdicionar").PerformClick() : Pump(200)
+            Next
+            Assert.Equal(2, Ctl(Of ListView)(d, "ListDetalle").Items.Count)
+            NewQuery = "SELECT MAI_ID, MAI_DESCRIPTION FROM TMT_ITEMS"
+            Ctl(Of Button)(d, "BtnQuery").PerformClick() : Pump(500)
+            Assert.Empty(Ctl(Of ListView)(d, "ListDetalle").Items)
+            Assert.Empty(Messages)
+            Ctl(Of Button)(d, "Cancel_Button").PerformClick() : Pump(300)
+        End Using
+    End Sub
+
     ''' <summary>An inbound billing run of today's orders, then its Logs and Campos screens as child windows
     ''' of the main window, as Query Interfaces Process opens them: each lists the run's rows.</summary>
     <Fact>
