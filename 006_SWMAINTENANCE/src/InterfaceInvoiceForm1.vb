@@ -100,7 +100,7 @@ Public Class InterfaceInvoiceForm1
                     ' .xlsx needs the ACE provider; anything else that passed IsEnableFile (.xls)
                     ' is opened with Jet 4.0.
                     If sFileExt.ToLower() = "xlsx" Then
-                        strConn = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+                        strConn = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
                     Else
                         strConn = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
                     End If
