@@ -80,6 +80,7 @@ Public Class InterfaceInvoiceForm4
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
 
+            TextoLog = String.Empty
             service.InterfaceExecuteImportInvoice(Uid, ctx.UserName, InsertRows, ReadRows)
 
             For Each reg As VMT_LOADER_LOG_VO1 In service.InterfaceGetLogImportItems(Uid, ctx.UserName)
@@ -88,7 +89,7 @@ Public Class InterfaceInvoiceForm4
             Next
 
         Catch ex As Exception
-            TorreVo.CCLUtilidades.ShowError(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -99,6 +100,11 @@ Public Class InterfaceInvoiceForm4
         Try
             LoadingCircle1.Visible = False
             LoadingCircle1.Active = False
+
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error.Message)
+                Return
+            End If
 
             LblProccessedRegister.Visible = True
             LblRightRegister.Visible = True
