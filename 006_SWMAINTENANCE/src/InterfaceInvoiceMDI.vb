@@ -48,15 +48,17 @@ Public Class InterfaceInvoiceMDI
                     If (Not form1.ValidateConstrains) Then Exit Sub
                     BtnBack.Enabled = True
                     BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
-                    _index += 1
                     ' Swaps out the placeholder step two built in Load for one carrying Uid and
                     ' the first step's parameters, and its worker starts here.
-                    _forms(_index) = New InterfaceInvoiceForm2(Me.ctx, Uid, form1.GetParameters)
-                    Dim formInt As InterfaceInvoiceForm2 = DirectCast(Me._forms(_index), InterfaceInvoiceForm2)
+                    _forms(_index + 1).Close()
+                    _forms(_index + 1).Dispose()
+                    _forms(_index + 1) = New InterfaceInvoiceForm2(Me.ctx, Uid, form1.GetParameters)
+                    Dim formInt As InterfaceInvoiceForm2 = DirectCast(Me._forms(_index + 1), InterfaceInvoiceForm2)
                     formInt.MdiParent = Me
                     formInt.StartWorker1()
                     formInt.Show()
                     formInt.BringToFront()
+                    _index += 1
                 Case 1
                     Dim form1 As InterfaceInvoiceForm2 = DirectCast(Me._forms(_index), InterfaceInvoiceForm2)
                     Dim form2 As InterfaceInvoiceForm3 = DirectCast(Me._forms(_index + 1), InterfaceInvoiceForm3)
