@@ -51,16 +51,17 @@ Public Class InterfaceItemsIBMDI
                     End If
                     BtnBack.Enabled = True
                     BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
-                    _index = _index + 1
-                    ' Swaps the placeholder created in Load for a new form 2 built from form 1's
-                    ' parameters; the list keeps four entries.
-                    _forms.Item(_index) = New InterfaceItemsIBForm2(Me.ctx, Me.Uid, form.GetParameters)
-                    Dim newform As InterfaceItemsIBForm2 = CType(_forms(_index), InterfaceItemsIBForm2)
+                    ' Swaps the current form 2 (the placeholder created in Load on the first pass) for a
+                    ' new form 2 built from form 1's parameters, closing the old one; the list keeps four entries.
+                    Dim newform As InterfaceItemsIBForm2 = New InterfaceItemsIBForm2(Me.ctx, Me.Uid, form.GetParameters)
+                    _forms.Item(_index + 1).Close()
+                    _forms.Item(_index + 1) = newform
                     newform.MdiParent = Me
                     ' Starts form 2's worker before the form is shown.
                     newform.StartWorker1()
                     newform.Show()
                     newform.BringToFront()
+                    _index = _index + 1
                 Case 1
                     Dim form As InterfaceItemsIBForm2 = CType(_forms.Item(_index), InterfaceItemsIBForm2)
                     Dim newform As InterfaceItemsIBForm3 = CType(_forms.Item(_index + 1), InterfaceItemsIBForm3)
