@@ -57,16 +57,17 @@ Public Class InterfaceItemsLocationMDI
                     Else
                         BtnBack.Enabled = True
                         BtnNext.Text = Util.GetResxMessage("VinLpnRelocateInterfaceNextBtn")
-                        _index += 1
                         ' A new step-two form is built on every forward move from step one, so it
                         ' always gets the current parameters from form1. StartWorker1 runs before
                         ' the form is shown.
-                        _forms.Item(_index) = New InterfaceItemsLocationForm2(ctx, Uid, form1.GetParameters())
-                        Dim form2 As InterfaceItemsLocationForm2 = DirectCast(_forms.Item(_index), InterfaceItemsLocationForm2)
+                        _forms.Item(_index + 1).Dispose()
+                        _forms.Item(_index + 1) = New InterfaceItemsLocationForm2(ctx, Uid, form1.GetParameters())
+                        Dim form2 As InterfaceItemsLocationForm2 = DirectCast(_forms.Item(_index + 1), InterfaceItemsLocationForm2)
                         form2.MdiParent = Me
                         form2.StartWorker1()
                         form2.Show()
                         form2.BringToFront()
+                        _index += 1
                     End If
                 Case 1
                     Dim form2 As InterfaceItemsLocationForm2 = DirectCast(_forms.Item(_index), InterfaceItemsLocationForm2)
