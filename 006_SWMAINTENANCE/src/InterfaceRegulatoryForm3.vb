@@ -52,6 +52,9 @@ Public Class InterfaceRegulatoryForm3
                             AppConfiguration.Settings("NodeServiceName").Trim() +
                                               " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlfile, files)
 
+            If System.IO.File.Exists(files + ".log") Then System.IO.File.Delete(files + ".log")
+            If System.IO.File.Exists(files + ".bad") Then System.IO.File.Delete(files + ".bad")
+            bad = False
             ExecCommand(Cmd, QtyLines, IO.Directory.GetCurrentDirectory + "\Temp\")
 
             Dim stopwatch As Stopwatch = Stopwatch.StartNew()
@@ -96,7 +99,7 @@ Public Class InterfaceRegulatoryForm3
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Alert", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            textoErrorLog = ex.Message
         End Try
     End Sub
     Private Function VerifyLog(ByVal path As String) As Boolean
@@ -127,7 +130,9 @@ Public Class InterfaceRegulatoryForm3
             myProcess.StartInfo.WorkingDirectory = Path
 
             myProcess.Start()
-            myProcess.WaitForExit(_timeout)
+            myProcess.BeginOutputReadLine()
+            myProcess.BeginErrorReadLine()
+            myProcess.WaitForExit()
             myProcess.Close()
             Dim stopwatch As Stopwatch = Stopwatch.StartNew()
             System.Threading.Thread.Sleep(1000)
@@ -156,6 +161,7 @@ Public Class InterfaceRegulatoryForm3
         LoadingCircle1.RotationSpeed = 10
         LoadingCircle1.Visible = True
         LoadingCircle1.Active = True
+        textoErrorLog = String.Empty
         BackgroundWorker1.RunWorkerAsync()
         ' This form must be hosted in an InterfaceRegulatoryMDI. Back and Next stay disabled until
         ' RunWorkerCompleted, so the wizard cannot move while the load runs.
@@ -194,6 +200,7 @@ BackgroundWorker1.DoWork
 
             ' The button is shown only when the loader left a rejected-records file.
             BtnViewBadFile.Visible = bad
+            BtnViewBadFile.Enabled = bad
 
         Catch ex As Exception
             Throw
