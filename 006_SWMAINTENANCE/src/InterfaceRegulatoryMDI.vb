@@ -55,17 +55,18 @@ Public Class InterfaceRegulatoryMDI
                     BtnBack.Enabled = True
                     BtnNext.Text = Util.GetResxMessage("TmtItemsInterfaceNextBtn")
 
-                    _index += 1
                     ' Replaces the placeholder built in Load, which had an empty Uid and no
                     ' parameters, with one built from the first step's validated parameters.
-                    _forms(_index) = New InterfaceRegulatoryForm2(ctx, Uid, form.GetParameters())
-                    Dim frm As InterfaceRegulatoryForm2 = CType(_forms(_index), InterfaceRegulatoryForm2)
+                    _forms(_index + 1).Dispose()
+                    _forms(_index + 1) = New InterfaceRegulatoryForm2(ctx, Uid, form.GetParameters())
+                    Dim frm As InterfaceRegulatoryForm2 = CType(_forms(_index + 1), InterfaceRegulatoryForm2)
                     frm.MdiParent = Me
                     ' The worker is started before the form is shown.
                     frm.StartWorker1()
                     frm.Show()
 
                     frm.BringToFront()
+                    _index += 1
                 Case 1
                     Dim ffrm1 = CType(_forms(_index), InterfaceRegulatoryForm2)
                     ' The third and fourth forms are the instances created in Load. Initialize
