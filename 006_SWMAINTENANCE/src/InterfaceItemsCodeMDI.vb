@@ -44,15 +44,16 @@ Public Class InterfaceItemsCodeMDI
                     If Not lform.ValidateConstrains Then Exit Sub
                     BtnBack.Enabled = True
                     BtnNext.Text = GetResxMessage("TmtItemsInterfaceNextBtn")
-                    _index += 1
                     ' The Form2 instance created in Load is replaced here by one built with Uid
                     ' and the parameters of the first step.
-                    _forms(_index) = New InterfaceItemsCodeForm2(ctx, Uid, lform.GetParameters)
-                    Dim lFormT As InterfaceItemsCodeForm2 = _forms(_index)
+                    _forms(_index + 1).Dispose()
+                    _forms(_index + 1) = New InterfaceItemsCodeForm2(ctx, Uid, lform.GetParameters)
+                    Dim lFormT As InterfaceItemsCodeForm2 = _forms(_index + 1)
                     lFormT.MdiParent = Me
                     lFormT.StartWorker1()
                     lFormT.Show()
                     lFormT.BringToFront()
+                    _index += 1
 
                 Case 1
                     Dim lForm2 As InterfaceItemsCodeForm2 = _forms(_index)
