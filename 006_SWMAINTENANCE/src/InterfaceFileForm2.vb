@@ -111,8 +111,8 @@ Public Class InterfaceFileForm2
     ''' dropped.</summary>
     Private Shared Function ReadSheet(sFileName As String, sSheetName As String, sFileExt As String) As DataTable
         Dim cnStr As String
-        If sFileExt = "xlsx" Then
-            cnStr = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=Excel 12.0 xml;Excel 12.0 Xml; HDR=Yes"
+        If sFileExt.ToLower() = "xlsx" Then
+            cnStr = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & sFileName & "; Extended Properties=""Excel 12.0 Xml;HDR=Yes"""
         Else
             cnStr = "provider=Microsoft.Jet.OLEDB.4.0; data source=" & sFileName & "; Extended Properties=Excel 8.0;"
         End If
