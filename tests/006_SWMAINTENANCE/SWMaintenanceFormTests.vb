@@ -201,6 +201,19 @@ Public Class SWMaintenanceFormTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>Step 4 of the item import when the import fails (a batch id that is not a number): the error is shown,
+    ''' and no counts.</summary>
+    <Fact>
+    Public Sub ItemImportThatFailsShowsTheErrorAndNoCounts()
+        Using w As New InterfaceItemsMDI(ctx)
+            w.Show() : Pump(300)
+            Dim f As New InterfaceItemsForm4(ctx) With {.MdiParent = w}
+            f.Initialize(ctx, "x", "1") : f.Show() : Pump(1500)
+            Assert.False(Ctl(Of Label)(f, "LblProcess").Visible)
+        End Using
+        Assert.Single(Messages)
+    End Sub
+
     <Fact>
     Public Sub MarginImportGivesTheItemItsMarginOnce()
         Dim Service As IService = New Service
