@@ -22,7 +22,7 @@ Public Class InterfaceItemsIBForm4
     End Sub
 
     Private Sub SetResources()
-        Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         GpvEventLog.Text = Util.GetResxMessage("TmtItemsInterface4EventLogGpb")
         LblProccessedRegister.Text = Util.GetResxMessage("TmtItemsInterface4ProccessedRegisterLbl")
         LblRightRegister.Text = Util.GetResxMessage("TmtItemsInterface4RightRegisterLbl")
@@ -62,6 +62,7 @@ Public Class InterfaceItemsIBForm4
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
+            TextoLog = String.Empty
             ' The counters shown on completion are read from InsertRows and ReadRows after this
             ' call.
             service.InterfaceExecuteImportItemIB(Uid, ctx.UserName, InsertRows, ReadRows)
@@ -73,8 +74,7 @@ Public Class InterfaceItemsIBForm4
             Next
 
         Catch ex As Exception
-            CCLUtilidades.ShowError(ex.Message)
-            Exit Sub
+            Throw
         End Try
     End Sub
 
@@ -85,6 +85,10 @@ Public Class InterfaceItemsIBForm4
         Try
             LoadingCircle1.Visible = False
             LoadingCircle1.Active = False
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error.Message)
+                Return
+            End If
 
             LblProccessedRegister.Visible = True
             LblRightRegister.Visible = True
@@ -103,7 +107,6 @@ Public Class InterfaceItemsIBForm4
             TxtEventLog.ScrollToCaret()
             TxtEventLog.ReadOnly = True
 
-            ' Next is enabled again even if DoWork left through its Catch.
             DirectCast(ParentForm, InterfaceItemsIBMDI).BtnNext.Enabled = True
 
             ' Warns when more rows were inserted than were selected.
