@@ -26,7 +26,7 @@ Public Class InterfaceItemsLocationForm4
     End Sub
 
     Private Sub SetResources()
-        Name = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
+        Text = Util.GetResxMessage("TmtItemsInterfaceNameFrm")
         GpvEventLog.Text = Util.GetResxMessage("TmtItemsInterface4EventLogGpb")
         LblProccessedRegister.Text = Util.GetResxMessage("TmtItemsInterface4ProccessedRegisterLbl")
         LblRightRegister.Text = Util.GetResxMessage("TmtItemsInterface4RightRegisterLbl")
@@ -69,6 +69,7 @@ Public Class InterfaceItemsLocationForm4
         Try
             ' Runs on a worker thread, so only fields are written here; controls are updated in
             ' RunWorkerCompleted.
+            TextoLog = String.Empty
             service.sp_itemlocations_import_wizard(CDec(Uid), ctx.UserName, InsertRows, ReadRows)
 
             Dim c As VMT_LOADER_LOG_VO1
@@ -77,6 +78,7 @@ Public Class InterfaceItemsLocationForm4
                 TextoLog = TextoLog & "Linea <" & c.ILDRG_LINE.ToString & ">: " & c.ILDRG_ERROR_MESSAGE & vbCrLf
             Next
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -84,6 +86,10 @@ Public Class InterfaceItemsLocationForm4
         Try
             LoadingCircle1.Visible = False
             LoadingCircle1.Active = False
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Exit Sub
+            End If
 
             LblProccessedRegister.Visible = True
             LblRightRegister.Visible = True
