@@ -59,6 +59,7 @@ Public Class InterfaceMarginExpirationForm4
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
+            TextoLog = String.Empty
             service.InterfaceExecuteImportMarginItems(CDec(Uid), ctx.UserName, InsertRows, ReadRows)
             For Each Line As VMT_LOADER_LOG_VO1 In service.InterfaceGetLogImportItems(CDec(Uid), ctx.UserName)
                 ' The log is built in a field on the worker thread; TxtEventLog is only set later,
@@ -66,13 +67,17 @@ Public Class InterfaceMarginExpirationForm4
                 TextoLog = TextoLog & "Linea <" & Line.ILDRG_LINE.ToString & ">" & ": " & Line.ILDRG_ERROR_MESSAGE & vbCrLf
             Next
         Catch ex As Exception
-            TorreVo.CCLUtilidades.ShowError(ex)
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             LoadingCircle1.Visible = False
             LoadingCircle1.Active = False
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             LblProccessedRegister.Visible = True
             LblRightRegister.Visible = True
             LblWrongRegister.Visible = True
