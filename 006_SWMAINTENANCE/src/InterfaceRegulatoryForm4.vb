@@ -118,6 +118,7 @@ Public Class InterfaceRegulatoryForm4
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
+            TextoLog = String.Empty
             service.InterfaceRegulatoryImportItems(Uid, ctx.UserName, InsertRows, ReadRows)
             Dim sldr = service.InterfaceGetLogImportItems(Uid, ctx.UserName)
             For Each LOG In sldr
@@ -125,7 +126,7 @@ Public Class InterfaceRegulatoryForm4
                 TextoLog = TextoLog + "Linea <" + LOG.ILDRG_LINE.ToString() + ">: " + LOG.ILDRG_ERROR_MESSAGE + vbCrLf
             Next
         Catch ex As Exception
-            CCLUtilidades.ShowError(ex)
+            Throw
         End Try
     End Sub
 
@@ -139,6 +140,10 @@ Public Class InterfaceRegulatoryForm4
         Try
             Me.LoadingCircle1.Visible = False
             Me.LoadingCircle1.Active = False
+            If e.Error IsNot Nothing Then
+                CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
 
             Me.LblProccessedRegister.Visible = True
             Me.LblRightRegister.Visible = True
