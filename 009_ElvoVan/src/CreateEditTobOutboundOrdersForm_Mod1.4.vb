@@ -118,6 +118,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
                         Dim FileName = IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "tmpdplfile" & Now.Ticks & ".dat")
                         IO.File.WriteAllText(FileName, ServiceOutbound.sp_label_outboundorder(Ctx.Owner.OWN_ID, Ctx.Depot.DPT_ID, Order.OBO_ID, CLng(Selected("OOL_ID")), CLng(Selected("OOL_QTY")), Ctx.UserName))
                         RawPrinterHelper.SendFileToPrinter(Printer.PRT_NAME, FileName)
+                        IO.File.Delete(FileName)
                     Next
             End Select
         Catch ex As Exception
