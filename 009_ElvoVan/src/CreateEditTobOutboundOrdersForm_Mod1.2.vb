@@ -115,7 +115,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
 
     ''' <summary>
     ''' Runs off the UI thread, so it only fills fields and never touches controls. Any error is
-    ''' only written to debug output, which leaves later lists unloaded.
+    ''' written to debug output and passed on to RunWorkerCompleted in e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object,
                                          e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
@@ -137,6 +137,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             UoMList = TinUomsDao.GetCList_Mod(ctx.Owner.OWN_ID)
         Catch ex As Exception
             System.Diagnostics.Debug.Write(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -145,18 +146,20 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
 
         Try
 
-            ' If DoWork failed before OutboundTypes was set, this throws and LoadData is skipped.
-            ' The Finally block still restores the cursor.
+            ' If DoWork failed, its error is shown and LoadData is skipped. The Finally block still
+            ' restores the cursor.
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray
             CmbOutboundTypes.DisplayMember = "OBT_DESCRIPTION"
             CmbOutboundTypes.ValueMember = "OBT_ID"
-            ' Throws on an empty type list, which also skips LoadData.
-            CmbOutboundTypes.SelectedIndex = 0
+            ' With no types the list is left with no selection.
+            If CmbOutboundTypes.Items.Count > 0 Then CmbOutboundTypes.SelectedIndex = 0
 
             LoadData()
 
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             TxtOrder.Focus()
             Me.Cursor = Cursors.Default
