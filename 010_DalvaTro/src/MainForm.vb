@@ -127,6 +127,7 @@ Public Class MainForm
             InitializeSecurityContext()
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            InitializeSecurityContext()
         Finally
             ' Runs even if the logout throws, so the wait cursor never stays on.
             Me.Cursor = Cursors.[Default]
