@@ -165,6 +165,24 @@ Public Class BookingScreensTests
         Assert.Empty(Service.TobOrderPlanningLinesGetList(Id))
     End Sub
 
+    ''' <summary>A name typed in a plan's editor stays when the editor is activated again, as when the process search
+    ''' it opens closes.</summary>
+    <Fact>
+    Public Sub PlanEditorKeepsTheTypedNameWhenActivatedAgain()
+        Dim Service As New ServiceOutbound
+        Dim Name = "PLAN " & Now.Ticks
+        Service.TobOrderPlanningCreate(New TOB_ORDERS_PLANNING With {.OPN_OWNER_ID = 1, .OPN_DEPOT_ID = 1, .OPN_NAME = Name, .OPN_DESCRIPTION = "OLAS", .OPN_ORDERPLANNING_TYPE_ID = 1}, "admin")
+        Dim Row = TorreVo.CCLUtilidades.ToDataTable(Service.TobOrderPlanningGetList(1, 1, Name, 0, 0, 0, "OPN_ID DESC")).Rows(0)
+        Using f As New CreateEditOrdersPlanningForm(ctx, Util.ActionForm.EDITAR, Row, CLng(Row("OPN_ID")))
+            Dim Activate = Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+            f.Show() : Activate() : Pump(800)
+            Assert.Equal(Name, Ctl(Of TextBox)(f, "TxtName").Text)
+            Ctl(Of TextBox)(f, "TxtName").Text = Name & " B"
+            Activate() : Pump(800)
+            Assert.Equal(Name & " B", Ctl(Of TextBox)(f, "TxtName").Text)
+        End Using
+    End Sub
+
     ''' <summary>Choosing an order binds the booking lines' grid again: its columns keep the captions, widths, order and hidden
     ''' columns the empty grid was styled with (under Mono the new columns showed OOL_OUTORDER_ID, OOL_QTY, OOL_ID…).</summary>
     <Fact>
