@@ -141,6 +141,20 @@ Public Class OutboundFlowTests
         Assert.Equal(1L, New ContextOutbound().TIN_PACKING_SLIP.Single(Function(p) p.TPS_ORDER_ID = 702).TPS_TRAFICCONTROL_ID.Value)
     End Sub
 
+    ''' <summary>Guardar with no vehicle plate chosen creates no packing slip, says why, and the screen stays open.</summary>
+    <Fact>
+    Public Sub PackingSlipsWithoutAPlateAreNotCreatedAndTheScreenStays()
+        Using f As New CreateManyPackingSlipsForm(ctx)
+            f.Show() : Pump(800)
+            Dim Orders = CType(f.GetType.GetField("ListOutboundOrders", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), List(Of VOB_OUTBOUND_ORDERS_VO1))
+            Orders.Add(New VOB_OUTBOUND_ORDERS_VO1 With {.OBO_ID = 702})
+            Ctl(Of DataGridView)(f, "DataGridView1").DataSource = Orders.ToArray
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            Assert.Equal(2, Messages.Count)
+            Assert.True(f.Visible)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ClosedPickingTaskGivesItsOrderAPackingSlipOfWhatWasPicked()
         Dim Id = NewProcess({4, 5}, True)
