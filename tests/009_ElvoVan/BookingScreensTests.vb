@@ -130,6 +130,23 @@ Public Class BookingScreensTests
         Assert.Empty(New ContextOutbound().TOB_PROCESS_ORDERLINES.Where(Function(l) l.POL_PROCESS_ID = Id))
     End Sub
 
+    ''' <summary>A process with a stage type and no stage location opens in its editor with its orders.</summary>
+    <Fact>
+    Public Sub ProcessWithAStageTypeAndNoStageOpensInItsEditor()
+        Dim Id As Long, Count As Decimal
+        Using c As New ContextOutbound
+            Id = c.TOB_PROCESS_ORDERS.Max(Function(p) p.PRO_ID) + 1
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_PROCESS_ORDERS (PRO_ID, PRO_OWNER_ID, PRO_DEPOT_ID, PRO_DESCRIPTION, PRO_STATE, PRO_STAGE_TYPE, PRO_CREATED_BY, PRO_DELETED) " &
+                                         "VALUES (" & Id & ", 1, 1, 'OLA SIN MUELLE', 'PE', 'Z', 'admin', 'N')")
+            c.Database.ExecuteSqlCommand("INSERT INTO TOB_PROCESS_ORDERLINES (POL_PROCESS_ID, POL_OUTBOUNDORDER_ID) VALUES (" & Id & ", 702)")
+        End Using
+        Dim Row = New ServiceOutbound().TobProcessOrdersGetByFilter(1, 1, 0, 50, Nothing, Count, ProcessId:=Id).Rows(0)
+        Using f As New CreateEditTobProcessOrdersForm(ctx, Util.ActionForm.EDITAR, Row)
+            f.Show() : Pump(1000)
+            Assert.Equal({702L}, Ctl(Of DataGridView)(f, "DgvOrders").Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_PROCESS_ORDERLINES_VO1).POL_OUTBOUNDORDER_ID).ToArray)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrderPlanIsListedWithItsProcessesAndDeleted()
         Dim Service As New ServiceOutbound
