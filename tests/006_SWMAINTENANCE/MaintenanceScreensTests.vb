@@ -56,6 +56,21 @@ Partial Public Class SWMaintenanceFormTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>A description that one of two structures holds gives the pager a total of one.</summary>
+    <Fact>
+    Public Sub EanStructureQueryCountsOnlyTheStructuresItLists()
+        Dim Name = "ESTR " & Now.Ticks
+        For Each d In {Name, "OTRA " & Now.Ticks}
+            Service.TmtEanStructureInsert(New VMT_EAN_STRUCTURE_VO1 With {.ESTR_OWNER_ID = 1, .ESTR_DEPOT_ID = 1, .ESTR_EAN_ID = 1, .ESTR_EAN_LENGTH = 13, .ESTR_DESCRIPTION = d}, "admin")
+        Next
+        Using f As New QueryEanStructureForm_Mod(ctx)
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtDescription").Text = Name
+            Assert.Equal({Name}, Search(f, "ESTR_DESCRIPTION"))
+            Assert.Equal(1L, Grid(f).CantidadTotalFilasEstimadas)
+        End Using
+    End Sub
+
     ''' <summary>Edit on a structure without lines opens no line.</summary>
     <Fact>
     Public Sub EanStructureWithoutLinesOpensNoLineOnEdit()
@@ -96,6 +111,19 @@ Partial Public Class SWMaintenanceFormTests
             f.Show() : Pump(500)
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(500)
             Assert.NotEqual("", Ctl(Of TextBox)(f, "TxtSku").Text)
+        End Using
+        Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>Buscar after the customer search was closed without a pick lists the margins.</summary>
+    <Fact>
+    Public Sub MarginCustomerItemsAreListedAfterTheCustomerSearchIsClosed()
+        Using f As New QueryExpnMarginCstItemsForm(ctx), Close As New Timer With {.Interval = 300}
+            AddHandler Close.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "TmtCustomersFindForm").ToList.ForEach(Sub(o) o.Close())
+            f.Show() : Pump(500)
+            Close.Start()
+            Ctl(Of Button)(f, "Button2").PerformClick() : Pump(300)
+            Search(f, "EMCI_MARGIN_VALUE")
         End Using
         Assert.Empty(Messages)
     End Sub
@@ -262,6 +290,7 @@ Partial Public Class SWMaintenanceFormTests
     Private NewQuery As String
 
     Private Sub AnswerQueryBuilder(sender As Object, e As EventArgs) Handles Answer.Tick
+        If NewQuery Is Nothing Then Return
         For Each f In Application.OpenForms.OfType(Of QueryBuilderDialog).ToList
             Ctl(Of TextBox)(f, "TxtSQL").Text = NewQuery
             Ctl(Of Button)(f, "OK_Button").PerformClick()
@@ -285,6 +314,16 @@ Partial Public Class SWMaintenanceFormTests
             Assert.Empty(Ctl(Of ListView)(d, "ListDetalle").Items)
             Assert.Empty(Messages)
             Ctl(Of Button)(d, "Cancel_Button").PerformClick() : Pump(300)
+        End Using
+    End Sub
+
+    ''' <summary>The statement box closed from its title bar gives the label no statement.</summary>
+    <Fact>
+    Public Sub QueryBuilderClosedWithoutOkReturnsNoStatement()
+        Using d As New QueryBuilderDialog("SELECT MAI_SKU FROM TMT_ITEMS"), Close As New Timer With {.Interval = 300}
+            AddHandler Close.Tick, Sub() d.Close()
+            Close.Start()
+            Assert.Equal("", d.ShowDialog())
         End Using
     End Sub
 
