@@ -113,7 +113,7 @@ Partial Class FindOutBoundOrdersForm_Mod
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 88.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 92.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 345.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.CmbCarrierType, 0, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.CmbCarrierType, 1, 6)
         Me.TableLayoutPanel1.Controls.Add(Me.LblCarrierType, 0, 6)
         Me.TableLayoutPanel1.Controls.Add(Me.LblStore, 0, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.Panel8, 1, 5)
