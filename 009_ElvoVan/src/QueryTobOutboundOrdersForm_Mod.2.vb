@@ -64,7 +64,11 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
                                 objfile.Close()
                             End Using
 
-                            RawPrinterHelper.SendFileToPrinter(itemPrinter.PRT_NAME, strNombreArchivoImpresion)
+                            Try
+                                RawPrinterHelper.SendFileToPrinter(itemPrinter.PRT_NAME, strNombreArchivoImpresion)
+                            Finally
+                                IO.File.Delete(strNombreArchivoImpresion)
+                            End Try
 
                             CCLUtilidades.ShowAlert("Impresion generada con exito")
                         End If
