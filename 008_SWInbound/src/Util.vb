@@ -33,9 +33,10 @@ Public Class Util
             Throw New ArgumentException("Nombre de secuencia no válido.", "Name")
         End If
         Dim strQuery As String = String.Format("SELECT {0}.NEXTVAL FROM DUAL", Name)
-        Dim iEnumerator = Context.Database.SqlQuery(Of Long)(strQuery).GetEnumerator()
-        iEnumerator.MoveNext()
-        Return iEnumerator.Current
+        Using iEnumerator = Context.Database.SqlQuery(Of Long)(strQuery).GetEnumerator()
+            iEnumerator.MoveNext()
+            Return iEnumerator.Current
+        End Using
     End Function
 
     ''' <summary>
@@ -43,9 +44,10 @@ Public Class Util
     ''' </summary>
     Public Shared Function GetCurrentDate(ByRef Context As ContextInbound) As Date
         Dim strQuery As String = "SELECT CURRENT_DATE FROM DUAL"
-        Dim iEnumerator = Context.Database.SqlQuery(Of Date)(strQuery).GetEnumerator()
-        iEnumerator.MoveNext()
-        Return iEnumerator.Current
+        Using iEnumerator = Context.Database.SqlQuery(Of Date)(strQuery).GetEnumerator()
+            iEnumerator.MoveNext()
+            Return iEnumerator.Current
+        End Using
     End Function
 
     ''' <summary>
@@ -134,7 +136,7 @@ Public Class Util
         Dim valida As Boolean
         Try
             Dim MaxDay = Date.DaysInMonth(Anio, Mes)
-            If Dia <= MaxDay Then
+            If Dia >= 1 AndAlso Dia <= MaxDay Then
                 valida = True
             Else
                 valida = False
