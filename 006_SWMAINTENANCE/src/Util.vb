@@ -15,9 +15,10 @@ Public Class Util
     ''' </summary>
     Public Shared Function GetCurrentDate(ByRef Context As MaintenanceContext) As DateTime
         Dim Cmd As String = "SELECT CURRENT_DATE FROM DUAL"
-        Dim Query = Context.Database.SqlQuery(Of DateTime)(Cmd).GetEnumerator()
-        Query.MoveNext()
-        Return Query.Current
+        Using Query = Context.Database.SqlQuery(Of DateTime)(Cmd).GetEnumerator()
+            Query.MoveNext()
+            Return Query.Current
+        End Using
     End Function
 
 
@@ -28,9 +29,10 @@ Public Class Util
         If Not Regex.IsMatch(Name, "^[A-Za-z][A-Za-z0-9_$#]*(\.[A-Za-z][A-Za-z0-9_$#]*)?$") Then Throw New ArgumentException("Invalid sequence name.", "Name")
         ' NEXTVAL advances the sequence even if the caller rolls back, so numbers can have gaps.
         Dim Cmd As String = String.Format("SELECT {0}.NEXTVAL FROM DUAL", Name)
-        Dim Query = Context.Database.SqlQuery(Of Int64)(Cmd).GetEnumerator()
-        Query.MoveNext()
-        Return Query.Current
+        Using Query = Context.Database.SqlQuery(Of Int64)(Cmd).GetEnumerator()
+            Query.MoveNext()
+            Return Query.Current
+        End Using
     End Function
 
     ''' <summary>
