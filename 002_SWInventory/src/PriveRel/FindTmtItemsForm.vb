@@ -151,12 +151,14 @@ Public Class FindTmtItemsForm
         Try
             ItemTypes = ServiceInventory.TmtItemTypesGetCList(ctx.Owner.OWN_ID, Nothing)
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbTypeItem.DataSource = ItemTypes.ToArray
             CmbTypeItem.DisplayMember = "ITT_DESCRIPTION"
             CmbTypeItem.ValueMember = "ITT_ID"
