@@ -150,6 +150,18 @@ Public Class OutboundScreensTests
     End Sub
 
     <Fact>
+    Public Sub SubstituteOfAsManyUnitsAsTheLineIsAccepted()
+        Using f As New FindSubstituteItemsForm(ctx, 1, New VOB_OUTBOUND_ORDERLINES_VO1 With {.MAI_SKU = "SKU-1001", .OOL_QTY = 110D})
+            f.Show() : Pump(800)
+            Ctl(Of DataGridView)(f, "DataGridView1").Rows(0).Selected = True
+            Ctl(Of Button)(f, "BtnAdd").PerformClick() : Pump(200)
+            Ctl(Of Button)(f, "BtnSelect").PerformClick() : Pump(300)
+            Assert.Empty(Messages)
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PackingSlipQueryListsTheDepotsSlipsAndFiltersByOrder()
         Using f As New QueryTobPackingSlipForm_Mod(ctx)
             f.Show() : Pump(800)
