@@ -136,9 +136,9 @@ Public Class FindOutboundOrderByProcessForm
     End Sub
     ''' <summary>
     ''' Runs on the worker thread and only fills the lists; the combo boxes are bound in
-    ''' RunWorkerCompleted on the UI thread. If a call fails, its list stays Nothing, the binding
-    ''' below throws and is logged, and the Finally there still restores the cursor and the search
-    ''' button.
+    ''' RunWorkerCompleted on the UI thread. If a call fails, the error is passed on to
+    ''' RunWorkerCompleted, which shows it, and the Finally there still restores the cursor and the
+    ''' search button.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -147,11 +147,16 @@ Public Class FindOutboundOrderByProcessForm
             Cities = ServiceOutbound.TmtCitiesGetCList(0, "I")
         Catch ex As Exception
             Diagnostics.Debug.Write(ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                TorreVo.CCLUtilidades.ShowError(e.Error)
+                Return
+            End If
             ' Search treats the value "0" as no filter, so index 0 is expected to be the "all"
             ' entry.
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray
