@@ -150,6 +150,16 @@ Public Class OutboundScreensTests
     End Sub
 
     <Fact>
+    Public Sub ItemSearchStaysOpenWhenSelectIsPressedWithNoItemAdded()
+        Using f As New FindTmtItemsForm(ctx, 1)
+            f.Show() : Pump(800)
+            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(300)
+            Ctl(Of Button)(f, "BtnSelect").PerformClick() : Pump(300)
+            Assert.NotEqual(DialogResult.OK, f.DialogResult)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SubstituteOfAsManyUnitsAsTheLineIsAccepted()
         Using f As New FindSubstituteItemsForm(ctx, 1, New VOB_OUTBOUND_ORDERLINES_VO1 With {.MAI_SKU = "SKU-1001", .OOL_QTY = 110D})
             f.Show() : Pump(800)
