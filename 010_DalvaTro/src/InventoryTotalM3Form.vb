@@ -136,21 +136,23 @@ Public Class InventoryTotalM3Form
         Dim extension As String = ""
         Dim streams As String()
         Dim warnings As Warning()
-        ' The "Excel" render format produces the .xls workbook that the save filter below offers.
-        byteArray = ReportViewer1.LocalReport.Render("Excel", Nothing, mimeType, encoding, extension, streams, warnings)
+        Try
+            ' The "Excel" render format produces the .xls workbook that the save filter below offers.
+            byteArray = ReportViewer1.LocalReport.Render("Excel", Nothing, mimeType, encoding, extension, streams, warnings)
 
-        Dim saveDialog As SaveFileDialog
-        saveDialog = New SaveFileDialog
-        saveDialog.Filter = "Excel (*.xls)|*.xls"
-        If saveDialog.ShowDialog = DialogResult.OK Then
-            Dim fs As FileStream
-            ' FileMode.Create overwrites any existing file with the same name.
-            fs = New FileStream(saveDialog.FileName, FileMode.Create)
-            fs.Write(byteArray, 0, byteArray.Length)
-            fs.Close()
-            fs.Dispose()
-            ShowAlert("Archivo exportado con exito")
-        End If
+            Dim saveDialog As SaveFileDialog
+            saveDialog = New SaveFileDialog
+            saveDialog.Filter = "Excel (*.xls)|*.xls"
+            If saveDialog.ShowDialog = DialogResult.OK Then
+                ' FileMode.Create overwrites any existing file with the same name.
+                Using fs As New FileStream(saveDialog.FileName, FileMode.Create)
+                    fs.Write(byteArray, 0, byteArray.Length)
+                End Using
+                ShowAlert("Archivo exportado con exito")
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
     End Sub
 
     Private Sub BtnSearch_Click(sender As System.Object, e As System.EventArgs) Handles BtnSearch.Click
