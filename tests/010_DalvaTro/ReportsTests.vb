@@ -141,6 +141,18 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub LpnBookingScreenDatesEndOnTheLastChosenDay()
+        ' The seeded booking of LPN0101 was made on 2 December at 09:00.
+        Dim Codes = Function(Day As Date) CType(Search(GetType(LpnBookingForm), Sub(Ctl)
+                                                                                     Ctl("ChkDates").Checked = True
+                                                                                     Ctl("DtpDateBegin").Value = Day
+                                                                                     Ctl("DtpDateEnd").Value = Day
+                                                                                 End Sub), List(Of VIN_LPN_BOOKINGS_VO3)).Select(Function(o) o.LPN_CODE).ToArray
+        Assert.Empty(Codes(#12/1/2026#))
+        Assert.Equal({"LPN0101"}, Codes(#12/2/2026#))
+    End Sub
+
+    <Fact>
     Public Sub UserTasksByState()
         Assert.Equal({2L, 3L}, Service.TmtTaskUsersVo2GetList(1, 1, PendingState:=True, ActiveState:=True).Select(Function(o) o.TSK_ID).OrderBy(Function(i) i).ToArray)
     End Sub
@@ -180,6 +192,12 @@ Public Class ReportsTests
         Dim Rows = Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, "01/12/2026", "01/12/2026", Nothing, Putway:=True)
         Assert.Equal({2L}, Rows.Select(Function(o) o.TRL_ID).ToArray)
         Assert.Equal(3, Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing).Count)
+    End Sub
+
+    <Fact>
+    Public Sub MaterialTransactionsOfTransferOutputAlone()
+        ' No seeded movement has the reason Transfer Output.
+        Assert.Empty(Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, TransferOutput:=True))
     End Sub
 
     <Fact>
