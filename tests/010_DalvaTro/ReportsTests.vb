@@ -56,6 +56,24 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub VolumeBySkuScreenOfTodayAloneCountsOneDay()
+        Using f As New InventoryTotalM3FormBySKU(Login()), Answer As New Timer With {.Interval = 100}
+            ' A failed report shows its error in a message box, closed here.
+            AddHandler Answer.Tick, Sub()
+                                        For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                            m.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            Answer.Start()
+            f.Show()
+            ' Both pickers start on today.
+            f.RefreshReport(New List(Of VIN_INTENTORY_HISTORY_VOLUME_V2))
+            Dim Viewer = CType(f.Controls.Find("ReportViewer1", True)(0), Microsoft.Reporting.WinForms.ReportViewer)
+            Assert.Contains("ParamCantidadDias,1", Text.Encoding.UTF8.GetString(Viewer.LocalReport.Render("PDF")).Split({vbCrLf}, StringSplitOptions.None))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KardexBySkuReasonAndDates()
         Assert.Equal({1L, 2L}, Service.VinKardexVo1GetByFilter(1, Sku:="sku-1001").Select(Function(o) o.KAR_ID).ToArray)
         Assert.Equal({2L}, Service.VinKardexVo1GetByFilter(1, Reason:="OU").Select(Function(o) o.KAR_ID).ToArray)
