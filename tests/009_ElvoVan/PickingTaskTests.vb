@@ -157,7 +157,8 @@ Public Class PickingTaskTests
     End Sub
 
     ''' <summary>The scanner's audit screen on process 1 (its tasks hold 4 picked of the first item and 9 of the second): after a
-    ''' read the footer keeps the 13 picked units, and the read that audits the last of them ends the task.</summary>
+    ''' read the footer keeps the 13 picked units and finishing stays off for admin, who lacks the right, and the read that
+    ''' audits the last of them ends the task.</summary>
     <Fact>
     Public Sub AuditScreenKeepsThePickedTotalAndEndsTheTaskOnTheLastRead()
         Run("UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = TPL_QTY WHERE TPL_ID IN (9901, 9902)")
@@ -178,11 +179,15 @@ Public Class PickingTaskTests
                         End Sub
             Ctl(Of TextBox)(f, "TxtProcessId").Text = "1"
             Enter("TxtProcessId", "TxtTaskId_KeyPress")
+            Assert.False(Ctl(Of Button)(f, "btnFinalizarTarea").Enabled)
             For Each Read In {"SKU-1001:4", "SKU-1002:9"}
                 Ctl(Of TextBox)(f, "TxtCantidad").Text = Read.Split(":"c)(1)
                 Ctl(Of TextBox)(f, "TxtSku").Text = Read.Split(":"c)(0)
                 Enter("TxtSku", "TxtSku_KeyPress")
-                If Messages.Count = 0 Then Assert.Equal({4D, 13D}, Ctl(Of Label)(f, "lblTotalCantidad").Text.Split("/"c).Take(2).Select(Function(v) CDec(v)))
+                If Messages.Count = 0 Then
+                    Assert.Equal({4D, 13D}, Ctl(Of Label)(f, "lblTotalCantidad").Text.Split("/"c).Take(2).Select(Function(v) CDec(v)))
+                    Assert.False(Ctl(Of Button)(f, "btnFinalizarTarea").Enabled)
+                End If
             Next
         End Using
         Answer.Stop()
