@@ -247,6 +247,30 @@ Public Class PickingTaskTests
         End Try
     End Sub
 
+    ''' <summary>The "manage tasks" dialog takes a click on its task type grid's connection status header before any search,
+    ''' while the grid has no rows, without an error.</summary>
+    <Fact>
+    Public Sub ManageTasksDialogTakesAStatusHeaderClickOnItsEmptyGrid()
+        Dim Messages As New List(Of String)
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                        Messages.Add(CStr(m.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m)))
+                                        m.DialogResult = DialogResult.OK
+                                    Next
+                                End Sub
+        Dim Pro As New DataTable
+        For Each c In {"PRO_ID", "PRO_LINES", "PRO_DESCRIPTION", "PRO_STATE"} : Pro.Columns.Add(c) : Next
+        Using d As New ManageTaskByProcessForm(Login(), Pro.Rows.Add(1, 3, "PROCESO 1", "PE"))
+            d.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(d, "DgvByTaskType")
+            Answer.Start()
+            d.GetType.GetMethod("DgvByTaskType_ColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Grid, New DataGridViewCellMouseEventArgs(Grid.Columns("LOG_LOG_TYPE_IMG").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Pump(300) : Answer.Stop()
+            Assert.Empty(Messages)
+        End Using
+    End Sub
+
     ''' <summary>The process screen's "manage tasks" dialog lists the connected user by task type, on the terminal and among
     ''' all users, and hands the chosen user the process's picking tasks, activating them.</summary>
     <Fact>
