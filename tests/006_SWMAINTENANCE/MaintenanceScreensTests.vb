@@ -56,6 +56,21 @@ Partial Public Class SWMaintenanceFormTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>A description that one of two structures holds gives the pager a total of one.</summary>
+    <Fact>
+    Public Sub EanStructureQueryCountsOnlyTheStructuresItLists()
+        Dim Name = "ESTR " & Now.Ticks
+        For Each d In {Name, "OTRA " & Now.Ticks}
+            Service.TmtEanStructureInsert(New VMT_EAN_STRUCTURE_VO1 With {.ESTR_OWNER_ID = 1, .ESTR_DEPOT_ID = 1, .ESTR_EAN_ID = 1, .ESTR_EAN_LENGTH = 13, .ESTR_DESCRIPTION = d}, "admin")
+        Next
+        Using f As New QueryEanStructureForm_Mod(ctx)
+            f.Show() : Pump(500)
+            Ctl(Of TextBox)(f, "TxtDescription").Text = Name
+            Assert.Equal({Name}, Search(f, "ESTR_DESCRIPTION"))
+            Assert.Equal(1L, Grid(f).CantidadTotalFilasEstimadas)
+        End Using
+    End Sub
+
     ''' <summary>Edit on a structure without lines opens no line.</summary>
     <Fact>
     Public Sub EanStructureWithoutLinesOpensNoLineOnEdit()
@@ -96,6 +111,19 @@ Partial Public Class SWMaintenanceFormTests
             f.Show() : Pump(500)
             Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(500)
             Assert.NotEqual("", Ctl(Of TextBox)(f, "TxtSku").Text)
+        End Using
+        Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>Buscar after the customer search was closed without a pick lists the margins.</summary>
+    <Fact>
+    Public Sub MarginCustomerItemsAreListedAfterTheCustomerSearchIsClosed()
+        Using f As New QueryExpnMarginCstItemsForm(ctx), Close As New Timer With {.Interval = 300}
+            AddHandler Close.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "TmtCustomersFindForm").ToList.ForEach(Sub(o) o.Close())
+            f.Show() : Pump(500)
+            Close.Start()
+            Ctl(Of Button)(f, "Button2").PerformClick() : Pump(300)
+            Search(f, "EMCI_MARGIN_VALUE")
         End Using
         Assert.Empty(Messages)
     End Sub
@@ -237,6 +265,66 @@ Partial Public Class SWMaintenanceFormTests
         End Using
         Assert.Equal(2, Scalar(Of Integer)("SELECT COUNT(*) FROM TMT_LABEL_LINKS_DETAILS WHERE LLD_LABEL_LINK_ID = 1 AND LLD_OBJECT_TYPE = 'T' AND LLD_DELETED = 'N'"))
         Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>The seed label's texts are read with their heights (20 and 16), not their font sizes.</summary>
+    <Fact>
+    Public Sub LabelTextsAreReadWithTheirHeights()
+        Assert.Equal({20.0, 16.0}, New Service().ConsultarEtiqueta(1).Textos.OrderBy(Function(t) t.Id).Select(Function(t) t.Alto))
+    End Sub
+
+    ''' <summary>The seed link's design closed with the window's close box leaves the link free to edit.</summary>
+    <Fact>
+    Public Sub LabelDesignClosedWithTheCloseBoxLeavesTheLinkFree()
+        Using d As New EditLabelSettingsForm(ctx, New Service().ConsultarAsociacionesEtiquetas(1).Single(Function(a) a.IdAsociacion = 1))
+            d.Show() : Pump(2000)
+            d.Close() : Pump(300)
+        End Using
+        Using c As New MaintenanceContext
+            c.Database.Connection.Open()
+            c.Database.ExecuteSqlCommand("SET SESSION innodb_lock_wait_timeout = 2")
+            c.Database.ExecuteSqlCommand("UPDATE TMT_LABEL_LINKS SET LLB_NAME = 'Materiales' WHERE LLB_ID = 1")
+        End Using
+    End Sub
+
+    Private NewQuery As String
+
+    Private Sub AnswerQueryBuilder(sender As Object, e As EventArgs) Handles Answer.Tick
+        If NewQuery Is Nothing Then Return
+        For Each f In Application.OpenForms.OfType(Of QueryBuilderDialog).ToList
+            Ctl(Of TextBox)(f, "TxtSQL").Text = NewQuery
+            Ctl(Of Button)(f, "OK_Button").PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>The seed link's MAI_SKU paired with TxtSku and CodSku, then a query without MAI_SKU: both pairings go.</summary>
+    <Fact>
+    Public Sub LabelQueryWithoutAColumnPairedTwiceDropsBothPairings()
+        Using d As New EditLabelSettingsForm(ctx, New Service().ConsultarAsociacionesEtiquetas(1).Single(Function(a) a.IdAsociacion = 1))
+            d.Show() : Pump(2000)
+            Dim Texts = Ctl(Of ListBox)(d, "ListControls")
+            For Each Name In {"TxtSku", "CodSku"}
+                Ctl(Of ListBox)(d, "ListAtributos").SelectedItem = "MAI_SKU"
+                Texts.SelectedItem = Texts.Items.Cast(Of Object).Single(Function(o) CallByName(o, "Nombre", CallType.Get) = Name)
+                Ctl(Of Button)(d, "BtnAdicionar").PerformClick() : Pump(200)
+            Next
+            Assert.Equal(2, Ctl(Of ListView)(d, "ListDetalle").Items.Count)
+            NewQuery = "SELECT MAI_ID, MAI_DESCRIPTION FROM TMT_ITEMS"
+            Ctl(Of Button)(d, "BtnQuery").PerformClick() : Pump(500)
+            Assert.Empty(Ctl(Of ListView)(d, "ListDetalle").Items)
+            Assert.Empty(Messages)
+            Ctl(Of Button)(d, "Cancel_Button").PerformClick() : Pump(300)
+        End Using
+    End Sub
+
+    ''' <summary>The statement box closed from its title bar gives the label no statement.</summary>
+    <Fact>
+    Public Sub QueryBuilderClosedWithoutOkReturnsNoStatement()
+        Using d As New QueryBuilderDialog("SELECT MAI_SKU FROM TMT_ITEMS"), Close As New Timer With {.Interval = 300}
+            AddHandler Close.Tick, Sub() d.Close()
+            Close.Start()
+            Assert.Equal("", d.ShowDialog())
+        End Using
     End Sub
 
     ''' <summary>An inbound billing run of today's orders, then its Logs and Campos screens as child windows

@@ -157,7 +157,8 @@ Public Class PickingTaskTests
     End Sub
 
     ''' <summary>The scanner's audit screen on process 1 (its tasks hold 4 picked of the first item and 9 of the second): after a
-    ''' read the footer keeps the 13 picked units, and the read that audits the last of them ends the task.</summary>
+    ''' read the footer keeps the 13 picked units and finishing stays off for admin, who lacks the right, and the read that
+    ''' audits the last of them ends the task.</summary>
     <Fact>
     Public Sub AuditScreenKeepsThePickedTotalAndEndsTheTaskOnTheLastRead()
         Run("UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = TPL_QTY WHERE TPL_ID IN (9901, 9902)")
@@ -178,11 +179,15 @@ Public Class PickingTaskTests
                         End Sub
             Ctl(Of TextBox)(f, "TxtProcessId").Text = "1"
             Enter("TxtProcessId", "TxtTaskId_KeyPress")
+            Assert.False(Ctl(Of Button)(f, "btnFinalizarTarea").Enabled)
             For Each Read In {"SKU-1001:4", "SKU-1002:9"}
                 Ctl(Of TextBox)(f, "TxtCantidad").Text = Read.Split(":"c)(1)
                 Ctl(Of TextBox)(f, "TxtSku").Text = Read.Split(":"c)(0)
                 Enter("TxtSku", "TxtSku_KeyPress")
-                If Messages.Count = 0 Then Assert.Equal({4D, 13D}, Ctl(Of Label)(f, "lblTotalCantidad").Text.Split("/"c).Take(2).Select(Function(v) CDec(v)))
+                If Messages.Count = 0 Then
+                    Assert.Equal({4D, 13D}, Ctl(Of Label)(f, "lblTotalCantidad").Text.Split("/"c).Take(2).Select(Function(v) CDec(v)))
+                    Assert.False(Ctl(Of Button)(f, "btnFinalizarTarea").Enabled)
+                End If
             Next
         End Using
         Answer.Stop()
@@ -240,6 +245,30 @@ Public Class PickingTaskTests
             Run("DELETE FROM TOB_OUTBOUND_TASKS WHERE TOB_ID = 904")
             Run("DELETE FROM TMT_TASKS WHERE TSK_ID = 904")
         End Try
+    End Sub
+
+    ''' <summary>The "manage tasks" dialog takes a click on its task type grid's connection status header before any search,
+    ''' while the grid has no rows, without an error.</summary>
+    <Fact>
+    Public Sub ManageTasksDialogTakesAStatusHeaderClickOnItsEmptyGrid()
+        Dim Messages As New List(Of String)
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                        Messages.Add(CStr(m.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m)))
+                                        m.DialogResult = DialogResult.OK
+                                    Next
+                                End Sub
+        Dim Pro As New DataTable
+        For Each c In {"PRO_ID", "PRO_LINES", "PRO_DESCRIPTION", "PRO_STATE"} : Pro.Columns.Add(c) : Next
+        Using d As New ManageTaskByProcessForm(Login(), Pro.Rows.Add(1, 3, "PROCESO 1", "PE"))
+            d.Show() : Pump(800)
+            Dim Grid = Ctl(Of DataGridView)(d, "DgvByTaskType")
+            Answer.Start()
+            d.GetType.GetMethod("DgvByTaskType_ColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Grid, New DataGridViewCellMouseEventArgs(Grid.Columns("LOG_LOG_TYPE_IMG").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Pump(300) : Answer.Stop()
+            Assert.Empty(Messages)
+        End Using
     End Sub
 
     ''' <summary>The process screen's "manage tasks" dialog lists the connected user by task type, on the terminal and among

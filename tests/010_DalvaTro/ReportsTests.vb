@@ -56,6 +56,24 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub VolumeBySkuScreenOfTodayAloneCountsOneDay()
+        Using f As New InventoryTotalM3FormBySKU(Login()), Answer As New Timer With {.Interval = 100}
+            ' A failed report shows its error in a message box, closed here.
+            AddHandler Answer.Tick, Sub()
+                                        For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
+                                            m.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            Answer.Start()
+            f.Show()
+            ' Both pickers start on today.
+            f.RefreshReport(New List(Of VIN_INTENTORY_HISTORY_VOLUME_V2))
+            Dim Viewer = CType(f.Controls.Find("ReportViewer1", True)(0), Microsoft.Reporting.WinForms.ReportViewer)
+            Assert.Contains("ParamCantidadDias,1", Text.Encoding.UTF8.GetString(Viewer.LocalReport.Render("PDF")).Split({vbCrLf}, StringSplitOptions.None))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KardexBySkuReasonAndDates()
         Assert.Equal({1L, 2L}, Service.VinKardexVo1GetByFilter(1, Sku:="sku-1001").Select(Function(o) o.KAR_ID).ToArray)
         Assert.Equal({2L}, Service.VinKardexVo1GetByFilter(1, Reason:="OU").Select(Function(o) o.KAR_ID).ToArray)
@@ -141,6 +159,18 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub LpnBookingScreenDatesEndOnTheLastChosenDay()
+        ' The seeded booking of LPN0101 was made on 2 December at 09:00.
+        Dim Codes = Function(Day As Date) CType(Search(GetType(LpnBookingForm), Sub(Ctl)
+                                                                                     Ctl("ChkDates").Checked = True
+                                                                                     Ctl("DtpDateBegin").Value = Day
+                                                                                     Ctl("DtpDateEnd").Value = Day
+                                                                                 End Sub), List(Of VIN_LPN_BOOKINGS_VO3)).Select(Function(o) o.LPN_CODE).ToArray
+        Assert.Empty(Codes(#12/1/2026#))
+        Assert.Equal({"LPN0101"}, Codes(#12/2/2026#))
+    End Sub
+
+    <Fact>
     Public Sub UserTasksByState()
         Assert.Equal({2L, 3L}, Service.TmtTaskUsersVo2GetList(1, 1, PendingState:=True, ActiveState:=True).Select(Function(o) o.TSK_ID).OrderBy(Function(i) i).ToArray)
     End Sub
@@ -180,6 +210,12 @@ Public Class ReportsTests
         Dim Rows = Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, "01/12/2026", "01/12/2026", Nothing, Putway:=True)
         Assert.Equal({2L}, Rows.Select(Function(o) o.TRL_ID).ToArray)
         Assert.Equal(3, Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing).Count)
+    End Sub
+
+    <Fact>
+    Public Sub MaterialTransactionsOfTransferOutputAlone()
+        ' No seeded movement has the reason Transfer Output.
+        Assert.Empty(Service.VinLpnMaterialTransactionVo1GetList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, TransferOutput:=True))
     End Sub
 
     <Fact>
