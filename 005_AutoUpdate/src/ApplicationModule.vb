@@ -227,7 +227,7 @@ Module ApplicationModule
 
     Friend Sub KillAppExe()
         Dim AppExe As String = ExeFile.Replace(".exe", "")
-        Dim atProcess() As Process = Process.GetProcesses
+        Dim atProcess() As Process = Process.GetProcessesByName(AppExe)
         For i As Integer = 0 To atProcess.Length - 1
             If UCase(atProcess(i).ProcessName) = UCase(AppExe) Then
                 atProcess(i).CloseMainWindow()
