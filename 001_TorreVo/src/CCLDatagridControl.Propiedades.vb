@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports TorreVo.Controls
 
 ' The grid's enums, the properties its host forms set and read, and the start-up routines
-' (Initialize, ActualizarTotales, LoadVerColumnas) that only BRIVIVIADatagridControlGroup.2.vb held.
+' (Initialize, ActualizarTotales, LoadVerColumnas) that only BRIVIVIADatagridControlGroup.PropertiesAndColumns.vb held.
 Partial Public Class CCLDatagridControl
 
 #Region "Enums"
