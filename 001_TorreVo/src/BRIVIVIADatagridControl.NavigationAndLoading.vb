@@ -317,11 +317,11 @@ Partial Public Class CCLDatagridControl
     End Sub
 
     Public Event ComboBox_SelectedIndexChanged As ComboBox_SelectedIndexChangedEventHandler
-    Private Sub dtgControl_ComboBox_SelectedI(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedIndexChanged
+    Private Sub dtgControl_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedIndexChanged
         RaiseEvent ComboBox_SelectedIndexChanged(sender, e)
     End Sub
     Public Event ComboBox_SelectedItemValue As ComboBox_SelectedItemValueEventHandler
-    Private Sub dtgControl_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedItemValueChange
+    Private Sub dtgControl_ComboBox_SelectedItemValueChange(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedItemValueChange
         RaiseEvent ComboBox_SelectedItemValue(sender, e)
     End Sub
 
