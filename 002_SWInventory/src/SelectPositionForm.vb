@@ -261,7 +261,7 @@ Public Class SelectPositionForm
         End If
     End Sub
 
-    Private Sub SelectLocationTinPutwayTaskForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub SelectPositionForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Me.Cursor = Cursors.WaitCursor
             StartWorker1()
