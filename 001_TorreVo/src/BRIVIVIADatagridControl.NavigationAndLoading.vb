@@ -143,7 +143,7 @@ Partial Public Class CCLDatagridControl
     Private Sub btnMoverPrimerItem_Click(sender As Object, e As EventArgs) Handles btnMoverPrimerItem.Click
         Try
             numPaginacionRegistroInicial = 0
-            RaiseEvent BRIVIVIAMoverPrimerPrimerItem(sender, e)
+            RaiseEvent BRIVIVIAMoverPrimerItem(sender, e)
             RaiseEvent BRIVIVIAPaginacion(sender, e)    'ponemos el procedimiento que haya adicionado en el evento
             RaiseEvent CCLConsultarDatos(Me)
 

@@ -191,7 +191,7 @@ Partial Public Class CCLDatagridControl
     Private _strOrdenamientoMostrar As String = String.Empty
     Event CCLFilaModificada As BRIVIVIAFilaModificadaEventHandler
     Private _TipoModificacionActual As TipoDeModificacionActual = TipoDeModificacionActual.SinModificacion
-    Event BRIVIVIAMoverPrimerPrimerItem As BRIVIVIAMoverPrimerPrimerItemEventHandler
+    Event BRIVIVIAMoverPrimerItem As BRIVIVIAMoverPrimerItemEventHandler
     Event BRIVIVIAMoverItemPrevio As BRIVIVIAMoverItemPrevioEventHandler
     Event BRIVIVIAMoverItemSiguiente As BRIVIVIAMoverItemSiguienteEventHandler
     Event BRIVIVIAMoverUltimoItem As BRIVIVIAMoverUltimoItemEventHandler

@@ -45,7 +45,7 @@ Partial Public Class BRIVIVIADatagridControlGroup
     Public Event CCLEliminarFila As BRIVIVIAEliminarFilaEventHandler
     Public Event CCLGuardarFilaNueva As BRIVIVIAGuardarFilaNuevaEventHandler
     Public Event CCLFilaModificada As BRIVIVIAFilaModificadaEventHandler
-    Public Event BRIVIVIAMoverPrimerPrimerItem As BRIVIVIAMoverPrimerPrimerItemEventHandler
+    Public Event BRIVIVIAMoverPrimerItem As BRIVIVIAMoverPrimerItemEventHandler
     Public Event BRIVIVIAMoverItemPrevio As BRIVIVIAMoverItemPrevioEventHandler
     Public Event BRIVIVIAMoverItemSiguiente As BRIVIVIAMoverItemSiguienteEventHandler
     Public Event BRIVIVIAMoverUltimoItem As BRIVIVIAMoverUltimoItemEventHandler

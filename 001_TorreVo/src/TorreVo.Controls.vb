@@ -147,7 +147,7 @@ Public Delegate Sub BRIVIVIACeldaModificadaEventHandler(ByVal Row As DataRow, By
 Public Delegate Sub BRIVIVIAGuardarFilaNuevaEventHandler(ByVal Row As DataRow, ByVal Celda As DataGridViewCell, ByVal TipoAcceso As CCLDatagridControl.TipoDeAccesoADatos)
 Public Delegate Sub BRIVIVIAFilaModificadaEventHandler(ByVal Row As Object, ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
 Public Delegate Sub BRIVIVIAFilaAdicionadaEventHandler(ByVal Row As DataRow, ByVal e As EventArgs)
-Public Delegate Sub BRIVIVIAMoverPrimerPrimerItemEventHandler(ByVal sender As Object, ByVal e As EventArgs)
+Public Delegate Sub BRIVIVIAMoverPrimerItemEventHandler(ByVal sender As Object, ByVal e As EventArgs)
 Public Delegate Sub BRIVIVIAMoverItemPrevioEventHandler(ByVal sender As Object, ByVal e As EventArgs)
 Public Delegate Sub BRIVIVIAMoverItemSiguienteEventHandler(ByVal sender As Object, ByVal e As EventArgs)
 Public Delegate Sub BRIVIVIAMoverUltimoItemEventHandler(ByVal sender As Object, ByVal e As EventArgs)
