@@ -265,8 +265,7 @@ Partial Public Class CCLDatagridControl
 
                 For x = 0 To bsDatagridControl.Count - 1
                     Dim row As DataRowView = bsDatagridControl.Item(x)
-                    Dim drData As DataRow = CType(row.Row, DataRow)
-                    dtDatos.ImportRow(drData)
+                    dtDatos.ImportRow(row.Row)
                 Next
                 If dtDatos.Rows.Count > 0 Then
 

@@ -157,8 +157,8 @@ Public Class BRIVIVIADatagridControlSeleccionarColumnasGeneralTotalesDialog
     ''' </summary>
     Private Sub InitTotales()
         Try
-            lblCantidadDisponibles.Text = CInt(dsDatagridControl.columnastotalesdisponibles.Count)
-            lblCantidadSeleccionadas.Text = CInt(dsDatagridControl.columnastotales.Count)
+            lblCantidadDisponibles.Text = dsDatagridControl.columnastotalesdisponibles.Count
+            lblCantidadSeleccionadas.Text = dsDatagridControl.columnastotales.Count
         Catch ex As Exception
             Throw ex
         End Try

@@ -157,7 +157,7 @@ Public Class Util
 
             li.SubItems.Add(sub_li)
         Finally
-            If Not (mRes Is Nothing) Then CType(mRes, IDisposable).Dispose()
+            If Not (mRes Is Nothing) Then mRes.Dispose()
         End Try
 
         Return li
