@@ -378,19 +378,16 @@ Public Module CCLUtilidades
 #Region "MUESTRA MENSAJES"
 
     Public Function ShowError(strMensaje As String) As System.Windows.Forms.DialogResult
-        Dim resultado As DialogResult = MessageBox.Show(strMensaje, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-        Return resultado
+        Return MessageBox.Show(strMensaje, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Function
 
 
     Public Function ShowError(EX As Exception) As System.Windows.Forms.DialogResult
-        Dim resultado As DialogResult = MessageBox.Show(GetInnerExceptionMessage(EX), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-        Return resultado
+        Return MessageBox.Show(GetInnerExceptionMessage(EX), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Function
 
     Public Function ShowAlert(strMensaje As String) As System.Windows.Forms.DialogResult
-        Dim resultado As DialogResult = MessageBox.Show(strMensaje, "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
-        Return resultado
+        Return MessageBox.Show(strMensaje, "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
     End Function
 
     ''' <summary>

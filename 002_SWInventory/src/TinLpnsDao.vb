@@ -23,8 +23,7 @@ Public Class TinLpnsDao
                         AndAlso (l.LPN_STATE = State Or State Is Nothing)
                         Order By l.LPN_CODE
                         Select l)
-            Dim Ret = q.ToList()
-            Return Ret
+            Return q.ToList()
         Catch ex As Exception
             Throw ex
         End Try
@@ -37,8 +36,7 @@ Public Class TinLpnsDao
             Dim q = (From o As VIN_LPNS_VO3 In Context.VIN_LPNS_VO3
                         Where o.LPN_DELETED = "N" And o.LPN_ID = Key
                         Select o)
-            Dim Ret As VIN_LPNS_VO3 = q.FirstOrDefault()
-            Return Ret
+            Return q.FirstOrDefault()
         Catch ex As Exception
             Throw ex
         End Try

@@ -23,8 +23,7 @@ Public Class TinLpnsStates
     Public Function GetList() As List(Of TMT_LPNS_STATES)
         Try
             Dim q = Context.TMT_LPNS_STATES
-            Dim l As List(Of TMT_LPNS_STATES) = q.ToList()
-            Return l
+            Return q.ToList()
         Catch ex As Exception
             Throw ex
         End Try
@@ -61,8 +60,7 @@ Public Class TinLpnsStates
     Public Function GetByKey(ByVal Key As String) As TMT_LPNS_STATES
         Try
             Dim q = Context.TMT_LPNS_STATES.Where(Function(l) l.LPS_CODE = Key)
-            Dim r As TMT_LPNS_STATES = q.FirstOrDefault()
-            Return r
+            Return q.FirstOrDefault()
         Catch ex As Exception
             Throw ex
         End Try
