@@ -1,7 +1,7 @@
 #!/usr/bin/env python3
 """Writes ContextOutbound's model metadata (009_ElvoVan/src/ContextOutbound.csdl/.ssdl/.msl) from the
-code: the DbSets of ContextOutbound.2/.3, the properties of their entity classes (ElvoVan's compiled
-.vb files and 011 FensaLia's .cs), and the function imports that ContextOutbound.3-.9 wrap.
+code: the DbSets of ContextOutbound.Model/.SetsAndOrderProcedures, the properties of their entity classes (ElvoVan's compiled
+.vb files and 011 FensaLia's .cs), and the function imports that ContextOutbound's *Procedures pieces wrap.
 Store side: MariaDB through the Oracle.DataAccess.Client stand-in (MySQL manifest, token 5.6);
 package procedures PK_X.SP_Y. Run it again after an entity class or wrapper changes."""
 import re, glob, os, html
@@ -41,7 +41,10 @@ for f in glob.glob(os.path.join(ROOT, '011_FensaLia', 'src', '*.cs')):
         props = classes.setdefault(m.group(1), [])
         for p in re.finditer(r'public (\w+(?:\[\])?)(\??) (\w+) \{ get; set; \}', m.group(2)):
             if p.group(1) in CS: props.append((p.group(3), CS[p.group(1)], bool(p.group(2)) or CS[p.group(1)] in ('String', 'Binary')))
-ctx = ''.join(open(os.path.join(SRC, 'ContextOutbound.%d.vb' % i), encoding='utf-8-sig').read() for i in (2, 3))
+# ContextOutbound's pieces: the first two hold the DbSets, all but the first the function imports.
+PIECES = ['Model', 'SetsAndOrderProcedures', 'ValidatedProcedures', 'PriorityAndZoneProcedures', 'BatchAndReplenishProcedures',
+          'BookingAndJobProcedures', 'PlanningAndPickingProcedures', 'LabelAndReleaseProcedures']
+ctx = ''.join(open(os.path.join(SRC, 'ContextOutbound.%s.vb' % i), encoding='utf-8-sig').read() for i in PIECES[:2])
 sets = re.findall(r'Public Property (\w+)(?:\(\))? As DbSet\(Of (\w+)\)', ctx)
 sets = [(n, t) for n, t in sets if classes.get(t)]
 # Where database/ holds the table or view (another part's or ours), only the columns it has are mapped;
@@ -62,8 +65,8 @@ def key(t, props):
     ids = [n for n in names if n.endswith('_ID')]
     return [ids[0] if ids else names[0]]
 funcs = []
-for i in range(3, 10):
-    s = open(os.path.join(SRC, 'ContextOutbound.%d.vb' % i), encoding='utf-8-sig').read()
+for i in PIECES[1:]:
+    s = open(os.path.join(SRC, 'ContextOutbound.%s.vb' % i), encoding='utf-8-sig').read()
     for m in re.finditer(r'Public Overridable Function (\w+)\((.*?)\) As Integer(.*?)End Function', s, re.S):
         name, args, body = m.group(1), m.group(2), m.group(3)
         k = body.index('ObjectContext.ExecuteFunction(') + len('ObjectContext.ExecuteFunction(')
