@@ -1,2 +1,0 @@
-Partial Public Class TobOutboundOrdersDao
-End Class
