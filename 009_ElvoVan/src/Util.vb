@@ -621,13 +621,13 @@ Public Class Util
         ' Only the first two words are used. Any further words are ignored.
         Dim parts As String() = sortExpression.Split(" ")
         Dim descending As Boolean = False
-        Dim property_Renamed As String = ""
+        Dim propertyName As String = ""
         Dim tType As Type = GetType(T)
 
         ' A leading space leaves the first word empty, and the source is then returned unsorted
         ' rather than rejected.
         If parts.Length > 0 AndAlso parts(0) <> "" Then
-            property_Renamed = parts(0)
+            propertyName = parts(0)
 
             If parts.Length > 1 Then
                 ' Any second word containing "esc", in any case, sorts descending, so "DESC" and
@@ -636,10 +636,10 @@ Public Class Util
             End If
 
             ' Property lookup is case-sensitive and finds only public instance properties.
-            Dim prop As PropertyInfo = tType.GetProperty(property_Renamed)
+            Dim prop As PropertyInfo = tType.GetProperty(propertyName)
 
             If prop Is Nothing Then
-                Throw New ArgumentException(String.Format("No property '{0}' on type '{1}'", property_Renamed, tType.Name))
+                Throw New ArgumentException(String.Format("No property '{0}' on type '{1}'", propertyName, tType.Name))
             End If
 
             ' The lambda is typed with the property's real type instead of Object. Boxing the key
