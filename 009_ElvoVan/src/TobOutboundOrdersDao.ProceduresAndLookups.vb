@@ -61,8 +61,7 @@ Partial Public Class TobOutboundOrdersDao
             If p_MSG.Value <> "EXIT_SUCCESS" Then
                 Throw New Exception(p_MSG.Value)
             End If
-            Dim result() As String = {p_PROCESSED.Value.ToString, p_SKIPPED.Value.ToString}
-            Return result
+            Return New String() {p_PROCESSED.Value.ToString, p_SKIPPED.Value.ToString}
 
         Catch ex As Exception
             Throw ex
