@@ -28,7 +28,7 @@ head=head[:head.find('<data ')]
 for form in sys.argv[1:]:
     keys=set()
     for f in glob.glob(SRC+'/'+form+'*.vb'):
-        if not re.match(re.escape(form)+r'(\.\d)?\.[Dd]esigner\.vb$',os.path.basename(f)): continue
+        if not re.match(re.escape(form)+r'(\.\w+)?\.[Dd]esigner\.vb$',os.path.basename(f)): continue
         keys|=set(re.findall(r'resources\.GetObject\("([^"]+)"\)',open(f,encoding='utf-8-sig').read()))
     body=''
     for k in sorted(keys):
