@@ -42,7 +42,7 @@ Partial Public Class CreateEditTmtRulesForm02
             ' A quantity function is required only for task types in
             ' QuantityFunctionsTaskTypesCodes.
             If QuantityFunctionsTaskTypesCodes.Contains(CmbTaskTypes.SelectedValue) Then
-                If CmbQualityFunction.SelectedValue = "0" Then
+                If CmbQuantityFunction.SelectedValue = "0" Then
                     mesagues = mesagues & GetResxMessage("TmtRulesQuantityFunctionAlert") + Chr(10)
                     strResult = False
                 End If
@@ -164,8 +164,8 @@ Partial Public Class CreateEditTmtRulesForm02
             oRule.RUL_STATE = CmbState.SelectedValue
 
             ' With no quantity function selected, oRule keeps whatever value it already had.
-            If CmbQualityFunction.SelectedValue <> Nothing Then
-                oRule.RUL_QTY_FUNCTION_ID = CmbQualityFunction.SelectedValue
+            If CmbQuantityFunction.SelectedValue <> Nothing Then
+                oRule.RUL_QTY_FUNCTION_ID = CmbQuantityFunction.SelectedValue
             End If
 
             If CmbPickLablType.SelectedValue <> Nothing Then
@@ -282,8 +282,8 @@ Partial Public Class CreateEditTmtRulesForm02
             oRule.RUL_DESCRIPTION = TxtDescription.Text
             oRule.RUL_STATE = CmbState.SelectedValue
 
-            If CmbQualityFunction.SelectedValue <> Nothing Then
-                oRule.RUL_QTY_FUNCTION_ID = CmbQualityFunction.SelectedValue
+            If CmbQuantityFunction.SelectedValue <> Nothing Then
+                oRule.RUL_QTY_FUNCTION_ID = CmbQuantityFunction.SelectedValue
             End If
 
             If CmbPickLablType.SelectedValue <> Nothing Then

@@ -46,7 +46,7 @@ Partial Class CreateEditTmtRulesForm02
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
     Friend WithEvents LblQuantityFunction As System.Windows.Forms.Label
-    Friend WithEvents CmbQualityFunction As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbQuantityFunction As System.Windows.Forms.ComboBox
     Friend WithEvents LblPickByOrder As System.Windows.Forms.Label
     Friend WithEvents LblPickLablType As System.Windows.Forms.Label
     Friend WithEvents ChkPickByOrder As System.Windows.Forms.CheckBox

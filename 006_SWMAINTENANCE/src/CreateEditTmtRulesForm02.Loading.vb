@@ -261,14 +261,14 @@ Partial Public Class CreateEditTmtRulesForm02
             CmbTaskTypes.ValueMember = "TTT_ID"
             CmbTaskTypes.SelectedIndex = 0
 
-            CmbQualityFunction.DisplayMember = "RQF_NAME"
-            CmbQualityFunction.ValueMember = "RQF_ID"
+            CmbQuantityFunction.DisplayMember = "RQF_NAME"
+            CmbQuantityFunction.ValueMember = "RQF_ID"
 
             ' In Create mode tpDetalle was detached in the constructor. In that case the
             ' quantity-function and pick-label combos get no DataSource.
             If tpDetalle.Parent IsNot Nothing Then
-                CmbQualityFunction.DataSource = QuantityFunctions.ToArray()
-                CmbQualityFunction.SelectedIndex = 0
+                CmbQuantityFunction.DataSource = QuantityFunctions.ToArray()
+                CmbQuantityFunction.SelectedIndex = 0
                 CmbPickLablType.DataSource = PickLabelType.ToArray()
                 CmbPickLablType.DisplayMember = "PLT_NAME"
                 CmbPickLablType.ValueMember = "PLT_ID"
@@ -323,7 +323,7 @@ Partial Public Class CreateEditTmtRulesForm02
         Dim sortCriteriaArray As VMT_REST_SORTCRITERIA_VO1()
 
         If o.RUL_QTY_FUNCTION_ID.HasValue Then
-            CmbQualityFunction.SelectedValue = o.RUL_QTY_FUNCTION_ID
+            CmbQuantityFunction.SelectedValue = o.RUL_QTY_FUNCTION_ID
         End If
 
         If o.RUL_PICK_LABELTYPE.HasValue Then
@@ -509,8 +509,8 @@ Partial Public Class CreateEditTmtRulesForm02
                     o.RUL_STATE = CStr(CmbState.SelectedValue)
 
                     ' When nothing is selected, o keeps its earlier RUL_QTY_FUNCTION_ID.
-                    If CmbQualityFunction.SelectedValue <> Nothing Then
-                        o.RUL_QTY_FUNCTION_ID = DirectCast(CmbQualityFunction.SelectedValue, Long?)
+                    If CmbQuantityFunction.SelectedValue <> Nothing Then
+                        o.RUL_QTY_FUNCTION_ID = DirectCast(CmbQuantityFunction.SelectedValue, Long?)
                     End If
 
                     ' When nothing is selected, o keeps its earlier RUL_PICK_LABELTYPE.

@@ -199,14 +199,14 @@ Partial Public Class CreateEditTmtRulesForm02
         End If
         ' The quantity functions depend on the task type, so the list is reloaded for each type.
         ' The rule's saved function is then reselected if it has one.
-        CmbQualityFunction.DataSource = TmtRuleQuantityFunctionsDao.GetCList(longSelectedTaskTypeId)
+        CmbQuantityFunction.DataSource = TmtRuleQuantityFunctionsDao.GetCList(longSelectedTaskTypeId)
         If o.RUL_QTY_FUNCTION_ID IsNot Nothing Then
-          CmbQualityFunction.SelectedValue = o.RUL_QTY_FUNCTION_ID
+          CmbQuantityFunction.SelectedValue = o.RUL_QTY_FUNCTION_ID
         End If
 
         'BEGIN TMT_QTY_FUNCTION_FOR_PICKING
         LblQuantityFunction.Visible = QuantityFunctionsTaskTypesCodes.Contains(longSelectedTaskTypeId)
-        CmbQualityFunction.Visible = QuantityFunctionsTaskTypesCodes.Contains(longSelectedTaskTypeId)
+        CmbQuantityFunction.Visible = QuantityFunctionsTaskTypesCodes.Contains(longSelectedTaskTypeId)
         ' Picking options are shown only for task types found in both code lists, because this
         ' code runs only inside the quantity branch.
         LblPickLablType.Visible = PickingOptionsTaskTypesCodes.Contains(longSelectedTaskTypeId)

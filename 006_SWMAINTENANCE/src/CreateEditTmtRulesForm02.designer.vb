@@ -42,7 +42,7 @@ Partial Class CreateEditTmtRulesForm02
         Me.LblQuantityFunction = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ChkPickByOrder = New System.Windows.Forms.CheckBox()
-        Me.CmbQualityFunction = New System.Windows.Forms.ComboBox()
+        Me.CmbQuantityFunction = New System.Windows.Forms.ComboBox()
         Me.LblPickByOrder = New System.Windows.Forms.Label()
         Me.CmbPickLablType = New System.Windows.Forms.ComboBox()
         Me.ChkTaskByOrder = New System.Windows.Forms.CheckBox()
@@ -431,7 +431,7 @@ Partial Class CreateEditTmtRulesForm02
         Me.TableLayoutPanel2.Controls.Add(Me.LblQuantityFunction, 0, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.Label3, 0, 2)
         Me.TableLayoutPanel2.Controls.Add(Me.ChkPickByOrder, 4, 1)
-        Me.TableLayoutPanel2.Controls.Add(Me.CmbQualityFunction, 1, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.CmbQuantityFunction, 1, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.LblPickByOrder, 3, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.CmbPickLablType, 4, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.ChkTaskByOrder, 1, 1)
@@ -535,13 +535,13 @@ Partial Class CreateEditTmtRulesForm02
         Me.ChkPickByOrder.TabIndex = 25
         Me.ChkPickByOrder.UseVisualStyleBackColor = True
         '
-        'CmbQualityFunction
+        'CmbQuantityFunction
         '
-        Me.CmbQualityFunction.FormattingEnabled = True
-        Me.CmbQualityFunction.Location = New System.Drawing.Point(133, 3)
-        Me.CmbQualityFunction.Name = "CmbQualityFunction"
-        Me.CmbQualityFunction.Size = New System.Drawing.Size(184, 21)
-        Me.CmbQualityFunction.TabIndex = 22
+        Me.CmbQuantityFunction.FormattingEnabled = True
+        Me.CmbQuantityFunction.Location = New System.Drawing.Point(133, 3)
+        Me.CmbQuantityFunction.Name = "CmbQuantityFunction"
+        Me.CmbQuantityFunction.Size = New System.Drawing.Size(184, 21)
+        Me.CmbQuantityFunction.TabIndex = 22
         '
         'LblPickByOrder
         '
