@@ -87,23 +87,23 @@ Partial Public Class CreateMaterialMasterForm_Mod
     Private Sub TxtStockMin_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtStockMin.KeyPress
         ' Setting Handled to True discards the key, so a character is rejected whenever
         ' ValidateOnlyNumber returns a true value.
-        e.Handled = CBool(Util.ValidateOnlyNumber(e.KeyChar))
+        e.Handled = Util.ValidateOnlyNumber(e.KeyChar)
     End Sub
 
     Private Sub TxtStockMax_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtStockMax.KeyPress
-        e.Handled = CBool(Util.ValidateOnlyNumber(e.KeyChar))
+        e.Handled = Util.ValidateOnlyNumber(e.KeyChar)
     End Sub
 
     Private Sub TxtPickingMin_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPickingMin.KeyPress
-        e.Handled = CBool(Util.ValidateOnlyNumber(e.KeyChar))
+        e.Handled = Util.ValidateOnlyNumber(e.KeyChar)
     End Sub
 
     Private Sub TxtPickingMax_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPickingMax.KeyPress
-        e.Handled = CBool(Util.ValidateOnlyNumber(e.KeyChar))
+        e.Handled = Util.ValidateOnlyNumber(e.KeyChar)
     End Sub
 
     Private Sub TxtPacking_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPacking.KeyPress
-        e.Handled = CBool(Util.ValidateOnlyNumber(e.KeyChar))
+        e.Handled = Util.ValidateOnlyNumber(e.KeyChar)
     End Sub
 #End Region
 
