@@ -137,14 +137,14 @@ Module ApplicationModule
         If (NodeRoot.HasChildNodes) Then
             For Each xNode As XmlNode In NodeRoot.ChildNodes
                 If (xNode.Attributes IsNot Nothing AndAlso xNode.Attributes.Count > 0) Then
-                    Dim xVersion As Object = xNode.Attributes.GetNamedItem("name").Value
+                    Dim xName As Object = xNode.Attributes.GetNamedItem("name").Value
                     Dim xTargetVersion As Object = xNode.Attributes.GetNamedItem("version").Value
                     Dim xLastWriteTime As String = xNode.Attributes.GetNamedItem("lastmodified").Value
 
                     Dim remoteFileName As String
                     remoteFileName = Application.StartupPath & "\" & Now.TimeOfDay.TotalMilliseconds
                     Dim IsUpdate As Boolean = False
-                    Dim LocalFileName As String = Application.StartupPath & "\" & Path & xVersion
+                    Dim LocalFileName As String = Application.StartupPath & "\" & Path & xName
                     Dim LastWriteTime As Date
                     Try
                         LastWriteTime = Date.ParseExact(xLastWriteTime, FormatFecha, cultureObj)
@@ -174,10 +174,10 @@ Module ApplicationModule
                     End If
 
                     If IsUpdate AndAlso IsInsideFolder(Application.StartupPath, LocalFileName) Then
-                        myForm.Label2.Text = "Actualizando archivo " & xVersion & "..."
+                        myForm.Label2.Text = "Actualizando archivo " & xName & "..."
                         Application.DoEvents()
                         Try
-                            myWebClient.DownloadFile(RemoteUri & Path & xVersion, remoteFileName)
+                            myWebClient.DownloadFile(RemoteUri & Path & xName, remoteFileName)
                         Catch ex As Exception
                             Throw ex
                         End Try
