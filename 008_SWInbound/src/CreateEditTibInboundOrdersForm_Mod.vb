@@ -572,7 +572,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
         Dim entryItem As DictionaryEntry
 
-        Dim ISK = Row("MAI_SKU").ToString()
+        Dim Sku = Row("MAI_SKU").ToString()
 
         Try
 
@@ -594,10 +594,10 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                             LoteEsObligatorio = True
                             ' Both DBNull and an empty string count as missing.
                             If Row.IsNull("IOL_LOT") Then
-                                MessageBox.Show("Es necesario ingresar el lote para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar el lote para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             ElseIf String.IsNullOrEmpty(Row("IOL_LOT").ToString()) Then
-                                MessageBox.Show("Es necesario ingresar el lote para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar el lote para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             End If
                         End If
@@ -608,10 +608,10 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                         If strArr(1).ToString() = "Y" Then
                             FechaDeVencimientoEsObligatoria = True
                             If Row.IsNull("IOL_EXPIRY_DATE") Then
-                                MessageBox.Show("Es necesario ingresar la fecha de vencimiento para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar la fecha de vencimiento para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             ElseIf String.IsNullOrEmpty(Row("IOL_EXPIRY_DATE").ToString()) Then
-                                MessageBox.Show("Es necesario ingresar la fecha de vencimiento para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar la fecha de vencimiento para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             End If
                         End If
@@ -621,10 +621,10 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                         If strArr(2).ToString() = "Y" Then
                             FechaDeCreacionEsObligatoria = True
                             If Row.IsNull("IOL_CREATED_DATE") Then
-                                MessageBox.Show("Es necesario ingresar la fecha de creación para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar la fecha de creación para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             ElseIf String.IsNullOrEmpty(Row("IOL_CREATED_DATE").ToString()) Then
-                                MessageBox.Show("Es necesario ingresar la fecha de creación para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar la fecha de creación para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             End If
                         End If
@@ -634,10 +634,10 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                         If strArr(3).ToString() = "Y" Then
                             SerialEsObligatorio = True
                             If Row.IsNull("IOL_SERIAL") Then
-                                MessageBox.Show("Es necesario ingresar el serial para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar el serial para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             ElseIf String.IsNullOrEmpty(Row("IOL_SERIAL").ToString()) Then
-                                MessageBox.Show("Es necesario ingresar el serial para el material " & ISK & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                                MessageBox.Show("Es necesario ingresar el serial para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                                 Return False
                             End If
                         End If
