@@ -334,7 +334,7 @@ Public Class LoginFrm
     End Sub
 
     Private Sub ComboBox_KeyUp(sender As Object, e As KeyEventArgs) Handles CmbCities.KeyUp, CmbPlants.KeyUp, CmbOwners.KeyUp, CmbDepots.KeyUp, UsernameTextBox.KeyUp, PasswordTextBox.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             ActionForm()
         End If
     End Sub
