@@ -30,9 +30,9 @@ Public Class InventoryTotalM3Form
             ' button.
             toolStrip = DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip)
 
-            ' ExportPDF takes no parameters; VB relaxed delegate conversion still lets it bind to
+            ' ExportExcel takes no parameters; VB relaxed delegate conversion still lets it bind to
             ' EventHandler.
-            Dim exportBtn As New ToolStripButton("Export EXCEL", Nothing, New EventHandler(AddressOf ExportPDF), "newExport")
+            Dim exportBtn As New ToolStripButton("Export EXCEL", Nothing, New EventHandler(AddressOf ExportExcel), "newExport")
 
             DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip).Items.Add(exportBtn)
             ReportViewer1.RefreshReport()
@@ -129,7 +129,7 @@ Public Class InventoryTotalM3Form
 
     End Sub
 
-    Private Sub ExportPDF()
+    Private Sub ExportExcel()
         Dim byteArray() As Byte
         Dim mimeType As String = ""
         Dim encoding As String = ""

@@ -26,7 +26,7 @@ Public Class InventoryTotalM3FormBySKU
             ' Finds the viewer's own toolbar by control name. A missing toolbar throws here and is
             ' reported by the handler below.
             Dim strip As ToolStrip = Me.ReportViewer1.Controls.Find("toolStrip1", True)(0)
-            Dim myButton As ToolStripButton = New ToolStripButton("Export EXCEL", Nothing, AddressOf ExportPDF, "newExport")
+            Dim myButton As ToolStripButton = New ToolStripButton("Export EXCEL", Nothing, AddressOf ExportExcel, "newExport")
             Dim newExport As ToolStrip = Me.ReportViewer1.Controls.Find("toolStrip1", True)(0)
             newExport.Items.Add(myButton)
             Me.ReportViewer1.RefreshReport()
@@ -204,7 +204,7 @@ Public Class InventoryTotalM3FormBySKU
 
     End Sub
 
-    Private Sub ExportPDF()
+    Private Sub ExportExcel()
 
         'Incializaciones  
         Dim encoding As String = ""
