@@ -34,7 +34,7 @@ Public Class InventoryTotalM3Form
             ' EventHandler.
             Dim exportBtn As New ToolStripButton("Export EXCEL", Nothing, New EventHandler(AddressOf ExportExcel), "newExport")
 
-            DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip).Items.Add(exportBtn)
+            toolStrip.Items.Add(exportBtn)
             ReportViewer1.RefreshReport()
         Catch ex As Exception
             MessageBox.Show("Error; " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -27,8 +27,7 @@ Public Class InventoryTotalM3FormBySKU
             ' reported by the handler below.
             Dim strip As ToolStrip = Me.ReportViewer1.Controls.Find("toolStrip1", True)(0)
             Dim myButton As ToolStripButton = New ToolStripButton("Export EXCEL", Nothing, AddressOf ExportExcel, "newExport")
-            Dim newExport As ToolStrip = Me.ReportViewer1.Controls.Find("toolStrip1", True)(0)
-            newExport.Items.Add(myButton)
+            strip.Items.Add(myButton)
             Me.ReportViewer1.RefreshReport()
 
 

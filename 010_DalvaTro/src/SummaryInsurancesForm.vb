@@ -40,7 +40,7 @@ Public Class SummaryInsurancesForm
             ' The built-in export button is hidden above, so this added button is the only export
             ' path, and it produces PDF only.
             Dim exportPDFButton As ToolStripButton = New ToolStripButton("Export PDF", Nothing, AddressOf ExportPDF, "newExport")
-            DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip).Items.Add(exportPDFButton)
+            toolStrip.Items.Add(exportPDFButton)
             ReportViewer1.RefreshReport()
         Catch ex As Exception
             MessageBox.Show("Error; " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
