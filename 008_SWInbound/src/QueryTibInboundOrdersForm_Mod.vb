@@ -142,7 +142,7 @@ Public Class QueryTibInboundOrdersForm_Mod
 
                 ' provider_id and inboundtype_id stay 0 when no provider or type is chosen.
                 If oProvider IsNot Nothing Then
-                    provider_id = Long.Parse(oProvider.PRV_ID)
+                    provider_id = oProvider.PRV_ID
                 End If
 
                 If CmbInboundType.SelectedValue IsNot Nothing Then

@@ -140,7 +140,7 @@ Public Class OutboundTasksForm
             If Not TxtPackinSlip.Text.Trim = "" Then PckgsID = TxtPackinSlip.Text
             Dim CustomerID As Int64 = 0
             ' With no customer chosen, 0 is sent.
-            If Not oCustomer Is Nothing Then CustomerID = CLng(oCustomer.CST_ID)
+            If Not oCustomer Is Nothing Then CustomerID = oCustomer.CST_ID
             Dim CityID As Int64 = 0
             If Not oCities Is Nothing Then CityID = oCities.CIT_ID
             Dim PrcsID As Int64 = 0
