@@ -288,6 +288,6 @@ Public Class InventorySkuForm
 
     Private Sub TxtSku_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtEan13.KeyUp, TxtDescription.KeyUp, TxtClassification.KeyUp, TxtSku2.KeyUp, TxtSku.KeyUp
         ' Enter in any filter box starts a new search from the first page.
-        If e.KeyValue = CInt(Keys.Enter) Then Search(True)
+        If e.KeyValue = Keys.Enter Then Search(True)
     End Sub
 End Class

@@ -124,15 +124,15 @@ Public Class PickingZoneTasksForm
             ' IIf evaluates both branches, and CLng(Nothing) is 0, so an empty process field is
             ' sent as 0. A digit string too long for a Long throws OverflowException, which the
             ' Catch below turns into a message box.
-            process = CLng(IIf(CStr(Me.TxtProcess.Text) = "", Nothing, CStr(Me.TxtProcess.Text)))
-            orderId = CLng(IIf(CStr(Me.TxtOrderId.Text) = "", Nothing, CStr(Me.TxtOrderId.Text)))
+            process = CLng(IIf(Me.TxtProcess.Text = "", Nothing, Me.TxtProcess.Text))
+            orderId = CLng(IIf(Me.TxtOrderId.Text = "", Nothing, Me.TxtOrderId.Text))
             ' Empty text fields are sent as Nothing, never as an empty string.
-            order = CStr(IIf(CStr(Me.TxtOrder.Text) = "", Nothing, CStr(Me.TxtOrder.Text)))
-            purchaseOrder = CStr(IIf(CStr(Me.TxtPurchaseOrder.Text) = "", Nothing, CStr(Me.TxtPurchaseOrder.Text)))
-            lpnCode = CStr(IIf(CStr(Me.TxtLpnCode.Text) = "", Nothing, CStr(Me.TxtLpnCode.Text)))
+            order = CStr(IIf(Me.TxtOrder.Text = "", Nothing, Me.TxtOrder.Text))
+            purchaseOrder = CStr(IIf(Me.TxtPurchaseOrder.Text = "", Nothing, Me.TxtPurchaseOrder.Text))
+            lpnCode = CStr(IIf(Me.TxtLpnCode.Text = "", Nothing, Me.TxtLpnCode.Text))
 
-            caseCode = CStr(IIf(CStr(Me.TxtCaseCode.Text) = "", Nothing, CStr(Me.TxtCaseCode.Text)))
-            sku = CStr(IIf(CStr(Me.TxtSku.Text) = "", Nothing, CStr(Me.TxtSku.Text)))
+            caseCode = CStr(IIf(Me.TxtCaseCode.Text = "", Nothing, Me.TxtCaseCode.Text))
+            sku = CStr(IIf(Me.TxtSku.Text = "", Nothing, Me.TxtSku.Text))
 
             ' Arguments are positional. The task id is not on the form and always gets 0L.
             sourceList = ServiceReports.TobPackingOrdersGetListVo2(ctx.Owner.OWN_ID,
