@@ -443,7 +443,7 @@ Public Module AppModule
             While lngBytesProcessed < lngFileSize
                 intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
                 csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
-                lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
+                lngBytesProcessed = lngBytesProcessed + intBytesInCurrentBlock
             End While
 
             ' Closing the crypto stream writes the final block
