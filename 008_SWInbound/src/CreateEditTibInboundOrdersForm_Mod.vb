@@ -590,7 +590,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                     ' "Y". For example, a type with IBT_LOT "Y" and an item stored as "Y;N;N;N"
                     ' requires only the lot.
                     If itmInboundTypes.IBT_LOT = "Y" Then
-                        If strArr(0).ToString() = "Y" Then
+                        If strArr(0) = "Y" Then
                             LoteEsObligatorio = True
                             ' Both DBNull and an empty string count as missing.
                             If Row.IsNull("IOL_LOT") Then
@@ -605,7 +605,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
 
 
                     If itmInboundTypes.IBT_EXPIRY_DATE = "Y" Then
-                        If strArr(1).ToString() = "Y" Then
+                        If strArr(1) = "Y" Then
                             FechaDeVencimientoEsObligatoria = True
                             If Row.IsNull("IOL_EXPIRY_DATE") Then
                                 MessageBox.Show("Es necesario ingresar la fecha de vencimiento para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
@@ -618,7 +618,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                     End If
 
                     If itmInboundTypes.IBT_CREATED_DATE = "Y" Then
-                        If strArr(2).ToString() = "Y" Then
+                        If strArr(2) = "Y" Then
                             FechaDeCreacionEsObligatoria = True
                             If Row.IsNull("IOL_CREATED_DATE") Then
                                 MessageBox.Show("Es necesario ingresar la fecha de creación para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
@@ -631,7 +631,7 @@ Public Partial Class CreateEditTibInboundOrdersForm_Mod
                     End If
 
                     If itmInboundTypes.IBT_SERIAL = "Y" Then
-                        If strArr(3).ToString() = "Y" Then
+                        If strArr(3) = "Y" Then
                             SerialEsObligatorio = True
                             If Row.IsNull("IOL_SERIAL") Then
                                 MessageBox.Show("Es necesario ingresar el serial para el material " & Sku & " ", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
