@@ -26,9 +26,9 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
                 oItem = CType(frm.ShowDialog(), SWInventory.VMT_ITEMS_VO1)
                 If oItem IsNot Nothing AndAlso frm.DialogResult = Windows.Forms.DialogResult.OK Then
                     LblItemValue.Text = oItem.MAI_SKU & "-" & oItem.MAI_DESCRIPTION
-                    ShowCharBtns(3)
+                    ShowCharBtns(Util.TlyRackPositionActions.Item)
                 Else
-                    ShowCharBtns(1)
+                    ShowCharBtns(Util.TlyRackPositionActions.Owner)
                 End If
             End If
         Catch ex As Exception
@@ -43,13 +43,13 @@ Partial Public Class CreateTlyRackPositionsForm_Mod
         oItem = Nothing
         LblOwnerValue.Text = ""
         LblItemValue.Text = ""
-        ShowCharBtns(2)
+        ShowCharBtns(Util.TlyRackPositionActions.OwnerSupr)
     End Sub
 
     Private Sub BtnItemsSupr_Click(sender As Object, e As EventArgs) Handles BtnItemsSupr.Click
         oItem = Nothing
         LblItemValue.Text = ""
-        ShowCharBtns(1)
+        ShowCharBtns(Util.TlyRackPositionActions.Owner)
     End Sub
 
     Private Sub RbtYes_Click(sender As Object, e As EventArgs) Handles RbtYes.Click

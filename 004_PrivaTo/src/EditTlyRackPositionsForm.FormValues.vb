@@ -156,9 +156,9 @@ Partial Public Class EditTlyRackPositionsForm
                 If fItem AndAlso oItemId <> 0 Then
                     oItem = ServiceMaintenance.TmtItemsGetByKey(oItemId)
                     LblItemValue.Text = oItem.MAI_SKU & "-" & oItem.MAI_DESCRIPTION
-                    ShowCharBtns(3)
+                    ShowCharBtns(Util.TlyRackPositionActions.Item)
                 Else
-                    ShowCharBtns(1)
+                    ShowCharBtns(Util.TlyRackPositionActions.Owner)
                 End If
             End If
             ChkPIA.Checked = fPia
