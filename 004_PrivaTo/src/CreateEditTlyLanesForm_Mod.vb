@@ -319,9 +319,9 @@ Public Class CreateEditTlyLanesForm_Mod
             oLane.LAN_STATE = CmbState.SelectedValue
             Select Case Action
                 Case ActionForm.CREAR
-                    ServiceMaintenance.TlyLanesCreate(oLane, CStr(ctx.UserName))
+                    ServiceMaintenance.TlyLanesCreate(oLane, ctx.UserName)
                 Case ActionForm.EDITAR
-                    ServiceMaintenance.TlyLanesUpdate(oLane, CStr(ctx.UserName))
+                    ServiceMaintenance.TlyLanesUpdate(oLane, ctx.UserName)
             End Select
         Catch
             Throw

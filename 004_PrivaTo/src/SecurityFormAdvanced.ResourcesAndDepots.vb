@@ -46,7 +46,7 @@ Partial Public Class SecurityFormAdvanced
         Try
             ' Each user picked in the dialog is linked to this group. If the dialog returns no
             ' users, nothing is created, but SaveChanges still runs.
-            Dim g As TSC_GROUPS = CType(GetGSelectedGroup(), TSC_GROUPS)
+            Dim g As TSC_GROUPS = GetGSelectedGroup()
             Dim frm As New SeleccionarUsuariosForm(g, ctx)
             For Each u As TSC_USERS In frm.ShowDialog()
                 ' hGroupsMembers is keyed by user id. This check keeps a user who is already in
@@ -556,7 +556,7 @@ Partial Public Class SecurityFormAdvanced
     Private Sub TlsDepotMembersNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlsDepotMembersNew.Click
         Try
 
-            Dim g As TMT_DEPOTS = CType(GetDSelectedDepot(), TMT_DEPOTS)
+            Dim g As TMT_DEPOTS = GetDSelectedDepot()
             Dim frm As New SeleccionarAlmacenesForm(g, ctx)
             ' The dialog returns users, and those not already in hDepotMembers are assigned to the
             ' selected warehouse.
