@@ -460,8 +460,8 @@ Partial Public Class EditTlyRackPositionsForm
 
     Private Sub BtnSupplyArea_Click(sender As Object, e As EventArgs) Handles BtnSupplyArea.Click
         Try
-            Dim frmInputAreas = New FindTlySupplyAreasForm(ctx)
-            If frmInputAreas.ShowDialog() Then
+            Dim frmSupplyAreas = New FindTlySupplyAreasForm(ctx)
+            If frmSupplyAreas.ShowDialog() Then
                 GetCmbSupplyArea()
             End If
         Catch ex As Exception
@@ -471,8 +471,8 @@ Partial Public Class EditTlyRackPositionsForm
 
     Private Sub BtnPickingArea_Click(sender As Object, e As EventArgs) Handles BtnPickingArea.Click
         Try
-            Dim frmInputAreas = New FindTlyPickingAreasForm(ctx)
-            If frmInputAreas.ShowDialog() Then
+            Dim frmPickingAreas = New FindTlyPickingAreasForm(ctx)
+            If frmPickingAreas.ShowDialog() Then
                 GetCmbPickingArea()
             End If
         Catch ex As Exception
