@@ -105,16 +105,16 @@ Public Class Util
         End If
         Dim parts As String() = sortExpression.Split(" ")
         Dim descending As Boolean = False
-        Dim property_Renamed As String = ""
+        Dim propertyName As String = ""
         Dim tType As Type = GetType(T)
         If parts.Length > 0 AndAlso parts(0) <> "" Then
-            property_Renamed = parts(0)
+            propertyName = parts(0)
             If parts.Length > 1 Then
                 descending = parts(1).ToLower().Contains("esc")
             End If
-            Dim prop As PropertyInfo = tType.GetProperty(property_Renamed)
+            Dim prop As PropertyInfo = tType.GetProperty(propertyName)
             If prop Is Nothing Then
-                Throw New ArgumentException(String.Format("No property '{0}' on type '{1}'", property_Renamed, tType.Name))
+                Throw New ArgumentException(String.Format("No property '{0}' on type '{1}'", propertyName, tType.Name))
             End If
             Dim funcType As Type = GetType(Func(Of ,)).MakeGenericType(tType, prop.PropertyType)
             Dim lambdaBuilder As MethodInfo = GetType(Expression).GetMethods().First(Function(x) x.Name = "Lambda" AndAlso x.ContainsGenericParameters AndAlso x.GetParameters().Length = 2).MakeGenericMethod(funcType)
