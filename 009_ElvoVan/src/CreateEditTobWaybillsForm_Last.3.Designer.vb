@@ -1,4 +1,0 @@
-Partial Class CreateEditTobWaybillsForm_Last
-    Inherits System.Windows.Forms.Form
-
-End Class
