@@ -4,7 +4,7 @@ Imports TorreVo
 
 ''' <summary>
 ''' The outbound orders query: its start, filters and search, the grid's columns, buttons and menu (whose
-''' actions are in .2 and .3), and the order editor it opens (with the user's right to print line labels).
+''' actions are in GridButtons and GridMenuItems), and the order editor it opens (with the user's right to print line labels).
 ''' </summary>
 Partial Public Class QueryTobOutboundOrdersForm_Mod
 
@@ -144,7 +144,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
         If e.KeyCode = Keys.Enter Then Search(True)
     End Sub
 
-    ''' <summary>The form's context menu items do the job of the grid menu item they stand for (.3).</summary>
+    ''' <summary>The form's context menu items do the job of the grid menu item they stand for (GridMenuItems).</summary>
     Private Sub ContextMenuItems_Click(sender As Object, e As EventArgs) Handles TlsSend.Click, TlsMenuItemIncrement.Click, TlsMenuItemDecrement.Click, TlsMenuItemSetUp.Click, TlsUnfilled.Click, TlsEnabled.Click
         Dim Job = New Dictionary(Of Object, String) From {{TlsSend, "EnviarInterfaz"}, {TlsMenuItemIncrement, "PrioridadAumentar"}, {TlsMenuItemDecrement, "PrioridadDisminuir"},
             {TlsMenuItemSetUp, "Setup"}, {TlsUnfilled, "AnularPedido"}, {TlsEnabled, "HabilitarPedido"}}(sender)
@@ -225,7 +225,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
 
     ''' <summary>
     ''' The user's resources decide which of the guarded actions are offered; the names are those the
-    ''' click handlers in .2 and .3 answer.
+    ''' click handlers in GridButtons and GridMenuItems answer.
     ''' </summary>
     Public Sub LoadBotonesPersonalizados() Implements CCLIDatagridControl.LoadBotonesPersonalizados
         Resources = ServiceOutbound.TscResourcesByUserList(ctx.UserName)

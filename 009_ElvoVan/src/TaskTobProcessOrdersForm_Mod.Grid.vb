@@ -3,7 +3,7 @@ Imports TorreVo
 
 ''' <summary>
 ''' The grid members of the picking-task list: its columns, the menu built from the form's context menu
-''' items (whose Case branches are in .3), the page loads, and the picking-task labels.
+''' items (whose Case branches are in GridMenuItems), the page loads, and the picking-task labels.
 ''' </summary>
 Partial Public Class TaskTobProcessOrdersForm_Mod
 
