@@ -14,7 +14,7 @@ Public Class CreateEditBookingOrderForm
         SetResources()
     End Sub
 
-    Private Sub QueryTibInboundOrdersForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CreateEditBookingOrderForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' An empty typed list makes the grid generate the line columns before
             ' ApplyCustomStyleDG1 styles them. Without it, no columns would exist to style.

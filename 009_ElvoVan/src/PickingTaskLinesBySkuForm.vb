@@ -42,7 +42,7 @@ Public Class PickingTaskLinesBySkuForm
     End Sub
 
 
-    Private Sub QueryTibInboundOrdersForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PickingTaskLinesBySkuForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ReportViewer1.RefreshReport()
             RefreshReport()

@@ -74,7 +74,7 @@ Public Class PickingTaskLinesForm
         End Try
     End Sub
 
-    Private Sub QueryTibInboundOrdersForm_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub PickingTaskLinesForm_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Try
             Me.ReportViewer1.RefreshReport()
             RefreshReport()

@@ -44,7 +44,7 @@ Public Class PrintPackingSlipOutboundForm
     ''' Errors inside RefreshReport are already shown to the user there, so nothing is rethrown from
     ''' that path.
     ''' </summary>
-    Private Sub QueryTibInboundOrdersForm_Load(sender As System.Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PrintPackingSlipOutboundForm_Load(sender As System.Object, e As EventArgs) Handles MyBase.Load
         Try
             ReportViewer1.RefreshReport()
             RefreshReport()

@@ -24,7 +24,7 @@ Public Class QueryTobPickingTaskLinesForm
         SetResources()
     End Sub
 
-    Private Sub QueryTibInboundOrdersForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub QueryTobPickingTaskLinesForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' An empty typed list is bound first so the grid has columns before Search reads
             ' Columns(SelectedColumnIndex). Without it that index would not exist and the first

@@ -138,7 +138,7 @@ Partial Public Class TaskTobProcessOrdersForm_Mod
     ''' Order matters: boolTaskConfirm is set by InitializeSecurityForm before the columns, custom
     ''' buttons and first search load. Header values are loaded before all of them.
     ''' </summary>
-    Private Sub QueryTibInboundOrdersForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TaskTobProcessOrdersForm_Mod_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             LoadValuesForm()
             InitializeSecurityForm()

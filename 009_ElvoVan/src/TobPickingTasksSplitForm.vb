@@ -40,7 +40,7 @@ Public Class TobPickingTasksSplitForm
         LblDescriptionValue.Text = oProcess.PRO_DESCRIPTION
         LblLinesValue.Text = oProcess.PRO_LINES
     End Sub
-    Private Sub QueryTibInboundOrdersForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub TobPickingTasksSplitForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             LoadValuesForm()
             StartWorker1()
