@@ -110,7 +110,7 @@ Partial Public Class CartonizacionCxsCajasForm
     ''' Order matters here. The user's resources must be loaded before any print click, and columns
     ''' and menu items are registered on the grid before LoadDatos binds the first page.
     ''' </summary>
-    Private Sub ManageTaskByProcessForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CartonizacionCxsCajasForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Me.Cursor = Cursors.WaitCursor
             Resources = ServiceOutbound.TscResourcesByUserList(ctx.UserName.ToString())

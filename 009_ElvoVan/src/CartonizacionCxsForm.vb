@@ -119,7 +119,7 @@ Public Class CartonizacionCxsForm
     ''' restores it once the worker started below finishes. Resources must be loaded before any
     ''' print menu is used, and the columns must exist before LoadDatos fills the grid.
     ''' </summary>
-    Private Sub ManageTaskByProcessForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub CartonizacionCxsForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
             Cursor = Cursors.WaitCursor
 

@@ -87,7 +87,7 @@ Public Class CartonizacionCxsSaldosForm
         End Try
 
     End Sub
-    Private Sub ManageTaskByProcessForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CartonizacionCxsSaldosForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             Cursor = Cursors.WaitCursor
