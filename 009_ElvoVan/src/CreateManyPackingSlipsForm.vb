@@ -63,7 +63,7 @@ Public Class CreateManyPackingSlipsForm
 
     End Sub
 
-    Private Sub CreateEditTobOutboundOrdersForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub CreateManyPackingSlipsForm_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try
 
