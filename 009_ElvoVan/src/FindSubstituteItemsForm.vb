@@ -32,7 +32,7 @@ Public Class FindSubstituteItemsForm
     End Sub
 
 
-    Private Sub FindTmtItemsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FindSubstituteItemsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Cursor = Cursors.WaitCursor
             ' Searching stays disabled until the type combo is loaded; RunWorkerCompleted enables
