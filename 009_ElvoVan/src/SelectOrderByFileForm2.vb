@@ -105,11 +105,11 @@ Public Class SelectOrderByFileForm2
         Return parametros
     End Function
 
-    Private Sub InterfaceOutboundOrdersForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub SelectOrderByFileForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub InterfaceOutboundOrdersForm2_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub SelectOrderByFileForm2_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
