@@ -127,14 +127,14 @@ Public Class QueryTobPickingTaskLinesForm
     Private Sub TlsUndo_Click(sender As Object, e As EventArgs) Handles TlsUndoPicking.Click
         Try
             If DgvPickingTaskLines.SelectedRows.Count > 0 Then
-                Dim ridersVO1 As VOB_PICKING_TASKLINES_VO1 = DgvPickingTaskLines.SelectedRows(0).DataBoundItem
+                Dim selectedLine As VOB_PICKING_TASKLINES_VO1 = DgvPickingTaskLines.SelectedRows(0).DataBoundItem
                 ' The validation call runs before the confirmation. When it returns False, nothing
                 ' is shown and nothing is deleted.
-                If ServiceOutbound.SpDeletePickingLineVld(ridersVO1.TPL_ID) Then
+                If ServiceOutbound.SpDeletePickingLineVld(selectedLine.TPL_ID) Then
                     Using resourceSet As Resources.ResXResourceSet = New Resources.ResXResourceSet(My.Resources.langFile)
                         If MessageBox.Show(resourceSet.GetString("TobPickingTaskLinesDeleteConfirm"), resourceSet.GetString("AppMsgBoxAlertTitle"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                             Me.Cursor = Cursors.WaitCursor
-                            ServiceOutbound.SpDeletePickingLine(ridersVO1.TPL_ID, ctx.UserName)
+                            ServiceOutbound.SpDeletePickingLine(selectedLine.TPL_ID, ctx.UserName)
                             ' Search reports its own errors, so a failed refresh after a
                             ' successful delete does not stop the success message.
                             Search()
@@ -197,17 +197,17 @@ Public Class QueryTobPickingTaskLinesForm
             TlsManyUndoPicking.Visible = False
             TlsPrint.Visible = False
             If DgvPickingTaskLines.SelectedRows.Count = 1 Then
-                Dim ridersVO1 As VOB_PICKING_TASKLINES_VO1 = DgvPickingTaskLines.SelectedRows(0).DataBoundItem
+                Dim selectedLine As VOB_PICKING_TASKLINES_VO1 = DgvPickingTaskLines.SelectedRows(0).DataBoundItem
 
                 Using resourceSet As Resources.ResXResourceSet = New Resources.ResXResourceSet(My.Resources.langFile)
                     ' "PZ" tasks offer only the distribution view and "PK" tasks offer only the
                     ' undo. Printing is offered for any single row.
                     If _Row("TTT_CODE").ToString() = "PZ" Then
                         TlsViewDistribution.Visible = True
-                        TlsViewDistribution.Text = String.Format(resourceSet.GetString("QueryTobPickingTaskLinesFormViewCasesTls"), ridersVO1.TPL_SEQUENCE)
+                        TlsViewDistribution.Text = String.Format(resourceSet.GetString("QueryTobPickingTaskLinesFormViewCasesTls"), selectedLine.TPL_SEQUENCE)
                     ElseIf _Row("TTT_CODE").ToString() = "PK" Then
                         TlsUndoPicking.Visible = True
-                        TlsUndoPicking.Text = String.Format(resourceSet.GetString("QueryTobPickingTaskLinesFormDeleteTls"), ridersVO1.TPL_SEQUENCE)
+                        TlsUndoPicking.Text = String.Format(resourceSet.GetString("QueryTobPickingTaskLinesFormDeleteTls"), selectedLine.TPL_SEQUENCE)
                     End If
                     TlsPrint.Visible = True
                     TlsPrint.Text = "Imprimir Etiqueta"
