@@ -167,7 +167,7 @@ Public Class QueryTobPickingTaskLinesForm
         Me.Close()
     End Sub
 
-    Private Sub TlsUndoPacking_Click(sender As Object, e As EventArgs) Handles TlsViewDistribution.Click
+    Private Sub TlsViewDistribution_Click(sender As Object, e As EventArgs) Handles TlsViewDistribution.Click
 
     End Sub
     ''' <summary>
