@@ -808,7 +808,7 @@ Public Class TaskInProcessForm
         End If
     End Sub
 
-    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DgvPkTaskLines.CellEndEdit
+    Private Sub DgvPkTaskLines_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DgvPkTaskLines.CellEndEdit
     End Sub
 
     Private Sub LblLpnCodeValue_Click(sender As Object, e As EventArgs) Handles LblLpnCodeValue.Click
