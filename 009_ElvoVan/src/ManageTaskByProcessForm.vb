@@ -628,7 +628,7 @@ Public Class ManageTaskByProcessForm
     ''' or "N" for activation. It closes with DialogResult OK only after the service call returns. A
     ''' failure shows the message and leaves the form open.
     ''' </summary>
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
+    Private Sub BtnSelected_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
         Try
             If ValidateForm() Then
                 Using rs As New Resources.ResXResourceSet(My.Resources.langFile)

@@ -672,7 +672,7 @@ Public Class ManageTaskByProcessForm01
 
     End Function
     'Save
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
+    Private Sub BtnSelected_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
         Try
             ' Validamos el formulario
             If Me.ValidateForm() Then

@@ -575,7 +575,7 @@ Public Class ManageTaskManyByProcessForm
 
     End Function
 
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
+    Private Sub BtnSelected_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
 
         Try
 
