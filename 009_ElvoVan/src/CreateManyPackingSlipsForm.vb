@@ -411,7 +411,7 @@ Public Class CreateManyPackingSlipsForm
         ShowCharPlateBtns(1)
     End Sub
 
-    Private Sub BtnOutboundOrders_Click(sender As Object, e As EventArgs) Handles TlsAdd.Click
+    Private Sub TlsAdd_Click(sender As Object, e As EventArgs) Handles TlsAdd.Click
 
         Try
             Using Find As New FindOutBoundOrdersForm_Mod(ctx, Util.StateOutboundOrder.PE.ToString, False, False)
