@@ -197,7 +197,7 @@ Partial Public Class CartonizacionCxsCajasForm
             dtCartonizacion = ServiceOutbound.sp_cartonizacion_cxs_cajas(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize),
                                                                    CCLDatagridControl1.CCLPaginacionCantidadRegistros, CCLDatagridControl1.CCLOrdenamiento, EstimatedRowCount, _Pro_Id, _p_orders)
 
-            CCLDatagridControl1.DataSource(dtCartonizacion, CType(EstimatedRowCount, Long))
+            CCLDatagridControl1.DataSource(dtCartonizacion, EstimatedRowCount)
         Catch ex As Exception
             Throw ex
         End Try
