@@ -137,9 +137,9 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             oStore2Cities = Frm.ShowDialog()
             If oStore2Cities IsNot Nothing AndAlso Frm.DialogResult = DialogResult.OK Then
                 LblStore2CityValue.Text = oStore2Cities.CIT_NAME
-                ShowStore2CitiesBtns(2)
+                ShowStore2CitiesBtns(State.EXISTENTE)
             Else
-                ShowStore2CitiesBtns(1)
+                ShowStore2CitiesBtns(State.NUEVO)
             End If
         Catch ex As Exception
             CCLUtilidades.ShowError(ex)
@@ -149,7 +149,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
     Private Sub BtnStore2CitiesSupr_Click(sender As Object, e As EventArgs) Handles BtnStore2CitiesSupr.Click
         oStore2Cities = Nothing
         LblStore2CityValue.Text = ""
-        ShowStore2CitiesBtns(1)
+        ShowStore2CitiesBtns(State.NUEVO)
     End Sub
 
     ''' <summary>Choosing the second store fills its city, phone and address, as for the first store.</summary>
@@ -160,7 +160,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             LblStore2CityValue.Text = oStore2Cities.CIT_NAME
             TxtStore2Phone.Text = Store.STR_PHONE1
             TxtStore2Address.Text = Store.STR_ADDRESS
-            ShowStore2CitiesBtns(2)
+            ShowStore2CitiesBtns(State.EXISTENTE)
         End If
     End Sub
 

@@ -508,9 +508,9 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             ' A city counts as chosen only when the dialog returns one and ends with OK.
             If Me.oStoreCities IsNot Nothing AndAlso findTmtCitiesForm.DialogResult = System.Windows.Forms.DialogResult.OK Then
                 Me.LblStoreCityValue.Text = oStoreCities.CIT_NAME
-                ShowStoreCitiesBtns(2)
+                ShowStoreCitiesBtns(State.EXISTENTE)
             Else
-                ShowStoreCitiesBtns(1)
+                ShowStoreCitiesBtns(State.NUEVO)
             End If
 
         Catch ex As Exception
@@ -521,7 +521,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
     Private Sub BtnStoreCitiesSupr_Click(sender As System.Object, e As System.EventArgs) Handles BtnStoreCitiesSupr.Click
         Me.oStoreCities = Nothing
         Me.LblStoreCityValue.Text = ""
-        ShowStoreCitiesBtns(1)
+        ShowStoreCitiesBtns(State.NUEVO)
     End Sub
 
     Private Sub CmbStores_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles CmbStores.SelectedValueChanged
@@ -535,7 +535,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
                 Me.LblStoreCityValue.Text = oStoreCities.CIT_NAME
                 Me.TxtStorePhone.Text = store.STR_PHONE1
                 Me.TxtStoreAddress.Text = store.STR_ADDRESS
-                ShowStoreCitiesBtns(2)
+                ShowStoreCitiesBtns(State.EXISTENTE)
             End If
         End If
     End Sub
