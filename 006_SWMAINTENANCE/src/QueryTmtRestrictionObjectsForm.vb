@@ -489,7 +489,7 @@ Public Class QueryTmtRestrictionObjectsForm
     Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, TxtAlias.KeyUp, TxtDescription.KeyUp
 
         ' Key code 13 is Enter, and the handler covers the name, alias and description boxes.
-        If e.KeyCode = 13 Then Search(True) 'enter/retorno
+        If e.KeyCode = Keys.Enter Then Search(True) 'enter/retorno
 
     End Sub
 

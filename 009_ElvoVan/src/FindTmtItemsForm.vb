@@ -223,7 +223,7 @@ Public Class FindTmtItemsForm
 	''' KeyValue 13 is Enter, which starts a new search from the first page.
 	''' </summary>
 	Private Sub TxtSku_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtSku.KeyUp, TxtDescription.KeyUp, CmbTypeItem.KeyUp
-		If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then Search(True)
+		If e.KeyValue = Keys.Enter AndAlso BtnSearch.Enabled Then Search(True)
 	End Sub
 	Private Sub DataGridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.DoubleClick
 		AddItemToList()

@@ -563,7 +563,7 @@ Public Class ManageTaskByProcessForm
     ''' Key value 13 is Enter.
     ''' </summary>
     Private Sub TxtUser_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtUser.KeyUp
-        If e.KeyValue = 13 Then Search(True)
+        If e.KeyValue = Keys.Enter Then Search(True)
     End Sub
 
     ''' <summary>

@@ -588,7 +588,7 @@ Public Class ManageTaskByProcessForm01
     'event search in the textbox searh
     Private Sub TxtUser_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtUser.KeyUp
         ' Key code 13 is Enter.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             Call Search(True)
         End If
     End Sub

@@ -512,7 +512,7 @@ Public Class ManageTaskManyByProcessForm
 
     Private Sub TxtUser_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtUser.KeyUp
         ' Key code 13 is Enter, which starts the same search as the button.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             Search(True)
         End If
     End Sub

@@ -579,7 +579,7 @@ Public Class TaskInProcessForm
 
     Private Sub TxtLpnCode_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtLpnCode.KeyUp
         ' 13 is the Enter key.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             SearchLpn(True)
         End If
     End Sub
