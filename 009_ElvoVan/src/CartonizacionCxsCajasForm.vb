@@ -110,7 +110,7 @@ Partial Public Class CartonizacionCxsCajasForm
     ''' Order matters here. The user's resources must be loaded before any print click, and columns
     ''' and menu items are registered on the grid before LoadDatos binds the first page.
     ''' </summary>
-    Private Sub ManageTaskByProcessForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CartonizacionCxsCajasForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Me.Cursor = Cursors.WaitCursor
             Resources = ServiceOutbound.TscResourcesByUserList(ctx.UserName.ToString())
@@ -197,7 +197,7 @@ Partial Public Class CartonizacionCxsCajasForm
             dtCartonizacion = ServiceOutbound.sp_cartonizacion_cxs_cajas(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize),
                                                                    CCLDatagridControl1.CCLPaginacionCantidadRegistros, CCLDatagridControl1.CCLOrdenamiento, EstimatedRowCount, _Pro_Id, _p_orders)
 
-            CCLDatagridControl1.DataSource(dtCartonizacion, CType(EstimatedRowCount, Long))
+            CCLDatagridControl1.DataSource(dtCartonizacion, EstimatedRowCount)
         Catch ex As Exception
             Throw ex
         End Try

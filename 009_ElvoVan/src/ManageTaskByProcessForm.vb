@@ -563,7 +563,7 @@ Public Class ManageTaskByProcessForm
     ''' Key value 13 is Enter.
     ''' </summary>
     Private Sub TxtUser_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtUser.KeyUp
-        If e.KeyValue = 13 Then Search(True)
+        If e.KeyValue = Keys.Enter Then Search(True)
     End Sub
 
     ''' <summary>
@@ -628,7 +628,7 @@ Public Class ManageTaskByProcessForm
     ''' or "N" for activation. It closes with DialogResult OK only after the service call returns. A
     ''' failure shows the message and leaves the form open.
     ''' </summary>
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
+    Private Sub BtnSelected_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
         Try
             If ValidateForm() Then
                 Using rs As New Resources.ResXResourceSet(My.Resources.langFile)

@@ -588,7 +588,7 @@ Public Class ManageTaskByProcessForm01
     'event search in the textbox searh
     Private Sub TxtUser_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtUser.KeyUp
         ' Key code 13 is Enter.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             Call Search(True)
         End If
     End Sub
@@ -672,7 +672,7 @@ Public Class ManageTaskByProcessForm01
 
     End Function
     'Save
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
+    Private Sub BtnSelected_Click(sender As Object, e As EventArgs) Handles BtnSelected.Click
         Try
             ' Validamos el formulario
             If Me.ValidateForm() Then

@@ -579,7 +579,7 @@ Public Class TaskInProcessForm
 
     Private Sub TxtLpnCode_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtLpnCode.KeyUp
         ' 13 is the Enter key.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             SearchLpn(True)
         End If
     End Sub
@@ -808,7 +808,7 @@ Public Class TaskInProcessForm
         End If
     End Sub
 
-    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DgvPkTaskLines.CellEndEdit
+    Private Sub DgvPkTaskLines_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DgvPkTaskLines.CellEndEdit
     End Sub
 
     Private Sub LblLpnCodeValue_Click(sender As Object, e As EventArgs) Handles LblLpnCodeValue.Click

@@ -30,11 +30,11 @@ Public Class InventoryTotalM3Form
             ' button.
             toolStrip = DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip)
 
-            ' ExportPDF takes no parameters; VB relaxed delegate conversion still lets it bind to
+            ' ExportExcel takes no parameters; VB relaxed delegate conversion still lets it bind to
             ' EventHandler.
-            Dim exportBtn As New ToolStripButton("Export EXCEL", Nothing, New EventHandler(AddressOf ExportPDF), "newExport")
+            Dim exportBtn As New ToolStripButton("Export EXCEL", Nothing, New EventHandler(AddressOf ExportExcel), "newExport")
 
-            DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip).Items.Add(exportBtn)
+            toolStrip.Items.Add(exportBtn)
             ReportViewer1.RefreshReport()
         Catch ex As Exception
             MessageBox.Show("Error; " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -129,7 +129,7 @@ Public Class InventoryTotalM3Form
 
     End Sub
 
-    Private Sub ExportPDF()
+    Private Sub ExportExcel()
         Dim byteArray() As Byte
         Dim mimeType As String = ""
         Dim encoding As String = ""

@@ -143,7 +143,7 @@ Partial Public Class CCLDatagridControl
     Private Sub btnMoverPrimerItem_Click(sender As Object, e As EventArgs) Handles btnMoverPrimerItem.Click
         Try
             numPaginacionRegistroInicial = 0
-            RaiseEvent BRIVIVIAMoverPrimerPrimerItem(sender, e)
+            RaiseEvent BRIVIVIAMoverPrimerItem(sender, e)
             RaiseEvent BRIVIVIAPaginacion(sender, e)    'ponemos el procedimiento que haya adicionado en el evento
             RaiseEvent CCLConsultarDatos(Me)
 
@@ -265,8 +265,7 @@ Partial Public Class CCLDatagridControl
 
                 For x = 0 To bsDatagridControl.Count - 1
                     Dim row As DataRowView = bsDatagridControl.Item(x)
-                    Dim drData As DataRow = CType(row.Row, DataRow)
-                    dtDatos.ImportRow(drData)
+                    dtDatos.ImportRow(row.Row)
                 Next
                 If dtDatos.Rows.Count > 0 Then
 
@@ -317,11 +316,11 @@ Partial Public Class CCLDatagridControl
     End Sub
 
     Public Event ComboBox_SelectedIndexChanged As ComboBox_SelectedIndexChangedEventHandler
-    Private Sub dtgControl_ComboBox_SelectedI(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedIndexChanged
+    Private Sub dtgControl_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedIndexChanged
         RaiseEvent ComboBox_SelectedIndexChanged(sender, e)
     End Sub
     Public Event ComboBox_SelectedItemValue As ComboBox_SelectedItemValueEventHandler
-    Private Sub dtgControl_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedItemValueChange
+    Private Sub dtgControl_ComboBox_SelectedItemValueChange(sender As Object, e As EventArgs) Handles dtgControl.ComboBox_SelectedItemValueChange
         RaiseEvent ComboBox_SelectedItemValue(sender, e)
     End Sub
 
