@@ -367,11 +367,11 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
     End Sub
 
     Private Sub BtnSaveAndClose_Click() Handles BtnSaveAndClose.Click
-        ActionSave(False)
+        ActionSave(True)
     End Sub
 
     Private Sub BtnSave_Click() Handles BtnSave.Click
-        ActionSave(True)
+        ActionSave(False)
     End Sub
 
     Private Sub TxtPriority_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPriority.KeyPress

@@ -256,6 +256,20 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    ''' <summary>In the menu's order editor, Guardar saves a copy of order 1001 and leaves the editor open; Guardar y cerrar
+    ''' (hidden in the designer, so called here by its handler) saves it and closes the editor.</summary>
+    <Fact>
+    Public Sub OrderEditorClosesOnlyOnSaveAndClose()
+        Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(1001, "admin")
+        Using f As New CreateEditTobOutboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, OrderRow(Copy))
+            f.Show() : Pump(2000)
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+            Assert.True(f.Visible, String.Join("|", Messages))
+            f.GetType.GetMethod("BtnSaveAndClose_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing) : Pump(800)
+            Assert.False(f.Visible, String.Join("|", Messages))
+        End Using
+    End Sub
+
     ''' <summary>The order search that booking, process and packing slips open lists the depot's pending orders.</summary>
     <Fact>
     Public Sub OrderSearchListsThePendingOrdersOfTheDepot()
