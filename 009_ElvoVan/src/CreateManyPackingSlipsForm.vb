@@ -242,6 +242,11 @@ Public Class CreateManyPackingSlipsForm
                 bOk = False
             End If
 
+            If oTrafficControl Is Nothing Then
+                message += RM.GetString("TinPackingSlipPlateAlert") + vbLf
+                bOk = False
+            End If
+
             If Not bOk Then
                 MessageBox.Show(message, RM.GetString("TinPackingSlipMsgBoxNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
             End If

@@ -144,13 +144,16 @@ Public Class OutboundFlowTests
     ''' <summary>Guardar with no vehicle plate chosen creates no packing slip, says why, and the screen stays open.</summary>
     <Fact>
     Public Sub PackingSlipsWithoutAPlateAreNotCreatedAndTheScreenStays()
+        Dim Slips = Function() New ContextOutbound().TIN_PACKING_SLIP.Count(Function(p) p.TPS_ORDER_ID = 702)
+        Dim Before = Slips()
         Using f As New CreateManyPackingSlipsForm(ctx)
             f.Show() : Pump(800)
             Dim Orders = CType(f.GetType.GetField("ListOutboundOrders", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), List(Of VOB_OUTBOUND_ORDERS_VO1))
             Orders.Add(New VOB_OUTBOUND_ORDERS_VO1 With {.OBO_ID = 702})
             Ctl(Of DataGridView)(f, "DataGridView1").DataSource = Orders.ToArray
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
-            Assert.Equal(2, Messages.Count)
+            Assert.Contains("matrícula", Messages.Single)
+            Assert.Equal(Before, Slips())
             Assert.True(f.Visible)
         End Using
     End Sub
