@@ -484,7 +484,7 @@ Partial Public Class CCLDatagridControl
                                 CCLDatos.Datos.Rows(CCLDatos.Datos.Rows.Count - 1).Item(CCLDatos.columnastotales(j).nombre) = 0
                                 For i As Integer = 0 To CCLDatos.Datos.Rows.Count - 2
                                     fila = CCLDatos.Datos.Rows(CCLDatos.Datos.Rows.Count - 1)
-                                    fila(CCLDatos.columnastotales(j).nombre) += CCLDatos.Datos.Rows(i).Item(CCLDatos.columnastotales(j).nombre)
+                                    If Not IsDBNull(CCLDatos.Datos.Rows(i).Item(CCLDatos.columnastotales(j).nombre)) Then fila(CCLDatos.columnastotales(j).nombre) += CCLDatos.Datos.Rows(i).Item(CCLDatos.columnastotales(j).nombre)
                                 Next
                             Else
                                 ' Compute's sum skips the DBNull already in the new totals

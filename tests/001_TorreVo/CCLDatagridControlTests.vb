@@ -324,6 +324,23 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>Totals over Cantidad confirmed twice (as the totals dialog does), with one empty cell: the totals row sums the others.</summary>
+    <Fact>
+    Public Sub TotalizarDeNuevoConUnaCeldaVaciaSumaLasDemas()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.SinColumnas = True
+                                                x.Grilla.AgregarColumnas("Cantidad", "Cantidad", True, GetType(Decimal))
+                                            End Sub)
+            Dim Datos As DataTable = f.Grilla.CCLDatos.Datos
+            Datos.Rows(0)("Cantidad") = DBNull.Value
+            f.Grilla.CCLDatos.columnastotales.AddcolumnastotalesRow("Cantidad", "Cantidad", 1)
+            Dim InitTotales As Reflection.MethodInfo = GetType(CCLDatagridControl).GetMethod("InitTotales", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            InitTotales.Invoke(f.Grilla, New Object() {True})
+            InitTotales.Invoke(f.Grilla, New Object() {True})
+            Assert.Equal(Enumerable.Range(2, 49).Sum(Function(k) k * 1.5D), Datos.Rows(Datos.Rows.Count - 1)("Cantidad"))
+        End Using
+    End Sub
+
     ''' <summary>Clicks Exportar and answers its save dialog with the file and the type (0 xlsx, 2 csv).</summary>
     Private Shared Sub Exportar(f As GrillaPruebaForm, Archivo As String, Tipo As Integer)
         Dim Guardado As Boolean
