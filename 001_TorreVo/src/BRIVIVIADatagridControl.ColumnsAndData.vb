@@ -344,6 +344,12 @@ Partial Public Class CCLDatagridControl
 
         For Each Fila As T In List
             Dim FilaNueva As DataRow = TablaResultado.NewRow
+            ' With no registered columns, each column built from the properties above takes its value.
+            If dsDatagridControl.Columnas.Count = 0 Then
+                For Each ColumnaDeData As DataColumn In TablaResultado.Columns
+                    FilaNueva(ColumnaDeData) = If(Tipo.GetProperty(ColumnaDeData.ColumnName).GetValue(Fila, Nothing), DBNull.Value)
+                Next
+            End If
             For Each Columna As DatagridControlDataSet.ColumnasRow In dsDatagridControl.Columnas
                 ' The first member with the column's name is assumed to be a property.
                 Dim ColumnaMiembro() As MemberInfo = Tipo.GetMember(Columna.nombre)
@@ -400,7 +406,7 @@ Partial Public Class CCLDatagridControl
 
     ''' <summary>
     ''' Builds dtList from the list. Registering columns automatically comes first, because
-    ''' ToDataTable uses only the registered columns.
+    ''' ToDataTable uses only the registered columns when there are any.
     ''' </summary>
     Public Sub LoadDatosList(Of T)(ByVal list As List(Of T))
         Try

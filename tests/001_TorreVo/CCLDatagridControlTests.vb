@@ -244,6 +244,16 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>ToDataTable on a grid with no registered columns takes the values of the list's properties.</summary>
+    <Fact>
+    Public Sub ToDataTableSinColumnasRegistradasTomaLosValoresDeLaLista()
+        Using Grilla As New CCLDatagridControl
+            Dim Tabla As DataTable = Grilla.ToDataTable(New List(Of GrillaPruebaForm.Articulo) From {New GrillaPruebaForm.Articulo With {.Id = 7, .Nombre = "Siete"}})
+            Assert.Equal(7L, Tabla.Rows(0)("Id"))
+            Assert.Equal("Siete", Tabla.Rows(0)("Nombre"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrdenaDesdeElEncabezadoDeLaColumna()
         Using f As GrillaPruebaForm = Abrir()
