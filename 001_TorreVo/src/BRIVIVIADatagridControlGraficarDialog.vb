@@ -233,9 +233,9 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                 ' each MouseMove sets an absolute angle and moves never add up.
                 Dim x As Integer = mouseDownPoint.X - e.X
                 sum = origRotation
-                ' Runs x + 1 times and the i <> x guard skips the last pass, so sum moves exactly
-                ' x one-degree steps from origRotation.
-                For i = 0 To x
+                ' Runs |x| + 1 times and the i <> x guard skips the last pass, so sum moves exactly
+                ' |x| one-degree steps from origRotation.
+                For i = 0 To x Step If(x < 0, -1, 1)
                     If i <> x Then
                         If x > 0 Then
                             ' Wraps past 180 to -179 so Rotation stays within the -180..180 range
@@ -257,7 +257,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                 ' Dragging down makes y positive and raises the inclination.
                 Dim y As Integer = e.Y - mouseDownPoint.Y
                 sum = origInclination
-                For i = 0 To y
+                For i = 0 To y Step If(y < 0, -1, 1)
                     If i <> y Then
                         If y > 0 Then
                             ' Wraps past 90 to -89 so Inclination stays within -90..90;
