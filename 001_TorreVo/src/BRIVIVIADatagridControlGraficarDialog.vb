@@ -302,7 +302,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
 
                 Dim x As Integer = mouseDownPoint.X - e.X
                 sum = origRotation
-                For i = 0 To x
+                For i = 0 To x Step If(x < 0, -1, 1)
                     If i <> x Then
                         If x > 0 Then
                             If sum >= 180 Then
@@ -321,7 +321,7 @@ Public Class BRIVIVIADatagridControlGraficarDialog
 
                 Dim y As Integer = e.Y - mouseDownPoint.Y
                 sum = origInclination
-                For i = 0 To y
+                For i = 0 To y Step If(y < 0, -1, 1)
                     If i <> y Then
                         If y > 0 Then
                             If sum >= 90 Then

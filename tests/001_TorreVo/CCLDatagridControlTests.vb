@@ -456,24 +456,26 @@ Public Class CCLDatagridControlTests
         Assert.Equal(Enumerable.Range(0, 17).Sum(Function(k) (1 + 3 * k) * 1.5), Puntos("G1"))
     End Sub
 
-    ''' <summary>Dragging the bar chart 5 pixels right and up turns it 5 degrees and tilts it 5 degrees.</summary>
+    ''' <summary>Dragging the bar chart, and then the pie chart, 5 pixels right and up turns each 5 degrees and tilts it 5 degrees.</summary>
     <Fact>
-    Public Sub ArrastrarElGraficoDeBarrasALaDerechaYArribaLoGira()
-        Dim Antes, Despues As Drawing.Point
+    Public Sub ArrastrarLosGraficosALaDerechaYArribaLosGira()
+        Dim Giros As New List(Of Drawing.Point)
         Using f As GrillaPruebaForm = Abrir()
             ConDialogo(Function(d)
                            If d.GetType().Name <> "BRIVIVIADatagridControlGraficarDialog" Then Return False
-                           Dim Grafico As Object = d.Controls.Find("GraficoBarras", True)(0)
-                           Dim Raton = Sub(Manejador As String, X As Integer, Y As Integer) d.GetType().GetMethod(Manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, New Object() {Grafico, New MouseEventArgs(MouseButtons.Left, 1, X, Y, 0)})
-                           Antes = New Drawing.Point(Grafico.ChartAreas(0).Area3DStyle.Rotation, Grafico.ChartAreas(0).Area3DStyle.Inclination)
-                           Raton("GraficoBarras_MouseDown", 100, 50)
-                           Raton("GraficoBarras_MouseMove", 105, 45)
-                           Despues = New Drawing.Point(Grafico.ChartAreas(0).Area3DStyle.Rotation, Grafico.ChartAreas(0).Area3DStyle.Inclination)
+                           For Each Nombre In {"GraficoBarras", "GraficoTorta"}
+                               Dim Grafico As Object = d.Controls.Find(Nombre, True)(0)
+                               Dim Raton = Sub(Manejador As String, X As Integer, Y As Integer) d.GetType().GetMethod(Nombre & Manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, New Object() {Grafico, New MouseEventArgs(MouseButtons.Left, 1, X, Y, 0)})
+                               Dim Antes As New Drawing.Point(Grafico.ChartAreas(0).Area3DStyle.Rotation, Grafico.ChartAreas(0).Area3DStyle.Inclination)
+                               Raton("_MouseDown", 100, 50)
+                               Raton("_MouseMove", 105, 45)
+                               Giros.Add(New Drawing.Point(Antes.X - Grafico.ChartAreas(0).Area3DStyle.Rotation, Antes.Y - Grafico.ChartAreas(0).Area3DStyle.Inclination))
+                           Next
                            d.Close()
                            Return True
                        End Function, Sub() f.Grilla.CCLToolBarr.Items("btnGrafico").PerformClick())
         End Using
-        Assert.Equal(New Drawing.Point(Antes.X - 5, Antes.Y - 5), Despues)
+        Assert.Equal({New Drawing.Point(5, 5), New Drawing.Point(5, 5)}, Giros)
     End Sub
 
     <Fact>
