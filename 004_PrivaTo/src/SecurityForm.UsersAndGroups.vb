@@ -70,7 +70,7 @@ Partial Public Class SecurityForm
         End Try
     End Sub
 
-    Private Function GenerateInitialPassword() As String
+    Friend Shared Function GenerateInitialPassword() As String
         Const Chars As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz0123456789"
         Dim Result As New System.Text.StringBuilder()
         Dim Buffer(0) As Byte

@@ -206,7 +206,7 @@ Public Class SecurityFormBasic
             TxtUserName.Tag = Nothing
             Dim NewUser As New TSC_USERS
             NewUser.USR_NAME = GetAvailableUserName()
-            NewUser.USR_PASSWORD = (NewUser.USR_NAME & 123)
+            NewUser.USR_PASSWORD = SecurityForm.GenerateInitialPassword()
             TscUserDao.Create(NewUser, ctx.UserName)
             Dim lswitem As New MyListViewItem
             lswitem.ValueItem = NewUser

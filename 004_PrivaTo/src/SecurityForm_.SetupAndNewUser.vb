@@ -78,7 +78,7 @@ Partial Public Class SecurityForm_
     Private Sub TlsUserNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TlsUserNew.Click
         Try
             Dim NewUser As New TSC_USERS With {.USR_NAME = GetAvailableUserName()}
-            NewUser.USR_PASSWORD = NewUser.USR_NAME & 123
+            NewUser.USR_PASSWORD = SecurityForm.GenerateInitialPassword()
             Call New TscUserDao(Context).Create(NewUser, ctx.UserName)
             Context.SaveChanges()
             Dim Item As New MyListViewItem With {.ValueItem = NewUser, .Text = NewUser.USR_NAME}

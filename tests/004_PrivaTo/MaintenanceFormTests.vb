@@ -314,9 +314,11 @@ Public Class MaintenanceFormTests
         Dim Users = New ServiceMaintenance().TscUserGetList("Y")
         Assert.Equal(Before + 1, Users.Count)
         Assert.Equal(Users.Count, Users.Select(Function(u) u.USR_NAME).Distinct.Count)
+        Dim NewUser = Users.OrderByDescending(Function(u) u.USR_ID).First
+        Assert.NotEqual(NewUser.USR_NAME & "123", NewUser.USR_PASSWORD)
         Assert.Empty(Messages)
         Using c As New ContextMaintenance
-            Call New TscUserDao(c).Delete(Users.OrderByDescending(Function(u) u.USR_ID).First, "tester")
+            Call New TscUserDao(c).Delete(NewUser, "tester")
             c.SaveChanges()
         End Using
     End Sub
