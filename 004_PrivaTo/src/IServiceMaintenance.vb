@@ -664,13 +664,11 @@ Public Interface IServiceMaintenance
                                   Optional Ean13 As String = Nothing, Optional CustomerId As Long = Nothing,
                                   Optional Code As String = Nothing, Optional Code2 As String = Nothing) As List(Of VMT_STORES_VO1)
     ''' <summary>
-    ''' This count takes no Code2, although TmtStoresGetByFilter does. When a list is filtered by
-    ''' Code2, this total is computed without that filter and can exceed the rows the list can page
-    ''' through.
+    ''' Counts the rows TmtStoresGetByFilter lists under the same filters, Code2 included.
     ''' </summary>
     Function TmtStoresGetCountByFilter(OwnerId As Long, Optional Name As String = Nothing,
                                        Optional Ean13 As String = Nothing, Optional CustomerId As Long = Nothing,
-                                       Optional Code As String = Nothing) As Long
+                                       Optional Code As String = Nothing, Optional Code2 As String = Nothing) As Long
     Function VmtCustomersVo1GetById(CustomerId As Long) As VMT_CUSTOMERS_VO1
     ''' <summary>
     ''' p_count_rows is ByRef so the implementation can hand back a total row count next to the

@@ -2327,7 +2327,7 @@ Partial Public Class ServiceMaintenance
         End Using
     End Function
 
-    Public Function TmtStoresGetCountByFilter(OwnerId As Long, Optional Name As String = Nothing, Optional Ean13 As String = Nothing, Optional CustomerId As Long = Nothing, Optional Code As String = Nothing) As Long Implements IServiceMaintenance.TmtStoresGetCountByFilter
+    Public Function TmtStoresGetCountByFilter(OwnerId As Long, Optional Name As String = Nothing, Optional Ean13 As String = Nothing, Optional CustomerId As Long = Nothing, Optional Code As String = Nothing, Optional Code2 As String = Nothing) As Long Implements IServiceMaintenance.TmtStoresGetCountByFilter
         Using Context = NewContext()
             Dim query = From o In Context.VMT_STORES_VO1
                         Where o.STR_DELETED = "N" AndAlso
@@ -2335,7 +2335,8 @@ Partial Public Class ServiceMaintenance
                               (String.IsNullOrEmpty(Name) OrElse o.STR_NAME.ToLower.Contains(Name.ToLower)) AndAlso
                               (String.IsNullOrEmpty(Ean13) OrElse o.STR_EAN13.ToLower.Contains(Ean13.ToLower)) AndAlso
                               (CustomerId = 0 OrElse o.STR_CUSTOMER_ID = CustomerId) AndAlso
-                              (String.IsNullOrEmpty(Code) OrElse o.STR_CODE.ToLower.Contains(Code.ToLower))
+                              (String.IsNullOrEmpty(Code) OrElse o.STR_CODE.ToLower.Contains(Code.ToLower)) AndAlso
+                              (String.IsNullOrEmpty(Code2) OrElse o.STR_CODE2.ToLower.Contains(Code2.ToLower))
                         Order By o.STR_NAME
                         Select o
             Return query.LongCount

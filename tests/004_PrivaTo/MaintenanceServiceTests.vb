@@ -43,6 +43,16 @@ Public Class MaintenanceServiceTests
         MaintenanceRulesTests.SoftDelete("TLY_SECTIONS", "SEC", "SEC_ID = " & Section)
     End Sub
 
+    ''' <summary>The stores' pager total under a Code2 filter counts the rows the list gives (no seed store has a Code2).</summary>
+    <Fact>
+    Public Sub StoresCountUnderACode2FilterIsTheListsRows()
+        Dim Code2 = "K" & Now.Ticks Mod 100000000
+        Dim o = Service.TmtStoresCreate(New TMT_STORES With {.STR_NAME = "TIENDA PRUEBA", .STR_CUSTOMER_ID = 1, .STR_CITY_ID = 1, .STR_CODE2 = Code2}, "tester")
+        Assert.Equal(1, Service.TmtStoresGetByFilter(0, 0, Nothing, 1, Code2:=Code2).Count)
+        Assert.Equal(1L, Service.TmtStoresGetCountByFilter(1, Code2:=Code2))
+        MaintenanceRulesTests.SoftDelete("TMT_STORES", "STR", "STR_ID = " & o.STR_ID)
+    End Sub
+
 End Class
 
 ''' <summary>The rules 004's service and DAOs rest on: the rack position procedures, the customer
