@@ -191,7 +191,7 @@ Friend Class ServiceInventory
         Try
             Using oContext As New ContextInventory
                 Dim oDao As New TinLpnsDao(oContext)
-                oDao.SpUpdLpnLocation(LpnId, LocationType, LocationId, User)
+                Return oDao.SpUpdLpnLocation(LpnId, LocationType, LocationId, User)
             End Using
         Catch oEx As Exception
             Throw oEx

@@ -110,7 +110,7 @@ Public Class TinLpnsDao
             Throw ex
         End Try
     End Sub
-    Public Sub SpUpdLpnLocation(ByVal LpnId As Long, ByVal LocationType As String, ByVal LocationId As Long, ByVal User As String)
+    Public Function SpUpdLpnLocation(ByVal LpnId As Long, ByVal LocationType As String, ByVal LocationId As Long, ByVal User As String) As String
         Try
             Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
             Dim rc = Context.PK_INVENTORY_SP_LPN_UPDLOCATION(LpnId, LocationType, LocationId, User, p_Msg)
@@ -118,11 +118,12 @@ Public Class TinLpnsDao
                 Throw New Exception(p_Msg.Value)
             Else
                 Context.SaveChanges()
+                Return p_Msg.Value
             End If
         Catch ex As Exception
             Throw ex
         End Try
-    End Sub
+    End Function
     Public Sub SpCloseLpnInterface(ByVal LpnId As Long, ByVal User As String)
         Try
             Dim p_Msg As New ObjectParameter("p_Msg", "NULL")
