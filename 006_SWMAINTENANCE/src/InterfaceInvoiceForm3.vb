@@ -67,12 +67,13 @@ Public Class InterfaceInvoiceForm3
             Dim QuantityLines As Long = 0
             AppModule.InitializeAppConfiguration()
 
-            command = "SQLLDR " & AppConfiguration.Settings("NodeUserName").Trim() & "/" &
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim userId As String = AppConfiguration.Settings("NodeUserName").Trim() & "/" &
                                   AppConfiguration.Settings("NodePassword").Trim() & "@//" &
                                   AppConfiguration.Settings("NodeHost").Trim() & ":" &
                                   AppConfiguration.Settings("NodePort").Trim() & "/" &
-                                  AppConfiguration.Settings("NodeServiceName").Trim() &
-                                  " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'"
+                                  AppConfiguration.Settings("NodeServiceName").Trim()
+            command = "SQLLDR CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'"
 
             ' {0} becomes the control file and {1} becomes the base path. For example, Uid "42"
             ' gives DATA tob_invoices_42.csv, LOG tob_invoices_42.log and BAD tob_invoices_42.bad,
@@ -81,7 +82,7 @@ Public Class InterfaceInvoiceForm3
             If File.Exists(files & ".log") Then File.Delete(files & ".log")
             If File.Exists(files & ".bad") Then File.Delete(files & ".bad")
             bad = False
-            ExecCommand(codigoUbicacion, QuantityLines, Directory.GetCurrentDirectory() + "\Temp\")
+            ExecCommand(codigoUbicacion, QuantityLines, Directory.GetCurrentDirectory() + "\Temp\", userId)
             Dim stWatch As Stopwatch
             stWatch = Stopwatch.StartNew()
             Threading.Thread.Sleep(0)
@@ -138,7 +139,7 @@ Public Class InterfaceInvoiceForm3
 
     End Function
 
-    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long, ByVal Path As String)
+    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long, ByVal Path As String, ByVal UserId As String)
         ' create a new process info
         Using processInfo As New Process
             Dim comspec As String = "CMD.EXE"
@@ -153,11 +154,14 @@ Public Class InterfaceInvoiceForm3
             ' Redirection requires UseShellExecute to be False, which is set below.
             processInfo.StartInfo.RedirectStandardOutput = True
             processInfo.StartInfo.RedirectStandardError = True
+            processInfo.StartInfo.RedirectStandardInput = True
 
             ' change the current process info to hidden (so we didnt need see the cmd.exe running)
             processInfo.StartInfo.UseShellExecute = False
             processInfo.StartInfo.WorkingDirectory = Path
             processInfo.Start()
+            processInfo.StandardInput.WriteLine(UserId)
+            processInfo.StandardInput.Close()
             processInfo.BeginErrorReadLine()
             processInfo.StandardOutput.ReadToEnd()
             processInfo.WaitForExit()

@@ -43,10 +43,12 @@ Public Class InterfaceItemsCodeForm3
             AppModule.InitializeAppConfiguration()
             ' {1} is the shared base path, so the log, bad and data files differ only by
             ' extension.
-            Dim Command = String.Format(AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim() & " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlFilePath, files)
+            Dim Command = String.Format("CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlFilePath, files)
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim UserId = AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim()
             If File.Exists(files + ".log") Then File.Delete(files + ".log")
             If File.Exists(files + ".bad") Then File.Delete(files + ".bad")
-            ExecCommand(Command, lngQtylines, System.IO.Directory.GetCurrentDirectory & "\Temp\")
+            ExecCommand(Command, lngQtylines, System.IO.Directory.GetCurrentDirectory & "\Temp\", UserId)
             Dim sw As Stopwatch = Stopwatch.StartNew()
             Threading.Thread.Sleep(0)
             sw.Stop()
@@ -97,7 +99,7 @@ Public Class InterfaceItemsCodeForm3
         End Try
     End Function
 
-    Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String)
+    Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String, UserId As String)
         Using cmdPs As New Process
             Dim cmd As String = "SQLLDR"
             ' The wait is 70 ms per line, so 1,000 lines allow 70,000 ms. A count of 0 waits
@@ -109,9 +111,12 @@ Public Class InterfaceItemsCodeForm3
             cmdPs.StartInfo.CreateNoWindow = True
             cmdPs.StartInfo.RedirectStandardOutput = True
             cmdPs.StartInfo.RedirectStandardError = True
+            cmdPs.StartInfo.RedirectStandardInput = True
             cmdPs.StartInfo.UseShellExecute = False
             cmdPs.StartInfo.WorkingDirectory = Path
             cmdPs.Start()
+            cmdPs.StandardInput.WriteLine(UserId)
+            cmdPs.StandardInput.Close()
             cmdPs.BeginOutputReadLine()
             cmdPs.BeginErrorReadLine()
             If timeOut <= 0 Then

@@ -47,11 +47,13 @@ Public Class InterfaceItemsForm3
             Dim fileData As Long = 0
 
             AppModule.InitializeAppConfiguration()
-            Dim command As String = String.Format("SQLLDR " + AppConfiguration.Settings("NodeUserName").Trim() + "/" + AppConfiguration.Settings("NodePassword").Trim() + "@//" + AppConfiguration.Settings("NodeHost").Trim() + ":" + AppConfiguration.Settings("NodePort").Trim + "/" + AppConfiguration.Settings("NodeServiceName").Trim() + " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", pathFile, files)
+            Dim command As String = String.Format("SQLLDR CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", pathFile, files)
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim userId As String = AppConfiguration.Settings("NodeUserName").Trim() + "/" + AppConfiguration.Settings("NodePassword").Trim() + "@//" + AppConfiguration.Settings("NodeHost").Trim() + ":" + AppConfiguration.Settings("NodePort").Trim + "/" + AppConfiguration.Settings("NodeServiceName").Trim()
 
             If File.Exists(files + ".log") Then File.Delete(files + ".log")
             If File.Exists(files + ".bad") Then File.Delete(files + ".bad")
-            ExecCommand(command, fileData, Directory.GetCurrentDirectory + "\Temp\")
+            ExecCommand(command, fileData, Directory.GetCurrentDirectory + "\Temp\", userId)
 
             Dim sw As Stopwatch = Stopwatch.StartNew()
             System.Threading.Thread.Sleep(0)
@@ -109,7 +111,7 @@ Public Class InterfaceItemsForm3
 
     End Function
 
-    Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String)
+    Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String, UserId As String)
         Using processCommand As New Process()
 
             Dim filename As String = "CMD.EXE"
@@ -124,10 +126,13 @@ Public Class InterfaceItemsForm3
             processCommand.StartInfo.CreateNoWindow = True
             processCommand.StartInfo.RedirectStandardOutput = True
             processCommand.StartInfo.RedirectStandardError = True
+            processCommand.StartInfo.RedirectStandardInput = True
             processCommand.StartInfo.UseShellExecute = False
             processCommand.StartInfo.WorkingDirectory = Path
 
             processCommand.Start()
+            processCommand.StandardInput.WriteLine(UserId)
+            processCommand.StandardInput.Close()
             processCommand.BeginOutputReadLine()
             processCommand.BeginErrorReadLine()
             If maxTime > 0 Then

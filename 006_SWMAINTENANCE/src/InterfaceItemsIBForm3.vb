@@ -42,7 +42,9 @@ Public Class InterfaceItemsIBForm3
             files = Directory.GetCurrentDirectory() & "\Temp\invt_inventory_" & Uid
             Dim qtyLines As Int64 = 0
             AppModule.InitializeAppConfiguration()
-            Dim mySqlldr = "SQLLDR " & AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim() & " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'"
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim myUserId = AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim()
+            Dim mySqlldr = "SQLLDR CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'"
             ' {0} is the control file, and {1} is the shared base path for the log, bad and data
             ' files.
             Dim myCommand As String = String.Format(mySqlldr, dirFile, files)
@@ -50,7 +52,7 @@ Public Class InterfaceItemsIBForm3
             If File.Exists(files & ".log") Then File.Delete(files & ".log")
             If File.Exists(files & ".bad") Then File.Delete(files & ".bad")
             bad = False
-            ExecCommand(myCommand, qtyLines, Directory.GetCurrentDirectory & "\Temp\")
+            ExecCommand(myCommand, qtyLines, Directory.GetCurrentDirectory & "\Temp\", myUserId)
             Dim sw = System.Diagnostics.Stopwatch.StartNew
             Thread.Sleep(CInt(0))
             sw.Stop()
@@ -104,7 +106,7 @@ Public Class InterfaceItemsIBForm3
         End Try
 
     End Function
-    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Int64, Path As String)
+    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Int64, Path As String, UserId As String)
         Using extProcess = New Process
             Dim file = "CMD.EXE"
             ' TimeOut is 70 ms per input line. WaitForExit waits for the loader to end, so the
@@ -117,9 +119,12 @@ Public Class InterfaceItemsIBForm3
             extProcess.StartInfo.CreateNoWindow = True
             extProcess.StartInfo.RedirectStandardOutput = True
             extProcess.StartInfo.RedirectStandardError = True
+            extProcess.StartInfo.RedirectStandardInput = True
             extProcess.StartInfo.UseShellExecute = False
             extProcess.StartInfo.WorkingDirectory = Path
             extProcess.Start()
+            extProcess.StandardInput.WriteLine(UserId)
+            extProcess.StandardInput.Close()
             extProcess.BeginOutputReadLine()
             extProcess.BeginErrorReadLine()
             extProcess.WaitForExit()

@@ -45,11 +45,13 @@ Public Class InterfaceItemsLocationForm3
             AppModule.InitializeAppConfiguration()
             ' The log, bad and data files share one base path ending in Uid, so each user's files
             ' stay apart.
-            Command = String.Format("SQLLDR " + AppConfiguration.Settings("NodeUserName").Trim() + "/" + AppConfiguration.Settings("NodePassword").Trim() + "@//" + AppConfiguration.Settings("NodeHost").Trim() + ":" + AppConfiguration.Settings("NodePort").Trim() + "/" + AppConfiguration.Settings("NodeServiceName").Trim() + " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", Control, files)
+            Command = String.Format("SQLLDR CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", Control, files)
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim UserId As String = AppConfiguration.Settings("NodeUserName").Trim() + "/" + AppConfiguration.Settings("NodePassword").Trim() + "@//" + AppConfiguration.Settings("NodeHost").Trim() + ":" + AppConfiguration.Settings("NodePort").Trim() + "/" + AppConfiguration.Settings("NodeServiceName").Trim()
             If System.IO.File.Exists(files + ".log") Then System.IO.File.Delete(files + ".log")
             If System.IO.File.Exists(files + ".bad") Then System.IO.File.Delete(files + ".bad")
             bad = False
-            ExecCommand(Command, QtyLines, Directory.GetCurrentDirectory() + "\Temp\")
+            ExecCommand(Command, QtyLines, Directory.GetCurrentDirectory() + "\Temp\", UserId)
 
             Dim timer As Stopwatch = Stopwatch.StartNew()
             System.Threading.Thread.Sleep(0)
@@ -115,7 +117,7 @@ Public Class InterfaceItemsLocationForm3
         End Try
     End Function
 
-    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long, Path As String)
+    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long, Path As String, ByVal UserId As String)
         Using proc As New Process
             Dim FileName = "CMD.EXE"
             'Define the maximun timeout for the process is 70 miliseconds by line de data
@@ -126,9 +128,12 @@ Public Class InterfaceItemsLocationForm3
             proc.StartInfo.CreateNoWindow = True
             proc.StartInfo.RedirectStandardOutput = True
             proc.StartInfo.RedirectStandardError = True
+            proc.StartInfo.RedirectStandardInput = True
             proc.StartInfo.UseShellExecute = False
             proc.StartInfo.WorkingDirectory = Path
             proc.Start()
+            proc.StandardInput.WriteLine(UserId)
+            proc.StandardInput.Close()
             proc.BeginOutputReadLine()
             proc.BeginErrorReadLine()
             ' With QtyLines passed as 0, this call waits until the loader exits. With 1000 lines

@@ -56,10 +56,12 @@ Public Class InterfaceItemsUomsForm3
             AppModule.InitializeAppConfiguration()
             ' {0} is the control file and {1} is the base path shared by the log, bad and data
             ' files.
-            Dim command As String = String.Format("SQLLDR " & AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim() & " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlFile, files)
+            Dim command As String = String.Format("SQLLDR CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlFile, files)
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim userId As String = AppConfiguration.Settings("NodeUserName").Trim() & "/" & AppConfiguration.Settings("NodePassword").Trim() & "@//" & AppConfiguration.Settings("NodeHost").Trim() & ":" & AppConfiguration.Settings("NodePort").Trim() & "/" & AppConfiguration.Settings("NodeServiceName").Trim()
             If System.IO.File.Exists(files & ".log") Then System.IO.File.Delete(files & ".log")
             If System.IO.File.Exists(files & ".bad") Then System.IO.File.Delete(files & ".bad")
-            ExecCommand(command, vars, System.IO.Directory.GetCurrentDirectory() & "\Temp\")
+            ExecCommand(command, vars, System.IO.Directory.GetCurrentDirectory() & "\Temp\", userId)
 
 
             Dim watch1 = System.Diagnostics.Stopwatch.StartNew()
@@ -125,7 +127,7 @@ Public Class InterfaceItemsUomsForm3
     ''' <param name="Command">Comando a ejecutar</param>
     ''' <param name="QtyLines">Cantidad de lineas de datos.</param>
     Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long,
-                            ByVal Path As String)
+                            ByVal Path As String, ByVal UserId As String)
         Using oProcess As New Process()
 
             Dim oStartInfo As New ProcessStartInfo("CMD.EXE")
@@ -138,12 +140,15 @@ Public Class InterfaceItemsUomsForm3
             'Hacer que nuestra ventana sea visible o no
             oStartInfo.RedirectStandardOutput = True
             oStartInfo.RedirectStandardError = True
+            oStartInfo.RedirectStandardInput = True
             oStartInfo.UseShellExecute = False
             ' The loader runs from the Temp folder where its files are.
             oStartInfo.WorkingDirectory = Path
             'Iniciamos el proceso
             oProcess.StartInfo = oStartInfo
             oProcess.Start()
+            oProcess.StandardInput.WriteLine(UserId)
+            oProcess.StandardInput.Close()
             ' Read the redirected output so the loader never blocks on a full pipe.
             oProcess.BeginOutputReadLine()
             oProcess.BeginErrorReadLine()

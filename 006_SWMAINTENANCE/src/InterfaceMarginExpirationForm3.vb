@@ -79,19 +79,19 @@ Public Class InterfaceMarginExpirationForm3
             Dim cont As Long = 0
 
             Call AppModule.InitializeAppConfiguration()
-            ' Connect string is user/password@//host:port/service. The settings values are
-            ' concatenated outside the format string, so braces in them are kept as they are.
-            Command = AppConfiguration.Settings("NodeUserName").Trim & "/" & AppConfiguration.Settings("NodePassword").Trim _
+            ' Connect string is user/password@//host:port/service. It goes to the loader's standard
+            ' input, not onto its command line.
+            Dim UserId As String = AppConfiguration.Settings("NodeUserName").Trim & "/" & AppConfiguration.Settings("NodePassword").Trim _
             & "@//" & AppConfiguration.Settings("NodeHost").Trim _
             & ":" & AppConfiguration.Settings("NodePort").Trim _
-            & "/" & AppConfiguration.Settings("NodeServiceName").Trim _
-            & String.Format(" CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", control, files)
+            & "/" & AppConfiguration.Settings("NodeServiceName").Trim
+            Command = String.Format("CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", control, files)
 
             If File.Exists(files & ".log") Then File.Delete(files & ".log")
             If File.Exists(files & ".bad") Then File.Delete(files & ".bad")
             bad = False
 
-            Call ExecCommand(Command, cont, Directory.GetCurrentDirectory & "\Temp\")
+            Call ExecCommand(Command, cont, Directory.GetCurrentDirectory & "\Temp\", UserId)
 
             Dim watch As Stopwatch
             watch = Stopwatch.StartNew()
@@ -162,7 +162,7 @@ Public Class InterfaceMarginExpirationForm3
 
     End Function
 
-    Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String)
+    Private Sub ExecCommand(Command As String, QtyLines As Long, Path As String, UserId As String)
 
         Using sqlLdr As New System.Diagnostics.Process
             Dim cmd As String = "SQLLDR"
@@ -175,9 +175,12 @@ Public Class InterfaceMarginExpirationForm3
             sqlLdr.StartInfo.CreateNoWindow = True
             sqlLdr.StartInfo.RedirectStandardOutput = True
             sqlLdr.StartInfo.RedirectStandardError = True
+            sqlLdr.StartInfo.RedirectStandardInput = True
             sqlLdr.StartInfo.UseShellExecute = False
             sqlLdr.StartInfo.WorkingDirectory = Path
             sqlLdr.Start()
+            sqlLdr.StandardInput.WriteLine(UserId)
+            sqlLdr.StandardInput.Close()
             sqlLdr.BeginOutputReadLine()
             sqlLdr.BeginErrorReadLine()
             If timeout > 0 Then

@@ -44,18 +44,18 @@ Public Class InterfaceRegulatoryForm3
             AppModule.InitializeAppConfiguration()
 
             ' LOG, BAD and DATA all reuse placeholder {1}, so they differ only by extension.
-            Dim Cmd As String = String.Format("SQLLDR " +
-                            AppConfiguration.Settings("NodeUserName").Trim() + "/" +
+            Dim Cmd As String = String.Format("SQLLDR CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlfile, files)
+            ' The userid goes to the loader's standard input, not onto its command line.
+            Dim UserId As String = AppConfiguration.Settings("NodeUserName").Trim() + "/" +
                             AppConfiguration.Settings("NodePassword").Trim() + "@//" +
                             AppConfiguration.Settings("NodeHost").Trim() + ":" +
                             AppConfiguration.Settings("NodePort").Trim() + "/" +
-                            AppConfiguration.Settings("NodeServiceName").Trim() +
-                                              " CONTROL='{0}' LOG='{1}.log' BAD='{1}.bad' DATA='{1}.csv'", ctlfile, files)
+                            AppConfiguration.Settings("NodeServiceName").Trim()
 
             If System.IO.File.Exists(files + ".log") Then System.IO.File.Delete(files + ".log")
             If System.IO.File.Exists(files + ".bad") Then System.IO.File.Delete(files + ".bad")
             bad = False
-            ExecCommand(Cmd, QtyLines, IO.Directory.GetCurrentDirectory + "\Temp\")
+            ExecCommand(Cmd, QtyLines, IO.Directory.GetCurrentDirectory + "\Temp\", UserId)
 
             Dim stopwatch As Stopwatch = Stopwatch.StartNew()
             System.Threading.Thread.Sleep(0)
@@ -112,7 +112,7 @@ Public Class InterfaceRegulatoryForm3
             Return False
         End Try
     End Function
-    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long, ByVal Path As String)
+    Private Sub ExecCommand(ByVal Command As String, ByVal QtyLines As Long, ByVal Path As String, ByVal UserId As String)
         Using myProcess As New System.Diagnostics.Process()
             'Show hidden command line
             Dim _cmd As String = "CMD.EXE"
@@ -125,11 +125,14 @@ Public Class InterfaceRegulatoryForm3
             myProcess.StartInfo.CreateNoWindow = True
             myProcess.StartInfo.RedirectStandardOutput = True
             myProcess.StartInfo.RedirectStandardError = True
+            myProcess.StartInfo.RedirectStandardInput = True
             ' Output redirection needs UseShellExecute set to False.
             myProcess.StartInfo.UseShellExecute = False
             myProcess.StartInfo.WorkingDirectory = Path
 
             myProcess.Start()
+            myProcess.StandardInput.WriteLine(UserId)
+            myProcess.StandardInput.Close()
             myProcess.BeginOutputReadLine()
             myProcess.BeginErrorReadLine()
             myProcess.WaitForExit()

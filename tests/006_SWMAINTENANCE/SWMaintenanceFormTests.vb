@@ -274,6 +274,41 @@ Public Class SWMaintenanceFormTests
         End Try
     End Sub
 
+    ''' <summary>Step 3 of the item-location import runs CMD.EXE /c SQLLDR with the userid (user/password@//host:port/service) on
+    ''' the loader's input: the stand-in, behind a SQLLDR that keeps its arguments, loads the line, and no userid is on its command line.</summary>
+    <Fact>
+    Public Sub ItemLocationLoadKeepsThePasswordOffTheCommandLine()
+        Dim Uid = New Service().TmtInterfaceItemsGetSecuence().ToString, Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "sqlldr-" & Now.Ticks)).FullName
+        Dim Stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "SqlLoader")), Path = Environment.GetEnvironmentVariable("PATH")
+        Dim Port = Text.RegularExpressions.Regex.Match(Configuration.ConfigurationManager.ConnectionStrings("MaintenanceContext").ConnectionString, "PORT=(\d+)").Groups(1).Value
+        IO.File.WriteAllText(Dir & "/SQLLDR", "#!/bin/sh" & vbLf & "echo ""$@"" > " & Dir & "/args" & vbLf & "exec " & Stubs & "/SQLLDR ""$@""" & vbLf)
+        Process.Start("chmod", "+x " & Dir & "/SQLLDR").WaitForExit()
+        ' The step works in the current folder: its Resources and Temp, <product>.exe (SWMAINTENANCE here), whose configuration it
+        ' opens, and the loader's working folder "<folder>\Temp\" (Mono makes it "<folder>/Temp\"); it reads the node from
+        ' ApplicationData/<product>/appDalvodex.config, which the login writes.
+        Process.Start("mkdir", "'" & Dir & "/Temp\'").WaitForExit()
+        IO.File.WriteAllText(Dir & "/SWMAINTENANCE.exe", "")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources", "item_location.ctl"), IO.Directory.CreateDirectory(Dir & "/Resources").FullName & "/item_location.ctl")
+        IO.File.WriteAllText(IO.Directory.CreateDirectory(Dir & "/Temp").FullName & "/item_location_" & Uid & ".csv", InterfaceFileForm2.DataFile(Uid, 1, 1, Sheet("UBICACION,SKU,MINIMO,MAXIMO", {"PA-01-10-1", "SKU1", "1", "5"}), 4))
+        IO.File.WriteAllText(IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SWMAINTENANCE")).FullName & "/appDalvodex.config",
+            "<configuration><appSettings><add key=""AppSettingsKeyValidated"" value=""NodeHostModified""/><add key=""NodeHost"" value=""127.0.0.1""/><add key=""NodePort"" value=""" & Port &
+            """/><add key=""NodeServiceName"" value=""dalvodex""/><add key=""NodeUserName"" value=""dalvodex""/><add key=""NodePassword"" value=""dalvodex""/></appSettings></configuration>")
+        IO.Directory.SetCurrentDirectory(Dir)
+        Environment.SetEnvironmentVariable("PATH", Dir & ":" & Stubs & ":" & Path)
+        Try
+            Using f As New InterfaceItemsLocationForm3(ctx)
+                GetType(InterfaceItemsLocationForm3).GetField("Uid", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, Uid)
+                GetType(InterfaceItemsLocationForm3).GetMethod("ExecuteSqlLoader", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                Assert.Contains("1 Rows successfully loaded.", CStr(GetType(InterfaceItemsLocationForm3).GetField("texto", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            End Using
+            Assert.DoesNotContain("@//", IO.File.ReadAllText(Dir & "/args"))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Path)
+            IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+            Process.Start("rm", "-rf '" & Dir & "'").WaitForExit()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub InvoiceImportWritesTheInvoiceOfTheOrder()
         Dim Service As IService = New Service
