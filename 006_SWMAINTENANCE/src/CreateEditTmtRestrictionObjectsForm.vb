@@ -163,9 +163,7 @@ Public Class CreateEditTmtRestrictionObjectsForm
 
     Private Sub Save()
         Try
-            ' The saved name is the display text of the chosen item, while validation and the
-            ' duplicate lookup use its SelectedValue.
-            oObject.RSO_NAME = CmbName.Text
+            oObject.RSO_NAME = CmbName.SelectedValue
             oObject.RSO_ALIAS = TxtAlias.Text
             oObject.RSO_DESCRIPTION = TxtDescription.Text
             oObject.RSO_TASK_TYPE_ID = CmbTaskType.SelectedValue
