@@ -156,10 +156,10 @@ Partial Public Class CreateMaterialMasterForm_Mod
             ' control is not checked.
             If Not CCLDatagridControlMaximosMinimos.Cargando And Not CCLDatagridControlMaximosMinimos.AgregandoFilaNueva Then
                 Dim msgRow = ""
-                ' More than one match is needed to reject the code, so a single match (such as the
-                ' row still holding its own unchanged code) passes. Single quotes are doubled so
-                ' the typed code stays one literal in the filter expression.
-                If CCLDatagridControlMaximosMinimos.CCLDatos.Datos.Select("RCP_CODE ='" + e.FormattedValue.ToString.Replace("'", "''") + "'").Length > 1 Then
+                ' The code is rejected when any row other than the one being edited has it; that
+                ' row still holds its old code while editing. Single quotes are doubled so the
+                ' typed code stays one literal in the filter expression.
+                If CCLDatagridControlMaximosMinimos.CCLDatos.Datos.Select("RCP_CODE ='" + e.FormattedValue.ToString.Replace("'", "''") + "'").Any(Function(r) r IsNot CType(CCLDatagridControlMaximosMinimos.CCLDataGridView.Rows(e.RowIndex).DataBoundItem, DataRowView).Row) Then
                     CCLUtilidades.ShowAlert("La ubicación ingresada ya existe")
                     e.Cancel = True
                 End If
