@@ -290,7 +290,8 @@ Public Class SWMaintenanceFormTests
         IO.File.WriteAllText(Dir & "/SWMAINTENANCE.exe", "")
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources", "item_location.ctl"), IO.Directory.CreateDirectory(Dir & "/Resources").FullName & "/item_location.ctl")
         IO.File.WriteAllText(IO.Directory.CreateDirectory(Dir & "/Temp").FullName & "/item_location_" & Uid & ".csv", InterfaceFileForm2.DataFile(Uid, 1, 1, Sheet("UBICACION,SKU,MINIMO,MAXIMO", {"PA-01-10-1", "SKU1", "1", "5"}), 4))
-        IO.File.WriteAllText(IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SWMAINTENANCE")).FullName & "/appDalvodex.config",
+        Dim Node = IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SWMAINTENANCE")).FullName & "/appDalvodex.config"
+        IO.File.WriteAllText(Node,
             "<configuration><appSettings><add key=""AppSettingsKeyValidated"" value=""NodeHostModified""/><add key=""NodeHost"" value=""127.0.0.1""/><add key=""NodePort"" value=""" & Port &
             """/><add key=""NodeServiceName"" value=""dalvodex""/><add key=""NodeUserName"" value=""dalvodex""/><add key=""NodePassword"" value=""dalvodex""/></appSettings></configuration>")
         IO.Directory.SetCurrentDirectory(Dir)
@@ -306,6 +307,7 @@ Public Class SWMaintenanceFormTests
             Environment.SetEnvironmentVariable("PATH", Path)
             IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
             Process.Start("rm", "-rf '" & Dir & "'").WaitForExit()
+            IO.File.Delete(Node)
         End Try
     End Sub
 
