@@ -244,6 +244,16 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>ToDataTable on a grid with no registered columns takes the values of the list's properties.</summary>
+    <Fact>
+    Public Sub ToDataTableSinColumnasRegistradasTomaLosValoresDeLaLista()
+        Using Grilla As New CCLDatagridControl
+            Dim Tabla As DataTable = Grilla.ToDataTable(New List(Of GrillaPruebaForm.Articulo) From {New GrillaPruebaForm.Articulo With {.Id = 7, .Nombre = "Siete"}})
+            Assert.Equal(7L, Tabla.Rows(0)("Id"))
+            Assert.Equal("Siete", Tabla.Rows(0)("Nombre"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrdenaDesdeElEncabezadoDeLaColumna()
         Using f As GrillaPruebaForm = Abrir()
@@ -321,6 +331,23 @@ Public Class CCLDatagridControlTests
             Assert.Equal(Esperado, CDec(Total.SubItems(Lista.Columns("Cantidad").Index).Text))
             Assert.Contains(Filas, Function(i) i.Text = "Total: 17")
             Assert.Equal(19, Filas.Count)
+        End Using
+    End Sub
+
+    ''' <summary>Totals over Cantidad confirmed twice (as the totals dialog does), with one empty cell: the totals row sums the others.</summary>
+    <Fact>
+    Public Sub TotalizarDeNuevoConUnaCeldaVaciaSumaLasDemas()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.SinColumnas = True
+                                                x.Grilla.AgregarColumnas("Cantidad", "Cantidad", True, GetType(Decimal))
+                                            End Sub)
+            Dim Datos As DataTable = f.Grilla.CCLDatos.Datos
+            Datos.Rows(0)("Cantidad") = DBNull.Value
+            f.Grilla.CCLDatos.columnastotales.AddcolumnastotalesRow("Cantidad", "Cantidad", 1)
+            Dim InitTotales As Reflection.MethodInfo = GetType(CCLDatagridControl).GetMethod("InitTotales", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            InitTotales.Invoke(f.Grilla, New Object() {True})
+            InitTotales.Invoke(f.Grilla, New Object() {True})
+            Assert.Equal(Enumerable.Range(2, 49).Sum(Function(k) k * 1.5D), Datos.Rows(Datos.Rows.Count - 1)("Cantidad"))
         End Using
     End Sub
 
@@ -427,6 +454,28 @@ Public Class CCLDatagridControlTests
         End Using
         Assert.Equal(3, Puntos.Count)
         Assert.Equal(Enumerable.Range(0, 17).Sum(Function(k) (1 + 3 * k) * 1.5), Puntos("G1"))
+    End Sub
+
+    ''' <summary>Dragging the bar chart, and then the pie chart, 5 pixels right and up turns each 5 degrees and tilts it 5 degrees.</summary>
+    <Fact>
+    Public Sub ArrastrarLosGraficosALaDerechaYArribaLosGira()
+        Dim Giros As New List(Of Drawing.Point)
+        Using f As GrillaPruebaForm = Abrir()
+            ConDialogo(Function(d)
+                           If d.GetType().Name <> "BRIVIVIADatagridControlGraficarDialog" Then Return False
+                           For Each Nombre In {"GraficoBarras", "GraficoTorta"}
+                               Dim Grafico As Object = d.Controls.Find(Nombre, True)(0)
+                               Dim Raton = Sub(Manejador As String, X As Integer, Y As Integer) d.GetType().GetMethod(Nombre & Manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, New Object() {Grafico, New MouseEventArgs(MouseButtons.Left, 1, X, Y, 0)})
+                               Dim Antes As New Drawing.Point(Grafico.ChartAreas(0).Area3DStyle.Rotation, Grafico.ChartAreas(0).Area3DStyle.Inclination)
+                               Raton("_MouseDown", 100, 50)
+                               Raton("_MouseMove", 105, 45)
+                               Giros.Add(New Drawing.Point(Antes.X - Grafico.ChartAreas(0).Area3DStyle.Rotation, Antes.Y - Grafico.ChartAreas(0).Area3DStyle.Inclination))
+                           Next
+                           d.Close()
+                           Return True
+                       End Function, Sub() f.Grilla.CCLToolBarr.Items("btnGrafico").PerformClick())
+        End Using
+        Assert.Equal({New Drawing.Point(5, 5), New Drawing.Point(5, 5)}, Giros)
     End Sub
 
     <Fact>
