@@ -453,6 +453,12 @@ Partial Public Class CCLDatagridControl
         Try
             Dim TipoDeDato As CCLUtilidades.TipoDato
 
+            For C As Integer = 0 To DataTable.Columns.Count - 1
+                ' Spaces are replaced with underscores before the columns are added and the rows
+                ' imported, so both use the new names.
+                DataTable.Columns(C).ColumnName = DataTable.Columns(C).ColumnName.ToString.Replace(" ", "_")
+            Next
+
             If _TipoAdicionColumnas = TipoAdicionColumnas.Automatico Then
                 'Adicionamos las columnas
                 For Each Col As DataColumn In DataTable.Columns
@@ -473,12 +479,6 @@ Partial Public Class CCLDatagridControl
             Next
 
             _DataTable = NuevaTabla
-
-            For C As Integer = 0 To _DataTable.Columns.Count - 1
-                ' Spaces are replaced with underscores after the import, so the import matched on
-                ' the original names.
-                _DataTable.Columns(C).ColumnName = _DataTable.Columns(C).ColumnName.ToString.Replace(" ", "_")
-            Next
 
             TipoDeDato = 0
 

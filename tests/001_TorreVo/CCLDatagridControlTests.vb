@@ -222,6 +222,20 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>In automatic mode a column whose name has a space keeps its values, and its empty cells take the text default.</summary>
+    <Fact>
+    Public Sub ColumnaConEspacioEnModoAutomaticoConservaSusValores()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.SinColumnas = True
+                                                x.Grilla.CCLTipoAdicionColumnas = CCLDatagridControl.TipoAdicionColumnas.Automatico
+                                                x.Tabla.Columns.Add("Mi Nota", GetType(String))
+                                                x.Tabla.Rows(0)("Mi Nota") = "a"
+                                            End Sub)
+            Dim Datos As DataTable = f.Grilla.CCLDatos.Datos
+            Assert.Equal({"a", ""}, {Datos.Rows(0)(4), Datos.Rows(1)(4)})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CargaDesdeUnaListaDeObjetos()
         Using f As GrillaPruebaForm = Abrir(Sub(x) x.UsarLista = True)
