@@ -64,10 +64,10 @@ Partial Public Class CCLDatagridControl
     End Sub
 
     Private Sub dtgControl_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles dtgControl.DataError
-        ' Errors on the row header (ColumnIndex -1) and errors with the current cell in a combo
+        ' Errors on the row header (ColumnIndex -1) and errors in a combo
         ' box column are left without a message.
         If Not e.ColumnIndex = -1 Then
-            If Not e.Exception Is Nothing And dtgControl.Columns(dtgControl.CurrentCell.ColumnIndex).CellType IsNot GetType(DataGridViewComboBoxCell) Then
+            If Not e.Exception Is Nothing And dtgControl.Columns(e.ColumnIndex).CellType IsNot GetType(DataGridViewComboBoxCell) Then
                 MessageBox.Show(e.Exception.Message, "Error en el campo " & dtgControl(e.ColumnIndex).HeaderText, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' The edit is given up, as Escape does, and the grid keeps the focus: under Mono the window, activated
                 ' again when the box closes, ends the edit anew, and the same value would fail and show the box for ever.

@@ -236,6 +236,23 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>A data error raised while the grid has no current cell shows its message.</summary>
+    <Fact>
+    Public Sub UnErrorDeDatosSinCeldaActualSeMuestra()
+        Using f As GrillaPruebaForm = Abrir()
+            Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+            Grilla.CurrentCell = Nothing
+            Dim Avisos As Integer
+            ConDialogo(Function(d)
+                           If d.GetType().Name <> "MessageBoxForm" Then Return False
+                           Avisos += 1
+                           d.DialogResult = DialogResult.OK
+                           Return True
+                       End Function, Sub() GetType(DataGridView).GetMethod("OnDataError", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grilla, New Object() {False, New DataGridViewDataErrorEventArgs(New FormatException("x"), Grilla.Columns("Cantidad").Index, 0, DataGridViewDataErrorContexts.Formatting)}))
+            Assert.Equal(1, Avisos)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CargaDesdeUnaListaDeObjetos()
         Using f As GrillaPruebaForm = Abrir(Sub(x) x.UsarLista = True)
