@@ -249,6 +249,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                 Dim indiceColumna As Integer
                 Dim ind As Integer
                 Dim strLineaTexto As String = String.Empty
+                Dim idItem As Long = 0
 
                 indiceGrupo = 1
                 ind = 1
@@ -267,10 +268,12 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                         dtRangosGrupos.Rows.Add(indiceGrupo, idInicio)
                         idInicio = idInicio + 1
 
-                        ' On the first pass inicio is 0, so every item of every group is visited.
-                        For k = CInt(inicio) To _ListViewOriginal.Groups(j).Items.Count - 1
+                        ' Items are counted across the groups in idItem, so each pass writes only the
+                        ' items from inicio to fin.
+                        For k = 0 To _ListViewOriginal.Groups(j).Items.Count - 1
 
-                            boolDataExiste = True
+                            boolDataExiste = idItem >= inicio And idItem <= fin
+                            idItem = idItem + 1
                             lista = _ListViewOriginal.Groups(j).Items(k)
 
                             ' Items whose ToolTipText is "total" are left out of the text file.
@@ -440,7 +443,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                     fin = fin + lTotalRecords
                 End If
 
-                If inicio >= _ListViewOriginal.Items.Count - 1 Then
+                If inicio > _ListViewOriginal.Items.Count - 1 Then
                     Exit For
                 End If
 
@@ -736,7 +739,7 @@ Public Class BRIVIVIADatagridControlExportarDatosDialog
                     fin = fin + lTotalRecords
                 End If
 
-                If inicio >= _ListViewOriginal.Items.Count - 1 Then
+                If inicio > _ListViewOriginal.Items.Count - 1 Then
                     Exit For
                 End If
 
