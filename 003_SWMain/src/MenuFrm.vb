@@ -265,7 +265,9 @@ Public Class MenuFrm
             If Not Tareas Is Nothing Then
                 Me.SuspendLayout()
                 pnlDetalleTareas.SuspendLayout()
-                pnlDetalleTareas.Controls.Clear()
+                For Each Fila As Control In pnlDetalleTareas.Controls.OfType(Of Control).ToList()
+                    Fila.Dispose()
+                Next
                 For Each Tarea In Tareas
                     ' Nothing assigned to a Decimal gives 0, so a missing rating is shown as 0.
                     numPuntaje = Nothing
@@ -303,7 +305,9 @@ Public Class MenuFrm
                 Me.SuspendLayout()
 
                 pnlDetalleIndicadores.SuspendLayout()
-                pnlDetalleIndicadores.Controls.Clear()
+                For Each Fila As Control In pnlDetalleIndicadores.Controls.OfType(Of Control).ToList()
+                    Fila.Dispose()
+                Next
                 Dim strKPIValue As String = String.Empty
                 For Each indicador In Indicadores
                     ' For example, a current value of 7 and a target of 10 give "7/10".
@@ -334,7 +338,9 @@ Public Class MenuFrm
                 Me.SuspendLayout()
 
                 pnlDetalleUsuarios.SuspendLayout()
-                pnlDetalleUsuarios.Controls.Clear()
+                For Each Fila As Control In pnlDetalleUsuarios.Controls.OfType(Of Control).ToList()
+                    Fila.Dispose()
+                Next
                 For Each Usuario In Usuarios
                     numPuntaje = Nothing
                     If Not Usuario.TTE_RATING Is Nothing Then

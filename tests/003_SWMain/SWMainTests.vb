@@ -132,4 +132,21 @@ Public Class SWMainTests
             Next
         End Using
     End Sub
+
+    ''' <summary>The Usuarios panel's timed refresh disposes the rows it replaces, so their window handles
+    ''' and handlers do not pile up over a session.</summary>
+    <Fact>
+    Public Sub UsersPanelRefreshDisposesTheRowsItReplaces()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        Using frm As New MenuFrm(LoginSession("admin", "admin", "ALMACEN PRINCIPAL"))
+            Dim Refresh = GetType(MenuFrm).GetMethod("InitializeControlPanelUsuarios", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Dim Panel = frm.Controls.Find("pnlDetalleUsuarios", True).Single()
+            Refresh.Invoke(frm, Nothing)
+            Dim Rows = Panel.Controls.Cast(Of Control).ToList()
+            Refresh.Invoke(frm, Nothing)
+            Assert.NotEmpty(Rows)
+            Assert.All(Rows, Sub(r) Assert.True(r.IsDisposed))
+            Assert.Equal(Rows.Count, Panel.Controls.Count)
+        End Using
+    End Sub
 End Class
