@@ -45,6 +45,7 @@ Public Class QueryTmtIncidentTypesForm_Mod
             StateTypes = ServiceMaintenance.TlyStateTypes
 
         Catch
+            Throw
         End Try
     End Sub
 
@@ -53,6 +54,7 @@ Public Class QueryTmtIncidentTypesForm_Mod
                             e As System.ComponentModel.RunWorkerCompletedEventArgs _
                             ) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then CCLUtilidades.ShowError(e.Error) : Exit Sub
             ' Binds the combo, so SelectedValue later gives the CODE of the chosen state, not its
             ' description.
             CmbState.DataSource = StateTypes.ToArray()
