@@ -161,6 +161,7 @@ Partial Public Class EditTlyRackPositionsForm
             End Using
 
         Catch ex As Exception
+            ShowError(ex)
         Finally
             Me.Cursor = Cursors.Default
         End Try

@@ -179,12 +179,12 @@ Public Class MaintenanceFormTests
     End Sub
 
     ''' <summary>The rack position query's Editar opens the mass edit of the three chosen positions with
-    ''' the values they share (seed positions 1 to 3: rack type 1, owner 1, one LPN allowed, height 150),
-    ''' and its Guardar saves on all three the changed allowed LPNs and a height typed with the decimal
-    ''' comma through PK_MAINTENANCE.</summary>
+    ''' the values they share (seed positions 1 to 3: rack type 1, owner 1, one LPN allowed, height 150);
+    ''' its Guardar refuses an unreadable height (2,,5) with an error and saves on all three the changed
+    ''' allowed LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
     <Fact>
     Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesItOnAll()
-        Dim Shown As String = Nothing
+        Dim Shown As String = Nothing, Refused As String() = Nothing
         Using f As New QueryTlyRackPositionsForm_Mod(ctx)
             Dim Member = Function(Name As String) f.GetType.BaseType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
             f.Show() : Pump(1000)
@@ -201,6 +201,8 @@ Public Class MaintenanceFormTests
                                         Opened.Stop() : WaitFor(Function() Ctl(Of CheckBox)(Edit, "ChkOwner").Checked) : Pump(300)
                                         Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text & "|" & Ctl(Of Label)(Edit, "LblRackPositionsSelectValue").Text
                                         Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text = "2"
+                                        Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,,5" : Dim Before = Messages.Count
+                                        Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500) : Refused = Messages.Skip(Before).ToArray
                                         Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,5"
                                         Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500)
                                     End Sub
@@ -209,6 +211,7 @@ Public Class MaintenanceFormTests
             Opened.Dispose()
         End Using
         Assert.Equal("1|PROPIETARIO A|1|150,0000|3", Shown)
+        Assert.Single(Refused)
         Assert.Equal(Util.GetResxMessage("TlyRackPositionsEditedAlert"), Messages.Last)
         Using c As New ContextMaintenance
             Assert.All({1L, 2L, 3L}.Select(Function(Id) c.TLY_RACK_POSITIONS.Find(Id)), Sub(Position) Assert.Equal({2D, 2.5D}, {CDec(Position.RCP_ALLOWED_LPNS), Position.RCP_HEIGHT_SIZE.Value}))
