@@ -454,7 +454,7 @@ Public Class CreateEditTmtTaskTypesUsersForm_Mod
                 Call CountRows()
             End If
         Catch ex As Exception
-
+            CCLUtilidades.ShowError(ex)
         End Try
     End Sub
 
