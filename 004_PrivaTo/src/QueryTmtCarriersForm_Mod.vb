@@ -51,6 +51,7 @@ Public Class QueryTmtCarriersForm_Mod
         Try
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
@@ -60,7 +61,7 @@ Public Class QueryTmtCarriersForm_Mod
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-
+            If e.Error IsNot Nothing Then TorreVo.CCLUtilidades.ShowError(e.Error)
             ' Binds a copy of the list, so later changes to StateTypes do not show up in the
             ' combo.
             If StateTypes IsNot Nothing Then
