@@ -403,7 +403,7 @@ Public Class CreateEditTmtStrategiesForm_01
             End Select
             Context.SaveChanges()
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Throw
         End Try
     End Sub
 
