@@ -92,12 +92,12 @@ Public Class CreateEditTmtStrategiesForm_01
             End If
             ' Created here, before LoadData runs on the UI thread and fills it.
             Rules = New List(Of VMT_STRATEGY_RULES_VO1)
-            ' Exceptions in this block are swallowed, so a failed load leaves TaskTypes or
-            ' StateTypes as Nothing and the error shows up only in RunWorkerCompleted.
+            ' A failed load leaves TaskTypes or StateTypes as Nothing; its error reaches
+            ' RunWorkerCompleted as e.Error, which shows it.
             TaskTypes = ServiceMaintenance.TmtTaskTypesGetByCList()
             StateTypes = ServiceMaintenance.TlyStateTypes()
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -129,7 +129,7 @@ Public Class CreateEditTmtStrategiesForm_01
             End If
 
         Catch ex As Exception
-            Throw
+            MessageBox.Show(If(e.Error, ex).Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             CmbTaskType.Focus()
             ' In Finally so the Save button and cursor are restored even when binding throws.

@@ -18,13 +18,13 @@ Public Class QueryTmtRulesForm
 
     ''' <summary>
     ''' Runs off the UI thread, so it only fetches data. Controls are touched in RunWorkerCompleted.
-    ''' A failure here is not reported and StateTypes keeps its previous value.
+    ''' A failure here reaches RunWorkerCompleted as e.Error, which shows it.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             StateTypes = Service.TlyStateTypes()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -41,7 +41,7 @@ Public Class QueryTmtRulesForm
             DataGridView1.DataSource = New List(Of VMT_RULES_VO1)
             ApplyCustomStyleDG1()
         Catch ex As Exception
-            Throw
+            MessageBox.Show(GetInnerExceptionMessage(If(e.Error, ex)), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             ' Load disabled the search button; it is re-enabled only once states are bound.
             BtnSearch.Enabled = True
