@@ -98,13 +98,14 @@ Public Class QueryTmtRestOperandTypesForm
     ByVal e As System.ComponentModel.DoWorkEventArgs) _
     Handles BackgroundWorker1.DoWork
 
-        ' If a load fails, its list stays Nothing and ToArray in the completed handler throws,
-        ' which that handler reports.
+        ' If a load fails, its list stays Nothing and ToArray in the completed handler throws;
+        ' that handler reports the load's error, which reaches it as e.Error.
         Try
             Me.Objects = Service.TmtRestrictionObjectsGetCList(0)
             Me.DataTypes = Service.TmtRestDataTypesGetCList()
             Me.StateTypes = Service.TlyStateTypes()
         Catch
+            Throw
         End Try
 
 
@@ -137,7 +138,7 @@ Public Class QueryTmtRestOperandTypesForm
             ApplyCustomStyleDG1()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message)
+            MessageBox.Show(If(e.Error, ex).Message)
         Finally
             ' The search button disabled in Load is re-enabled here whether or not loading
             ' succeeded.

@@ -103,7 +103,7 @@ Public Class QueryTmtRestOperatorsForm
             StateTypes = Service.TlyStateTypes
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -129,7 +129,7 @@ Public Class QueryTmtRestOperatorsForm
 
 
         Catch ex As Exception
-
+            MessageBox.Show(If(e.Error, ex).Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             BtnSearch.Enabled = True
             Cursor = Cursors.Default
