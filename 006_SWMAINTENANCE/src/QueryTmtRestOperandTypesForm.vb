@@ -337,7 +337,7 @@ Public Class QueryTmtRestOperandTypesForm
                 End If
             End Using
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             Me.Cursor = Cursors.Default
         End Try

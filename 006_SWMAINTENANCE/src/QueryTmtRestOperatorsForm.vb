@@ -294,6 +294,7 @@ Public Class QueryTmtRestOperatorsForm
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             Me.Cursor = Cursors.Default
         End Try
