@@ -244,8 +244,6 @@ Public Class CreateEditTmtTaskTypesConfigForm
                     vo1.TTC_DELETED = Tconfig.TTC_DELETED
                     vo1.TTC_TASKS_QTY = Tconfig.TTC_TASKS_QTY
                     vo1.TTT_STATE = TaskTyp.TTT_STATE
-                    Me.lVo1TaskTypesConfig.Add(vo1)
-                    Me.hTaskTypes.Add(vo1.TTC_TASKTYPE_ID, vo1)
 
                     If needinsert Then
                         Me.TmtTaskTypesConfigDao.Create(Tconfig, Me.ctx.UserName)
@@ -254,6 +252,8 @@ Public Class CreateEditTmtTaskTypesConfigForm
                         Me.oTaskTypesConfig = Me.TmtTaskTypesConfigDao.Update(Tconfig.TTC_ID, Me.ctx.UserName)
                         oTaskTypesConfig.TTC_DELETED = "N"
                     End If
+                    Me.lVo1TaskTypesConfig.Add(vo1)
+                    Me.hTaskTypes.Add(vo1.TTC_TASKTYPE_ID, vo1)
 
 
                 End If
@@ -269,6 +269,7 @@ Public Class CreateEditTmtTaskTypesConfigForm
                 Me.CountRows()
             End If
         Catch ex As Exception
+            ShowError(ex)
         End Try
     End Sub
 
