@@ -23,6 +23,7 @@ Public Class MaintenanceDataTests
         Assert.Equal("Media", o.RTYP_DESCRIPTION)
         Service.TmtRatingTypesDelete(CInt(o.RTYP_ID), "tester")
         Assert.Equal(0, Service.TmtRatingTypesGetListCount(0, 1, 1, Name, Nothing))
+        Assert.Contains("no existe", Assert.ThrowsAny(Of Exception)(Sub() Service.TmtRatingTypesDelete(CInt(o.RTYP_ID), "tester")).Message)
     End Sub
 
     <Fact>
