@@ -214,15 +214,15 @@ Public Class CreateEditTmtRestrictionObjectsForm
             ' name value.
             Dim tmt = Service.TmtRestrictionObjectsGetByName(CmbTaskType.SelectedValue, CmbName.SelectedValue)
 
-            ' In Create any match is a duplicate. In Edit a match is rejected only when its name
-            ' differs from the record's stored name, so saving an unchanged name does not flag the
-            ' record against itself. Renaming A to an existing B is rejected.
+            ' In Create any match is a duplicate. In Edit a match is rejected only when it is
+            ' another record, so saving an unchanged name does not flag the record against itself.
+            ' Renaming A to an existing B, or moving A to a task type that has an A, is rejected.
             If tmt IsNot Nothing Then
                 'Name
                 If Action = ActionForm.Create Then
                     msg += res.GetString("TmtRestrictionObjectsNameDuplicatedAlert") + vbLf
                     formValid = False
-                ElseIf Action = ActionForm.Edit AndAlso tmt.RSO_NAME <> o.RSO_NAME Then
+                ElseIf Action = ActionForm.Edit AndAlso tmt.RSO_ID <> o.RSO_ID Then
                     msg += res.GetString("TmtRestrictionObjectsNameDuplicatedAlert") + vbLf
                     formValid = False
                 End If

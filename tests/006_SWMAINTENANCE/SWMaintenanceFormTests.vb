@@ -321,4 +321,15 @@ Public Class SWMaintenanceFormTests
             Assert.Equal("F" & Uid, c.Database.SqlQuery(Of String)("SELECT OBO_INVOICE FROM TOB_OUTBOUND_ORDERS WHERE OBO_ORDER = 'PED-1001'").Single)
         End Using
     End Sub
+    ''' <summary>Editing a restriction object onto a task type that has one of the same name is refused as a duplicate.</summary>
+    <Fact>
+    Public Sub RestrictionObjectMovedToATaskTypeWithItsNameIsRefused()
+        Dim o = Service.TmtRestrictionObjectsCreate(New TMT_RESTRICTION_OBJECTS With {.RSO_NAME = "TMT_ITEMS", .RSO_ALIAS = "I", .RSO_DESCRIPTION = "Items", .RSO_TASK_TYPE_ID = 2, .RSO_STATE = "A"}, "admin")
+        Using f As New CreateEditTmtRestrictionObjectsForm(ctx, Util.ActionForm.EDIT, Service.TmtRestrictionObjectsGetById(o.RSO_ID))
+            f.Show() : Pump(1500)
+            Ctl(Of ComboBox)(f, "CmbTaskType").SelectedValue = 1L
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(2L, Service.TmtRestrictionObjectsGetById(o.RSO_ID).RSO_TASK_TYPE_ID)
+    End Sub
 End Class
