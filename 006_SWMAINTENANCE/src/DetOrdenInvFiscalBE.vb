@@ -281,7 +281,7 @@ Public Class DetOrdenInvFiscalBE
             Return ""
         End Get
         Set(value As String)
-            _IdUbicacion = value
+            If _Ubicacion IsNot Nothing AndAlso _Ubicacion.Pasillo IsNot Nothing Then _Ubicacion.Pasillo.Codigo = value
         End Set
     End Property
 
