@@ -27,7 +27,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
                 If String.IsNullOrEmpty(Me.TxtDescription.Text) Then
                     errorMessage += Util.GetResxMessage("TmtQueryMaterialMasterDescriptionErrorMessage") + vbCr
                 End If
-                If String.IsNullOrEmpty(Me.CmbMaterialType.SelectedValue) Then
+                If CLng(Me.CmbMaterialType.SelectedValue) = 0 Then
                     errorMessage += Util.GetResxMessage("TmtQueryMaterialMasterTypeErrorMessage") + vbCr
                 End If
                 If String.IsNullOrEmpty(Me.CmbState.SelectedValue) Then
@@ -42,13 +42,13 @@ Partial Public Class CreateMaterialMasterForm_Mod
                         errorMessage += Util.GetResxMessage("TmtQueryMaterialMasterPriceValidateDecimalMessage") + vbCr
                     End If
                 End If
-                If String.IsNullOrEmpty(Me.CmbManageUnity.SelectedValue) Then
+                If CLng(Me.CmbManageUnity.SelectedValue) = 0 Then
                     errorMessage += Util.GetResxMessage("TmtQueryMaterialMasterManageUnityErrorMessage") + vbCr
                 End If
-                If String.IsNullOrEmpty(Me.CmbInUnity.SelectedValue) Then
+                If CLng(Me.CmbInUnity.SelectedValue) = 0 Then
                     errorMessage += Util.GetResxMessage("TmtQueryMaterialMasterInUnityErrorMessage") + vbCr
                 End If
-                If String.IsNullOrEmpty(Me.CmbOutUnity.SelectedValue) Then
+                If CLng(Me.CmbOutUnity.SelectedValue) = 0 Then
                     errorMessage += Util.GetResxMessage("TmtQueryMaterialMasterOutUnityErrorMessage") + vbCr
                 End If
                 ' The package unit is only checked once its list has been loaded. A packing value
@@ -58,7 +58,7 @@ Partial Public Class CreateMaterialMasterForm_Mod
                         errorMessage += IIf(String.IsNullOrEmpty(Me.TxtPacking.Text), Util.GetResxMessage("TmtQueryMaterialMasterPickingErrorMessage") + vbCr, String.Empty)
                     End If
                 End If
-                If String.IsNullOrEmpty(Me.CmbInitialState.SelectedValue) Then
+                If CLng(Me.CmbInitialState.SelectedValue) = 0 Then
                     errorMessage += "- Seleccione un Estado de calidad inicial" + vbCr
                 End If
 

@@ -332,4 +332,21 @@ Public Class SWMaintenanceFormTests
         End Using
         Assert.Equal(2L, Service.TmtRestrictionObjectsGetById(o.RSO_ID).RSO_TASK_TYPE_ID)
     End Sub
+    ''' <summary>An item saved with the material type left at its "-" row is refused with the type's message.</summary>
+    <Fact>
+    Public Sub ItemMasterRefusesTheMaterialTypeLeftAtItsPlaceholder()
+        Dim Sku = "T" & Now.Ticks.ToString.Substring(8)
+        Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.CREATE)
+            f.Show() : Pump(800)
+            Ctl(Of TextBox)(f, "TxtSku").Text = Sku
+            Ctl(Of TextBox)(f, "TxtDescription").Text = Sku
+            Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedIndex = 0
+            Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "A"
+            Ctl(Of TextBox)(f, "TxtPrice").Text = "1"
+            For Each Name In {"CmbManageUnity", "CmbInUnity", "CmbOutUnity"} : Ctl(Of ComboBox)(f, Name).SelectedValue = 1L : Next
+            Ctl(Of ComboBox)(f, "CmbInitialState").SelectedIndex = 1
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+        End Using
+        Assert.Equal({"- Seleccione un Tipo de material" & vbCr}, Messages)
+    End Sub
 End Class
