@@ -39,10 +39,9 @@ Partial Public Class CreateMaterialMasterForm_Mod
         Try
             If Not CCLDatagridControlConfiguracionInventario.CCLDataGridView.AgregandoFilaNueva Then
                 If CCLDatagridControlConfiguracionInventario.CCLDataGridView.Columns(e.ColumnIndex).Name = "ICC_START_DATE" Or CCLDatagridControlConfiguracionInventario.CCLDataGridView.Columns(e.ColumnIndex).Name = "ICC_END_DATE" Then
-                    ' Catches an empty date. The default DateTime renders as this text only under
-                    ' a culture using this day/month order and "a.m."; under another culture the
-                    ' text differs and the check does not match.
-                    If CCLDatagridControlConfiguracionInventario.CCLDataGridView.CurrentCell.Value.ToString.ToLower = "01/01/0001 12:00:00 a.m." Then
+                    ' Catches an empty date in the new input: no date, or the default DateTime it
+                    ' is read as.
+                    If Not IsDate(e.FormattedValue) OrElse CDate(e.FormattedValue) = Date.MinValue Then
                         CCLUtilidades.ShowAlert("Es necesario ingresar una fecha con hora valida, utilizando el formato Dia/Mes/Año Hora:Minuto")
                         e.Cancel = True
                     End If

@@ -349,4 +349,22 @@ Public Class SWMaintenanceFormTests
         End Using
         Assert.Equal({"- Seleccione un Tipo de material" & vbCr}, Messages)
     End Sub
+    ''' <summary>Configuración de inventario: emptying the start date of a stored schedule shows the date alert.</summary>
+    <Fact>
+    Public Sub ItemMasterCycleCountStartDateEmptiedIsRefused()
+        Dim Id = Service.CreateCycleCounting(1, "D", 1, New Date(2027, 1, 5, 8, 0, 0), New Date(2027, 2, 5, 8, 0, 0), "u", False, 1, 1, "admin")
+        Dim Rows As New DataTable
+        Rows.Columns.Add("MAI_ID", GetType(Long)) : Rows.Columns.Add("MAI_CATEGORY_ID")
+        Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(1L, DBNull.Value))
+            f.Show() : Pump(800)
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 9 : Pump(800)
+            Dim Lines = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlConfiguracionInventario").CCLDataGridView
+            Dim Row = Lines.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("ICC_ID").Value) = Id)
+            Lines.CurrentCell = Row.Cells("ICC_START_DATE")
+            Lines.BeginEdit(True)
+            Lines.EditingControl.Text = ""
+            Lines.CurrentCell = Row.Cells("ICC_USERTASK") : Pump(500)
+        End Using
+        Assert.Equal({"Es necesario ingresar una fecha con hora valida, utilizando el formato Dia/Mes/Año Hora:Minuto"}, Messages)
+    End Sub
 End Class
