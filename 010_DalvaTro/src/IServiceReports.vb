@@ -16,11 +16,10 @@ Public Interface IServiceReports
     ''' <summary>
     ''' Skip and Take default to 0 when omitted.
     ''' </summary>
-    Function VinInventoryItemsGetList(ByVal OwnerId As Long, ByVal DepotId As Long, Sku As String, Sku2 As String, ByVal Description As String, ByVal SlotClassification As String, Optional Skip As Long = 0, Optional Take As Long = 0, Optional SortExpression As String = Nothing) As List(Of VIN_INVENTORY_ITEMS_VO1)
+    Function VinInventoryItemsGetList(ByVal OwnerId As Long, ByVal DepotId As Long, Sku As String, Sku2 As String, ByVal Description As String, ByVal Ean13 As String, ByVal SlotClassification As String, Optional Skip As Long = 0, Optional Take As Long = 0, Optional SortExpression As String = Nothing) As List(Of VIN_INVENTORY_ITEMS_VO1)
     ''' <summary>
-    ''' The filters differ from VinInventoryItemsGetList: Ean13 appears here, and there is no
-    ''' SortExpression. A caller pairing a total with a page must pass matching filter values
-    ''' itself.
+    ''' Takes the filters of VinInventoryItemsGetList, without SortExpression. A caller pairing a
+    ''' total with a page must pass matching filter values itself.
     ''' </summary>
     Function VinInventoryItemsGetCountList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Sku As String, ByVal Sku2 As String, ByVal Description As String, ByVal Ean13 As String, ByVal Classifitacion As String, Optional Skip As Long = 0, Optional Take As Long = 0) As Long
 

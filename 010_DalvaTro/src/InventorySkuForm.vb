@@ -167,7 +167,7 @@ Public Class InventorySkuForm
                 OrderBy &= " " & SortOrder.Descending.ToString
             End If
 
-            DataGridView1.DataSource = ServiceReports.VinInventoryItemsGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, SKU, Sku2, Description, Classification, CurrentIndex, Range, OrderBy)
+            DataGridView1.DataSource = ServiceReports.VinInventoryItemsGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, SKU, Sku2, Description, EAN13, Classification, CurrentIndex, Range, OrderBy)
             EstimatedRowCount = ServiceReports.VinInventoryItemsGetCountList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, SKU, Sku2, Description, EAN13, Classification, CurrentIndex, Range)
             ApplyCustomStyleDG1()
             InitializeNavigator()

@@ -56,25 +56,25 @@ Public Class ServiceReports
     ''' Optional Long parameters declared as Nothing receive 0, not a null. An omitted Skip or Take
     ''' reaches the DAO as 0, and an omitted SortExpression as Nothing.
     ''' </summary>
-    Public Function VinInventoryItemsGetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing, Optional SortExpression As String = Nothing) As List(Of VIN_INVENTORY_ITEMS_VO1) Implements IServiceReports.VinInventoryItemsGetList
+    Public Function VinInventoryItemsGetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, Ean13 As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing, Optional SortExpression As String = Nothing) As List(Of VIN_INVENTORY_ITEMS_VO1) Implements IServiceReports.VinInventoryItemsGetList
         Try
             Using context As New ContextReports
                 Dim dao As New VinInventoryItemsDao(context)
-                Return dao.GetList(OwnerId, DepotId, Sku, Sku2, Description, SlotClassification, Skip, Take, SortExpression)
+                Return dao.GetList(OwnerId, DepotId, Sku, Sku2, Description, Ean13, SlotClassification, Skip, Take, SortExpression)
             End Using
         Catch ex As Exception
             Throw ex
         End Try
     End Function
     ''' <summary>
-    ''' This count takes Ean13, which the list method beside it does not take. Check both signatures
-    ''' before assuming a count matches a page of VinInventoryItemsGetList.
+    ''' This count takes the same filters as VinInventoryItemsGetList (Ean13 is the item's EAN-13),
+    ''' so it matches the pages of that list.
     ''' </summary>
     Public Function VinInventoryItemsGetCountList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, Ean13 As String, SlotClassification As String, Optional Skip As Long = Nothing, Optional Take As Long = Nothing) As Long Implements IServiceReports.VinInventoryItemsGetCountList
         Try
             Using context As New ContextReports
                 Dim dao As New VinInventoryItemsDao(context)
-                Return dao.CountGetList(OwnerId, DepotId, Sku, Sku2, Description, SlotClassification, Skip, Take)
+                Return dao.CountGetList(OwnerId, DepotId, Sku, Sku2, Description, Ean13, SlotClassification, Skip, Take)
             End Using
         Catch ex As Exception
             Throw ex

@@ -13,4 +13,5 @@ Public Class VMT_ITEMS_VO1
     Public Property MAI_SLOTTING_CLASSIFICATION As String
     Public Property MAI_PRICE As Decimal
     Public Property MAI_PACKAGING As Decimal?
+    Public Property GTIN_13 As String
 End Class

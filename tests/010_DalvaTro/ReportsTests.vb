@@ -99,13 +99,27 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub InventoryItemsPageAndCount()
-        Dim Page = Service.VinInventoryItemsGetList(1, 1, Nothing, Nothing, Nothing, Nothing, 0, 2, "MAI_SKU Descending")
+        Dim Page = Service.VinInventoryItemsGetList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, 0, 2, "MAI_SKU Descending")
         Assert.Equal({"SKU-2001", "SKU-1002"}, Page.Select(Function(o) o.MAI_SKU).ToArray)
         Assert.Equal(5L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, Nothing, 0, 2))
         Assert.Equal(1L, Service.VinInventoryItemsGetCountList(1, 1, "SKU-1002", Nothing, Nothing, Nothing, Nothing))
         ' The classification is counted as the classification (no seeded item has one), not read as a number.
         Assert.Equal(0L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, "A"))
         Assert.Equal(60D + 48D, Page(1).LPI_QTY.Value)
+    End Sub
+
+    <Fact>
+    Public Sub SkuScreenFiltersByTheTypedEan13()
+        Using f As New InventorySkuForm(Login())
+            f.Show()
+            Dim t = Now.AddSeconds(2)
+            While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+            f.Controls.Find("TxtEan13", True)(0).Text = "7701234500028"
+            f.GetType().GetMethod("Search", Flags).Invoke(f, {True})
+            Dim Grid = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+            Assert.Equal({"SKU-1002"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VIN_INVENTORY_ITEMS_VO1).MAI_SKU).ToArray)
+            Assert.Equal(1L, f.GetType().GetField("EstimatedRowCount", Flags).GetValue(f))
+        End Using
     End Sub
 
     <Fact>
