@@ -556,16 +556,6 @@ Public Class Util
             ListView1.Items.Item(16).Group = ListView1.Groups(2)
             ListView1.Items.Item(17).Group = ListView1.Groups(2)
             ListView1.Items.Item(18).Group = ListView1.Groups(2)
-            ListView1.Items.Item(19).Group = ListView1.Groups(2)
-            ListView1.Items.Item(20).Group = ListView1.Groups(2)
-            ListView1.Items.Item(21).Group = ListView1.Groups(2)
-            ListView1.Items.Item(22).Group = ListView1.Groups(3)
-            ListView1.Items.Item(23).Group = ListView1.Groups(3)
-            ListView1.Items.Item(24).Group = ListView1.Groups(3)
-            ListView1.Items.Item(25).Group = ListView1.Groups(3)
-            ListView1.Items.Item(26).Group = ListView1.Groups(3)
-            ListView1.Items.Item(27).Group = ListView1.Groups(4)
-            ListView1.Items.Item(28).Group = ListView1.Groups(4)
         End Using
     End Sub
 

@@ -419,4 +419,13 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ItemDetailShowsEveryFieldInItsGroup()
+        Using l As New ListView
+            Util.ShowItemDetail(l, New VIN_LPNITEMS_VO1 With {.MAI_SKU = "SKU-1002", .LPI_WEIGHT = 2D})
+            Assert.Equal(19, l.Items.Count)
+            Assert.DoesNotContain(l.Items.Cast(Of ListViewItem), Function(i) i.Group Is Nothing)
+        End Using
+    End Sub
+
 End Class
