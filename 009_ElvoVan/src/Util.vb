@@ -556,6 +556,19 @@ Public Class Util
             ListView1.Items.Item(16).Group = ListView1.Groups(2)
             ListView1.Items.Item(17).Group = ListView1.Groups(2)
             ListView1.Items.Item(18).Group = ListView1.Groups(2)
+            ' Only 19 items are added above (0 to 18), so these run only on a list that holds more.
+            If ListView1.Items.Count > 28 Then
+                ListView1.Items.Item(19).Group = ListView1.Groups(2)
+                ListView1.Items.Item(20).Group = ListView1.Groups(2)
+                ListView1.Items.Item(21).Group = ListView1.Groups(2)
+                ListView1.Items.Item(22).Group = ListView1.Groups(3)
+                ListView1.Items.Item(23).Group = ListView1.Groups(3)
+                ListView1.Items.Item(24).Group = ListView1.Groups(3)
+                ListView1.Items.Item(25).Group = ListView1.Groups(3)
+                ListView1.Items.Item(26).Group = ListView1.Groups(3)
+                ListView1.Items.Item(27).Group = ListView1.Groups(4)
+                ListView1.Items.Item(28).Group = ListView1.Groups(4)
+            End If
         End Using
     End Sub
 
