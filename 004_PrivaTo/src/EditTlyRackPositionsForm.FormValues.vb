@@ -192,16 +192,16 @@ Partial Public Class EditTlyRackPositionsForm
 
 
     ''' <summary>
-    ''' The volume is shown only when all three sizes are non-blank. For example, 2 × 1.5 × 0.8
-    ''' shows 2.4. The unit copies the width's unit label. Non-numeric text makes Decimal.Parse
-    ''' throw, and this method has no handler of its own.
+    ''' The volume is shown only when all three sizes are numbers. For example, 2 × 1.5 × 0.8
+    ''' shows 2.4. The unit copies the width's unit label. A blank or half-typed size (such as ",")
+    ''' shows "0".
     ''' </summary>
     Private Sub TotalDimension()
         Lbl3.Visible = False
         LblUomTotalDimensions.Text = ""
         LblUomTotalDimensions.Visible = False
 
-        If TxtHeight.Text.Trim = "" OrElse TxtWidth.Text.Trim = "" OrElse TxtDepth.Text.Trim = "" Then
+        If Not IsNumeric(TxtHeight.Text) OrElse Not IsNumeric(TxtWidth.Text) OrElse Not IsNumeric(TxtDepth.Text) Then
             LblTotalDimensionsValue.Text = "0"
         Else
             Lbl3.Visible = True

@@ -180,7 +180,7 @@ Public Class MaintenanceFormTests
 
     ''' <summary>The rack position query's Editar opens the mass edit of the three chosen positions with
     ''' the values they share (seed positions 1 to 3: rack type 1, owner 1, one LPN allowed, height 150);
-    ''' its Guardar refuses an unreadable height (2,,5) with an error and saves on all three the changed
+    ''' typing an unreadable height (2,,5) leaves the volume at 0 and its Guardar refuses it with an error and saves on all three the changed
     ''' allowed LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
     <Fact>
     Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesItOnAll()
@@ -202,6 +202,7 @@ Public Class MaintenanceFormTests
                                         Shown = Ctl(Of ComboBox)(Edit, "CmbRackTypes").SelectedValue & "|" & Ctl(Of Label)(Edit, "LblOwnerValue").Text & "|" & Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text & "|" & Ctl(Of TextBox)(Edit, "TxtHeight").Text & "|" & Ctl(Of Label)(Edit, "LblRackPositionsSelectValue").Text
                                         Ctl(Of TextBox)(Edit, "TxtAllowedLpns").Text = "2"
                                         Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,,5" : Dim Before = Messages.Count
+                                        Edit.GetType.GetMethod("TxtHeight_KeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Edit, {Nothing, Nothing})
                                         Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500) : Refused = Messages.Skip(Before).ToArray
                                         Ctl(Of TextBox)(Edit, "TxtHeight").Text = "2,5"
                                         Ctl(Of Button)(Edit, "BtnSave").PerformClick() : Pump(500)
