@@ -107,6 +107,10 @@ Public Class SWMaintenanceFormTests
             Ctl(Of ComboBox)(f, "CmbInitialState").SelectedIndex = 1
             Ctl(Of CheckBox)(f, "ChbLot").Checked = True
             Ctl(Of ComboBox)(f, "CmbProvider").SelectedValue = 2L
+            Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedIndex = 0
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+            Assert.Equal({"- Seleccione un Tipo de material" & vbCr}, Messages)
+            Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedValue = 1L
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
         End Using
         Dim Service As IService = New Service
@@ -129,7 +133,7 @@ Public Class SWMaintenanceFormTests
         Item = Service.TmtMaterialMasterGetSpific(1, Item.MAI_ID)
         Assert.Equal({"MAI_DESCRIPTION", "MAI_LOT"}, Service.TmtGetListItemAudit(Item.MAI_ID).Select(Function(c) c.IAU_COLUMN_NAME).OrderBy(Function(c) c))
         Assert.Equal({"Editado " & Sku, "N", "6.000000"}, {Item.MAI_DESCRIPTION, Item.MAI_LOT, Item.MAI_PACKAGING.Value.ToString(Globalization.CultureInfo.InvariantCulture)})
-        Assert.Equal({"¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
+        Assert.Equal({"- Seleccione un Tipo de material" & vbCr, "¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
     End Sub
     ''' <summary>Unidades de medida of an item: a new line with numerator 12 and denominator 1, saved by Agregar, is stored
     ''' with them.</summary>
@@ -331,23 +335,6 @@ Public Class SWMaintenanceFormTests
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
         Assert.Equal(2L, Service.TmtRestrictionObjectsGetById(o.RSO_ID).RSO_TASK_TYPE_ID)
-    End Sub
-    ''' <summary>An item saved with the material type left at its "-" row is refused with the type's message.</summary>
-    <Fact>
-    Public Sub ItemMasterRefusesTheMaterialTypeLeftAtItsPlaceholder()
-        Dim Sku = "T" & Now.Ticks.ToString.Substring(8)
-        Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.CREATE)
-            f.Show() : Pump(800)
-            Ctl(Of TextBox)(f, "TxtSku").Text = Sku
-            Ctl(Of TextBox)(f, "TxtDescription").Text = Sku
-            Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedIndex = 0
-            Ctl(Of ComboBox)(f, "CmbState").SelectedValue = "A"
-            Ctl(Of TextBox)(f, "TxtPrice").Text = "1"
-            For Each Name In {"CmbManageUnity", "CmbInUnity", "CmbOutUnity"} : Ctl(Of ComboBox)(f, Name).SelectedValue = 1L : Next
-            Ctl(Of ComboBox)(f, "CmbInitialState").SelectedIndex = 1
-            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
-        End Using
-        Assert.Equal({"- Seleccione un Tipo de material" & vbCr}, Messages)
     End Sub
     ''' <summary>Configuración de inventario: emptying the start date of a stored schedule shows the date alert.</summary>
     <Fact>
