@@ -222,6 +222,37 @@ Public Class CCLDatagridControlTests
         End Using
     End Sub
 
+    ''' <summary>In automatic mode a column whose name has a space keeps its values, and its empty cells take the text default.</summary>
+    <Fact>
+    Public Sub ColumnaConEspacioEnModoAutomaticoConservaSusValores()
+        Using f As GrillaPruebaForm = Abrir(Sub(x)
+                                                x.SinColumnas = True
+                                                x.Grilla.CCLTipoAdicionColumnas = CCLDatagridControl.TipoAdicionColumnas.Automatico
+                                                x.Tabla.Columns.Add("Mi Nota", GetType(String))
+                                                x.Tabla.Rows(0)("Mi Nota") = "a"
+                                            End Sub)
+            Dim Datos As DataTable = f.Grilla.CCLDatos.Datos
+            Assert.Equal({"a", ""}, {Datos.Rows(0)(4), Datos.Rows(1)(4)})
+        End Using
+    End Sub
+
+    ''' <summary>A data error raised while the grid has no current cell shows its message.</summary>
+    <Fact>
+    Public Sub UnErrorDeDatosSinCeldaActualSeMuestra()
+        Using f As GrillaPruebaForm = Abrir()
+            Dim Grilla As DataGridView = f.Grilla.CCLDataGridView
+            Grilla.CurrentCell = Nothing
+            Dim Avisos As Integer
+            ConDialogo(Function(d)
+                           If d.GetType().Name <> "MessageBoxForm" Then Return False
+                           Avisos += 1
+                           d.DialogResult = DialogResult.OK
+                           Return True
+                       End Function, Sub() GetType(DataGridView).GetMethod("OnDataError", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grilla, New Object() {False, New DataGridViewDataErrorEventArgs(New FormatException("x"), Grilla.Columns("Cantidad").Index, 0, DataGridViewDataErrorContexts.Formatting)}))
+            Assert.Equal(1, Avisos)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CargaDesdeUnaListaDeObjetos()
         Using f As GrillaPruebaForm = Abrir(Sub(x) x.UsarLista = True)

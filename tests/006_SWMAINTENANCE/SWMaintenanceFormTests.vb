@@ -107,6 +107,10 @@ Public Class SWMaintenanceFormTests
             Ctl(Of ComboBox)(f, "CmbInitialState").SelectedIndex = 1
             Ctl(Of CheckBox)(f, "ChbLot").Checked = True
             Ctl(Of ComboBox)(f, "CmbProvider").SelectedValue = 2L
+            Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedIndex = 0
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
+            Assert.Equal({"- Seleccione un Tipo de material" & vbCr}, Messages)
+            Ctl(Of ComboBox)(f, "CmbMaterialType").SelectedValue = 1L
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(800)
         End Using
         Dim Service As IService = New Service
@@ -129,7 +133,7 @@ Public Class SWMaintenanceFormTests
         Item = Service.TmtMaterialMasterGetSpific(1, Item.MAI_ID)
         Assert.Equal({"MAI_DESCRIPTION", "MAI_LOT"}, Service.TmtGetListItemAudit(Item.MAI_ID).Select(Function(c) c.IAU_COLUMN_NAME).OrderBy(Function(c) c))
         Assert.Equal({"Editado " & Sku, "N", "6.000000"}, {Item.MAI_DESCRIPTION, Item.MAI_LOT, Item.MAI_PACKAGING.Value.ToString(Globalization.CultureInfo.InvariantCulture)})
-        Assert.Equal({"¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
+        Assert.Equal({"- Seleccione un Tipo de material" & vbCr, "¿Desea crear el material?", "Material creado correctamente.", "¿Desea guardar los cambios del material?", "Material modificado correctamente."}, Messages)
     End Sub
     ''' <summary>Unidades de medida of an item: a new line with numerator 12 and denominator 1, saved by Agregar, is stored
     ''' with them.</summary>
@@ -320,5 +324,34 @@ Public Class SWMaintenanceFormTests
         Using c As New MaintenanceContext
             Assert.Equal("F" & Uid, c.Database.SqlQuery(Of String)("SELECT OBO_INVOICE FROM TOB_OUTBOUND_ORDERS WHERE OBO_ORDER = 'PED-1001'").Single)
         End Using
+    End Sub
+    ''' <summary>Editing a restriction object onto a task type that has one of the same name is refused as a duplicate.</summary>
+    <Fact>
+    Public Sub RestrictionObjectMovedToATaskTypeWithItsNameIsRefused()
+        Dim o = Service.TmtRestrictionObjectsCreate(New TMT_RESTRICTION_OBJECTS With {.RSO_NAME = "TMT_ITEMS", .RSO_ALIAS = "I", .RSO_DESCRIPTION = "Items", .RSO_TASK_TYPE_ID = 2, .RSO_STATE = "A"}, "admin")
+        Using f As New CreateEditTmtRestrictionObjectsForm(ctx, Util.ActionForm.EDIT, Service.TmtRestrictionObjectsGetById(o.RSO_ID))
+            f.Show() : Pump(1500)
+            Ctl(Of ComboBox)(f, "CmbTaskType").SelectedValue = 1L
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(2L, Service.TmtRestrictionObjectsGetById(o.RSO_ID).RSO_TASK_TYPE_ID)
+    End Sub
+    ''' <summary>Configuración de inventario: emptying the start date of a stored schedule shows the date alert.</summary>
+    <Fact>
+    Public Sub ItemMasterCycleCountStartDateEmptiedIsRefused()
+        Dim Id = Service.CreateCycleCounting(1, "D", 1, New Date(2027, 1, 5, 8, 0, 0), New Date(2027, 2, 5, 8, 0, 0), "u", False, 1, 1, "admin")
+        Dim Rows As New DataTable
+        Rows.Columns.Add("MAI_ID", GetType(Long)) : Rows.Columns.Add("MAI_CATEGORY_ID")
+        Using f As New CreateMaterialMasterForm_Mod(ctx, Util.ActionForm.EDIT, Rows.Rows.Add(1L, DBNull.Value))
+            f.Show() : Pump(800)
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 9 : Pump(800)
+            Dim Lines = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControlConfiguracionInventario").CCLDataGridView
+            Dim Row = Lines.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("ICC_ID").Value) = Id)
+            Lines.CurrentCell = Row.Cells("ICC_START_DATE")
+            Lines.BeginEdit(True)
+            Lines.EditingControl.Text = ""
+            Lines.CurrentCell = Row.Cells("ICC_USERTASK") : Pump(500)
+        End Using
+        Assert.Equal({"Es necesario ingresar una fecha con hora valida, utilizando el formato Dia/Mes/Año Hora:Minuto"}, Messages)
     End Sub
 End Class
