@@ -180,8 +180,9 @@ Public Class MaintenanceFormTests
 
     ''' <summary>The rack position query's Editar opens the mass edit of the three chosen positions with
     ''' the values they share (seed positions 1 to 3: rack type 1, owner 1, one LPN allowed, height 150);
-    ''' typing an unreadable height (2,,5) leaves the volume at 0 and its Guardar refuses it with an error and saves on all three the changed
-    ''' allowed LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
+    ''' an unreadable height (2,,5) typed beside the filled width and depth leaves the volume at 0 without
+    ''' an error, and Guardar refuses it with one error; then Guardar saves on all three the changed allowed
+    ''' LPNs and a height typed with the decimal comma through PK_MAINTENANCE.</summary>
     <Fact>
     Public Sub RackPositionQueryOpensTheMassEditWithThePositionsValuesAndSavesItOnAll()
         Dim Shown As String = Nothing, Refused As String() = Nothing
