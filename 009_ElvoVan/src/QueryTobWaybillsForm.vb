@@ -361,6 +361,7 @@ Public Class QueryTobWaybillsForm
             End Using
 
         Catch ex As Exception
+            TorreVo.CCLUtilidades.ShowError(ex)
         Finally
             Me.Cursor = Cursors.Default
         End Try

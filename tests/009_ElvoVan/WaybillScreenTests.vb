@@ -82,6 +82,14 @@ Public Class WaybillScreenTests
             Dim Pdf = Path.Combine(Directory.GetCurrentDirectory, "Temp", Sent.WAY_SERIAL & ".pdf")
             Assert.True(File.Exists(Pdf), Pdf & String.Join("|", Messages))
             Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(File.ReadAllBytes(Pdf), 0, 4))
+            ' Eliminar that the database refuses (a trigger on the packages) shows why after the confirmation.
+            Using c As New ContextOutbound
+                c.Database.ExecuteSqlCommand("CREATE TRIGGER WAL_KEEP BEFORE DELETE ON TOB_WAYBILLS_LINES FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'BLOQUEADA'")
+                Messages.Clear()
+                Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(500)
+                c.Database.ExecuteSqlCommand("DROP TRIGGER WAL_KEEP")
+            End Using
+            Assert.Equal(2, Messages.Count) : Assert.Contains("BLOQUEADA", Messages(1))
         End Using
     End Sub
 
