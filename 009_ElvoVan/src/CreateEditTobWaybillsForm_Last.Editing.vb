@@ -235,7 +235,7 @@ Partial Public Class CreateEditTobWaybillsForm_Last
                     LoadOrderData(OutboundOrdersVo1)
                     ShowPackingSlipBtns(2)
 
-                    oOutboundOrdersVo1 = TobOutboundOrdersDao.GetVo1ByKey(oPackingSlip.TPS_OWNER_ID, oPackingSlip.TPS_DEPOT_ID, oPackingSlip.OBO_OUTBOUNDTYPE_ID)
+                    oOutboundOrdersVo1 = TobOutboundOrdersDao.GetVo1ByKey(oPackingSlip.TPS_OWNER_ID, oPackingSlip.TPS_DEPOT_ID, oPackingSlip.TPS_ORDER_ID)
                     oCustomer = TmtCustomersDao.GetByIdVo1(OutboundOrdersVo1.OBO_CUSTOMER_ID)
                     ' The same store list feeds both combos, each as its own array, so selecting a
                     ' store in one combo does not move the other.

@@ -160,7 +160,7 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of seed order 701 and its store),
+    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of seed order 701 and its store, the order it keeps),
     ''' with two packages added through Agregar › Packing (cases 1 and 2, their units and weight typed in the grid), carries that slip
     ''' and its packages, as the waybills screen and the courier's flat file list them, and Editar shows every value saved.</summary>
     <Fact>
@@ -171,6 +171,7 @@ Public Class WaybillScreenTests
             f.Show() : Pump(1500)
             Pick.Start()
             Ctl(Of Button)(f, "BtnPackingSlip").PerformClick() : Pump(300)
+            Assert.Equal(Of Long?)(701, CType(f.GetType.GetField("oOutboundOrdersVo1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), VOB_OUTBOUND_ORDERS_VO1)?.OBO_ID)
             Dim Lines = Ctl(Of DataGridView)(f, "DataGridView1")
             For Each c In {1L, 2L}
                 CaseId = c
