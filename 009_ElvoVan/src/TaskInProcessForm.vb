@@ -473,12 +473,13 @@ Public Class TaskInProcessForm
             BtnOpen.Enabled = False
             BtnClose.Enabled = False
 
-            ' Called at the end of SearchLpn, so with an LPN loaded these three buttons end up
-            ' enabled, whatever was set earlier in that method.
+            ' Called at the end of SearchLpn, so with an LPN loaded it keeps the earlier rules: Add
+            ' and Open only for tasks in state PS or AC, Open only while the LPN has no interface
+            ' value, and Close unless that value is CI.
             If Not Lpn Is Nothing Then
-                BtnAdd.Enabled = True
-                BtnOpen.Enabled = True
-                BtnClose.Enabled = True
+                BtnAdd.Enabled = VobPickingTaskVo1.TSK_STATE = "PS" Or VobPickingTaskVo1.TSK_STATE = "AC"
+                BtnOpen.Enabled = BtnAdd.Enabled And Lpn.LPN_INTERFACE Is Nothing
+                BtnClose.Enabled = Lpn.LPN_INTERFACE <> "CI"
             End If
 
         Catch ex As Exception

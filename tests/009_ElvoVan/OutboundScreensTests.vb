@@ -285,7 +285,8 @@ Public Class OutboundScreensTests
     ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql) under its columns once they are bound, the
     ''' progress column the form adds among them (a bound column of its name stays hidden); Abrir shows the task's lines
     ''' with the check box column first and the editable quantity before the selected one, where the form puts them, and a
-    ''' click on the description's header sorts them by description, with the arrow there.</summary>
+    ''' click on the description's header sorts them by description, with the arrow there; on this completed task an LPN
+    ''' searched (LPN0001, interface value CI) leaves Add, Open and Close disabled.</summary>
     <Fact>
     Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
         Dim Choose As New Timer With {.Interval = 300}
@@ -304,7 +305,7 @@ Public Class OutboundScreensTests
             Assert.Equal({1101L}, Tasks.ToArray)
             Dim Shown = Ctl(Of DataGridView)(f, "DataGridView1").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
             Assert.Equal({"TPK_ID", "TPL_QTY", "TPL_QTY_SELECTED", "TPL_TASK_PROGRESS", "TTT_CODE", "USR_NAME"}, Shown.ToArray)
-            Dim Lines As String() = Nothing, Sorted As String() = Nothing
+            Dim Lines As String() = Nothing, Sorted As String() = Nothing, Buttons As Boolean() = Nothing
             Dim Look As New Timer With {.Interval = 300}
             AddHandler Look.Tick, Sub()
                                       Dim t = Application.OpenForms.OfType(Of TaskInProcessForm).FirstOrDefault
@@ -316,12 +317,15 @@ Public Class OutboundScreensTests
                                           {New DataGridViewCellMouseEventArgs(Grid.Columns("MAI_DESCRIPTION").Index, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
                                       Sorted = Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("MAI_DESCRIPTION").Value)).
                                           Append(Grid.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.HeaderCell.SortGlyphDirection <> SortOrder.None).Name).ToArray
+                                      Ctl(Of TextBox)(t, "TxtLpnCode").Text = "LPN0001" : Ctl(Of Button)(t, "BtnSearchLpn").PerformClick()
+                                      Buttons = {"BtnAdd", "BtnOpen", "BtnClose"}.Select(Function(n) Ctl(Of Button)(t, n).Enabled).ToArray
                                       t.Close()
                                   End Sub
             Look.Start()
             Ctl(Of ToolStripButton)(f, "TlsOpen").PerformClick()
             Assert.Equal({"Chk", "TPL_SEQUENCE", "MAI_SKU", "MAI_SKU2", "MAI_DESCRIPTION", "TPL_QTY", "QTY_SELECTED", "TPL_QTY_SELECTED", "LPN_CODE", "LPN_LOCATION"}, Lines)
             Assert.Equal({"TORNILLO HEXAGONAL 1/4", "TORNILLO HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "MAI_DESCRIPTION"}, Sorted)
+            Assert.Equal({False, False, False}, Buttons)
         End Using
     End Sub
 
