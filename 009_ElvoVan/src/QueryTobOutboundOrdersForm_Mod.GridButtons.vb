@@ -53,7 +53,7 @@ Partial Public Class QueryTobOutboundOrdersForm_Mod
                             End If
 
                             'Nombre archivo para imprimir
-                            Dim strNombreArchivoImpresion As String = System.IO.Directory.GetCurrentDirectory() + "tmpdplfile" + Now.Ticks.ToString + ".dat"
+                            Dim strNombreArchivoImpresion As String = System.IO.Path.Combine(System.IO.Directory.GetCurrentDirectory(), "tmpdplfile" + Now.Ticks.ToString + ".dat")
                             'escribe archivo
                             Debug.WriteLine(strNombreArchivoImpresion)
                             ' The ticks keep each print's file name distinct. The file is closed

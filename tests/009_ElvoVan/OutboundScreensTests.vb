@@ -56,6 +56,14 @@ Public Class OutboundScreensTests
             Assert.Subset(New HashSet(Of Long)(Ids()), New HashSet(Of Long)({701L, 702L}))
             Assert.DoesNotContain(1001L, Ids())
             Assert.NotNull(Grid.CCLMenu.Items("Prioridad"))
+            ' Imprimir etiquetas writes the label file for the user's printer in the program's folder.
+            Dim Made As New List(Of String)
+            Using w As New FileSystemWatcher(Directory.GetCurrentDirectory, "tmpdplfile*.dat") With {.EnableRaisingEvents = True}
+                AddHandler w.Created, Sub(s, e) Made.Add(e.Name)
+                Grid.CCLDataGridView.CurrentCell = Grid.CCLDataGridView.Rows(0).Cells("OBO_ID")
+                CType(Grid.CCLToolBarr.Items("Imprimir"), ToolStripDropDownButton).DropDownItems("ImprimirEtiquetasOrden").PerformClick() : Pump(1000)
+            End Using
+            Assert.Equal(1, Made.Count)
         End Using
     End Sub
 
