@@ -163,7 +163,6 @@ Public Class PrintPackingSlipOutboundForm
             End If
             ' This one custom layout also gets the expiry-date and created-date labels.
             If rdlc = "PackingSlipFenrevan.rdlc" Then
-                reportParameters.Add(New ReportParameter("PriceTaxLbl", resx.GetString("AppPriceLbl")))
                 reportParameters.Add(New ReportParameter("PslExpiryDate", resx.GetString("PslExpiryDate")))
                 reportParameters.Add(New ReportParameter("PslCreatedDate", resx.GetString("PslCreatedDate")))
 
