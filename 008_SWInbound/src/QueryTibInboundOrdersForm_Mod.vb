@@ -538,14 +538,13 @@ Public Class QueryTibInboundOrdersForm_Mod
                             Dim rc As DataRow = DatosSeleccionados.Rows(r)
                             Dim sLabelAux = sLabel.ToString()
 
-                            For Each element As DataGridViewColumn In CCLDatagridControl1.CCLDataGridView.Columns
+                            For Each element As DataGridViewColumn In CCLDatagridControl1.CCLDataGridView.Columns.Cast(Of DataGridViewColumn).OrderByDescending(Function(c) c.Name.Length)
                                 If rc(element.Name) IsNot DBNull.Value Then
                                     ' Placeholders are matched as plain text, so a name that
-                                    ' begins another name also matches inside it. Replacing
-                                    ' ":IBO_ORDER" first would turn ":IBO_ORDER2" into the order
-                                    ' value followed by "2". Grid column order therefore decides
-                                    ' which name wins. Null columns leave their placeholder in the
-                                    ' text.
+                                    ' begins another name also matches inside it. Longer names
+                                    ' go first, so ":IBO_QTY_CS" is filled before ":IBO_QTY"
+                                    ' could turn it into the quantity followed by "_CS". Null
+                                    ' columns leave their placeholder in the text.
                                     sLabelAux = sLabelAux.Replace(":" & element.Name, rc(element.Name))
                                 End If
                             Next
@@ -653,9 +652,6 @@ Public Class QueryTibInboundOrdersForm_Mod
                 CCLDatagridControl1.AgregarColumnas("IBO_ID", langFile.GetString("TibInboundOrdersIdLbl"), True, GetType(System.Int64), 1, True, True, True, 2, False, False, 80, 1, 0, False, False, "A", "I", "", False, 2, "", False, False, Nothing)
                 CCLDatagridControl1.AgregarColumnas("IBO_OWNER_ID", "IBO_OWNER_ID", True, GetType(System.Int64), 1, True, False, True, -1, True, False, 0, 80, 0, False, False, "A", "I", "", False, 2, "", False, False, Nothing)
                 CCLDatagridControl1.AgregarColumnas("IBO_DEPOT_ID", "IBO_DEPOT_ID", True, GetType(System.Int64), 1, True, False, True, 3, False, False, 80, 1, 0, False, False, "A", "I", "", False, 2, "", False, False, Nothing)
-                ' Column order here is also the order in which PrintLabelsCtl replaces
-                ' placeholders. IBO_ORDER2 sits ahead of IBO_ORDER, so ":IBO_ORDER2" is replaced
-                ' before the shorter ":IBO_ORDER" can match inside it.
                 CCLDatagridControl1.AgregarColumnas("IBO_ORDER2", "IBO_ORDER2", True, GetType(System.String), 1, True, False, True, 3, False, False, 80, 1, 0, False, False, "A", "I", "", False, 2, "", False, False, Nothing)
                 CCLDatagridControl1.AgregarColumnas("IBO_PURCHASE_ORDER", "IBO_PURCHASE_ORDER", True, GetType(System.String), 1, True, False, True, 3, False, False, 80, 1, 0, False, False, "A", "I", "", False, 2, "", False, False, Nothing)
                 CCLDatagridControl1.AgregarColumnas("IBO_INVOICE", "IBO_INVOICE", True, GetType(System.String), 1, True, False, True, 3, False, False, 80, 1, 0, False, False, "A", "I", "", False, 2, "", False, False, Nothing)

@@ -96,14 +96,21 @@ Public Class InboundFormTests
         End Using
         Dim Printed = "/var/tmp/ETIQUETAS.prn"
         If File.Exists(Printed) Then File.Delete(Printed)
-        Using f As New QueryTibInboundOrdersForm_Mod(ctx)
-            f.Show() : Pump(2500)
-            Ctl(Of TextBox)(f, "TxtDocument").Text = "REC-0003"
-            Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
-            Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
-            Grid.CCLDataGridView.Rows(0).Selected = True
-            Grid.CCLMenu.Items("PrintLabelsCtl").PerformClick() : Pump(500)
-        End Using
+        ' The template also asks for fields whose names begin with another field's name (IBO_ORDER, IBO_QTY).
+        Dim Template = File.ReadAllText("Resources/label_ctl.prn")
+        File.WriteAllText("Resources/label_ctl.prn", Template & ":IBO_ORDER_DATE :IBO_QTY_CS :IBO_QTY_RECEIVED_CS" & vbCrLf)
+        Try
+            Using f As New QueryTibInboundOrdersForm_Mod(ctx)
+                f.Show() : Pump(2500)
+                Ctl(Of TextBox)(f, "TxtDocument").Text = "REC-0003"
+                Ctl(Of Button)(f, "BtnSearch").PerformClick() : Pump(1000)
+                Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+                Grid.CCLDataGridView.Rows(0).Selected = True
+                Grid.CCLMenu.Items("PrintLabelsCtl").PerformClick() : Pump(500)
+            End Using
+        Finally
+            File.WriteAllText("Resources/label_ctl.prn", Template)
+        End Try
         ' Order 3 has 2 cases: labels 0, 1 and 2, one job each; the queue's file keeps the last.
         Assert.Equal({"Confirma la impresion de 3,000000 Etiquetas?"}, Messages)
         Dim t = Now.AddSeconds(20)
@@ -113,6 +120,7 @@ Public Class InboundFormTests
         Assert.Contains("ORDEN REC-0003  ID 3" & vbCr, Label)
         Assert.Contains("PROVEEDOR FERRETERIA EL PERNO" & vbCr, Label)
         Assert.Contains(" admin  CAJA 2 / 2,000000" & vbCr, Label)
+        Assert.EndsWith("20/01/2026 2,000000 2" & vbCrLf, Label)
         Assert.DoesNotContain(":IBO_", Label) : Assert.DoesNotContain(":LABEL", Label)
         For Each Temp In Directory.GetFiles(".", "tmpdplfile*.dat") : File.Delete(Temp) : Next
     End Sub
