@@ -270,8 +270,9 @@ Public Class InventoryTotalM3FormBySKU
 
         Dim endDateValue As DateTime = New DateTime(Me.DtpEndDate.Value.Year,
                                                         Me.DtpEndDate.Value.Month, Me.DtpEndDate.Value.Day)
-        ' Both ctx.Owner and ctx.Depot must be set here. This call sits outside any Try.
-        Dim listado As List(Of VIN_INTENTORY_HISTORY_VOLUME_V2) = ServiceReports.VIN_INTENTORY_HISTORY_VOLUME_V2GetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, startDateValue, endDateValue)
+        ' With no owner or depot in the context, id 0 finds no rows and RefreshReport handles
+        ' that context itself.
+        Dim listado As List(Of VIN_INTENTORY_HISTORY_VOLUME_V2) = ServiceReports.VIN_INTENTORY_HISTORY_VOLUME_V2GetList(If(ctx.Owner Is Nothing, 0, ctx.Owner.OWN_ID), If(ctx.Depot Is Nothing, 0, ctx.Depot.DPT_ID), startDateValue, endDateValue)
         RefreshReport(listado)
     End Sub
 

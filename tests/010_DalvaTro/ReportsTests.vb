@@ -57,7 +57,8 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub VolumeBySkuScreenOfTodayAloneCountsOneDay()
-        Using f As New InventoryTotalM3FormBySKU(Login()), Answer As New Timer With {.Interval = 100}
+        Dim Ctx = Login()
+        Using f As New InventoryTotalM3FormBySKU(Ctx), Answer As New Timer With {.Interval = 100}
             ' A failed report shows its error in a message box, closed here.
             AddHandler Answer.Tick, Sub()
                                         For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
@@ -70,6 +71,9 @@ Public Class ReportsTests
             f.RefreshReport(New List(Of VIN_INTENTORY_HISTORY_VOLUME_V2))
             Dim Viewer = CType(f.Controls.Find("ReportViewer1", True)(0), Microsoft.Reporting.WinForms.ReportViewer)
             Assert.Contains("ParamCantidadDias,1", Text.Encoding.UTF8.GetString(Viewer.LocalReport.Render("PDF")).Split({vbCrLf}, StringSplitOptions.None))
+            ' Logged out (no owner, no depot), Buscar gives the report with its sample names.
+            Ctx.Logout() : CType(f.Controls.Find("BtnSearch", True)(0), Button).PerformClick()
+            Assert.Contains("DptNameLbl,Bogotá - Cali - Medellín" & vbCrLf, Text.Encoding.UTF8.GetString(Viewer.LocalReport.Render("PDF")))
         End Using
     End Sub
 
