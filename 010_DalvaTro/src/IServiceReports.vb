@@ -123,7 +123,7 @@ Public Interface IServiceReports
     ''' <summary>
     ''' Paging here uses CurrentIndex and Range instead of Skip and Take.
     ''' </summary>
-    Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
+    Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing, Optional ByVal SortExpression As String = Nothing) As List(Of TMT_CITIES_V01)
     ''' <summary>
     ''' This mirrors the TmtCitiesFind filters without the paging arguments. Use the same values for
     ''' a consistent total.

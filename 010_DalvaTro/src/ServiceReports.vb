@@ -399,11 +399,11 @@ Public Class ServiceReports
     ''' CurrentIndex and Range are passed to Find to select the page. TmtCitiesGetCountByFind takes
     ''' the same five filters. Keep the two in step so the total matches the rows that are paged.
     ''' </summary>
-    Public Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceReports.TmtCitiesFind
+    Public Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing, Optional SortExpression As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceReports.TmtCitiesFind
         Try
             Using context As New ContextReports
                 Dim dao As New TmtCitiesDao(context)
-                Return dao.Find(CurrentIndex, Range, CountryId, DepartmentId, CityId, Name, StateCity)
+                Return dao.Find(CurrentIndex, Range, CountryId, DepartmentId, CityId, Name, StateCity, SortExpression)
             End Using
         Catch ex As Exception
             Throw

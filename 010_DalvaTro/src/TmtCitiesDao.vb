@@ -38,11 +38,13 @@ Public Class TmtCitiesDao
 
     ''' <summary>
     ''' One page (from CurrentIndex, Range rows) of the cities that match, by country, department and
-    ''' city name. Zero ids and an empty name are no filter; StateCity is the city state left out.
+    ''' city name or by SortExpression ("COLUMN [Ascending|Descending]"). Zero ids and an empty name
+    ''' are no filter; StateCity is the city state left out.
     ''' </summary>
-    Public Function Find(CurrentIndex As Long, Range As Long, Optional CountryId As Long = 0, Optional DepartmentId As Long = 0, Optional CityId As Long = 0, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
-        Return Query(CountryId, DepartmentId, CityId, Name, StateCity).OrderBy(Function(o) o.COU_NAME).ThenBy(Function(o) o.DEP_NAME).ThenBy(Function(o) o.CIT_NAME) _
-            .Skip(CInt(CurrentIndex)).Take(CInt(Range)).ToList()
+    Public Function Find(CurrentIndex As Long, Range As Long, Optional CountryId As Long = 0, Optional DepartmentId As Long = 0, Optional CityId As Long = 0, Optional Name As String = Nothing, Optional StateCity As String = Nothing, Optional SortExpression As String = Nothing) As List(Of TMT_CITIES_V01)
+        Dim q = Query(CountryId, DepartmentId, CityId, Name, StateCity).OrderBy(Function(o) o.COU_NAME).ThenBy(Function(o) o.DEP_NAME).ThenBy(Function(o) o.CIT_NAME).AsQueryable()
+        If Not String.IsNullOrEmpty(SortExpression) Then q = Util.OrderBy(q, SortExpression)
+        Return q.Skip(CInt(CurrentIndex)).Take(CInt(Range)).ToList()
     End Function
 
     ''' <summary>

@@ -243,6 +243,15 @@ Public Class ReportsTests
         Assert.Equal({"BOGOTA", "MEDELLIN"}.Take(1).ToArray, Page.Select(Function(o) o.CIT_NAME).ToArray)
         Assert.Equal(2L, Service.TmtCitiesGetCountByFind(1, 0, 0, "e", Nothing))
         Assert.Equal("ANTIOQUIA", Service.TmtCitiesGetCitDeoCou(102).DEP_NAME)
+        ' On the search screen a click on the Ciudad header sorts the rows by city name.
+        Using f As New FindTmtCitiesForm(Login())
+            f.Show()
+            Dim t = Now.AddSeconds(2)
+            While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+            Dim Grid = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+            GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", Flags).Invoke(Grid, {New DataGridViewCellMouseEventArgs(Grid.Columns("CIT_NAME").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Assert.Equal({"BOGOTA", "MEDELLIN"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, TMT_CITIES_V01).CIT_NAME).ToArray)
+        End Using
     End Sub
 
     <Fact>
