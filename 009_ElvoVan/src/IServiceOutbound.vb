@@ -716,7 +716,7 @@ Public Interface IServiceOutbound
     ''' <summary>
     ''' Pages with CurrentIndex and Range.
     ''' </summary>
-    Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
+    Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing, Optional ByVal SortExpression As String = Nothing) As List(Of TMT_CITIES_V01)
 
     ''' <summary>
     ''' Takes the same filters as TmtCitiesFind without paging.

@@ -359,9 +359,9 @@ Partial Public Class ServiceOutbound
     End Function
 
     ''' <summary>The cities (with department and country) that match; StateCity "I" leaves out the inactive ones.</summary>
-    Public Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceOutbound.TmtCitiesFind
+    Public Function TmtCitiesFind(CurrentIndex As Long, Range As Long, Optional CountryId As Long = Nothing, Optional DepartmentId As Long = Nothing, Optional CityId As Long = Nothing, Optional Name As String = Nothing, Optional StateCity As String = Nothing, Optional SortExpression As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceOutbound.TmtCitiesFind
         Using c As New ContextOutbound
-            Return Page(CitiesQuery(c, CountryId, DepartmentId, CityId, Name, StateCity), CurrentIndex, Range, "CIT_NAME") _
+            Return Page(CitiesQuery(c, CountryId, DepartmentId, CityId, Name, StateCity), CurrentIndex, Range, If(String.IsNullOrEmpty(SortExpression), "CIT_NAME", SortExpression)) _
                 .Select(Function(x) CType(CopyObject(x, New TMT_CITIES_V01), TMT_CITIES_V01)).ToList()
         End Using
     End Function

@@ -204,6 +204,15 @@ Public Class WaybillScreenTests
             Assert.Equal({"6015550200", "6015552001"}, {"TxtOwnerPhone", "TxtPhoneDelivery"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
             Assert.Equal(2, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
         End Using
+        ' The delivery city search sorts by the header clicked, twice on Ciudad: descending.
+        Using s As New FindTmtCitiesForm(ctx, Util.ActionForm.QUERY, 0)
+            s.Show() : Pump(1500)
+            Dim Grid = Ctl(Of DataGridView)(s, "DataGridView1")
+            For i = 1 To 2
+                GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellMouseEventArgs(Grid.Columns("CIT_NAME").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Next
+            Assert.Equal({"MEDELLIN", "BOGOTA"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, TMT_CITIES_V01).CIT_NAME).ToArray)
+        End Using
     End Sub
 
     ''' <summary>Two packages added through Agregar › Packing (no LPN) to a new waybill of slip 801: Eliminar drops the first (the grid stays arranged)
