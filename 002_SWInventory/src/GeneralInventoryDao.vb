@@ -71,7 +71,7 @@ Public Class GeneralInventoryDao
     End Function
 
     ''' <summary>
-    ''' Prints a fixed expansion for depot 70, rows 1 to 51.
+    ''' Prints a fixed expansion for depot 70, rows 2 to 51.
     ''' </summary>
     Public Sub GetLocations()
         For Each location As String In GetLocations("PA,PB,PC,PD;1-256;10-80;1", 70, 1, 50).Values
@@ -85,8 +85,8 @@ Public Class GeneralInventoryDao
     Public Function GetLocations(ByVal Expression As String, ByVal DepotId As Long, ByVal Skip As Long, ByVal Take As Long) As Hashtable
         Try
             ' Row numbers are assigned in an inner query because filtering Oracle's rownum
-            ' directly with a lower bound above 1 returns no rows. The range is inclusive: Skip 1,
-            ' Take 50 gives rows 1 to 51.
+            ' directly with a lower bound above 1 returns no rows. Skip rows are passed over:
+            ' Skip 1, Take 50 gives rows 2 to 51.
             Dim sql As String = "select location_id, location_code from ( " & _
                                       "    select rownum as row_num, location_id, location_code from ( " & _
                                       "        select * from table(PK_INVT_INVENTORIES.getLocations2(:p_expression, :p_depot_id)) " & _
@@ -104,7 +104,7 @@ Public Class GeneralInventoryDao
                 command.BindByName = True
                 command.Parameters.Add("p_expression", Expression)
                 command.Parameters.Add("p_depot_id", DepotId)
-                command.Parameters.Add("p_from", Skip)
+                command.Parameters.Add("p_from", Skip + 1)
                 command.Parameters.Add("p_to", Skip + Take)
 
                 Dim LocationList As Hashtable = New Hashtable()

@@ -96,6 +96,8 @@ Public Class InventoryServiceTests
         Assert.Equal({"PA-02-10-1"}, Service.GetLocations("PA;2;;", 1, 0, 5).Values.Cast(Of String).ToArray)
         Assert.Equal({"PA-01-10-1", "PB-01-10-1"}, Service.GetLocations("PA,PB;1;10;", 1, 0, 5).Values.Cast(Of String).OrderBy(Function(c) c).ToArray)
         Assert.Equal(3L, Service.GetCountLocations(";;;", 1))
+        ' The second page of one holds one location, not the first page's as well.
+        Assert.Equal(1, Service.GetLocations(";;;", 1, 1, 1).Count)
         Assert.Equal(0L, Service.GetCountLocations("PA;1-2;11-20;", 1))
     End Sub
 
