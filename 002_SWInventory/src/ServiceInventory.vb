@@ -394,6 +394,7 @@ Friend Class ServiceInventory
                 Return oDao.Validate(p_SrcId, p_SrcType, p_DstId, p_DstType, p_Quantity, p_User)
             End Using
         Catch oEx As Exception
+            Throw
         End Try
     End Function
 
@@ -423,6 +424,7 @@ Friend Class ServiceInventory
                 Return oDao.Validate(p_LpnType, p_LpnId, p_LocationType, p_LocationId)
             End Using
         Catch oEx As Exception
+            Throw
         End Try
     End Function
 
