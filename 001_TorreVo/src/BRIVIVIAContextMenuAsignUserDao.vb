@@ -166,7 +166,7 @@ Public Class BRIVIVIAContextMenuAsignUserDao
             Dim param As OracleParameterCollection = ParameterCollection
             ' ReDim params(3) gives four slots, 0 to 3.
             ReDim params(3)
-            _msg = New OracleParameter("p_Msg", "NULL")
+            _msg = CCLUtilidades.Parameter("p_Msg", ParameterDirection.Output, OracleDbType.NVarchar2, Nothing, False)
             ' The command does not set BindByName, so ODP.NET binds these by position. The array
             ' order must follow the procedure's parameter order.
             params(0) = CCLUtilidades.Parameter("p_TASK_IDS", ParameterDirection.Input, OracleDbType.NVarchar2, TaskId, False)

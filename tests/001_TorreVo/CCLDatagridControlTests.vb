@@ -681,7 +681,17 @@ Public Class CCLDatagridControlTests
         Try
             Using Menu As New BRIVIVIAContextMenuAsignUserControl
                 Menu.Initialize(Tns, 1, 99, "admin")
-                Assert.NotNull(CType(Menu.Items("AsignarUsuarios"), ToolStripMenuItem).DropDownItems("Usuarios*2*operador"))
+                ' Its user item hands the selected rows' tasks to that user (SP_USERTASK_CHANGE_ALL).
+                Menu.DatosSeleccionados = New DataTable
+                Menu.DatosSeleccionados.Columns.Add("INVT_TASK_ID")
+                Menu.DatosSeleccionados.Rows.Add(99)
+                ConDialogo(Function(d)
+                               If d.GetType().Name <> "MessageBoxForm" Then Return False
+                               d.Close()
+                               Return True
+                           End Function, Sub() CType(Menu.Items("AsignarUsuarios"), ToolStripMenuItem).DropDownItems("Usuarios*2*operador").PerformClick())
+                Assert.Equal(2L, CLng(Sql("SELECT TSK_USER_ID FROM TMT_TASKS WHERE TSK_ID = 99")))
+                Sql("UPDATE TMT_TASKS SET TSK_USER_ID = 1 WHERE TSK_ID = 99")
             End Using
             Dim Conectados As New List(Of CCLVRP_CONNECTED_USERS_VO2) From {New CCLVRP_CONNECTED_USERS_VO2 With {.USR_ID = 2, .USR_NAME = "operador"}}
             Using f As New BRIVIVIAAssingTaskForm(Tns, "PK_MAINTENANCE.SP_USER_TASK_CHANGE", 1, "", 99, "", 99, "WC", Nothing, Nothing, Conectados, "admin")
