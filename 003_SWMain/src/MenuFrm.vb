@@ -306,6 +306,8 @@ Public Class MenuFrm
 
                 pnlDetalleIndicadores.SuspendLayout()
                 For Each Fila As Control In pnlDetalleIndicadores.Controls.OfType(Of Control).ToList()
+                    ' The tile does not dispose the bitmap AgregarIndicadores gave it.
+                    CType(Fila, TorreVo.CCLControlPanelIndicador).CCLImagen.Dispose()
                     Fila.Dispose()
                 Next
                 Dim strKPIValue As String = String.Empty

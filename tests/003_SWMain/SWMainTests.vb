@@ -130,6 +130,10 @@ Public Class SWMainTests
             For Each lbl In tiles.Select(Function(t) t.CCLLabelIndicador)
                 Assert.True(lbl.ClientSize.Height >= lbl.Font.Height, $"{lbl.ClientSize.Height} px for a {lbl.Font.Height} px line")
             Next
+            ' The timed refresh disposes the bitmaps of the tiles it replaces.
+            Dim Imagenes = tiles.Select(Function(t) t.CCLImagen).ToList()
+            GetType(MenuFrm).GetMethod("InitializeControlPanelIndicadores", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+            Assert.All(Imagenes, Sub(i) Assert.Throws(Of ArgumentException)(Function() i.Width))
         End Using
     End Sub
 
