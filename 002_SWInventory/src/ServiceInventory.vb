@@ -522,6 +522,7 @@ Friend Class ServiceInventory
                 Return oDao.GetByCode(DepotId, Code)
             End Using
         Catch
+            Throw
         End Try
     End Function
 
