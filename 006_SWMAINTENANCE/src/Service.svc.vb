@@ -1620,7 +1620,7 @@ Public Class Service
     Public Function TmtRestDataTypesEnabledToDeleted(ObjectId As Long) As Boolean Implements IService.TmtRestDataTypesEnabledToDeleted
         Try
             Using dbContext As New MaintenanceContext
-                Dim t As TmtRestrictionObjectsDao = New TmtRestrictionObjectsDao(dbContext)
+                Dim t As TmtRestrictionDataTypesDao = New TmtRestrictionDataTypesDao(dbContext)
                 Return t.EnabledToDeleted(ObjectId)
             End Using
         Catch ex As Exception

@@ -77,4 +77,10 @@ Public Class TmtRestrictionDataTypesDao
         Item.RDT_MODIFIED_ON = GetCurrentDate(Me.Context)
         Item.RDT_VERSION += 1
     End Sub
+
+    ''' <summary>True when no attribute or operand type still uses the data type.</summary>
+    Public Function EnabledToDeleted(ByVal DataTypeId As Long) As Boolean
+        Return Not Context.TMT_RESTRICTION_ATTRIBUTES.Any(Function(a) a.RSA_DATA_TYPE_ID = DataTypeId AndAlso a.RSA_DELETED = "N") _
+           AndAlso Not Context.TMT_RESTRICTION_OPERANDTYPES.Any(Function(t) t.RAT_DATA_TYPE_ID = DataTypeId AndAlso t.RAT_DELETED = "N")
+    End Function
 End Class

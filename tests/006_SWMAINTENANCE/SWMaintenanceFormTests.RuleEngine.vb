@@ -37,6 +37,7 @@ Partial Public Class SWMaintenanceFormTests
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
         Assert.Equal("MAI_SKU", Service.TmtRestAttributesGetByName(Obj.RSO_ID, "MAI_SKU").RSA_NAME)
+        Assert.False(Service.TmtRestDataTypesEnabledToDeleted(2L))
     End Sub
     <Fact>
     Public Sub RuleWithTwoRestrictionsIsSavedAndReopened()
