@@ -267,10 +267,11 @@ Public Class CreateEditTmtStrategiesForm_01
             Rules.Remove(vO)
             ' Rows are still bound to the old array here, so indexes iDx + 1 up to the new count
             ' are exactly the rows after the removed one. Example: unlinking sequence 2 of 1..4
-            ' stores 3 and 4 as 2 and 3 in the database.
+            ' renumbers 3 and 4 as 2 and 3 in the grid and in the database.
             For i As Integer = iDx + 1 To Rules.Count
                 Dim vO2 As VMT_STRATEGY_RULES_VO1 = DataGridView1.Rows(i).DataBoundItem
-                TmtStrategyRulesDao.UpdateSequence(vO2.SRL_ID, vO2.SRL_SEQUENCE - 1, ctx.UserName)
+                vO2.SRL_SEQUENCE -= 1
+                TmtStrategyRulesDao.UpdateSequence(vO2.SRL_ID, vO2.SRL_SEQUENCE, ctx.UserName)
             Next
 
             TmtStrategyRulesDao.Unlink(vO.SRL_ID, ctx.UserName)

@@ -70,6 +70,23 @@ Partial Public Class SWMaintenanceFormTests
             Assert.Equal({Opr.ROP_ID, Opr.ROP_ID}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("RES_OPERATOR_ID").Value)))
         End Using
     End Sub
+    <Fact>
+    Public Sub UnlinkingAStrategysFirstRuleNumbersTheOthersFromOne()
+        Dim Id As Long
+        Using c As New MaintenanceContext
+            Id = New TmtStrategiesDao(c).Create(New TMT_STRATEGIES With {.STR_NAME = "EST" & Now.Ticks, .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_TASK_TYPE_ID = 1, .STR_STATE = "A"}, "test").STR_ID
+            For s = 1 To 3
+                Dim r = New TmtRulesDao(c).Create(New TMT_RULES With {.RUL_NAME = "R" & s, .RUL_TASK_TYPE_ID = 1, .RUL_OWNER_ID = 1, .RUL_DEPOT_ID = 1, .RUL_STATE = "A"}, "test")
+                Call New TmtStrategyRulesDao(c).Create(New TMT_STRATEGY_RULES With {.SRL_STRATEGY_ID = Id, .SRL_RULE_ID = r.RUL_ID, .SRL_SEQUENCE = s}, "test")
+            Next
+            c.SaveChanges()
+        End Using
+        Using f As New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.EDIT, New Service().TmtStrategiesGetById(Id))
+            f.Show() : Pump(1500)
+            Ctl(Of Button)(f, "BtnUnlink").PerformClick()
+            Assert.Equal({1L, 2L}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SRL_SEQUENCE").Value)))
+        End Using
+    End Sub
 
     <Fact>
     Public Sub OutboundStrategyIsCreatedFromTheMenuAndListsItsLines()
