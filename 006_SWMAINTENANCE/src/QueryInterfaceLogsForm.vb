@@ -16,6 +16,7 @@ Public Class QueryInterfaceLogsForm
     Private InterfaceLogs As VMT_INTERFACE_LOGS_VO1
     Private o As VMT_INTERFACE_PROCESS_VO1
     Private _Row As DataRow = Nothing
+    Private _ErrorShown As Boolean = False
 
     Public Sub New(ByRef ctx As FensaLia.SecurityContext, Optional Row As DataRow = Nothing)
         InitializeComponent()
@@ -37,6 +38,11 @@ Public Class QueryInterfaceLogsForm
     ''' Initialize = True every time; the constructor has set o.
     ''' </summary>
     Private Sub CreateEditLpnSettingsForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' Closing the load error box reactivates the form, so that one activation does not reload.
+        If _ErrorShown Then
+            _ErrorShown = False
+            Exit Sub
+        End If
         Try
 
             Call LoadDatos(True)
@@ -106,6 +112,7 @@ Public Class QueryInterfaceLogsForm
                                 CCLDatagridControl1.CCLOrdenamiento()), service.TmtInterfaceLogsGetListCount(o.INP_ID, 0))
 
         Catch ex As Exception
+            _ErrorShown = True
             MessageBox.Show(ex.Message)
         Finally
             ' The cursor is reset here so a failed query does not leave the wait cursor showing.
