@@ -85,12 +85,12 @@ Public Class ReservaReferenciaBE
             End If
         End Get
     End Property
-    Public ReadOnly Property ProductoDescriptor As Double
+    Public ReadOnly Property ProductoDescriptor As String
         Get
             If _Producto IsNot Nothing Then
                 Return _Producto.Descriptor
             Else
-                Return 0
+                Return ""
             End If
         End Get
     End Property
