@@ -324,6 +324,7 @@ Public Class CreateEditTmtStrategiesForm_01
             TmtStrategyRulesDao.Delete(vO.SRL_ID, ctx.UserName)
         Next
         Rules.Clear()
+        hRules.Clear()
         DataGridView1.DataSource = Rules.ToArray()
     End Sub
 

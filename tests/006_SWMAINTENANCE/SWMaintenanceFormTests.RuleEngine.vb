@@ -85,6 +85,8 @@ Partial Public Class SWMaintenanceFormTests
             f.Show() : Pump(1500)
             Ctl(Of Button)(f, "BtnUnlink").PerformClick()
             Assert.Equal({1L, 2L}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SRL_SEQUENCE").Value)))
+            Ctl(Of ComboBox)(f, "CmbTaskType").SelectedValue = 2L : Pump(500) ' its rules deleted, each may be linked again
+            Assert.Empty(Field(Of Hashtable)(f, "hRules"))
         End Using
     End Sub
 
