@@ -265,7 +265,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                 CmbStores.DataSource = TmtStoresDao.GetCList(oCustomer.CST_ID).ToArray
                 CmbStores.DisplayMember = "STR_NAME"
                 CmbStores.ValueMember = "STR_ID"
-                CmbStores.SelectedIndex = 0
+                If CmbStores.Items.Count > 0 Then CmbStores.SelectedIndex = 0
 
 
                 ' Each combo gets its own list from a separate query, so selecting a store in one
@@ -273,7 +273,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                 CmbStores2.DataSource = TmtStoresDao.GetCList(oCustomer.CST_ID).ToArray
                 CmbStores2.DisplayMember = "STR_NAME"
                 CmbStores2.ValueMember = "STR_ID"
-                CmbStores2.SelectedIndex = 0
+                If CmbStores2.Items.Count > 0 Then CmbStores2.SelectedIndex = 0
 
                 LblCustomerValue.Text = oCustomer.CST_NAME
                 LblNitValue.Text = oCustomer.CST_UID
@@ -325,7 +325,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
 
     Private Sub ActionSave(ByVal Close As Boolean)
         Try
-            If ValidateForm() Then
+            If FlatLoad AndAlso ValidateForm() Then
 
                 Using resFile As New System.Resources.ResXResourceSet(My.Resources.langFile)
 

@@ -57,9 +57,9 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             If Order.OBO_STORE2_ID IsNot Nothing Then
                 CmbStores2.SelectedValue = Order.OBO_STORE2_ID
             Else
-                ' With no second store on the order the first list entry is selected, which needs
-                ' the list to hold at least one item.
-                CmbStores2.SelectedIndex = 0
+                ' With no second store on the order the first list entry is selected; a customer
+                ' with no stores leaves the list with no selection.
+                If CmbStores2.Items.Count > 0 Then CmbStores2.SelectedIndex = 0
             End If
 
             If Order.OBO_CARRIER_TYPE_ID IsNot Nothing Then

@@ -107,7 +107,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             DataGridView1.DataSource = OolItems.ToArray
             ApplyCustomStyleDG1()
             LoadData()
-            ' Set only after every fill step succeeds. It stays False if any step throws.
+            ' Set only after every fill step succeeds. It stays False if any step throws, and ActionSave
+            ' then saves nothing.
             FlatLoad = True
         Catch ex As Exception
             Debug.WriteLine(ex.Message)

@@ -367,17 +367,17 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
                 Me.LblCustomerValue.Text = ""
                 Me.LblNitValue.Text = ""
                 ' Both store lists are loaded from the customer's stores with separate GetCList
-                ' calls. The first entry is preselected; ValidateForm treats a value of "0" as no
-                ' store chosen.
+                ' calls. The first entry, if any, is preselected; ValidateForm treats a value of "0"
+                ' as no store chosen.
                 Me.CmbStores.DataSource = Me.TmtStoresDao.GetCList(oCustomer.CST_ID).ToArray()
                 Me.CmbStores.DisplayMember = "STR_NAME"
                 Me.CmbStores.ValueMember = "STR_ID"
-                Me.CmbStores.SelectedIndex = 0
+                If Me.CmbStores.Items.Count > 0 Then Me.CmbStores.SelectedIndex = 0
 
                 Me.CmbStores2.DataSource = Me.TmtStoresDao.GetCList(oCustomer.CST_ID).ToArray()
                 Me.CmbStores2.DisplayMember = "STR_NAME"
                 Me.CmbStores2.ValueMember = "STR_ID"
-                Me.CmbStores2.SelectedIndex = 0
+                If Me.CmbStores2.Items.Count > 0 Then Me.CmbStores2.SelectedIndex = 0
 
                 ' Setting the name here re-enables the store change handler for later selections.
                 Me.LblCustomerValue.Text = oCustomer.CST_NAME
@@ -422,7 +422,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
 
     Private Sub ActionSave(ByVal Close As Boolean)
         Try
-            If ValidateForm() Then
+            If FlatLoad AndAlso ValidateForm() Then
                 Using resource = New Resources.ResXResourceSet(My.Resources.langFile)
                     Dim message As String = IIf(Action = Util.ActionForm.CREAR,
                                                 resource.GetString("TobOutboundOrdersMsgBoxConfirm1Alert"), resource.GetString("TobOutboundOrdersMsgBoxConfirm2Alert"))

@@ -53,8 +53,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
         End If
 
         SetResources()
-        ' Stays False until the background load finishes; RunWorkerCompleted sets it True in its
-        ' Finally block.
+        ' Stays False until the background load has shown the whole order; RunWorkerCompleted sets
+        ' it True after LoadData.
         FlatLoad = False
     End Sub
 
@@ -156,6 +156,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             If CmbOutboundTypes.Items.Count > 0 Then CmbOutboundTypes.SelectedIndex = 0
 
             LoadData()
+            ' Set only once the whole order is shown; ActionSave saves nothing while it is False.
+            FlatLoad = True
 
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
@@ -163,7 +165,6 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
         Finally
             TxtOrder.Focus()
             Me.Cursor = Cursors.Default
-            FlatLoad = True
         End Try
 
     End Sub
@@ -207,9 +208,9 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             If Order.OBO_STORE2_ID IsNot Nothing Then
                 CmbStores2.SelectedValue = Order.OBO_STORE2_ID
             Else
-                ' Without a second store, the first entry is selected; this throws if the customer
-                ' has no stores.
-                CmbStores2.SelectedIndex = 0
+                ' Without a second store, the first entry is selected; a customer with no stores
+                ' leaves the list with no selection.
+                If CmbStores2.Items.Count > 0 Then CmbStores2.SelectedIndex = 0
 
             End If
 

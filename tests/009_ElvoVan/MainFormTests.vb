@@ -234,7 +234,8 @@ Public Class MainFormTests
         End Using
     End Sub
 
-    ''' <summary>Pedidos de salida › Agregar opens a new order with priority 3; Editar shows the order's own (1001: 1).</summary>
+    ''' <summary>Pedidos de salida › Agregar opens a new order with priority 3; Editar shows the order's own (1001: 1), also
+    ''' for a customer with no stores (3); one that fails to load (no order date) saves nothing on Guardar.</summary>
     <Fact>
     Public Sub NewOrderOpensWithPriorityThreeAndAnEditedOneWithItsOwn()
         Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, False)
@@ -247,6 +248,20 @@ Public Class MainFormTests
             f.Show() : Pump(1500)
             Assert.Equal("1", Ctl(Of TextBox)(f, "TxtPriority").Text)
         End Using
+        Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(1001, "admin")
+        Run("UPDATE TOB_OUTBOUND_ORDERS SET OBO_CUSTOMER_ID = 3, OBO_PRIORITY = 2 WHERE OBO_ID = " & Copy)
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, Copy))
+            f.Show() : Pump(1500)
+            Assert.Equal("2", Ctl(Of TextBox)(f, "TxtPriority").Text)
+        End Using
+        Run("UPDATE TOB_OUTBOUND_ORDERS SET OBO_ORDER_DATE = NULL WHERE OBO_ID = " & Copy)
+        Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, Copy))
+            f.Show() : Pump(1500)
+            Ctl(Of MaskedTextBox)(f, "TxtOrderDate").Text = "02/12/2026"
+            Ctl(Of TextBox)(f, "TxtStoreAddress").Text = "CALLE 26"
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+        End Using
+        Assert.Equal(2, New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(Copy).OBO_PRIORITY)
     End Sub
 
 End Class
