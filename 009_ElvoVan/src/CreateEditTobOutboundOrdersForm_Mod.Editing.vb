@@ -565,7 +565,10 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                                 oOolTo.OOL_QTY = 0
                             Else
                                 oOolTo.OOL_QTY = oItemVo.MAI_QTY_AVAILABLE
+                                ' The case count follows TlsAdd's rule: quantity over packaging, 6 decimals.
+                                oOolTo.OOL_QTY_CS = Math.Round(CDec(oOolTo.OOL_QTY / oItemVo.MAI_PACKAGING), 6)
                             End If
+                            oOolTo.OOL_PACKAGING = oItemVo.MAI_PACKAGING
 
                             ' Reference, value and enabled flag are carried over from the replaced
                             ' line only when set there.
@@ -596,6 +599,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                             oOolVo.OOL_UOM_ID = oItemVo.MAI_UOM_HANDLING_ID
                             oOolVo.MAI_SKU = oItemVo.MAI_SKU
                             oOolVo.OOL_QTY = oOolTo.OOL_QTY
+                            oOolVo.OOL_QTY_CS = oOolTo.OOL_QTY_CS
+                            oOolVo.OOL_PACKAGING = oOolTo.OOL_PACKAGING
                             oOolVo.OOL_QTY_BOOKED = oOolTo.OOL_QTY_BOOKED
                             oOolVo.OOL_QTY_PICKED = oOolTo.OOL_QTY_PICKED
                             oOolVo.OOL_QTY_DELIVERY = oOolTo.OOL_QTY_DELIVERY

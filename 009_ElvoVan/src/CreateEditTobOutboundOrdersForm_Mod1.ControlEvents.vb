@@ -98,11 +98,12 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
                     If Items Is Nothing OrElse Frm.DialogResult <> DialogResult.OK Then Exit Sub
                     For Each Item In Items.Where(Function(i) Not hItems.ContainsKey(i.MAI_ID))
                         Dim NewLine As New TOB_OUTBOUND_ORDERLINES With {.OOL_OUTORDER_ID = Order.OBO_ID, .OOL_ITEM_ID = Item.MAI_ID, .OOL_QTY = If(Item.MAI_QTY_AVAILABLE, 0),
+                            .OOL_QTY_CS = Math.Round(CDec(If(Item.MAI_QTY_AVAILABLE, 0) / Item.MAI_PACKAGING), 6),
                             .OOL_REFERENCE = Line.OOL_REFERENCE, .OOL_VALUE = Line.OOL_VALUE, .OOL_ENABLED = If(Line.OOL_ENABLED, "Y"), .OOL_QTY_BOOKED = 0, .OOL_STATE = "A",
                             .OOL_UOM_ID = Item.MAI_UOM_HANDLING_ID, .OOL_PACKAGING = Item.MAI_PACKAGING}
                         TobOutboundOrderLinesDao.Create(NewLine, Ctx.UserName)
                         Dim Shown As New VOB_OUTBOUND_ORDERLINES_VO1 With {.OOL_ID = NewLine.OOL_ID, .OOL_ITEM_ID = Item.MAI_ID, .OOL_UOM_ID = Item.MAI_UOM_HANDLING_ID, .MAI_SKU = Item.MAI_SKU,
-                            .MAI_DESCRIPTION = Item.MAI_DESCRIPTION, .UOM_DESCRIPTION = Item.UOM_PR_DESCRIPTION, .OOL_QTY = NewLine.OOL_QTY, .OOL_QTY_BOOKED = 0, .OOL_ENABLED = NewLine.OOL_ENABLED,
+                            .MAI_DESCRIPTION = Item.MAI_DESCRIPTION, .UOM_DESCRIPTION = Item.UOM_PR_DESCRIPTION, .OOL_QTY = NewLine.OOL_QTY, .OOL_QTY_CS = NewLine.OOL_QTY_CS, .OOL_QTY_BOOKED = 0, .OOL_ENABLED = NewLine.OOL_ENABLED,
                             .OOL_REFERENCE = Line.OOL_REFERENCE, .OOL_VALUE = Line.OOL_VALUE, .OOL_PACKAGING = NewLine.OOL_PACKAGING}
                         OolItems.Add(Shown)
                         hItems.Add(Item.MAI_ID, Shown)

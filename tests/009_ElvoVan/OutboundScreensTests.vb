@@ -264,6 +264,44 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    ''' <summary>Sustituir in both order editors, on a copy of 701: 30 of 7702001 (packed by 12) for its 30 of SKU-1001 is
+    ''' stored with that packaging and 2.5 cases; in CreateEditTobOutboundOrdersForm_Mod the line then takes 24 (2 cases).</summary>
+    <Fact>
+    Public Sub SubstituteLineHasTheItemsPackagingAndCases()
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of FindSubstituteItemsForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Return
+                                  Pick.Stop()
+                                  Ctl(Of TextBox)(d, "TxtSku").Text = "7702001"
+                                  Ctl(Of Button)(d, "BtnSearch").PerformClick() : Pump(500)
+                                  Ctl(Of Button)(d, "BtnAdd").PerformClick()
+                                  Ctl(Of DataGridView)(d, "DgvAddedItem").Rows(0).Cells("MAI_QTY_AVAILABLE").Value = 30D
+                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
+                              End Sub
+        Dim Copies = {New ServiceOutbound().TobOutboundOrdersCopy(701, "admin"), New ServiceOutbound().TobOutboundOrdersCopy(701, "admin")}
+        For Each Copy In Copies
+            Dim Mod1 = Copy = Copies(0)
+            Using f As Form = If(Mod1, New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, OrderRow(Copy)), New CreateEditTobOutboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, OrderRow(Copy)))
+                f.Show() : Pump(2000)
+                Pick.Start()
+                If Mod1 Then
+                    Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+                    Grid.CCLDataGridView.CurrentCell = Grid.CCLDataGridView.Rows(0).Cells("MAI_SKU")
+                    Grid.CCLMenu.Items("TlsSubstitute").PerformClick() : Pump(500)
+                Else
+                    Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+                    Grid.Rows(0).Selected = True
+                    f.GetType.GetMethod("TlsSubstitute_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing) : Pump(500)
+                    Grid.Rows(Grid.RowCount - 1).Cells("OOL_QTY").Value = 24D : Pump(200)
+                End If
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+            Dim Line = New ContextOutbound().TOB_OUTBOUND_ORDERLINES.Single(Function(l) l.OOL_OUTORDER_ID = Copy AndAlso l.OOL_ITEM_ID = 4)
+            Assert.Equal({If(Mod1, 30D, 24D), If(Mod1, 2.5D, 2D), 12D}, {Line.OOL_QTY.Value, Line.OOL_QTY_CS.GetValueOrDefault, Val(Line.OOL_PACKAGING)})
+        Next
+    End Sub
+
     ''' <summary>In the menu's order editor, Guardar saves a copy of order 1001 and leaves the editor open; Guardar y cerrar
     ''' (hidden in the designer, so called here by its handler) saves it and closes the editor.</summary>
     <Fact>
