@@ -368,13 +368,13 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             End If
 
             ' "0" is the value that means no store was picked; the same applies to the outbound
-            ' type below.
+            ' type below, which is also missing when its list has no selection.
             If CmbStores.SelectedValue = "0" Then
                 ValidateText &= actualResourceSet.GetString("TobOutboundOrdersStoreAlert") & vbLf
                 ValidateForm = False
             End If
 
-            If CmbOutboundTypes.SelectedValue = "0" Then
+            If CmbOutboundTypes.SelectedValue Is Nothing OrElse CmbOutboundTypes.SelectedValue = "0" Then
                 ValidateText &= actualResourceSet.GetString("TobOutboundOrdersOutboundTypeAlert") & vbLf
                 ValidateForm = False
             End If

@@ -100,7 +100,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray
             CmbOutboundTypes.DisplayMember = "OBT_DESCRIPTION"
             CmbOutboundTypes.ValueMember = "OBT_ID"
-            ' With no types the list is left with no selection.
+            ' With no types the list is left with no selection, which ValidateForm refuses.
             If CmbOutboundTypes.Items.Count > 0 Then CmbOutboundTypes.SelectedIndex = 0
             ' The grid shows a copy of OolItems, so later changes to the list need a new
             ' DataSource.

@@ -102,7 +102,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
                 message = message + resource.GetString("TobOutboundOrdersStoreAlert") + vbLf
                 isValid = False
             End If
-            If Me.CmbOutboundTypes.SelectedValue = "0" Then
+            If Me.CmbOutboundTypes.SelectedValue Is Nothing OrElse Me.CmbOutboundTypes.SelectedValue = "0" Then
                 message = message + resource.GetString("TobOutboundOrdersOutboundTypeAlert") + vbLf
                 isValid = False
             End If

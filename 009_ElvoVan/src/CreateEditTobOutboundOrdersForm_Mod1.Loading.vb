@@ -152,7 +152,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod1
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray
             CmbOutboundTypes.DisplayMember = "OBT_DESCRIPTION"
             CmbOutboundTypes.ValueMember = "OBT_ID"
-            ' With no types the list is left with no selection.
+            ' With no types the list is left with no selection, which ValidateForm refuses.
             If CmbOutboundTypes.Items.Count > 0 Then CmbOutboundTypes.SelectedIndex = 0
 
             LoadData()

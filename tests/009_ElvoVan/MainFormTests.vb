@@ -235,7 +235,8 @@ Public Class MainFormTests
     End Sub
 
     ''' <summary>Pedidos de salida › Agregar opens a new order with priority 3; Editar shows the order's own (1001: 1), also
-    ''' for a customer with no stores (3); one that fails to load (no order date) saves nothing on Guardar.</summary>
+    ''' for a customer with no stores (3), and Guardar with no outbound type to list keeps the order's; one that fails to
+    ''' load (no order date) saves nothing on Guardar.</summary>
     <Fact>
     Public Sub NewOrderOpensWithPriorityThreeAndAnEditedOneWithItsOwn()
         Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.CREAR, False)
@@ -250,10 +251,14 @@ Public Class MainFormTests
         End Using
         Dim Copy = New ServiceOutbound().TobOutboundOrdersCopy(1001, "admin")
         Run("UPDATE TOB_OUTBOUND_ORDERS SET OBO_CUSTOMER_ID = 3, OBO_PRIORITY = 2 WHERE OBO_ID = " & Copy)
+        Run("UPDATE TMT_OUTBOUND_TYPES SET OBT_STATE = 'I'")
         Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, Copy))
             f.Show() : Pump(1500)
+            Run("UPDATE TMT_OUTBOUND_TYPES SET OBT_STATE = 'A'")
             Assert.Equal("2", Ctl(Of TextBox)(f, "TxtPriority").Text)
+            Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
+        Assert.Equal(901L, New ContextOutbound().TOB_OUTBOUND_ORDERS.Find(Copy).OBO_OUTBOUNDTYPE_ID)
         Run("UPDATE TOB_OUTBOUND_ORDERS SET OBO_ORDER_DATE = NULL WHERE OBO_ID = " & Copy)
         Using f As New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, t.Rows.Add(1L, 1L, Copy))
             f.Show() : Pump(1500)
