@@ -280,8 +280,6 @@ Public Class OutboundScreensTests
                                   Ctl(Of Button)(d, "BtnSelect").PerformClick()
                               End Sub
         Dim Copies = {New ServiceOutbound().TobOutboundOrdersCopy(701, "admin"), New ServiceOutbound().TobOutboundOrdersCopy(701, "admin")}
-        ' The copies' lines take the table's own ids; the editor's new lines, the sequence's, set here past them.
-        Using c As New ContextOutbound : c.Database.ExecuteSqlCommand("SELECT SETVAL(TOB_OUTBOUND_ORDERLINES_SEQ, " & c.TOB_OUTBOUND_ORDERLINES.Max(Function(l) l.OOL_ID) + 1 & ")") : End Using
         For Each Copy In Copies
             Dim Mod1 = Copy = Copies(0)
             Using f As Form = If(Mod1, New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, OrderRow(Copy)), New CreateEditTobOutboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, OrderRow(Copy)))
