@@ -265,7 +265,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                 CmbStores.DataSource = TmtStoresDao.GetCList(oCustomer.CST_ID).ToArray
                 CmbStores.DisplayMember = "STR_NAME"
                 CmbStores.ValueMember = "STR_ID"
-                CmbStores.SelectedIndex = 0
+                If CmbStores.Items.Count > 0 Then CmbStores.SelectedIndex = 0
 
 
                 ' Each combo gets its own list from a separate query, so selecting a store in one
@@ -273,7 +273,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                 CmbStores2.DataSource = TmtStoresDao.GetCList(oCustomer.CST_ID).ToArray
                 CmbStores2.DisplayMember = "STR_NAME"
                 CmbStores2.ValueMember = "STR_ID"
-                CmbStores2.SelectedIndex = 0
+                If CmbStores2.Items.Count > 0 Then CmbStores2.SelectedIndex = 0
 
                 LblCustomerValue.Text = oCustomer.CST_NAME
                 LblNitValue.Text = oCustomer.CST_UID
@@ -325,7 +325,7 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
 
     Private Sub ActionSave(ByVal Close As Boolean)
         Try
-            If ValidateForm() Then
+            If FlatLoad AndAlso ValidateForm() Then
 
                 Using resFile As New System.Resources.ResXResourceSet(My.Resources.langFile)
 
@@ -565,7 +565,10 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                                 oOolTo.OOL_QTY = 0
                             Else
                                 oOolTo.OOL_QTY = oItemVo.MAI_QTY_AVAILABLE
+                                ' The case count follows TlsAdd's rule: quantity over packaging, 6 decimals.
+                                oOolTo.OOL_QTY_CS = Math.Round(CDec(oOolTo.OOL_QTY / oItemVo.MAI_PACKAGING), 6)
                             End If
+                            oOolTo.OOL_PACKAGING = oItemVo.MAI_PACKAGING
 
                             ' Reference, value and enabled flag are carried over from the replaced
                             ' line only when set there.
@@ -596,6 +599,8 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
                             oOolVo.OOL_UOM_ID = oItemVo.MAI_UOM_HANDLING_ID
                             oOolVo.MAI_SKU = oItemVo.MAI_SKU
                             oOolVo.OOL_QTY = oOolTo.OOL_QTY
+                            oOolVo.OOL_QTY_CS = oOolTo.OOL_QTY_CS
+                            oOolVo.OOL_PACKAGING = oOolTo.OOL_PACKAGING
                             oOolVo.OOL_QTY_BOOKED = oOolTo.OOL_QTY_BOOKED
                             oOolVo.OOL_QTY_PICKED = oOolTo.OOL_QTY_PICKED
                             oOolVo.OOL_QTY_DELIVERY = oOolTo.OOL_QTY_DELIVERY

@@ -57,9 +57,9 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             If Order.OBO_STORE2_ID IsNot Nothing Then
                 CmbStores2.SelectedValue = Order.OBO_STORE2_ID
             Else
-                ' With no second store on the order the first list entry is selected, which needs
-                ' the list to hold at least one item.
-                CmbStores2.SelectedIndex = 0
+                ' With no second store on the order the first list entry is selected; a customer
+                ' with no stores leaves the list with no selection.
+                If CmbStores2.Items.Count > 0 Then CmbStores2.SelectedIndex = 0
             End If
 
             If Order.OBO_CARRIER_TYPE_ID IsNot Nothing Then
@@ -368,13 +368,13 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             End If
 
             ' "0" is the value that means no store was picked; the same applies to the outbound
-            ' type below.
+            ' type below, which is also missing when its list has no selection.
             If CmbStores.SelectedValue = "0" Then
                 ValidateText &= actualResourceSet.GetString("TobOutboundOrdersStoreAlert") & vbLf
                 ValidateForm = False
             End If
 
-            If CmbOutboundTypes.SelectedValue = "0" Then
+            If CmbOutboundTypes.SelectedValue Is Nothing OrElse CmbOutboundTypes.SelectedValue = "0" Then
                 ValidateText &= actualResourceSet.GetString("TobOutboundOrdersOutboundTypeAlert") & vbLf
                 ValidateForm = False
             End If

@@ -100,14 +100,15 @@ Partial Public Class CreateEditTobOutboundOrdersForm_Mod
             CmbOutboundTypes.DataSource = OutboundTypes.ToArray
             CmbOutboundTypes.DisplayMember = "OBT_DESCRIPTION"
             CmbOutboundTypes.ValueMember = "OBT_ID"
-            ' With no types the list is left with no selection.
+            ' With no types the list is left with no selection, which ValidateForm refuses.
             If CmbOutboundTypes.Items.Count > 0 Then CmbOutboundTypes.SelectedIndex = 0
             ' The grid shows a copy of OolItems, so later changes to the list need a new
             ' DataSource.
             DataGridView1.DataSource = OolItems.ToArray
             ApplyCustomStyleDG1()
             LoadData()
-            ' Set only after every fill step succeeds. It stays False if any step throws.
+            ' Set only after every fill step succeeds. It stays False if any step throws, and ActionSave
+            ' then saves nothing.
             FlatLoad = True
         Catch ex As Exception
             Debug.WriteLine(ex.Message)

@@ -37,6 +37,7 @@ Partial Public Class SWMaintenanceFormTests
             Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
         End Using
         Assert.Equal("MAI_SKU", Service.TmtRestAttributesGetByName(Obj.RSO_ID, "MAI_SKU").RSA_NAME)
+        Assert.False(Service.TmtRestDataTypesEnabledToDeleted(2L))
     End Sub
     <Fact>
     Public Sub RuleWithTwoRestrictionsIsSavedAndReopened()
@@ -67,6 +68,25 @@ Partial Public Class SWMaintenanceFormTests
         Using f As New CreateEditTmtRulesForm02(ctx, Util.ActionForm.EDIT, Service.TmtRulesGetById(RuleId))
             f.Show() : Pump(1500)
             Assert.Equal({Opr.ROP_ID, Opr.ROP_ID}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("RES_OPERATOR_ID").Value)))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub UnlinkingAStrategysFirstRuleNumbersTheOthersFromOne()
+        Dim Id As Long
+        Using c As New MaintenanceContext
+            Id = New TmtStrategiesDao(c).Create(New TMT_STRATEGIES With {.STR_NAME = "EST" & Now.Ticks, .STR_OWNER_ID = 1, .STR_DEPOT_ID = 1, .STR_TASK_TYPE_ID = 1, .STR_STATE = "A"}, "test").STR_ID
+            For s = 1 To 3
+                Dim r = New TmtRulesDao(c).Create(New TMT_RULES With {.RUL_NAME = "R" & s, .RUL_TASK_TYPE_ID = 1, .RUL_OWNER_ID = 1, .RUL_DEPOT_ID = 1, .RUL_STATE = "A"}, "test")
+                Call New TmtStrategyRulesDao(c).Create(New TMT_STRATEGY_RULES With {.SRL_STRATEGY_ID = Id, .SRL_RULE_ID = r.RUL_ID, .SRL_SEQUENCE = s}, "test")
+            Next
+            c.SaveChanges()
+        End Using
+        Using f As New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.EDIT, New Service().TmtStrategiesGetById(Id))
+            f.Show() : Pump(1500)
+            Ctl(Of Button)(f, "BtnUnlink").PerformClick()
+            Assert.Equal({1L, 2L}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SRL_SEQUENCE").Value)))
+            Ctl(Of ComboBox)(f, "CmbTaskType").SelectedValue = 2L : Pump(500) ' its rules deleted, each may be linked again
+            Assert.Empty(Field(Of Hashtable)(f, "hRules"))
         End Using
     End Sub
 

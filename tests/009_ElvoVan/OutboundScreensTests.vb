@@ -56,6 +56,14 @@ Public Class OutboundScreensTests
             Assert.Subset(New HashSet(Of Long)(Ids()), New HashSet(Of Long)({701L, 702L}))
             Assert.DoesNotContain(1001L, Ids())
             Assert.NotNull(Grid.CCLMenu.Items("Prioridad"))
+            ' Imprimir etiquetas writes the label file for the user's printer in the program's folder.
+            Dim Made As New List(Of String)
+            Using w As New FileSystemWatcher(Directory.GetCurrentDirectory, "tmpdplfile*.dat") With {.EnableRaisingEvents = True}
+                AddHandler w.Created, Sub(s, e) Made.Add(e.Name)
+                Grid.CCLDataGridView.CurrentCell = Grid.CCLDataGridView.Rows(0).Cells("OBO_ID")
+                CType(Grid.CCLToolBarr.Items("Imprimir"), ToolStripDropDownButton).DropDownItems("ImprimirEtiquetasOrden").PerformClick() : Pump(1000)
+            End Using
+            Assert.Equal(1, Made.Count)
         End Using
     End Sub
 
@@ -256,6 +264,44 @@ Public Class OutboundScreensTests
         End Using
     End Sub
 
+    ''' <summary>Sustituir in both order editors, on a copy of 701: 30 of 7702001 (packed by 12) for its 30 of SKU-1001 is
+    ''' stored with that packaging and 2.5 cases; in CreateEditTobOutboundOrdersForm_Mod the line then takes 24 (2 cases).</summary>
+    <Fact>
+    Public Sub SubstituteLineHasTheItemsPackagingAndCases()
+        Dim Pick As New Timer With {.Interval = 300}
+        AddHandler Pick.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of FindSubstituteItemsForm).FirstOrDefault
+                                  If d Is Nothing OrElse Not Ctl(Of Button)(d, "BtnSearch").Enabled Then Return
+                                  Pick.Stop()
+                                  Ctl(Of TextBox)(d, "TxtSku").Text = "7702001"
+                                  Ctl(Of Button)(d, "BtnSearch").PerformClick() : Pump(500)
+                                  Ctl(Of Button)(d, "BtnAdd").PerformClick()
+                                  Ctl(Of DataGridView)(d, "DgvAddedItem").Rows(0).Cells("MAI_QTY_AVAILABLE").Value = 30D
+                                  Ctl(Of Button)(d, "BtnSelect").PerformClick()
+                              End Sub
+        Dim Copies = {New ServiceOutbound().TobOutboundOrdersCopy(701, "admin"), New ServiceOutbound().TobOutboundOrdersCopy(701, "admin")}
+        For Each Copy In Copies
+            Dim Mod1 = Copy = Copies(0)
+            Using f As Form = If(Mod1, New CreateEditTobOutboundOrdersForm_Mod1(ctx, Util.ActionForm.EDITAR, False, OrderRow(Copy)), New CreateEditTobOutboundOrdersForm_Mod(ctx, Util.ActionForm.EDITAR, OrderRow(Copy)))
+                f.Show() : Pump(2000)
+                Pick.Start()
+                If Mod1 Then
+                    Dim Grid = Ctl(Of TorreVo.CCLDatagridControl)(f, "CCLDatagridControl1")
+                    Grid.CCLDataGridView.CurrentCell = Grid.CCLDataGridView.Rows(0).Cells("MAI_SKU")
+                    Grid.CCLMenu.Items("TlsSubstitute").PerformClick() : Pump(500)
+                Else
+                    Dim Grid = Ctl(Of DataGridView)(f, "DataGridView1")
+                    Grid.Rows(0).Selected = True
+                    f.GetType.GetMethod("TlsSubstitute_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing) : Pump(500)
+                    Grid.Rows(Grid.RowCount - 1).Cells("OOL_QTY").Value = 24D : Pump(200)
+                End If
+                Ctl(Of Button)(f, "BtnSave").PerformClick() : Pump(500)
+            End Using
+            Dim Line = New ContextOutbound().TOB_OUTBOUND_ORDERLINES.Single(Function(l) l.OOL_OUTORDER_ID = Copy AndAlso l.OOL_ITEM_ID = 4)
+            Assert.Equal({If(Mod1, 30D, 24D), If(Mod1, 2.5D, 2D), 12D}, {Line.OOL_QTY.Value, Line.OOL_QTY_CS.GetValueOrDefault, Val(Line.OOL_PACKAGING)})
+        Next
+    End Sub
+
     ''' <summary>In the menu's order editor, Guardar saves a copy of order 1001 and leaves the editor open; Guardar y cerrar
     ''' (hidden in the designer, so called here by its handler) saves it and closes the editor.</summary>
     <Fact>
@@ -285,7 +331,8 @@ Public Class OutboundScreensTests
     ''' picking tasks (process 11 and its task 1101, 085_cartonization.sql) under its columns once they are bound, the
     ''' progress column the form adds among them (a bound column of its name stays hidden); Abrir shows the task's lines
     ''' with the check box column first and the editable quantity before the selected one, where the form puts them, and a
-    ''' click on the description's header sorts them by description, with the arrow there.</summary>
+    ''' click on the description's header sorts them by description, with the arrow there; on this completed task an LPN
+    ''' searched (LPN0001, interface value CI) leaves Add, Open and Close disabled.</summary>
     <Fact>
     Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
         Dim Choose As New Timer With {.Interval = 300}
@@ -304,7 +351,7 @@ Public Class OutboundScreensTests
             Assert.Equal({1101L}, Tasks.ToArray)
             Dim Shown = Ctl(Of DataGridView)(f, "DataGridView1").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
             Assert.Equal({"TPK_ID", "TPL_QTY", "TPL_QTY_SELECTED", "TPL_TASK_PROGRESS", "TTT_CODE", "USR_NAME"}, Shown.ToArray)
-            Dim Lines As String() = Nothing, Sorted As String() = Nothing
+            Dim Lines As String() = Nothing, Sorted As String() = Nothing, Buttons As Boolean() = Nothing
             Dim Look As New Timer With {.Interval = 300}
             AddHandler Look.Tick, Sub()
                                       Dim t = Application.OpenForms.OfType(Of TaskInProcessForm).FirstOrDefault
@@ -316,12 +363,15 @@ Public Class OutboundScreensTests
                                           {New DataGridViewCellMouseEventArgs(Grid.Columns("MAI_DESCRIPTION").Index, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
                                       Sorted = Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("MAI_DESCRIPTION").Value)).
                                           Append(Grid.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.HeaderCell.SortGlyphDirection <> SortOrder.None).Name).ToArray
+                                      Ctl(Of TextBox)(t, "TxtLpnCode").Text = "LPN0001" : Ctl(Of Button)(t, "BtnSearchLpn").PerformClick()
+                                      Buttons = {"BtnAdd", "BtnOpen", "BtnClose"}.Select(Function(n) Ctl(Of Button)(t, n).Enabled).ToArray
                                       t.Close()
                                   End Sub
             Look.Start()
             Ctl(Of ToolStripButton)(f, "TlsOpen").PerformClick()
             Assert.Equal({"Chk", "TPL_SEQUENCE", "MAI_SKU", "MAI_SKU2", "MAI_DESCRIPTION", "TPL_QTY", "QTY_SELECTED", "TPL_QTY_SELECTED", "LPN_CODE", "LPN_LOCATION"}, Lines)
             Assert.Equal({"TORNILLO HEXAGONAL 1/4", "TORNILLO HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "MAI_DESCRIPTION"}, Sorted)
+            Assert.Equal({False, False, False}, Buttons)
         End Using
     End Sub
 

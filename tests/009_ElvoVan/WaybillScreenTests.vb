@@ -82,6 +82,14 @@ Public Class WaybillScreenTests
             Dim Pdf = Path.Combine(Directory.GetCurrentDirectory, "Temp", Sent.WAY_SERIAL & ".pdf")
             Assert.True(File.Exists(Pdf), Pdf & String.Join("|", Messages))
             Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(File.ReadAllBytes(Pdf), 0, 4))
+            ' Eliminar that the database refuses (a trigger on the packages) shows why after the confirmation.
+            Using c As New ContextOutbound
+                c.Database.ExecuteSqlCommand("CREATE TRIGGER WAL_KEEP BEFORE DELETE ON TOB_WAYBILLS_LINES FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'BLOQUEADA'")
+                Messages.Clear()
+                Ctl(Of ToolStripButton)(f, "TlsDelete").PerformClick() : Pump(500)
+                c.Database.ExecuteSqlCommand("DROP TRIGGER WAL_KEEP")
+            End Using
+            Assert.Equal(2, Messages.Count) : Assert.Contains("BLOQUEADA", Messages(1))
         End Using
     End Sub
 
@@ -152,7 +160,7 @@ Public Class WaybillScreenTests
         End Using
     End Sub
 
-    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of seed order 701 and its store),
+    ''' <summary>A new waybill made in the editor from the packing slip chosen in its search (slip 801, pending, of seed order 701 and its store, the order it keeps),
     ''' with two packages added through Agregar › Packing (cases 1 and 2, their units and weight typed in the grid), carries that slip
     ''' and its packages, as the waybills screen and the courier's flat file list them, and Editar shows every value saved.</summary>
     <Fact>
@@ -163,6 +171,7 @@ Public Class WaybillScreenTests
             f.Show() : Pump(1500)
             Pick.Start()
             Ctl(Of Button)(f, "BtnPackingSlip").PerformClick() : Pump(300)
+            Assert.Equal(Of Long?)(701, CType(f.GetType.GetField("oOutboundOrdersVo1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), VOB_OUTBOUND_ORDERS_VO1)?.OBO_ID)
             Dim Lines = Ctl(Of DataGridView)(f, "DataGridView1")
             For Each c In {1L, 2L}
                 CaseId = c
@@ -194,6 +203,15 @@ Public Class WaybillScreenTests
             Assert.Equal("801", Ctl(Of Label)(f, "LblPackingSlipValue").Text)
             Assert.Equal({"6015550200", "6015552001"}, {"TxtOwnerPhone", "TxtPhoneDelivery"}.Select(Function(n) Ctl(Of TextBox)(f, n).Text))
             Assert.Equal(2, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Count)
+        End Using
+        ' The delivery city search sorts by the header clicked, twice on Ciudad: descending.
+        Using s As New FindTmtCitiesForm(ctx, Util.ActionForm.QUERY, 0)
+            s.Show() : Pump(1500)
+            Dim Grid = Ctl(Of DataGridView)(s, "DataGridView1")
+            For i = 1 To 2
+                GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellMouseEventArgs(Grid.Columns("CIT_NAME").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Next
+            Assert.Equal({"MEDELLIN", "BOGOTA"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, TMT_CITIES_V01).CIT_NAME).ToArray)
         End Using
     End Sub
 

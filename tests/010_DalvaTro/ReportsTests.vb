@@ -57,7 +57,8 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub VolumeBySkuScreenOfTodayAloneCountsOneDay()
-        Using f As New InventoryTotalM3FormBySKU(Login()), Answer As New Timer With {.Interval = 100}
+        Dim Ctx = Login()
+        Using f As New InventoryTotalM3FormBySKU(Ctx), Answer As New Timer With {.Interval = 100}
             ' A failed report shows its error in a message box, closed here.
             AddHandler Answer.Tick, Sub()
                                         For Each m In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Name = "MessageBoxForm").ToList
@@ -70,6 +71,9 @@ Public Class ReportsTests
             f.RefreshReport(New List(Of VIN_INTENTORY_HISTORY_VOLUME_V2))
             Dim Viewer = CType(f.Controls.Find("ReportViewer1", True)(0), Microsoft.Reporting.WinForms.ReportViewer)
             Assert.Contains("ParamCantidadDias,1", Text.Encoding.UTF8.GetString(Viewer.LocalReport.Render("PDF")).Split({vbCrLf}, StringSplitOptions.None))
+            ' Logged out (no owner, no depot), Buscar gives the report with its sample names.
+            Ctx.Logout() : CType(f.Controls.Find("BtnSearch", True)(0), Button).PerformClick()
+            Assert.Contains("DptNameLbl,Bogotá - Cali - Medellín" & vbCrLf, Text.Encoding.UTF8.GetString(Viewer.LocalReport.Render("PDF")))
         End Using
     End Sub
 
@@ -239,6 +243,15 @@ Public Class ReportsTests
         Assert.Equal({"BOGOTA", "MEDELLIN"}.Take(1).ToArray, Page.Select(Function(o) o.CIT_NAME).ToArray)
         Assert.Equal(2L, Service.TmtCitiesGetCountByFind(1, 0, 0, "e", Nothing))
         Assert.Equal("ANTIOQUIA", Service.TmtCitiesGetCitDeoCou(102).DEP_NAME)
+        ' On the search screen a click on the Ciudad header sorts the rows by city name.
+        Using f As New FindTmtCitiesForm(Login())
+            f.Show()
+            Dim t = Now.AddSeconds(2)
+            While Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : End While
+            Dim Grid = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+            GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", Flags).Invoke(Grid, {New DataGridViewCellMouseEventArgs(Grid.Columns("CIT_NAME").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Assert.Equal({"BOGOTA", "MEDELLIN"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, TMT_CITIES_V01).CIT_NAME).ToArray)
+        End Using
     End Sub
 
     <Fact>
