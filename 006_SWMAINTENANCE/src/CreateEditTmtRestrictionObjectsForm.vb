@@ -50,8 +50,9 @@ Public Class CreateEditTmtRestrictionObjectsForm
     End Sub
 
     ''' <summary>
-    ''' Runs on a worker thread, so it only fills fields and touches no controls. A failure is
-    ''' written to debug output only, and the lists after the failing call stay unset.
+    ''' Runs on a worker thread, so it only fills fields and touches no controls. A failure
+    ''' leaves the lists after the failing call unset; its error reaches RunWorkerCompleted as
+    ''' e.Error, which shows it.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -61,7 +62,7 @@ Public Class CreateEditTmtRestrictionObjectsForm
 
 
         Catch ex As Exception
-            Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -93,7 +94,7 @@ Public Class CreateEditTmtRestrictionObjectsForm
             If Action = ActionForm.Edit Then LoadData()
 
         Catch ex As Exception
-            Throw
+            MessageBox.Show(If(e.Error, ex).Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             ' Set in Finally, so it is True after completion whether or not binding succeeded.
             FlatLoad = True
