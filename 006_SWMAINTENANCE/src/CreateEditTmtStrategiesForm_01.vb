@@ -275,7 +275,7 @@ Public Class CreateEditTmtStrategiesForm_01
             Next
 
             TmtStrategyRulesDao.Unlink(vO.SRL_ID, ctx.UserName)
-            DataGridView1.DataSource = Rules.ToArray()
+            DataGridView1.DataSource = Rules.OrderBy(Function(r) r.SRL_SEQUENCE).ToArray()
             RuleBtns()
         End If
 
@@ -312,7 +312,7 @@ Public Class CreateEditTmtStrategiesForm_01
                 Rules.Add(vO)
                 hRules.Add(vO.SRL_RULE_ID, vO)
                 TmtStrategyRulesDao.Create(Model, ctx.UserName)
-                DataGridView1.DataSource = Rules.ToArray()
+                DataGridView1.DataSource = Rules.OrderBy(Function(r) r.SRL_SEQUENCE).ToArray()
                 RuleBtns()
             End If
         End If
@@ -545,7 +545,9 @@ Public Class CreateEditTmtStrategiesForm_01
                 Rules.Add(n)
                 hRules.Add(n.SRL_RULE_ID, n)
                 TmtStrategyRulesDao.Update(Model, ctx.UserName)
-                DataGridView1.DataSource = Rules.ToArray()
+                ' Bound in sequence order, as Up and Down read it: the edited rule was added at
+                ' the end of Rules, and Up and Down reorder only the bound array.
+                DataGridView1.DataSource = Rules.OrderBy(Function(r) r.SRL_SEQUENCE).ToArray()
             End If
         End If
     End Sub

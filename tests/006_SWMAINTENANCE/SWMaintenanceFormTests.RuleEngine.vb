@@ -81,9 +81,16 @@ Partial Public Class SWMaintenanceFormTests
             Next
             c.SaveChanges()
         End Using
+        Dim Save As New Timer With {.Interval = 200}
+        AddHandler Save.Tick, Sub()
+                                  Dim d = Application.OpenForms.OfType(Of AddTmtRulesForm).FirstOrDefault
+                                  If d IsNot Nothing AndAlso Ctl(Of Button)(d, "BtnSave").Enabled Then Save.Stop() : Ctl(Of Button)(d, "BtnSave").PerformClick()
+                              End Sub
         Using f As New CreateEditTmtStrategiesForm_01(ctx, Util.ActionForm.EDIT, New Service().TmtStrategiesGetById(Id))
             f.Show() : Pump(1500)
             Ctl(Of Button)(f, "BtnUnlink").PerformClick()
+            Assert.Equal({1L, 2L}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SRL_SEQUENCE").Value)))
+            Save.Start() : Ctl(Of Button)(f, "BtnEdit").PerformClick() ' the first rule, edited, stays first
             Assert.Equal({1L, 2L}, Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells("SRL_SEQUENCE").Value)))
             Ctl(Of ComboBox)(f, "CmbTaskType").SelectedValue = 2L : Pump(500) ' its rules deleted, each may be linked again
             Assert.Empty(Field(Of Hashtable)(f, "hRules"))
