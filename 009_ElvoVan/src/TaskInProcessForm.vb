@@ -378,15 +378,14 @@ Public Class TaskInProcessForm
 
     Private Sub ckBox_CheckedChanged(sender As Object, e As EventArgs)
         Dim Qty As Decimal = 0.0
-        Dim QtyProcess As Integer = 0
+        Dim QtyProcess As Decimal = 0.0
         For i As Integer = 0 To DgvPkTaskLines.RowCount - 1
             ' Covers only the rows of the current page, since the grid holds one page at a time.
             DgvPkTaskLines.Rows.Item(i).Cells("Chk").Value = ckBox.Checked
-            ' The remaining quantity is TPL_QTY minus TPL_QTY_SELECTED. The latter is first
-            ' rounded to a whole number by Convert.ToInt32: 10 and 3 give 7, and 10 and 2.5 give
-            ' 8, because 2.5 rounds to 2.
+            ' The remaining quantity is TPL_QTY minus TPL_QTY_SELECTED, fractions kept: 10 and 3
+            ' give 7, and 10 and 2.5 give 7.5.
             Qty = Decimal.Parse(DgvPkTaskLines.Rows.Item(i).Cells("TPL_QTY").Value)
-            QtyProcess = Convert.ToInt32(Decimal.Parse(DgvPkTaskLines.Rows.Item(i).Cells("TPL_QTY_SELECTED").Value))
+            QtyProcess = Decimal.Parse(DgvPkTaskLines.Rows.Item(i).Cells("TPL_QTY_SELECTED").Value)
             ' Unchecking all leaves the QTY_SELECTED values in place; only checking overwrites
             ' them.
             If ckBox.Checked Then
@@ -796,11 +795,11 @@ Public Class TaskInProcessForm
         ' before it.
         Me.DgvPkTaskLines.CommitEdit(DataGridViewDataErrorContexts.Commit)
         Dim Qty As Decimal = 0.0
-        Dim QtyProcess As Integer = 0
+        Dim QtyProcess As Decimal = 0.0
         If e.ColumnIndex = DgvPkTaskLines.Columns("Chk").Index Then
             If DgvPkTaskLines.Rows.Item(e.RowIndex).Cells("Chk").Value = True Then
                 Qty = Decimal.Parse(DgvPkTaskLines.Rows.Item(e.RowIndex).Cells("TPL_QTY").Value)
-                QtyProcess = Convert.ToInt32(Decimal.Parse(DgvPkTaskLines.Rows.Item(e.RowIndex).Cells("TPL_QTY_SELECTED").Value))
+                QtyProcess = Decimal.Parse(DgvPkTaskLines.Rows.Item(e.RowIndex).Cells("TPL_QTY_SELECTED").Value)
                 DgvPkTaskLines.Rows.Item(e.RowIndex).Cells("QTY_SELECTED").Value = Qty - QtyProcess
             Else
                 ' BtnAdd_Click sends an empty quantity as 0.

@@ -332,7 +332,8 @@ Public Class OutboundScreensTests
     ''' progress column the form adds among them (a bound column of its name stays hidden); Abrir shows the task's lines
     ''' with the check box column first and the editable quantity before the selected one, where the form puts them, and a
     ''' click on the description's header sorts them by description, with the arrow there; on this completed task an LPN
-    ''' searched (LPN0001, interface value CI) leaves Add, Open and Close disabled.</summary>
+    ''' searched (LPN0001, interface value CI) leaves Add, Open and Close disabled. A line of 10 with 2,5 already selected
+    ''' (set here) is pre-filled with the 7,5 left, whether its own box or the header's is checked.</summary>
     <Fact>
     Public Sub DesktopPickingFromTheMenuAsksForTheProcessAndListsItsTasks()
         Dim Choose As New Timer With {.Interval = 300}
@@ -345,13 +346,16 @@ Public Class OutboundScreensTests
                                     Ctl(Of Button)(d, "BtnSelect").PerformClick()
                                 End Sub
         Choose.Start()
+        Using c As New ContextOutbound
+            c.Database.ExecuteSqlCommand("UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = 2.5 WHERE TPL_ID = 6")
+        End Using
         Using f = CType(Activator.CreateInstance(GetType(QueryTaskInProcessForm), ctx), Form)
             f.Show() : Pump(1500)
             Dim Tasks = Ctl(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, VOB_PICKING_TASKS_VO1).TPK_ID)
             Assert.Equal({1101L}, Tasks.ToArray)
             Dim Shown = Ctl(Of DataGridView)(f, "DataGridView1").Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name)
             Assert.Equal({"TPK_ID", "TPL_QTY", "TPL_QTY_SELECTED", "TPL_TASK_PROGRESS", "TTT_CODE", "USR_NAME"}, Shown.ToArray)
-            Dim Lines As String() = Nothing, Sorted As String() = Nothing, Buttons As Boolean() = Nothing
+            Dim Lines As String() = Nothing, Sorted As String() = Nothing, Buttons As Boolean() = Nothing, Remaining As Decimal() = Nothing
             Dim Look As New Timer With {.Interval = 300}
             AddHandler Look.Tick, Sub()
                                       Dim t = Application.OpenForms.OfType(Of TaskInProcessForm).FirstOrDefault
@@ -363,15 +367,25 @@ Public Class OutboundScreensTests
                                           {New DataGridViewCellMouseEventArgs(Grid.Columns("MAI_DESCRIPTION").Index, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
                                       Sorted = Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("MAI_DESCRIPTION").Value)).
                                           Append(Grid.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.HeaderCell.SortGlyphDirection <> SortOrder.None).Name).ToArray
+                                      Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CDec(r.Cells("TPL_QTY").Value) = 10)
+                                      Row.Cells("Chk").Value = True
+                                      GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.Columns("Chk").Index, Row.Index)})
+                                      Dim Checked = CDec(Row.Cells("QTY_SELECTED").Value)
+                                      Grid.Controls.OfType(Of CheckBox).Single.Checked = True
+                                      Remaining = {Checked, CDec(Row.Cells("QTY_SELECTED").Value)}
                                       Ctl(Of TextBox)(t, "TxtLpnCode").Text = "LPN0001" : Ctl(Of Button)(t, "BtnSearchLpn").PerformClick()
                                       Buttons = {"BtnAdd", "BtnOpen", "BtnClose"}.Select(Function(n) Ctl(Of Button)(t, n).Enabled).ToArray
                                       t.Close()
                                   End Sub
             Look.Start()
             Ctl(Of ToolStripButton)(f, "TlsOpen").PerformClick()
+            Using c As New ContextOutbound
+                c.Database.ExecuteSqlCommand("UPDATE TOB_PICKING_TASKLINES SET TPL_QTY_SELECTED = 10 WHERE TPL_ID = 6")
+            End Using
             Assert.Equal({"Chk", "TPL_SEQUENCE", "MAI_SKU", "MAI_SKU2", "MAI_DESCRIPTION", "TPL_QTY", "QTY_SELECTED", "TPL_QTY_SELECTED", "LPN_CODE", "LPN_LOCATION"}, Lines)
             Assert.Equal({"TORNILLO HEXAGONAL 1/4", "TORNILLO HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "TUERCA HEXAGONAL 1/4", "MAI_DESCRIPTION"}, Sorted)
             Assert.Equal({False, False, False}, Buttons)
+            Assert.Equal({7.5D, 7.5D}, Remaining)
         End Using
     End Sub
 
