@@ -198,7 +198,7 @@ Public Class ServiceReports
         Try
             Using context As New ContextReports
                 Dim dao As New TmtItemsDao(context)
-                Return dao.GetByFilter(OwnerId, Skip, Take, SortExpression, Sku, Description, ItemTypeId, Price, Deleted, Sku2)
+                Return dao.GetByFilter(OwnerId, Skip, Take, SortExpression, Sku, Description, ItemTypeId, Ean13, Price, Deleted, Sku2)
             End Using
         Catch ex As Exception
             Throw
@@ -212,7 +212,7 @@ Public Class ServiceReports
         Try
             Using context As New ContextReports
                 Dim dao As New TmtItemsDao(context)
-                Return dao.GetCountByFilter(OwnerId, Sku, Description, ItemTypeId, Price, Deleted, Sku2)
+                Return dao.GetCountByFilter(OwnerId, Sku, Description, ItemTypeId, Ean13, Price, Deleted, Sku2)
             End Using
         Catch ex As Exception
             Throw

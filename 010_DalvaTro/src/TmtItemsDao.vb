@@ -37,9 +37,9 @@ Public Class TmtItemsDao
     ''' <summary>
     ''' A Nothing string argument, or zero for ItemTypeId or Price, turns that filter off, so a
     ''' price of exactly zero cannot be searched for. Text filters are case-insensitive substring
-    ''' matches.
+    ''' matches, except Ean13, which is matched whole.
     ''' </summary>
-    Public Function GetByFilter(ByVal OwnerId As Long, ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = 0, Optional ByVal Price As Decimal = 0, Optional Deleted As String = Nothing, Optional Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1)
+    Public Function GetByFilter(ByVal OwnerId As Long, ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = 0, Optional Ean13 As String = Nothing, Optional ByVal Price As Decimal = 0, Optional Deleted As String = Nothing, Optional Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1)
         Try
 
             ' The default order gives Skip and Take a stable sequence, which LINQ to Entities
@@ -50,7 +50,8 @@ Public Class TmtItemsDao
                         AndAlso (o.MAI_SKU2.ToLower.Contains(Sku2.ToLower) Or Sku2 Is Nothing) _
                         AndAlso (o.MAI_DESCRIPTION.ToLower.Contains(Description.ToLower) Or Description Is Nothing) _
                         AndAlso (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = 0) _
-                        AndAlso (o.MAI_PRICE = Price Or Price = 0)
+                        AndAlso (o.MAI_PRICE = Price Or Price = 0) _
+                        AndAlso (o.GTIN_13 = Ean13 Or Ean13 Is Nothing)
                         Order By o.MAI_SKU.ToLower, o.MAI_DESCRIPTION.ToLower
 
             If Not SortExpression Is Nothing Then
@@ -75,7 +76,7 @@ Public Class TmtItemsDao
     ''' <summary>
     ''' Keep these conditions identical to GetByFilter so the count agrees with the rows it pages.
     ''' </summary>
-    Public Function GetCountByFilter(ByVal OwnerId As Long, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = 0, Optional ByVal Price As Decimal = 0, Optional Deleted As String = Nothing, Optional Sku2 As String = Nothing) As Long
+    Public Function GetCountByFilter(ByVal OwnerId As Long, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = 0, Optional Ean13 As String = Nothing, Optional ByVal Price As Decimal = 0, Optional Deleted As String = Nothing, Optional Sku2 As String = Nothing) As Long
         Try
 
             Dim query = From o In Context.VMT_ITEMS_VO1
@@ -84,7 +85,8 @@ Public Class TmtItemsDao
                         AndAlso (o.MAI_SKU2.ToLower.Contains(Sku2.ToLower) Or Sku2 Is Nothing) _
                         AndAlso (o.MAI_DESCRIPTION.ToLower.Contains(Description.ToLower) Or Description Is Nothing) _
                         AndAlso (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = 0) _
-                        AndAlso (o.MAI_PRICE = Price Or Price = 0)
+                        AndAlso (o.MAI_PRICE = Price Or Price = 0) _
+                        AndAlso (o.GTIN_13 = Ean13 Or Ean13 Is Nothing)
                         Order By o.MAI_SKU.ToLower, o.MAI_DESCRIPTION.ToLower
 
             Return query.Count()

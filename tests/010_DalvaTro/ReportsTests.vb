@@ -110,6 +110,9 @@ Public Class ReportsTests
         ' The classification is counted as the classification (no seeded item has one), not read as a number.
         Assert.Equal(0L, Service.VinInventoryItemsGetCountList(1, 1, Nothing, Nothing, Nothing, Nothing, "A"))
         Assert.Equal(60D + 48D, Page(1).LPI_QTY.Value)
+        ' The items' list and its count filter by the EAN13.
+        Assert.Equal({"SKU-1002"}, Service.TmtItemsGetByFilter(1, 0, 0, Nothing, Ean13:="7701234500028").Select(Function(o) o.MAI_SKU).ToArray)
+        Assert.Equal(1L, Service.TmtItemsGetCountByFilter(1, Ean13:="7701234500028"))
     End Sub
 
     <Fact>
