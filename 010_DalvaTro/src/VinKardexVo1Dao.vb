@@ -19,8 +19,8 @@ Public Class VinKardexVo1Dao
 
         Try
             ' SKU, SKU2 and order are matched whole and upper-cased, and description by
-            ' upper-cased substring. The date range counts both ends and applies only when
-            ' FilterDate is True.
+            ' upper-cased substring. Clasification is the item's slotting classification. The date
+            ' range counts both ends and applies only when FilterDate is True.
             Dim list = (From o As VIN_KARDEX_VO1 In Context.VIN_KARDEX_VO1
                         Where o.KAR_OWNER_ID = OwnerId _
                 AndAlso (o.MAI_SKU.ToUpper = Sku.ToUpper Or Sku Is Nothing) _
@@ -31,6 +31,7 @@ Public Class VinKardexVo1Dao
                 AndAlso ((o.KAR_ORDER.ToUpper = Order.ToUpper) Or Order Is Nothing) _
                 AndAlso ((o.KAR_REASON = Reason) Or Reason = Nothing) _
                 AndAlso ((o.KAR_PACKING_SLIP_ID = PackingSlip) Or PackingSlip = Nothing) _
+                AndAlso (Context.VMT_ITEMS_VO1.Any(Function(m) m.MAI_ID = o.KAR_ITEM_ID And m.MAI_SLOTTING_CLASSIFICATION = Clasification) Or Clasification Is Nothing) _
                 AndAlso (Not FilterDate OrElse (o.KAR_DATE >= DateBegin AndAlso o.KAR_DATE <= DateEnd))
                         Order By o.KAR_ID
                         Select o).ToList()

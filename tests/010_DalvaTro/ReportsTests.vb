@@ -83,6 +83,15 @@ Public Class ReportsTests
         Assert.Equal({2L}, Service.VinKardexVo1GetByFilter(1, Reason:="OU").Select(Function(o) o.KAR_ID).ToArray)
         Assert.Equal({1L, 2L}, Service.VinKardexVo1GetByFilter(1, Description:="tornillo").Select(Function(o) o.KAR_ID).ToArray)
         Assert.Equal({1L, 3L}, Service.VinKardexVo1GetByFilter(1, FilterDate:=True, DateBegin:=#11/20/2026#, DateEnd:=#11/21/2026#).Select(Function(o) o.KAR_ID).ToArray)
+        ' The classification is the item's: only SKU-1002's movement is of class A.
+        Using c As New ContextReports
+            c.Database.ExecuteSqlCommand("UPDATE TMT_ITEMS SET MAI_SLOTTING_CLASSIFICATION = 'A' WHERE MAI_ID = 2")
+            Try
+                Assert.Equal({3L}, Service.VinKardexVo1GetByFilter(1, Clasification:="A").Select(Function(o) o.KAR_ID).ToArray)
+            Finally
+                c.Database.ExecuteSqlCommand("UPDATE TMT_ITEMS SET MAI_SLOTTING_CLASSIFICATION = NULL WHERE MAI_ID = 2")
+            End Try
+        End Using
     End Sub
 
     <Fact>
