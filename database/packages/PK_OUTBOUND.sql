@@ -51,8 +51,8 @@ CREATE OR REPLACE PACKAGE PK_OUTBOUND AS
       p_enable_tasks IN VARCHAR2, p_user_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
   -- Desktop picking (009 TaskInProcessForm): SP_OPENLPN_PICKINGTASK opens an LPN of the task's owner and depot as the
   -- container the task picks into (in process, WI, at the task's destination); SP_PRO_PICKING_MANYLINES picks into that
-  -- LPN the task's lines p_linesandqty lists ('TPL_ID:QTY;...'), never past what each line asks for; the order lines of
-  -- those items carry what their tasks picked (OOL_QTY_PICKED).
+  -- LPN the task's lines p_linesandqty lists ('TPL_ID:QTY;...', QTY with the screen's decimal comma), never past what
+  -- each line asks for; the order lines of those items carry what their tasks picked (OOL_QTY_PICKED).
   PROCEDURE SP_OPENLPN_PICKINGTASK(p_tpk_id IN NUMBER, p_lpn_id IN NUMBER, p_uname IN VARCHAR2, p_msg OUT VARCHAR2);
   PROCEDURE SP_PRO_PICKING_MANYLINES(p_tpkid IN NUMBER, p_lpndstid IN NUMBER, p_linesandqty IN VARCHAR2, p_user IN VARCHAR2, p_msg OUT VARCHAR2);
 END;
@@ -379,7 +379,7 @@ CREATE OR REPLACE PACKAGE BODY PK_OUTBOUND AS
       v_pair := SUBSTR(v_rest, 1, INSTR(v_rest, ';') - 1);
       v_rest := SUBSTR(v_rest, INSTR(v_rest, ';') + 1);
       v_line := SUBSTR(v_pair, 1, INSTR(v_pair, ':') - 1);
-      v_qty := SUBSTR(v_pair, INSTR(v_pair, ':') + 1);
+      v_qty := REPLACE(SUBSTR(v_pair, INSTR(v_pair, ':') + 1), ',', '.');
       SELECT MAX(TPL_QTY - TPL_QTY_SELECTED) INTO v_free FROM TOB_PICKING_TASKLINES WHERE TPL_ID = v_line AND TPL_TASK_ID = v_task;
       IF v_free IS NULL OR v_qty <= 0 OR v_qty > v_free THEN
         ROLLBACK;

@@ -203,6 +203,8 @@ Public Class PickingTaskTests
         Assert.Throws(Of Exception)(Sub() svc.SpProPickingManyLines(901, Lpn.LPN_ID, "9901:2;9902:7", "admin"))
         svc.SpProPickingManyLines(901, Lpn.LPN_ID, "9901:2;9902:6", "admin")
         Assert.Equal({"2:LPN0002", "6:LPN0002"}, svc.VobPickingTaskLinesVo1(901, Nothing).OrderBy(Function(l) l.TPL_ID).Select(Function(l) l.TPL_QTY_SELECTED.Value.ToString("0") & ":" & l.CONTAINER_CODE))
+        svc.SpProPickingManyLines(901, Lpn.LPN_ID, "9901:0,500000", "admin") ' a fraction as the screen writes it
+        Assert.Equal(2.5D, svc.VobPickingTaskLinesVo1(901, Nothing).Single(Function(l) l.TPL_ID = 9901).TPL_QTY_SELECTED.Value)
         Run("UPDATE TIN_LPNS SET LPN_STATE = 'RI' WHERE LPN_CODE = 'LPN0002'")
     End Sub
 
