@@ -90,15 +90,15 @@ Public Class BRIVIVIADatagridControlGraficarDialog
                 Dim Datos As New Hashtable
 
                 For Each row As DatagridControlDataSet.DatosRow In _DatosGraficar
-                    ' Sums the value column per category: rows (A, 2), (B, 5), (A, 3) give A = 5
-                    ' and B = 5. A Hashtable keeps no insertion order, so points follow hash
-                    ' order, not row order.
+                    ' Sums the value column per category, an empty value as 0: rows (A, 2),
+                    ' (B, 5), (A, 3), (A, empty) give A = 5 and B = 5. A Hashtable keeps no
+                    ' insertion order, so points follow hash order, not row order.
                     If Not Datos.ContainsKey(row.Item(nombreLeyenda)) Then
-                        Datos.Add(row.Item(nombreLeyenda), row.Item(nombreValor))
+                        Datos.Add(row.Item(nombreLeyenda), If(IsDBNull(row.Item(nombreValor)), 0, row.Item(nombreValor)))
                     Else
                         ' Late-bound addition; cmbValores lists only numeric columns, so this adds
                         ' numbers.
-                        Datos(row.Item(nombreLeyenda)) += row.Item(nombreValor)
+                        Datos(row.Item(nombreLeyenda)) += If(IsDBNull(row.Item(nombreValor)), 0, row.Item(nombreValor))
                     End If
                 Next
 

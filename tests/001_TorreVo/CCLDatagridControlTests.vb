@@ -468,14 +468,22 @@ Public Class CCLDatagridControlTests
     Public Sub GraficaLaSumaDeLosValoresPorLeyenda()
         Dim Puntos As New Dictionary(Of String, Double)
         Using f As GrillaPruebaForm = Abrir()
+            ' The first and a later value of G2 are empty: they count as nothing in its sum.
+            f.Grilla.CCLDatos.Datos.Rows(1)("Cantidad") = DBNull.Value
+            f.Grilla.CCLDatos.Datos.Rows(4)("Cantidad") = DBNull.Value
             ConDialogo(Function(d)
                            If d.GetType().Name <> "BRIVIVIADatagridControlGraficarDialog" Then Return False
                            Dim Barra As ToolStrip = d.Controls.OfType(Of ToolStrip).First()
                            CType(Barra.Items("cmbTipoGrafico"), ToolStripComboBox).SelectedItem = "BARRAS"
                            CType(Barra.Items("cmbLeyenda"), ToolStripComboBox).SelectedItem = "Grupo"
                            CType(Barra.Items("cmbValores"), ToolStripComboBox).SelectedItem = "Cantidad"
+                           ' Closes the error box that Graficar may show: the chart is then not drawn, and no point is read.
+                           Dim Cierre As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                           AddHandler Cierre.Tick, Sub() Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")?.Close()
                            Barra.Items("btnGraficar").PerformClick()
+                           Cierre.Dispose()
                            Dim Grafico As Object = d.Controls.Find("GraficoBarras", True)(0)
+                           If Not Grafico.Visible Then d.Close() : Return True
                            For Each Punto As Object In Grafico.Series("serie").Points
                                Puntos(Punto.AxisLabel) = Punto.YValues(0)
                            Next
@@ -485,6 +493,7 @@ Public Class CCLDatagridControlTests
         End Using
         Assert.Equal(3, Puntos.Count)
         Assert.Equal(Enumerable.Range(0, 17).Sum(Function(k) (1 + 3 * k) * 1.5), Puntos("G1"))
+        Assert.Equal(Enumerable.Range(2, 15).Sum(Function(k) (2 + 3 * k) * 1.5), Puntos("G2"))
     End Sub
 
     ''' <summary>Dragging the bar chart, and then the pie chart, 5 pixels right and up turns each 5 degrees and tilts it 5 degrees.</summary>
